@@ -1,0 +1,18 @@
+namespace SeltaLorProvider.Json
+{
+    /// <summary>
+    /// Request to download the claim data identified by kokuhoseikyu_data_id.
+    /// </summary>
+    public class ProgressClaimDownloadParameter : OfficeParameterBase
+    {
+        /// <summary>
+        /// 国保請求データ管理ID
+        /// </summary>
+        public int kokuhoseikyu_data_id { get; set; }
+
+        public ProgressClaimDownloadParameter(string accessToken, string jigyoshoId)
+            : base(accessToken, jigyoshoId)
+        {
+        }
+    }
+}

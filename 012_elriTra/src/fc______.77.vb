@@ -1,0 +1,296 @@
+Partial Public Class fc郵便番号辞書
+
+
+    ''' <summary>
+    ''' Looks up a code in the 426 range. Every key in this table starts with "426-", so a code from
+    ''' another range cannot match an entry here.
+    ''' </summary>
+    Private Function yubinListProc426(ByVal iCode As String) As String
+
+        ' Flat list of key/value pairs. An even index holds the code as "NNN-NNNN" and the next
+        ' odd index holds its prefecture, city and town joined by tabs. Add or remove entries two
+        ' elements at a time. A lone element shifts every later code into a value slot. The 91
+        ' codes here give 182 elements, indices 0 to 181.
+        Dim aData() As String = {
+            "426-0000", "静岡県" & vbTab & "藤枝市" & vbTab & "",
+            "426-0001", "静岡県" & vbTab & "藤枝市" & vbTab & "仮宿",
+            "426-0002", "静岡県" & vbTab & "藤枝市" & vbTab & "横内",
+            "426-0003", "静岡県" & vbTab & "藤枝市" & vbTab & "下当間",
+            "426-0004", "静岡県" & vbTab & "藤枝市" & vbTab & "上当間",
+            "426-0005", "静岡県" & vbTab & "藤枝市" & vbTab & "水守",
+            "426-0006", "静岡県" & vbTab & "藤枝市" & vbTab & "藤岡",
+            "426-0007", "静岡県" & vbTab & "藤枝市" & vbTab & "潮",
+            "426-0008", "静岡県" & vbTab & "藤枝市" & vbTab & "鬼島",
+            "426-0009", "静岡県" & vbTab & "藤枝市" & vbTab & "八幡",
+            "426-0011", "静岡県" & vbTab & "藤枝市" & vbTab & "平島",
+            "426-0012", "静岡県" & vbTab & "藤枝市" & vbTab & "田中",
+            "426-0013", "静岡県" & vbTab & "藤枝市" & vbTab & "立花",
+            "426-0014", "静岡県" & vbTab & "藤枝市" & vbTab & "若王子",
+            "426-0015", "静岡県" & vbTab & "藤枝市" & vbTab & "五十海",
+            "426-0016", "静岡県" & vbTab & "藤枝市" & vbTab & "郡",
+            "426-0017", "静岡県" & vbTab & "藤枝市" & vbTab & "大手",
+            "426-0018", "静岡県" & vbTab & "藤枝市" & vbTab & "本町",
+            "426-0019", "静岡県" & vbTab & "藤枝市" & vbTab & "天王町",
+            "426-0021", "静岡県" & vbTab & "藤枝市" & vbTab & "城南",
+            "426-0022", "静岡県" & vbTab & "藤枝市" & vbTab & "稲川",
+            "426-0023", "静岡県" & vbTab & "藤枝市" & vbTab & "茶町",
+            "426-0024", "静岡県" & vbTab & "藤枝市" & vbTab & "鬼岩寺",
+            "426-0025", "静岡県" & vbTab & "藤枝市" & vbTab & "藤枝",
+            "426-0026", "静岡県" & vbTab & "藤枝市" & vbTab & "岡出山",
+            "426-0027", "静岡県" & vbTab & "藤枝市" & vbTab & "緑町",
+            "426-0028", "静岡県" & vbTab & "藤枝市" & vbTab & "益津下",
+            "426-0029", "静岡県" & vbTab & "藤枝市" & vbTab & "益津",
+            "426-0031", "静岡県" & vbTab & "藤枝市" & vbTab & "築地",
+            "426-0032", "静岡県" & vbTab & "藤枝市" & vbTab & "築地上",
+            "426-0033", "静岡県" & vbTab & "藤枝市" & vbTab & "小石川町",
+            "426-0034", "静岡県" & vbTab & "藤枝市" & vbTab & "駅前",
+            "426-0035", "静岡県" & vbTab & "藤枝市" & vbTab & "下青島",
+            "426-0036", "静岡県" & vbTab & "藤枝市" & vbTab & "上青島",
+            "426-0037", "静岡県" & vbTab & "藤枝市" & vbTab & "青木",
+            "426-0038", "静岡県" & vbTab & "藤枝市" & vbTab & "東町",
+            "426-0041", "静岡県" & vbTab & "藤枝市" & vbTab & "高柳",
+            "426-0042", "静岡県" & vbTab & "藤枝市" & vbTab & "兵太夫",
+            "426-0043", "静岡県" & vbTab & "藤枝市" & vbTab & "大新島",
+            "426-0044", "静岡県" & vbTab & "藤枝市" & vbTab & "大東町",
+            "426-0045", "静岡県" & vbTab & "藤枝市" & vbTab & "泉町",
+            "426-0046", "静岡県" & vbTab & "藤枝市" & vbTab & "高洲",
+            "426-0047", "静岡県" & vbTab & "藤枝市" & vbTab & "与左衛門",
+            "426-0051", "静岡県" & vbTab & "藤枝市" & vbTab & "大洲",
+            "426-0052", "静岡県" & vbTab & "藤枝市" & vbTab & "弥左衛門",
+            "426-0053", "静岡県" & vbTab & "藤枝市" & vbTab & "善左衛門",
+            "426-0054", "静岡県" & vbTab & "藤枝市" & vbTab & "源助",
+            "426-0055", "静岡県" & vbTab & "藤枝市" & vbTab & "大西町",
+            "426-0056", "静岡県" & vbTab & "藤枝市" & vbTab & "五平",
+            "426-0057", "静岡県" & vbTab & "藤枝市" & vbTab & "忠兵衛",
+            "426-0061", "静岡県" & vbTab & "藤枝市" & vbTab & "田沼",
+            "426-0062", "静岡県" & vbTab & "藤枝市" & vbTab & "高岡",
+            "426-0063", "静岡県" & vbTab & "藤枝市" & vbTab & "青南町",
+            "426-0064", "静岡県" & vbTab & "藤枝市" & vbTab & "久兵衛市右衛門請新田",
+            "426-0065", "静岡県" & vbTab & "藤枝市" & vbTab & "末広",
+            "426-0066", "静岡県" & vbTab & "藤枝市" & vbTab & "青葉町",
+            "426-0067", "静岡県" & vbTab & "藤枝市" & vbTab & "前島",
+            "426-0070", "静岡県" & vbTab & "藤枝市" & vbTab & "緑の丘",
+            "426-0071", "静岡県" & vbTab & "藤枝市" & vbTab & "志太",
+            "426-0072", "静岡県" & vbTab & "藤枝市" & vbTab & "南新屋",
+            "426-0073", "静岡県" & vbTab & "藤枝市" & vbTab & "新南新屋",
+            "426-0074", "静岡県" & vbTab & "藤枝市" & vbTab & "水上",
+            "426-0075", "静岡県" & vbTab & "藤枝市" & vbTab & "瀬戸新屋",
+            "426-0076", "静岡県" & vbTab & "藤枝市" & vbTab & "内瀬戸",
+            "426-0077", "静岡県" & vbTab & "藤枝市" & vbTab & "駿河台",
+            "426-0078", "静岡県" & vbTab & "藤枝市" & vbTab & "南駿河台",
+            "426-0079", "静岡県" & vbTab & "藤枝市" & vbTab & "光洋台",
+            "426-0081", "静岡県" & vbTab & "藤枝市" & vbTab & "旭が丘",
+            "426-0082", "静岡県" & vbTab & "藤枝市" & vbTab & "瀬古",
+            "426-0083", "静岡県" & vbTab & "藤枝市" & vbTab & "谷稲葉",
+            "426-0084", "静岡県" & vbTab & "藤枝市" & vbTab & "寺島",
+            "426-0085", "静岡県" & vbTab & "藤枝市" & vbTab & "助宗",
+            "426-0086", "静岡県" & vbTab & "藤枝市" & vbTab & "原",
+            "426-0087", "静岡県" & vbTab & "藤枝市" & vbTab & "音羽町",
+            "426-0088", "静岡県" & vbTab & "藤枝市" & vbTab & "堀之内",
+            "426-0131", "静岡県" & vbTab & "藤枝市" & vbTab & "瀬戸ノ谷",
+            "426-0132", "静岡県" & vbTab & "藤枝市" & vbTab & "本郷",
+            "426-0133", "静岡県" & vbTab & "藤枝市" & vbTab & "宮原",
+            "426-0134", "静岡県" & vbTab & "藤枝市" & vbTab & "滝沢",
+            "426-0201", "静岡県" & vbTab & "藤枝市" & vbTab & "下藪田",
+            "426-0202", "静岡県" & vbTab & "藤枝市" & vbTab & "上藪田",
+            "426-0203", "静岡県" & vbTab & "藤枝市" & vbTab & "下之郷",
+            "426-0204", "静岡県" & vbTab & "藤枝市" & vbTab & "時ケ谷",
+            "426-0205", "静岡県" & vbTab & "藤枝市" & vbTab & "花倉",
+            "426-0211", "静岡県" & vbTab & "藤枝市" & vbTab & "西方",
+            "426-0212", "静岡県" & vbTab & "藤枝市" & vbTab & "北方",
+            "426-0213", "静岡県" & vbTab & "藤枝市" & vbTab & "中ノ合",
+            "426-0221", "静岡県" & vbTab & "藤枝市" & vbTab & "高田",
+            "426-0222", "静岡県" & vbTab & "藤枝市" & vbTab & "中藪田",
+            "426-0223", "静岡県" & vbTab & "藤枝市" & vbTab & "清里",
+            "426-0224", "静岡県" & vbTab & "藤枝市" & vbTab & "南清里"
+                }
+
+        ' The whole pair table and the caller's code go to yubinSub. This method adds no matching
+        ' of its own.
+        Return yubinSub(iCode, aData)
+
+    End Function
+    ''' <summary>
+    ''' Looks up a code in the 427 range. It follows the same layout as the 426 table, and every
+    ''' value here names the same prefecture and city.
+    ''' </summary>
+    Private Function yubinListProc427(ByVal iCode As String) As String
+
+        ' Holds 69 codes as 138 elements, with keys at even indices. As in the 426 table,
+        ' "427-0000" carries an empty town field.
+        Dim aData() As String = {
+                "427-0000", "静岡県" & vbTab & "島田市" & vbTab & "",
+"427-0001", "静岡県" & vbTab & "島田市" & vbTab & "千葉",
+"427-0002", "静岡県" & vbTab & "島田市" & vbTab & "大草",
+"427-0003", "静岡県" & vbTab & "島田市" & vbTab & "東光寺",
+"427-0004", "静岡県" & vbTab & "島田市" & vbTab & "岸",
+"427-0005", "静岡県" & vbTab & "島田市" & vbTab & "岸町",
+"427-0006", "静岡県" & vbTab & "島田市" & vbTab & "阿知ケ谷",
+"427-0007", "静岡県" & vbTab & "島田市" & vbTab & "野田",
+"427-0008", "静岡県" & vbTab & "島田市" & vbTab & "落合",
+"427-0009", "静岡県" & vbTab & "島田市" & vbTab & "尾川",
+"427-0011", "静岡県" & vbTab & "島田市" & vbTab & "東町",
+"427-0012", "静岡県" & vbTab & "島田市" & vbTab & "細島",
+"427-0013", "静岡県" & vbTab & "島田市" & vbTab & "御請",
+"427-0014", "静岡県" & vbTab & "島田市" & vbTab & "道悦島",
+"427-0015", "静岡県" & vbTab & "島田市" & vbTab & "高島町",
+"427-0016", "静岡県" & vbTab & "島田市" & vbTab & "宝来町",
+"427-0017", "静岡県" & vbTab & "島田市" & vbTab & "南",
+"427-0018", "静岡県" & vbTab & "島田市" & vbTab & "旭",
+"427-0019", "静岡県" & vbTab & "島田市" & vbTab & "道悦",
+"427-0021", "静岡県" & vbTab & "島田市" & vbTab & "柳町",
+"427-0022", "静岡県" & vbTab & "島田市" & vbTab & "本通",
+"427-0023", "静岡県" & vbTab & "島田市" & vbTab & "大川町",
+"427-0024", "静岡県" & vbTab & "島田市" & vbTab & "横井",
+"427-0025", "静岡県" & vbTab & "島田市" & vbTab & "大井町",
+"427-0026", "静岡県" & vbTab & "島田市" & vbTab & "扇町",
+"427-0027", "静岡県" & vbTab & "島田市" & vbTab & "幸町",
+"427-0028", "静岡県" & vbTab & "島田市" & vbTab & "栄町",
+"427-0029", "静岡県" & vbTab & "島田市" & vbTab & "日之出町",
+"427-0031", "静岡県" & vbTab & "島田市" & vbTab & "鵜網",
+"427-0032", "静岡県" & vbTab & "島田市" & vbTab & "神座",
+"427-0033", "静岡県" & vbTab & "島田市" & vbTab & "相賀",
+"427-0034", "静岡県" & vbTab & "島田市" & vbTab & "伊太",
+"427-0035", "静岡県" & vbTab & "島田市" & vbTab & "向谷元町",
+"427-0036", "静岡県" & vbTab & "島田市" & vbTab & "三ツ合町",
+"427-0037", "静岡県" & vbTab & "島田市" & vbTab & "河原",
+"427-0038", "静岡県" & vbTab & "島田市" & vbTab & "稲荷",
+"427-0039", "静岡県" & vbTab & "島田市" & vbTab & "向谷",
+"427-0041", "静岡県" & vbTab & "島田市" & vbTab & "中河町",
+"427-0042", "静岡県" & vbTab & "島田市" & vbTab & "中央町",
+"427-0043", "静岡県" & vbTab & "島田市" & vbTab & "中溝",
+"427-0044", "静岡県" & vbTab & "島田市" & vbTab & "宮川町",
+"427-0045", "静岡県" & vbTab & "島田市" & vbTab & "向島町",
+"427-0046", "静岡県" & vbTab & "島田市" & vbTab & "若松町",
+"427-0047", "静岡県" & vbTab & "島田市" & vbTab & "中溝町",
+"427-0048", "静岡県" & vbTab & "島田市" & vbTab & "旗指",
+"427-0051", "静岡県" & vbTab & "島田市" & vbTab & "元島田東町",
+"427-0052", "静岡県" & vbTab & "島田市" & vbTab & "松葉町",
+"427-0053", "静岡県" & vbTab & "島田市" & vbTab & "御仮屋町",
+"427-0054", "静岡県" & vbTab & "島田市" & vbTab & "高砂町",
+"427-0055", "静岡県" & vbTab & "島田市" & vbTab & "新町通",
+"427-0056", "静岡県" & vbTab & "島田市" & vbTab & "大津通",
+"427-0057", "静岡県" & vbTab & "島田市" & vbTab & "元島田",
+"427-0058", "静岡県" & vbTab & "島田市" & vbTab & "祇園町",
+"427-0059", "静岡県" & vbTab & "島田市" & vbTab & "新田町",
+"427-0061", "静岡県" & vbTab & "島田市" & vbTab & "ばらの丘",
+"427-0101", "静岡県" & vbTab & "島田市" & vbTab & "大柳",
+"427-0102", "静岡県" & vbTab & "島田市" & vbTab & "大柳南",
+"427-0103", "静岡県" & vbTab & "島田市" & vbTab & "中河",
+"427-0104", "静岡県" & vbTab & "島田市" & vbTab & "井口",
+"427-0105", "静岡県" & vbTab & "島田市" & vbTab & "南原",
+"427-0106", "静岡県" & vbTab & "島田市" & vbTab & "岡田",
+"427-0107", "静岡県" & vbTab & "島田市" & vbTab & "船木",
+"427-0108", "静岡県" & vbTab & "島田市" & vbTab & "牧之原",
+"427-0111", "静岡県" & vbTab & "島田市" & vbTab & "阪本",
+"427-0112", "静岡県" & vbTab & "島田市" & vbTab & "月坂",
+"427-0113", "静岡県" & vbTab & "島田市" & vbTab & "湯日",
+"427-0231", "静岡県" & vbTab & "島田市" & vbTab & "笹間下",
+"427-0232", "静岡県" & vbTab & "島田市" & vbTab & "伊久美",
+"427-0233", "静岡県" & vbTab & "島田市" & vbTab & "身成"
+                }
+
+        ' Same call as the other range methods. Only the table differs.
+        Return yubinSub(iCode, aData)
+
+    End Function
+
+    ''' <summary>
+    ''' Looks up a code in the 428 range. Unlike the 426 and 427 tables, this one has no "-0000"
+    ''' entry, and its values span three municipalities: 島田市, 榛原郡川根本町 and 静岡市葵区.
+    ''' </summary>
+    Private Function yubinListProc428(ByVal iCode As String) As String
+
+
+        ' Holds 80 codes as 160 elements. The empty town field belongs to "428-0300", the 榛原郡川根本町
+        ' entry, and not to the head of the range.
+        Dim aData() As String = {
+                "428-0001", "静岡県" & vbTab & "島田市" & vbTab & "高熊",
+"428-0002", "静岡県" & vbTab & "島田市" & vbTab & "福用",
+"428-0003", "静岡県" & vbTab & "島田市" & vbTab & "神尾",
+"428-0004", "静岡県" & vbTab & "島田市" & vbTab & "横岡",
+"428-0005", "静岡県" & vbTab & "島田市" & vbTab & "横岡新田",
+"428-0006", "静岡県" & vbTab & "島田市" & vbTab & "牛尾",
+"428-0007", "静岡県" & vbTab & "島田市" & vbTab & "島",
+"428-0008", "静岡県" & vbTab & "島田市" & vbTab & "竹下",
+"428-0009", "静岡県" & vbTab & "島田市" & vbTab & "大代",
+"428-0011", "静岡県" & vbTab & "島田市" & vbTab & "番生寺",
+"428-0012", "静岡県" & vbTab & "島田市" & vbTab & "金谷代官町",
+"428-0013", "静岡県" & vbTab & "島田市" & vbTab & "金谷東",
+"428-0014", "静岡県" & vbTab & "島田市" & vbTab & "金谷泉町",
+"428-0015", "静岡県" & vbTab & "島田市" & vbTab & "金谷扇町",
+"428-0016", "静岡県" & vbTab & "島田市" & vbTab & "金谷宮崎町",
+"428-0017", "静岡県" & vbTab & "島田市" & vbTab & "金谷栄町",
+"428-0018", "静岡県" & vbTab & "島田市" & vbTab & "金谷根岸町",
+"428-0019", "静岡県" & vbTab & "島田市" & vbTab & "志戸呂",
+"428-0021", "静岡県" & vbTab & "島田市" & vbTab & "金谷河原",
+"428-0022", "静岡県" & vbTab & "島田市" & vbTab & "金谷",
+"428-0023", "静岡県" & vbTab & "島田市" & vbTab & "金谷坂町",
+"428-0024", "静岡県" & vbTab & "島田市" & vbTab & "金谷南町",
+"428-0025", "静岡県" & vbTab & "島田市" & vbTab & "金谷田町",
+"428-0026", "静岡県" & vbTab & "島田市" & vbTab & "金谷本町",
+"428-0027", "静岡県" & vbTab & "島田市" & vbTab & "金谷上十五軒",
+"428-0028", "静岡県" & vbTab & "島田市" & vbTab & "金谷下十五軒",
+"428-0029", "静岡県" & vbTab & "島田市" & vbTab & "横丁",
+"428-0031", "静岡県" & vbTab & "島田市" & vbTab & "金谷清水",
+"428-0032", "静岡県" & vbTab & "島田市" & vbTab & "金谷天王町",
+"428-0033", "静岡県" & vbTab & "島田市" & vbTab & "金谷二軒家",
+"428-0034", "静岡県" & vbTab & "島田市" & vbTab & "金谷富士見町",
+"428-0035", "静岡県" & vbTab & "島田市" & vbTab & "切山",
+"428-0036", "静岡県" & vbTab & "島田市" & vbTab & "神谷城",
+"428-0037", "静岡県" & vbTab & "島田市" & vbTab & "菊川",
+"428-0038", "静岡県" & vbTab & "島田市" & vbTab & "佐夜鹿",
+"428-0039", "静岡県" & vbTab & "島田市" & vbTab & "金谷猪土居",
+"428-0041", "静岡県" & vbTab & "島田市" & vbTab & "金谷都町",
+"428-0042", "静岡県" & vbTab & "島田市" & vbTab & "金谷古横町",
+"428-0043", "静岡県" & vbTab & "島田市" & vbTab & "金谷中町",
+"428-0044", "静岡県" & vbTab & "島田市" & vbTab & "金谷緑町",
+"428-0045", "静岡県" & vbTab & "島田市" & vbTab & "大和町",
+"428-0046", "静岡県" & vbTab & "島田市" & vbTab & "金谷金山町",
+"428-0047", "静岡県" & vbTab & "島田市" & vbTab & "金谷新町",
+"428-0048", "静岡県" & vbTab & "島田市" & vbTab & "金谷城山町",
+"428-0049", "静岡県" & vbTab & "島田市" & vbTab & "牧之原",
+"428-0101", "静岡県" & vbTab & "島田市" & vbTab & "川根町笹間渡",
+"428-0102", "静岡県" & vbTab & "島田市" & vbTab & "川根町上河内",
+"428-0103", "静岡県" & vbTab & "島田市" & vbTab & "川根町身成",
+"428-0104", "静岡県" & vbTab & "島田市" & vbTab & "川根町家山",
+"428-0105", "静岡県" & vbTab & "島田市" & vbTab & "川根町葛籠",
+"428-0106", "静岡県" & vbTab & "島田市" & vbTab & "川根町抜里",
+"428-0211", "静岡県" & vbTab & "島田市" & vbTab & "川根町笹間上",
+"428-0212", "静岡県" & vbTab & "島田市" & vbTab & "川根町笹間下",
+"428-0300", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "",
+"428-0301", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "徳山",
+"428-0302", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "文沢",
+"428-0303", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "壱町河内",
+"428-0304", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "下泉",
+"428-0305", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "地名",
+"428-0306", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "田野口",
+"428-0311", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "元藤川",
+"428-0312", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "水川",
+"428-0313", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "上長尾",
+"428-0314", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "下長尾",
+"428-0315", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "久野脇",
+"428-0401", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "梅地",
+"428-0402", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "犬間",
+"428-0411", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "千頭",
+"428-0412", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "奥泉",
+"428-0413", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "桑野山",
+"428-0414", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "東藤川",
+"428-0415", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "上岸",
+"428-0416", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "田代",
+"428-0417", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "青部",
+"428-0418", "静岡県" & vbTab & "榛原郡川根本町" & vbTab & "崎平",
+"428-0501", "静岡県" & vbTab & "静岡市葵区" & vbTab & "小河内",
+"428-0502", "静岡県" & vbTab & "静岡市葵区" & vbTab & "上坂本",
+"428-0503", "静岡県" & vbTab & "静岡市葵区" & vbTab & "岩崎",
+"428-0504", "静岡県" & vbTab & "静岡市葵区" & vbTab & "井川",
+"428-0505", "静岡県" & vbTab & "静岡市葵区" & vbTab & "田代"
+        }
+
+        ' The result carries no hint of which of the three municipalities matched. Callers read
+        ' that from the second tab-separated field.
+        Return yubinSub(iCode, aData)
+
+    End Function
+
+End Class

@@ -1,0 +1,4 @@
+Imports FCLib
+Partial Public Class cAppVer
+
+End Class

@@ -1,0 +1,62 @@
+Imports FCLib
+Imports FcBackupKit
+Imports GrapeCity.ActiveReports.Viewer
+Imports FcReports.Standard
+Imports VelraLio
+Imports System.IO
+
+Partial Public Class dケア記録_経過記録
+    ''' <summary>
+    ''' データ処理クラス
+    ''' </summary>
+    Dim mdata As cケア記録_経過記録
+
+    ''' <summary>
+    ''' 経過記録をMCSへ共有し、成功した場合に保存する
+    ''' </summary>
+    Private Async Sub Mcs共有登録()
+        ' Stops before anything is sent, so an incomplete record is never shared.
+        If Is必須項目未入力() Then Return
+
+        ' Must run before mdata is read below for the message text.
+        screen2Data()
+
+        Dim request As New FcToMcsRequest()
+        Dim tempFilePath As String = ""
+        With request
+            .riyosyaUpdateKey = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key).更新キー
+            .syokuinUpdateKey = mCashManager.Get職員情報(PropRes.LoginUserId).更新キー
+            If MyImage1._MyOrgImage IsNot Nothing Then
+                ' Fixed file name next to the EXE, overwritten on each share.
+                tempFilePath = fc.aシステム関係.実行時のEXEパス() & "\mcs_temp.jpg"
+                Dim bmp As Bitmap = New Bitmap(MyImage1._MyOrgImage.Width, MyImage1._MyOrgImage.Height)
+                bmp = CType(MyImage1._MyOrgImage, Bitmap)
+                bmp.Save(tempFilePath, System.Drawing.Imaging.ImageFormat.Jpeg)
+                .uploadFilePath = New List(Of String) From {tempFilePath}
+            End If
+            ' With a category the message is "【分類】", CRLF, the category, two CRLFs, then the
+            ' content. Without one it is the content alone.
+            If Not String.IsNullOrEmpty(mdata.GetString分類) Then .mcsMessage = "【分類】" & vbCrLf & mdata.GetString分類 & vbCrLf & vbCrLf
+            .mcsMessage = .mcsMessage & mdata.GetString内容
+        End With
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim provider As New ProviderMain()
+        Dim response As FcToMcsResponse = Await provider.mcsShare(request)
+
+        ' Removed whether or not the share succeeded.
+        If File.Exists(tempFilePath) Then File.Delete(tempFilePath)
+        Me.Cursor = Cursors.Default
+
+        ' On failure nothing is saved and the dialog stays open.
+        If response.result <> resultEnum.Success Then
+            MsgBox(response.message)
+            Return
+        End If
+
+        SaveData()
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class

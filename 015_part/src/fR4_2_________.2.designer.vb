@@ -1,0 +1,4 @@
+Partial Class fR4_2_適正アセスメント
+    Inherits System.Windows.Forms.Form
+
+End Class

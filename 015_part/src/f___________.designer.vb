@@ -1,0 +1,3413 @@
+Partial Class f施設利用管理_面談報告
+    Inherits System.Windows.Forms.Form
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.My利用者パネル1 = New My利用者パネル()
+        Me.cmb面談日 = New System.Windows.Forms.ComboBox()
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox()
+        Me.MyDate3 = New MyDate()
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox()
+        Me.RadioButton37 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton15 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton9 = New System.Windows.Forms.RadioButton()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.cmb支援事業所名 = New System.Windows.Forms.ComboBox()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Panel15 = New System.Windows.Forms.Panel()
+        Me.RadioButton83 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton84 = New System.Windows.Forms.RadioButton()
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo18 = New MyHistoryCombo()
+        Me.CheckBox30 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox29 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox28 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox27 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox26 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox25 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox24 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox23 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox22 = New System.Windows.Forms.CheckBox()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.MyDate1 = New MyDate()
+        Me.MyHistoryCombo17 = New MyHistoryCombo()
+        Me.Panel14 = New System.Windows.Forms.Panel()
+        Me.RadioButton82 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton81 = New System.Windows.Forms.RadioButton()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox()
+        Me.RadioButton48 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton38 = New System.Windows.Forms.RadioButton()
+        Me.MyHistoryCombo21 = New MyHistoryCombo()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.CheckBox21 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox20 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox19 = New System.Windows.Forms.CheckBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.CheckBox15 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox14 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox13 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox12 = New System.Windows.Forms.CheckBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.CheckBox11 = New System.Windows.Forms.CheckBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Panel20 = New System.Windows.Forms.Panel()
+        Me.MyHistoryCombo22 = New MyHistoryCombo()
+        Me.Panel35 = New System.Windows.Forms.Panel()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.RadioButton57 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton58 = New System.Windows.Forms.RadioButton()
+        Me.Label93 = New System.Windows.Forms.Label()
+        Me.Label94 = New System.Windows.Forms.Label()
+        Me.Panel30 = New System.Windows.Forms.Panel()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.RadioButton59 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton60 = New System.Windows.Forms.RadioButton()
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Panel17 = New System.Windows.Forms.Panel()
+        Me.MyHistoryCombo12 = New MyHistoryCombo()
+        Me.MyHistoryCombo11 = New MyHistoryCombo()
+        Me.MyHistoryCombo9 = New MyHistoryCombo()
+        Me.MyHistoryCombo10 = New MyHistoryCombo()
+        Me.MyHistoryCombo8 = New MyHistoryCombo()
+        Me.MyHistoryCombo7 = New MyHistoryCombo()
+        Me.MyHistoryCombo6 = New MyHistoryCombo()
+        Me.MyHistoryCombo5 = New MyHistoryCombo()
+        Me.MyHistoryCombo2 = New MyHistoryCombo()
+        Me.MyHistoryCombo4 = New MyHistoryCombo()
+        Me.Panel7 = New System.Windows.Forms.Panel()
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox5 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.MyHistoryCombo3 = New MyHistoryCombo()
+        Me.Panel8 = New System.Windows.Forms.Panel()
+        Me.RadioButton28 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton29 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton30 = New System.Windows.Forms.RadioButton()
+        Me.Label79 = New System.Windows.Forms.Label()
+        Me.Panel9 = New System.Windows.Forms.Panel()
+        Me.RadioButton25 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton26 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton27 = New System.Windows.Forms.RadioButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel10 = New System.Windows.Forms.Panel()
+        Me.RadioButton22 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton23 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton24 = New System.Windows.Forms.RadioButton()
+        Me.Panel11 = New System.Windows.Forms.Panel()
+        Me.RadioButton16 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton20 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton21 = New System.Windows.Forms.RadioButton()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Panel12 = New System.Windows.Forms.Panel()
+        Me.RadioButton17 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton18 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton19 = New System.Windows.Forms.RadioButton()
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label69 = New System.Windows.Forms.Label()
+        Me.Panel16 = New System.Windows.Forms.Panel()
+        Me.RadioButton10 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton11 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton12 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton13 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton14 = New System.Windows.Forms.RadioButton()
+        Me.Label81 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Panel28 = New System.Windows.Forms.Panel()
+        Me.MyHistoryCombo13 = New MyHistoryCombo()
+        Me.MyHistoryCombo15 = New MyHistoryCombo()
+        Me.MyHistoryCombo19 = New MyHistoryCombo()
+        Me.MyHistoryCombo25 = New MyHistoryCombo()
+        Me.Panel46 = New System.Windows.Forms.Panel()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton5 = New System.Windows.Forms.RadioButton()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo26 = New MyHistoryCombo()
+        Me.Panel47 = New System.Windows.Forms.Panel()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.CheckBox10 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox6 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox8 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox7 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox9 = New System.Windows.Forms.CheckBox()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.MyHistoryCombo14 = New MyHistoryCombo()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.RadioButton34 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton35 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton36 = New System.Windows.Forms.RadioButton()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo23 = New MyHistoryCombo()
+        Me.MyHistoryCombo24 = New MyHistoryCombo()
+        Me.Panel32 = New System.Windows.Forms.Panel()
+        Me.RadioButton45 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton46 = New System.Windows.Forms.RadioButton()
+        Me.Panel43 = New System.Windows.Forms.Panel()
+        Me.RadioButton41 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton44 = New System.Windows.Forms.RadioButton()
+        Me.Panel45 = New System.Windows.Forms.Panel()
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton40 = New System.Windows.Forms.RadioButton()
+        Me.Panel44 = New System.Windows.Forms.Panel()
+        Me.RadioButton42 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton43 = New System.Windows.Forms.RadioButton()
+        Me.Panel25 = New System.Windows.Forms.Panel()
+        Me.RadioButton31 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton32 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton33 = New System.Windows.Forms.RadioButton()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.TextBox23 = New System.Windows.Forms.TextBox()
+        Me.TextBox22 = New System.Windows.Forms.TextBox()
+        Me.TextBox17 = New System.Windows.Forms.TextBox()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.TextBox10 = New System.Windows.Forms.TextBox()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.base申込み内容 = New System.Windows.Forms.Panel()
+        Me.GroupBox14 = New System.Windows.Forms.GroupBox()
+        Me.MyHistoryCombo27 = New MyHistoryCombo()
+        Me.MyHistoryCombo29 = New MyHistoryCombo()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo28 = New MyHistoryCombo()
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox()
+        Me.MyHistoryCombo32 = New MyHistoryCombo()
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo31 = New MyHistoryCombo()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.MyHistoryCombo30 = New MyHistoryCombo()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.MyDate7 = New MyDate()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.MyDate6 = New MyDate()
+        Me.MyHistoryCombo20 = New MyHistoryCombo()
+        Me.RadioButton39 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton47 = New System.Windows.Forms.RadioButton()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.cmb介護区分 = New System.Windows.Forms.ComboBox()
+        Me.txt被保険者番号 = New System.Windows.Forms.TextBox()
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.MyDate8 = New MyDate()
+        Me.MyHistoryCombo33 = New MyHistoryCombo()
+        Me.RadioButton53 = New System.Windows.Forms.RadioButton()
+        Me.MyDate2 = New MyDate()
+        Me.MyHistoryCombo34 = New MyHistoryCombo()
+        Me.MyTime3 = New MyTime()
+        Me.MyDate4 = New MyDate()
+        Me.MyHistoryCombo39 = New MyHistoryCombo()
+        Me.MyHistoryCombo35 = New MyHistoryCombo()
+        Me.MyTime2 = New MyTime()
+        Me.MyDate5 = New MyDate()
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.radio判定会待ち = New System.Windows.Forms.RadioButton()
+        Me.radio申込み状態_面談待ち = New System.Windows.Forms.RadioButton()
+        Me.RadioButton50 = New System.Windows.Forms.RadioButton()
+        Me.GroupBox15 = New System.Windows.Forms.GroupBox()
+        Me.TextBox14 = New System.Windows.Forms.TextBox()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox12.SuspendLayout()
+        Me.GroupBox9.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.Panel15.SuspendLayout()
+        Me.Panel14.SuspendLayout()
+        Me.GroupBox13.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        Me.GroupBox10.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.Panel20.SuspendLayout()
+        Me.Panel35.SuspendLayout()
+        Me.Panel30.SuspendLayout()
+        Me.Panel17.SuspendLayout()
+        Me.Panel7.SuspendLayout()
+        Me.Panel8.SuspendLayout()
+        Me.Panel9.SuspendLayout()
+        Me.Panel10.SuspendLayout()
+        Me.Panel11.SuspendLayout()
+        Me.Panel12.SuspendLayout()
+        Me.Panel16.SuspendLayout()
+        Me.Panel28.SuspendLayout()
+        Me.Panel46.SuspendLayout()
+        Me.Panel47.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.Panel32.SuspendLayout()
+        Me.Panel43.SuspendLayout()
+        Me.Panel45.SuspendLayout()
+        Me.Panel44.SuspendLayout()
+        Me.Panel25.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.base申込み内容.SuspendLayout()
+        Me.GroupBox14.SuspendLayout()
+        Me.GroupBox8.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
+        Me.Panel5.SuspendLayout()
+        Me.GroupBox11.SuspendLayout()
+        Me.GroupBox15.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'btn保存
+        '
+        Me.btn保存.Location = New System.Drawing.Point(799, 47)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.TabIndex = 75
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.AccessibleName = ""
+        Me.PictureBox1.AccessibleRole = System.Windows.Forms.AccessibleRole.TitleBar
+        Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PictureBox1.Image = My.Resources.Resources.背景_6_アセス
+        Me.PictureBox1.Location = New System.Drawing.Point(0, 0)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(1020, 667)
+        Me.PictureBox1.TabIndex = 263
+        Me.PictureBox1.TabStop = False
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Enabled = False
+        Me.Label7.Location = New System.Drawing.Point(771, 90)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(65, 12)
+        Me.Label7.TabIndex = 328
+        Me.Label7.Text = "面談予定日"
+        Me.Label7.Visible = False
+        '
+        'My利用者パネル1
+        '
+        Me.My利用者パネル1._MyIs他支援事業所 = False
+        Me.My利用者パネル1._MyIs公費あり = False
+        Me.My利用者パネル1._MyIs負担額減額あり = False
+        Me.My利用者パネル1._MyMajorNo = en.タブボタン_番号.施設利用管理
+        Me.My利用者パネル1._Myケアマネージャ = ""
+        Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
+        Me.My利用者パネル1._My他支援事業所名 = Nothing
+        Me.My利用者パネル1._My他支援事業所番号 = Nothing
+        Me.My利用者パネル1._My性別 = ""
+        Me.My利用者パネル1._My氏名_名 = ""
+        Me.My利用者パネル1._My氏名_名_カナ = ""
+        Me.My利用者パネル1._My氏名_姓 = ""
+        Me.My利用者パネル1._My氏名_姓_カナ = ""
+        Me.My利用者パネル1._My生年月日 = New Date(0L)
+        Me.My利用者パネル1._My申請区分 = "　----"
+        Me.My利用者パネル1._My要介護度 = ""
+        Me.My利用者パネル1._My認定有効期間_文字色 = System.Drawing.Color.Black
+        Me.My利用者パネル1._My認定有効期間_終了日 = New Date(0L)
+        Me.My利用者パネル1._My認定有効期間_開始日 = New Date(0L)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
+        Me.My利用者パネル1.Name = "My利用者パネル1"
+        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.My利用者パネル1.TabIndex = 265
+        '
+        'cmb面談日
+        '
+        Me.cmb面談日.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb面談日.FormattingEnabled = True
+        Me.cmb面談日.Location = New System.Drawing.Point(837, 85)
+        Me.cmb面談日.Name = "cmb面談日"
+        Me.cmb面談日.Size = New System.Drawing.Size(145, 20)
+        Me.cmb面談日.TabIndex = 346
+        Me.cmb面談日.Tag = ""
+        '
+        'GroupBox12
+        '
+        Me.GroupBox12.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.GroupBox12.Controls.Add(Me.MyDate3)
+        Me.GroupBox12.ForeColor = System.Drawing.Color.Black
+        Me.GroupBox12.Location = New System.Drawing.Point(9, 8)
+        Me.GroupBox12.Name = "GroupBox12"
+        Me.GroupBox12.Size = New System.Drawing.Size(161, 42)
+        Me.GroupBox12.TabIndex = 430
+        Me.GroupBox12.TabStop = False
+        Me.GroupBox12.Text = "申込み日"
+        '
+        'MyDate3
+        '
+        Me.MyDate3._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate3._MyIsボタン表示 = True
+        Me.MyDate3._My日付 = New Date(0L)
+        Me.MyDate3.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate3.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate3.Location = New System.Drawing.Point(26, 18)
+        Me.MyDate3.Name = "MyDate3"
+        Me.MyDate3.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate3.TabIndex = 54
+        Me.MyDate3.Tag = "申込み日,datetime"
+        '
+        'GroupBox9
+        '
+        Me.GroupBox9.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.GroupBox9.Controls.Add(Me.RadioButton37)
+        Me.GroupBox9.Controls.Add(Me.RadioButton15)
+        Me.GroupBox9.Controls.Add(Me.RadioButton9)
+        Me.GroupBox9.ForeColor = System.Drawing.Color.Black
+        Me.GroupBox9.Location = New System.Drawing.Point(182, 8)
+        Me.GroupBox9.Name = "GroupBox9"
+        Me.GroupBox9.Size = New System.Drawing.Size(364, 42)
+        Me.GroupBox9.TabIndex = 431
+        Me.GroupBox9.TabStop = False
+        Me.GroupBox9.Text = "希望サービス"
+        '
+        'RadioButton37
+        '
+        Me.RadioButton37.AutoSize = True
+        Me.RadioButton37.Location = New System.Drawing.Point(119, 18)
+        Me.RadioButton37.Name = "RadioButton37"
+        Me.RadioButton37.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton37.TabIndex = 2
+        Me.RadioButton37.TabStop = True
+        Me.RadioButton37.Tag = "希望サービス,varchar,50,52.保健施設"
+        Me.RadioButton37.Text = "入所"
+        Me.RadioButton37.UseVisualStyleBackColor = True
+        '
+        'RadioButton15
+        '
+        Me.RadioButton15.AutoSize = True
+        Me.RadioButton15.Location = New System.Drawing.Point(18, 18)
+        Me.RadioButton15.Name = "RadioButton15"
+        Me.RadioButton15.Size = New System.Drawing.Size(84, 16)
+        Me.RadioButton15.TabIndex = 1
+        Me.RadioButton15.TabStop = True
+        Me.RadioButton15.Tag = "希望サービス,varchar,50,22.短期老健"
+        Me.RadioButton15.Text = "ショートステイ"
+        Me.RadioButton15.UseVisualStyleBackColor = True
+        '
+        'RadioButton9
+        '
+        Me.RadioButton9.AutoSize = True
+        Me.RadioButton9.Location = New System.Drawing.Point(202, 18)
+        Me.RadioButton9.Name = "RadioButton9"
+        Me.RadioButton9.Size = New System.Drawing.Size(104, 16)
+        Me.RadioButton9.TabIndex = 0
+        Me.RadioButton9.TabStop = True
+        Me.RadioButton9.Tag = "希望サービス,varchar,50,16.通所リハ"
+        Me.RadioButton9.Text = "デイケア(非表示)"
+        Me.RadioButton9.UseVisualStyleBackColor = True
+        Me.RadioButton9.Visible = False
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.cmb支援事業所名)
+        Me.GroupBox6.Controls.Add(Me.Label40)
+        Me.GroupBox6.Controls.Add(Me.Panel15)
+        Me.GroupBox6.Controls.Add(Me.Label39)
+        Me.GroupBox6.Controls.Add(Me.MyHistoryCombo18)
+        Me.GroupBox6.Controls.Add(Me.CheckBox30)
+        Me.GroupBox6.Controls.Add(Me.CheckBox29)
+        Me.GroupBox6.Controls.Add(Me.CheckBox28)
+        Me.GroupBox6.Controls.Add(Me.CheckBox27)
+        Me.GroupBox6.Controls.Add(Me.CheckBox26)
+        Me.GroupBox6.Controls.Add(Me.CheckBox25)
+        Me.GroupBox6.Controls.Add(Me.CheckBox24)
+        Me.GroupBox6.Controls.Add(Me.CheckBox23)
+        Me.GroupBox6.Controls.Add(Me.CheckBox22)
+        Me.GroupBox6.Controls.Add(Me.Label35)
+        Me.GroupBox6.Controls.Add(Me.Label34)
+        Me.GroupBox6.Controls.Add(Me.Label29)
+        Me.GroupBox6.Controls.Add(Me.MyDate1)
+        Me.GroupBox6.Controls.Add(Me.MyHistoryCombo17)
+        Me.GroupBox6.Controls.Add(Me.Panel14)
+        Me.GroupBox6.Controls.Add(Me.Label27)
+        Me.GroupBox6.Location = New System.Drawing.Point(9, 56)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(537, 201)
+        Me.GroupBox6.TabIndex = 432
+        Me.GroupBox6.TabStop = False
+        Me.GroupBox6.Text = "【現在の状況】"
+        '
+        'cmb支援事業所名
+        '
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb支援事業所名.FormattingEnabled = True
+        Me.cmb支援事業所名.Location = New System.Drawing.Point(146, 173)
+        Me.cmb支援事業所名.Name = "cmb支援事業所名"
+        Me.cmb支援事業所名.Size = New System.Drawing.Size(304, 20)
+        Me.cmb支援事業所名.TabIndex = 59
+        Me.cmb支援事業所名.Tag = "居宅介護支援事業所_番号,varchar,50"
+        '
+        'Label40
+        '
+        Me.Label40.AutoSize = True
+        Me.Label40.Location = New System.Drawing.Point(22, 176)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(119, 12)
+        Me.Label40.TabIndex = 58
+        Me.Label40.Text = "居宅介護支援事業所："
+        '
+        'Panel15
+        '
+        Me.Panel15.Controls.Add(Me.RadioButton83)
+        Me.Panel15.Controls.Add(Me.RadioButton84)
+        Me.Panel15.Location = New System.Drawing.Point(146, 149)
+        Me.Panel15.Name = "Panel15"
+        Me.Panel15.Size = New System.Drawing.Size(113, 22)
+        Me.Panel15.TabIndex = 57
+        '
+        'RadioButton83
+        '
+        Me.RadioButton83.AutoSize = True
+        Me.RadioButton83.Location = New System.Drawing.Point(54, 3)
+        Me.RadioButton83.Name = "RadioButton83"
+        Me.RadioButton83.Size = New System.Drawing.Size(44, 16)
+        Me.RadioButton83.TabIndex = 41
+        Me.RadioButton83.TabStop = True
+        Me.RadioButton83.Tag = "他施設等への申込み,varchar,50,無し"
+        Me.RadioButton83.Text = "無し"
+        Me.RadioButton83.UseVisualStyleBackColor = True
+        '
+        'RadioButton84
+        '
+        Me.RadioButton84.AutoSize = True
+        Me.RadioButton84.Location = New System.Drawing.Point(9, 3)
+        Me.RadioButton84.Name = "RadioButton84"
+        Me.RadioButton84.Size = New System.Drawing.Size(43, 16)
+        Me.RadioButton84.TabIndex = 40
+        Me.RadioButton84.TabStop = True
+        Me.RadioButton84.Tag = "他施設等への申込み,varchar,50,有り"
+        Me.RadioButton84.Text = "有り"
+        Me.RadioButton84.UseVisualStyleBackColor = True
+        '
+        'Label39
+        '
+        Me.Label39.AutoSize = True
+        Me.Label39.Location = New System.Drawing.Point(22, 154)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(114, 12)
+        Me.Label39.TabIndex = 56
+        Me.Label39.Text = "他施設等への申込み："
+        '
+        'MyHistoryCombo18
+        '
+        Me.MyHistoryCombo18._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo18._Myかな漢字モード = True
+        Me.MyHistoryCombo18._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo18._Myツールチップ = Nothing
+        Me.MyHistoryCombo18._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo18._Myヒストリ項目名 = "主治医師名"
+        Me.MyHistoryCombo18.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo18.Location = New System.Drawing.Point(122, 127)
+        Me.MyHistoryCombo18.Name = "MyHistoryCombo18"
+        Me.MyHistoryCombo18.Size = New System.Drawing.Size(410, 20)
+        Me.MyHistoryCombo18.TabIndex = 55
+        Me.MyHistoryCombo18.Tag = "利用サービス_その他_内容,varchar,50"
+        '
+        'CheckBox30
+        '
+        Me.CheckBox30.AutoSize = True
+        Me.CheckBox30.Location = New System.Drawing.Point(64, 130)
+        Me.CheckBox30.Name = "CheckBox30"
+        Me.CheckBox30.Size = New System.Drawing.Size(55, 16)
+        Me.CheckBox30.TabIndex = 54
+        Me.CheckBox30.Tag = "利用サービス_その他,varchar,1"
+        Me.CheckBox30.Text = "その他"
+        Me.CheckBox30.UseVisualStyleBackColor = True
+        '
+        'CheckBox29
+        '
+        Me.CheckBox29.AutoSize = True
+        Me.CheckBox29.Location = New System.Drawing.Point(397, 108)
+        Me.CheckBox29.Name = "CheckBox29"
+        Me.CheckBox29.Size = New System.Drawing.Size(120, 16)
+        Me.CheckBox29.TabIndex = 53
+        Me.CheckBox29.Tag = "利用サービス_短期療養,varchar,1"
+        Me.CheckBox29.Text = "短期入所療養介護"
+        Me.CheckBox29.UseVisualStyleBackColor = True
+        '
+        'CheckBox28
+        '
+        Me.CheckBox28.AutoSize = True
+        Me.CheckBox28.Location = New System.Drawing.Point(142, 108)
+        Me.CheckBox28.Name = "CheckBox28"
+        Me.CheckBox28.Size = New System.Drawing.Size(124, 16)
+        Me.CheckBox28.TabIndex = 52
+        Me.CheckBox28.Tag = "利用サービス_通所リハ,varchar,1"
+        Me.CheckBox28.Text = "通所リハビリテーション"
+        Me.CheckBox28.UseVisualStyleBackColor = True
+        '
+        'CheckBox27
+        '
+        Me.CheckBox27.AutoSize = True
+        Me.CheckBox27.Location = New System.Drawing.Point(272, 108)
+        Me.CheckBox27.Name = "CheckBox27"
+        Me.CheckBox27.Size = New System.Drawing.Size(120, 16)
+        Me.CheckBox27.TabIndex = 51
+        Me.CheckBox27.Tag = "利用サービス_短期生活,varchar,1"
+        Me.CheckBox27.Text = "短期入所生活介護"
+        Me.CheckBox27.UseVisualStyleBackColor = True
+        '
+        'CheckBox26
+        '
+        Me.CheckBox26.AutoSize = True
+        Me.CheckBox26.Location = New System.Drawing.Point(397, 87)
+        Me.CheckBox26.Name = "CheckBox26"
+        Me.CheckBox26.Size = New System.Drawing.Size(48, 16)
+        Me.CheckBox26.TabIndex = 50
+        Me.CheckBox26.Tag = "利用サービス_往診,varchar,1"
+        Me.CheckBox26.Text = "往診"
+        Me.CheckBox26.UseVisualStyleBackColor = True
+        '
+        'CheckBox25
+        '
+        Me.CheckBox25.AutoSize = True
+        Me.CheckBox25.Location = New System.Drawing.Point(220, 87)
+        Me.CheckBox25.Name = "CheckBox25"
+        Me.CheckBox25.Size = New System.Drawing.Size(124, 16)
+        Me.CheckBox25.TabIndex = 49
+        Me.CheckBox25.Tag = "利用サービス_訪問リハ,varchar,1"
+        Me.CheckBox25.Text = "訪問リハビリテーション"
+        Me.CheckBox25.UseVisualStyleBackColor = True
+        '
+        'CheckBox24
+        '
+        Me.CheckBox24.AutoSize = True
+        Me.CheckBox24.Location = New System.Drawing.Point(142, 87)
+        Me.CheckBox24.Name = "CheckBox24"
+        Me.CheckBox24.Size = New System.Drawing.Size(72, 16)
+        Me.CheckBox24.TabIndex = 48
+        Me.CheckBox24.Tag = "利用サービス_訪問看護,varchar,1"
+        Me.CheckBox24.Text = "訪問看護"
+        Me.CheckBox24.UseVisualStyleBackColor = True
+        '
+        'CheckBox23
+        '
+        Me.CheckBox23.AutoSize = True
+        Me.CheckBox23.Location = New System.Drawing.Point(64, 87)
+        Me.CheckBox23.Name = "CheckBox23"
+        Me.CheckBox23.Size = New System.Drawing.Size(72, 16)
+        Me.CheckBox23.TabIndex = 47
+        Me.CheckBox23.Tag = "利用サービス_訪問介護,varchar,1"
+        Me.CheckBox23.Text = "訪問介護"
+        Me.CheckBox23.UseVisualStyleBackColor = True
+        '
+        'CheckBox22
+        '
+        Me.CheckBox22.AutoSize = True
+        Me.CheckBox22.Location = New System.Drawing.Point(64, 108)
+        Me.CheckBox22.Name = "CheckBox22"
+        Me.CheckBox22.Size = New System.Drawing.Size(72, 16)
+        Me.CheckBox22.TabIndex = 46
+        Me.CheckBox22.Tag = "利用サービス_通所介護,varchar,1"
+        Me.CheckBox22.Text = "通所介護"
+        Me.CheckBox22.UseVisualStyleBackColor = True
+        '
+        'Label35
+        '
+        Me.Label35.AutoSize = True
+        Me.Label35.Location = New System.Drawing.Point(22, 70)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(72, 12)
+        Me.Label35.TabIndex = 45
+        Me.Label35.Text = "利用サービス："
+        '
+        'Label34
+        '
+        Me.Label34.AutoSize = True
+        Me.Label34.Location = New System.Drawing.Point(509, 46)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(23, 12)
+        Me.Label34.TabIndex = 44
+        Me.Label34.Text = "から"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Location = New System.Drawing.Point(364, 46)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(14, 12)
+        Me.Label29.TabIndex = 43
+        Me.Label29.Text = "に"
+        '
+        'MyDate1
+        '
+        Me.MyDate1._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate1._MyIsボタン表示 = True
+        Me.MyDate1._My日付 = New Date(0L)
+        Me.MyDate1.BackColor = System.Drawing.Color.White
+        Me.MyDate1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate1.Location = New System.Drawing.Point(381, 42)
+        Me.MyDate1.Name = "MyDate1"
+        Me.MyDate1.Size = New System.Drawing.Size(125, 19)
+        Me.MyDate1.TabIndex = 42
+        Me.MyDate1.Tag = "現在の状況_場所_日付,datetime"
+        '
+        'MyHistoryCombo17
+        '
+        Me.MyHistoryCombo17._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo17._Myかな漢字モード = True
+        Me.MyHistoryCombo17._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo17._Myツールチップ = Nothing
+        Me.MyHistoryCombo17._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo17._Myヒストリ項目名 = "主治医師名"
+        Me.MyHistoryCombo17.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo17.Location = New System.Drawing.Point(171, 41)
+        Me.MyHistoryCombo17.Name = "MyHistoryCombo17"
+        Me.MyHistoryCombo17.Size = New System.Drawing.Size(190, 20)
+        Me.MyHistoryCombo17.TabIndex = 41
+        Me.MyHistoryCombo17.Tag = "現在の状況_場所,varchar,40"
+        '
+        'Panel14
+        '
+        Me.Panel14.Controls.Add(Me.RadioButton82)
+        Me.Panel14.Controls.Add(Me.RadioButton81)
+        Me.Panel14.Location = New System.Drawing.Point(62, 17)
+        Me.Panel14.Name = "Panel14"
+        Me.Panel14.Size = New System.Drawing.Size(106, 44)
+        Me.Panel14.TabIndex = 38
+        '
+        'RadioButton82
+        '
+        Me.RadioButton82.AutoSize = True
+        Me.RadioButton82.Location = New System.Drawing.Point(3, 25)
+        Me.RadioButton82.Name = "RadioButton82"
+        Me.RadioButton82.Size = New System.Drawing.Size(89, 16)
+        Me.RadioButton82.TabIndex = 1
+        Me.RadioButton82.TabStop = True
+        Me.RadioButton82.Tag = "現在の状況_場所_区分,varchar,50,入院・入所中"
+        Me.RadioButton82.Text = "入院・入所中"
+        Me.RadioButton82.UseVisualStyleBackColor = True
+        '
+        'RadioButton81
+        '
+        Me.RadioButton81.AutoSize = True
+        Me.RadioButton81.Location = New System.Drawing.Point(3, 4)
+        Me.RadioButton81.Name = "RadioButton81"
+        Me.RadioButton81.Size = New System.Drawing.Size(101, 16)
+        Me.RadioButton81.TabIndex = 0
+        Me.RadioButton81.TabStop = True
+        Me.RadioButton81.Tag = "現在の状況_場所_区分,varchar,50,自宅にて療養中"
+        Me.RadioButton81.Text = "自宅にて療養中"
+        Me.RadioButton81.UseVisualStyleBackColor = True
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Location = New System.Drawing.Point(22, 23)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(35, 12)
+        Me.Label27.TabIndex = 37
+        Me.Label27.Text = "場所："
+        '
+        'GroupBox13
+        '
+        Me.GroupBox13.Controls.Add(Me.RadioButton48)
+        Me.GroupBox13.Controls.Add(Me.RadioButton38)
+        Me.GroupBox13.Controls.Add(Me.MyHistoryCombo21)
+        Me.GroupBox13.Controls.Add(Me.Label9)
+        Me.GroupBox13.Controls.Add(Me.RadioButton3)
+        Me.GroupBox13.Controls.Add(Me.RadioButton1)
+        Me.GroupBox13.Location = New System.Drawing.Point(9, 579)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(537, 51)
+        Me.GroupBox13.TabIndex = 433
+        Me.GroupBox13.TabStop = False
+        Me.GroupBox13.Text = "【老健入所の際の希望時期】"
+        '
+        'RadioButton48
+        '
+        Me.RadioButton48.AutoSize = True
+        Me.RadioButton48.Location = New System.Drawing.Point(463, 24)
+        Me.RadioButton48.Name = "RadioButton48"
+        Me.RadioButton48.Size = New System.Drawing.Size(54, 16)
+        Me.RadioButton48.TabIndex = 448
+        Me.RadioButton48.TabStop = True
+        Me.RadioButton48.Tag = "利用希望時期_区分,varchar,50,その他"
+        Me.RadioButton48.Text = "その他"
+        Me.RadioButton48.UseVisualStyleBackColor = True
+        '
+        'RadioButton38
+        '
+        Me.RadioButton38.AutoSize = True
+        Me.RadioButton38.Location = New System.Drawing.Point(353, 24)
+        Me.RadioButton38.Name = "RadioButton38"
+        Me.RadioButton38.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton38.TabIndex = 447
+        Me.RadioButton38.TabStop = True
+        Me.RadioButton38.Tag = "利用希望時期_区分,varchar,50,継続入所"
+        Me.RadioButton38.Text = "継続入所"
+        Me.RadioButton38.UseVisualStyleBackColor = True
+        '
+        'MyHistoryCombo21
+        '
+        Me.MyHistoryCombo21._MyMax漢字文字数 = 8
+        Me.MyHistoryCombo21._Myかな漢字モード = True
+        Me.MyHistoryCombo21._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo21._Myツールチップ = Nothing
+        Me.MyHistoryCombo21._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo21._Myヒストリ項目名 = "利用申込み(利用希望時期_期日)"
+        Me.MyHistoryCombo21.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo21.Location = New System.Drawing.Point(142, 23)
+        Me.MyHistoryCombo21.Name = "MyHistoryCombo21"
+        Me.MyHistoryCombo21.Size = New System.Drawing.Size(77, 20)
+        Me.MyHistoryCombo21.TabIndex = 446
+        Me.MyHistoryCombo21.Tag = "利用希望時期_期日,varchar,50"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(222, 26)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(97, 12)
+        Me.Label9.TabIndex = 340
+        Me.Label9.Text = "頃までに入所したい"
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.AutoSize = True
+        Me.RadioButton3.Location = New System.Drawing.Point(127, 26)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(14, 13)
+        Me.RadioButton3.TabIndex = 8
+        Me.RadioButton3.TabStop = True
+        Me.RadioButton3.Tag = "利用希望時期_区分,varchar,50,頃までに入所したい"
+        Me.RadioButton3.UseVisualStyleBackColor = True
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Location = New System.Drawing.Point(20, 24)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(93, 16)
+        Me.RadioButton1.TabIndex = 7
+        Me.RadioButton1.TabStop = True
+        Me.RadioButton1.Tag = "利用希望時期_区分,varchar,50,すぐ入所したい"
+        Me.RadioButton1.Text = "すぐ入所したい"
+        Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox4)
+        Me.GroupBox5.Controls.Add(Me.CheckBox21)
+        Me.GroupBox5.Controls.Add(Me.CheckBox20)
+        Me.GroupBox5.Controls.Add(Me.CheckBox19)
+        Me.GroupBox5.Controls.Add(Me.Label8)
+        Me.GroupBox5.Location = New System.Drawing.Point(9, 640)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(537, 89)
+        Me.GroupBox5.TabIndex = 434
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "【希望の理由】"
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox4.Location = New System.Drawing.Point(11, 37)
+        Me.TextBox4.Multiline = True
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(515, 45)
+        Me.TextBox4.TabIndex = 4
+        Me.TextBox4.Tag = "サービスご利用の理由_内容,varchar,500"
+        '
+        'CheckBox21
+        '
+        Me.CheckBox21.AutoSize = True
+        Me.CheckBox21.Location = New System.Drawing.Point(438, 17)
+        Me.CheckBox21.Name = "CheckBox21"
+        Me.CheckBox21.Size = New System.Drawing.Size(61, 16)
+        Me.CheckBox21.TabIndex = 3
+        Me.CheckBox21.Tag = "サービスご利用の理由_その他,varchar,1"
+        Me.CheckBox21.Text = "その他）"
+        Me.CheckBox21.UseVisualStyleBackColor = True
+        '
+        'CheckBox20
+        '
+        Me.CheckBox20.AutoSize = True
+        Me.CheckBox20.Location = New System.Drawing.Point(301, 18)
+        Me.CheckBox20.Name = "CheckBox20"
+        Me.CheckBox20.Size = New System.Drawing.Size(126, 16)
+        Me.CheckBox20.TabIndex = 2
+        Me.CheckBox20.Tag = "サービスご利用の理由_家庭での介護が困難,varchar,1"
+        Me.CheckBox20.Text = "家庭での介護が困難"
+        Me.CheckBox20.UseVisualStyleBackColor = True
+        '
+        'CheckBox19
+        '
+        Me.CheckBox19.AutoSize = True
+        Me.CheckBox19.Location = New System.Drawing.Point(144, 18)
+        Me.CheckBox19.Name = "CheckBox19"
+        Me.CheckBox19.Size = New System.Drawing.Size(144, 16)
+        Me.CheckBox19.TabIndex = 1
+        Me.CheckBox19.Tag = "サービスご利用の理由_本人に問題がある,varchar,1"
+        Me.CheckBox19.Text = "本人の状態に問題がある"
+        Me.CheckBox19.UseVisualStyleBackColor = True
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(28, 19)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(115, 12)
+        Me.Label8.TabIndex = 0
+        Me.Label8.Text = "サービスご利用の理由（"
+        '
+        'GroupBox10
+        '
+        Me.GroupBox10.Controls.Add(Me.TextBox7)
+        Me.GroupBox10.Location = New System.Drawing.Point(9, 1316)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(537, 58)
+        Me.GroupBox10.TabIndex = 437
+        Me.GroupBox10.TabStop = False
+        Me.GroupBox10.Text = "【その他（職歴・趣味）】"
+        '
+        'TextBox7
+        '
+        Me.TextBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox7.Location = New System.Drawing.Point(38, 18)
+        Me.TextBox7.Multiline = True
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(435, 33)
+        Me.TextBox7.TabIndex = 0
+        Me.TextBox7.Tag = "その他,varchar,160"
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.GroupBox4.Controls.Add(Me.TextBox1)
+        Me.GroupBox4.Controls.Add(Me.Label24)
+        Me.GroupBox4.Controls.Add(Me.CheckBox15)
+        Me.GroupBox4.Controls.Add(Me.CheckBox14)
+        Me.GroupBox4.Controls.Add(Me.CheckBox13)
+        Me.GroupBox4.Controls.Add(Me.CheckBox12)
+        Me.GroupBox4.Controls.Add(Me.Label16)
+        Me.GroupBox4.Controls.Add(Me.CheckBox11)
+        Me.GroupBox4.Location = New System.Drawing.Point(9, 1380)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(537, 223)
+        Me.GroupBox4.TabIndex = 438
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "【認知状況】"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox1.Location = New System.Drawing.Point(33, 159)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(490, 55)
+        Me.TextBox1.TabIndex = 7
+        Me.TextBox1.Tag = "認知状況_その他,varchar,160"
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Location = New System.Drawing.Point(18, 142)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(383, 12)
+        Me.Label24.TabIndex = 6
+        Me.Label24.Text = "上記以外にも痴呆で問題となる行動がある場合は下記に詳細をご記入ください。"
+        '
+        'CheckBox15
+        '
+        Me.CheckBox15.AutoSize = True
+        Me.CheckBox15.Location = New System.Drawing.Point(40, 117)
+        Me.CheckBox15.Name = "CheckBox15"
+        Me.CheckBox15.Size = New System.Drawing.Size(333, 16)
+        Me.CheckBox15.TabIndex = 5
+        Me.CheckBox15.Tag = "認知状況_5,varchar,1"
+        Me.CheckBox15.Text = "食べられない石や石鹸などをたべてしまう行為がある。（異食行為）"
+        Me.CheckBox15.UseVisualStyleBackColor = True
+        '
+        'CheckBox14
+        '
+        Me.CheckBox14.AutoSize = True
+        Me.CheckBox14.Location = New System.Drawing.Point(40, 98)
+        Me.CheckBox14.Name = "CheckBox14"
+        Me.CheckBox14.Size = New System.Drawing.Size(334, 16)
+        Me.CheckBox14.TabIndex = 4
+        Me.CheckBox14.Tag = "認知状況_4,varchar,1"
+        Me.CheckBox14.Text = "便をいじったり、口にしたりといった不潔な行為がある。（不潔行為）"
+        Me.CheckBox14.UseVisualStyleBackColor = True
+        '
+        'CheckBox13
+        '
+        Me.CheckBox13.AutoSize = True
+        Me.CheckBox13.Location = New System.Drawing.Point(40, 79)
+        Me.CheckBox13.Name = "CheckBox13"
+        Me.CheckBox13.Size = New System.Drawing.Size(350, 16)
+        Me.CheckBox13.TabIndex = 3
+        Me.CheckBox13.Tag = "認知状況_3,varchar,1"
+        Me.CheckBox13.Text = "どこともなく歩き回り、迷子になったり、帰ってこれなくなる。（徘徊行為）"
+        Me.CheckBox13.UseVisualStyleBackColor = True
+        '
+        'CheckBox12
+        '
+        Me.CheckBox12.AutoSize = True
+        Me.CheckBox12.Location = New System.Drawing.Point(40, 59)
+        Me.CheckBox12.Name = "CheckBox12"
+        Me.CheckBox12.Size = New System.Drawing.Size(197, 16)
+        Me.CheckBox12.TabIndex = 2
+        Me.CheckBox12.Tag = "認知状況_2,varchar,1"
+        Me.CheckBox12.Text = "幻聴や幻視の症状がある。（せん妄）"
+        Me.CheckBox12.UseVisualStyleBackColor = True
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(18, 22)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(285, 12)
+        Me.Label16.TabIndex = 1
+        Me.Label16.Text = "下記の中から該当すると思われる行為をチェックしてください。"
+        '
+        'CheckBox11
+        '
+        Me.CheckBox11.AutoSize = True
+        Me.CheckBox11.Location = New System.Drawing.Point(40, 40)
+        Me.CheckBox11.Name = "CheckBox11"
+        Me.CheckBox11.Size = New System.Drawing.Size(367, 16)
+        Me.CheckBox11.TabIndex = 0
+        Me.CheckBox11.Tag = "認知状況_1,varchar,1"
+        Me.CheckBox11.Text = "自分を自ら傷つけて怪我をしたり、他人に対して暴力をふるう行為がある。"
+        Me.CheckBox11.UseVisualStyleBackColor = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Panel20)
+        Me.GroupBox1.Controls.Add(Me.Panel17)
+        Me.GroupBox1.Controls.Add(Me.Panel28)
+        Me.GroupBox1.Location = New System.Drawing.Point(9, 735)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(537, 575)
+        Me.GroupBox1.TabIndex = 441
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "【日常生活状態】"
+        '
+        'Panel20
+        '
+        Me.Panel20.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel20.Controls.Add(Me.MyHistoryCombo22)
+        Me.Panel20.Controls.Add(Me.Panel35)
+        Me.Panel20.Controls.Add(Me.Panel30)
+        Me.Panel20.Controls.Add(Me.Label21)
+        Me.Panel20.Controls.Add(Me.Label26)
+        Me.Panel20.Location = New System.Drawing.Point(24, 508)
+        Me.Panel20.Name = "Panel20"
+        Me.Panel20.Size = New System.Drawing.Size(465, 59)
+        Me.Panel20.TabIndex = 441
+        '
+        'MyHistoryCombo22
+        '
+        Me.MyHistoryCombo22._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo22._Myかな漢字モード = True
+        Me.MyHistoryCombo22._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo22._Myツールチップ = Nothing
+        Me.MyHistoryCombo22._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo22._Myヒストリ項目名 = "利用申込み(嗜好_備考)"
+        Me.MyHistoryCombo22.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo22.Location = New System.Drawing.Point(313, 18)
+        Me.MyHistoryCombo22.Name = "MyHistoryCombo22"
+        Me.MyHistoryCombo22.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo22.TabIndex = 114
+        Me.MyHistoryCombo22.Tag = "嗜好_備考,varchar,20"
+        '
+        'Panel35
+        '
+        Me.Panel35.BackColor = System.Drawing.Color.LightGray
+        Me.Panel35.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel35.Controls.Add(Me.TextBox9)
+        Me.Panel35.Controls.Add(Me.RadioButton57)
+        Me.Panel35.Controls.Add(Me.RadioButton58)
+        Me.Panel35.Controls.Add(Me.Label93)
+        Me.Panel35.Controls.Add(Me.Label94)
+        Me.Panel35.Location = New System.Drawing.Point(46, 28)
+        Me.Panel35.Name = "Panel35"
+        Me.Panel35.Size = New System.Drawing.Size(266, 23)
+        Me.Panel35.TabIndex = 113
+        '
+        'TextBox9
+        '
+        Me.TextBox9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox9.Location = New System.Drawing.Point(147, 0)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(59, 19)
+        Me.TextBox9.TabIndex = 2
+        Me.TextBox9.Tag = "飲酒量,varchar,10"
+        '
+        'RadioButton57
+        '
+        Me.RadioButton57.AutoSize = True
+        Me.RadioButton57.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton57.Name = "RadioButton57"
+        Me.RadioButton57.Size = New System.Drawing.Size(44, 16)
+        Me.RadioButton57.TabIndex = 0
+        Me.RadioButton57.TabStop = True
+        Me.RadioButton57.Tag = "飲酒,varchar,20,無し"
+        Me.RadioButton57.Text = "無し"
+        Me.RadioButton57.UseVisualStyleBackColor = True
+        '
+        'RadioButton58
+        '
+        Me.RadioButton58.AutoSize = True
+        Me.RadioButton58.Location = New System.Drawing.Point(70, 2)
+        Me.RadioButton58.Name = "RadioButton58"
+        Me.RadioButton58.Size = New System.Drawing.Size(43, 16)
+        Me.RadioButton58.TabIndex = 1
+        Me.RadioButton58.TabStop = True
+        Me.RadioButton58.Tag = "飲酒,varchar,20,有り"
+        Me.RadioButton58.Text = "有り"
+        Me.RadioButton58.UseVisualStyleBackColor = True
+        '
+        'Label93
+        '
+        Me.Label93.AutoSize = True
+        Me.Label93.Location = New System.Drawing.Point(119, 4)
+        Me.Label93.Name = "Label93"
+        Me.Label93.Size = New System.Drawing.Size(25, 12)
+        Me.Label93.TabIndex = 3
+        Me.Label93.Text = "１日"
+        '
+        'Label94
+        '
+        Me.Label94.AutoSize = True
+        Me.Label94.Location = New System.Drawing.Point(208, 4)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(17, 12)
+        Me.Label94.TabIndex = 4
+        Me.Label94.Text = "位"
+        '
+        'Panel30
+        '
+        Me.Panel30.BackColor = System.Drawing.Color.LightGray
+        Me.Panel30.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel30.Controls.Add(Me.TextBox8)
+        Me.Panel30.Controls.Add(Me.RadioButton59)
+        Me.Panel30.Controls.Add(Me.RadioButton60)
+        Me.Panel30.Controls.Add(Me.Label60)
+        Me.Panel30.Controls.Add(Me.Label61)
+        Me.Panel30.Location = New System.Drawing.Point(46, 5)
+        Me.Panel30.Name = "Panel30"
+        Me.Panel30.Size = New System.Drawing.Size(266, 23)
+        Me.Panel30.TabIndex = 112
+        '
+        'TextBox8
+        '
+        Me.TextBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox8.Location = New System.Drawing.Point(147, 1)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(59, 19)
+        Me.TextBox8.TabIndex = 2
+        Me.TextBox8.Tag = "喫煙量,varchar,10"
+        '
+        'RadioButton59
+        '
+        Me.RadioButton59.AutoSize = True
+        Me.RadioButton59.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton59.Name = "RadioButton59"
+        Me.RadioButton59.Size = New System.Drawing.Size(44, 16)
+        Me.RadioButton59.TabIndex = 0
+        Me.RadioButton59.TabStop = True
+        Me.RadioButton59.Tag = "喫煙,varchar,20,無し"
+        Me.RadioButton59.Text = "無し"
+        Me.RadioButton59.UseVisualStyleBackColor = True
+        '
+        'RadioButton60
+        '
+        Me.RadioButton60.AutoSize = True
+        Me.RadioButton60.Location = New System.Drawing.Point(70, 2)
+        Me.RadioButton60.Name = "RadioButton60"
+        Me.RadioButton60.Size = New System.Drawing.Size(43, 16)
+        Me.RadioButton60.TabIndex = 1
+        Me.RadioButton60.TabStop = True
+        Me.RadioButton60.Tag = "喫煙,varchar,20,有り"
+        Me.RadioButton60.Text = "有り"
+        Me.RadioButton60.UseVisualStyleBackColor = True
+        '
+        'Label60
+        '
+        Me.Label60.AutoSize = True
+        Me.Label60.Location = New System.Drawing.Point(119, 4)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(25, 12)
+        Me.Label60.TabIndex = 4
+        Me.Label60.Text = "１日"
+        '
+        'Label61
+        '
+        Me.Label61.AutoSize = True
+        Me.Label61.Location = New System.Drawing.Point(208, 4)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(17, 12)
+        Me.Label61.TabIndex = 5
+        Me.Label61.Text = "位"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Location = New System.Drawing.Point(10, 34)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(29, 12)
+        Me.Label21.TabIndex = 115
+        Me.Label21.Text = "飲酒"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Location = New System.Drawing.Point(10, 11)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(29, 12)
+        Me.Label26.TabIndex = 116
+        Me.Label26.Text = "喫煙"
+        '
+        'Panel17
+        '
+        Me.Panel17.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo12)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo11)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo9)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo10)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo8)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo7)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo6)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo5)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo2)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo4)
+        Me.Panel17.Controls.Add(Me.Panel7)
+        Me.Panel17.Controls.Add(Me.MyHistoryCombo3)
+        Me.Panel17.Controls.Add(Me.Panel8)
+        Me.Panel17.Controls.Add(Me.Panel9)
+        Me.Panel17.Controls.Add(Me.Panel10)
+        Me.Panel17.Controls.Add(Me.Panel11)
+        Me.Panel17.Controls.Add(Me.Panel12)
+        Me.Panel17.Controls.Add(Me.Label69)
+        Me.Panel17.Controls.Add(Me.Panel16)
+        Me.Panel17.Controls.Add(Me.Label81)
+        Me.Panel17.Controls.Add(Me.Label20)
+        Me.Panel17.Controls.Add(Me.Label73)
+        Me.Panel17.Controls.Add(Me.Label10)
+        Me.Panel17.Location = New System.Drawing.Point(24, 18)
+        Me.Panel17.Name = "Panel17"
+        Me.Panel17.Size = New System.Drawing.Size(465, 245)
+        Me.Panel17.TabIndex = 439
+        '
+        'MyHistoryCombo12
+        '
+        Me.MyHistoryCombo12._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo12._Myかな漢字モード = True
+        Me.MyHistoryCombo12._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo12._Myツールチップ = Nothing
+        Me.MyHistoryCombo12._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo12._Myヒストリ項目名 = "利用申込み(排泄種類_備考)"
+        Me.MyHistoryCombo12.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo12.Location = New System.Drawing.Point(310, 193)
+        Me.MyHistoryCombo12.Name = "MyHistoryCombo12"
+        Me.MyHistoryCombo12.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo12.TabIndex = 17
+        Me.MyHistoryCombo12.Tag = "排泄種類_備考,varchar,20"
+        '
+        'MyHistoryCombo11
+        '
+        Me.MyHistoryCombo11._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo11._Myかな漢字モード = True
+        Me.MyHistoryCombo11._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo11._Myツールチップ = Nothing
+        Me.MyHistoryCombo11._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo11._Myヒストリ項目名 = "利用申込み(便意_備考)"
+        Me.MyHistoryCombo11.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo11.Location = New System.Drawing.Point(310, 171)
+        Me.MyHistoryCombo11.Name = "MyHistoryCombo11"
+        Me.MyHistoryCombo11.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo11.TabIndex = 15
+        Me.MyHistoryCombo11.Tag = "便意_備考,varchar,20"
+        '
+        'MyHistoryCombo9
+        '
+        Me.MyHistoryCombo9._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo9._Myかな漢字モード = True
+        Me.MyHistoryCombo9._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo9._Myツールチップ = Nothing
+        Me.MyHistoryCombo9._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo9._Myヒストリ項目名 = "利用申込み(尿意_備考)"
+        Me.MyHistoryCombo9.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo9.Location = New System.Drawing.Point(310, 148)
+        Me.MyHistoryCombo9.Name = "MyHistoryCombo9"
+        Me.MyHistoryCombo9.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo9.TabIndex = 13
+        Me.MyHistoryCombo9.Tag = "尿意_備考,varchar,20"
+        '
+        'MyHistoryCombo10
+        '
+        Me.MyHistoryCombo10._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo10._Myかな漢字モード = True
+        Me.MyHistoryCombo10._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo10._Myツールチップ = Nothing
+        Me.MyHistoryCombo10._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo10._Myヒストリ項目名 = "利用申込み(排泄_備考)"
+        Me.MyHistoryCombo10.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo10.Location = New System.Drawing.Point(310, 126)
+        Me.MyHistoryCombo10.Name = "MyHistoryCombo10"
+        Me.MyHistoryCombo10.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo10.TabIndex = 11
+        Me.MyHistoryCombo10.Tag = "排泄_備考,varchar,20"
+        '
+        'MyHistoryCombo8
+        '
+        Me.MyHistoryCombo8._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo8._Myかな漢字モード = True
+        Me.MyHistoryCombo8._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo8._Myツールチップ = Nothing
+        Me.MyHistoryCombo8._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo8._Myヒストリ項目名 = "利用申込み(副食_備考)"
+        Me.MyHistoryCombo8.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo8.Location = New System.Drawing.Point(310, 75)
+        Me.MyHistoryCombo8.Name = "MyHistoryCombo8"
+        Me.MyHistoryCombo8.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo8.TabIndex = 9
+        Me.MyHistoryCombo8.Tag = "副食_備考,varchar,20"
+        '
+        'MyHistoryCombo7
+        '
+        Me.MyHistoryCombo7._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo7._Myかな漢字モード = True
+        Me.MyHistoryCombo7._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo7._Myツールチップ = Nothing
+        Me.MyHistoryCombo7._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo7._Myヒストリ項目名 = "利用申込み(主食_備考)"
+        Me.MyHistoryCombo7.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo7.Location = New System.Drawing.Point(310, 52)
+        Me.MyHistoryCombo7.Name = "MyHistoryCombo7"
+        Me.MyHistoryCombo7.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo7.TabIndex = 7
+        Me.MyHistoryCombo7.Tag = "主食_備考,varchar,20"
+        '
+        'MyHistoryCombo6
+        '
+        Me.MyHistoryCombo6._MyMax漢字文字数 = 10
+        Me.MyHistoryCombo6._Myかな漢字モード = True
+        Me.MyHistoryCombo6._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo6._Myツールチップ = Nothing
+        Me.MyHistoryCombo6._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo6._Myヒストリ項目名 = Nothing
+        Me.MyHistoryCombo6.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo6.Location = New System.Drawing.Point(335, 29)
+        Me.MyHistoryCombo6.Name = "MyHistoryCombo6"
+        Me.MyHistoryCombo6.Size = New System.Drawing.Size(120, 20)
+        Me.MyHistoryCombo6.TabIndex = 4
+        Me.MyHistoryCombo6.Tag = "治療食,varchar,20"
+        '
+        'MyHistoryCombo5
+        '
+        Me.MyHistoryCombo5._MyMax漢字文字数 = 10
+        Me.MyHistoryCombo5._Myかな漢字モード = True
+        Me.MyHistoryCombo5._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo5._Myツールチップ = Nothing
+        Me.MyHistoryCombo5._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo5._Myヒストリ項目名 = Nothing
+        Me.MyHistoryCombo5.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo5.Location = New System.Drawing.Point(198, 100)
+        Me.MyHistoryCombo5.Name = "MyHistoryCombo5"
+        Me.MyHistoryCombo5.Size = New System.Drawing.Size(110, 20)
+        Me.MyHistoryCombo5.TabIndex = 3
+        Me.MyHistoryCombo5.Tag = "義歯,varchar,20"
+        '
+        'MyHistoryCombo2
+        '
+        Me.MyHistoryCombo2._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo2._Myかな漢字モード = True
+        Me.MyHistoryCombo2._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo2._Myツールチップ = Nothing
+        Me.MyHistoryCombo2._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo2._Myヒストリ項目名 = "利用申込み(食事_備考)"
+        Me.MyHistoryCombo2.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo2.Location = New System.Drawing.Point(310, 8)
+        Me.MyHistoryCombo2.Name = "MyHistoryCombo2"
+        Me.MyHistoryCombo2.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo2.TabIndex = 1
+        Me.MyHistoryCombo2.Tag = "食事_備考,varchar,20"
+        '
+        'MyHistoryCombo4
+        '
+        Me.MyHistoryCombo4._MyMax漢字文字数 = 10
+        Me.MyHistoryCombo4._Myかな漢字モード = True
+        Me.MyHistoryCombo4._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo4._Myツールチップ = Nothing
+        Me.MyHistoryCombo4._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo4._Myヒストリ項目名 = Nothing
+        Me.MyHistoryCombo4.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo4.Location = New System.Drawing.Point(42, 100)
+        Me.MyHistoryCombo4.Name = "MyHistoryCombo4"
+        Me.MyHistoryCombo4.Size = New System.Drawing.Size(120, 20)
+        Me.MyHistoryCombo4.TabIndex = 2
+        Me.MyHistoryCombo4.Tag = "嚥下,varchar,20"
+        '
+        'Panel7
+        '
+        Me.Panel7.BackColor = System.Drawing.Color.LightGray
+        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel7.Controls.Add(Me.CheckBox4)
+        Me.Panel7.Controls.Add(Me.CheckBox5)
+        Me.Panel7.Controls.Add(Me.CheckBox3)
+        Me.Panel7.Controls.Add(Me.CheckBox2)
+        Me.Panel7.Controls.Add(Me.CheckBox1)
+        Me.Panel7.Location = New System.Drawing.Point(43, 191)
+        Me.Panel7.Name = "Panel7"
+        Me.Panel7.Size = New System.Drawing.Size(266, 44)
+        Me.Panel7.TabIndex = 16
+        '
+        'CheckBox4
+        '
+        Me.CheckBox4.AutoSize = True
+        Me.CheckBox4.Location = New System.Drawing.Point(129, 21)
+        Me.CheckBox4.Name = "CheckBox4"
+        Me.CheckBox4.Size = New System.Drawing.Size(48, 16)
+        Me.CheckBox4.TabIndex = 4
+        Me.CheckBox4.Tag = "尿器,varchar,1"
+        Me.CheckBox4.Text = "尿器"
+        Me.CheckBox4.UseVisualStyleBackColor = True
+        '
+        'CheckBox5
+        '
+        Me.CheckBox5.AutoSize = True
+        Me.CheckBox5.Location = New System.Drawing.Point(4, 3)
+        Me.CheckBox5.Name = "CheckBox5"
+        Me.CheckBox5.Size = New System.Drawing.Size(50, 16)
+        Me.CheckBox5.TabIndex = 0
+        Me.CheckBox5.Tag = "トイレ,varchar,1"
+        Me.CheckBox5.Text = "トイレ"
+        Me.CheckBox5.UseVisualStyleBackColor = True
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.AutoSize = True
+        Me.CheckBox3.Location = New System.Drawing.Point(4, 21)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(97, 16)
+        Me.CheckBox3.TabIndex = 3
+        Me.CheckBox3.Tag = "ポータブルトイレ,varchar,1"
+        Me.CheckBox3.Text = "ポータブルトイレ"
+        Me.CheckBox3.UseVisualStyleBackColor = True
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Location = New System.Drawing.Point(148, 3)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(49, 16)
+        Me.CheckBox2.TabIndex = 2
+        Me.CheckBox2.Tag = "パット,varchar,1"
+        Me.CheckBox2.Text = "パット"
+        Me.CheckBox2.UseVisualStyleBackColor = True
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(67, 3)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(65, 16)
+        Me.CheckBox1.TabIndex = 1
+        Me.CheckBox1.Tag = "紙おむつ,varchar,1"
+        Me.CheckBox1.Text = "紙おむつ"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'MyHistoryCombo3
+        '
+        Me.MyHistoryCombo3._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo3._Myかな漢字モード = True
+        Me.MyHistoryCombo3._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo3._Myツールチップ = Nothing
+        Me.MyHistoryCombo3._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo3._Myヒストリ項目名 = "利用申込み(嚥下など_備考)"
+        Me.MyHistoryCombo3.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo3.Location = New System.Drawing.Point(309, 100)
+        Me.MyHistoryCombo3.Name = "MyHistoryCombo3"
+        Me.MyHistoryCombo3.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo3.TabIndex = 5
+        Me.MyHistoryCombo3.Tag = "嚥下など_備考,varchar,20"
+        '
+        'Panel8
+        '
+        Me.Panel8.BackColor = System.Drawing.Color.LightGray
+        Me.Panel8.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel8.Controls.Add(Me.RadioButton28)
+        Me.Panel8.Controls.Add(Me.RadioButton29)
+        Me.Panel8.Controls.Add(Me.RadioButton30)
+        Me.Panel8.Controls.Add(Me.Label79)
+        Me.Panel8.Location = New System.Drawing.Point(43, 169)
+        Me.Panel8.Name = "Panel8"
+        Me.Panel8.Size = New System.Drawing.Size(266, 23)
+        Me.Panel8.TabIndex = 14
+        '
+        'RadioButton28
+        '
+        Me.RadioButton28.AutoSize = True
+        Me.RadioButton28.Location = New System.Drawing.Point(193, 2)
+        Me.RadioButton28.Name = "RadioButton28"
+        Me.RadioButton28.Size = New System.Drawing.Size(43, 16)
+        Me.RadioButton28.TabIndex = 2
+        Me.RadioButton28.TabStop = True
+        Me.RadioButton28.Tag = "便意,varchar,20,ない"
+        Me.RadioButton28.Text = "ない"
+        Me.RadioButton28.UseVisualStyleBackColor = True
+        '
+        'RadioButton29
+        '
+        Me.RadioButton29.AutoSize = True
+        Me.RadioButton29.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton29.Name = "RadioButton29"
+        Me.RadioButton29.Size = New System.Drawing.Size(42, 16)
+        Me.RadioButton29.TabIndex = 0
+        Me.RadioButton29.TabStop = True
+        Me.RadioButton29.Tag = "便意,varchar,20,ある"
+        Me.RadioButton29.Text = "ある"
+        Me.RadioButton29.UseVisualStyleBackColor = True
+        '
+        'RadioButton30
+        '
+        Me.RadioButton30.AutoSize = True
+        Me.RadioButton30.Location = New System.Drawing.Point(112, 2)
+        Me.RadioButton30.Name = "RadioButton30"
+        Me.RadioButton30.Size = New System.Drawing.Size(66, 16)
+        Me.RadioButton30.TabIndex = 1
+        Me.RadioButton30.TabStop = True
+        Me.RadioButton30.Tag = "便意,varchar,20,時々ある"
+        Me.RadioButton30.Text = "時々ある"
+        Me.RadioButton30.UseVisualStyleBackColor = True
+        '
+        'Label79
+        '
+        Me.Label79.AutoSize = True
+        Me.Label79.Location = New System.Drawing.Point(21, 4)
+        Me.Label79.Name = "Label79"
+        Me.Label79.Size = New System.Drawing.Size(35, 12)
+        Me.Label79.TabIndex = 31
+        Me.Label79.Text = "便意："
+        '
+        'Panel9
+        '
+        Me.Panel9.BackColor = System.Drawing.Color.LightGray
+        Me.Panel9.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel9.Controls.Add(Me.RadioButton25)
+        Me.Panel9.Controls.Add(Me.RadioButton26)
+        Me.Panel9.Controls.Add(Me.RadioButton27)
+        Me.Panel9.Controls.Add(Me.Label1)
+        Me.Panel9.Location = New System.Drawing.Point(43, 147)
+        Me.Panel9.Name = "Panel9"
+        Me.Panel9.Size = New System.Drawing.Size(266, 23)
+        Me.Panel9.TabIndex = 12
+        '
+        'RadioButton25
+        '
+        Me.RadioButton25.AutoSize = True
+        Me.RadioButton25.Location = New System.Drawing.Point(193, 2)
+        Me.RadioButton25.Name = "RadioButton25"
+        Me.RadioButton25.Size = New System.Drawing.Size(43, 16)
+        Me.RadioButton25.TabIndex = 2
+        Me.RadioButton25.TabStop = True
+        Me.RadioButton25.Tag = "尿意,varchar,20,ない"
+        Me.RadioButton25.Text = "ない"
+        Me.RadioButton25.UseVisualStyleBackColor = True
+        '
+        'RadioButton26
+        '
+        Me.RadioButton26.AutoSize = True
+        Me.RadioButton26.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton26.Name = "RadioButton26"
+        Me.RadioButton26.Size = New System.Drawing.Size(42, 16)
+        Me.RadioButton26.TabIndex = 0
+        Me.RadioButton26.TabStop = True
+        Me.RadioButton26.Tag = "尿意,varchar,20,ある"
+        Me.RadioButton26.Text = "ある"
+        Me.RadioButton26.UseVisualStyleBackColor = True
+        '
+        'RadioButton27
+        '
+        Me.RadioButton27.AutoSize = True
+        Me.RadioButton27.Location = New System.Drawing.Point(112, 2)
+        Me.RadioButton27.Name = "RadioButton27"
+        Me.RadioButton27.Size = New System.Drawing.Size(66, 16)
+        Me.RadioButton27.TabIndex = 1
+        Me.RadioButton27.TabStop = True
+        Me.RadioButton27.Tag = "尿意,varchar,20,時々ある"
+        Me.RadioButton27.Text = "時々ある"
+        Me.RadioButton27.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(21, 4)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(35, 12)
+        Me.Label1.TabIndex = 30
+        Me.Label1.Text = "尿意："
+        '
+        'Panel10
+        '
+        Me.Panel10.BackColor = System.Drawing.Color.LightGray
+        Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel10.Controls.Add(Me.RadioButton22)
+        Me.Panel10.Controls.Add(Me.RadioButton23)
+        Me.Panel10.Controls.Add(Me.RadioButton24)
+        Me.Panel10.Location = New System.Drawing.Point(43, 125)
+        Me.Panel10.Name = "Panel10"
+        Me.Panel10.Size = New System.Drawing.Size(266, 23)
+        Me.Panel10.TabIndex = 10
+        '
+        'RadioButton22
+        '
+        Me.RadioButton22.AutoSize = True
+        Me.RadioButton22.Location = New System.Drawing.Point(165, 2)
+        Me.RadioButton22.Name = "RadioButton22"
+        Me.RadioButton22.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton22.TabIndex = 2
+        Me.RadioButton22.TabStop = True
+        Me.RadioButton22.Tag = "排泄,varchar,20,全介助"
+        Me.RadioButton22.Text = "全介助"
+        Me.RadioButton22.UseVisualStyleBackColor = True
+        '
+        'RadioButton23
+        '
+        Me.RadioButton23.AutoSize = True
+        Me.RadioButton23.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton23.Name = "RadioButton23"
+        Me.RadioButton23.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton23.TabIndex = 0
+        Me.RadioButton23.TabStop = True
+        Me.RadioButton23.Tag = "排泄,varchar,20,自立"
+        Me.RadioButton23.Text = "自立"
+        Me.RadioButton23.UseVisualStyleBackColor = True
+        '
+        'RadioButton24
+        '
+        Me.RadioButton24.AutoSize = True
+        Me.RadioButton24.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton24.Name = "RadioButton24"
+        Me.RadioButton24.Size = New System.Drawing.Size(101, 16)
+        Me.RadioButton24.TabIndex = 1
+        Me.RadioButton24.TabStop = True
+        Me.RadioButton24.Tag = "排泄,varchar,20,誘導・一部介助"
+        Me.RadioButton24.Text = "誘導・一部介助"
+        Me.RadioButton24.UseVisualStyleBackColor = True
+        '
+        'Panel11
+        '
+        Me.Panel11.BackColor = System.Drawing.Color.LightGray
+        Me.Panel11.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel11.Controls.Add(Me.RadioButton16)
+        Me.Panel11.Controls.Add(Me.RadioButton20)
+        Me.Panel11.Controls.Add(Me.RadioButton21)
+        Me.Panel11.Controls.Add(Me.Label2)
+        Me.Panel11.Location = New System.Drawing.Point(43, 73)
+        Me.Panel11.Name = "Panel11"
+        Me.Panel11.Size = New System.Drawing.Size(266, 23)
+        Me.Panel11.TabIndex = 8
+        '
+        'RadioButton16
+        '
+        Me.RadioButton16.AutoSize = True
+        Me.RadioButton16.Location = New System.Drawing.Point(173, 2)
+        Me.RadioButton16.Name = "RadioButton16"
+        Me.RadioButton16.Size = New System.Drawing.Size(60, 16)
+        Me.RadioButton16.TabIndex = 2
+        Me.RadioButton16.TabStop = True
+        Me.RadioButton16.Tag = "副食,varchar,20,ミキサー"
+        Me.RadioButton16.Text = "ミキサー"
+        Me.RadioButton16.UseVisualStyleBackColor = True
+        '
+        'RadioButton20
+        '
+        Me.RadioButton20.AutoSize = True
+        Me.RadioButton20.Location = New System.Drawing.Point(60, 2)
+        Me.RadioButton20.Name = "RadioButton20"
+        Me.RadioButton20.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton20.TabIndex = 0
+        Me.RadioButton20.TabStop = True
+        Me.RadioButton20.Tag = "副食,varchar,20,常菜"
+        Me.RadioButton20.Text = "常菜"
+        Me.RadioButton20.UseVisualStyleBackColor = True
+        '
+        'RadioButton21
+        '
+        Me.RadioButton21.AutoSize = True
+        Me.RadioButton21.Location = New System.Drawing.Point(115, 2)
+        Me.RadioButton21.Name = "RadioButton21"
+        Me.RadioButton21.Size = New System.Drawing.Size(52, 16)
+        Me.RadioButton21.TabIndex = 1
+        Me.RadioButton21.TabStop = True
+        Me.RadioButton21.Tag = "副食,varchar,20,きざみ"
+        Me.RadioButton21.Text = "きざみ"
+        Me.RadioButton21.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(21, 4)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(35, 12)
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "副食："
+        '
+        'Panel12
+        '
+        Me.Panel12.BackColor = System.Drawing.Color.LightGray
+        Me.Panel12.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel12.Controls.Add(Me.RadioButton17)
+        Me.Panel12.Controls.Add(Me.RadioButton18)
+        Me.Panel12.Controls.Add(Me.RadioButton19)
+        Me.Panel12.Controls.Add(Me.Label50)
+        Me.Panel12.Location = New System.Drawing.Point(43, 51)
+        Me.Panel12.Name = "Panel12"
+        Me.Panel12.Size = New System.Drawing.Size(266, 23)
+        Me.Panel12.TabIndex = 6
+        '
+        'RadioButton17
+        '
+        Me.RadioButton17.AutoSize = True
+        Me.RadioButton17.Location = New System.Drawing.Point(173, 2)
+        Me.RadioButton17.Name = "RadioButton17"
+        Me.RadioButton17.Size = New System.Drawing.Size(60, 16)
+        Me.RadioButton17.TabIndex = 2
+        Me.RadioButton17.TabStop = True
+        Me.RadioButton17.Tag = "主食,varchar,20,ミキサー"
+        Me.RadioButton17.Text = "ミキサー"
+        Me.RadioButton17.UseVisualStyleBackColor = True
+        '
+        'RadioButton18
+        '
+        Me.RadioButton18.AutoSize = True
+        Me.RadioButton18.Location = New System.Drawing.Point(60, 2)
+        Me.RadioButton18.Name = "RadioButton18"
+        Me.RadioButton18.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton18.TabIndex = 0
+        Me.RadioButton18.TabStop = True
+        Me.RadioButton18.Tag = "主食,varchar,20,常食"
+        Me.RadioButton18.Text = "常食"
+        Me.RadioButton18.UseVisualStyleBackColor = True
+        '
+        'RadioButton19
+        '
+        Me.RadioButton19.AutoSize = True
+        Me.RadioButton19.Location = New System.Drawing.Point(115, 2)
+        Me.RadioButton19.Name = "RadioButton19"
+        Me.RadioButton19.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton19.TabIndex = 1
+        Me.RadioButton19.TabStop = True
+        Me.RadioButton19.Tag = "主食,varchar,20,粥食"
+        Me.RadioButton19.Text = "粥食"
+        Me.RadioButton19.UseVisualStyleBackColor = True
+        '
+        'Label50
+        '
+        Me.Label50.AutoSize = True
+        Me.Label50.Location = New System.Drawing.Point(21, 4)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(35, 12)
+        Me.Label50.TabIndex = 3
+        Me.Label50.Text = "主食："
+        '
+        'Label69
+        '
+        Me.Label69.AutoSize = True
+        Me.Label69.Location = New System.Drawing.Point(8, 14)
+        Me.Label69.Name = "Label69"
+        Me.Label69.Size = New System.Drawing.Size(29, 12)
+        Me.Label69.TabIndex = 25
+        Me.Label69.Text = "食事"
+        '
+        'Panel16
+        '
+        Me.Panel16.BackColor = System.Drawing.Color.LightGray
+        Me.Panel16.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel16.Controls.Add(Me.RadioButton10)
+        Me.Panel16.Controls.Add(Me.RadioButton11)
+        Me.Panel16.Controls.Add(Me.RadioButton12)
+        Me.Panel16.Controls.Add(Me.RadioButton13)
+        Me.Panel16.Controls.Add(Me.RadioButton14)
+        Me.Panel16.Location = New System.Drawing.Point(43, 8)
+        Me.Panel16.Name = "Panel16"
+        Me.Panel16.Size = New System.Drawing.Size(251, 44)
+        Me.Panel16.TabIndex = 0
+        '
+        'RadioButton10
+        '
+        Me.RadioButton10.AutoSize = True
+        Me.RadioButton10.Location = New System.Drawing.Point(107, 21)
+        Me.RadioButton10.Name = "RadioButton10"
+        Me.RadioButton10.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton10.TabIndex = 4
+        Me.RadioButton10.TabStop = True
+        Me.RadioButton10.Tag = "食事,varchar,20,経管栄養"
+        Me.RadioButton10.Text = "経管栄養"
+        Me.RadioButton10.UseVisualStyleBackColor = True
+        '
+        'RadioButton11
+        '
+        Me.RadioButton11.AutoSize = True
+        Me.RadioButton11.Location = New System.Drawing.Point(7, 21)
+        Me.RadioButton11.Name = "RadioButton11"
+        Me.RadioButton11.Size = New System.Drawing.Size(81, 16)
+        Me.RadioButton11.TabIndex = 3
+        Me.RadioButton11.TabStop = True
+        Me.RadioButton11.Tag = "食事,varchar,20,胃瘻"
+        Me.RadioButton11.Text = "胃瘻(いろう)"
+        Me.RadioButton11.UseVisualStyleBackColor = True
+        '
+        'RadioButton12
+        '
+        Me.RadioButton12.AutoSize = True
+        Me.RadioButton12.Location = New System.Drawing.Point(161, 2)
+        Me.RadioButton12.Name = "RadioButton12"
+        Me.RadioButton12.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton12.TabIndex = 2
+        Me.RadioButton12.TabStop = True
+        Me.RadioButton12.Tag = "食事,varchar,20,全介助"
+        Me.RadioButton12.Text = "全介助"
+        Me.RadioButton12.UseVisualStyleBackColor = True
+        '
+        'RadioButton13
+        '
+        Me.RadioButton13.AutoSize = True
+        Me.RadioButton13.Location = New System.Drawing.Point(7, 2)
+        Me.RadioButton13.Name = "RadioButton13"
+        Me.RadioButton13.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton13.TabIndex = 0
+        Me.RadioButton13.TabStop = True
+        Me.RadioButton13.Tag = "食事,varchar,20,自立"
+        Me.RadioButton13.Text = "自立"
+        Me.RadioButton13.UseVisualStyleBackColor = True
+        '
+        'RadioButton14
+        '
+        Me.RadioButton14.AutoSize = True
+        Me.RadioButton14.Location = New System.Drawing.Point(70, 2)
+        Me.RadioButton14.Name = "RadioButton14"
+        Me.RadioButton14.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton14.TabIndex = 1
+        Me.RadioButton14.TabStop = True
+        Me.RadioButton14.Tag = "食事,varchar,20,一部介助"
+        Me.RadioButton14.Text = "一部介助"
+        Me.RadioButton14.UseVisualStyleBackColor = True
+        '
+        'Label81
+        '
+        Me.Label81.AutoSize = True
+        Me.Label81.Location = New System.Drawing.Point(7, 131)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(29, 12)
+        Me.Label81.TabIndex = 29
+        Me.Label81.Text = "排泄"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(296, 34)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(41, 12)
+        Me.Label20.TabIndex = 27
+        Me.Label20.Text = "治療食"
+        '
+        'Label73
+        '
+        Me.Label73.AutoSize = True
+        Me.Label73.Location = New System.Drawing.Point(10, 106)
+        Me.Label73.Name = "Label73"
+        Me.Label73.Size = New System.Drawing.Size(29, 12)
+        Me.Label73.TabIndex = 26
+        Me.Label73.Text = "嚥下"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(170, 103)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(29, 12)
+        Me.Label10.TabIndex = 7
+        Me.Label10.Text = "義歯"
+        '
+        'Panel28
+        '
+        Me.Panel28.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo13)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo15)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo19)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo25)
+        Me.Panel28.Controls.Add(Me.Panel46)
+        Me.Panel28.Controls.Add(Me.Label44)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo26)
+        Me.Panel28.Controls.Add(Me.Panel47)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo14)
+        Me.Panel28.Controls.Add(Me.Panel4)
+        Me.Panel28.Controls.Add(Me.Label13)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo23)
+        Me.Panel28.Controls.Add(Me.MyHistoryCombo24)
+        Me.Panel28.Controls.Add(Me.Panel32)
+        Me.Panel28.Controls.Add(Me.Panel43)
+        Me.Panel28.Controls.Add(Me.Panel45)
+        Me.Panel28.Controls.Add(Me.Panel44)
+        Me.Panel28.Controls.Add(Me.Panel25)
+        Me.Panel28.Controls.Add(Me.Label37)
+        Me.Panel28.Controls.Add(Me.Label75)
+        Me.Panel28.Controls.Add(Me.Label38)
+        Me.Panel28.Controls.Add(Me.Label14)
+        Me.Panel28.Controls.Add(Me.Label66)
+        Me.Panel28.Location = New System.Drawing.Point(24, 268)
+        Me.Panel28.Name = "Panel28"
+        Me.Panel28.Size = New System.Drawing.Size(465, 234)
+        Me.Panel28.TabIndex = 440
+        '
+        'MyHistoryCombo13
+        '
+        Me.MyHistoryCombo13._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo13._Myかな漢字モード = True
+        Me.MyHistoryCombo13._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo13._Myツールチップ = Nothing
+        Me.MyHistoryCombo13._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo13._Myヒストリ項目名 = "利用申込み(入浴_備考)"
+        Me.MyHistoryCombo13.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo13.Location = New System.Drawing.Point(313, 9)
+        Me.MyHistoryCombo13.Name = "MyHistoryCombo13"
+        Me.MyHistoryCombo13.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo13.TabIndex = 19
+        Me.MyHistoryCombo13.Tag = "入浴_備考,varchar,20"
+        '
+        'MyHistoryCombo15
+        '
+        Me.MyHistoryCombo15._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo15._Myかな漢字モード = True
+        Me.MyHistoryCombo15._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo15._Myツールチップ = Nothing
+        Me.MyHistoryCombo15._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo15._Myヒストリ項目名 = "利用申込み(視力_備考)"
+        Me.MyHistoryCombo15.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo15.Location = New System.Drawing.Point(313, 153)
+        Me.MyHistoryCombo15.Name = "MyHistoryCombo15"
+        Me.MyHistoryCombo15.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo15.TabIndex = 47
+        Me.MyHistoryCombo15.Tag = "視力_備考,varchar,20"
+        '
+        'MyHistoryCombo19
+        '
+        Me.MyHistoryCombo19._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo19._Myかな漢字モード = True
+        Me.MyHistoryCombo19._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo19._Myツールチップ = Nothing
+        Me.MyHistoryCombo19._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo19._Myヒストリ項目名 = "利用申込み(睡眠_備考)"
+        Me.MyHistoryCombo19.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo19.Location = New System.Drawing.Point(313, 127)
+        Me.MyHistoryCombo19.Name = "MyHistoryCombo19"
+        Me.MyHistoryCombo19.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo19.TabIndex = 46
+        Me.MyHistoryCombo19.Tag = "睡眠_備考,varchar,20"
+        '
+        'MyHistoryCombo25
+        '
+        Me.MyHistoryCombo25._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo25._Myかな漢字モード = True
+        Me.MyHistoryCombo25._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo25._Myツールチップ = Nothing
+        Me.MyHistoryCombo25._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo25._Myヒストリ項目名 = "利用申込み(更衣_備考)"
+        Me.MyHistoryCombo25.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo25.Location = New System.Drawing.Point(313, 32)
+        Me.MyHistoryCombo25.Name = "MyHistoryCombo25"
+        Me.MyHistoryCombo25.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo25.TabIndex = 4
+        Me.MyHistoryCombo25.Tag = "更衣_備考,varchar,20"
+        '
+        'Panel46
+        '
+        Me.Panel46.BackColor = System.Drawing.Color.LightGray
+        Me.Panel46.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel46.Controls.Add(Me.RadioButton2)
+        Me.Panel46.Controls.Add(Me.RadioButton5)
+        Me.Panel46.Location = New System.Drawing.Point(46, 124)
+        Me.Panel46.Name = "Panel46"
+        Me.Panel46.Size = New System.Drawing.Size(266, 23)
+        Me.Panel46.TabIndex = 44
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton2.TabIndex = 0
+        Me.RadioButton2.TabStop = True
+        Me.RadioButton2.Tag = "睡眠,varchar,20,普通"
+        Me.RadioButton2.Text = "普通"
+        Me.RadioButton2.UseVisualStyleBackColor = True
+        '
+        'RadioButton5
+        '
+        Me.RadioButton5.AutoSize = True
+        Me.RadioButton5.Location = New System.Drawing.Point(85, 2)
+        Me.RadioButton5.Name = "RadioButton5"
+        Me.RadioButton5.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton5.TabIndex = 1
+        Me.RadioButton5.TabStop = True
+        Me.RadioButton5.Tag = "睡眠,varchar,20,不眠"
+        Me.RadioButton5.Text = "不眠"
+        Me.RadioButton5.UseVisualStyleBackColor = True
+        '
+        'Label44
+        '
+        Me.Label44.AutoSize = True
+        Me.Label44.Location = New System.Drawing.Point(11, 130)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(29, 12)
+        Me.Label44.TabIndex = 45
+        Me.Label44.Text = "睡眠"
+        '
+        'MyHistoryCombo26
+        '
+        Me.MyHistoryCombo26._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo26._Myかな漢字モード = True
+        Me.MyHistoryCombo26._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo26._Myツールチップ = Nothing
+        Me.MyHistoryCombo26._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo26._Myヒストリ項目名 = "利用申込み(器具_備考)"
+        Me.MyHistoryCombo26.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo26.Location = New System.Drawing.Point(313, 78)
+        Me.MyHistoryCombo26.Name = "MyHistoryCombo26"
+        Me.MyHistoryCombo26.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo26.TabIndex = 43
+        Me.MyHistoryCombo26.Tag = "器具_備考,varchar,20"
+        '
+        'Panel47
+        '
+        Me.Panel47.BackColor = System.Drawing.Color.LightGray
+        Me.Panel47.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel47.Controls.Add(Me.RadioButton4)
+        Me.Panel47.Controls.Add(Me.CheckBox10)
+        Me.Panel47.Controls.Add(Me.CheckBox6)
+        Me.Panel47.Controls.Add(Me.CheckBox8)
+        Me.Panel47.Controls.Add(Me.CheckBox7)
+        Me.Panel47.Controls.Add(Me.CheckBox9)
+        Me.Panel47.Controls.Add(Me.RadioButton8)
+        Me.Panel47.Location = New System.Drawing.Point(46, 76)
+        Me.Panel47.Name = "Panel47"
+        Me.Panel47.Size = New System.Drawing.Size(266, 44)
+        Me.Panel47.TabIndex = 42
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.AutoSize = True
+        Me.RadioButton4.Location = New System.Drawing.Point(76, 21)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton4.TabIndex = 5
+        Me.RadioButton4.TabStop = True
+        Me.RadioButton4.Tag = "車椅子,varchar,20,自走"
+        Me.RadioButton4.Text = "自走"
+        Me.RadioButton4.UseVisualStyleBackColor = True
+        '
+        'CheckBox10
+        '
+        Me.CheckBox10.AutoSize = True
+        Me.CheckBox10.Location = New System.Drawing.Point(11, 22)
+        Me.CheckBox10.Name = "CheckBox10"
+        Me.CheckBox10.Size = New System.Drawing.Size(66, 16)
+        Me.CheckBox10.TabIndex = 4
+        Me.CheckBox10.Tag = "器具_車椅子,varchar,1"
+        Me.CheckBox10.Text = "車椅子："
+        Me.CheckBox10.UseVisualStyleBackColor = True
+        '
+        'CheckBox6
+        '
+        Me.CheckBox6.AutoSize = True
+        Me.CheckBox6.Location = New System.Drawing.Point(168, 3)
+        Me.CheckBox6.Name = "CheckBox6"
+        Me.CheckBox6.Size = New System.Drawing.Size(71, 16)
+        Me.CheckBox6.TabIndex = 3
+        Me.CheckBox6.Tag = "器具_移動リフト,varchar,1"
+        Me.CheckBox6.Text = "移動リフト"
+        Me.CheckBox6.UseVisualStyleBackColor = True
+        '
+        'CheckBox8
+        '
+        Me.CheckBox8.AutoSize = True
+        Me.CheckBox8.Location = New System.Drawing.Point(54, 3)
+        Me.CheckBox8.Name = "CheckBox8"
+        Me.CheckBox8.Size = New System.Drawing.Size(60, 16)
+        Me.CheckBox8.TabIndex = 1
+        Me.CheckBox8.Tag = "器具_歩行器,varchar,1"
+        Me.CheckBox8.Text = "歩行器"
+        Me.CheckBox8.UseVisualStyleBackColor = True
+        '
+        'CheckBox7
+        '
+        Me.CheckBox7.AutoSize = True
+        Me.CheckBox7.Location = New System.Drawing.Point(117, 3)
+        Me.CheckBox7.Name = "CheckBox7"
+        Me.CheckBox7.Size = New System.Drawing.Size(48, 16)
+        Me.CheckBox7.TabIndex = 2
+        Me.CheckBox7.Tag = "器具_装具,varchar,1"
+        Me.CheckBox7.Text = "装具"
+        Me.CheckBox7.UseVisualStyleBackColor = True
+        '
+        'CheckBox9
+        '
+        Me.CheckBox9.AutoSize = True
+        Me.CheckBox9.Location = New System.Drawing.Point(11, 3)
+        Me.CheckBox9.Name = "CheckBox9"
+        Me.CheckBox9.Size = New System.Drawing.Size(36, 16)
+        Me.CheckBox9.TabIndex = 0
+        Me.CheckBox9.Tag = "器具_杖,varchar,1"
+        Me.CheckBox9.Text = "杖"
+        Me.CheckBox9.UseVisualStyleBackColor = True
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.AutoSize = True
+        Me.RadioButton8.Location = New System.Drawing.Point(126, 21)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton8.TabIndex = 6
+        Me.RadioButton8.TabStop = True
+        Me.RadioButton8.Tag = "車椅子,varchar,20,介助"
+        Me.RadioButton8.Text = "介助"
+        Me.RadioButton8.UseVisualStyleBackColor = True
+        '
+        'MyHistoryCombo14
+        '
+        Me.MyHistoryCombo14._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo14._Myかな漢字モード = True
+        Me.MyHistoryCombo14._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo14._Myツールチップ = Nothing
+        Me.MyHistoryCombo14._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo14._Myヒストリ項目名 = "利用申込み(歩行_備考)"
+        Me.MyHistoryCombo14.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo14.Location = New System.Drawing.Point(313, 55)
+        Me.MyHistoryCombo14.Name = "MyHistoryCombo14"
+        Me.MyHistoryCombo14.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo14.TabIndex = 40
+        Me.MyHistoryCombo14.Tag = "歩行_備考,varchar,20"
+        '
+        'Panel4
+        '
+        Me.Panel4.BackColor = System.Drawing.Color.LightGray
+        Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel4.Controls.Add(Me.RadioButton34)
+        Me.Panel4.Controls.Add(Me.RadioButton35)
+        Me.Panel4.Controls.Add(Me.RadioButton36)
+        Me.Panel4.Location = New System.Drawing.Point(46, 54)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(266, 23)
+        Me.Panel4.TabIndex = 39
+        '
+        'RadioButton34
+        '
+        Me.RadioButton34.AutoSize = True
+        Me.RadioButton34.Location = New System.Drawing.Point(148, 1)
+        Me.RadioButton34.Name = "RadioButton34"
+        Me.RadioButton34.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton34.TabIndex = 2
+        Me.RadioButton34.TabStop = True
+        Me.RadioButton34.Tag = "歩行,varchar,20,全介助"
+        Me.RadioButton34.Text = "全介助"
+        Me.RadioButton34.UseVisualStyleBackColor = True
+        '
+        'RadioButton35
+        '
+        Me.RadioButton35.AutoSize = True
+        Me.RadioButton35.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton35.Name = "RadioButton35"
+        Me.RadioButton35.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton35.TabIndex = 0
+        Me.RadioButton35.TabStop = True
+        Me.RadioButton35.Tag = "歩行,varchar,20,自立"
+        Me.RadioButton35.Text = "自立"
+        Me.RadioButton35.UseVisualStyleBackColor = True
+        '
+        'RadioButton36
+        '
+        Me.RadioButton36.AutoSize = True
+        Me.RadioButton36.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton36.Name = "RadioButton36"
+        Me.RadioButton36.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton36.TabIndex = 1
+        Me.RadioButton36.TabStop = True
+        Me.RadioButton36.Tag = "歩行,varchar,20,一部介助"
+        Me.RadioButton36.Text = "一部介助"
+        Me.RadioButton36.UseVisualStyleBackColor = True
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(11, 59)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(29, 12)
+        Me.Label13.TabIndex = 41
+        Me.Label13.Text = "歩行"
+        '
+        'MyHistoryCombo23
+        '
+        Me.MyHistoryCombo23._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo23._Myかな漢字モード = True
+        Me.MyHistoryCombo23._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo23._Myツールチップ = Nothing
+        Me.MyHistoryCombo23._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo23._Myヒストリ項目名 = "利用申込み(言語_備考)"
+        Me.MyHistoryCombo23.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo23.Location = New System.Drawing.Point(313, 201)
+        Me.MyHistoryCombo23.Name = "MyHistoryCombo23"
+        Me.MyHistoryCombo23.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo23.TabIndex = 9
+        Me.MyHistoryCombo23.Tag = "言語_備考,varchar,20"
+        '
+        'MyHistoryCombo24
+        '
+        Me.MyHistoryCombo24._MyMax漢字文字数 = 15
+        Me.MyHistoryCombo24._Myかな漢字モード = True
+        Me.MyHistoryCombo24._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo24._Myツールチップ = Nothing
+        Me.MyHistoryCombo24._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo24._Myヒストリ項目名 = "利用申込み(聴力_備考)"
+        Me.MyHistoryCombo24.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo24.Location = New System.Drawing.Point(313, 177)
+        Me.MyHistoryCombo24.Name = "MyHistoryCombo24"
+        Me.MyHistoryCombo24.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo24.TabIndex = 7
+        Me.MyHistoryCombo24.Tag = "聴力_備考,varchar,20"
+        '
+        'Panel32
+        '
+        Me.Panel32.BackColor = System.Drawing.Color.LightGray
+        Me.Panel32.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel32.Controls.Add(Me.RadioButton45)
+        Me.Panel32.Controls.Add(Me.RadioButton46)
+        Me.Panel32.Location = New System.Drawing.Point(46, 201)
+        Me.Panel32.Name = "Panel32"
+        Me.Panel32.Size = New System.Drawing.Size(266, 23)
+        Me.Panel32.TabIndex = 8
+        '
+        'RadioButton45
+        '
+        Me.RadioButton45.AutoSize = True
+        Me.RadioButton45.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton45.Name = "RadioButton45"
+        Me.RadioButton45.Size = New System.Drawing.Size(66, 16)
+        Me.RadioButton45.TabIndex = 0
+        Me.RadioButton45.TabStop = True
+        Me.RadioButton45.Tag = "言語,varchar,20,支障なし"
+        Me.RadioButton45.Text = "支障なし"
+        Me.RadioButton45.UseVisualStyleBackColor = True
+        '
+        'RadioButton46
+        '
+        Me.RadioButton46.AutoSize = True
+        Me.RadioButton46.Location = New System.Drawing.Point(85, 2)
+        Me.RadioButton46.Name = "RadioButton46"
+        Me.RadioButton46.Size = New System.Drawing.Size(65, 16)
+        Me.RadioButton46.TabIndex = 1
+        Me.RadioButton46.TabStop = True
+        Me.RadioButton46.Tag = "言語,varchar,20,支障あり"
+        Me.RadioButton46.Text = "支障あり"
+        Me.RadioButton46.UseVisualStyleBackColor = True
+        '
+        'Panel43
+        '
+        Me.Panel43.BackColor = System.Drawing.Color.LightGray
+        Me.Panel43.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel43.Controls.Add(Me.RadioButton41)
+        Me.Panel43.Controls.Add(Me.RadioButton44)
+        Me.Panel43.Location = New System.Drawing.Point(46, 176)
+        Me.Panel43.Name = "Panel43"
+        Me.Panel43.Size = New System.Drawing.Size(266, 23)
+        Me.Panel43.TabIndex = 6
+        '
+        'RadioButton41
+        '
+        Me.RadioButton41.AutoSize = True
+        Me.RadioButton41.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton41.Name = "RadioButton41"
+        Me.RadioButton41.Size = New System.Drawing.Size(66, 16)
+        Me.RadioButton41.TabIndex = 0
+        Me.RadioButton41.TabStop = True
+        Me.RadioButton41.Tag = "聴力,varchar,20,支障なし"
+        Me.RadioButton41.Text = "支障なし"
+        Me.RadioButton41.UseVisualStyleBackColor = True
+        '
+        'RadioButton44
+        '
+        Me.RadioButton44.AutoSize = True
+        Me.RadioButton44.Location = New System.Drawing.Point(85, 2)
+        Me.RadioButton44.Name = "RadioButton44"
+        Me.RadioButton44.Size = New System.Drawing.Size(65, 16)
+        Me.RadioButton44.TabIndex = 1
+        Me.RadioButton44.TabStop = True
+        Me.RadioButton44.Tag = "聴力,varchar,20,支障あり"
+        Me.RadioButton44.Text = "支障あり"
+        Me.RadioButton44.UseVisualStyleBackColor = True
+        '
+        'Panel45
+        '
+        Me.Panel45.BackColor = System.Drawing.Color.LightGray
+        Me.Panel45.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel45.Controls.Add(Me.RadioButton6)
+        Me.Panel45.Controls.Add(Me.RadioButton7)
+        Me.Panel45.Controls.Add(Me.RadioButton40)
+        Me.Panel45.Location = New System.Drawing.Point(46, 31)
+        Me.Panel45.Name = "Panel45"
+        Me.Panel45.Size = New System.Drawing.Size(266, 23)
+        Me.Panel45.TabIndex = 3
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.AutoSize = True
+        Me.RadioButton6.Location = New System.Drawing.Point(148, 1)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton6.TabIndex = 2
+        Me.RadioButton6.TabStop = True
+        Me.RadioButton6.Tag = "更衣,varchar,20,全介助"
+        Me.RadioButton6.Text = "全介助"
+        Me.RadioButton6.UseVisualStyleBackColor = True
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.AutoSize = True
+        Me.RadioButton7.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton7.TabIndex = 0
+        Me.RadioButton7.TabStop = True
+        Me.RadioButton7.Tag = "更衣,varchar,20,自立"
+        Me.RadioButton7.Text = "自立"
+        Me.RadioButton7.UseVisualStyleBackColor = True
+        '
+        'RadioButton40
+        '
+        Me.RadioButton40.AutoSize = True
+        Me.RadioButton40.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton40.Name = "RadioButton40"
+        Me.RadioButton40.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton40.TabIndex = 1
+        Me.RadioButton40.TabStop = True
+        Me.RadioButton40.Tag = "更衣,varchar,20,一部介助"
+        Me.RadioButton40.Text = "一部介助"
+        Me.RadioButton40.UseVisualStyleBackColor = True
+        '
+        'Panel44
+        '
+        Me.Panel44.BackColor = System.Drawing.Color.LightGray
+        Me.Panel44.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel44.Controls.Add(Me.RadioButton42)
+        Me.Panel44.Controls.Add(Me.RadioButton43)
+        Me.Panel44.Location = New System.Drawing.Point(46, 151)
+        Me.Panel44.Name = "Panel44"
+        Me.Panel44.Size = New System.Drawing.Size(266, 23)
+        Me.Panel44.TabIndex = 5
+        '
+        'RadioButton42
+        '
+        Me.RadioButton42.AutoSize = True
+        Me.RadioButton42.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton42.Name = "RadioButton42"
+        Me.RadioButton42.Size = New System.Drawing.Size(66, 16)
+        Me.RadioButton42.TabIndex = 0
+        Me.RadioButton42.TabStop = True
+        Me.RadioButton42.Tag = "視力,varchar,20,支障なし"
+        Me.RadioButton42.Text = "支障なし"
+        Me.RadioButton42.UseVisualStyleBackColor = True
+        '
+        'RadioButton43
+        '
+        Me.RadioButton43.AutoSize = True
+        Me.RadioButton43.Location = New System.Drawing.Point(85, 2)
+        Me.RadioButton43.Name = "RadioButton43"
+        Me.RadioButton43.Size = New System.Drawing.Size(65, 16)
+        Me.RadioButton43.TabIndex = 1
+        Me.RadioButton43.TabStop = True
+        Me.RadioButton43.Tag = "視力,varchar,20,支障あり"
+        Me.RadioButton43.Text = "支障あり"
+        Me.RadioButton43.UseVisualStyleBackColor = True
+        '
+        'Panel25
+        '
+        Me.Panel25.BackColor = System.Drawing.Color.LightGray
+        Me.Panel25.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel25.Controls.Add(Me.RadioButton31)
+        Me.Panel25.Controls.Add(Me.RadioButton32)
+        Me.Panel25.Controls.Add(Me.RadioButton33)
+        Me.Panel25.Location = New System.Drawing.Point(46, 8)
+        Me.Panel25.Name = "Panel25"
+        Me.Panel25.Size = New System.Drawing.Size(266, 23)
+        Me.Panel25.TabIndex = 18
+        '
+        'RadioButton31
+        '
+        Me.RadioButton31.AutoSize = True
+        Me.RadioButton31.Location = New System.Drawing.Point(148, 1)
+        Me.RadioButton31.Name = "RadioButton31"
+        Me.RadioButton31.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton31.TabIndex = 2
+        Me.RadioButton31.TabStop = True
+        Me.RadioButton31.Tag = "入浴,varchar,20,全介助"
+        Me.RadioButton31.Text = "全介助"
+        Me.RadioButton31.UseVisualStyleBackColor = True
+        '
+        'RadioButton32
+        '
+        Me.RadioButton32.AutoSize = True
+        Me.RadioButton32.Location = New System.Drawing.Point(6, 2)
+        Me.RadioButton32.Name = "RadioButton32"
+        Me.RadioButton32.Size = New System.Drawing.Size(47, 16)
+        Me.RadioButton32.TabIndex = 0
+        Me.RadioButton32.TabStop = True
+        Me.RadioButton32.Tag = "入浴,varchar,20,自立"
+        Me.RadioButton32.Text = "自立"
+        Me.RadioButton32.UseVisualStyleBackColor = True
+        '
+        'RadioButton33
+        '
+        Me.RadioButton33.AutoSize = True
+        Me.RadioButton33.Location = New System.Drawing.Point(59, 2)
+        Me.RadioButton33.Name = "RadioButton33"
+        Me.RadioButton33.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton33.TabIndex = 1
+        Me.RadioButton33.TabStop = True
+        Me.RadioButton33.Tag = "入浴,varchar,20,一部介助"
+        Me.RadioButton33.Text = "一部介助"
+        Me.RadioButton33.UseVisualStyleBackColor = True
+        '
+        'Label37
+        '
+        Me.Label37.AutoSize = True
+        Me.Label37.Location = New System.Drawing.Point(11, 182)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(29, 12)
+        Me.Label37.TabIndex = 27
+        Me.Label37.Text = "聴力"
+        '
+        'Label75
+        '
+        Me.Label75.AutoSize = True
+        Me.Label75.Location = New System.Drawing.Point(11, 157)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(29, 12)
+        Me.Label75.TabIndex = 26
+        Me.Label75.Text = "視力"
+        '
+        'Label38
+        '
+        Me.Label38.AutoSize = True
+        Me.Label38.Location = New System.Drawing.Point(11, 207)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(29, 12)
+        Me.Label38.TabIndex = 28
+        Me.Label38.Text = "言語"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(11, 14)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(29, 12)
+        Me.Label14.TabIndex = 33
+        Me.Label14.Text = "入浴"
+        '
+        'Label66
+        '
+        Me.Label66.AutoSize = True
+        Me.Label66.Location = New System.Drawing.Point(11, 36)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Size = New System.Drawing.Size(29, 12)
+        Me.Label66.TabIndex = 25
+        Me.Label66.Text = "更衣"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.TextBox23)
+        Me.GroupBox2.Controls.Add(Me.TextBox22)
+        Me.GroupBox2.Controls.Add(Me.TextBox17)
+        Me.GroupBox2.Controls.Add(Me.TextBox13)
+        Me.GroupBox2.Controls.Add(Me.TextBox12)
+        Me.GroupBox2.Controls.Add(Me.TextBox11)
+        Me.GroupBox2.Controls.Add(Me.TextBox10)
+        Me.GroupBox2.Controls.Add(Me.TextBox6)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.TextBox3)
+        Me.GroupBox2.Controls.Add(Me.TextBox2)
+        Me.GroupBox2.Location = New System.Drawing.Point(560, 8)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(362, 1595)
+        Me.GroupBox2.TabIndex = 442
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "面談による特記事項"
+        '
+        'TextBox23
+        '
+        Me.TextBox23.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox23.Location = New System.Drawing.Point(6, 475)
+        Me.TextBox23.Multiline = True
+        Me.TextBox23.Name = "TextBox23"
+        Me.TextBox23.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox23.Size = New System.Drawing.Size(350, 87)
+        Me.TextBox23.TabIndex = 61
+        Me.TextBox23.Tag = "公費情報_特記事項,varchar,2000"
+        '
+        'TextBox22
+        '
+        Me.TextBox22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox22.Location = New System.Drawing.Point(6, 376)
+        Me.TextBox22.Multiline = True
+        Me.TextBox22.Name = "TextBox22"
+        Me.TextBox22.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox22.Size = New System.Drawing.Size(350, 87)
+        Me.TextBox22.TabIndex = 464
+        Me.TextBox22.Tag = "医療保険情報_特記事項,varchar,2000"
+        '
+        'TextBox17
+        '
+        Me.TextBox17.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox17.Location = New System.Drawing.Point(6, 264)
+        Me.TextBox17.Multiline = True
+        Me.TextBox17.Name = "TextBox17"
+        Me.TextBox17.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox17.Size = New System.Drawing.Size(350, 97)
+        Me.TextBox17.TabIndex = 60
+        Me.TextBox17.Tag = "介護保険情報_特記事項,varchar,2000"
+        '
+        'TextBox13
+        '
+        Me.TextBox13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox13.Location = New System.Drawing.Point(6, 1379)
+        Me.TextBox13.Multiline = True
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox13.Size = New System.Drawing.Size(350, 207)
+        Me.TextBox13.TabIndex = 11
+        Me.TextBox13.Tag = "認知状況_特記事項,varchar,2000"
+        '
+        'TextBox12
+        '
+        Me.TextBox12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox12.Location = New System.Drawing.Point(6, 1315)
+        Me.TextBox12.Multiline = True
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox12.Size = New System.Drawing.Size(350, 48)
+        Me.TextBox12.TabIndex = 11
+        Me.TextBox12.Tag = "その他_特記事項,varchar,2000"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox11.Location = New System.Drawing.Point(6, 1235)
+        Me.TextBox11.Multiline = True
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox11.Size = New System.Drawing.Size(350, 66)
+        Me.TextBox11.TabIndex = 10
+        Me.TextBox11.Tag = "日常生活状態_喫煙など_特記事項,varchar,2000"
+        '
+        'TextBox10
+        '
+        Me.TextBox10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox10.Location = New System.Drawing.Point(6, 999)
+        Me.TextBox10.Multiline = True
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox10.Size = New System.Drawing.Size(350, 232)
+        Me.TextBox10.TabIndex = 9
+        Me.TextBox10.Tag = "日常生活状態_入浴など_特記事項,varchar,2000"
+        '
+        'TextBox6
+        '
+        Me.TextBox6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox6.Location = New System.Drawing.Point(6, 734)
+        Me.TextBox6.Multiline = True
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox6.Size = New System.Drawing.Size(350, 256)
+        Me.TextBox6.TabIndex = 8
+        Me.TextBox6.Tag = "日常生活状態_食事など_特記事項,varchar,2000"
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox5.Location = New System.Drawing.Point(6, 639)
+        Me.TextBox5.Multiline = True
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox5.Size = New System.Drawing.Size(350, 82)
+        Me.TextBox5.TabIndex = 7
+        Me.TextBox5.Tag = "希望の理由_特記事項,varchar,2000"
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox3.Location = New System.Drawing.Point(6, 579)
+        Me.TextBox3.Multiline = True
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox3.Size = New System.Drawing.Size(350, 41)
+        Me.TextBox3.TabIndex = 6
+        Me.TextBox3.Tag = "希望時期_特記事項,varchar,2000"
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox2.Location = New System.Drawing.Point(6, 58)
+        Me.TextBox2.Multiline = True
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox2.Size = New System.Drawing.Size(350, 189)
+        Me.TextBox2.TabIndex = 5
+        Me.TextBox2.Tag = "現在の状況_特記事項,varchar,2000"
+        '
+        'base申込み内容
+        '
+        Me.base申込み内容.AutoScroll = True
+        Me.base申込み内容.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.base申込み内容.Controls.Add(Me.GroupBox14)
+        Me.base申込み内容.Controls.Add(Me.GroupBox8)
+        Me.base申込み内容.Controls.Add(Me.GroupBox7)
+        Me.base申込み内容.Controls.Add(Me.GroupBox2)
+        Me.base申込み内容.Controls.Add(Me.GroupBox1)
+        Me.base申込み内容.Controls.Add(Me.GroupBox4)
+        Me.base申込み内容.Controls.Add(Me.GroupBox10)
+        Me.base申込み内容.Controls.Add(Me.GroupBox5)
+        Me.base申込み内容.Controls.Add(Me.GroupBox13)
+        Me.base申込み内容.Controls.Add(Me.GroupBox6)
+        Me.base申込み内容.Controls.Add(Me.GroupBox9)
+        Me.base申込み内容.Controls.Add(Me.GroupBox12)
+        Me.base申込み内容.Location = New System.Drawing.Point(20, 230)
+        Me.base申込み内容.Name = "base申込み内容"
+        Me.base申込み内容.Size = New System.Drawing.Size(962, 415)
+        Me.base申込み内容.TabIndex = 343
+        '
+        'GroupBox14
+        '
+        Me.GroupBox14.Controls.Add(Me.MyHistoryCombo27)
+        Me.GroupBox14.Controls.Add(Me.MyHistoryCombo29)
+        Me.GroupBox14.Controls.Add(Me.Label32)
+        Me.GroupBox14.Controls.Add(Me.Label31)
+        Me.GroupBox14.Controls.Add(Me.Label23)
+        Me.GroupBox14.Controls.Add(Me.MyHistoryCombo28)
+        Me.GroupBox14.Location = New System.Drawing.Point(10, 477)
+        Me.GroupBox14.Name = "GroupBox14"
+        Me.GroupBox14.Size = New System.Drawing.Size(536, 93)
+        Me.GroupBox14.TabIndex = 446
+        Me.GroupBox14.TabStop = False
+        Me.GroupBox14.Text = "【公費情報】"
+        '
+        'MyHistoryCombo27
+        '
+        Me.MyHistoryCombo27._MyMax漢字文字数 = 25
+        Me.MyHistoryCombo27._Myかな漢字モード = True
+        Me.MyHistoryCombo27._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo27._Myツールチップ = Nothing
+        Me.MyHistoryCombo27._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo27._Myヒストリ項目名 = "利用申込み(公費情報)"
+        Me.MyHistoryCombo27.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo27.Location = New System.Drawing.Point(102, 65)
+        Me.MyHistoryCombo27.Name = "MyHistoryCombo27"
+        Me.MyHistoryCombo27.Size = New System.Drawing.Size(237, 20)
+        Me.MyHistoryCombo27.TabIndex = 53
+        Me.MyHistoryCombo27.Tag = "公費情報3,varchar,50"
+        '
+        'MyHistoryCombo29
+        '
+        Me.MyHistoryCombo29._MyMax漢字文字数 = 25
+        Me.MyHistoryCombo29._Myかな漢字モード = True
+        Me.MyHistoryCombo29._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo29._Myツールチップ = Nothing
+        Me.MyHistoryCombo29._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo29._Myヒストリ項目名 = "利用申込み(公費情報)"
+        Me.MyHistoryCombo29.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo29.Location = New System.Drawing.Point(102, 41)
+        Me.MyHistoryCombo29.Name = "MyHistoryCombo29"
+        Me.MyHistoryCombo29.Size = New System.Drawing.Size(237, 20)
+        Me.MyHistoryCombo29.TabIndex = 52
+        Me.MyHistoryCombo29.Tag = "公費情報2,varchar,50"
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.Location = New System.Drawing.Point(23, 69)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(67, 12)
+        Me.Label32.TabIndex = 51
+        Me.Label32.Text = "公費情報３："
+        '
+        'Label31
+        '
+        Me.Label31.AutoSize = True
+        Me.Label31.Location = New System.Drawing.Point(23, 45)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(67, 12)
+        Me.Label31.TabIndex = 50
+        Me.Label31.Text = "公費情報２："
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Location = New System.Drawing.Point(23, 22)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(67, 12)
+        Me.Label23.TabIndex = 49
+        Me.Label23.Text = "公費情報１："
+        '
+        'MyHistoryCombo28
+        '
+        Me.MyHistoryCombo28._MyMax漢字文字数 = 25
+        Me.MyHistoryCombo28._Myかな漢字モード = True
+        Me.MyHistoryCombo28._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo28._Myツールチップ = Nothing
+        Me.MyHistoryCombo28._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo28._Myヒストリ項目名 = "利用申込み(公費情報)"
+        Me.MyHistoryCombo28.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo28.Location = New System.Drawing.Point(102, 18)
+        Me.MyHistoryCombo28.Name = "MyHistoryCombo28"
+        Me.MyHistoryCombo28.Size = New System.Drawing.Size(237, 20)
+        Me.MyHistoryCombo28.TabIndex = 48
+        Me.MyHistoryCombo28.Tag = "公費情報1,varchar,50"
+        '
+        'GroupBox8
+        '
+        Me.GroupBox8.Controls.Add(Me.MyHistoryCombo32)
+        Me.GroupBox8.Controls.Add(Me.Label46)
+        Me.GroupBox8.Controls.Add(Me.MyHistoryCombo31)
+        Me.GroupBox8.Controls.Add(Me.Label25)
+        Me.GroupBox8.Controls.Add(Me.Label45)
+        Me.GroupBox8.Controls.Add(Me.MyHistoryCombo30)
+        Me.GroupBox8.Controls.Add(Me.Label36)
+        Me.GroupBox8.Controls.Add(Me.TextBox18)
+        Me.GroupBox8.Controls.Add(Me.Label18)
+        Me.GroupBox8.Controls.Add(Me.TextBox19)
+        Me.GroupBox8.Controls.Add(Me.Label19)
+        Me.GroupBox8.Controls.Add(Me.TextBox20)
+        Me.GroupBox8.Location = New System.Drawing.Point(9, 375)
+        Me.GroupBox8.Name = "GroupBox8"
+        Me.GroupBox8.Size = New System.Drawing.Size(537, 96)
+        Me.GroupBox8.TabIndex = 444
+        Me.GroupBox8.TabStop = False
+        Me.GroupBox8.Text = "【医療保険情報】"
+        '
+        'MyHistoryCombo32
+        '
+        Me.MyHistoryCombo32._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo32._Myかな漢字モード = True
+        Me.MyHistoryCombo32._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo32._Myツールチップ = Nothing
+        Me.MyHistoryCombo32._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo32._Myヒストリ項目名 = "利用申込み(医療保険_被保険者名)"
+        Me.MyHistoryCombo32.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo32.Location = New System.Drawing.Point(110, 68)
+        Me.MyHistoryCombo32.Name = "MyHistoryCombo32"
+        Me.MyHistoryCombo32.Size = New System.Drawing.Size(194, 20)
+        Me.MyHistoryCombo32.TabIndex = 51
+        Me.MyHistoryCombo32.Tag = "医療保険_被保険者名,varchar,50"
+        '
+        'Label46
+        '
+        Me.Label46.AutoSize = True
+        Me.Label46.Location = New System.Drawing.Point(38, 72)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(65, 12)
+        Me.Label46.TabIndex = 50
+        Me.Label46.Text = "被保険者名"
+        '
+        'MyHistoryCombo31
+        '
+        Me.MyHistoryCombo31._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo31._Myかな漢字モード = True
+        Me.MyHistoryCombo31._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo31._Myツールチップ = Nothing
+        Me.MyHistoryCombo31._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo31._Myヒストリ項目名 = "利用申込み(医療保険_保険者名)"
+        Me.MyHistoryCombo31.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo31.Location = New System.Drawing.Point(110, 45)
+        Me.MyHistoryCombo31.Name = "MyHistoryCombo31"
+        Me.MyHistoryCombo31.Size = New System.Drawing.Size(194, 20)
+        Me.MyHistoryCombo31.TabIndex = 49
+        Me.MyHistoryCombo31.Tag = "医療保険_保険者名,varchar,50"
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Location = New System.Drawing.Point(51, 49)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(53, 12)
+        Me.Label25.TabIndex = 48
+        Me.Label25.Text = "保険者名"
+        '
+        'Label45
+        '
+        Me.Label45.AutoSize = True
+        Me.Label45.Location = New System.Drawing.Point(18, 22)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(29, 12)
+        Me.Label45.TabIndex = 47
+        Me.Label45.Text = "種別"
+        '
+        'MyHistoryCombo30
+        '
+        Me.MyHistoryCombo30._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo30._Myかな漢字モード = True
+        Me.MyHistoryCombo30._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo30._Myツールチップ = Nothing
+        Me.MyHistoryCombo30._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo30._Myヒストリ項目名 = "利用申込み(医療保険_種別)"
+        Me.MyHistoryCombo30.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo30.Location = New System.Drawing.Point(53, 18)
+        Me.MyHistoryCombo30.Name = "MyHistoryCombo30"
+        Me.MyHistoryCombo30.Size = New System.Drawing.Size(194, 20)
+        Me.MyHistoryCombo30.TabIndex = 46
+        Me.MyHistoryCombo30.Tag = "医療保険_種別,varchar,50"
+        '
+        'Label36
+        '
+        Me.Label36.AutoSize = True
+        Me.Label36.Location = New System.Drawing.Point(358, 71)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(77, 12)
+        Me.Label36.TabIndex = 45
+        Me.Label36.Text = "老人保険番号"
+        '
+        'TextBox18
+        '
+        Me.TextBox18.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.TextBox18.Location = New System.Drawing.Point(436, 68)
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.Size = New System.Drawing.Size(67, 19)
+        Me.TextBox18.TabIndex = 44
+        Me.TextBox18.Tag = "医療保険_老人保険番号,varchar,10"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Location = New System.Drawing.Point(355, 45)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(77, 12)
+        Me.Label18.TabIndex = 34
+        Me.Label18.Text = "被保険者番号"
+        '
+        'TextBox19
+        '
+        Me.TextBox19.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox19.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.TextBox19.Location = New System.Drawing.Point(435, 41)
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.Size = New System.Drawing.Size(79, 20)
+        Me.TextBox19.TabIndex = 33
+        Me.TextBox19.Tag = "医療保険_被保険者番号,varchar,10"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Location = New System.Drawing.Point(368, 22)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(65, 12)
+        Me.Label19.TabIndex = 31
+        Me.Label19.Text = "保険者番号"
+        '
+        'TextBox20
+        '
+        Me.TextBox20.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox20.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.TextBox20.Location = New System.Drawing.Point(436, 18)
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.Size = New System.Drawing.Size(79, 20)
+        Me.TextBox20.TabIndex = 8
+        Me.TextBox20.Tag = "医療保険_保険者番号,varchar,10"
+        '
+        'GroupBox7
+        '
+        Me.GroupBox7.Controls.Add(Me.Label17)
+        Me.GroupBox7.Controls.Add(Me.MyDate7)
+        Me.GroupBox7.Controls.Add(Me.Label11)
+        Me.GroupBox7.Controls.Add(Me.Label5)
+        Me.GroupBox7.Controls.Add(Me.MyDate6)
+        Me.GroupBox7.Controls.Add(Me.MyHistoryCombo20)
+        Me.GroupBox7.Controls.Add(Me.RadioButton39)
+        Me.GroupBox7.Controls.Add(Me.RadioButton47)
+        Me.GroupBox7.Controls.Add(Me.Label15)
+        Me.GroupBox7.Controls.Add(Me.Label30)
+        Me.GroupBox7.Controls.Add(Me.TextBox16)
+        Me.GroupBox7.Controls.Add(Me.Label22)
+        Me.GroupBox7.Controls.Add(Me.Label6)
+        Me.GroupBox7.Controls.Add(Me.cmb介護区分)
+        Me.GroupBox7.Controls.Add(Me.txt被保険者番号)
+        Me.GroupBox7.Location = New System.Drawing.Point(9, 263)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(537, 106)
+        Me.GroupBox7.TabIndex = 443
+        Me.GroupBox7.TabStop = False
+        Me.GroupBox7.Text = "【介護保険情報】"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(78, 69)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(455, 12)
+        Me.Label17.TabIndex = 463
+        Me.Label17.Text = "---------------------------------------------------------------------------"
+        '
+        'MyDate7
+        '
+        Me.MyDate7._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate7._MyIsボタン表示 = True
+        Me.MyDate7._My日付 = New Date(0L)
+        Me.MyDate7.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate7.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate7.Location = New System.Drawing.Point(301, 47)
+        Me.MyDate7.Name = "MyDate7"
+        Me.MyDate7.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate7.TabIndex = 462
+        Me.MyDate7.Tag = "被保険者証_有効期間_終了,datetime"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(279, 51)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(17, 12)
+        Me.Label11.TabIndex = 461
+        Me.Label11.Text = "～"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(88, 51)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(53, 12)
+        Me.Label5.TabIndex = 460
+        Me.Label5.Text = "有効期間"
+        '
+        'MyDate6
+        '
+        Me.MyDate6._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate6._MyIsボタン表示 = True
+        Me.MyDate6._My日付 = New Date(0L)
+        Me.MyDate6.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate6.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate6.Location = New System.Drawing.Point(151, 47)
+        Me.MyDate6.Name = "MyDate6"
+        Me.MyDate6.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate6.TabIndex = 459
+        Me.MyDate6.Tag = "被保険者証_有効期間_開始,datetime"
+        '
+        'MyHistoryCombo20
+        '
+        Me.MyHistoryCombo20._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo20._Myかな漢字モード = True
+        Me.MyHistoryCombo20._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo20._Myツールチップ = Nothing
+        Me.MyHistoryCombo20._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo20._Myヒストリ項目名 = "利用申込み(介護保険が無い場合_内容)"
+        Me.MyHistoryCombo20.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo20.Location = New System.Drawing.Point(383, 82)
+        Me.MyHistoryCombo20.Name = "MyHistoryCombo20"
+        Me.MyHistoryCombo20.Size = New System.Drawing.Size(146, 20)
+        Me.MyHistoryCombo20.TabIndex = 40
+        Me.MyHistoryCombo20.Tag = "介護保険が無い場合_内容,varchar,20"
+        '
+        'RadioButton39
+        '
+        Me.RadioButton39.AutoSize = True
+        Me.RadioButton39.Location = New System.Drawing.Point(325, 85)
+        Me.RadioButton39.Name = "RadioButton39"
+        Me.RadioButton39.Size = New System.Drawing.Size(54, 16)
+        Me.RadioButton39.TabIndex = 39
+        Me.RadioButton39.TabStop = True
+        Me.RadioButton39.Tag = "介護保険が無い場合,varchar,20,その他"
+        Me.RadioButton39.Text = "その他"
+        Me.RadioButton39.UseVisualStyleBackColor = True
+        '
+        'RadioButton47
+        '
+        Me.RadioButton47.AutoSize = True
+        Me.RadioButton47.Location = New System.Drawing.Point(253, 85)
+        Me.RadioButton47.Name = "RadioButton47"
+        Me.RadioButton47.Size = New System.Drawing.Size(59, 16)
+        Me.RadioButton47.TabIndex = 38
+        Me.RadioButton47.TabStop = True
+        Me.RadioButton47.Tag = "介護保険が無い場合,varchar,20,申請中"
+        Me.RadioButton47.Text = "申請中"
+        Me.RadioButton47.UseVisualStyleBackColor = True
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(191, 87)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(57, 12)
+        Me.Label15.TabIndex = 37
+        Me.Label15.Text = "無い場合："
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.Location = New System.Drawing.Point(18, 26)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(65, 12)
+        Me.Label30.TabIndex = 36
+        Me.Label30.Text = "保険者番号"
+        '
+        'TextBox16
+        '
+        Me.TextBox16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox16.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.TextBox16.Location = New System.Drawing.Point(84, 22)
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(79, 20)
+        Me.TextBox16.TabIndex = 35
+        Me.TextBox16.Tag = "保険者番号,varchar,20"
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(166, 25)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(77, 12)
+        Me.Label22.TabIndex = 31
+        Me.Label22.Text = "被保険者番号"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(328, 26)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(65, 12)
+        Me.Label6.TabIndex = 32
+        Me.Label6.Text = "要介護区分"
+        '
+        'cmb介護区分
+        '
+        Me.cmb介護区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb介護区分.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb介護区分.FormattingEnabled = True
+        Me.cmb介護区分.Location = New System.Drawing.Point(393, 21)
+        Me.cmb介護区分.Name = "cmb介護区分"
+        Me.cmb介護区分.Size = New System.Drawing.Size(84, 21)
+        Me.cmb介護区分.TabIndex = 9
+        Me.cmb介護区分.Tag = "要介護度,varchar,16"
+        '
+        'txt被保険者番号
+        '
+        Me.txt被保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt被保険者番号.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txt被保険者番号.Location = New System.Drawing.Point(243, 21)
+        Me.txt被保険者番号.Name = "txt被保険者番号"
+        Me.txt被保険者番号.Size = New System.Drawing.Size(79, 20)
+        Me.txt被保険者番号.TabIndex = 8
+        Me.txt被保険者番号.Tag = "被保険者番号,varchar,20"
+        '
+        'Panel5
+        '
+        Me.Panel5.BackColor = System.Drawing.Color.Gainsboro
+        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel5.Controls.Add(Me.GroupBox11)
+        Me.Panel5.Controls.Add(Me.GroupBox15)
+        Me.Panel5.Location = New System.Drawing.Point(20, 110)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(962, 115)
+        Me.Panel5.TabIndex = 450
+        '
+        'GroupBox11
+        '
+        Me.GroupBox11.BackColor = System.Drawing.Color.Gainsboro
+        Me.GroupBox11.Controls.Add(Me.Label12)
+        Me.GroupBox11.Controls.Add(Me.MyDate8)
+        Me.GroupBox11.Controls.Add(Me.MyHistoryCombo33)
+        Me.GroupBox11.Controls.Add(Me.RadioButton53)
+        Me.GroupBox11.Controls.Add(Me.MyDate2)
+        Me.GroupBox11.Controls.Add(Me.MyHistoryCombo34)
+        Me.GroupBox11.Controls.Add(Me.MyTime3)
+        Me.GroupBox11.Controls.Add(Me.MyDate4)
+        Me.GroupBox11.Controls.Add(Me.MyHistoryCombo39)
+        Me.GroupBox11.Controls.Add(Me.MyHistoryCombo35)
+        Me.GroupBox11.Controls.Add(Me.MyTime2)
+        Me.GroupBox11.Controls.Add(Me.MyDate5)
+        Me.GroupBox11.Controls.Add(Me.Label52)
+        Me.GroupBox11.Controls.Add(Me.Label49)
+        Me.GroupBox11.Controls.Add(Me.Label54)
+        Me.GroupBox11.Controls.Add(Me.radio判定会待ち)
+        Me.GroupBox11.Controls.Add(Me.radio申込み状態_面談待ち)
+        Me.GroupBox11.Controls.Add(Me.RadioButton50)
+        Me.GroupBox11.Location = New System.Drawing.Point(4, 3)
+        Me.GroupBox11.Name = "GroupBox11"
+        Me.GroupBox11.Size = New System.Drawing.Size(587, 102)
+        Me.GroupBox11.TabIndex = 446
+        Me.GroupBox11.TabStop = False
+        Me.GroupBox11.Text = "審査状態"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(268, 77)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(29, 12)
+        Me.Label12.TabIndex = 479
+        Me.Label12.Text = "理由"
+        '
+        'MyDate8
+        '
+        Me.MyDate8._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate8._MyIsボタン表示 = True
+        Me.MyDate8._My日付 = New Date(0L)
+        Me.MyDate8.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate8.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate8.Location = New System.Drawing.Point(134, 74)
+        Me.MyDate8.Name = "MyDate8"
+        Me.MyDate8.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate8.TabIndex = 478
+        Me.MyDate8.Tag = "キャンセル日,datetime"
+        '
+        'MyHistoryCombo33
+        '
+        Me.MyHistoryCombo33._MyMax漢字文字数 = 8
+        Me.MyHistoryCombo33._Myかな漢字モード = True
+        Me.MyHistoryCombo33._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo33._Myツールチップ = Nothing
+        Me.MyHistoryCombo33._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo33._Myヒストリ項目名 = "利用申込み(申し込み状態_その他)"
+        Me.MyHistoryCombo33.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo33.Location = New System.Drawing.Point(303, 73)
+        Me.MyHistoryCombo33.Name = "MyHistoryCombo33"
+        Me.MyHistoryCombo33.Size = New System.Drawing.Size(122, 20)
+        Me.MyHistoryCombo33.TabIndex = 477
+        Me.MyHistoryCombo33.Tag = "申込み状態_その他,varchar,50"
+        '
+        'RadioButton53
+        '
+        Me.RadioButton53.AutoSize = True
+        Me.RadioButton53.Location = New System.Drawing.Point(12, 75)
+        Me.RadioButton53.Name = "RadioButton53"
+        Me.RadioButton53.Size = New System.Drawing.Size(122, 16)
+        Me.RadioButton53.TabIndex = 476
+        Me.RadioButton53.TabStop = True
+        Me.RadioButton53.Tag = "申込み状態,varchar,50,その他"
+        Me.RadioButton53.Text = "入所またはキャンセル"
+        Me.RadioButton53.UseVisualStyleBackColor = True
+        '
+        'MyDate2
+        '
+        Me.MyDate2._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate2._MyIsボタン表示 = True
+        Me.MyDate2._My日付 = New Date(0L)
+        Me.MyDate2.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate2.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate2.Location = New System.Drawing.Point(97, 53)
+        Me.MyDate2.Name = "MyDate2"
+        Me.MyDate2.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate2.TabIndex = 456
+        Me.MyDate2.Tag = "入所待ち予定日,datetime"
+        '
+        'MyHistoryCombo34
+        '
+        Me.MyHistoryCombo34._MyMax漢字文字数 = 25
+        Me.MyHistoryCombo34._Myかな漢字モード = True
+        Me.MyHistoryCombo34._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo34._Myツールチップ = Nothing
+        Me.MyHistoryCombo34._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo34._Myヒストリ項目名 = "利用申込み(判定会方法)"
+        Me.MyHistoryCombo34.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo34.Location = New System.Drawing.Point(303, 35)
+        Me.MyHistoryCombo34.Name = "MyHistoryCombo34"
+        Me.MyHistoryCombo34.Size = New System.Drawing.Size(152, 20)
+        Me.MyHistoryCombo34.TabIndex = 471
+        Me.MyHistoryCombo34.Tag = "判定会方法,varchar,50"
+        '
+        'MyTime3
+        '
+        Me.MyTime3.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyTime3.Location = New System.Drawing.Point(225, 32)
+        Me.MyTime3.Name = "MyTime3"
+        Me.MyTime3.Size = New System.Drawing.Size(40, 18)
+        Me.MyTime3.TabIndex = 469
+        Me.MyTime3.Tag = "判定会時刻,datetime"
+        '
+        'MyDate4
+        '
+        Me.MyDate4._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate4._MyIsボタン表示 = True
+        Me.MyDate4._My日付 = New Date(0L)
+        Me.MyDate4.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate4.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate4.Location = New System.Drawing.Point(97, 32)
+        Me.MyDate4.Name = "MyDate4"
+        Me.MyDate4.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate4.TabIndex = 54
+        Me.MyDate4.Tag = "判定会予定日,datetime"
+        '
+        'MyHistoryCombo39
+        '
+        Me.MyHistoryCombo39._MyMax漢字文字数 = 20
+        Me.MyHistoryCombo39._Myかな漢字モード = True
+        Me.MyHistoryCombo39._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo39._Myツールチップ = Nothing
+        Me.MyHistoryCombo39._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo39._Myヒストリ項目名 = "利用申込み(面談担当者)"
+        Me.MyHistoryCombo39.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo39.Location = New System.Drawing.Point(492, 12)
+        Me.MyHistoryCombo39.Name = "MyHistoryCombo39"
+        Me.MyHistoryCombo39.Size = New System.Drawing.Size(78, 20)
+        Me.MyHistoryCombo39.TabIndex = 473
+        Me.MyHistoryCombo39.Tag = "面談担当者,varchar,8"
+        '
+        'MyHistoryCombo35
+        '
+        Me.MyHistoryCombo35._MyMax漢字文字数 = 25
+        Me.MyHistoryCombo35._Myかな漢字モード = True
+        Me.MyHistoryCombo35._Myかな漢字モード_半角カタカナ固定 = False
+        Me.MyHistoryCombo35._Myツールチップ = Nothing
+        Me.MyHistoryCombo35._Myデータ取得または設定 = ""
+        Me.MyHistoryCombo35._Myヒストリ項目名 = "利用申込み(面接場所)"
+        Me.MyHistoryCombo35.BackColor = System.Drawing.Color.White
+        Me.MyHistoryCombo35.Location = New System.Drawing.Point(303, 12)
+        Me.MyHistoryCombo35.Name = "MyHistoryCombo35"
+        Me.MyHistoryCombo35.Size = New System.Drawing.Size(152, 20)
+        Me.MyHistoryCombo35.TabIndex = 467
+        Me.MyHistoryCombo35.Tag = "面談場所,varchar,50"
+        '
+        'MyTime2
+        '
+        Me.MyTime2.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyTime2.Location = New System.Drawing.Point(226, 11)
+        Me.MyTime2.Name = "MyTime2"
+        Me.MyTime2.Size = New System.Drawing.Size(40, 18)
+        Me.MyTime2.TabIndex = 465
+        Me.MyTime2.Tag = "面談時刻,datetime"
+        '
+        'MyDate5
+        '
+        Me.MyDate5._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = False
+        Me.MyDate5._MyIsボタン表示 = True
+        Me.MyDate5._My日付 = New Date(0L)
+        Me.MyDate5.BackColor = System.Drawing.SystemColors.Window
+        Me.MyDate5.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.MyDate5.Location = New System.Drawing.Point(97, 11)
+        Me.MyDate5.Name = "MyDate5"
+        Me.MyDate5.Size = New System.Drawing.Size(122, 19)
+        Me.MyDate5.TabIndex = 55
+        Me.MyDate5.Tag = "面談予定日,datetime"
+        '
+        'Label52
+        '
+        Me.Label52.AutoSize = True
+        Me.Label52.Location = New System.Drawing.Point(464, 16)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(29, 12)
+        Me.Label52.TabIndex = 472
+        Me.Label52.Text = "担当"
+        '
+        'Label49
+        '
+        Me.Label49.AutoSize = True
+        Me.Label49.Location = New System.Drawing.Point(270, 36)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(29, 12)
+        Me.Label49.TabIndex = 470
+        Me.Label49.Text = "方法"
+        '
+        'Label54
+        '
+        Me.Label54.AutoSize = True
+        Me.Label54.Location = New System.Drawing.Point(271, 16)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(29, 12)
+        Me.Label54.TabIndex = 466
+        Me.Label54.Text = "場所"
+        '
+        'radio判定会待ち
+        '
+        Me.radio判定会待ち.AutoSize = True
+        Me.radio判定会待ち.Location = New System.Drawing.Point(12, 35)
+        Me.radio判定会待ち.Name = "radio判定会待ち"
+        Me.radio判定会待ち.Size = New System.Drawing.Size(80, 16)
+        Me.radio判定会待ち.TabIndex = 1
+        Me.radio判定会待ち.TabStop = True
+        Me.radio判定会待ち.Tag = "申込み状態,varchar,50,判定会待ち"
+        Me.radio判定会待ち.Text = "判定会待ち"
+        Me.radio判定会待ち.UseVisualStyleBackColor = True
+        '
+        'radio申込み状態_面談待ち
+        '
+        Me.radio申込み状態_面談待ち.AutoSize = True
+        Me.radio申込み状態_面談待ち.Location = New System.Drawing.Point(12, 15)
+        Me.radio申込み状態_面談待ち.Name = "radio申込み状態_面談待ち"
+        Me.radio申込み状態_面談待ち.Size = New System.Drawing.Size(68, 16)
+        Me.radio申込み状態_面談待ち.TabIndex = 0
+        Me.radio申込み状態_面談待ち.TabStop = True
+        Me.radio申込み状態_面談待ち.Tag = "申込み状態,varchar,50,面談待ち"
+        Me.radio申込み状態_面談待ち.Text = "面談待ち"
+        Me.radio申込み状態_面談待ち.UseVisualStyleBackColor = True
+        '
+        'RadioButton50
+        '
+        Me.RadioButton50.AutoSize = True
+        Me.RadioButton50.Location = New System.Drawing.Point(12, 55)
+        Me.RadioButton50.Name = "RadioButton50"
+        Me.RadioButton50.Size = New System.Drawing.Size(68, 16)
+        Me.RadioButton50.TabIndex = 451
+        Me.RadioButton50.TabStop = True
+        Me.RadioButton50.Tag = "申込み状態,varchar,50,入所待ち"
+        Me.RadioButton50.Text = "入所待ち"
+        Me.RadioButton50.UseVisualStyleBackColor = True
+        '
+        'GroupBox15
+        '
+        Me.GroupBox15.Controls.Add(Me.TextBox14)
+        Me.GroupBox15.Location = New System.Drawing.Point(597, 3)
+        Me.GroupBox15.Name = "GroupBox15"
+        Me.GroupBox15.Size = New System.Drawing.Size(355, 102)
+        Me.GroupBox15.TabIndex = 447
+        Me.GroupBox15.TabStop = False
+        Me.GroupBox15.Text = "備考"
+        '
+        'TextBox14
+        '
+        Me.TextBox14.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox14.Location = New System.Drawing.Point(15, 15)
+        Me.TextBox14.Multiline = True
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox14.Size = New System.Drawing.Size(329, 80)
+        Me.TextBox14.TabIndex = 445
+        Me.TextBox14.Tag = "特記事項,varchar,500"
+        '
+        'f施設利用管理_面談報告
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1020, 667)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.cmb面談日)
+        Me.Controls.Add(Me.base申込み内容)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.My利用者パネル1)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "f施設利用管理_面談報告"
+        Me.ShowInTaskbar = False
+        Me.Text = "f利用者_被保画面"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox12.ResumeLayout(False)
+        Me.GroupBox9.ResumeLayout(False)
+        Me.GroupBox9.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.Panel15.ResumeLayout(False)
+        Me.Panel15.PerformLayout()
+        Me.Panel14.ResumeLayout(False)
+        Me.Panel14.PerformLayout()
+        Me.GroupBox13.ResumeLayout(False)
+        Me.GroupBox13.PerformLayout()
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        Me.GroupBox10.ResumeLayout(False)
+        Me.GroupBox10.PerformLayout()
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.Panel20.ResumeLayout(False)
+        Me.Panel20.PerformLayout()
+        Me.Panel35.ResumeLayout(False)
+        Me.Panel35.PerformLayout()
+        Me.Panel30.ResumeLayout(False)
+        Me.Panel30.PerformLayout()
+        Me.Panel17.ResumeLayout(False)
+        Me.Panel17.PerformLayout()
+        Me.Panel7.ResumeLayout(False)
+        Me.Panel7.PerformLayout()
+        Me.Panel8.ResumeLayout(False)
+        Me.Panel8.PerformLayout()
+        Me.Panel9.ResumeLayout(False)
+        Me.Panel9.PerformLayout()
+        Me.Panel10.ResumeLayout(False)
+        Me.Panel10.PerformLayout()
+        Me.Panel11.ResumeLayout(False)
+        Me.Panel11.PerformLayout()
+        Me.Panel12.ResumeLayout(False)
+        Me.Panel12.PerformLayout()
+        Me.Panel16.ResumeLayout(False)
+        Me.Panel16.PerformLayout()
+        Me.Panel28.ResumeLayout(False)
+        Me.Panel28.PerformLayout()
+        Me.Panel46.ResumeLayout(False)
+        Me.Panel46.PerformLayout()
+        Me.Panel47.ResumeLayout(False)
+        Me.Panel47.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        Me.Panel32.ResumeLayout(False)
+        Me.Panel32.PerformLayout()
+        Me.Panel43.ResumeLayout(False)
+        Me.Panel43.PerformLayout()
+        Me.Panel45.ResumeLayout(False)
+        Me.Panel45.PerformLayout()
+        Me.Panel44.ResumeLayout(False)
+        Me.Panel44.PerformLayout()
+        Me.Panel25.ResumeLayout(False)
+        Me.Panel25.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.base申込み内容.ResumeLayout(False)
+        Me.GroupBox14.ResumeLayout(False)
+        Me.GroupBox14.PerformLayout()
+        Me.GroupBox8.ResumeLayout(False)
+        Me.GroupBox8.PerformLayout()
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
+        Me.Panel5.ResumeLayout(False)
+        Me.GroupBox11.ResumeLayout(False)
+        Me.GroupBox11.PerformLayout()
+        Me.GroupBox15.ResumeLayout(False)
+        Me.GroupBox15.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

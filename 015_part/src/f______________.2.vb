@@ -1,0 +1,7 @@
+Partial Public Class f施設利用管理_利用申込み管理
+    Inherits System.Windows.Forms.Form
+
+    Private Sub MyTime2_Load(sender As Object, e As EventArgs)
+
+    End Sub
+End Class

@@ -1,0 +1,16 @@
+Partial Public Class rpt利用状況推移表
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    ''' <summary>
+    ''' ActiveReport オブジェクトに対して必要なメソッドを使用します。
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+End Class
