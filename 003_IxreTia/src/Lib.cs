@@ -3,7 +3,7 @@ namespace IxreTia
     using System;
     using System.Collections.Generic;
     using System.Text;
-    using FCLib.fc;
+    using static FCLib.fc;
     using Ionic.Zip;
     using Ionic.Zlib;
 

@@ -7,7 +7,7 @@ namespace IxreTia
     using System.Text;
     using System.Threading;
     using System.Linq;
-    using FCLib.fc;
+    using static FCLib.fc;
 
     class Program
     {

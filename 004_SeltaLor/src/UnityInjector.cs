@@ -1,6 +1,7 @@
 using System;
-using Microsoft.Practices.Unity;
-using Microsoft.Practices.Unity.RegistrationByConvention;
+using Unity;
+using Unity.Lifetime;
+using Unity.RegistrationByConvention;
 
 namespace SeltaLor
 {
@@ -23,7 +24,7 @@ namespace SeltaLor
         
         protected UnityInjector()
         {
-            container = new UnityContainer();
+            container = new UnityContainer().AddExtension(new NonPublicDependencyInjection());
             // Each loaded class is mapped to its matching interface with a container-controlled
             // lifetime, so every resolve of that interface returns the same shared instance.
             container.RegisterTypes(

@@ -1,10 +1,8 @@
 Public Class ShortCutGenarator
     Public Const version = "FirstCareV7"
     Public Sub generate(edition As String, iconNo As Integer)
-        ' Late-bound COM object; create relies on it providing CreateShortcut.
-        Const CLSID_Shell32 As String = "72C24DD5-D70A-438B-8A42-98424B88AFB8"
-        Dim Shell32Type As Type = Type.GetTypeFromCLSID(New Guid(CLSID_Shell32))
-        Dim Shell32 As Object = Activator.CreateInstance(Shell32Type)
+        ' Late-bound shell object (WScript.Shell); create relies on it providing CreateShortcut.
+        Dim Shell32 As Object = CreateObject("WScript.Shell")
         ' Common folders are shared by all users, so writing there usually needs administrator
         ' rights.
         create(Shell32, edition, iconNo, Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory))
@@ -17,7 +15,7 @@ Public Class ShortCutGenarator
         create(Shell32, edition, iconNo, Dir)
 
 
-        Runtime.InteropServices.Marshal.FinalReleaseComObject(Shell32)
+        If Runtime.InteropServices.Marshal.IsComObject(Shell32) Then Runtime.InteropServices.Marshal.FinalReleaseComObject(Shell32)
     End Sub
 
 
@@ -31,6 +29,6 @@ Public Class ShortCutGenarator
         Link.IconLocation = Link.TargetPath & "," & iconNo
 
         Link.Save()
-        Runtime.InteropServices.Marshal.FinalReleaseComObject(Link)
+        If Runtime.InteropServices.Marshal.IsComObject(Link) Then Runtime.InteropServices.Marshal.FinalReleaseComObject(Link)
     End Sub
 End Class

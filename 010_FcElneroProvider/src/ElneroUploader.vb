@@ -168,8 +168,6 @@ Public Class ElneroUploader
 
             Directory.Delete(tempDir, True)
 
-            result = ElneroUploaderResult.Success
-
             Return result
         Catch ex As Exception
             result = ElneroUploaderResult.ProviderError

@@ -32,6 +32,13 @@ Public Enum ElneroUploaderResult
     ''' プログラムの不備によってエラーが発生しました。
     ''' </summary>
     ProviderError
+
+    ' The names 015 uses for the members above.
+    UnregisteredCloudId = CloudIdNotFound
+    OverOneMonthInAdvance = TimeFast
+    OverOneMonthAgo = TimeSlow
+    ErrorOnServer = ServerError
+    ErrorOnUploader = ProviderError
 End Enum
 
 Public Module ElneroUploaderResultExtensions
@@ -40,6 +47,7 @@ Public Module ElneroUploaderResultExtensions
     ''' Only Success counts as success. Every other value, including one outside the enum, is
     ''' treated as a failure.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
     Public Function IsSuccess(this As ElneroUploaderResult) As Boolean
         Return this = ElneroUploaderResult.Success
     End Function
@@ -48,6 +56,7 @@ Public Module ElneroUploaderResultExtensions
     ''' Returns the user-facing text for a result. Any value without a case here, such as a newly
     ''' added member or a cast integer, gets an empty string, so add a case with each new member.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
     Public Function GetMessage(this As ElneroUploaderResult) As String
         Select Case this
             Case ElneroUploaderResult.TimeFast

@@ -1,4 +1,4 @@
-Imports RenkeiModels
+Imports FcElneroProvider.RenkeiModels
 
 Public Class RenkeiCodeConvert
 
@@ -76,4 +76,11 @@ Public Class RenkeiCodeConvert
         Return result
     End Function
 
+End Class
+
+''' <summary>
+''' The name 015 uses for RenkeiCodeConvert.
+''' </summary>
+Public Class Convert
+    Inherits RenkeiCodeConvert
 End Class

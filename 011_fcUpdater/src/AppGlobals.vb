@@ -183,7 +183,7 @@ Module AppGlobals
     End Function
 
     ''' <summary>
-    ''' A false condition with no debugger attached ends the process at once through End.
+    ''' A false condition with no debugger attached ends the process at once through Environment.Exit.
     ''' </summary>
     Public Sub _Assert(ByVal i条件 As Boolean, ByVal iメッセージ As String)
         '通知条件より、A．メッセージを表示
@@ -194,7 +194,7 @@ Module AppGlobals
                 System.Diagnostics.Debugger.Break()
                 '通知条件＞C．デバックが指定されていないとき強制終了する。
             Else
-                End
+                Environment.Exit(0)
             End If
         End If
 
@@ -210,7 +210,7 @@ Module AppGlobals
             System.Diagnostics.Debugger.Break()
         End If
 
-        End
+        Environment.Exit(0)
     End Sub
     Public Function _StackTrace() As String
         Dim aMsg As String = ""

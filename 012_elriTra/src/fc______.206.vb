@@ -9,7 +9,7 @@ Partial Public Class fc郵便番号辞書
     ''' below.
     ''' </summary>
     Private Function yubinListProc872(iCode As String) As String
-        Return yubinSub(iCode,
+        Return yubinSub(iCode, {
                  "872-0000",
                  "大分県" & vbTab &
                      "宇佐市" & vbTab &
@@ -745,7 +745,7 @@ Partial Public Class fc郵便番号辞書
                  "872-1653",
                  "大分県" & vbTab &
                      "国東市" & vbTab &
-                     "国東町岩戸寺")
+                     "国東町岩戸寺"})
     End Function
 
     ''' <summary>
@@ -767,7 +767,7 @@ Partial Public Class fc郵便番号辞書
         ' "安岐町矢川天堤" under 国東市. Each stays attached to its own key. "向陽台" also appears twice, once
         ' as "安岐町向陽台" (873-0232) and once as "武蔵町向陽台" (873-0432). The 町 prefix in the town field
         ' is what tells them apart.
-        Return yubinSub(iCode,
+        Return yubinSub(iCode, {
                  "873-0000",
                  "大分県" & vbTab &
                      "杵築市" & vbTab &
@@ -1103,7 +1103,7 @@ Partial Public Class fc郵便番号辞書
                  "873-0646",
                  "大分県" & vbTab &
                      "国東市" & vbTab &
-                     "国東町大恩寺")
+                     "国東町大恩寺"})
     End Function
 
 End Class

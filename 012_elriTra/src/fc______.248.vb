@@ -2,6 +2,8 @@ Option Explicit On
 Option Strict Off
 
 Partial Public Class fc郵便番号辞書
+	' The field separator of these tables, as in the other tables.
+	Private Const fcChar As String = vbTab
 	''' <summary>
 	''' This returns the address for an iCode whose prefix is 982. The whole table is rebuilt on
 	''' every call, so lookups repeat the allocation and concatenation each time.

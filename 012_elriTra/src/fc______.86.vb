@@ -16,7 +16,7 @@ Partial Public Class fc郵便番号辞書
         ' three digits always match the method's suffix, so a row belongs in the method whose
         ' number it starts with. Rows are kept in ascending code order. Numbers that are absent,
         ' such as 453-0001 or 453-0019, have no row in this table.
-        Return yubinSub(iCode,
+        Return yubinSub(iCode, {
                "453-0000", "愛知県" & vbTab & "名古屋市中村区" & vbTab,
                "453-0002", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "名駅",
                "453-0011", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "千原町",
@@ -129,7 +129,7 @@ Partial Public Class fc郵便番号辞書
                "453-0866", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "横井",
                "453-0867", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "横井町",
                "453-0871", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "牧野町",
-               "453-0872", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "平池町")
+               "453-0872", "愛知県" & vbTab & "名古屋市中村区" & vbTab & "平池町"})
     End Function
 
     ''' <summary>
@@ -144,7 +144,7 @@ Partial Public Class fc郵便番号辞書
         ' duplicate drops a real address. Which row a lookup returns for such a code is decided
         ' inside yubinSub, not here, so a new row with a repeated code must be checked against how
         ' that routine treats repeats.
-        Return yubinSub(iCode,
+        Return yubinSub(iCode, {
                "454-0000", "愛知県" & vbTab & "名古屋市中川区" & vbTab,
                "454-0001", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "運河町",
                "454-0002", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "運河通",
@@ -333,7 +333,7 @@ Partial Public Class fc郵便番号辞書
                "454-0994", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "長須賀",
                "454-0995", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "富田町伏屋",
                "454-0996", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "伏屋",
-               "454-0997", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "万場")
+               "454-0997", "愛知県" & vbTab & "名古屋市中川区" & vbTab & "万場"})
     End Function
 
 End Class

@@ -109,8 +109,8 @@ Class CopyIniFile
                 ' アイテム
                 For Each item As cIniFile.itemData In sec.itemList
 
-                    ' Blank lines are skipped.
-                    If item.keyword = vbCr And item.operand = "" Then
+                    ' Blank and comment lines (and so all lines before the first section) are skipped.
+                    If item.keyword = vbCr OrElse item.keyword = "" Then
 
                     Else
                         ' Each key rewrites and reparses the whole target file.

@@ -61,8 +61,8 @@ Public Class cFC利用者情報データ
                 info.利用者_名 = Text.Encoding.UTF8.GetString(byte配列)
             End If
 
-            info.利用者_姓_フリガナ = ado.GetString("姓_フリガナ")
-            info.利用者_名_フリガナ = ado.GetString("名_フリガナ")
+            info.利用者_姓_フリガナ = ado.GetString("姓_ﾌﾘｶﾞﾅ")
+            info.利用者_名_フリガナ = ado.GetString("名_ﾌﾘｶﾞﾅ")
             ' The full name is joined with a full-width space; the reading uses two half-width
             ' spaces.
             info.利用者氏名 = info.利用者_姓 & "　" & info.利用者_名

@@ -3,6 +3,7 @@ using Amazon.CognitoIdentity;
 using Amazon.Runtime;
 using Amazon.S3;
 using Amazon.S3.Model;
+using System.Configuration;
 using System.Net;
 
 namespace WelroNo.Storage
@@ -12,7 +13,8 @@ namespace WelroNo.Storage
     /// </summary>
     public class SDS3Client
     {
-        private static string S3_SERVICE_URL = "s3.amazonaws.com";
+        // The S3 address comes from the program's setting (appSettings "S3ServiceURL").
+        private static string S3_SERVICE_URL = ConfigurationManager.AppSettings["S3ServiceURL"];
         private static RegionEndpoint REGION = RegionEndpoint.APNortheast1;
         public string BucketName { get { return _bucketName; } set { _bucketName = value; } }
         public string IdentityPoolId { get { return _identityPoolId; } set { _identityPoolId = value; } }
@@ -61,22 +63,16 @@ namespace WelroNo.Storage
             AmazonS3Config config = CreateConfig();
 
             // Each upload builds its own credentials, config and client, and disposes the client
-            // when done.
+            // when done. An upload error reaches the caller, which then reports the failure.
             using (var client = new AmazonS3Client(credentials, config))
             {
-                try
-                {
-                    PutObjectRequest request = new PutObjectRequest();
-                    request.BucketName = BucketName;
-                    // fileName is used as the object key exactly as given, and a put to an
-                    // existing key replaces that object.
-                    request.Key = fileName;
-                    request.ContentBody = contentBody;
-                    PutObjectResponse response = client.PutObject(request);
-                }
-                catch (AmazonS3Exception)
-                {
-                }
+                PutObjectRequest request = new PutObjectRequest();
+                request.BucketName = BucketName;
+                // fileName is used as the object key exactly as given, and a put to an
+                // existing key replaces that object.
+                request.Key = fileName;
+                request.ContentBody = contentBody;
+                PutObjectResponse response = client.PutObject(request);
             }
         }
 
@@ -103,8 +99,10 @@ namespace WelroNo.Storage
         private AmazonS3Config CreateConfig()
         {
             AmazonS3Config config = new AmazonS3Config();
-            config.ServiceURL = S3_SERVICE_URL;
             config.RegionEndpoint = REGION;
+            // Set after the region, which would otherwise clear it; the bucket goes in the path.
+            config.ServiceURL = S3_SERVICE_URL;
+            config.ForcePathStyle = true;
             return config;
         }
 
@@ -115,7 +113,7 @@ namespace WelroNo.Storage
         public static bool CheckS3Connection()
         {
             bool isSuccessed = false;
-            HttpWebRequest httpWebRequest = (HttpWebRequest)WebRequest.Create(@"http://upload-bucket.example");
+            HttpWebRequest httpWebRequest = (HttpWebRequest)WebRequest.Create(S3_SERVICE_URL);
             try
             {
                 using (HttpWebResponse webResponse = (HttpWebResponse)httpWebRequest.GetResponse())

@@ -1,5 +1,5 @@
 using SeltaLor.Services;
-using Microsoft.Practices.Unity;
+using Unity;
 using System;
 using System.Diagnostics;
 using System.IO;

@@ -7,7 +7,7 @@ using SeltaLor.ViewModels;
 using System;
 using System.Collections.Generic;
 using System.Linq;
-using Microsoft.Practices.Unity;
+using Unity;
 using SeltaLor.Properties;
 
 namespace SeltaLor.Models
@@ -51,7 +51,7 @@ namespace SeltaLor.Models
             }
         }
 
-         [Microsoft.Practices.Unity.Dependency]
+         [Dependency]
         protected virtual IApplicationInfoService ApplicationInfoService { get; set; }
 
         /// <summary>

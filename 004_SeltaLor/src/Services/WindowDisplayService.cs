@@ -1,6 +1,6 @@
 using System.Windows;
 using SeltaLor.Behaviors;
-using Microsoft.Practices.Unity;
+using Unity;
 
 namespace SeltaLor.Services
 {

@@ -1,6 +1,5 @@
 using System.ComponentModel.DataAnnotations;
 using SeltaLor.Infrastructure;
-using SeltaLor.Infrastructure.Resources;
 
 namespace SeltaLor.Validation
 {

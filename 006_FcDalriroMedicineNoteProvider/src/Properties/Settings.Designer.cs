@@ -23,7 +23,7 @@ namespace FcDalriroMedicineNoteProvider.Properties {
         
         [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
         [global::System.Configuration.ApplicationScopedSettingAttribute()]
-        [global::System.Configuration.DefaultSettingValueAttribute("https://stage-medicine.example")]
+        [global::System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18080/emn")]
         public string BaseUri {
             get {
                 return ((string)(this["BaseUri"]));

@@ -45,7 +45,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://service.example/tm/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18080/elnero/tm/")>  _
         Public ReadOnly Property FcElneroServerUrl() As String
             Get
                 Return CType(Me("FcElneroServerUrl"),String)
@@ -54,7 +54,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://service.example/tmapi/Api/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18080/elnero/tmapi/Api/")>  _
         Public ReadOnly Property TmApiUrl() As String
             Get
                 Return CType(Me("TmApiUrl"),String)

@@ -3,6 +3,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.ComponentModel;
+using System.Runtime.CompilerServices;
 
 namespace WelroNo.ViewModels
 {
@@ -227,6 +228,20 @@ namespace WelroNo.ViewModels
             // Clearing a property that has no error does nothing.
             if (_ErrorMessages.ContainsKey(propertyName))
                 _ErrorMessages.Remove(propertyName);
+        }
+
+        /// <summary>
+        /// 入力値を保存し、エラー状態を設定または解除して、変更を通知します。
+        /// </summary>
+        /// <param name="errorMessage">エラーメッセージ（null はエラーなし）</param>
+        protected void SetInput<T>(ref T field, T value, string errorMessage, [CallerMemberName] string propertyName = null)
+        {
+            field = value;
+            if (errorMessage == null)
+                ClearErrror(propertyName);
+            else
+                SetError(propertyName, errorMessage);
+            RaisePropertyChanged(propertyName);
         }
         #endregion
 

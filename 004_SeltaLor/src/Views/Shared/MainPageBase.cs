@@ -8,7 +8,7 @@ using System.Windows.Navigation;
 using SeltaLor.Behaviors;
 using SeltaLor.Infrastructure;
 using SeltaLor.Services;
-using Microsoft.Practices.Unity;
+using Unity;
 
 namespace SeltaLor.Views.Shared
 {

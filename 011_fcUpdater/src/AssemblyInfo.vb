@@ -1,0 +1,2 @@
+' The tests call the updater's modules, which are Friend.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("011_fcUpdater.Tests")>
