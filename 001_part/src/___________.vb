@@ -8,11 +8,14 @@ Public Class 新価格一括登録の使い方
     ''' </summary>
     Public Shared 起動中 As Boolean = False
 
-    Private ReadOnly configFileName As String = Application.StartupPath + "\一括登録ツール.config"   '設定ファイル名
-    Public Sub New()
+    Private ReadOnly configFileName As String   '設定ファイル名
+
+    ''' <param name="ツール名">The config file beside the exe is named after it.</param>
+    Public Sub New(Optional ByVal ツール名 As String = 福祉用具貸与品情報.一括登録ツールテキスト.一括登録ツール)
 
         ' この呼び出しは、Windows フォーム デザイナで必要です。
         InitializeComponent()
+        configFileName = Application.StartupPath + "\" + ツール名 + ".config"
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         '一度でも閉じられている場合、設定ファイルがあるので、状態を復元する

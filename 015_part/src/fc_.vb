@@ -590,7 +590,7 @@ Module fc_
         dialog.Getフォーム_クライアント().ShowDialog(Run.クライアントForm)
 
 
-        If FcBackupKit.cダイアログ_バックアップと復旧.Isエラーあり_バックアップまたは復旧() = False Then
+        If FcBackupKit.cダイアログ_バックアップと復旧.Isエラーあり_バックアップまたは復旧 = False Then
             MsgBox("復旧が完了しました")
         End If
 

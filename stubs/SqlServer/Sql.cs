@@ -24,6 +24,7 @@ partial class Session
     int lastDone = -1;
     readonly Dictionary<string, Param> vars = new(StringComparer.OrdinalIgnoreCase);
     readonly Dictionary<string, List<(string Name, string Type)>> schema = new(StringComparer.OrdinalIgnoreCase);
+    readonly HashSet<string> identityInsert = new(StringComparer.OrdinalIgnoreCase); // tables under SET IDENTITY_INSERT ON
     static readonly StringComparer CI = StringComparer.OrdinalIgnoreCase;
 
     void UseDatabase(string name, bool env)
@@ -247,7 +248,11 @@ partial class Session
                     break;
                 }
             case BeginEndBlockStatement be: foreach (var s in be.StatementList.Statements) Exec(s); break;
-            case PredicateSetStatement or SetTransactionIsolationLevelStatement or SetIdentityInsertStatement or SetRowCountStatement or PrintStatement:
+            case SetIdentityInsertStatement si:
+                if (si.IsOn) identityInsert.Add(si.Table.BaseIdentifier.Value); else identityInsert.Remove(si.Table.BaseIdentifier.Value);
+                StmtDone(0, 0, false);
+                break;
+            case PredicateSetStatement or SetTransactionIsolationLevelStatement or SetRowCountStatement or PrintStatement:
                 StmtDone(0, 0, false);
                 break;
             default: throw Unsupported(st);
@@ -274,7 +279,7 @@ partial class Session
         var names = spec.Columns.Count > 0 ? spec.Columns.Select(c => Last(c.MultiPartIdentifier)).ToList()
             : tcols.Where(c => !Types.IsIdentity(c.Type)).Select(c => c.Name).ToList();
         var ident = tcols.FirstOrDefault(c => Types.IsIdentity(c.Type)).Name;
-        if (ident != null && names.Contains(ident, CI))
+        if (ident != null && names.Contains(ident, CI) && !identityInsert.Contains(tn))
             throw new SqlError(544, $"Cannot insert explicit value for identity column in table '{tn}' when IDENTITY_INSERT is set to OFF.");
         var qcols = new List<(string Name, string Type)>();
         var select = spec.InsertSource is SelectInsertSource si ? Query(si.Select, null, qcols) : null;

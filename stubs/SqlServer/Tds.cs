@@ -150,6 +150,7 @@ partial class Session
     void ResetConnection(bool keepTran)
     {
         if (!keepTran && tranCount > 0) EndTran(false);
+        identityInsert.Clear();
         if (!string.Equals(dbName, loginDb, StringComparison.OrdinalIgnoreCase)) UseDatabase(loginDb, false);
         w.Write((byte)0xE3); w.Write((ushort)3); w.Write((byte)18); w.Write((byte)0); w.Write((byte)0);
     }

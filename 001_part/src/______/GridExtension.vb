@@ -1,7 +1,8 @@
 Imports 一括登録ツール.Utility
 Imports 一括登録ツール.CommonExtension
 Imports 一括登録ツール.有料サービス._grid有料サービスExtension.grid有料サービスExtension
-Imports BrameTra
+Imports FCLib
+Imports BrameTra = FCLib
 
 Namespace 有料サービス
 
@@ -572,7 +573,7 @@ Namespace 有料サービス
 
                     ' The format is machine name and login id joined by a backslash, for example
                     ' HOST\id.
-                    fld.更新ユーザー情報 = My.Computer.Name & "\" & BrameTraValues.LoginUserId
+                    fld.更新ユーザー情報 = My.Computer.Name & "\" & FCLibValues.LoginUserId
 
                     '課金単位名称
                     Select Case fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.課金単位).Value), False)

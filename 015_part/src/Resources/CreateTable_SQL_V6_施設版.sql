@@ -1041,6 +1041,7 @@ CREATE TABLE [dbo].[M_登録情報_サービス事業者] (
     [詳細_福祉施設_配置医師緊急時対応加算] nvarchar(50) NULL,
     [詳細_福祉施設_介護ロボットの導入] nvarchar(50) NULL,
     [詳細_福祉施設_介護職員処遇改善加算] nvarchar(10) NULL,
+    [一括複写完了フラグ] nvarchar(1) NULL,
     [詳細_福祉施設_サービス提供体制強化加算] nvarchar(10) NULL
 )
 GO
