@@ -6,6 +6,7 @@ Partial Public Module fc
         Private mList As New List(Of String)
         Private mQuoteList As New List(Of String)
         Private mExtraList As New List(Of String)
+        Private mSeparator As String = ","
 
         ''' <summary>
         ''' Adds iValue; is文字列 marks it as text, to be quoted with "'" in the SQL.
@@ -14,6 +15,24 @@ Partial Public Module fc
             mList.Add(iValue)
             mQuoteList.Add(If(is文字列, "'", ""))
             mExtraList.Add(iExtra)
+        End Sub
+
+        ''' <summary>
+        ''' Adds iValue, to be written between iQuote and joined to the others by iSeparator.
+        ''' </summary>
+        Public Sub Add(ByVal iValue As String, ByVal iQuote As String, ByVal iSeparator As String, ByVal iExtra As String)
+            mList.Add(iValue)
+            mQuoteList.Add(iQuote)
+            mExtraList.Add(iExtra)
+            mSeparator = iSeparator
+        End Sub
+
+        ''' <summary>
+        ''' As Add(iValue, iQuote, iSeparator, iExtra); with is重複なし a value already held is not added again.
+        ''' </summary>
+        Public Sub Add(ByVal iValue As String, ByVal is重複なし As Boolean, ByVal iQuote As String, ByVal iSeparator As String, Optional ByVal iExtra As String = "")
+            If is重複なし AndAlso mList.Contains(iValue) Then Return
+            Add(iValue, iQuote, iSeparator, iExtra)
         End Sub
 
         Public ReadOnly Property IsEmpty As Boolean
@@ -33,5 +52,25 @@ Partial Public Module fc
                 Return mExtraList.ToArray
             End Get
         End Property
+
+        ''' <summary>
+        ''' The values, each between its quote, joined by the separator: "'a','b'".
+        ''' </summary>
+        Public Function TextExceptSQL() As String
+            Dim ret As New List(Of String)
+            For i As Integer = 0 To mList.Count - 1
+                ret.Add(mQuoteList(i) & Replace(mList(i), mQuoteList(i), mQuoteList(i) & mQuoteList(i)) & mQuoteList(i))
+            Next
+            Return String.Join(mSeparator, ret)
+        End Function
+
+        ''' <summary>
+        ''' "[iCol] In ('a','b')" (is除外: Not In), after " And " when isAnd; "" when the list is empty.
+        ''' </summary>
+        Public Function Text(ByVal iCol As String, Optional ByVal isAnd As Boolean = False, Optional ByVal is除外 As Boolean = False) As String
+            If IsEmpty Then Return ""
+            If Not iCol.StartsWith("[") Then iCol = "[" & iCol & "]"
+            Return If(isAnd, " And ", "") & iCol & If(is除外, " Not In (", " In (") & TextExceptSQL() & ")"
+        End Function
     End Class
 End Module

@@ -19,7 +19,6 @@ Public Class dダイアログ_バックアップと復旧
         Dim region1 As New System.Drawing.Region(gp)
         Me.Region = region1
         gp.Dispose()
-        region1.Dispose()
     End Sub
 
     Private Function make吹き出し輪郭(ByVal left As Integer, ByVal top As Integer, ByVal width As Integer, ByVal height As Integer) As System.Drawing.Drawing2D.GraphicsPath

@@ -11,6 +11,9 @@ Public Module mBackup
     ''' </summary>
     Public mBackupRestoreFullPath As String = ""
 
+    ''' <summary>
+    ''' Given when the program is started for a restore: a database named here is the one restored.
+    ''' </summary>
     Public 復旧用_BackupPassword As String = ""
     Public 復旧用_ServerName As String = ""
     Public 復旧用_InstanceName As String = ""
@@ -78,6 +81,7 @@ Public Module mBackup
         Try
             Dim ds = c転送ファイル.Read(iPath)
             Dim behaviors = domainInvoker.GetTableRestoreBehaviors(ds.Tables.Cast(Of DataTable).Select(Function(t) t.TableName).ToArray, restoreMode)
+            isNeedUpDate = My.Application.Info.Version < New Version(CStr(ds.ExtendedProperties("Version")))
             pbar.Value = 0 : pbar.Maximum = ds.Tables.Count
             Using con = openDb(), tran = con.BeginTransaction
                 For Each tbl As DataTable In ds.Tables
@@ -99,7 +103,6 @@ Public Module mBackup
                 Next
                 tran.Commit()
             End Using
-            isNeedUpDate = My.Application.Info.Version < New Version(CStr(ds.ExtendedProperties("Version")))
         Catch ex As Exception
             fc.aシステム関係._アウトプット("データの復旧に失敗しました。" & vbCr & ex.Message, MsgBoxStyle.OkOnly, Nothing)
             Return False

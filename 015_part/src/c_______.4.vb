@@ -184,7 +184,7 @@ Public Class cレポート_データ_検索条件
 End Class
 
 Partial Public Class cレポート_印刷
-    Inherits FcReports.Abstractドキュメント_FC縦書き帳票_利用者指定
+    Inherits Abstractドキュメント_FC縦書き帳票_利用者指定
     Public Sub New(argタイトル As String, arg作成者 As String, arg印刷日 As Date, arg事業所名 As String, argFooterタイトル As String,
                    argListIデータ_レポート As List(Of Iデータ_レポート),
                    arg検索条件 As cレポート_データ_検索条件.検索条件,

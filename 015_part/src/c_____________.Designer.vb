@@ -1,4 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Public Class rpt施設計画書_モニタリング総括
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Public Class rpt施設計画書_モニタリング総括
     Inherits GrapeCity.ActiveReports.SectionReport
 
     'レポートは、コンポーネント デザイナーで必要です。

@@ -1,6 +1,6 @@
 Imports GrapeCity.ActiveReports
 
-Public Class rpt施設計画書_モニタリング総括
+Partial Public Class rpt施設計画書_モニタリング総括
     Private mPrintData As c印刷_施設計画書_モニタリング総括.cデータ_施設計画書_印刷セット用
     Private mData As cデータ_施設計画書_モニタリング総括_印刷用_1
     Private mlistOfSubReport As List(Of SectionReportModel.SubReport)

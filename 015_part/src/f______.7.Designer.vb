@@ -47,8 +47,8 @@ Partial Class fレポート一覧
         Me.btn発行 = New System.Windows.Forms.Button()
         Me.btn設定 = New System.Windows.Forms.Button()
         Me.pnlGrid = New FcReports.MyReportPanel()
-        Me.dgv申し送り = New FcReports.MyReportDataGridView()
-        Me.dgvHeader = New FcReports.MyReportDataGridView()
+        Me.dgv申し送り = New MyReportDataGridView()
+        Me.dgvHeader = New MyReportDataGridView()
         Me.My日付表示パネル1 = New 施設版.My日付表示パネル()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
@@ -418,7 +418,7 @@ Partial Class fレポート一覧
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents btn検索条件設定 As System.Windows.Forms.Button
     Friend WithEvents btnクリア As System.Windows.Forms.Button
-    Friend WithEvents dgv申し送り As FcReports.MyReportDataGridView
+    Friend WithEvents dgv申し送り As MyReportDataGridView
     Friend WithEvents My日付表示パネル1 As 施設版.My日付表示パネル
     Friend WithEvents lbl期限 As System.Windows.Forms.Label
     Friend WithEvents lbl時間帯 As System.Windows.Forms.Label
@@ -427,5 +427,5 @@ Partial Class fレポート一覧
     Friend WithEvents btn発行 As System.Windows.Forms.Button
     Friend WithEvents btn設定 As System.Windows.Forms.Button
     Friend WithEvents pnlGrid As FcReports.MyReportPanel
-    Friend WithEvents dgvHeader As FcReports.MyReportDataGridView
+    Friend WithEvents dgvHeader As MyReportDataGridView
 End Class

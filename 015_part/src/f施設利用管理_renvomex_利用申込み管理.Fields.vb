@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f施設利用管理_renvomex_利用申込み管理
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn新規 As System.Windows.Forms.Button

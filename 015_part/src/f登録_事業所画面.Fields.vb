@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f登録_事業所画面
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents btn新規作成 As System.Windows.Forms.Button

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f登録_初期値情報画面
     Friend WithEvents radio短期老健_施設区分_1 As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox61 As System.Windows.Forms.GroupBox

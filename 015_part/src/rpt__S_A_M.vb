@@ -6,24 +6,6 @@ Imports FCLib.fc.d日付関係
 Partial Public Class rpt栄養S_A_M
     Inherits FcReports.レポート_base
 
-    Private Property txtフリガナ As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property Lbl利用者_男 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property lbl利用者_女 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Property txt年齢 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt氏名 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt要介護度_病名_特記事項 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt身体状況_栄養_食事に関する意向 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt家族構成とキーパーソン As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt記入者名1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt低栄養状態のリスクレベル1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-
-    Private Property txt記入者名2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt低栄養状態のリスクレベル2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt記入者名3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt低栄養状態のリスクレベル3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt記入者名4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private Property txt低栄養状態のリスクレベル4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
-
     Private WithEvents lbl低中高4 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents lbl作成年月日 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents lbl記入者 As GrapeCity.ActiveReports.SectionReportModel.Label

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class サービス事業所用
     Friend WithEvents RadioButton319 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton320 As System.Windows.Forms.RadioButton

@@ -9,7 +9,7 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private ReadOnly work As New BlockingCollection(Of Action)
-    Private ReadOnly timers As New List(Of Timer)
+    Private ReadOnly timers As New List(Of Windows.Forms.Timer)
     Public ReadOnly Shown As New List(Of String)
     Private failure As Exception
 
@@ -73,7 +73,7 @@ Public Module Ui
     ''' A timer of its own for each, as a timer waits while its own handler runs.
     ''' </summary>
     Private Sub Every(act As Action)
-        Dim t As New Timer With {.Interval = 50}
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub() act()
         timers.Add(t)
         t.Start()
