@@ -11,7 +11,7 @@ Public NotInheritable Class DateJp
     Public Shared ReadOnly 元号一覧 As Object(,) = {
         {"令和", "R", #5/1/2019#}, {"平成", "H", #1/8/1989#}, {"昭和", "S", #12/25/1926#}, {"大正", "T", #7/30/1912#}, {"明治", "M", #1/1/1868#}}
 
-    Private Shared ReadOnly 和暦 As New Regex("^(明治|大正|昭和|平成|令和|[MTSHR])\s*(元|\d+)\s*[年/.\-]\s*(\d+)\s*[月/.\-]\s*(\d+)\s*日?(.*)$", RegexOptions.IgnoreCase)
+    Private Shared ReadOnly 和暦 As New Regex("^(明治|大正|昭和|平成|令和|[MTSHR])\s*(元|\d+)\s*[年/.\-]\s*(\d+)\s*[月/.\-]\s*(\d+)日?(.*)$", RegexOptions.IgnoreCase)
 
     ''' <summary>
     ''' As VB's CDate, with era and 年月日 text first turned into yyyy/MM/dd.

@@ -54,6 +54,13 @@ Partial Public Module fc
         End Property
 
         ''' <summary>
+        ''' iValue when the list holds it, else "".
+        ''' </summary>
+        Public Function Find(ByVal iValue As String) As String
+            Return If(mList.Contains(iValue), iValue, "")
+        End Function
+
+        ''' <summary>
         ''' The values, each between its quote, joined by the separator: "'a','b'".
         ''' </summary>
         Public Function TextExceptSQL() As String

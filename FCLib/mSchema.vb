@@ -10,7 +10,7 @@ Public Module mSchema
     Public SchemaList As New Dictionary(Of String, List(Of String))
 
     ''' <summary>
-    ''' Fills SchemaList from iDDL; False when it defines no table. isDataRecovery: for a restore.
+    ''' Fills SchemaList from iDDL; False when it defines no table. isDataRecovery changes nothing here.
     ''' </summary>
     Public Function MakeSchemaList(ByVal iDDL As String, Optional ByVal isDataRecovery As Boolean = False) As Boolean
         SchemaList.Clear()

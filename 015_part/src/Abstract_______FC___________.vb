@@ -255,7 +255,7 @@ Public MustInherit Class Abstractドキュメント_FC縦書き帳票_利用者�
             ' Names of 20 or more characters are split into lines of at most 20 characters. ReDim
             ' Preserve to upper bound 2 makes str1(1) and str1(2) always exist, so a short result
             ' leaves the second line as Nothing, and lines past index 2 are dropped.
-            Dim str1() As String = FCLib.fc.m印刷処理.MakeSentence(事業所名, 20, vbCrLf, False)
+            Dim str1() As String = m印刷処理.MakeSentence(事業所名, 20, vbCrLf, False)
             ReDim Preserve str1(2)
 
             With cell

@@ -134,7 +134,7 @@ Public Class cデータ_ケア記録用_経過記録
     ''' <summary>
     ''' Yields "1.経過記録" from the fixed category number below.
     ''' </summary>
-    Public ReadOnly Property Get課金記録用_経過記録_記録分類名() As String Implements Iデータ_レポート.記録分類名
+    Public ReadOnly Property Get課金記録用_経過記録_記録分類名() As String
         Get
             Return Me.GetString分類番号 & ".経過記録"
         End Get
@@ -209,7 +209,7 @@ Public Class cデータ_ケア記録用_経過記録
         End Get
     End Property
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_レポート.Showデータtoケア記録行Ctl, Iデータ_ケア記録.Showデータtoケア記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         ' Shows the recorder's own job type. m検索_職種 is not passed on.
         Ctl.ShowDataToScreen(Me, Me.GetString職種(""))
 

@@ -93,7 +93,7 @@ Public Class cデータ_ケア記録用_課金記録
         End Get
     End Property
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_レポート.Showデータtoケア記録行Ctl, Iデータ_ケア記録.Showデータtoケア記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         ' Unlike the other record kinds, the search job type is passed through as given.
         Ctl.ShowDataToScreen(Me, m検索_職種)
     End Sub

@@ -29,7 +29,7 @@ Public Class cデータ_ケア記録用_食事摂取記録
     Inherits cデータ_食事摂取
     Implements Iデータ_ケア記録, Iデータ_レポート
 
-    Public Readonly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付, Iデータ_レポート.GetDateソート用日付
+    Public Readonly Property GetDateソート用日付() As Date Implements Iデータ_ケア記録.GetDateソート用日付
         Get
             Dim str As String = d日付関係.西暦YMD_SQL形式111_Slash(Me.対象年月日)
             ' A recorded meal time wins. Fluid records, and meals without a time, fall through to
@@ -94,8 +94,8 @@ Public Class cデータ_ケア記録用_食事摂取記録
     ''' <remarks></remarks>
     Public Readonly Property GetString記録日時() As String Implements Iデータ_ケア記録.GetString記録日時
         Get
-            ' Same body as GetString記録日時_change_Readonly, which serves Iデータ_レポート. Change both
-            ' together.
+            ' Same body as GetString記録日時_change_Readonly. It serves both interfaces, as Iデータ_ケア記録
+            ' inherits Iデータ_レポート.
             Dim ret = d日付関係.和暦YMD(Me.対象年月日, False) & _
                    d日付関係.曜日_カッコつき1文字(Me.対象年月日)
 
@@ -116,9 +116,9 @@ Public Class cデータ_ケア記録用_食事摂取記録
     End Property
 
     ''' <summary>
-    ''' Private, so it is reached only through Iデータ_レポート.
+    ''' Private and used by nothing: GetString記録日時 serves both interfaces.
     ''' </summary>
-    Private Readonly Property GetString記録日時_change_Readonly() As String Implements Iデータ_レポート.GetString記録日時
+    Private Readonly Property GetString記録日時_change_Readonly() As String
         Get
             Dim ret = d日付関係.和暦YMD(Me.対象年月日, False) & _
                    d日付関係.曜日_カッコつき1文字(Me.対象年月日)
@@ -179,7 +179,7 @@ Public Class cデータ_ケア記録用_食事摂取記録
         End Get
     End Property
 
-    Public Readonly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類, Iデータ_レポート.GetString分類
+    Public Readonly Property GetString分類() As String Implements Iデータ_ケア記録.GetString分類
         Get
             Return "食事/水分摂取記録"
         End Get
@@ -194,7 +194,7 @@ Public Class cデータ_ケア記録用_食事摂取記録
     End Property
 
 
-    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_レポート.Showデータtoケア記録行Ctl, Iデータ_ケア記録.Showデータtoケア記録行Ctl
+    Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
         ' Shows the recorder's own job type. m検索_職種 is ignored.
         Ctl.ShowDataToScreen(Me, Me.GetString職種(""))
     End Sub

@@ -22,11 +22,11 @@ Partial Class MyGyo_R4_介護サービス
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.histサービス事業者 = New FCLib.MyHistoryCombo()
-        Me.histサービス種別 = New FCLib.MyHistoryCombo()
-        Me.txt備考 = New FCLib.TransTextbox()
-        Me.txt利用期間 = New FCLib.TransTextbox()
-        Me.btn削除 = New FCLib.MyButton()
+        Me.histサービス事業者 = New MyHistoryCombo()
+        Me.histサービス種別 = New MyHistoryCombo()
+        Me.txt備考 = New TransTextbox()
+        Me.txt利用期間 = New TransTextbox()
+        Me.btn削除 = New MyButton()
         Me.SuspendLayout()
         '
         'histサービス事業者
@@ -130,10 +130,10 @@ Partial Class MyGyo_R4_介護サービス
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents histサービス事業者 As FCLib.MyHistoryCombo
-    Friend WithEvents histサービス種別 As FCLib.MyHistoryCombo
-    Friend WithEvents txt備考 As FCLib.TransTextbox
-    Friend WithEvents txt利用期間 As FCLib.TransTextbox
-    Friend WithEvents btn削除 As FCLib.MyButton
+    Friend WithEvents histサービス事業者 As MyHistoryCombo
+    Friend WithEvents histサービス種別 As MyHistoryCombo
+    Friend WithEvents txt備考 As TransTextbox
+    Friend WithEvents txt利用期間 As TransTextbox
+    Friend WithEvents btn削除 As MyButton
 
 End Class

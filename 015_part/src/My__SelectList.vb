@@ -252,7 +252,7 @@ Public Class My一覧SelectList
                 ' them.
                 IsNoDisp = True
 
-                Dim tData As New FCLib.g3D_Data
+                Dim tData As New g3D_Data
                 'チェックオンの場合でも選択色で
                 tData.表面色 = sender._My選択中_表面色
                 tData.明影色 = sender._My選択中_左上枠色

@@ -23,8 +23,8 @@ Partial Class My栄養ケア計画PageButtonV5
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btn栄養ケア計画 = New FCLib.MyButton()
-        Me.btn栄養スクリーニング = New FCLib.MyButton()
+        Me.btn栄養ケア計画 = New MyButton()
+        Me.btn栄養スクリーニング = New MyButton()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -23,25 +23,25 @@ Partial Class My介護支援経過_行
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.年月日 = New FC.MyDate()
-        Me.時刻 = New FC.MyTime()
+        Me.年月日 = New MyDate()
+        Me.時刻 = New MyTime()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.印刷オプション = New System.Windows.Forms.CheckBox()
         Me.強調印字オプション = New System.Windows.Forms.CheckBox()
-        Me.支援経過内容 = New FCLib.TransTextbox()
+        Me.支援経過内容 = New TransTextbox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmb分類 = New FC.MySentakuCombo()
+        Me.cmb分類 = New MySentakuCombo()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lbl行番号 = New System.Windows.Forms.Label()
         Me.利用者氏名 = New System.Windows.Forms.ComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.cmb場所 = New FC.MySentakuCombo()
+        Me.cmb場所 = New MySentakuCombo()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.gbサービス区分 = New System.Windows.Forms.GroupBox()
         Me.chk通所 = New System.Windows.Forms.CheckBox()
         Me.chk短期 = New System.Windows.Forms.CheckBox()
         Me.chk入所 = New System.Windows.Forms.CheckBox()
-        Me.MyImage1 = New FC.MyImage()
+        Me.MyImage1 = New MyImage()
         Me.chk写真 = New System.Windows.Forms.CheckBox()
         Me.chk情報公開 = New System.Windows.Forms.CheckBox()
         Me.報告者 = New FCLib.MyCombo職員情報()
@@ -327,25 +327,25 @@ Partial Class My介護支援経過_行
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents 年月日 As FC.MyDate
-    Friend WithEvents 時刻 As FC.MyTime
+    Friend WithEvents 年月日 As MyDate
+    Friend WithEvents 時刻 As MyTime
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents 印刷オプション As System.Windows.Forms.CheckBox
     Friend WithEvents 強調印字オプション As System.Windows.Forms.CheckBox
-    Friend WithEvents 支援経過内容 As FCLib.TransTextbox
+    Friend WithEvents 支援経過内容 As TransTextbox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmb分類 As FC.MySentakuCombo
+    Friend WithEvents cmb分類 As MySentakuCombo
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents lbl行番号 As System.Windows.Forms.Label
     Friend WithEvents 利用者氏名 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents cmb場所 As FC.MySentakuCombo
+    Friend WithEvents cmb場所 As MySentakuCombo
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents gbサービス区分 As System.Windows.Forms.GroupBox
     Friend WithEvents chk通所 As System.Windows.Forms.CheckBox
     Friend WithEvents chk短期 As System.Windows.Forms.CheckBox
     Friend WithEvents chk入所 As System.Windows.Forms.CheckBox
-    Friend WithEvents MyImage1 As FC.MyImage
+    Friend WithEvents MyImage1 As MyImage
     Friend WithEvents chk写真 As System.Windows.Forms.CheckBox
     Friend WithEvents chk情報公開 As System.Windows.Forms.CheckBox
     Friend WithEvents 報告者 As FCLib.MyCombo職員情報

@@ -22,7 +22,7 @@ Partial Class Myタブ_リスト選択
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.MyImageボタン1 = New FCLib.MyImageボタン()
+        Me.MyImageボタン1 = New MyImageボタン()
         Me.SuspendLayout()
         '
         'MyImageボタン1
@@ -52,5 +52,5 @@ Partial Class Myタブ_リスト選択
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents MyImageボタン1 As FCLib.MyImageボタン
+    Friend WithEvents MyImageボタン1 As MyImageボタン
 End Class

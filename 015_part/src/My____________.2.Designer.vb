@@ -22,9 +22,9 @@ Partial Class My施設_サービス種類ボタン
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.btn種類_51 = New FCLib.Controls.MyButton()
-        Me.btn種類_21 = New FCLib.Controls.MyButton()
-        Me.btn種類_99 = New FCLib.Controls.MyButton()
+        Me.btn種類_51 = New MyButton()
+        Me.btn種類_21 = New MyButton()
+        Me.btn種類_99 = New MyButton()
         Me.SuspendLayout()
         '
         'btn種類_51
@@ -130,7 +130,7 @@ Partial Class My施設_サービス種類ボタン
 
     End Sub
 
-    Friend WithEvents btn種類_51 As FCLib.Controls.MyButton
-    Friend WithEvents btn種類_21 As FCLib.Controls.MyButton
-    Friend WithEvents btn種類_99 As FCLib.Controls.MyButton
+    Friend WithEvents btn種類_51 As MyButton
+    Friend WithEvents btn種類_21 As MyButton
+    Friend WithEvents btn種類_99 As MyButton
 End Class

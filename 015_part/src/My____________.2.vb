@@ -4,7 +4,7 @@ Imports FCLib.Controls
 Public Class My施設_サービス種類ボタン
     Public Event btnサービス種類Click(sender As Object, e As System.EventArgs)
     Public Event btnサービス種類Clicking(sender As Object, ByRef isCancel As Boolean)
-    Private mサービス種類ボタンList As FCLib.Controls.MyButton()
+    Private mサービス種類ボタンList As MyButton()
 
     Private Sub My施設_サービス種類ボタン_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.initControls()

@@ -470,7 +470,7 @@ Public Class Myビュー_施設_日課計画表
 
         Dim g As System.Drawing.Graphics = e.Graphics
 
-        Dim _3Ｄ As New FCLib.g3D_Data()
+        Dim _3Ｄ As New g3D_Data()
         _3Ｄ.Isグラデーション = False
         _3Ｄ.表面色 = Color.FromArgb(230, 230, 230)
         _3Ｄ.明影色 = Color.White
@@ -550,7 +550,7 @@ Public Class Myビュー_施設_日課計画表
                 Else
                     col = Color.FromArgb(255, 255, 204)
                 End If
-                _3Ｄ = New FCLib.g3D_Data
+                _3Ｄ = New g3D_Data
                 _3Ｄ.文字フォント = fo
                 _3Ｄ.表面色 = col
                 _3Ｄ.暗影色 = Color.Gray

@@ -588,7 +588,7 @@ Label_Next_Up:
         Dim iSizeX As Integer = btnドラッグ中サービス種類.Width
         Dim iSizeY As Integer = btnドラッグ中サービス種類.Height
 
-        Dim g3dデータ As New FCLib.g3D_Data
+        Dim g3dデータ As New g3D_Data
         g3dデータ.表面色 = PropIni_.SS_FaceColor(mSyuruiFocusNo, FCLib.en.定義_透明度.半透明)
         g3dデータ.暗影色 = PropIni_.SS_DarkShadowColor(mSyuruiFocusNo, FCLib.en.定義_透明度.なし)
         g3dデータ.明影色 = PropIni_.SS_BrightShadowColor(mSyuruiFocusNo, FCLib.en.定義_透明度.なし)

@@ -1,5 +1,6 @@
 Partial Public Class cV4_月間スケジュール51_福祉施設
     Inherits cV4_請求_基本
+    Public Const SERVICE_TYPE As String = "51"
 
     ''' <summary>
     ''' These codes are Shared, so every instance reads the same values.

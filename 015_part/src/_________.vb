@@ -1,17 +1,16 @@
 Option Strict Off
 Option Explicit On
 Imports FCLib
-Imports FirstCare.Datas
 Partial Public Class c施設利用管理_一覧
-	Inherits FirstCare.c一覧表示_基本クラス
+	Inherits c一覧表示_基本クラス
 
 	Private 施設利用管理一覧画面ID As en施設利用管理一覧画面
 
-	Private m申込み状況一覧 As FCLib.MyButton
-	Private m面談状況一覧 As FCLib.MyButton
-	Private m入所判定事前評価一覧 As FCLib.MyButton
-	Private m待機者状況一覧 As FCLib.MyButton
-	Private m待機者優先一覧 As FCLib.MyButton
+	Private m申込み状況一覧 As MyButton
+	Private m面談状況一覧 As MyButton
+	Private m入所判定事前評価一覧 As MyButton
+	Private m待機者状況一覧 As MyButton
+	Private m待機者優先一覧 As MyButton
 
 	Private mChk未入力ありの待機者は表示する As System.Windows.Forms.CheckBox
 	Private mChk男性 As System.Windows.Forms.CheckBox
@@ -28,7 +27,7 @@ Partial Public Class c施設利用管理_一覧
 
 	Private m画面_申込み状態combo As System.Windows.Forms.ComboBox
 
-	Private m一覧表示_データリスト As List(Of FirstCare.Datas.c一覧表示_データクラス)
+	Private m一覧表示_データリスト As List(Of c一覧表示_データクラス)
 
 	Public クライアントForm As System.Windows.Forms.Form
 
@@ -49,8 +48,8 @@ Partial Public Class c施設利用管理_一覧
 		mIs再帰呼び出し回避 = True
 
 		' Stays Nothing when no row carries that user key.
-		Dim id一覧 As FirstCare.Datas.c一覧表示_データクラス = Nothing
-		For Each id一覧1 As FirstCare.Datas.c一覧表示_データクラス In 表示データリスト
+		Dim id一覧 As c一覧表示_データクラス = Nothing
+		For Each id一覧1 As c一覧表示_データクラス In 表示データリスト
 			If id一覧1.施設利用_FK_利用者 <> Mid(obj.内部キー, 1, InStr(obj.内部キー, vbTab) - 1) Then Continue For
 			id一覧 = id一覧1
 			Exit For
@@ -96,8 +95,8 @@ Partial Public Class c施設利用管理_一覧
         Make初期データリスト(Nothing)
     End Sub
 
-    Private Function create一覧表示_データリスト() As FirstCare.Datas.c一覧表示_データクラス
-        Return New FirstCare.Datas.c一覧表示_データクラス
+    Private Function create一覧表示_データリスト() As c一覧表示_データクラス
+        Return New c一覧表示_データクラス
     End Function
 
     Private Sub makeCombo申込み状態()
@@ -130,7 +129,7 @@ Partial Public Class c施設利用管理_一覧
 
     Public Overrides Sub Make初期データリスト(ByVal LoadList() As Object)
 
-        m一覧表示_データリスト = New List(Of FirstCare.Datas.c一覧表示_データクラス)
+        m一覧表示_データリスト = New List(Of c一覧表示_データクラス)
 
         Dim ss As cSqlString = New cSqlString()
         ' Rows come with the highest 申込み番号 first, so each user's newest application is met first.
@@ -244,7 +243,7 @@ Partial Public Class c施設利用管理_一覧
                 If IsOKでも = False Then Continue For
             End If
 
-            Dim id一覧 As FirstCare.Datas.c一覧表示_データクラス = create一覧表示_データリスト()
+            Dim id一覧 As c一覧表示_データクラス = create一覧表示_データリスト()
             ' The counter is incremented before the empty-name skip, so 行Index can have gaps. It
             ' starts from -1, so the first row gets 0.
             s優先 += 1
@@ -390,8 +389,8 @@ Partial Public Class c施設利用管理_一覧
 
     End Sub
 
-    Private Function find一覧_補助情報リスト(ByVal iFK_利用者 As String) As FirstCare.Datas.c一覧表示_データクラス
-        Dim id1 As FirstCare.Datas.c一覧表示_データクラス
+    Private Function find一覧_補助情報リスト(ByVal iFK_利用者 As String) As c一覧表示_データクラス
+        Dim id1 As c一覧表示_データクラス
         For Each id1 In m一覧表示_データリスト
             ' Returns the first row with this user key, or Nothing if there is none.
             If id1.内部キー_FK_利用者 = iFK_利用者 Then

@@ -1,3 +1,4 @@
+Imports FcReports
 Imports FCLib.XMLutl
 Imports FcReports.c印刷関連
 Imports GrapeCity.ActiveReports.SectionReportModel

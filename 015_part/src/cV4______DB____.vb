@@ -157,7 +157,7 @@ Public Class cV4_単位数管理DB_データ
     End Function
 
     ''' <summary> 最大定数をとり、設定する。</summary>
-    Public Shared Sub Set最大の自費_優先順位(ByRef i単位数管理_リスト As List(Of cV4_単位数管理DB_データ), iサービス種類, iFK_事業所 As String)
+    Public Shared Sub Set最大の自費_優先順位(ByRef i単位数管理_リスト As List(Of cV4_単位数管理DB_データ), iサービス種類 As Object, iFK_事業所 As String)
         'A. サービス No を指定して、No の優先順位を設定する
         'B. 最大優先順位をとり、それに 1 加算する
         Dim max As Integer = 0
@@ -321,7 +321,7 @@ Public Class cV4_単位数管理DB_データ
     ''' Returns the first row with this provider and two-character type, or Nothing for a Nothing
     ''' list or no match.
     ''' </summary>
-    Public Shared Function Find(ByRef i単位数管理_リスト As List(Of cV4_単位数管理DB_データ), ByVal iFK_事業所 As String, ByVal iサービス種類) As cV4_単位数管理DB_データ
+    Public Shared Function Find(ByRef i単位数管理_リスト As List(Of cV4_単位数管理DB_データ), ByVal iFK_事業所 As String, ByVal iサービス種類 As Object) As cV4_単位数管理DB_データ
         If i単位数管理_リスト Is Nothing Then
             Return Nothing
         End If

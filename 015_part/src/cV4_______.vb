@@ -201,7 +201,7 @@ Public Class cV4_ページボタン
         ' Set for each call. Only the statuses listed below draw anything here.
         IsNoDisp = True
 
-        Dim d As New FCLib.g3D_Data
+        Dim d As New g3D_Data
 
         Select Case Status
 
@@ -248,7 +248,7 @@ Public Class cV4_ページボタン
 
         IsNoDisp = True
 
-        Dim d As New FCLib.g3D_Data
+        Dim d As New g3D_Data
 
         Select Case Status
 

@@ -2,14 +2,7 @@ Imports FCLib
 
 Partial Public Class cV4_請求_利用者情報
     Implements I利用者請求書_データ
-    Public FK_利用者 As String
-    Public 氏名 As String
-    Public 請求年月_月初 As Date
-    Public 保険証情報 As c請求_保険証情報
 
-    Public 短期系_利用日付Tbl() As String
-    Public 短期系_当月1日_Idx As Integer
-    Public 負担額減額リスト As List(Of c請求_負担額減額)
     Public Isあさひ荘専用_老健_短期_負担額あり As Boolean
     Public Isあさひ荘専用_老健_入所_負担額あり As Boolean
     Public 食費_居住費_第n段階 As Integer
@@ -28,10 +21,6 @@ Partial Public Class cV4_請求_利用者情報
     Public 特定入所者減額認定証_多床室_限度額 As Integer
     Public 特定入所者減額認定証_ユニット型個室_限度額 As Integer
     Public 特定入所者減額認定証_ユニット型準個室_限度額 As Integer
-    Public 短期系日数_当月初からの連続利用日数 As Integer
-    Public 短期系日数_当月初からのサービス種類 As String
-    Public 短期系日数_当月の利用日数 As Integer
-    Public DB月単位情報_実績 As cV4_請求_月単位情報
 
     ''' <summary>
     ''' A food limit other than these three values gives stage 0.

@@ -5,6 +5,7 @@
 ''' </summary>
 Public Class cV4_月間スケジュール21_短期生活
     Inherits cV4_請求_基本
+    Public Const SERVICE_TYPE As String = "21"
 
     '必要な越えが出たらどんどん追加してください
 

@@ -508,7 +508,7 @@ Public Class cV4_吹き出し_月間_38_短期認知GH
 			InvokeScreen2Data()
 		End If
 	End Sub
-	Public Overrides Sub クライアントForm_Clickカレンダー日付(ByVal sender As FCLib.MyCalendar, ByVal clickDate As Date, ByVal dayList() As Boolean)
+	Public Overrides Sub クライアントForm_Clickカレンダー日付(ByVal sender As MyCalendar, ByVal clickDate As Date, ByVal dayList() As Boolean)
 		MyBase.クライアントForm_Clickカレンダー日付(sender, clickDate, dayList)
 
 		If mIsScreen2Dataの処理中 <> True Then

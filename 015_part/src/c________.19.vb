@@ -109,7 +109,7 @@ Public Class cデータ_連携情報
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString職員名
+    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
         Get
             Return mCashManager.Get職員情報(Me.職員コード).氏名
         End Get

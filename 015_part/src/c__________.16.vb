@@ -692,7 +692,7 @@ Public Class cデータ_食事管理情報
         Dim xPdList As New List(Of c印刷_Cell)
         Call print個別_A4半分に印刷(xPdList, is食事箋, 0)
 
-        Me.m印刷処理.PrintDataListOfList.Add(xPdList)
+        m印刷処理.PrintDataListOfList.Add(xPdList)
         Dim x帳票名 As String = "食事箋"
         If Not is食事箋 Then x帳票名 = "食事連絡票"
 
@@ -700,7 +700,7 @@ Public Class cデータ_食事管理情報
 
 
 
-        x印刷プレビュー.Show(0, Me.m印刷処理.PrintDataListOfList.Count - 1)
+        x印刷プレビュー.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
     End Sub
 
     Private Sub print個別_A4半分に印刷(ByVal pdList As System.Collections.Generic.List(Of c印刷_Cell), ByVal is食事箋 As Boolean, ByVal top As Integer)
@@ -829,7 +829,7 @@ Public Class cデータ_食事管理情報
             left2 = .Left + .Width
             .Fontsize = 12
 
-            Dim s担当者 As cデータ_職員情報 = mCashManager.Get職員情報(確認_医師_担当者コード)
+            Dim s担当者 As cデータ_ログイン = mCashManager.Get職員情報(確認_医師_担当者コード)
             .Text1 = "主治医：" & s担当者.氏名
             ' A notice prints the 提出者 in place of the 主治医.
             If Not is食事箋 Then
@@ -844,7 +844,7 @@ Public Class cデータ_食事管理情報
         Dim y2Base As c印刷_Cell = yBase.CellCopy(pdList, FCLib.en.印刷セル_コピー方向.下)
 
         With y2Base
-            Dim s担当者 As cデータ_職員情報 = mCashManager.Get職員情報(確認_看護師_担当者コード)
+            Dim s担当者 As cデータ_ログイン = mCashManager.Get職員情報(確認_看護師_担当者コード)
             .Text1 = "看護師：" & s担当者.氏名
             .TextAlignH = FCLib.en.印刷セル_テキスト印刷位置.左上
         End With

@@ -367,8 +367,8 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
         Return True
     End Function
     ''' <summary>
-    ''' Builds a print table holding only the items of the requested category. 居場所・分類 comes from gj
-    ''' and 居場所・詳細 from gk.
+    ''' Builds a print table holding only the items of the requested category. 居場所・分類 comes from 居場所_分類
+    ''' and 居場所・詳細 from 居場所_詳細.
     ''' </summary>
     Public Function Get_印刷データテーブル(入退所区分 As cデータ_施設利用管理_事業所日報_入退所.en_入退所区分) As DataTable
         Dim dt As New DataTable
@@ -392,8 +392,8 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
 
                 dtRow = dt.NewRow
                 dtRow("氏名") = .本人_氏名
-                dtRow("居場所・分類") = .gj
-                dtRow("居場所・詳細") = .gk
+                dtRow("居場所・分類") = .居場所_分類
+                dtRow("居場所・詳細") = .居場所_詳細
                 dtRow("時間") = .時間
                 dtRow("方法") = .方法
                 dtRow("部屋") = .部屋名称
@@ -527,8 +527,8 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Return Me.GetType
     End Function
 
-    Public gj As String
-    Public gk As String
+    Public 居場所_分類 As String
+    Public 居場所_詳細 As String
     Public 時間 As String
     Public 方法 As String
     Public 部屋名称 As String
@@ -570,11 +570,11 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Me.部屋名称 = 部屋情報.部屋名称
 
         ' The booking is classed by its end date alone. It is a discharge when the end date equals
-        ' the target date and an admission otherwise. gj takes the after-discharge status for
+        ' the target date and an admission otherwise. 居場所_分類 takes the after-discharge status for
         ' discharges and the pre-admission status for admissions.
         If 予約情報.終了日.ToShortDateString = 対象年月日.ToShortDateString Then
             '退所の場合
-            Me.gj = 利用者情報.TaisyoGoJokyo
+            Me.居場所_分類 = 利用者情報.TaisyoGoJokyo
             If 予約情報._pIs利用はショートステイ Then
                 Me.入退所区分 = en_入退所区分.退所_SS
             Else
@@ -582,7 +582,7 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
             End If
         Else
             '入所の場合
-            Me.gj = 利用者情報.入所前の状況
+            Me.居場所_分類 = 利用者情報.入所前の状況
             If 予約情報._pIs利用はショートステイ Then
                 Me.入退所区分 = en_入退所区分.入所_SS
             Else

@@ -170,7 +170,7 @@ Public Class cデータ_ケア記録用_バイタル記録
 
         End Get
     End Property
-    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名, Iデータ_レポート.GetString利用者名
+    Public ReadOnly Property GetString利用者名() As String Implements Iデータ_ケア記録.GetString利用者名
         Get
             Return 本人_氏名
         End Get

@@ -22,11 +22,11 @@ Partial Class d入退所者一覧表印刷
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.MdtPrintDate = New FCLib.CustomControl.MyDate()
+        Me.MdtPrintDate = New MyDate()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.MdtFrom = New FCLib.CustomControl.MyDate()
+        Me.MdtFrom = New MyDate()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.MdtTo = New FCLib.CustomControl.MyDate()
+        Me.MdtTo = New MyDate()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.ChkTaisho = New System.Windows.Forms.CheckBox()
@@ -206,11 +206,11 @@ Partial Class d入退所者一覧表印刷
 
     End Sub
 
-    Friend WithEvents MdtPrintDate As FCLib.CustomControl.MyDate
+    Friend WithEvents MdtPrintDate As MyDate
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents MdtFrom As FCLib.CustomControl.MyDate
+    Friend WithEvents MdtFrom As MyDate
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents MdtTo As FCLib.CustomControl.MyDate
+    Friend WithEvents MdtTo As MyDate
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ChkTaisho As System.Windows.Forms.CheckBox

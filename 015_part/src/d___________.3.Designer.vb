@@ -22,7 +22,7 @@ Partial Class d市町村別利用状況表印刷
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.MdtKijunbi = New FCLib.MyDate()
+        Me.MdtKijunbi = New MyDate()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.OK_Button = New System.Windows.Forms.Button()
@@ -190,7 +190,7 @@ Partial Class d市町村別利用状況表印刷
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents MdtKijunbi As FCLib.MyDate
+    Friend WithEvents MdtKijunbi As MyDate
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents OK_Button As System.Windows.Forms.Button

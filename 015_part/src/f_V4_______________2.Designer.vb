@@ -50,7 +50,7 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
         Me.lbl基準年月 = New System.Windows.Forms.Label()
         Me.cmb基準年月 = New System.Windows.Forms.ComboBox()
-        Me.lst食事一覧 = New FCLib.MyGradSelectList()
+        Me.lst食事一覧 = New MyGradSelectList()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.txtメモ = New System.Windows.Forms.TextBox()
         Me.Label25 = New System.Windows.Forms.Label()
@@ -59,33 +59,33 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
         Me.btn水分摂取の追加 = New System.Windows.Forms.Button()
-        Me.btn食事_その他水分摂取 = New FCLib.MyButton()
-        Me.btn食事_夕食 = New FCLib.MyButton()
-        Me.btn食事_pmおやつ = New FCLib.MyButton()
-        Me.btn食事_昼食 = New FCLib.MyButton()
-        Me.btn食事_amおやつ = New FCLib.MyButton()
-        Me.btn食事_朝食 = New FCLib.MyButton()
-        Me.MyDate1 = New FCLib.MyDate()
+        Me.btn食事_その他水分摂取 = New MyButton()
+        Me.btn食事_夕食 = New MyButton()
+        Me.btn食事_pmおやつ = New MyButton()
+        Me.btn食事_昼食 = New MyButton()
+        Me.btn食事_amおやつ = New MyButton()
+        Me.btn食事_朝食 = New MyButton()
+        Me.MyDate1 = New MyDate()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.lbl介護保険サービス名称 = New System.Windows.Forms.Label()
         Me.lbl開始時間 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.MyComboButton4 = New FCLib.MyComboButton()
-        Me.MyComboButton3 = New FCLib.MyComboButton()
-        Me.MyComboButton2 = New FCLib.MyComboButton()
-        Me.MyComboButton1 = New FCLib.MyComboButton()
+        Me.MyComboButton4 = New MyComboButton()
+        Me.MyComboButton3 = New MyComboButton()
+        Me.MyComboButton2 = New MyComboButton()
+        Me.MyComboButton1 = New MyComboButton()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.MyComboButton6 = New FCLib.MyComboButton()
-        Me.MyComboButton5 = New FCLib.MyComboButton()
+        Me.MyComboButton6 = New MyComboButton()
+        Me.MyComboButton5 = New MyComboButton()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.MyComboButton7 = New FCLib.MyComboButton()
+        Me.MyComboButton7 = New MyComboButton()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.histその他水分摂取_内容 = New FCLib.MySentakuCombo()
-        Me.MyTime2 = New FCLib.MyTime()
+        Me.histその他水分摂取_内容 = New MySentakuCombo()
+        Me.MyTime2 = New MyTime()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label17 = New System.Windows.Forms.Label()
@@ -105,8 +105,8 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.btn一覧設定 = New FCLib.MyButton()
-        Me.btn利用者別設定 = New FCLib.MyButton()
+        Me.btn一覧設定 = New MyButton()
+        Me.btn利用者別設定 = New MyButton()
         Me.My利用者パネル1 = New 施設版.My利用者パネル()
         Me.Panel3.SuspendLayout()
         Me.zBase合計.SuspendLayout()
@@ -1544,7 +1544,7 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents txtメモ As System.Windows.Forms.TextBox
     Friend WithEvents My利用者パネル1 As 施設版.My利用者パネル
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents MyTime2 As FCLib.MyTime
+    Friend WithEvents MyTime2 As MyTime
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents lbl基準年月 As System.Windows.Forms.Label
@@ -1558,12 +1558,12 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
-    Friend WithEvents btn食事_夕食 As FCLib.MyButton
-    Friend WithEvents btn食事_pmおやつ As FCLib.MyButton
-    Friend WithEvents btn食事_昼食 As FCLib.MyButton
-    Friend WithEvents btn食事_amおやつ As FCLib.MyButton
-    Friend WithEvents btn食事_朝食 As FCLib.MyButton
-    Friend WithEvents MyDate1 As FCLib.MyDate
+    Friend WithEvents btn食事_夕食 As MyButton
+    Friend WithEvents btn食事_pmおやつ As MyButton
+    Friend WithEvents btn食事_昼食 As MyButton
+    Friend WithEvents btn食事_amおやつ As MyButton
+    Friend WithEvents btn食事_朝食 As MyButton
+    Friend WithEvents MyDate1 As MyDate
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
@@ -1580,11 +1580,11 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents btn食事_その他水分摂取 As FCLib.MyButton
+    Friend WithEvents btn食事_その他水分摂取 As MyButton
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents histその他水分摂取_内容 As FCLib.MySentakuCombo
+    Friend WithEvents histその他水分摂取_内容 As MySentakuCombo
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
@@ -1606,8 +1606,8 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents btn一覧設定 As FCLib.MyButton
-    Friend WithEvents btn利用者別設定 As FCLib.MyButton
+    Friend WithEvents btn一覧設定 As MyButton
+    Friend WithEvents btn利用者別設定 As MyButton
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents zBase合計 As System.Windows.Forms.Panel
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
@@ -1616,13 +1616,13 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents Label70 As System.Windows.Forms.Label
     Friend WithEvents Label71 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents MyComboButton1 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton4 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton3 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton2 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton5 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton6 As FCLib.MyComboButton
-    Friend WithEvents MyComboButton7 As FCLib.MyComboButton
-    Friend WithEvents lst食事一覧 As FCLib.MyGradSelectList
+    Friend WithEvents MyComboButton1 As MyComboButton
+    Friend WithEvents MyComboButton4 As MyComboButton
+    Friend WithEvents MyComboButton3 As MyComboButton
+    Friend WithEvents MyComboButton2 As MyComboButton
+    Friend WithEvents MyComboButton5 As MyComboButton
+    Friend WithEvents MyComboButton6 As MyComboButton
+    Friend WithEvents MyComboButton7 As MyComboButton
+    Friend WithEvents lst食事一覧 As MyGradSelectList
     Friend WithEvents btn水分摂取の追加 As System.Windows.Forms.Button
 End Class

@@ -18,16 +18,16 @@ Partial Class f主治医意見書
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents MyDate1 As BaseClass.MyDate
+    Friend WithEvents MyDate1 As MyDate
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents MyDate2 As BaseClass.MyDate
+    Friend WithEvents MyDate2 As MyDate
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents cmb主治医_病院名 As System.Windows.Forms.ComboBox
-    Friend WithEvents hist市区町村_主治医 As BaseClass.MyHistoryCombo
-    Friend WithEvents hist都道府県_主治医 As BaseClass.MyHistoryCombo
-    Friend WithEvents zip主治医 As BaseClass.MyYubin
-    Friend WithEvents fax主治医 As BaseClass.MyTel
-    Friend WithEvents tel主治医 As BaseClass.MyTel
+    Friend WithEvents hist市区町村_主治医 As MyHistoryCombo
+    Friend WithEvents hist都道府県_主治医 As MyHistoryCombo
+    Friend WithEvents zip主治医 As MyYubin
+    Friend WithEvents fax主治医 As MyTel
+    Friend WithEvents tel主治医 As MyTel
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents txt医師名 As System.Windows.Forms.TextBox
@@ -36,10 +36,10 @@ Partial Class f主治医意見書
     Friend WithEvents txt住所１_主治医 As System.Windows.Forms.TextBox
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents 住所 As System.Windows.Forms.GroupBox
-    Friend WithEvents hist市区町村_本人 As BaseClass.MyHistoryCombo
-    Friend WithEvents hist都道府県_本人 As BaseClass.MyHistoryCombo
-    Friend WithEvents tel本人 As BaseClass.MyTel
-    Friend WithEvents zip本人 As BaseClass.MyYubin
+    Friend WithEvents hist市区町村_本人 As MyHistoryCombo
+    Friend WithEvents hist都道府県_本人 As MyHistoryCombo
+    Friend WithEvents tel本人 As MyTel
+    Friend WithEvents zip本人 As MyYubin
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents txt本人_住所_その他2 As System.Windows.Forms.TextBox
     Friend WithEvents txt本人_住所_その他1 As System.Windows.Forms.TextBox
@@ -48,7 +48,7 @@ Partial Class f主治医意見書
     Friend WithEvents btn歯科医 As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyDate3 As BaseClass.MyDate
+    Friend WithEvents MyDate3 As MyDate
     Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
     Friend WithEvents rb服薬_良好 As System.Windows.Forms.RadioButton
     Friend WithEvents rb服薬_不安 As System.Windows.Forms.RadioButton
@@ -72,17 +72,17 @@ Partial Class f主治医意見書
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents gb切り替えボタン As System.Windows.Forms.GroupBox
-    Friend WithEvents btn5 As BaseClass.MyButton
-    Friend WithEvents btn4 As BaseClass.MyButton
-    Friend WithEvents btn3 As BaseClass.MyButton
-    Friend WithEvents btn1 As BaseClass.MyButton
-    Friend WithEvents btn2 As BaseClass.MyButton
-    Friend WithEvents btn基本情報 As BaseClass.MyButton
+    Friend WithEvents btn5 As MyButton
+    Friend WithEvents btn4 As MyButton
+    Friend WithEvents btn3 As MyButton
+    Friend WithEvents btn1 As MyButton
+    Friend WithEvents btn2 As MyButton
+    Friend WithEvents btn基本情報 As MyButton
     Friend WithEvents Pnl1 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyHistoryCombo1 As BaseClass.MyHistoryCombo
+    Friend WithEvents MyHistoryCombo1 As MyHistoryCombo
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
 End Class

@@ -46,7 +46,7 @@ Partial Class fレポート一覧
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.btn発行 = New System.Windows.Forms.Button()
         Me.btn設定 = New System.Windows.Forms.Button()
-        Me.pnlGrid = New FcReports.MyReportPanel()
+        Me.pnlGrid = New MyReportPanel()
         Me.dgv申し送り = New MyReportDataGridView()
         Me.dgvHeader = New MyReportDataGridView()
         Me.My日付表示パネル1 = New 施設版.My日付表示パネル()
@@ -426,6 +426,6 @@ Partial Class fレポート一覧
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents btn発行 As System.Windows.Forms.Button
     Friend WithEvents btn設定 As System.Windows.Forms.Button
-    Friend WithEvents pnlGrid As FcReports.MyReportPanel
+    Friend WithEvents pnlGrid As MyReportPanel
     Friend WithEvents dgvHeader As MyReportDataGridView
 End Class

@@ -39,19 +39,19 @@ Partial Class fサービス計画_栄養計画管理_S_A_M_GridViewInput
     Friend WithEvents txt必要栄養量_エネルギー_キロカロリー As System.Windows.Forms.TextBox
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents cmb多職種による栄養ケアの課題_14_医薬品_内容 As MyCustomControl.MyHistoryCombo
-    Friend WithEvents cmb多職種による栄養ケアの課題_15_その他_内容 As MyCustomControl.MyHistoryCombo
+    Friend WithEvents cmb多職種による栄養ケアの課題_14_医薬品_内容 As MyHistoryCombo
+    Friend WithEvents cmb多職種による栄養ケアの課題_15_その他_内容 As MyHistoryCombo
     Friend WithEvents chk多職種による栄養ケアの課題_15_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents pnl多職種による栄養ケアの課題 As System.Windows.Forms.Panel
-    Friend WithEvents rd多職種による栄養ケアの課題_有無_無 As MyCustomControl.MyRadioButton
-    Friend WithEvents rd多職種による栄養ケアの課題_有無_有 As MyCustomControl.MyRadioButton
+    Friend WithEvents rd多職種による栄養ケアの課題_有無_無 As MyRadioButton
+    Friend WithEvents rd多職種による栄養ケアの課題_有無_有 As MyRadioButton
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents cmb総合評価 As System.Windows.Forms.ComboBox
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents pnl評価判定 As System.Windows.Forms.Panel
-    Friend WithEvents rd評価判定_問題点_有無_無 As MyCustomControl.MyRadioButton
-    Friend WithEvents rd評価判定_問題点_有無_有 As MyCustomControl.MyRadioButton
+    Friend WithEvents rd評価判定_問題点_有無_無 As MyRadioButton
+    Friend WithEvents rd評価判定_問題点_有無_有 As MyRadioButton
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents p_多職種による栄養ケアの課題 As System.Windows.Forms.Panel
@@ -72,7 +72,7 @@ Partial Class fサービス計画_栄養計画管理_S_A_M_GridViewInput
     Friend WithEvents Cmb記入者名_職員コード As MyCustomControl.MyCombo職員情報
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents date実施日 As MyCustomControl.MyDate
+    Friend WithEvents date実施日 As MyDate
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button

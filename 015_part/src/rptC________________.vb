@@ -32,7 +32,7 @@ Public Class rpt_s栄養ケア_通常テーブル
     Private mDt As DataTable
 
     '作れるのは行追加のみ
-    Public Sub _AddRowデータ(ByVal 文字列_配列() As String)
+    Public Sub _AddRowデータ(ByVal ParamArray 文字列_配列() As String)
 
         Dim dr As DataRow = mDt.NewRow
 

@@ -84,7 +84,7 @@ Public Class rpt送迎管理表
         ' Height is doubled and wrapping is off so each condition line stays on its own line.
         Me.textHeaderUpperLeft.Height *= 2
         Me.textHeaderUpperLeft.MultiLine = True
-        Me.textHeaderUpperLeft.WrapMode = Document.Section.WrapMode.NoWrap
+        Me.textHeaderUpperLeft.WrapMode = GrapeCity.ActiveReports.Document.Section.WrapMode.NoWrap
         Me.textHeaderUpperLeft.Font = New Drawing.Font(
                 Me.textHeaderUpperLeft.Font.FontFamily, 9)
         Me.textHeaderUpperLeft.Text = $"{抽出条件1String}{vbCrLf}{抽出条件2String}"

@@ -1,3 +1,4 @@
+Imports 施設版.d統計情報印刷
 Partial Public Class rpt年齢階層別利用状況表_特定
     Inherits GrapeCity.ActiveReports.SectionReport
 

@@ -49,7 +49,7 @@ Public Class rpt_s栄養ケア_短期目標_各行
     '=========================================================================================
     '関数名 ：  _AddRowデータ
     '=========================================================================================
-    Public Sub _AddRowデータ(文字列_配列() As String)
+    Public Sub _AddRowデータ(ParamArray 文字列_配列() As String)
         Dim targetRow As DataRow = Me.mDt.NewRow
         ' The array must follow the column order above. More than six values throws, and missing
         ' trailing values leave those columns empty.

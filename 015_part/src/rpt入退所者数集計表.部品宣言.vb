@@ -82,4 +82,5 @@ Partial Public Class rpt入退所者数集計表
     Private WithEvents TxtSumKaigo2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents TxtSumKaigo1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents TxtSumWoman As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private c入所合計データ, c退所合計データ As d統計情報印刷.c入退所者数集計表合計データ
 End Class

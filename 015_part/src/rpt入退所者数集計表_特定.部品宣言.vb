@@ -83,4 +83,5 @@ Partial Public Class rpt入退所者数集計表_特定
     Private WithEvents TxtSumShien1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents TxtSumKaigo5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private WithEvents TxtSumKaigo4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private c入所合計データ, c退所合計データ As d統計情報印刷.c入退所者数集計表合計データ
 End Class

@@ -214,10 +214,12 @@ namespace GrapeCity.ActiveReports
                 s.OnBeforePrint();
                 float top = y, height = s.Height;
                 var items = subItems ?? page.Items;
-                foreach (ARControl c in s.Controls)
+                var grown = new List<KeyValuePair<float, float>>();   // a subreport's designed bottom, and how much it grew
+                foreach (var c in s.Controls.Cast<ARControl>().OrderBy(c => c.Top))
                 {
                     if (!c.Visible) continue;
-                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top, Text = c.PrintedText };
+                    float dy = grown.Where(g => g.Key <= c.Top).Sum(g => g.Value);   // pushed down by subreports above it
+                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Text = c.PrintedText };
                     items.Add(item);
                     if (c is TextBox t && t.SummaryType == SummaryType.PageCount && t.SummaryRunning == SummaryRunning.None)
                         pageCounts.Add(new KeyValuePair<PageItem, TextBox>(item, t));
@@ -227,9 +229,10 @@ namespace GrapeCity.ActiveReports
                         sr.Report.ParentReport = r;
                         float h = new Runner(sr.Report, item.Items, item.X, item.Y).Go();
                         sr.Report.ParentReport = null;
-                        height = Math.Max(height, c.Top + Math.Max(h, c.Height));
+                        grown.Add(new KeyValuePair<float, float>(c.Top + c.Height, Math.Max(0, h - c.Height)));
                     }
                 }
+                height += grown.Sum(g => g.Value);
                 y = top + height;
                 s.OnAfterPrint();
                 if (subItems == null && !fixedSection && (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter)) EndPage();

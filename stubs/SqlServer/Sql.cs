@@ -231,6 +231,10 @@ partial class Session
                 StmtDone(0, 0, false);
                 break;
             case UseStatement u: UseDatabase(u.DatabaseName.Value, true); StmtDone(0, 0, false); break;
+            case DeclareVariableStatement dv: // a variable of the batch, with its initial value
+                foreach (var d in dv.Declarations)
+                    vars[d.VariableName.Value] = new Param(d.Value == null ? null : Scalar("SELECT " + E(d.Value, null).S), TypeText(d.DataType), d.VariableName.Value);
+                break;
             case ExecuteStatement e:
                 {
                     var pr = e.ExecuteSpecification.ExecutableEntity as ExecutableProcedureReference ?? throw Unsupported(e);
@@ -601,6 +605,13 @@ partial class Session
                     var thens = c.WhenClauses.Select(w => (W: B(w.WhenExpression, sc), T: E(w.ThenExpression, sc))).ToList();
                     var el = c.ElseExpression == null ? ("NULL", (string)null) : E(c.ElseExpression, sc);
                     return ("CASE" + string.Concat(thens.Select(t => $" WHEN {t.W} THEN {t.T.S}")) + $" ELSE {el.Item1} END", thens.Select(t => t.T.T).Append(el.Item2).FirstOrDefault(t => t != null));
+                }
+            case SimpleCaseExpression c: // CASE x WHEN v THEN … : each WHEN compares x = v
+                {
+                    var x = E(c.InputExpression, sc).S;
+                    var thens = c.WhenClauses.Select(w => (W: E(w.WhenExpression, sc).S, T: E(w.ThenExpression, sc))).ToList();
+                    var el = c.ElseExpression == null ? ("NULL", (string)null) : E(c.ElseExpression, sc);
+                    return ("CASE" + string.Concat(thens.Select(t => $" WHEN {x} = {t.W} THEN {t.T.S}")) + $" ELSE {el.Item1} END", thens.Select(t => t.T.T).Append(el.Item2).FirstOrDefault(t => t != null));
                 }
             case ScalarSubquery s:
                 {

@@ -48,8 +48,8 @@ Public Module Ui
                      timers.Clear()
                      done.Set()
                  End Sub)
-        If Not done.Wait(60000) Then Throw New TimeoutException(String.Join(" / ", Shown))
-        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+        If Not done.Wait(60000) Then Throw New TimeoutException(String.Join(" / ", Shown) & " OPEN: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name & ":" & f.Text)))
+        If err IsNot Nothing Then Throw New Exception(err.Message & " SHOWN: " & String.Join(" / ", Shown), err)
     End Sub
 
     ''' <summary>

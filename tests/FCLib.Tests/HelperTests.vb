@@ -11,7 +11,7 @@ Public Class HelperTests
 
     <Theory>
     <InlineData("2019/04/30 23:59:59", "平成31年04月30日 23時59分59秒")>
-    <InlineData("2019/05/01 00:00:00", "令和01年05月01日 00時00分00秒")>
+    <InlineData("2019/05/01 00:00:00", "令和元年05月01日 00時00分00秒")>
     <InlineData("1989/01/07 08:05:00", "昭和64年01月07日 08時05分00秒")>
     Public Sub 和暦YMDHMS_ChangesEraOnItsFirstDay(d As String, expected As String)
         Assert.Equal(expected, fc.d日付関係.和暦YMDHMS(Date.ParseExact(d, "yyyy/MM/dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)))

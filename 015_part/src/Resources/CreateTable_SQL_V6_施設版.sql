@@ -88,6 +88,7 @@ CREATE TABLE [dbo].[K_管理情報] (
     [データ更新情報_文例_V4以前のTBL名からV5移行のTBL名に変換_更新日] datetime NULL,
     [データ更新情報_連携システム記録初期設定_gcommココヘルパ] datetime NULL,
     [データ更新情報_特定入所者介護サービス費_多床室320円を370円に変更] datetime NULL,
+    [一括複写完了フラグ] nvarchar(1) NULL,
     [データ更新情報_平成29年4月_処遇改善加算設定値_更新] datetime NULL
 )
 GO
@@ -1041,7 +1042,6 @@ CREATE TABLE [dbo].[M_登録情報_サービス事業者] (
     [詳細_福祉施設_配置医師緊急時対応加算] nvarchar(50) NULL,
     [詳細_福祉施設_介護ロボットの導入] nvarchar(50) NULL,
     [詳細_福祉施設_介護職員処遇改善加算] nvarchar(10) NULL,
-    [一括複写完了フラグ] nvarchar(1) NULL,
     [詳細_福祉施設_サービス提供体制強化加算] nvarchar(10) NULL
 )
 GO

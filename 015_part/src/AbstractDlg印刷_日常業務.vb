@@ -1,0 +1,6 @@
+''' <summary>
+''' Base of the print dialogs of the daily-work (日常業務) screens.
+''' </summary>
+Public Class AbstractDlg印刷_日常業務
+    Inherits Form
+End Class

@@ -1,0 +1,58 @@
+''' <summary>
+''' Monthly schedule row of service type 2A. The add-on codes are Shared, filled from the service-code master,
+''' so every instance reads the same values; Cloneスケジュール skips them.
+''' </summary>
+Partial Public Class cV4_月間スケジュール2A_短期医療院
+    Inherits cV4_請求_基本
+
+    Public Const SERVICE_TYPE As String = "2A"
+    Public Shared Codeサービス提供体制加算Ⅰイ As String
+    Public Shared Codeサービス提供体制加算Ⅰロ As String
+    Public Shared Codeサービス提供体制加算Ⅱ As String
+    Public Shared Codeサービス提供体制加算Ⅲ As String
+    Public Shared Code夜間勤務等看護加算Ⅰ As String
+    Public Shared Code夜間勤務等看護加算Ⅱ As String
+    Public Shared Code夜間勤務等看護加算Ⅲ As String
+    Public Shared Code夜間勤務等看護加算Ⅳ As String
+    Public Shared Code療養環境減算１ As String
+    Public Shared Code療養環境減算２ As String
+    Public Shared Code療養食加算 As String
+    Public Shared Code緊急時治療管理 As String
+    Public Shared Code緊急短期入所受入加算 As String
+    Public Shared Code若年性認知症受入加算１ As String
+    Public Shared Code若年性認知症受入加算２ As String
+    Public Shared Code認知症専門ケア加算Ⅰ As String
+    Public Shared Code認知症専門ケア加算Ⅱ As String
+    Public Shared Code認知症緊急対応加算 As String
+    Public Shared Code送迎加算 As String
+    Public Shared Code重度認知症疾患療養体制加算Ⅰ１ As String
+    Public Shared Code重度認知症疾患療養体制加算Ⅰ２ As String
+    Public Shared Code重度認知症疾患療養体制加算Ⅱ１ As String
+    Public Shared Code重度認知症疾患療養体制加算Ⅱ２ As String
+
+    Private Shared mPublicFieldList() As Reflection.FieldInfo = {}
+
+    Public Sub New(i提供票_月間DB_データ As cV4_提供票_月間DB_データ)
+        MyBase.New(i提供票_月間DB_データ)
+    End Sub
+
+    Protected Sub New()
+        MyBase.New(CType(Nothing, cV4_提供票_月間DB_データ))
+    End Sub
+
+    Public Shared ReadOnly Property MyPublicFieldList() As Reflection.FieldInfo()
+        Get
+            If UBound(mPublicFieldList) < 0 Then mPublicFieldList = GetType(cV4_月間スケジュール2A_短期医療院).GetFields
+            Return mPublicFieldList
+        End Get
+    End Property
+
+    Public Shared Function Cloneスケジュール(orgInstance As cV4_月間スケジュール2A_短期医療院) As cV4_月間スケジュール2A_短期医療院
+        Dim newInstance As New cV4_月間スケジュール2A_短期医療院
+        For Each fld As Reflection.FieldInfo In MyPublicFieldList()
+            If LCase("code") <> LCase(Mid(fld.Name, 1, 4)) AndAlso Not fld.IsStatic Then fld.SetValue(newInstance, fld.GetValue(orgInstance))
+        Next
+        Return newInstance
+    End Function
+
+End Class

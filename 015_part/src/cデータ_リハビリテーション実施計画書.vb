@@ -1,0 +1,18 @@
+''' <summary>
+''' Rehabilitation plan.
+''' </summary>
+Public Class cデータ_リハビリテーション実施計画書
+    Inherits cデータ_基本
+
+    Public Sub New()
+        Me.New(Nothing, "T_サービス計画_リハビリ実施計画書")
+    End Sub
+
+    Public Sub New(itemList As List(Of cItemData), tblName As String)
+        MyBase.New(itemList, tblName)
+    End Sub
+
+    Public Overrides Function GetDataClassType() As Type
+        Return Me.GetType
+    End Function
+End Class

@@ -1,0 +1,18 @@
+''' <summary>
+''' Facility service plan, sheet 2 (its rows are cデータ_施設計画書_計画書2_行).
+''' </summary>
+Public Class cデータ_施設計画書_計画書2
+    Inherits cデータ_基本
+
+    Public Sub New()
+        Me.New(Nothing, "T_サービス計画_施設サービス計画_計画書2")
+    End Sub
+
+    Public Sub New(itemList As List(Of cItemData), tblName As String)
+        MyBase.New(itemList, tblName)
+    End Sub
+
+    Public Overrides Function GetDataClassType() As Type
+        Return Me.GetType
+    End Function
+End Class

@@ -1,0 +1,10 @@
+Public Class c利用管理_居住利用_共通_全利用者
+    Inherits c画面_簡易(Of f利用管理_居住利用_共通_全利用者)
+    Public Sub New()
+        MyBase.New(en.XXリスト表示.リスト表示なし)
+    End Sub
+End Class
+
+Public Class f利用管理_居住利用_共通_全利用者
+    Inherits Form
+End Class

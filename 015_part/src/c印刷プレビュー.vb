@@ -1,0 +1,92 @@
+Imports System.Drawing.Printing
+Imports FCLib
+
+''' <summary>
+''' The preview of the pages of m印刷処理.PrintDataListOfList (GDI): New sets the paper's direction (A4, margins
+''' of 10 mm) and so m印刷処理.PrintableSize; Show(from, to) shows those pages, which its print button prints.
+''' </summary>
+Public Class c印刷プレビュー
+    Private WithEvents mDoc As New PrintDocument
+    Private mTitle As String
+    Private mPages As List(Of List(Of c印刷_Cell))
+    Private mPage As Integer
+
+    Public Sub New(ByVal i方向 As en.印刷_方向, ByVal iTitle As String)
+        mTitle = iTitle
+        mDoc.DocumentName = iTitle
+        mDoc.DefaultPageSettings.Landscape = (i方向 = en.印刷_方向.横)
+        mDoc.DefaultPageSettings.Margins = New Margins(39, 39, 39, 39)
+        m印刷処理.PrintableSize = If(i方向 = en.印刷_方向.横, New Size(2770, 1900), New Size(1900, 2770))
+    End Sub
+
+    Public Sub Show(ByVal iFrom As Integer, ByVal iTo As Integer)
+        mPages = New List(Of List(Of c印刷_Cell))
+        For i As Integer = Math.Max(0, iFrom) To Math.Min(iTo, m印刷処理.PrintDataListOfList.Count - 1)
+            mPages.Add(m印刷処理.PrintDataListOfList(i))
+        Next
+        If mPages.Count = 0 Then
+            MsgBox("印刷するデータがありません。")
+            Exit Sub
+        End If
+        Using d As New PrintPreviewDialog With {.Document = mDoc, .Text = mTitle, .WindowState = FormWindowState.Maximized}
+            d.ShowDialog(Run.メインフレームForm)
+        End Using
+    End Sub
+
+    Private Sub mDoc_BeginPrint(sender As Object, e As PrintEventArgs) Handles mDoc.BeginPrint
+        mPage = 0
+    End Sub
+
+    Private Sub mDoc_PrintPage(sender As Object, e As PrintPageEventArgs) Handles mDoc.PrintPage
+        Dim g As Graphics = e.Graphics
+        g.PageUnit = GraphicsUnit.Millimeter
+        g.TranslateTransform(10, 10)
+        g.ScaleTransform(0.1F, 0.1F)
+        For Each c As c印刷_Cell In mPages(mPage)
+            DrawCell(g, c)
+        Next
+        mPage += 1
+        e.HasMorePages = mPage < mPages.Count
+    End Sub
+
+    ''' <summary>
+    ''' One cell: a line, a circle, an image, or a box (its back colour, its frame unless NoFrame) with its text
+    ''' (prefix, Text1…Text3 a line each, suffix) placed by TextAlignH and TextAlignV.
+    ''' </summary>
+    Public Shared Sub DrawCell(ByVal g As Graphics, ByVal c As c印刷_Cell)
+        If c.noShow Then Exit Sub
+        Dim r As New Rectangle(c.left, c.top, c.width, c.height)
+        Using pen As New Pen(Color.Black, Math.Max(2, c.FrameBold * 2))
+            If c.AttrLineDot Then pen.DashStyle = Drawing2D.DashStyle.Dot
+            If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot Then
+                g.DrawLine(pen, c.left, c.top, c.left + c.width, c.top + c.height)
+                Exit Sub
+            End If
+            If c.AttrCircle Then
+                g.DrawEllipse(pen, r)
+                Exit Sub
+            End If
+            If c.AttrHardCopy Then
+                If c.img_savedIndex >= 0 AndAlso c.img_savedIndex < m印刷処理.ImagePrintingList.Count AndAlso m印刷処理.ImagePrintingList(c.img_savedIndex) IsNot Nothing Then
+                    g.DrawImage(m印刷処理.ImagePrintingList(c.img_savedIndex), r)
+                End If
+                Exit Sub
+            End If
+            If Not c.FrameOnly AndAlso c.BackColor.ToArgb <> Color.White.ToArgb Then
+                Using b As New SolidBrush(c.BackColor) : g.FillRectangle(b, r) : End Using
+            End If
+            If Not c.NoFrame Then g.DrawRectangle(pen, r)
+        End Using
+        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)))
+        If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
+        text = c.prefix & text & c.Suffix
+        Dim f As New StringFormat
+        f.Alignment = CType(c.TextAlignH, StringAlignment)
+        f.LineAlignment = If(c.NoTextalignV, StringAlignment.Near, CType(c.TextAlignV, StringAlignment))
+        ' The font's points become 0.1 mm: one point is 0.3528 mm.
+        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), Math.Max(1, c.Fontsize) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
+              b As New SolidBrush(c.FontColor)
+            g.DrawString(text, fnt, b, New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height), f)
+        End Using
+    End Sub
+End Class
