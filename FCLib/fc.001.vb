@@ -1,6 +1,4 @@
 Partial Public Module fc
-    Public nネットワーク関係 As xData.nネットワーク関係_DATA
-
     ''' <summary>
     ''' The number s begins with, read as Val reads it: "3.都度" gives 3, Nothing or text gives 0.
     ''' With isカンマ除去 the thousands separators go first, so "1,100" gives 1100.

@@ -2,7 +2,6 @@ Partial Public Module xData
     ''' <summary>
     ''' Mouse cursor helpers.
     ''' </summary>
-    Partial Public Structure cカーソル関係_DATA
-        Public mI As Integer
-    End Structure
+    Partial Public Class cカーソル関係_DATA
+    End Class
 End Module

@@ -2,7 +2,6 @@ Partial Public Module xData
     ''' <summary>
     ''' File and folder helpers.
     ''' </summary>
-    Partial Public Structure fファイル関係_DATA
-        Public mI As Integer
-    End Structure
+    Partial Public Class fファイル関係_DATA
+    End Class
 End Module

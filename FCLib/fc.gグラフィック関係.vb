@@ -2,14 +2,12 @@ Partial Public Module xData
     ''' <summary>
     ''' Drawing helpers.
     ''' </summary>
-    Partial Public Structure gグラフィック関係_DATA
-        Public mI As Integer
-
+    Partial Public Class gグラフィック関係_DATA
         ''' <summary>
         ''' Called once at the program's start, before any drawing; the members that hold drawing
         ''' state set it up here.
         ''' </summary>
-        Public Sub Init()
+        Public Shared Sub Init()
         End Sub
-    End Structure
+    End Class
 End Module

@@ -1,7 +1,7 @@
 Partial Public Module xData
-    Partial Public Structure nネットワーク関係_DATA
-        Public Function コンピュータ名() As String
+    Partial Public Class nネットワーク関係_DATA
+        Public Shared Function コンピュータ名() As String
             Return Environment.MachineName
         End Function
-    End Structure
+    End Class
 End Module

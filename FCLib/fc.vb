@@ -1,15 +1,18 @@
 ''' <summary>
 ''' The library's entry point, reached as fc.X or, where FCLib is imported, as X alone: the helper
-''' groups (fc.s文字関係 and the others, kept as values of the xData structures), the ini file of the
+''' groups (fc.s文字関係 and the others: classes over the xData groups' shared members, so
+''' "Imports FCLib.fc.d日付関係" reaches them unqualified), the ini file of the
 ''' program, the command line and the two shared database cursors.
 ''' </summary>
 Partial Public Module fc
-    Public aシステム関係 As xData.aシステム関係_DATA
-    Public s文字関係 As xData.s文字関係_DATA
-    Public d日付関係 As xData.d日付関係_DATA
-    Public fファイル関係 As xData.fファイル関係_DATA
-    Public gグラフィック関係, gグラフィック関係_印刷専用 As xData.gグラフィック関係_DATA
-    Public cカーソル関係 As xData.cカーソル関係_DATA
+    Public Class aシステム関係 : Inherits xData.aシステム関係_DATA : End Class
+    Public Class s文字関係 : Inherits xData.s文字関係_DATA : End Class
+    Public Class d日付関係 : Inherits xData.d日付関係_DATA : End Class
+    Public Class fファイル関係 : Inherits xData.fファイル関係_DATA : End Class
+    Public Class gグラフィック関係 : Inherits xData.gグラフィック関係_DATA : End Class
+    Public Class gグラフィック関係_印刷専用 : Inherits xData.gグラフィック関係_DATA : End Class
+    Public Class cカーソル関係 : Inherits xData.cカーソル関係_DATA : End Class
+    Public Class nネットワーク関係 : Inherits xData.nネットワーク関係_DATA : End Class
 
     ''' <summary>
     ''' The program's arguments, set by the program at its start.

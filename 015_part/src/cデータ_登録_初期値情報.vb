@@ -63,7 +63,7 @@ Public Class cデータ_登録_初期値情報
     End Sub
 
     ''' <summary>
-    ''' The office cache holds nothing these values follow; kept for the cache's load order.
+    ''' Nothing in the program tells which of these values follow the office; none is changed.
     ''' </summary>
     Public Sub Set事業所情報から初期値情報の再設定()
     End Sub

@@ -12,6 +12,7 @@ Public Module Ui
     Private ReadOnly timers As New List(Of Windows.Forms.Timer)
     Public ReadOnly Shown As New List(Of String)
     Private failure As Exception
+    Public dbg As String
 
     Sub New()
         Dim t As New Thread(Sub()
@@ -33,6 +34,7 @@ Public Module Ui
                      Shown.Clear()
                      failure = Nothing
                      Every(Sub()
+                               dbg = Now.ToString("HH:mm:ss.fff") & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name))
                                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
                                    Shown.Add(CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                                    box.DialogResult = DialogResult.Yes
@@ -48,7 +50,7 @@ Public Module Ui
                      timers.Clear()
                      done.Set()
                  End Sub)
-        If Not done.Wait(60000) Then Throw New TimeoutException(String.Join(" / ", Shown) & " OPEN: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name & ":" & f.Text)))
+        If Not done.Wait(60000) Then Throw New TimeoutException(dbg & " " & String.Join(" / ", Shown) & " OPEN: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name & ":" & f.Text)))
         If err IsNot Nothing Then Throw New Exception(err.Message & " SHOWN: " & String.Join(" / ", Shown), err)
     End Sub
 

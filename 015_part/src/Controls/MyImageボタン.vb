@@ -73,9 +73,15 @@ Partial Public Class MyImageボタン
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        Dim st As en.ボタン_表示状態 = If(Not Enabled, en.ボタン_表示状態.無効, If(mIsDown, en.ボタン_表示状態.ボタン_押下状態, If(mIs選択状態, en.ボタン_表示状態.選択状態, If(mIsOver, en.ボタン_表示状態.マウスが上にある, en.ボタン_表示状態.通常))))
         Dim img As Image = If(Not Enabled, _Myイメージ_無効, If(mIsDown, _Myイメージ_クリック, If(mIs選択状態, _Myイメージ_選択, If(mIsOver, _Myイメージ_フォーカス, _Myイメージ_通常))))
         If img Is Nothing Then img = _Myイメージ_通常
         If img IsNot Nothing Then e.Graphics.DrawImage(img, ClientRectangle)
-        If Text <> "" Then TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+        PaintText(e.Graphics, st)
+    End Sub
+
+    ''' <summary>The caption over the image, in the state st.</summary>
+    Protected Overridable Sub PaintText(g As Graphics, st As en.ボタン_表示状態)
+        If Text <> "" Then TextRenderer.DrawText(g, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
     End Sub
 End Class
