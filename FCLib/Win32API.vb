@@ -21,4 +21,10 @@ Partial Public Class Win32API
     Public Declare Function WNetCloseEnum Lib "mpr.dll" (ByVal hEnum As Integer) As Integer
     Public Declare Auto Sub MoveMemory_NETRESOURCE Lib "kernel32.dll" Alias "RtlMoveMemory" (ByRef dest As NETRESOURCE, ByVal src() As Byte, ByVal size As Integer)
     Public Declare Auto Function lstrcpy Lib "kernel32.dll" (ByVal lpString1 As String, ByVal lpString2 As String) As Integer
+    Public Declare Function SetForegroundWindow Lib "user32.dll" (ByVal hWnd As IntPtr) As Boolean
+
+    ''' <summary>
+    ''' The LHA archiver DLL of the claims transmission software: runs an archiver command line ("a archive.lzh file").
+    ''' </summary>
+    Public Declare Function Unlha Lib "unlha32.dll" (ByVal hWnd As Integer, ByVal szCmdLine As String, ByVal szOutput As String, ByVal dwSize As Integer) As Integer
 End Class

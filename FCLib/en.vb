@@ -652,4 +652,25 @@ Partial Public Class en
     Public Enum サマリー_内訳_対象_その他サービス
         その他保険外合計 = 0
     End Enum
+    ' The kind of a drive, as System.IO.DriveType numbers them.
+    Public Enum DriveType
+        フロッピー = 2
+        Fixed = 3
+        Network = 4
+        CD = 5
+    End Enum
+
+    ' The code of the night-staff addition as the office's settings keep it: "2" the first, "3" the second.
+    Public Enum 夜勤職員配置加算
+        Ⅰ = 2
+        Ⅱ = 3
+    End Enum
+
+    ' The residence type code of a stay: 1 従来型個室, 2 多床室, 3 ユニット型個室, 4 ユニット型準個室.
+    Public Enum 居住の種類
+        従来型個室 = 1
+        多床室 = 2
+        ユニット型Ⅰ個室 = 3
+        ユニット型準個室 = 4
+    End Enum
 End Class

@@ -46,5 +46,52 @@ Partial Public Module xData
         Public Shared Function _アウトプット(ByVal iメッセージ As String, ByVal iStyle As MsgBoxStyle, ByVal iTitle As Object) As MsgBoxResult
             Return MsgBox(iメッセージ, iStyle, iTitle)
         End Function
+        ''' <summary>
+        ''' The running program's version, all four parts, e.g. "7.0.1.0".
+        ''' </summary>
+        Public Shared Function バージョン番号() As String
+            Return If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly()).GetName.Version.ToString
+        End Function
+
+        ''' <summary>
+        ''' Opens a web page, a mail address ("mailto:") or a folder with the program the system gives it.
+        ''' </summary>
+        Public Shared Sub URLまたはMailで開く(ByVal iURL As String)
+            Process.Start(iURL)
+        End Sub
+
+        ''' <summary>
+        ''' Opens the page in Internet Explorer; where there is none, as URLまたはMailで開く.
+        ''' </summary>
+        Public Shared Sub ブラウザをIE限定で開く(ByVal iURL As String)
+            Try
+                Process.Start("iexplore.exe", iURL)
+            Catch ex As ComponentModel.Win32Exception
+                URLまたはMailで開く(iURL)
+            End Try
+        End Sub
+
+        Public Shared Function Get通常使うプリンター名() As String
+            Return New Drawing.Printing.PrinterSettings().PrinterName
+        End Function
+
+        Public Shared Function Get物理メモリサイズ_MB単位() As Long
+            Return CLng(New Microsoft.VisualBasic.Devices.ComputerInfo().TotalPhysicalMemory \ 1024UL \ 1024UL)
+        End Function
+
+        Public Shared Function GetOS_VersionInfo() As String
+            Return Environment.OSVersion.VersionString
+        End Function
+
+        Public Shared Function GetCPU種別() As String
+            Return Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER")
+        End Function
+
+        ''' <summary>
+        ''' The kind of the drive named "A:" or "C:\".
+        ''' </summary>
+        Public Shared Function GetDriveType(ByVal iDrive As String) As en.DriveType
+            Return CType(New IO.DriveInfo(iDrive).DriveType, en.DriveType)
+        End Function
     End Class
 End Module

@@ -21,9 +21,10 @@ Partial Public Module xData
         End Function
 
         ''' <summary>
-        ''' True when the text is one or more of the digits 0-9.
+        ''' True when the text is one or more of the half-width digits 0-9 (the flags some callers add
+        ''' change nothing).
         ''' </summary>
-        Public Shared Function Is数値(ByVal iStr As String) As Boolean
+        Public Shared Function Is数値(ByVal iStr As String, Optional ByVal is予備1 As Boolean = False, Optional ByVal is予備2 As Boolean = False) As Boolean
             If iStr Is Nothing OrElse iStr = "" Then Return False
             For Each c As Char In iStr
                 If c < "0"c OrElse "9"c < c Then Return False

@@ -44,7 +44,7 @@ Partial Class My介護支援経過_行
         Me.MyImage1 = New MyImage()
         Me.chk写真 = New System.Windows.Forms.CheckBox()
         Me.chk情報公開 = New System.Windows.Forms.CheckBox()
-        Me.報告者 = New FCLib.MyCombo職員情報()
+        Me.報告者 = New MyCombo職員情報()
         Me.gbサービス区分.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -348,6 +348,6 @@ Partial Class My介護支援経過_行
     Friend WithEvents MyImage1 As MyImage
     Friend WithEvents chk写真 As System.Windows.Forms.CheckBox
     Friend WithEvents chk情報公開 As System.Windows.Forms.CheckBox
-    Friend WithEvents 報告者 As FCLib.MyCombo職員情報
+    Friend WithEvents 報告者 As MyCombo職員情報
 
 End Class

@@ -34,7 +34,7 @@ Public Class My介護支援経過_行
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_報告者名 As FCLib.MyCombo職員情報
+    Public Overrides ReadOnly Property 画面_報告者名 As MyCombo職員情報
         Get
             Return Me.報告者
         End Get

@@ -240,7 +240,7 @@ Partial Module ServiceCodeManager
     Public Sub Get_51_ServiceProperty(ByVal iYYYYMMDD As Date, ByVal iサービス名称 As String, _
                                   ByRef oサービスコード As String, _
                                   ByRef o人欠_超過 As String, ByRef o要介護度 As String, ByRef o居住の種類 As String, _
-                                  ByRef o夜間勤務条件 As String, ByRef oユニットケア未体制 As String, ByRef o旧措置 As String)
+                                  ByRef o夜間勤務条件 As String, ByRef oユニットケア未体制 As String, ByRef o旧措置 As String, Optional ByVal iサービス種類 As Integer = 51)
         '入力条件
         'iYYYYMMDD:
         'iサービス名称
@@ -259,7 +259,7 @@ Partial Module ServiceCodeManager
         Dim 施設区分 As String = ""
         '
         Dim 要素 As String
-        For Each 要素 In Ver4対応_サービスコード.Get介護保険マスタList(iYYYYMMDD, 51)     'V2  2月 8月
+        For Each 要素 In Ver4対応_サービスコード.Get介護保険マスタList(iYYYYMMDD, iサービス種類)     'V2  2月 8月
             If iサービス名称 = Mid(要素, 12) Then
                 oサービスコード = Mid(要素, 1, 4)
                 If InStr(要素, "欠") > 0 Then

@@ -29,7 +29,7 @@ Public Class MyCombo事業所情報
       Me.Items.Add(New FCLib.cComboData(Me._空行のキャプション, ""))
     End If
 
-    For Each bJoho As FCLib.cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
+    For Each bJoho As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
       If bJoho Is Nothing Then Continue For
       If bJoho.PK_サービス事業者 = "" Then Continue For
       If bJoho.有効フラグ = "" Then Continue For

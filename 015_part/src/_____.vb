@@ -1,7 +1,7 @@
 Option Strict On
 Imports FCLib
 Imports FcElneroProvider
-Imports FcElneroProvider.cデータ_基本
+Imports 施設版.cデータ_基本
 
 
 Public Class c登録_食種画面
@@ -48,7 +48,7 @@ Public Class c登録_食種画面
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks>継承されたクラスで存在する場合には、オーバーライドすること</remarks>
-    Public Overrides Function Getデータ_基本() As FcElneroProvider.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         Return mData
     End Function
     ''' <summary>

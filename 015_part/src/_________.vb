@@ -31,7 +31,7 @@ Partial Public Class c施設利用管理_一覧
 
 	Public クライアントForm As System.Windows.Forms.Form
 
-	Private Sub クライアントForm_lst一覧DoubleClick(ByVal Index As Integer, ByRef obj As FCLib.c一覧ComboData)
+	Private Sub クライアントForm_lst一覧DoubleClick(ByVal Index As Integer, ByRef obj As c一覧ComboData)
 		If 施設利用管理一覧画面ID <> en施設利用管理一覧画面.待機者優先一覧画面 Then
 			Return
 		End If
@@ -472,7 +472,7 @@ Partial Public Class c施設利用管理_一覧
         MyBase.Renew表示用リストBy条件一致()
     End Sub
 
-    Public Overrides Sub Display1行分(ByRef cd As FCLib.c一覧ComboData, ByVal id As c一覧表示_データクラス)
+    Public Overrides Sub Display1行分(ByRef cd As c一覧ComboData, ByVal id As c一覧表示_データクラス)
         Select Case 施設利用管理一覧画面ID
             Case en施設利用管理一覧画面.申込み状況一覧画面
                 一覧リスト_1行編集_申込み状況一覧(cd, id)

@@ -309,7 +309,7 @@ Public Class cV4_吹き出し_月間_2B_予防短期医療院
     Public Overrides Sub クライアントForm_Nothing()
         クライアントForm = Nothing
     End Sub
-    Public Overrides Function Getデータ_基本() As All_cSyuruiBETUSchedule.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         Return mData
     End Function
     Public Overrides Function Getフォーム_クライアント() As System.Windows.Forms.Form

@@ -1,5 +1,5 @@
 Imports FCLib
-Imports FCLib.cCashJigyosyo
+Imports 施設版.cCashJigyosyo
 
 Partial Public Class cV4_吹き出し_New予約_部屋
     Inherits cV4_吹き出し_予約_共通

@@ -316,7 +316,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
     Public Overrides Function Createサービス種類別スケジュール( _
                                                サービス開始日時 As DateTime, _
                                                サービス終了日時 As DateTime, _
-                                               ByVal jjV2 As FCLib.cCashJigyosyo) _
+                                               ByVal jjV2 As cCashJigyosyo) _
                                                                         As cV4_請求_基本
         Dim mc As cV4_月間スケジュール25_予防短期老健 = Nothing
         Dim day As Integer
@@ -368,7 +368,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
         クライアントForm = Nothing
     End Sub
 
-    Public Overrides Function Getデータ_基本() As FCLib.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         Return mData
     End Function
 
@@ -387,7 +387,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
     ''' Always returns True, with errItems set to an empty list.
     ''' </summary>
     Public Overrides Function 事業所情報_プロパティ_確認( _
-                        ByRef iキャッシュ_データ As FCLib.cCashJigyosyo, _
+                        ByRef iキャッシュ_データ As cCashJigyosyo, _
                         ByRef errItems As List(Of String) _
                                             ) As Boolean
         fc._Assert(iキャッシュ_データ IsNot Nothing, "プロパティ確認：事業所情報がNothing")
@@ -583,7 +583,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
     ''' When the base category converts to 0 only the unit-type value is kept; otherwise the two
     ''' strings are joined, e.g. "1" and "2" give "12".
     ''' </summary>
-    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As FCLib.cCashJigyosyo)
+    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
         With jjV2
             m施設区分 = .詳細_介護予防短期老健_施設区分
             If 0 = fc.ToInt(m施設区分) Then

@@ -28,6 +28,7 @@ Partial Public Class cV4_月間スケジュール22_短期老健
     Public Shared Code認知症緊急対応加算 As String
     Public Shared Code送迎加算 As String
     Public Shared Code重度療養管理加算 As String
+    Public Shared Code口腔リハビリ加算, CodeLIFE加算, Code生活行為向上リハビリテーション加算, Code認知症短期集中リハビリテーション実施加算 As String
 
     Private Shared mPublicFieldList() As Reflection.FieldInfo = {}
 

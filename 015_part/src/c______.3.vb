@@ -97,7 +97,7 @@ Public Class cレポート一覧
 #End Region
 
 #Region "クライアントフォーム関連"
-    Public Overrides Function Getデータ_基本() As FCLib.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         Return Nothing
     End Function
 
@@ -1819,6 +1819,32 @@ Public Class cレポート一覧
             m利用者キー = _利用者キー
 
         End Sub
+
+        ReadOnly Property GetStringソート用利用者氏名カナ As String Implements Iデータ_レポート.GetStringソート用利用者氏名カナ
+            Get
+                Return Nothing
+            End Get
+        End Property
+        ReadOnly Property GetString分類番号 As Integer Implements Iデータ_レポート.GetString分類番号
+            Get
+                Return Nothing
+            End Get
+        End Property
+        ReadOnly Property GetString分類補助情報 As String Implements Iデータ_レポート.GetString分類補助情報
+            Get
+                Return Nothing
+            End Get
+        End Property
+        ReadOnly Property GetString職員名 As String Implements Iデータ_レポート.GetString職員名
+            Get
+                Return Nothing
+            End Get
+        End Property
+        ReadOnly Property GetString職種(arg検索中の職種 As String) As String Implements Iデータ_レポート.GetString職種
+            Get
+                Return Nothing
+            End Get
+        End Property
 
         Function CreateDlgケア記録(
                                 IsNew As Boolean, ByVal 設定画面ID As en.設定画面ID) As Form Implements Iデータ_レポート.CreateDlgケア記録

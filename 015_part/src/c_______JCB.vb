@@ -229,7 +229,7 @@ Public Class c集金代行業者_株式会社JCB
         Get
 
             If 0 < Me._p利用者基本_顧客番号_長さ AndAlso Me._p利用者基本_顧客番号_長さ <= Len(Me.mF26D_顧客番号) Then
-                Dim 利用者 As cCashRiyosya = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(f_MidRight(Me.mF26D_顧客番号, Me._p利用者基本_顧客番号_長さ))
+                Dim 利用者 As cCashRiyosya = mCashManager.Get利用者情報_利用者基本_顧客番号(f_MidRight(Me.mF26D_顧客番号, Me._p利用者基本_顧客番号_長さ))
                 If "" <> 利用者.PK_Key Then
                     Return True
                 End If
@@ -253,7 +253,7 @@ Public Class c集金代行業者_株式会社JCB
                 Dim 利用者 As cCashRiyosya
                 Dim s顧客番号 As String = f_MidRight(Me.mF26D_顧客番号, Me._p利用者基本_顧客番号_長さ)
 
-                利用者 = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
+                利用者 = mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
                 If "" <> 利用者.PK_Key Then
                     Return 利用者.PK_Key
                 End If

@@ -5,6 +5,11 @@ Public Class cデータ_特定治療
 
     Public 特定治療_番号 As Integer
 
+    Public Sub New()
+        MyBase.New()
+        Me.ModifyList("特定治療_番号")
+    End Sub
+
     Public Shared Shadows ReadOnly Property _TBL名 As String
         Get
             Return "T_実績管理_特定治療"
@@ -229,7 +234,7 @@ Public Class cデータ_特定治療
     End Function
 
 
-    Public Sub s_Set明細データ_公費対象単位数(ByVal i公費リスト As List(Of c請求_公費情報))
+    Public Overrides Sub s_Set明細データ_公費対象単位数(ByVal i公費リスト As List(Of c請求_公費情報))
         ' Only the counts are reset. Point fields keep their earlier values when no payer matches,
         ' so a zero count is what marks the record as not covered.
         Me._p公費1_回数 = 0

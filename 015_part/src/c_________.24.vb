@@ -180,13 +180,13 @@ Partial Public Class c利用者_プロパティ
                     With w一日
                         ' Short-term intensive rehab counts only when the day's value is 2 or
                         ' more.
-                        If 2 <= fc.ToInt(.p加減算_保リハ〇_短期集中リハ加算) Then
+                        If 2 <= fc.ToInt(._p加減算_保リハ〇_短期集中リハ加算) Then
                             i結果.Add(cV4_月間スケジュール52_保健施設.Code短期集中リハ加算)
                         End If
-                        If .p加減算_保リ〇_認知症短期集中リハ加算 Then
+                        If ._p加減算_保リ〇_認知症短期集中リハ加算 Then
                             i結果.Add(cV4_月間スケジュール52_保健施設.Code認知症短期集中リハ加算)
                         End If
-                        If .p加減算_老健リ〇_個別リハビリ加算 Then
+                        If ._p加減算_老健リ〇_個別リハビリ加算 Then
                             i結果.Add(cV4_月間スケジュール22_短期老健.Code個別リハビリ加算)
                         End If
                     End With

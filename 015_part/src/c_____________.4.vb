@@ -217,7 +217,7 @@ Public Class c予定管理_食事登録状況一覧
         End With
     End Sub
 
-    Private Sub クライアントForm_lst一覧Click(Index As Integer, ByRef obj As FCLib.c一覧ComboData)
+    Private Sub クライアントForm_lst一覧Click(Index As Integer, ByRef obj As c一覧ComboData)
 
     End Sub
 

@@ -2,7 +2,7 @@
 ''' 服やっくん服薬情報
 ''' 構造体ではなくクラスでメソッドも定義可能
 ''' </summary>
-Public Class cデータ_服やっくん服薬情報
+Partial Public Class cデータ_服やっくん服薬情報
     Inherits cデータ_基本
     Implements Iデータ_ケア記録
 
@@ -90,7 +90,7 @@ Public Class cデータ_服やっくん服薬情報
     ''' New記録用ダイアログ
     ''' </summary>
     ''' <returns></returns>
-    Public Function CreateDlgケア記録(ByVal IsNew As Boolean, 設定画面ID As en.設定画面ID) As Form Implements Iデータ_ケア記録.CreateDlgケア記録
+    Public Function CreateDlgケア記録(ByVal IsNew As Boolean, 設定画面ID As en.設定画面ID) As Form Implements Iデータ_ケア記録.CreateDlgケア記録, Iデータ_レポート.CreateDlgケア記録
         Return Nothing
     End Function
 
@@ -114,7 +114,7 @@ Public Class cデータ_服やっくん服薬情報
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property GetStringソート用利用者氏名カナ As String
+    Public ReadOnly Property GetStringソート用利用者氏名カナ As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ
         Get
             Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get
@@ -126,7 +126,7 @@ Public Class cデータ_服やっくん服薬情報
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString職員名
+    Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
         Get
             Return mCashManager.Get職員情報(Me.職員コード).氏名
         End Get
@@ -159,7 +159,7 @@ Public Class cデータ_服やっくん服薬情報
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property GetString職員名() As String
+    Public ReadOnly Property GetString職員名() As String Implements Iデータ_ケア記録.GetString職員名
         Get
             Return GetString記録者
         End Get

@@ -371,7 +371,7 @@ LOK_委託者コード:
                 ' The whole field, trimmed, is the lookup key. It is not cut to the configured
                 ' length.
                 Dim s顧客番号 As String = Trim(Me.mF26D_顧客番号)
-                利用者 = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
+                利用者 = mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
                 ' A miss is signalled by an empty PK_Key on the returned object, so it is never
                 ' tested against Nothing.
                 If "" <> 利用者.PK_Key Then
@@ -395,7 +395,7 @@ LOK_委託者コード:
             If 0 < Me._p利用者基本_顧客番号_長さ AndAlso Me._p利用者基本_顧客番号_長さ <= Len(Me.mF26D_顧客番号) Then
                 Dim 利用者 As cCashRiyosya
                 Dim s顧客番号 As String = Trim(Me.mF26D_顧客番号)
-                利用者 = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
+                利用者 = mCashManager.Get利用者情報_利用者基本_顧客番号(s顧客番号)
                 If "" <> 利用者.PK_Key Then
                     Return 利用者.PK_Key
                 End If

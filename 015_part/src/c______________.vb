@@ -90,7 +90,7 @@ Public Class c施設利用管理_利用申込み管理
             .MyHistoryCombo33.Enabled = False
         End With
 
-        Dim list As List(Of ItemData.cItemData) = Me.CreateControlList()
+        Dim list As List(Of cItemData) = Me.CreateControlList()
         mData = New cデータ_施設利用管理_利用申込み(list, DB_TBL_NAME)
 
         With クライアントForm

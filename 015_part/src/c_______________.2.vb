@@ -187,7 +187,7 @@ Public Class c施設計画書_サービス担当者会議
         End With
         Me.IsUpdate = False
     End Function
-    Public Overrides Sub InvokeEnabledControls(ByRef itemList As System.Collections.Generic.List(Of FCLib.cItemData), ByVal isEnabled As Boolean)
+    Public Overrides Sub InvokeEnabledControls(ByRef itemList As System.Collections.Generic.List(Of cItemData), ByVal isEnabled As Boolean)
         MyBase.InvokeEnabledControls(itemList, isEnabled)
         With Me.クライアントForm
             .btn印刷.Enabled = isEnabled

@@ -148,7 +148,7 @@ Public Class c施設計画書_モニタリング_評価
     ''' <summary>
     ''' 利用者リストの表示文字列を作る
     ''' </summary>
-    Public Overrides Function InvokeMakeListData(ByVal d As FCLib.cデータ_基本) As cComboData
+    Public Overrides Function InvokeMakeListData(ByVal d As cデータ_基本) As cComboData
         Dim mSt As String
         Dim gData As cデータ_施設計画書_計画書1 = d
         If gData.Is短期入所療養介護計画 Then

@@ -53,7 +53,7 @@ Public Class cデータ_計画書_施設_日課計画表
         Call Me.New(Nothing, tblName, tblNameJikanwari)
     End Sub
 
-    Public Sub New(ByVal itemList As List(Of FCLib.cItemData), ByVal tblName As String, ByVal tblNameJikanwari As String)
+    Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String, ByVal tblNameJikanwari As String)
         MyBase.New(itemList, tblName)
         mTBL_計画書3 = tblName
         mTBL_計画書_時間割 = tblNameJikanwari

@@ -1,4 +1,4 @@
-Imports FCLib.cCashJigyosyo
+Imports 施設版.cCashJigyosyo
 Imports FCLib.fcIni
 Imports FCLib.mAdo
 Imports FCLib.cCopy

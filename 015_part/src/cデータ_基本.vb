@@ -27,6 +27,10 @@ Public Class cデータ_基本
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         mItemList = If(itemList, New List(Of cItemData))
         SQL_TblName = tblName
+        ' Items bound by a control's Tag come without their field: it is the field of the column's name.
+        For Each item As cItemData In mItemList
+            If item.FI_項目 Is Nothing AndAlso item.DB_項目名 <> "" Then item.FI_項目 = GetDataClassType.GetField(item.DB_項目名)
+        Next
     End Sub
 
     ''' <summary>

@@ -4,6 +4,8 @@
 Public Class cデータ_計画書_計画書1
     Inherits cデータ_基本
 
+    Public 支援事業所_番号 As String
+
     Public Sub New()
         Me.New(Nothing, "T_サービス計画_施設サービス計画_計画書1")
     End Sub

@@ -207,7 +207,7 @@ Public Class cデータ_ケア記録_経口維持加算
 End Class
 
 
-Public MustInherit Class cデータ_ケア記録_食事の加算_共通
+Partial Public MustInherit Class cデータ_ケア記録_食事の加算_共通
     Inherits cデータ_基本
     Implements Iデータ_ケア記録
 
@@ -223,7 +223,7 @@ Public MustInherit Class cデータ_ケア記録_食事の加算_共通
     Public 職員名 As String
     Public 連絡メール_グループ名 As String
 
-    Public MustOverride Function CreateDlgケア記録(ByVal IsNew As Boolean, 設定画面ID As en.設定画面ID) As Windows.Forms.Form
+    Public MustOverride Function CreateDlgケア記録(ByVal IsNew As Boolean, 設定画面ID As en.設定画面ID) As Windows.Forms.Form Implements Iデータ_ケア記録.CreateDlgケア記録, Iデータ_レポート.CreateDlgケア記録
 
     Public Sub New(ByVal adoObj As FCLib.cAdo)
         MyBase.New(adoObj)
@@ -235,7 +235,7 @@ Public MustInherit Class cデータ_ケア記録_食事の加算_共通
 
     Public ReadOnly Property GetString記録者() As String Implements Iデータ_ケア記録.GetString記録者
         Get
-            Return Me.mCashManager.Get職員情報(職員コード).氏名
+            Return mCashManager.Get職員情報(職員コード).氏名
         End Get
     End Property
 
@@ -261,7 +261,7 @@ Public MustInherit Class cデータ_ケア記録_食事の加算_共通
             ' IIf evaluates both arguments, so the staff lookup runs even when a job type filter
             ' is given. An empty filter returns the staff member's own job type; otherwise the
             ' filter is returned unchanged.
-            Return IIf("" = arg検索中の職種, Me.mCashManager.Get職員情報(Me.GetString職員情報).職種(True), arg検索中の職種)
+            Return IIf("" = arg検索中の職種, mCashManager.Get職員情報(Me.GetString職員情報).職種(True), arg検索中の職種)
         End Get
     End Property
     Public ReadOnly Property GetString分類補助情報() As String Implements Iデータ_ケア記録.GetString分類補助情報
@@ -288,7 +288,7 @@ Public MustInherit Class cデータ_ケア記録_食事の加算_共通
 
     Public ReadOnly Property GetStringソート用利用者氏名カナ() As String Implements Iデータ_ケア記録.GetStringソート用利用者氏名カナ
         Get
-            Return cCashComparer(Of Object).f_Adjustソート用_姓名(Me.mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
+            Return cCashComparer(Of Object).f_Adjustソート用_姓名(mCashManager.Get利用者情報(Me.GetString利用者キー).simeiKana)
         End Get
     End Property
 End Class

@@ -188,16 +188,6 @@ Partial Public Class dlgDBメンテナンス
 
 #End Region
 
-    Private Enum enSQL文_タイプ
-        Select文
-        SelectCount文
-        SelectMax文
-        SelectMin文
-        Update文
-        Delete文
-    End Enum
-
-
     ''' <summary>
     ''' Bound to Button11 and opens the program folder.
     ''' </summary>

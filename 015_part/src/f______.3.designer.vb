@@ -9,7 +9,7 @@ Partial Class f主治医意見書
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
-    Friend WithEvents My利用者パネル1 As BaseClass.My利用者パネル
+    Friend WithEvents My利用者パネル1 As My利用者パネル
     Friend WithEvents btn複写 As System.Windows.Forms.Button
     Friend WithEvents btn主治医 As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -3,7 +3,7 @@ Partial Class fサービス計画_栄養計画管理_S_A_M_GridViewInput
 
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents lbl合計 As System.Windows.Forms.Label
-    Friend WithEvents My利用者パネル1 As MyUserControl.My利用者パネル
+    Friend WithEvents My利用者パネル1 As My利用者パネル
     Friend WithEvents dgView As System.Windows.Forms.DataGridView
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Label17 As System.Windows.Forms.Label
@@ -69,7 +69,7 @@ Partial Class fサービス計画_栄養計画管理_S_A_M_GridViewInput
     Friend WithEvents chk多職種による栄養ケアの課題_12_うつ As System.Windows.Forms.CheckBox
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents Cmb記入者名_職員コード As MyCustomControl.MyCombo職員情報
+    Friend WithEvents Cmb記入者名_職員コード As MyCombo職員情報
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents date実施日 As MyDate

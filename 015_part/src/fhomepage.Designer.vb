@@ -21,10 +21,10 @@ Partial Class dホームページのご案内
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
-    Friend WithEvents My3Dパネル1 As FCLib.My3Dパネル
+    Friend WithEvents My3Dパネル1 As My3Dパネル
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents バージョン表示 As FCLib.My3Dパネル
+    Friend WithEvents バージョン表示 As My3Dパネル
 
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
@@ -37,10 +37,10 @@ Partial Class dホームページのご案内
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
-        Me.My3Dパネル1 = New FCLib.My3Dパネル()
+        Me.My3Dパネル1 = New My3Dパネル()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.バージョン表示 = New FCLib.My3Dパネル()
+        Me.バージョン表示 = New My3Dパネル()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -1,4 +1,5 @@
 Imports FCLib.fc
+Imports FCLib.fc.d日付関係
 
 Public Class rpt_s栄養ケア_利用者基本
 

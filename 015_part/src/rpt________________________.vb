@@ -32,7 +32,7 @@ Public Class rpt_s栄養ケア_短期目標_各行
         ' Cases 1 and 2 write only txtタイトル. For case 3 the title is split over two narrow columns.
         ' The leading vbCrLf in サブ1 starts its first character one line lower than the "③" in サブ2.
         Select Case 分類
-            Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養食事補給
+            Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養補給__食事
                 txtタイトル.Text = "①" & vbCrLf & "栄" & vbCrLf & "養" & vbCrLf & "補" & vbCrLf & "給" & vbCrLf & "・" & vbCrLf & "食" & vbCrLf & "事"
             Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養食事相談
                 txtタイトル.Text = "②" & vbCrLf & "栄" & vbCrLf & "養" & vbCrLf & "食" & vbCrLf & "事" & vbCrLf & "相" & vbCrLf & "談"

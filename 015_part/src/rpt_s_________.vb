@@ -8,7 +8,7 @@ Public Class rpt_s栄養ケア_テーブル
         InitializeComponent()
 
         ' Each section gets its own table, built from that category's rows.
-        Me.rpt_s項目1.Report = コントロール2(cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養補給食事)
+        Me.rpt_s項目1.Report = コントロール2(cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養補給__食事)
         Me.rpt_s項目2.Report = コントロール2(cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養食事相談)
         Me.rpt_s項目3.Report = コントロール2(cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.多職種による課題の解決など)
 
@@ -55,7 +55,7 @@ Public Class rpt_s栄養ケア_テーブル
                 Select Case en.StringToenum(Of cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類)(.分類, True)
                     Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養食事相談
                     Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.多職種による課題の解決など
-                    Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養補給食事
+                    Case cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養補給__食事
                 End Select
 
                 コントロール2._AddRowデータ(.短期目標と期間, .栄養ケアの具体的内容, .担当者, .頻度, .期間)

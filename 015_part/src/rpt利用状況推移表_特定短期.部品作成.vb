@@ -8,6 +8,7 @@ Partial Public Class rpt利用状況推移表_特定短期
         期間開始 = CDate(出力条件("対象期間開始"))
         期間終了 = CDate(出力条件("対象期間終了"))
         集計日 = CDate(出力条件("集計日"))
+        SetControlProperty()
         TxtPrintDate.Text = "印刷日：" & FCLib.fc.d日付関係.和暦YMD(CDate(出力条件("印刷日付")), False)
         If 期間開始.Month.Equals(4) AndAlso 月数.Equals(12) Then
             TxtHiduke.Text = "対象期間：" & FCLib.fc.d日付関係.和暦Y(期間開始, False).Replace("平成31年", "令和元年") & "度"

@@ -156,4 +156,5 @@ Partial Public Class rpt年齢階層別利用状況表
     Private WithEvents Label49 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label50 As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents Label51 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private c統計情報 As d統計情報印刷.C統計情報データ
 End Class

@@ -1,11 +1,12 @@
 Imports System.Data.SqlClient
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports Xunit
 Imports 一括登録ツール
 
 ''' <summary>
-''' The tool's jobs, each from the form its start opens with the login user id, against the SQL
-''' Server stand-in; the database's name gives the edition.
+''' The tool's jobs, each run from its start (its Main, with the login user id on the command line)
+''' against the SQL Server stand-in; the database's name gives the edition.
 ''' </summary>
 Public Class BulkRegistrationTests
     Private Const 保険外サービス = "INSERT INTO [M_登録情報_保険外サービス] ([課金コード], [課金名称], [名称カナ], [分類], [料金計算単位], [金額], [有効フラグ]) VALUES ('000001', N'おむつ代', N'ｵﾑﾂﾀﾞｲ', N'日用品', '1', 100, '1')"
@@ -15,10 +16,16 @@ Public Class BulkRegistrationTests
         "INSERT INTO [M_登録情報_福祉用具_厚労省] ([商品コード], [価格適用開始年月], [貸与価格の上限_円]) VALUES ('A1', '201810', 1500)"
     Private Const 上限一覧_201910 = "INSERT INTO [M_登録情報_福祉用具_厚労省] ([商品コード], [価格適用開始年月], [全国平均貸与価格_円], [貸与価格の上限_円]) VALUES ('A1', '201910', 1000, 1200), ('B1', '201910', 2000, 2500)"
 
+    Private Shared ReadOnly Exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "一括登録ツール.exe")
+
+    <DllImport("__Internal")>
+    Private Shared Function mono_runtime_set_main_args(argc As Integer, argv() As String) As Integer
+    End Function
+
     Public Sub New()
         ' The help windows stay shut at start unless a test asks for them.
         For Each tool In {"一括登録ツール", "一括登録ツール_保険外サービス"}
-            File.WriteAllText(Path.Combine(Application.StartupPath, tool & ".config"), "True")
+            File.WriteAllText(Path.Combine(Path.GetDirectoryName(Exe), tool & ".config"), "True")
         Next
     End Sub
 
@@ -39,7 +46,7 @@ Public Class BulkRegistrationTests
                                                 Execute(db, "INSERT INTO [M_登録情報_保険外サービス_201910] ([課金コード]) VALUES ('000001')")
                                                 Click(s, button)
                                             End Sub)
-                   Call New 保険外サービス選択("user").ShowDialog()
+                   Start("user")
                End Sub)
         Assert.Equal(group, visible)
         Assert.Equal("1", Query(db, "select [一括複写完了フラグ] from [K_管理情報]")(0))
@@ -63,7 +70,7 @@ Public Class BulkRegistrationTests
                                                               taxIncluded = g.Rows(0).Cells("新価格_税込み").Value
                                                               Click(f, "btn保存")
                                                           End Sub)
-                   Call New 保険外サービス選択("user").ShowDialog()
+                   Start("user")
                End Sub)
         Assert.Equal("1100", Convert.ToString(taxIncluded))
         Dim r = Query(db, "select [金額], [金額_本体], [税区分], [課金名称], [有効フラグ], [更新ユーザー情報] from [M_登録情報_保険外サービス_201910]")
@@ -94,7 +101,7 @@ Public Class BulkRegistrationTests
                                                             g.Rows(0).Cells("新価格_本体").Value = "1000"
                                                             Click(f, "btn保存")
                                                         End Sub)
-                   Call New 保険外サービス選択("user").ShowDialog()
+                   Start("user")
                End Sub)
         Assert.Equal(screen, opened)
         Dim r = Query(db, "select [金額], [月単位_月末が28日のときの金額], [税区分_軽減税率_食事関連項目], [課金単位名称], [月単位_月末が31日のときの金額_本体] from [M_登録情報_居住サービス_201910]")
@@ -109,7 +116,7 @@ Public Class BulkRegistrationTests
     <Fact>
     Public Sub WelfareEquipment_HeldToTheCeilingList_AndSavedUnderTheOptimisticLock()
         Dim db = NewDb("居宅", 福祉用具)
-        Ui.Run(Sub() Call New 福祉用具貸与品情報画面("user").ShowDialog())
+        Ui.Run(Sub() Start("user", "福祉用具"))
         Assert.Contains(Ui.Shown, Function(m) m.StartsWith("令和元年10月以降の上限一覧の取り込みが行われていません"))
 
         Execute(db, 上限一覧_201910)
@@ -126,7 +133,7 @@ Public Class BulkRegistrationTests
                                                   g.Rows(0).Cells("対象").Value = "0"
                                                   f.Close()
                                               End Sub)
-                   Call New 福祉用具貸与品情報画面("user").ShowDialog()
+                   Start("user", "福祉用具")
                End Sub)
         Assert.Equal("上限価格以下の価格を設定してください。", overCeiling)
         Assert.Contains(Ui.Shown, Function(m) m.StartsWith("操作中に他のユーザーによって更新されたため"))
@@ -151,7 +158,7 @@ Public Class BulkRegistrationTests
                                                   value = g.Rows(0).Cells("価格_201910").Value
                                                   f.Close()
                                               End Sub)
-                   Call New 福祉用具貸与品情報画面("user").ShowDialog()
+                   Start("user", "福祉用具")
                End Sub)
         Assert.Contains(Ui.Shown, Function(m) m.StartsWith("1行目「価格_201910」セルの入力値は無効です。"))
         Assert.Equal(DBNull.Value, value)
@@ -163,7 +170,7 @@ Public Class BulkRegistrationTests
     <Fact>
     Public Sub HelpWindow_DontShowAtStart_IsKeptInItsConfigFile()
         NewDb("特養", 保険外サービス)
-        Dim config = Path.Combine(Application.StartupPath, "一括登録ツール_保険外サービス.config")
+        Dim config = Path.Combine(Path.GetDirectoryName(Exe), "一括登録ツール_保険外サービス.config")
         File.Delete(config)
         Ui.Run(Sub()
                    Ui.When(Of 新金額一括登録の使い方_保険外サービス)(Sub(h)
@@ -171,7 +178,7 @@ Public Class BulkRegistrationTests
                                                           Click(h, "Button1")
                                                           Ui.When(Of 保険外サービス選択)(Sub(s) s.Close())
                                                       End Sub)
-                   Call New 保険外サービス選択("user").ShowDialog()
+                   Start("user")
                End Sub)
         Assert.Equal("True", File.ReadAllText(config))
     End Sub
@@ -183,12 +190,22 @@ Public Class BulkRegistrationTests
     Private Shared Function NewDb(edition As String, seed As String) As String
         Dim initial = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "015_part", "src", "Resources", "InitialData.sql"))
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_" & edition, SqlStandIn.DDL() & vbLf & "GO" & vbLf & initial & vbLf & "GO" & vbLf & seed)
-        Dim ini = Path.Combine(Path.GetTempPath(), db & ".ini")
+        Dim ini = Path.Combine(Path.GetTempPath(), "一括登録ツール.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
         fc.IniFc = New cIniFile(ini)
         PropRes.SQL_DbName = ""
         Return db
     End Function
+
+    ''' <summary>
+    ''' Runs the tool as its command line does (一括登録ツール.exe ログインユーザーID [福祉用具]) until it ends.
+    ''' The process's command line becomes the tool's, so the tool finds its folder
+    ''' (Application.StartupPath) beside the tests, as when it is started from there.
+    ''' </summary>
+    Private Shared Sub Start(ParamArray args() As String)
+        mono_runtime_set_main_args(args.Length + 1, {Exe}.Concat(args).ToArray)
+        AppDomain.CurrentDomain.ExecuteAssembly(Exe, args)
+    End Sub
 
     Private Shared Sub Execute(db As String, sql As String)
         SqlStandIn.exec(db, sql)

@@ -1,57 +1,41 @@
-Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Runs the tool's screens on one UI thread (Mono's WinForms works from the first one only) and
-''' answers them as a user would: each message box with Yes (its only button where it has one),
-''' keeping its text, and each form awaited with When by the given steps.
+''' Runs the tool on a UI thread of its own (the tool's My.Application is one per thread) and answers
+''' it as a user would: each message box with Yes (its only button where it has one), keeping its
+''' text, and each form awaited with When by the given steps.
 ''' </summary>
 Public Module Ui
-    Private ReadOnly work As New BlockingCollection(Of Action)
     Private ReadOnly timers As New List(Of Windows.Forms.Timer)
     Public ReadOnly Shown As New List(Of String)
     Private failure As Exception
-    Public dbg As String
 
-    Sub New()
+    ''' <summary>
+    ''' Runs act on a new UI thread; fails when it does not end within a minute.
+    ''' </summary>
+    Public Sub Run(act As Action)
+        Shown.Clear()
+        failure = Nothing
         Dim t As New Thread(Sub()
-                                For Each act In work.GetConsumingEnumerable()
+                                Every(Sub()
+                                          For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                              Shown.Add(CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                                              box.DialogResult = DialogResult.Yes
+                                          Next
+                                      End Sub)
+                                Try
                                     act()
-                                Next
+                                Catch ex As Exception
+                                    failure = If(failure, ex)
+                                End Try
+                                timers.ForEach(Sub(x) x.Dispose())
+                                timers.Clear()
                             End Sub) With {.IsBackground = True}
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-    End Sub
-
-    ''' <summary>
-    ''' Runs act on the UI thread; fails when it does not end within a minute.
-    ''' </summary>
-    Public Sub Run(act As Action)
-        Dim err As Exception = Nothing
-        Dim done As New ManualResetEventSlim
-        work.Add(Sub()
-                     Shown.Clear()
-                     failure = Nothing
-                     Every(Sub()
-                               dbg = Now.ToString("HH:mm:ss.fff") & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name))
-                               For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-                                   Shown.Add(CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                                   box.DialogResult = DialogResult.Yes
-                               Next
-                           End Sub)
-                     Try
-                         act()
-                     Catch ex As Exception
-                         err = ex
-                     End Try
-                     err = If(failure, err)
-                     timers.ForEach(Sub(t) t.Dispose())
-                     timers.Clear()
-                     done.Set()
-                 End Sub)
-        If Not done.Wait(60000) Then Throw New TimeoutException(dbg & " " & String.Join(" / ", Shown) & " OPEN: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name & ":" & f.Text)))
-        If err IsNot Nothing Then Throw New Exception(err.Message & " SHOWN: " & String.Join(" / ", Shown), err)
+        If Not t.Join(60000) Then Throw New TimeoutException(String.Join(" / ", Shown))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
     ''' <summary>

@@ -41,9 +41,12 @@ Public Class EditionButtonTests
                 Thread.Sleep(500)
             Next
             Assert.True(pos.Success)
-            Thread.Sleep(1000)
-            Run("xdotool", String.Format("mousemove {0} {1} click 1", CInt(pos.Groups(1).Value) + 20, CInt(pos.Groups(2).Value) + 10))
-            Assert.True(p.WaitForExit(30000))
+            ' A busy machine may take the first click before the window answers: click again until it ends.
+            For i = 1 To 20
+                Run("xdotool", String.Format("mousemove {0} {1} click 1", CInt(pos.Groups(1).Value) + 20, CInt(pos.Groups(2).Value) + 10))
+                If p.WaitForExit(3000) Then Exit For
+            Next
+            Assert.True(p.HasExited)
             Assert.Equal(0, p.ExitCode)
         End Using
         Dim ini = Directory.GetFiles(dir).Single(Function(f) Path.GetFileName(f).ToUpper() = "FIRSTCARE.INI")

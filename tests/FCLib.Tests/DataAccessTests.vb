@@ -62,6 +62,20 @@ Public Class DataAccessTests
         Assert.Equal(1, ado.GetRs_SelectCount("K_log", "", ""))
     End Sub
 
+    <Fact>
+    Public Sub ManagementRow_KeepsTheLicenceDatesAndNumbersTheResidentKeys()
+        PropRes.SQL_ServerName = "127.0.0.1" : PropRes.SQL_Instance = "SQLEXPRESS"
+        PropRes.SQL_DbName = SqlStandIn.NewDatabase("FCLIBP", SqlStandIn.DDL())
+        PropDB.FC_認証期限日付 = #4/30/2025#
+        PropDB.FC_体験版用インストール日時 = Nothing
+        Assert.Equal(#4/30/2025#, PropDB.FC_認証期限日付)
+        Assert.True(mAdo.isNullDate(PropDB.FC_体験版用インストール日時))
+        Assert.Equal(1, PropDB.利用者Key_最大Seq番号_取得(fc.AdoObj_Upd))
+        PropDB.利用者Key_最大Seq番号_設定(fc.AdoObj_Upd, 41)
+        Assert.Equal(42, PropDB.利用者Key_最大Seq番号_取得(fc.AdoObj_Upd))
+        Assert.NotEqual("", PropDB.MSEE_インストールフォルダ)
+    End Sub
+
     <Theory>
     <InlineData("平成元年1月8日", "1989/01/08")>
     <InlineData("R06/04/01 9:05", "2024/04/01 09:05")>

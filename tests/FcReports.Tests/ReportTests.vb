@@ -131,4 +131,40 @@ Public Class ReportTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 事業収入推移表_老健_月の見出しとヘッダーの人数とフッターの対前年比と明細の平均()
+        Dim dt As New DataTable
+        dt.Columns.Add("入所短期区分", GetType(Integer))
+        dt.Columns.Add("請求年月1", GetType(Date))
+        dt.Columns.Add("請求年月2", GetType(Date))
+        For Each 列 In {"介護_保険請求額1", "介護_保険請求額2", "介護_保険請求額合計", "介護_合計"}
+            dt.Columns.Add(列, GetType(Integer))
+        Next
+        dt.Rows.Add(1, #4/1/2024#, #5/1/2024#, 12345, 0, 12345, 3000)
+        dt.Rows.Add(1, #4/1/2024#, #5/1/2024#, 100, 200, 300, 0)
+        Dim hd(2) As 事業収入推移表HDデータ, ft(2) As 事業収入推移表FTデータ
+        hd(1).利用実人数 = 10 : hd(2).利用実人数 = 21
+        ft(1).合計 = 1100 : ft(1).前年合計 = 1000 : ft(2).合計 = 500
+        Dim 条件 As New Hashtable From {{"月数", 2}, {"対象期間開始", #4/1/2024#}, {"対象期間終了", #5/31/2024#}, {"集計日", #6/1/2024#}, {"印刷日付", #6/2/2024#}}
+        Dim rpt As New rpt事業収入推移表_老健(条件, hd, ft) With {.DataSource = dt}
+
+        rpt.Run()
+
+        Assert.Equal({"４月", "５月"}, 印刷文字(rpt, "Lbl月1").Concat(印刷文字(rpt, "Lbl月2")))
+        Assert.Equal({"31"}, 印刷文字(rpt, "Txt利用実人数合計"))
+        Assert.Equal({"15.5"}, 印刷文字(rpt, "Txt利用実人数平均"))
+        Assert.Equal({"110.0%"}, 印刷文字(rpt, "Txt対前年比1"))
+        Assert.Equal({""}, 印刷文字(rpt, "Txt対前年比2"))
+        Assert.Equal({"160.0%"}, 印刷文字(rpt, "Txt対前年比合計"))
+        Assert.Equal({"12,345", "100"}, 印刷文字(rpt, "Txt介護_保険請求額1"))
+        Assert.Equal({"1,500", "0"}, 印刷文字(rpt, "Txt介護_合計平均"))
+    End Sub
+
 End Class
+
+''' <summary>事業収入推移表は事業所名をデータベースの自社情報から読む。テストではその読み出しの代わりに名前なしを返す。</summary>
+Module mBrivariaModule
+    Function Get自社事業所名称() As String
+        Return Nothing
+    End Function
+End Module

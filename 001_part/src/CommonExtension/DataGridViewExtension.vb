@@ -363,13 +363,17 @@ Namespace CommonExtension
 
 			' These are DataTable positions, which match grid rows only while the source is
 			' neither sorted nor filtered.
-			dt.Rows.InsertAt(dt.NewRow, currectCell.RowIndex)
+			' The cell's place is taken before the insert and the cell found again by it, as Mono's grid
+			' neither moves the cell down with its row nor keeps it through the remove.
+			Dim columnIndex As Integer = currectCell.ColumnIndex
+			Dim rowIndex As Integer = currectCell.RowIndex
+			dt.Rows.InsertAt(dt.NewRow, rowIndex)
 
-			dgv.CurrentCell = dgv(0, currectCell.RowIndex - 1)
+			dgv.CurrentCell = dgv(0, rowIndex)
 
-			dt.Rows.RemoveAt(currectCell.RowIndex - 1)
+			dt.Rows.RemoveAt(rowIndex)
 
-			dgv.CurrentCell = currectCell
+			dgv.CurrentCell = dgv(columnIndex, rowIndex)
 		End Sub
 
 		''' <summary>

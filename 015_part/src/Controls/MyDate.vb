@@ -1,6 +1,6 @@
-''' <summary>A date entry: TextBox1 shows yyyy/MM/dd, PictureBox1 drops a MyCalendar.
+''' <summary>A date entry: TextBox1 shows the era date (令和 06年04月01日), PictureBox1 drops a MyCalendar.
 ''' _My日付 is the value: an empty box is New Date (Date.MinValue); text that is no date is refused
-''' when the box is left, and the last good value comes back. Era dates (R06/04/01, 令和6年4月1日) and
+''' when the box is left, and the last good value comes back. Era dates (R06/04/01, 令和6年4月1日), yyyy/MM/dd and
 ''' digits alone (20240401, 240401) are read too.</summary>
 Partial Public Class MyDate
     Inherits UserControl
@@ -30,7 +30,7 @@ Partial Public Class MyDate
             m日付 = value
             Dim was As Boolean = NotChanging
             NotChanging = True
-            TextBox1.Text = If(value = New Date, "", value.ToString("yyyy/MM/dd"))
+            TextBox1.Text = fc.d日付関係.__和暦YMD_MyDate内部用(value)
             NotChanging = was
         End Set
     End Property

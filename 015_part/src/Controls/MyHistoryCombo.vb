@@ -102,31 +102,44 @@ Partial Public Class MyHistoryCombo
     ''' <summary>Loads the choices of 項目名 ("" = _Myヒストリ項目名); is空行あり puts an empty choice first,
     ''' is履歴を含む False leaves remembered input out. The text entered stays.</summary>
     Public Sub _Myデータ読込み(Optional ByVal 項目名 As String = "", Optional ByVal is空行あり As Boolean = False, Optional ByVal is履歴を含む As Boolean = True)
-        If 項目名 = "" Then 項目名 = _Myヒストリ項目名
         Dim text As String = ComboBox1.Text
         _Myヒストリデータの追加(If(is空行あり, {""}, {}), True)
+        For Each c As cComboData In Getヒストリ(If(項目名 = "", _Myヒストリ項目名, 項目名), is履歴を含む)
+            AddItem(c.ToString, c.内部キー)
+        Next
+        ComboBox1.Text = text
+    End Sub
+
+    ''' <summary>The choices of 項目名, newest first: their text and [更新キー].</summary>
+    Public Shared Function Getヒストリ(項目名 As String, Optional is履歴を含む As Boolean = True) As List(Of cComboData)
+        Dim r As New List(Of cComboData)
         With fc.AdoObj_Seq
             .GetRs_SelectAll(TBL_選択項目, "", "[登録seq番号] DESC")
             Do Until .EOF
                 If .GetString("項目名") = 項目名 AndAlso (is履歴を含む OrElse ToInt(.GetString("履歴情報")) = 0) Then
-                    AddItem(fc.s文字関係.DecodeChar(.GetString("値"), True), .GetString("更新キー"))
+                    r.Add(New cComboData(fc.s文字関係.DecodeChar(.GetString("値"), True), .GetString("更新キー")))
                 End If
                 .MoveNext()
             Loop
         End With
-        ComboBox1.Text = text
-    End Sub
+        Return r
+    End Function
 
     ''' <summary>Remembers text ("" = the text entered) under _Myヒストリ項目名 as input history, once.</summary>
     Public Sub _Myデータ保存(Optional ByVal text As String = "")
         If text = "" Then text = ComboBox1.Text
-        If text = "" OrElse _Myヒストリ項目名 = "" Then Return
+        If Saveヒストリ(_Myヒストリ項目名, text) AndAlso Not Contains(text) Then ComboBox1.Items.Insert(0, New cComboData(text, ""))
+    End Sub
+
+    ''' <summary>Remembers text under 項目名 as input history (stored encoded), unless it is there; True when added.</summary>
+    Public Shared Function Saveヒストリ(項目名 As String, text As String) As Boolean
+        If text = "" OrElse 項目名 = "" Then Return False
         Dim seq As Integer = 0
         With fc.AdoObj_Seq
             .GetRs_SelectAll(TBL_選択項目, "", "")
             Do Until .EOF
-                If .GetString("項目名") = _Myヒストリ項目名 Then
-                    If fc.s文字関係.DecodeChar(.GetString("値"), True) = text Then Return
+                If .GetString("項目名") = 項目名 Then
+                    If fc.s文字関係.DecodeChar(.GetString("値"), True) = text Then Return False
                     seq = Math.Max(seq, ToInt(.GetString("登録seq番号")))
                 End If
                 .MoveNext()
@@ -135,14 +148,14 @@ Partial Public Class MyHistoryCombo
         With fc.AdoObj_Upd
             .GetRs_Update(TBL_選択項目, "1 = 0")
             .Append()
-            .SetString("項目名", _Myヒストリ項目名)
-            .SetString("値", text)
+            .SetString("項目名", 項目名)
+            .SetString("値", fc.s文字関係.EncodeChar(text, True))
             .SetInt("履歴情報", 1)
             .SetInt("登録seq番号", seq + 1)
             .Update()
         End With
-        If Not Contains(text) Then ComboBox1.Items.Insert(0, New cComboData(text, ""))
-    End Sub
+        Return True
+    End Function
 
     Private Shared Function ToInt(s As String) As Integer
         Dim n As Integer

@@ -1042,7 +1042,90 @@ CREATE TABLE [dbo].[M_登録情報_サービス事業者] (
     [詳細_福祉施設_配置医師緊急時対応加算] nvarchar(50) NULL,
     [詳細_福祉施設_介護ロボットの導入] nvarchar(50) NULL,
     [詳細_福祉施設_介護職員処遇改善加算] nvarchar(10) NULL,
-    [詳細_福祉施設_サービス提供体制強化加算] nvarchar(10) NULL
+    [詳細_福祉施設_サービス提供体制強化加算] nvarchar(10) NULL,
+    [種類11_訪問介護] nvarchar(1) NULL,
+    [種類12_訪問入浴] nvarchar(1) NULL,
+    [種類13_訪問看護] nvarchar(1) NULL,
+    [種類14_訪問リハ] nvarchar(1) NULL,
+    [種類15_通所介護] nvarchar(1) NULL,
+    [種類16_通所リハ] nvarchar(1) NULL,
+    [種類21_短期生活] nvarchar(1) NULL,
+    [種類22_短期老健] nvarchar(1) NULL,
+    [種類23_短期医療] nvarchar(1) NULL,
+    [種類31_療養指導] nvarchar(1) NULL,
+    [種類32_痴呆共同] nvarchar(1) NULL,
+    [種類33_特定施設] nvarchar(1) NULL,
+    [種類38_短期痴呆共同] nvarchar(1) NULL,
+    [種類51_老人福祉施設] nvarchar(1) NULL,
+    [種類2A_短期医療院] nvarchar(1) NULL,
+    [種類52_老人保健施設] nvarchar(1) NULL,
+    [種類55_介護医療院] nvarchar(1) NULL,
+    [種類2B_介護予防短期医療院] nvarchar(1) NULL,
+    [種類2A_短期医療院_名称] nvarchar(100) NULL,
+    [種類51_老人福祉施設_名称] nvarchar(100) NULL,
+    [種類52_老人保健施設_名称] nvarchar(100) NULL,
+    [種類55_介護医療院_名称] nvarchar(100) NULL,
+    [種類2B_介護予防短期医療院_名称] nvarchar(100) NULL,
+    [種類71_夜間対応型訪問介護] nvarchar(1) NULL,
+    [種類72_地域密着通所介護] nvarchar(1) NULL,
+    [種類73_小規模多機能] nvarchar(1) NULL,
+    [種類61_介護予防訪問介護] nvarchar(1) NULL,
+    [種類62_介護予防訪問入浴] nvarchar(1) NULL,
+    [種類63_介護予防訪問看護] nvarchar(1) NULL,
+    [種類64_介護予防訪問リハ] nvarchar(1) NULL,
+    [種類65_介護予防通所介護] nvarchar(1) NULL,
+    [種類66_介護予防通所リハ] nvarchar(1) NULL,
+    [種類67_介護予防用具貸与] nvarchar(1) NULL,
+    [種類24_介護予防短期生活] nvarchar(1) NULL,
+    [種類25_介護予防短期老健] nvarchar(1) NULL,
+    [種類26_介護予防短期医療] nvarchar(1) NULL,
+    [種類34_介護予防療養指導] nvarchar(1) NULL,
+    [種類37_介護予防痴呆共同] nvarchar(1) NULL,
+    [種類35_介護予防特定施設] nvarchar(1) NULL,
+    [種類39_介護予防短期痴呆共同] nvarchar(1) NULL,
+    [種類74_地域密着通所介護] nvarchar(1) NULL,
+    [種類75_介護予防小規模多機能] nvarchar(1) NULL,
+    [種類99_保険外サービス] nvarchar(1) NULL,
+    [種類11_名称] nvarchar(100) NULL,
+    [種類12_名称] nvarchar(100) NULL,
+    [種類13_名称] nvarchar(100) NULL,
+    [種類14_名称] nvarchar(100) NULL,
+    [種類15_名称] nvarchar(100) NULL,
+    [種類16_名称] nvarchar(100) NULL,
+    [種類17_名称] nvarchar(100) NULL,
+    [種類21_名称] nvarchar(100) NULL,
+    [種類22_名称] nvarchar(100) NULL,
+    [種類23_名称] nvarchar(100) NULL,
+    [種類31_名称] nvarchar(100) NULL,
+    [種類32_名称] nvarchar(100) NULL,
+    [種類33_名称] nvarchar(100) NULL,
+    [種類38_短期痴呆共同_名称] nvarchar(100) NULL,
+    [種類51_名称] nvarchar(100) NULL,
+    [種類71_夜間対応型訪問介護_名称] nvarchar(100) NULL,
+    [種類72_地域密着通所介護_名称] nvarchar(100) NULL,
+    [種類73_小規模多機能_名称] nvarchar(100) NULL,
+    [種類61_介護予防訪問介護_名称] nvarchar(100) NULL,
+    [種類62_介護予防訪問入浴_名称] nvarchar(100) NULL,
+    [種類63_介護予防訪問看護_名称] nvarchar(100) NULL,
+    [種類64_介護予防訪問リハ_名称] nvarchar(100) NULL,
+    [種類65_介護予防通所介護_名称] nvarchar(100) NULL,
+    [種類66_介護予防通所リハ_名称] nvarchar(100) NULL,
+    [種類67_介護予防用具貸与_名称] nvarchar(100) NULL,
+    [種類24_介護予防短期生活_名称] nvarchar(100) NULL,
+    [種類25_介護予防短期老健_名称] nvarchar(100) NULL,
+    [種類26_介護予防短期医療_名称] nvarchar(100) NULL,
+    [種類34_介護予防療養指導_名称] nvarchar(100) NULL,
+    [種類37_介護予防痴呆共同_名称] nvarchar(100) NULL,
+    [種類35_介護予防特定施設_名称] nvarchar(100) NULL,
+    [種類39_介護予防短期痴呆共同_名称] nvarchar(100) NULL,
+    [種類74_介護予防地域密着通所介護_名称] nvarchar(100) NULL,
+    [種類75_介護予防小規模多機能_名称] nvarchar(100) NULL,
+    [種類99_保険外サービス_名称] nvarchar(100) NULL,
+    [詳細_介護予防短期生活_夜勤職員配置加算] nvarchar(50) NULL,
+    [詳細_保健施設_在宅復帰支援機能加算] nvarchar(50) NULL,
+    [詳細_短期生活_看護体制加算] nvarchar(50) NULL,
+    [詳細_短期生活_看護体制_加算Ⅰ] nvarchar(1) NULL,
+    [詳細_短期生活_看護体制_加算Ⅱ] nvarchar(1) NULL
 )
 GO
 
@@ -3282,7 +3365,8 @@ CREATE TABLE [dbo].[T_サービス計画_リハビリ実施計画書] (
     [レコード削除情報] nvarchar(100) NULL,
     [登録seq番号] nvarchar(max) NULL,
     [FK_利用者] nvarchar(50) NULL,
-    [作成番号] nvarchar(max) NULL
+    [作成番号] nvarchar(max) NULL,
+    [作成年月日] datetime NULL
 )
 GO
 
@@ -3292,7 +3376,20 @@ CREATE TABLE [dbo].[T_サービス計画_主治医意見書] (
     [レコード更新情報] nvarchar(100) NULL,
     [レコード削除情報] nvarchar(100) NULL,
     [FK_利用者] nvarchar(50) NULL,
-    [作成番号] nvarchar(max) NULL
+    [作成番号] nvarchar(max) NULL,
+    [記入年月日] datetime NULL,
+    [身長] nvarchar(max) NULL,
+    [体重] nvarchar(max) NULL,
+    [身体状態_皮膚疾患_程度] nvarchar(max) NULL,
+    [身体状態_麻痺_右上肢_程度] nvarchar(max) NULL,
+    [身体状態_麻痺_右下肢_程度] nvarchar(max) NULL,
+    [身体状態_麻痺_左上肢_程度] nvarchar(max) NULL,
+    [身体状態_麻痺_左下肢_程度] nvarchar(max) NULL,
+    [身体状態_麻痺_その他_程度] nvarchar(max) NULL,
+    [身体状態_関節拘縮_程度] nvarchar(max) NULL,
+    [身体状態_関節痛み_程度] nvarchar(max) NULL,
+    [身体状態_筋力低下_程度] nvarchar(max) NULL,
+    [身体状態_褥瘡_程度] nvarchar(max) NULL
 )
 GO
 
@@ -3361,7 +3458,10 @@ CREATE TABLE [dbo].[T_サービス計画_施設サービス計画_モニタリ�
     [達成度] nvarchar(max) NULL,
     [継続] nvarchar(max) NULL,
     [所見] nvarchar(max) NULL,
-    [PK_モニタリング評価] nvarchar(50) NULL
+    [PK_モニタリング評価] nvarchar(50) NULL,
+    [記録区分] nvarchar(max) NULL,
+    [評価者] nvarchar(50) NULL,
+    [評価者名] nvarchar(max) NULL
 )
 GO
 
@@ -3427,7 +3527,8 @@ CREATE TABLE [dbo].[T_サービス計画_施設サービス計画_計画書1] (
     [利用者_氏名] nvarchar(max) NULL,
     [利用者_性別] nvarchar(max) NULL,
     [支援事業所_番号] nvarchar(max) NULL,
-    [サービス種類] nvarchar(max) NULL
+    [サービス種類] nvarchar(max) NULL,
+    [Is短期入所療養介護計画] nvarchar(10) NULL
 )
 GO
 
@@ -4766,7 +4867,8 @@ CREATE TABLE [dbo].[T_実績管理_特別療養費] (
     [単位数または点数] int NULL,
     [摘要] nvarchar(max) NULL,
     [傷病名] nvarchar(max) NULL,
-    [特別療養費_識別番号] int NULL
+    [特別療養費_識別番号] int NULL,
+    [入所日] datetime NULL
 )
 GO
 
