@@ -72,8 +72,14 @@ Partial Public Class cAdo
         mPos += 1
     End Sub
 
-    Public Sub GetRs(ByVal sql As String)
+    ''' <summary>
+    ''' Reads the rows of sql, with iValues as @p0, @p1….
+    ''' </summary>
+    Public Sub GetRs(ByVal sql As String, ParamArray ByVal iValues() As Object)
         Using cmd As SqlCommand = newCommand(sql), da As New SqlDataAdapter(cmd)
+            For i As Integer = 0 To iValues.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(iValues(i), DBNull.Value))
+            Next
             mRs = New DataTable
             da.Fill(mRs)
         End Using

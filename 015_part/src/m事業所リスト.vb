@@ -33,11 +33,15 @@ Module m事業所リスト
         If Not isVisible Then 事業所リストForm.TopMost = False
     End Sub
 
+    ''' <summary>
+    ''' Draws one row (also of the insurer list, whose picked key is i選択キー).
+    ''' </summary>
     Public Sub Disp行情報(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics,
-                          ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As cComboData, ByRef isNoDisp As Boolean)
+                          ByVal Status As FCLib.en.ボタン_表示状態, ByRef cd As cComboData, ByRef isNoDisp As Boolean,
+                          Optional ByVal i選択キー As String = Nothing)
         isNoDisp = True
         Dim ColorMain As Color = Color.FromArgb(247, 250, 254)
-        If Status = FCLib.en.ボタン_表示状態.クリック OrElse Click事業所_内部キー = cd.内部キー Then
+        If Status = FCLib.en.ボタン_表示状態.クリック OrElse If(i選択キー, Click事業所_内部キー) = cd.内部キー Then
             ColorMain = Color.FromArgb(192, 192, 192)
         ElseIf Status = FCLib.en.ボタン_表示状態.ホバー Then
             ColorMain = Color.FromArgb(225, 241, 253)
@@ -114,7 +118,7 @@ Module m事業所リスト
     Public Sub Renew事業所リスト(Optional ByVal isRenew As Boolean = False)
         事業所リスト_Init(Nothing)
         Dim 種類 As Integer = If(0 < JigyosyoListOptionFukidasiSyurui, JigyosyoListOptionFukidasiSyurui, JigyosyoListOptionSyurui)
-        JigyosyoList = mCashManager.mJigyosyoJoho_V2.Where(Function(j) j IsNot Nothing AndAlso "" <> j.PK_サービス事業者 AndAlso
+        JigyosyoList = If(mCashManager.mJigyosyoJoho_V2, {}).Where(Function(j) j IsNot Nothing AndAlso "" <> j.PK_サービス事業者 AndAlso
                             (Not JigyosyoListOptionYuko OrElse "" <> j.有効フラグ) AndAlso (0 = 種類 OrElse j.GetTantoService(種類)) AndAlso
                             (0 = JigyosyoListOptionYomi OrElse よみ行(j.名称_フリガナ) = JigyosyoListOptionYomi)).ToArray
         With 事業所リストForm.MyNameList1
@@ -135,7 +139,7 @@ Module m事業所リスト
     ''' <summary>
     ''' The kana row (1 あ to 10 わ) of the reading's first character; 11 for any other.
     ''' </summary>
-    Private Function よみ行(ByVal iフリガナ As String) As Integer
+    Friend Function よみ行(ByVal iフリガナ As String) As Integer
         Dim 行() As String = {"", "あいうえお", "かきくけこがぎぐげご", "さしすせそざじずぜぞ", "たちつてとだぢづでど", "なにぬねの",
                               "はひふへほばびぶべぼぱぴぷぺぽ", "まみむめも", "やゆよ", "らりるれろ", "わ"}
         Dim c As String = fc.s文字関係.To全角ひらがな(Mid(iフリガナ, 1, 1))
@@ -145,10 +149,10 @@ Module m事業所リスト
         Return 11
     End Function
 
-    Public Sub 事業所リスト_ヘッダ描画(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByVal i表面色 As Color)
+    Public Sub 事業所リスト_ヘッダ描画(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByVal i表面色 As Color, Optional ByVal i見出し As String = "事業所名")
         fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
         fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
-        fc.gグラフィック関係.draw文字列(g, 50, 4, "事業所名", Color.Black, "ＭＳ ゴシック", 9, True)
+        fc.gグラフィック関係.draw文字列(g, 50, 4, i見出し, Color.Black, "ＭＳ ゴシック", 9, True)
     End Sub
 
     Public Sub 事業所リスト_フッタ描画(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByVal i表面色 As Color)

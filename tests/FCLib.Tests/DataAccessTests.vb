@@ -49,6 +49,17 @@ Public Class DataAccessTests
     End Sub
 
     <Fact>
+    Public Sub ParameterizedRead_FindsTheValue_AndABadStatementRaisesSqlException()
+        Dim ado = OpenNew()
+        For Each a In New SelectAppend(mAdo.TBL_KAIGOSHIENKEIKA, ado)
+            a.Insert_1レコード(New 経過 With {.FK_利用者 = "O'Neil", .Seq番号 = 7})
+        Next
+        ado.GetRs("Select [Seq番号] From [" & mAdo.TBL_KAIGOSHIENKEIKA & "] Where [FK_利用者] = @p0", "O'Neil")
+        Assert.Equal(7, ado.GetInt("Seq番号"))
+        Assert.Throws(Of Data.SqlClient.SqlException)(Sub() ado.GetRs("Select [無い列] From [" & mAdo.TBL_KAIGOSHIENKEIKA & "]"))
+    End Sub
+
+    <Fact>
     Public Sub LockedUpdate_KeepsOnlyWhatAProcedureReturningTrueWrote()
         Dim ado = OpenNew()
         For Each ok In {False, True}
