@@ -48,4 +48,7 @@ Public Class MyGyo_R4_介護サービス
         Me.txt利用期間.TextBox1.ContextMenuStrip = New cMyContextMenu("T_施設利用管理_R4_1_インテーク_介護サービス", "利用期間", "", "", Nothing, Nothing)
         Me.txt備考.TextBox1.ContextMenuStrip = New cMyContextMenu("T_施設利用管理_R4_1_インテーク_介護サービス", "備考", "", "", Nothing, Nothing)
     End Sub
+    Private Shared Function GetIntBigger(ByVal a As Integer, ByVal b As Integer) As Integer
+        Return Math.Max(a, b)
+    End Function
 End Class

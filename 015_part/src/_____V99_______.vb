@@ -629,11 +629,11 @@ Public Class cV4_吹き出し_月間_99_保険外
         If Not 開始時間 = "" Then
             ' The date is the calendar's default year, month and day, and the time is HH:mm from
             ' the box. Example: default 2024-05-10 and "09:30" gives 2024-05-10 09:30.
-            cx.サービス開始_日時 = DateJp.CDate(CStr(DateSerial(Year(クライアントForm.dateカレンダー._Myデフォルト年月), Month(クライアントForm.dateカレンダー._Myデフォルト年月), クライアントForm.dateカレンダー._Myデフォルト日付)) & " " & 開始時間)
+            cx.サービス開始_日時 = DateJp.CDate(CStr(DateSerial(クライアントForm.dateカレンダー._Myデフォルト年月.Year, クライアントForm.dateカレンダー._Myデフォルト年月.Month, クライアントForm.dateカレンダー._Myデフォルト日付)) & " " & 開始時間)
         End If
 
         If Not 終了時間 = "" Then
-            cx.サービス終了_日時 = DateJp.CDate(CStr(DateSerial(Year(クライアントForm.dateカレンダー._Myデフォルト年月), Month(クライアントForm.dateカレンダー._Myデフォルト年月), クライアントForm.dateカレンダー._Myデフォルト日付)) & " " & 終了時間)
+            cx.サービス終了_日時 = DateJp.CDate(CStr(DateSerial(クライアントForm.dateカレンダー._Myデフォルト年月.Year, クライアントForm.dateカレンダー._Myデフォルト年月.Month, クライアントForm.dateカレンダー._Myデフォルト日付)) & " " & 終了時間)
         End If
 
         ' setコードと名称コントロール clears the flag when it finishes. The flag is set again below so the

@@ -3,6 +3,7 @@ Option Explicit On
 
 Imports FCLib
 Imports VB = Microsoft.VisualBasic
+Imports en居住の種類 = 施設版.c利用者_プロパティ.enum居住の種類
 
 Partial Public Class c施設系_予定管理_スケジュール画面
     Inherits c画面_基本_利用者リストあり

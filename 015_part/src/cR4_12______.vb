@@ -89,7 +89,7 @@ Public Class cR4_12_見直し判定
     Public Overrides Function InvokeMakeListData(d As cデータ_基本) As FCLib.cComboData
         With CType(d, cデータ_R4_12_見直し判定)
             ' "0#" pads to two digits, so 3 shows as "03" and 12 as "12".
-            Return New cComboData(Format(.個人作成番号, "0#") & "　ID" & .FK_作成ID_入所前 & "　" & Get和暦YMD(.判定日), .更新キー)
+            Return New cComboData(Format(.個人作成番号, "0#") & "　ID" & .FK_作成ID_入所前 & "　" & cBrivariaMethods.Get和暦YMD_Null文字返却(.判定日), .更新キー)
         End With
     End Function
     Public Overrides Sub Invoke新規作成時DataSet(NewDate As Date, NewK1Data As cデータ_計画書_計画書1, NewService As String, Newひな型 As cデータ_日常業務_日誌_基本, NewSisetuK1Data As cデータ_施設計画書_計画書1)

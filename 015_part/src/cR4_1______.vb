@@ -133,7 +133,7 @@ Public Class cR4_1_インテーク
 
             ' "0#" pads the number to at least two digits: 5 shows as "05" and 12 as "12". The
             ' stored value is 更新キー.
-            Return New UT.cComboData(Format(.個人作成番号, "0#").ToString & "　ID" & .PK_作成ID_入所前 & "　" & Get和暦YMD_Null文字返却(.登録日, ""), .更新キー)
+            Return New UT.cComboData(Format(.個人作成番号, "0#").ToString & "　ID" & .PK_作成ID_入所前 & "　" & cBrivariaMethods.Get和暦YMD_Null文字返却(.登録日, ""), .更新キー)
         End With
 
 

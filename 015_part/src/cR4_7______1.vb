@@ -78,7 +78,7 @@ Public Class cR4_7_総合計画書1
                 Exit For
             End If
         Next
-        Return New FCLib.cComboData(Format(c計画書1.個人作成番号, "0#") & "　ID" & c計画書1.FK_作成ID_入所前 & "　" & Get和暦YMD_Null文字返却(worked日付), c計画書1.更新キー)
+        Return New FCLib.cComboData(Format(c計画書1.個人作成番号, "0#") & "　ID" & c計画書1.FK_作成ID_入所前 & "　" & cBrivariaMethods.Get和暦YMD_Null文字返却(worked日付), c計画書1.更新キー)
 
 
     End Function

@@ -137,7 +137,7 @@ Public Class cR4_8_総合計画書2
             End If
 
             Return New cComboData(Format(.個人作成番号, "0#") & "　ID" & .FK_作成ID_入所前 & "　" &
-                Get和暦YMD_Null文字返却(D1), .更新キー)
+                cBrivariaMethods.Get和暦YMD_Null文字返却(D1), .更新キー)
 
         End With
     End Function

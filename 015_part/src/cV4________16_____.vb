@@ -69,7 +69,7 @@ Public Class cV4_吹き出し_月間_16_通所リハ
         Run.クライアントForm = クライアントForm
         Call AddHandler_Sub()
 
-        mData = New cV4_吹き出し_データ_共通(MyBase.CreateControlList, riyosyaInf, iスケジュールデータ)
+        mData = New cV4_吹き出し_データ_共通(MyBase.CreateControlList, riyosyaInf, (iスケジュールデータ))
 
         ' Sized 31 so that indexes 1–31 are days of the month. Index 0 is never used.
         ReDim m提供票日付リスト(31)
@@ -629,18 +629,18 @@ Step_001:
             If mData2.FK_事業所 <> "" Then
                 ' Initial values are applied only when the schedule's provider is the own provider
                 ' for this service type. Any other provider leaves the boxes as they are.
-                If mData2.FK_事業所 = Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(mData2.intサービス種類) Then
-                    jjV2 = Me.mCashManager.Get_サービス事業所情報_PK_Key(mData2.FK_事業所)
-                    .chkリハビリテーションマネジメント加算.Checked = Me.mCashManager.m初期値情報.通所_16_リハビリ管理
+                If mData2.FK_事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(mData2.intサービス種類) Then
+                    jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(mData2.FK_事業所)
+                    .chkリハビリテーションマネジメント加算.Checked = mCashManager.m初期値情報.通所_16_リハビリ管理
                     ' A box is ticked only when both the global initial-value flag is on and the
                     ' provider's setting converts to 2.
-                    .chk入浴介助加算.Checked = If(Me.mCashManager.m初期値情報.通所_16_入浴 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_入浴介助, False) = 2, True, False)
-                    .chk栄養マネジメント加算.Checked = If(Me.mCashManager.m初期値情報.通所_16_栄養改善 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_栄養マネジメント体制, False) = 2, True, False)
-                    .chk口腔機能向上加算.Checked = If(Me.mCashManager.m初期値情報.通所_16_口腔機能向上 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_口腔機能, False) = 2, True, False)
-                    .chk若年性認知症ケア加算.Checked = If(Me.mCashManager.m初期値情報.通所_16_若年性認知症利用者受入加算 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_若年性認知症利用者受入加算, False) = 2, True, False)
+                    .chk入浴介助加算.Checked = If(mCashManager.m初期値情報.通所_16_入浴 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_入浴介助, False) = 2, True, False)
+                    .chk栄養マネジメント加算.Checked = If(mCashManager.m初期値情報.通所_16_栄養改善 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_栄養マネジメント体制, False) = 2, True, False)
+                    .chk口腔機能向上加算.Checked = If(mCashManager.m初期値情報.通所_16_口腔機能向上 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_口腔機能, False) = 2, True, False)
+                    .chk若年性認知症ケア加算.Checked = If(mCashManager.m初期値情報.通所_16_若年性認知症利用者受入加算 AndAlso FCLib.fc.ToInt(jjV2.詳細_通所リハ_若年性認知症利用者受入加算, False) = 2, True, False)
 
-                    .chk個別リハビリ実施加算.Checked = Me.mCashManager.m初期値情報.通所_16_個別リハビリ実施加算
-                    .chk認知症短期集中リハビリ加算.Checked = Me.mCashManager.m初期値情報.通所_16_認知症短期集中リハビリ加算
+                    .chk個別リハビリ実施加算.Checked = mCashManager.m初期値情報.通所_16_個別リハビリ実施加算
+                    .chk認知症短期集中リハビリ加算.Checked = mCashManager.m初期値情報.通所_16_認知症短期集中リハビリ加算
                 End If
             End If
 

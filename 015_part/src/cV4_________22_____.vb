@@ -302,7 +302,7 @@ Public Class cV4_吹き出し_月間_22_短期老健
                                                                  2 = fc.ToInt(Me.体制加減算_短期_夜勤職員配置),
                                                                  Me.加算_Is認知症緊急対応, 2 = fc.ToInt(Me.加算_短期_30日超),
                                                                  Me.体制加減算_減算指定,
-                                                                 Me.夜間勤務条件.Is減算型(Me.体制加減算_短期_夜勤職員の勤務条件),
+                                                                 夜間勤務条件.Is減算型(Me.体制加減算_短期_夜勤職員の勤務条件),
                                        1 = fc.ToInt(Me.体制加減算_短期_ユニットケア未整備),
                                        2 = fc.ToInt(jjV2.詳細_短期老健_療養体制維持特別加算),
                                       2 = fc.ToInt(jjV2.詳細_短期老健_療養体制維持特別加算Ⅱ),
@@ -773,7 +773,7 @@ Public Class cV4_吹き出し_月間_22_短期老健
             If "" = .FK_事業所 Then Exit Sub
             ' Defaults apply only to the facility that is the company's own facility for this
             ' service type; any other facility leaves the checkbox as it is.
-            If .FK_事業所 <> Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(.intサービス種類) Then Exit Sub
+            If .FK_事業所 <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(.intサービス種類) Then Exit Sub
 
             With mCashManager.Get_サービス事業所情報_PK_Key(.FK_事業所)
 

@@ -554,7 +554,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
     Public Overrides Sub クライアントForm_Setオプション日付(iプランまたは実績 As FCLib.en.プランまたは実績, _
                                                          i日付 As Integer, _
                                                          i回数 As Integer, _
-                                                         ioスケジュール_データ As FCLib.cV4_請求_基本)
+                                                         ioスケジュール_データ As cV4_請求_基本)
         ' The base writes its per-day data first; the two add-on codes are then set for the same
         ' day.
         MyBase.クライアントForm_Setオプション日付(iプランまたは実績, i日付, i回数, ioスケジュール_データ)

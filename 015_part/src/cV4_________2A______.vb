@@ -459,7 +459,7 @@ Public Class cV4_吹き出し_月間_2A_短期医療院
 
         ' An empty FK_事業所 means no provider is chosen yet, so provider defaults are skipped.
         If sc.FK_事業所 <> "" Then
-            Dim jj As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(sc.FK_事業所)
+            Dim jj As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(sc.FK_事業所)
             Me.クライアントForm_事業所選択後のデフォルト値を設定(jj)
         End If
 

@@ -477,7 +477,7 @@ Public Class cV4_吹き出し_月間_65_予防通所介護
 
 		End With
 
-		Me.m事業所リスト.RefreshJigyosyoList()
+		m事業所リスト.RefreshJigyosyoList()
 	End Sub
 
 	Public Overrides Function InvokeScreen2Data() As Boolean
@@ -844,7 +844,7 @@ Public Class cV4_吹き出し_月間_65_予防通所介護
 
         End With
         InvokeScreen2Data()
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
     End Sub
 
@@ -916,7 +916,7 @@ Public Class cV4_吹き出し_月間_65_予防通所介護
         If Me.mIsScreen2Dataの処理中 Then Exit Sub
 
         Me.InvokeScreen2Data()
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
     End Sub
 

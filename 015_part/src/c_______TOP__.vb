@@ -209,7 +209,7 @@ Public Class c施設利用管理_TOP画面
                 .lbl総合計.Visible = True
                 ' The total covers only the channel counts, e.g. 3 phone + 2 visit + 1 other gives
                 ' "6 件"; outcome counts are not added.
-                .lbl総合計.Text = EditNum(人数_電話 + 人数_来所 + 人数_その他, "#,##0", " 件")
+                .lbl総合計.Text = c統計情報.EditNum(人数_電話 + 人数_来所 + 人数_その他, "#,##0", " 件")
                 ' Counts, labels and colours are matched by index, so all three arrays must keep
                 ' the same order and length.
                 .My円グラフ_施設_問合せ_方法.Draw円グラフと統計情報(New Integer() {人数_電話, 人数_来所, 人数_その他}, New Label() {.Label58, .Label56, .Label54}, New Color() {.Panel5.BackColor, .Panel6.BackColor, .Panel7.BackColor}, New Label() {.Label66, .Label64, .Label62}, "", "")

@@ -84,7 +84,7 @@ Public Class c印刷_実績集計印刷
             If Is保険者毎 Then
                 ' Each valid insurer gets one group per service. Insurers that are Nothing or not
                 ' IsYuko get no group, so their records are counted nowhere in this mode.
-                For Each Hoken In Me.mCashManager.mHokensyaJoho
+                For Each Hoken In mCashManager.mHokensyaJoho
                     If Hoken Is Nothing Then Continue For
                     If Hoken.IsYuko = False Then Continue For
                     Dim i As New i集計データ
@@ -167,7 +167,7 @@ Public Class c印刷_実績集計印刷
             '自社事業所提供分か？
             Dim flagJisya As Boolean
             ' Val takes the leading number of the service type text before CInt.
-            flagJisya = Me.mCashManager.Get自社情報().Is自社_サービス提供事業所(CInt(Val(mp.対象_サービス種類)), mp.対象_FK_サービス事業者)
+            flagJisya = mCashManager.Get自社情報().Is自社_サービス提供事業所(CInt(Val(mp.対象_サービス種類)), mp.対象_FK_サービス事業者)
 
             ' Records from other offices are dropped here, before any grouping, so every count
             ' below covers own-office records only.
@@ -672,7 +672,7 @@ Public Class c印刷_実績集計印刷
             Dim buf2 As String = ""
             ' An unset 保険者番号 means the group holds all insurers.
             If (Not IsNothing(id.保険者番号)) Then
-                buf2 = Me.mCashManager.Get保険者情報(id.保険者番号).保険者番号 & "　" & Me.mCashManager.Get保険者情報(id.保険者番号).保険者名
+                buf2 = mCashManager.Get保険者情報(id.保険者番号).保険者番号 & "　" & mCashManager.Get保険者情報(id.保険者番号).保険者名
             Else
                 buf2 = "すべて"
             End If
@@ -1277,7 +1277,7 @@ Public Class c印刷_実績集計印刷
             .top = 縦位置 + cWAKU_BUFFAER
             .left = 0
             .Fontsize = 11
-            .Text1 = "事業所名：" & Me.mCashManager.Get自社情報()(SVcode.訪問介護) & "　" & Me.mCashManager.Get自社情報().自己_事業所名称リスト(SVcode.訪問介護)
+            .Text1 = "事業所名：" & mCashManager.Get自社情報()(SVcode.訪問介護) & "　" & mCashManager.Get自社情報().自己_事業所名称リスト(SVcode.訪問介護)
 
         End With
 
@@ -1378,7 +1378,7 @@ Public Class c印刷_実績集計印刷
         With titleCell
             Dim buf2 As String = ""
             If (Not IsNothing(id.保険者番号)) Then
-                buf2 = Me.mCashManager.Get保険者情報(id.保険者番号).保険者番号 & "　" & Me.mCashManager.Get保険者情報(id.保険者番号).保険者名
+                buf2 = mCashManager.Get保険者情報(id.保険者番号).保険者番号 & "　" & mCashManager.Get保険者情報(id.保険者番号).保険者名
             Else
                 buf2 = "すべて"
             End If
@@ -1629,7 +1629,7 @@ Public Class c印刷_実績集計印刷
             .top = 縦位置 + cWAKU_BUFFAER
             .left = 0
             .Fontsize = 11
-            .Text1 = "事業所名：" & Me.mCashManager.Get自社情報()(SVcode.通所介護) & "　" & Me.mCashManager.Get自社情報().自己_事業所名称リスト(SVcode.通所介護)
+            .Text1 = "事業所名：" & mCashManager.Get自社情報()(SVcode.通所介護) & "　" & mCashManager.Get自社情報().自己_事業所名称リスト(SVcode.通所介護)
         End With
 
     End Sub

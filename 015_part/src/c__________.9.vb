@@ -3,7 +3,7 @@ Imports FCLib
 ''' <summary>
 ''' 介護請求　国保連データ・サマリ　クラス
 ''' </summary>
-Public Class cデータ_請求_国保連
+Partial Public Class cデータ_請求_国保連
   '基本情報
   Public V4_様式第一 As c伝送データ_様式第一
 

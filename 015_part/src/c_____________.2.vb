@@ -1,5 +1,6 @@
 Option Strict Off
 Option Explicit On
+Imports mVeltaTix_共通情報 = 施設版.mFirstCare_共通情報
 
 Public Class cデータ_記録系クラス_基本
     Inherits cデータ_基本

@@ -1,4 +1,5 @@
 Imports FCLib
+Imports cデータ_Ca支援経過 = 施設版.cデータ_ケア記録用_経過記録
 
 ''' <summary>
 ''' One row of T_日常業務_報告連絡. On first save it can also be copied to support notes and precautions.

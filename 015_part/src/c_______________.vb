@@ -158,7 +158,7 @@ Public Class c施設計画書_モニタリング_評価
         End If
         ' The blank prefix pads to the width of "短:". The number is padded to two digits, for
         ' example 3 becomes "03".
-        Return New cComboData(mSt & Format(gData.計画書番号, "0#") & " " & fcZipCode.d日付関係.和暦YMD(gData.S計画変更日), gData.更新キー)
+        Return New cComboData(mSt & Format(gData.計画書番号, "0#") & " " & fc.d日付関係.和暦YMD(gData.S計画変更日), gData.更新キー)
     End Function
     Public Overrides Function InvokeClearData() As Boolean
         Dim sel As f施設計画書_モニタリング_評価 = Me.クライアントForm

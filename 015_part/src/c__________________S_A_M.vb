@@ -2,7 +2,7 @@ Imports FCLib.fc.CashData
 ''' <summary>
 ''' サービス計画_栄養ケア計画_S_A_M
 ''' </summary>
-Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
+Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
     Inherits cデータ_基本
 
     ' 基本項目

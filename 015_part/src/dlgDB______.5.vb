@@ -19,7 +19,7 @@ Partial Public Class dlgDBメンテナンス
         compName = ログイン_コンピュータ名
 
         Dim connStr As String = String.Format("provider=sqloledb.1;data source={0}\{1};initial catalog={2};user id=sa;password={3};",
-                                              compName, instance, dbName, DB_PASSWORD)
+                                              compName, instance, dbName, xConst.DB_PASSWORD)
 
         Try
             Using oleCn As New OleDbConnection(connStr)
@@ -253,7 +253,7 @@ Partial Public Class dlgDBメンテナンス
     Private Function fDB_errConString(ByVal conStr As String) As String
         ' The password is hidden only when the text contains exactly "password=" plus the password
         ' plus ";", matching the case used.
-        Return Replace(conStr, "password=" & DB_PASSWORD & ";", "<pass>")
+        Return Replace(conStr, "password=" & xConst.DB_PASSWORD & ";", "<pass>")
     End Function
 
     ''' <summary>

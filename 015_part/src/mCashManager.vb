@@ -1,6 +1,7 @@
 Imports FCLib
 Imports FCLib.Pref
 Imports FCLib.fc
+Imports mVeltaTix_共通情報 = 施設版.mFirstCare_共通情報
 
 Partial Module mCashManager
     Public EmptyCashRiyosya As cCashRiyosya
