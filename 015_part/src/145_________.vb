@@ -3,7 +3,7 @@ Imports FCLib
 Imports FCLib.mV4_Ado
 
 
-Imports FCLib.mCashManager
+Imports mCashManager
 Imports FCLib.fc
 
 Imports FCLib.en.等

@@ -59,7 +59,7 @@ Public Class My介護支援経過_行
         Else
             ' The family colour is used only when the entry is shared and the service flag is on.
             ' Selection colour takes priority over both.
-            If Me.chk情報公開.Checked And FCLib.mCashManager.m初期値情報.利用者状況提供サービスフラグ Then
+            If Me.chk情報公開.Checked And mCashManager.m初期値情報.利用者状況提供サービスフラグ Then
                 Me.Color = cBrivariaMethods.BackColor経過記録_ご家族へ公開
             Else
                 Me.Color = Color.FromArgb(235, 235, 235)
@@ -178,7 +178,7 @@ Public Class My介護支援経過_行
 
         ' SelectedChanged checks this same flag, so the box is never shown without its colour rule
         ' applying.
-        Me.chk情報公開.Visible = FCLib.mCashManager.m初期値情報.利用者状況提供サービスフラグ
+        Me.chk情報公開.Visible = mCashManager.m初期値情報.利用者状況提供サービスフラグ
 
     End Sub
 

@@ -38,9 +38,9 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
             mFirstCare_共通情報.Selected利用者Key = PK_Key
             show氏名()
             IsUpdate = False
-            If Not mAdo.isNullDate(Me.m利用者リスト.RiyosyaListOptionNengetu) Then
+            If Not mAdo.isNullDate(m利用者リスト.RiyosyaListOptionNengetu) Then
                 For Each cd1 As cComboData In クライアントForm.cmb基準年月.Items
-                    If DateJp.CDate(cd1.内部キー) = Me.m利用者リスト.RiyosyaListOptionNengetu Then
+                    If DateJp.CDate(cd1.内部キー) = m利用者リスト.RiyosyaListOptionNengetu Then
                         ' Selecting the item that is already selected raises no
                         ' SelectedIndexChanged, so the handler is called directly to reload the
                         ' month.
@@ -212,18 +212,18 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
             End If
 
             ' A default service type is set per edition only when none has been chosen.
-            If "" = Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 Then
+            If "" = mFirstCare_共通情報.Selected加減算設定_サービス種類 Then
                 If fc.Is老健版 Then
-                    Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = "52"
+                    mFirstCare_共通情報.Selected加減算設定_サービス種類 = "52"
                 ElseIf fc.Is特養版 Then
-                    Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = fc.特養版_サービス種類
+                    mFirstCare_共通情報.Selected加減算設定_サービス種類 = fc.特養版_サービス種類
                 ElseIf fc.Is介護医療院版 Then
-                    Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = "55"
+                    mFirstCare_共通情報.Selected加減算設定_サービス種類 = "55"
                 ElseIf fc.Is生活介護版 Then
                     If m認証.Is認証_生活介護版_GH Then
-                        Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = "32"
+                        mFirstCare_共通情報.Selected加減算設定_サービス種類 = "32"
                     Else
-                        Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = fc_.特定施設版_サービス種類
+                        mFirstCare_共通情報.Selected加減算設定_サービス種類 = fc_.特定施設版_サービス種類
                     End If
                 End If
             End If
@@ -234,7 +234,7 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
                 Dim a_サービス種類 As String = Me.m居宅_サービスList(iループ1)
                 Dim a_自社_事業所FK As String = mCashManager.Get認証適用後のサービス種類別自社FK_事業所List(a_サービス種類)
                 If "" <> a_自社_事業所FK Then
-                    If "" = Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 OrElse Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = a_サービス種類 Then
+                    If "" = mFirstCare_共通情報.Selected加減算設定_サービス種類 OrElse mFirstCare_共通情報.Selected加減算設定_サービス種類 = a_サービス種類 Then
                         mFirstCare_共通情報.Selected加減算設定_サービス種類 = a_サービス種類
                         With mサービス種類ボタンList(iループ1)
                             ._MyIs選択状態 = True

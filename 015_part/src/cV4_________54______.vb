@@ -348,7 +348,7 @@ Public Class cV4_月間スケジュール54_小規模特養
 
         ' This starts from the facility's default accompanying services. Only living types 1 to 4
         ' add a living-cost entry.
-        Me.付帯_サービスコード_リスト = Me.mCashManager.m初期値情報.Get付帯サービス初期値_コードリスト(Me.intサービス種類)
+        Me.付帯_サービスコード_リスト = mCashManager.m初期値情報.Get付帯サービス初期値_コードリスト(Me.intサービス種類)
 
         If 1 = fc.ToInt(i居住の種類) Then
             Me.Add付帯サービス_居住費(en.居住の種類.個室)

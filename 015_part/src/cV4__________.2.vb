@@ -286,7 +286,7 @@ NEXT_PROCESS:
                 With ijiyosya
                     .FK_利用者 = j_利用提供票_月間.FK_利用者
 
-                    Dim cr As cCashRiyosya = Me.mCashManager.Get利用者情報(.FK_利用者)
+                    Dim cr As cCashRiyosya = mCashManager.Get利用者情報(.FK_利用者)
                     ' The insurance card is the one valid for the base month iDate.
                     Dim h保険証 As cCashHokensyo = cr.GetHokensyoInf(iDate, False, "")
 

@@ -479,7 +479,7 @@ Public Class c登録_ユーザログイン
     Private Sub show担当する介護サービス()
         With Me.クライアントForm
 
-            Dim log As cデータ_ログイン = Me.mCashManager.Get職員情報(mFirstCare_共通情報.Selected職員Key)
+            Dim log As cデータ_ログイン = mCashManager.Get職員情報(mFirstCare_共通情報.Selected職員Key)
             ' ctls and sid are matched by index and must stay the same length (14 each). lblサービス17
             ' and lblサービス31 appear twice; the later pair (21 and 特養版_サービス種類) is applied last and
             ' decides their colour.

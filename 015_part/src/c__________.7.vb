@@ -195,9 +195,9 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
         ' The office record comes from the 55 key in the 介護医療院 edition and from the 52 key
         ' otherwise.
         If FCLib.fc.Is介護医療院版 Then
-            sugaku = FCLib.mCashManager.Get自社情報.自己_PK_事業所_55
+            sugaku = mCashManager.Get自社情報.自己_PK_事業所_55
         Else
-            sugaku = FCLib.mCashManager.Get自社情報.自己_PK_事業所_52
+            sugaku = mCashManager.Get自社情報.自己_PK_事業所_52
         End If
 
         Dim jigyosyo As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(sugaku)
@@ -317,9 +317,9 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
         '-------------------------------
         Dim sugaku As String = String.Empty
         If FCLib.fc.Is介護医療院版 Then
-            sugaku = FCLib.mCashManager.Get自社情報.自己_PK_事業所_55
+            sugaku = mCashManager.Get自社情報.自己_PK_事業所_55
         Else
-            sugaku = FCLib.mCashManager.Get自社情報.自己_PK_事業所_52
+            sugaku = mCashManager.Get自社情報.自己_PK_事業所_52
         End If
 
         Dim jigyosyo As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(sugaku)

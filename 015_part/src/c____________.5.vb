@@ -147,7 +147,7 @@ Public MustInherit Class c画面_記録系クラス_基本 : Inherits c画面_�
         End If
         Me.InvokeClearData()
         ' Input controls are enabled only while a resident is selected.
-        Me.InvokeEnabledControls(Me.mData.ItemList, Not Me.mFirstCare_共通情報.Selected利用者Key = "")
+        Me.InvokeEnabledControls(Me.mData.ItemList, Not mFirstCare_共通情報.Selected利用者Key = "")
 
         Me.InvokeLoadData()
         Me.InvokeData2Screen()

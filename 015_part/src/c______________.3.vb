@@ -215,7 +215,7 @@ Public Class c施設利用管理_床部屋状況表示
             For Each itm外泊 In Me.m全予約データリスト
                 '該当時間帯に予約あり
                 If itm外泊.開始日 <= val AndAlso val <= itm外泊.終了日 Then
-                    room2 = Me.mCashManager.Get利用者情報(itm外泊.FK_利用者)
+                    room2 = mCashManager.Get利用者情報(itm外泊.FK_利用者)
                     Myビュー_施設利用管理_対象日の部屋別.Myビュー_予約管理_日付別_Data.Add利用者情報(l, itm外泊.FK_部屋コード, val, values, itm外泊.FK_利用者, itm外泊.開始日, itm外泊.開始時刻, itm外泊.終了日, itm外泊.終了時刻, itm外泊.予約確定フラグ, itm外泊.ベッドの種類, itm外泊.利用形態, itm外泊._pIs開始日は入所日, itm外泊._pIs開始日は転室日, itm外泊._pIs終了日は退所日, itm外泊._pIs終了日は転室日, itm外泊._pIs利用はショートステイ, itm外泊.利用者名, room2.simeiKana, itm外泊.en性別)
                 End If
             Next

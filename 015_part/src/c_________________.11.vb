@@ -445,7 +445,7 @@ L_is脱包存在した:
                                     Dim day As Integer
                                     Dim tekiyou As String
 
-                                    Dim arg0() As String = Split(Me.mCashManager.m初期値情報.Get付帯サービス初期値_コードリスト(db.intサービス種類), vbCr)
+                                    Dim arg0() As String = Split(mCashManager.m初期値情報.Get付帯サービス初期値_コードリスト(db.intサービス種類), vbCr)
                                     If db.Is短期系 OrElse fc.特養版_サービス種類 = db.intサービス種類 OrElse
                                             52 = db.intサービス種類 OrElse
                                             "55" = db.strサービス種類 Then
@@ -470,7 +470,7 @@ L_is脱包存在した:
                                             db.Add付帯サービス(tekiyou)
                                         Next
                                         For Each st As String In db.Get付帯_サービスコード_リスト(False)
-                                            Dim keyData As cデータ_登録_保険外サービス = Me.mCashManager.Get保険外サービス情報(st)
+                                            Dim keyData As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(st)
                                             If "" = keyData.課金コード Then Continue For
                                             If Not keyData(db.strサービス種類) Then Continue For
 

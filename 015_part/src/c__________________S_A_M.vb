@@ -540,7 +540,7 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
             Me.PK_栄養ケア計画_スクリーニング_アセスメント_モニタリング = Get最大_計画基準番号_改(adoObj, Me.SQL_TblName, "PK_栄養ケア計画_スクリーニング_アセスメント_モニタリング", True, "")
             Me.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
 
-            Me.利用者氏名 = Me.mCashManager.Get利用者情報(Me.FK_利用者).simei
+            Me.利用者氏名 = mCashManager.Get利用者情報(Me.FK_利用者).simei
         End If
 
 
@@ -561,7 +561,7 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
 
         If result Then
             '更新ロック
-            Me.mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)
+            mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)
         End If
 
         Return result
@@ -579,7 +579,7 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
 
         If result Then
             '更新ロック
-            Me.mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)
+            mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)
         End If
 
         Return result
@@ -654,7 +654,7 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
     ''' </summary>
     Public ReadOnly Property _rpt_記入者 As String
         Get
-            Return Me.mCashManager.Get職員情報(Me.記入者名_職員コード).氏名
+            Return mCashManager.Get職員情報(Me.記入者名_職員コード).氏名
         End Get
     End Property
     Public ReadOnly Property _rpt_身長 As String

@@ -81,14 +81,14 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
     ''' </summary>
     Public ReadOnly Property 本人_氏名 As String
         Get
-            Return Me.mCashManager.Get利用者情報(Me.FK_利用者).simei
+            Return mCashManager.Get利用者情報(Me.FK_利用者).simei
         End Get
     End Property
 
 
     Public ReadOnly Property _並び替え用_氏名かな As String
         Get
-            Return Me.mCashManager.Get利用者情報(Me.FK_利用者).simeiKana
+            Return mCashManager.Get利用者情報(Me.FK_利用者).simeiKana
         End Get
     End Property
 
@@ -137,7 +137,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
         FK_事業所日報 = 0
         FK_利用者 = 外出外泊情報.FK_利用者
 
-        Dim wRis As cCashRiyosya = Me.mCashManager.Get利用者情報(外出外泊情報.FK_利用者)
+        Dim wRis As cCashRiyosya = mCashManager.Get利用者情報(外出外泊情報.FK_利用者)
         氏名 = 外出外泊情報.本人_氏名
 
         外出先_分類 = ""
@@ -154,7 +154,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
             If 外出外泊情報.FK_利用者 <> v.FK_利用者 Then Continue For
 
             FK_部屋コード = v.FK_部屋コード
-            Dim o部屋情報 As cデータ_NewType_登録_部屋情報 = Me.mCashManager.Get部屋情報(v.FK_部屋コード)
+            Dim o部屋情報 As cデータ_NewType_登録_部屋情報 = mCashManager.Get部屋情報(v.FK_部屋コード)
             部屋名称 = o部屋情報.部屋名称
             Exit For
         Next
@@ -216,7 +216,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
     ''' </summary>
     Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
         If isNew = True Then
-            Me.PK_事業所日報_外出外泊 = Me.mBrivariaModule.Get最大_計画基準番号_改(adoObj, Me.SQL_TblName, "PK_事業所日報_外出外泊", True, "")
+            Me.PK_事業所日報_外出外泊 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, Me.SQL_TblName, "PK_事業所日報_外出外泊", True, "")
         End If
 
         Return True

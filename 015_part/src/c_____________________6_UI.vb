@@ -14,7 +14,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         aIsOk = MyBase.InvokeDeleteData()
         If aIsOk Then
             ' The resident list cache is rebuilt only after a successful delete.
-            Me.m利用者リスト.RenewCashAndRiyosyaList(False)
+            m利用者リスト.RenewCashAndRiyosyaList(False)
         End If
 
         Return aIsOk
@@ -348,7 +348,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                         a付帯 &= ","
                     End If
                     a付帯 &= healthCode
-                    Dim aCHK As cデータ_登録_保険外サービス = Me.mCashManager.Get保険外サービス情報(healthCode)
+                    Dim aCHK As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(healthCode)
                     a付帯 &= " " & aCHK.課金名称
                 Next
 
