@@ -104,16 +104,16 @@ Public Class 請求Utility
         ' The service type arrives as Object and is compared through ToString, so a Nothing
         ' argument throws. Each short-stay type is listed with every SERVICE_TYPE variant it can
         ' carry.
-        If (iサービス種類.ToString() = cV4_月間スケジュール51_福祉施設.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール51_福祉施設.Code療養食加算) OrElse
-            (iサービス種類.ToString() = cV4_月間スケジュール54_小規模特養.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール54_小規模特養.Code療養食加算) OrElse
-            (iサービス種類.ToString() = cV4_月間スケジュール21_短期生活.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール21_短期生活.Code療養食加算) OrElse
+        If (iサービス種類.ToString() = cV4_月間スケジュール51_福祉施設.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール51_福祉施設.Code療養食加算) OrElse
+            (iサービス種類.ToString() = cV4_月間スケジュール54_小規模特養.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール54_小規模特養.Code療養食加算) OrElse
+            (iサービス種類.ToString() = cV4_月間スケジュール21_短期生活.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール21_短期生活.Code療養食加算) OrElse
             (iサービス種類.ToString() = cV4_月間スケジュール21_短期生活.SERVICE_TYPE_老人保健() AndAlso iサービスコード = cV4_月間スケジュール21_短期生活.Code療養食加算) OrElse
-            (iサービス種類.ToString() = cV4_月間スケジュール52_保健施設.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール52_保健施設.Code療養食加算) OrElse
-            (iサービス種類.ToString() = cV4_月間スケジュール22_短期老健.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール22_短期老健.Code療養食加算) OrElse
+            (iサービス種類.ToString() = cV4_月間スケジュール52_保健施設.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール52_保健施設.Code療養食加算) OrElse
+            (iサービス種類.ToString() = cV4_月間スケジュール22_短期老健.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール22_短期老健.Code療養食加算) OrElse
             (iサービス種類.ToString() = cV4_月間スケジュール22_短期老健.SERVICE_TYPE_通常老人保健() AndAlso iサービスコード = cV4_月間スケジュール22_短期老健.Code療養食加算) OrElse
-             (iサービス種類.ToString() = cV4_月間スケジュール55_介護医療院.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール55_介護医療院.Code療養食加算) OrElse
-             (iサービス種類.ToString() = cV4_月間スケジュール2A_短期医療院.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール2A_短期医療院.Code療養食加算) OrElse
-             (iサービス種類.ToString() = cV4_月間スケジュール2B_短期医療院.SERVICE_TYPE() AndAlso iサービスコード = cV4_月間スケジュール2A_短期医療院.Code療養食加算) Then
+             (iサービス種類.ToString() = cV4_月間スケジュール55_介護医療院.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール55_介護医療院.Code療養食加算) OrElse
+             (iサービス種類.ToString() = cV4_月間スケジュール2A_短期医療院.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール2A_短期医療院.Code療養食加算) OrElse
+             (iサービス種類.ToString() = cV4_月間スケジュール2B_短期医療院.SERVICE_TYPE AndAlso iサービスコード = cV4_月間スケジュール2A_短期医療院.Code療養食加算) Then
             Return True
         End If
         Return False

@@ -274,7 +274,7 @@ Partial Public Class cV4_提供票_月間DB_データ
             If Not PropIni_.Isあさひ荘_老健or特養 Then
                 If 51 = .intサービス種類 Then
                     '事業所から自動で付加されるオプションを表示に反映させる
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(51))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(51))
 
                     ' Setting values map to tiers out of numeric order: 5 is Ⅰイ, 2 is Ⅰロ, 3 is
                     ' Ⅱ and 4 is Ⅲ. Any other value adds nothing.
@@ -308,7 +308,7 @@ Partial Public Class cV4_提供票_月間DB_データ
                         End If
                     End If
                 ElseIf 54 = .intサービス種類 Then
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(54))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(54))
 
                     Select Case ToInt(j.詳細_小規模特養_サービス提供体制強化加算, False)
                         Case 5
@@ -391,7 +391,7 @@ Partial Public Class cV4_提供票_月間DB_データ
                     End If
 
                 ElseIf 21 = .intサービス種類 Then
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(21))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(21))
 
                     Select Case ToInt(j.詳細_短期生活_サービス提供体制強化加算, False)
                         Case 5
@@ -442,7 +442,7 @@ Partial Public Class cV4_提供票_月間DB_データ
                     End Select
 
                 ElseIf 24 = .intサービス種類 Then
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(24))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(24))
 
                     ' The preventive short stay (24) reads its own office settings but adds
                     ' the codes defined for type 21. It has no nursing or night staffing step.
@@ -480,7 +480,7 @@ Partial Public Class cV4_提供票_月間DB_データ
 
 
                 ElseIf 22 = .intサービス種類 Then
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(22))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(22))
 
                     Select Case ToInt(j.詳細_短期老健_サービス提供体制強化加算, False)
                         Case 5
@@ -494,7 +494,7 @@ Partial Public Class cV4_提供票_月間DB_データ
                     End Select
 
                 ElseIf 25 = .intサービス種類 Then
-                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(25))
+                    Dim j As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(25))
 
                     ' The preventive short stay at a health facility (25) reuses the codes
                     ' defined for type 22.

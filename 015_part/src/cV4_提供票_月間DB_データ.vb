@@ -140,11 +140,11 @@ Partial Public Class cV4_提供票_月間DB_データ
     Public Function Get実績_日付(ByVal i日付 As Integer, Optional ByVal iオプション番号 As Integer = -1) As Integer
         Return getXX_日付(en.プランまたは実績.実績, i日付, If(iオプション番号 < 0, スケジュール日付_リスト, getオプション日付nn_リスト(Me, iオプション番号)))
     End Function
-    Public Sub Set予定_日付(ByVal i日付 As Integer, ByVal i値 As Integer)
-        Set日付(en.プランまたは実績.予定, i日付, i値)
+    Public Sub Set予定_日付(ByVal i日付 As Integer, ByVal i値 As Integer, Optional ByVal iコード As String = "")
+        Set日付(en.プランまたは実績.予定, i日付, i値, iコード)
     End Sub
-    Public Sub Set実績_日付(ByVal i日付 As Integer, ByVal i値 As Integer)
-        Set日付(en.プランまたは実績.実績, i日付, i値)
+    Public Sub Set実績_日付(ByVal i日付 As Integer, ByVal i値 As Integer, Optional ByVal iコード As String = "")
+        Set日付(en.プランまたは実績.実績, i日付, i値, iコード)
     End Sub
 
     ''' <summary>A positive whole-month slot counts once; otherwise the positive day counts are summed.</summary>

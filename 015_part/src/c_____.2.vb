@@ -86,6 +86,10 @@ Public MustInherit Class c画面_基本
         Next
     End Sub
 
+    ''' <summary>The form that names the controls to keep hidden one by one.</summary>
+    Public Sub 初期処理前_コントロール全表示(ParamArray i非表示継続コントロール() As Control)
+        初期処理前_コントロール全表示(DirectCast(i非表示継続コントロール, IList(Of Control)))
+    End Sub
     Public Sub 初期処理前_コントロール全表示(Optional i非表示継続コントロールリスト As IList(Of Control) = Nothing)
         Dim formx As System.Windows.Forms.Form = Getフォーム_クライアント()
         Dim wName As String = "Iconサービス種類"

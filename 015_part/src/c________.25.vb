@@ -826,7 +826,7 @@ Public Class c請求_月単位情報
         Dim strサービス事業者 As String
 
         For Each i In iSyuruiList
-            strサービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(i)
+            strサービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(i)
             ' Reset for each type so a match from an earlier type does not carry over.
             bFind = False
             If Not isNullInt(Me.サービス種類別_制限給付値(i)) Then

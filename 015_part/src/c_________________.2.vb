@@ -77,7 +77,7 @@ Public Class c印刷_施設計画書_モニタリング総括
 
     Public Overrides Sub DoPrint()
         '印刷プレビュー準備
-        Dim frm As New FcReports.c印刷プレビューActiveReports(AR_en.印刷_方向.Portrait, Me.印刷ドキュメント名, Me.fcReport印刷.Get印刷設定, False, False)
+        Dim frm As New FcReports.c印刷プレビューActiveReports(AR_en.印刷_方向.Portrait, Me.印刷ドキュメント名, fcReport印刷.Get印刷設定, False, False)
 
         ' makePrintData fills mPageCounter and mlistOfPrintData, so it must run before the loop.
         With Me.dlg印刷_計画書

@@ -4,7 +4,7 @@ Imports FcReports.AR_en
 Imports GrapeCity.ActiveReports
 
 Public Class c印刷_サービス計画_栄養サービス計画_計画書
-    Inherits FCLib.Abstract印刷_ダイアログ
+    Inherits Abstract印刷_ダイアログ
 
     Private mFK_利用者 As String
     Private dlg印刷_計画書 As Dlg印刷_サービス計画_栄養サービス計画_計画書
@@ -54,7 +54,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_計画書
 
     Public Overrides Sub DoPrint()
         Dim preview As New FcReports.c印刷プレビューActiveReports(FcReports.AR_en.印刷_方向.A4_縦,
-                                印刷ドキュメント名, Me.fcReport印刷.Get印刷設定(), False, False)
+                                印刷ドキュメント名, fcReport印刷.Get印刷設定(), False, False)
 
         With dlg印刷_計画書
 

@@ -310,7 +310,7 @@ Public MustInherit Class cデータ_共通_特別療養費と特定治療
         For i As Integer = 0 To iKeys.Length - 2 Step 2
             w.Add(mV4_Ado.SQL_検索_任意のキー(iKeys(i), iKeys(i + 1)))
         Next
-        Return MakeList(Of T)(iTblName, String.Join(" And ", w), If(iOrder, ""))
+        Return MakeList(Of T)(iTblName, String.Join(" And ", w), If(iOrder, "")).ToList
     End Function
 
     ''' <summary>

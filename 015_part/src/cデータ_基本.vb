@@ -119,7 +119,7 @@ Public Class cデータ_基本
     ''' <summary>
     ''' One object of T for each row of the table that fits iFind, in iOrder.
     ''' </summary>
-    Public Shared Function MakeList(Of T As {cデータ_基本, New})(ByVal iTblName As String, ByVal iFind As String, ByVal iOrder As String, Optional ByVal iDummy As String = "") As List(Of T)
+    Public Shared Function MakeList(Of T As {cデータ_基本, New})(ByVal iTblName As String, ByVal iFind As String, Optional ByVal iOrder As String = "", Optional ByVal iDummy As String = "") As T()
         Dim ret As New List(Of T)
         For Each ado As cAdo In New SelectAll(iTblName, iFind, iOrder, If(cAdo.Isロック中, fc.AdoObj_Upd, Nothing))
             Dim d As New T
@@ -127,11 +127,11 @@ Public Class cデータ_基本
             d.LoadData_Ado(ado)
             ret.Add(d)
         Next
-        Return ret
+        Return ret.ToArray
     End Function
 
-    Public Shared Function MakeリストOf基本データ(Of T As {cデータ_基本, New})(ByVal iTblName As String, ByVal iFind As String, ByVal iOrder As String, Optional ByVal iDummy As String = "") As List(Of T)
-        Return MakeList(Of T)(iTblName, iFind, iOrder)
+    Public Shared Function MakeリストOf基本データ(Of T As {cデータ_基本, New})(ByVal iTblName As String, ByVal iFind As String, Optional ByVal iOrder As String = "", Optional ByVal iDummy As String = "") As List(Of T)
+        Return MakeList(Of T)(iTblName, iFind, iOrder).ToList
     End Function
 #End Region
 

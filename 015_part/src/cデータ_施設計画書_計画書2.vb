@@ -28,7 +28,7 @@ Partial Public Class cデータ_施設計画書_計画書2
     End Function
 
     Public Overrides Sub LoadData_直後の処理()
-        行データ_リスト = MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, find行(FK_計画_基準), "[計画書2番号]")
+        行データ_リスト = MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, find行(FK_計画_基準), "[計画書2番号]").ToList
     End Sub
 
     Public Overrides Sub ClearData()

@@ -28,7 +28,7 @@ Module m印刷処理
     ''' The text cut into lines of at most i文字数 characters, at each i区切り too; the lines stand from index 1
     ''' (index 0 is empty).
     ''' </summary>
-    Public Function MakeSentence(ByVal iStr As String, ByVal i文字数 As Integer, ByVal i区切り As String, Optional ByVal is予備 As Boolean = True) As String()
+    Public Function MakeSentence(ByVal iStr As String, ByVal i文字数 As Integer, Optional ByVal i区切り As String = vbCrLf, Optional ByVal is予備 As Boolean = True) As String()
         Dim ret As New List(Of String) From {""}
         For Each 行 As String In Split(If(iStr, ""), i区切り)
             Do
