@@ -46,7 +46,7 @@ Public Class SelectUpdate
     Private mTblName, mWhere As String
     Private mAdo As cAdo
 
-    Public Sub New(ByVal iTblName As String, ByVal iWhere As String, Optional ByVal iAdo As cAdo = Nothing)
+    Public Sub New(ByVal iTblName As String, Optional ByVal iWhere As String = "", Optional ByVal iAdo As cAdo = Nothing)
         mTblName = iTblName
         mWhere = iWhere
         mAdo = If(iAdo, SelectAll.newAdo(True))

@@ -72,6 +72,10 @@ Partial Public Class cAdo
         mPos += 1
     End Sub
 
+    Public Sub GetRs(ByVal sql As System.Text.StringBuilder)
+        GetRs(sql.ToString())
+    End Sub
+
     ''' <summary>
     ''' Reads the rows of sql, with iValues as @p0, @p1….
     ''' </summary>
@@ -91,14 +95,14 @@ Partial Public Class cAdo
     ''' The rows of the table that are not deleted ([レコード削除情報] Is Null), narrowed by iWhere
     ''' and sorted by iOrder when given.
     ''' </summary>
-    Public Sub GetRs_SelectAll(ByVal iTblName As String, ByVal iWhere As String, ByVal iOrder As String)
+    Public Sub GetRs_SelectAll(ByVal iTblName As String, ByVal iWhere As String, Optional ByVal iOrder As String = "")
         GetRs(makeSelect(iTblName, iWhere, iOrder, False))
     End Sub
 
     ''' <summary>
     ''' As GetRs_SelectAll (with is削除済みを含む also the deleted rows); returns the row count.
     ''' </summary>
-    Public Function GetRs_SelectCount(ByVal iTblName As String, ByVal iWhere As String, ByVal iOrder As String, Optional ByVal is削除済みを含む As Boolean = False) As Integer
+    Public Function GetRs_SelectCount(ByVal iTblName As String, ByVal iWhere As String, Optional ByVal iOrder As String = "", Optional ByVal is削除済みを含む As Boolean = False) As Integer
         GetRs(makeSelect(iTblName, iWhere, iOrder, is削除済みを含む))
         Return mRs.Rows.Count
     End Function
@@ -256,7 +260,7 @@ Partial Public Class cAdo
     ''' <summary>
     ''' All rows of the table that fit iWhere (deleted ones too), for change with Set* and Update.
     ''' </summary>
-    Public Sub GetRs_Update(ByVal iTblName As String, ByVal iWhere As String)
+    Public Sub GetRs_Update(ByVal iTblName As String, Optional ByVal iWhere As String = "")
         GetRs(makeSelect(iTblName, iWhere, "", True))
         mTblName = iTblName
     End Sub
