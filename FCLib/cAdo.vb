@@ -56,9 +56,13 @@ Partial Public Class cAdo
         If tran Is Nothing AndAlso con IsNot Nothing Then con.Close()
     End Sub
 
-    Private Function newCommand(ByVal sql As String) As SqlCommand
+    Private Function newCommand(ByVal sql As String, ParamArray ByVal iValues() As Object) As SqlCommand
         open()
-        Return New SqlCommand(sql, con, tran)
+        Dim cmd As New SqlCommand(sql, con, tran)
+        For i As Integer = 0 To iValues.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, If(iValues(i), DBNull.Value))
+        Next
+        Return cmd
     End Function
 
 #Region "読込み"
@@ -80,10 +84,7 @@ Partial Public Class cAdo
     ''' Reads the rows of sql, with iValues as @p0, @p1….
     ''' </summary>
     Public Sub GetRs(ByVal sql As String, ParamArray ByVal iValues() As Object)
-        Using cmd As SqlCommand = newCommand(sql), da As New SqlDataAdapter(cmd)
-            For i As Integer = 0 To iValues.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, If(iValues(i), DBNull.Value))
-            Next
+        Using cmd As SqlCommand = newCommand(sql, iValues), da As New SqlDataAdapter(cmd)
             mRs = New DataTable
             da.Fill(mRs)
         End Using
@@ -419,10 +420,7 @@ Partial Public Class cAdo
     ''' Runs iSql with iValues as @p0, @p1….
     ''' </summary>
     Friend Function exec(ByVal iSql As String, ParamArray ByVal iValues() As Object) As Integer
-        Using cmd As SqlCommand = newCommand(iSql)
-            For i As Integer = 0 To iValues.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, If(iValues(i), DBNull.Value))
-            Next
+        Using cmd As SqlCommand = newCommand(iSql, iValues)
             Return cmd.ExecuteNonQuery()
         End Using
     End Function
