@@ -6,6 +6,7 @@ Public Class SelectAll
     Implements IEnumerable(Of cAdo)
 
     Private mTblName, mWhere, mOrder As String
+    Protected mColumns As String = ""
     Private mAdo As cAdo
 
     Public Sub New(ByVal iTblName As String, Optional ByVal iWhere As String = "", Optional ByVal iOrder As String = "", Optional ByVal iAdo As cAdo = Nothing)
@@ -24,7 +25,7 @@ Public Class SelectAll
     End Function
 
     Public Iterator Function GetEnumerator() As IEnumerator(Of cAdo) Implements IEnumerable(Of cAdo).GetEnumerator
-        mAdo.GetRs_SelectAll(mTblName, mWhere, mOrder)
+        mAdo.GetRs_SelectAll(mTblName, mWhere, mOrder, mColumns)
         Do Until mAdo.EOF
             Yield mAdo
             mAdo.MoveNext()
@@ -34,6 +35,18 @@ Public Class SelectAll
     Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
         Return GetEnumerator()
     End Function
+End Class
+
+''' <summary>
+''' As SelectAll, reading only the columns iColumns ("": all).
+''' </summary>
+Public Class SelectSQL
+    Inherits SelectAll
+
+    Public Sub New(ByVal iTblName As String, ByVal iColumns As String, ByVal iWhere As String, Optional ByVal iOrder As String = "", Optional ByVal iAdo As cAdo = Nothing)
+        MyBase.New(iTblName, iWhere, iOrder, iAdo)
+        mColumns = iColumns
+    End Sub
 End Class
 
 ''' <summary>

@@ -96,8 +96,8 @@ Partial Public Class cAdo
     ''' The rows of the table that are not deleted ([レコード削除情報] Is Null), narrowed by iWhere
     ''' and sorted by iOrder when given.
     ''' </summary>
-    Public Sub GetRs_SelectAll(ByVal iTblName As String, ByVal iWhere As String, Optional ByVal iOrder As String = "")
-        GetRs(makeSelect(iTblName, iWhere, iOrder, False))
+    Public Sub GetRs_SelectAll(ByVal iTblName As String, ByVal iWhere As String, Optional ByVal iOrder As String = "", Optional ByVal iColumns As String = "")
+        GetRs(makeSelect(iTblName, iWhere, iOrder, False, iColumns))
     End Sub
 
     ''' <summary>
@@ -108,11 +108,11 @@ Partial Public Class cAdo
         Return mRs.Rows.Count
     End Function
 
-    Private Shared Function makeSelect(ByVal iTblName As String, ByVal iWhere As String, ByVal iOrder As String, ByVal is削除済みを含む As Boolean) As String
+    Private Shared Function makeSelect(ByVal iTblName As String, ByVal iWhere As String, ByVal iOrder As String, ByVal is削除済みを含む As Boolean, Optional ByVal iColumns As String = "") As String
         Dim w As New List(Of String)
         If Not is削除済みを含む Then w.Add("[レコード削除情報] Is Null")
         If iWhere <> "" Then w.Add("(" & iWhere & ")")
-        Dim sql As String = "Select * From [" & iTblName & "]"
+        Dim sql As String = "Select " & If(iColumns = "", "*", iColumns) & " From [" & iTblName & "]"
         If 0 < w.Count Then sql &= " Where " & String.Join(" And ", w)
         If iOrder <> "" Then sql &= " Order By " & iOrder
         Return sql

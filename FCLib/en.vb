@@ -674,3 +674,11 @@ Partial Public Class en
         ユニット型準個室 = 4
     End Enum
 End Class
+
+''' <summary>
+''' The service types (サービス種類) of the facilities, as the schedules number them.
+''' </summary>
+Public Enum en事業
+    保健施設 = 52
+    介護医療院 = 55
+End Enum

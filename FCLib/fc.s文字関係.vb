@@ -112,12 +112,12 @@ Partial Public Module xData
         End Function
 
         ''' <summary>
-        ''' iStr broken into lines of at most i半角文字数 half-width places, joined by i区切り; the
-        ''' line breaks already in it stay.
+        ''' iStr broken into lines of at most i半角文字数 half-width places, from index 1 (index 0 stays
+        ''' empty); the line breaks (i区切り) already in it stay.
         ''' </summary>
-        Public Shared Function MakeSentence(ByVal iStr As String, ByVal i半角文字数 As Integer, Optional ByVal i区切り As String = vbCrLf, Optional ByVal is予備1 As Boolean = False, Optional ByVal is予備2 As Boolean = False) As String
-            Dim ret As New List(Of String)
-            For Each 行 As String In Split(Replace(Null2String(iStr), vbCrLf, vbLf), vbLf)
+        Public Shared Function MakeSentence(ByVal iStr As String, ByVal i半角文字数 As Integer, Optional ByVal i区切り As String = vbCrLf, Optional ByVal is予備1 As Boolean = False, Optional ByVal is予備2 As Boolean = False) As String()
+            Dim ret As New List(Of String) From {""}
+            For Each 行 As String In Split(Replace(Replace(Null2String(iStr), i区切り, vbLf), vbCrLf, vbLf), vbLf)
                 Do
                     Dim s As String = Mid_半角文字数指定(行, i半角文字数)
                     If s = "" AndAlso 行 <> "" Then s = 行.Substring(0, 1)
@@ -125,7 +125,7 @@ Partial Public Module xData
                     行 = 行.Substring(s.Length)
                 Loop While 行 <> ""
             Next
-            Return String.Join(i区切り, ret)
+            Return ret.ToArray
         End Function
 
         ''' <summary>

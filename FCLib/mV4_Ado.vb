@@ -29,6 +29,10 @@ Public Module mV4_Ado
         Return SQL_検索_任意のキー("対象年月", iYM, is除外)
     End Function
 
+    Public Function SQL_検索_対象年月(ByVal iYM As Date, Optional ByVal is除外 As Boolean = False) As String
+        Return SQL_検索_対象年月(fc.d日付関係.西暦YM_Int(iYM), is除外)
+    End Function
+
     Public Function SQL_検索_任意のキー_Between(ByVal iCol As String, ByVal iFrom As Object, ByVal iTo As Object) As String
         Return String.Format("[{0}] Between '{1}' And '{2}'", iCol, iFrom, iTo)
     End Function

@@ -272,7 +272,7 @@ Partial Public Class cV4_施設実績管理_一覧
         Next
 #End If
 
-        m一覧表示_データリスト.Sort(New cCashComparer(Of c一覧表示_データクラス)())
+        m一覧表示_データリスト.Sort(New cCashComparer(Of c一覧表示_データクラス)(en.ソート順.昇順))
 
         '最後にまとめてDate_利用者一覧表示に設定
         Me.一覧データリスト = m一覧表示_データリスト

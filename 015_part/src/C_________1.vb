@@ -547,10 +547,10 @@ Public Class c施設計画書_計画書1
             Dim S As String
             ' The row is taken from mViewList by the combo's SelectedIndex, so the combo must list
             ' plans in the same order as mViewList.
-            S = String.Format("[{0}] = '{1}'", "更新キー", CType(mViewList.Item(画面_DataSelectList.SelectedIndex), cデータ_施設計画書_計画書1).更新キー)
+            S = String.Format("[{0}] = '{1}'", "更新キー", CType(mViewList(画面_DataSelectList.SelectedIndex), cデータ_施設計画書_計画書1).更新キー)
             cAdo施設計画書.GetRs_Update(Me.DB_TBL_NAME, S)
 
-            l施設計画書 = mViewList.Item(画面_DataSelectList.SelectedIndex).DeleteData_Ado(cAdo施設計画書)
+            l施設計画書 = mViewList(画面_DataSelectList.SelectedIndex).DeleteData_Ado(cAdo施設計画書)
 
             ' Monitoring rows are removed only when the plan row itself was deleted. Both lists
             ' were read before the lock was taken.

@@ -225,7 +225,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 		Dim s_sql As String
 		' This one filter, resident plus first day of the billing month, is reused for every table
 		' below, so each delete is limited to this resident and month.
-		s_sql = SQL_検索_FK_利用者(m請求計算情報.FK_利用者, False) & " And " & SQL_検索_対象年月(m請求計算情報.請求年月_月初, False)
+		s_sql = SQL_検索_FK_利用者(m請求計算情報.FK_利用者, False) & " And " & SQL_検索_対象年月(fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初), False)
 
 		For Each adoData As cAdo In New SelectUpdate(DB_TBL_NAME, s_sql, adoObj)
 			adoData.Delete()

@@ -448,7 +448,7 @@ Public Class cデータ_R4_1_インテーク
     '********************************************************************************
     'パブリックファンクション
     '********************************************************************************
-    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         ' After this row is saved, the user's management info is refreshed from it.
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False
 

@@ -318,7 +318,7 @@ Public Class cデータ_R4_6_ICFアセスメント
     End Function
 
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
 
         ' The resident summary is refreshed only when the base save succeeds.
         If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False

@@ -61,6 +61,21 @@ Public Class Dlg計画書_ヒストリー挿入
 
     End Sub
 
+    ''' <summary>Marks the history row i更新キー of i項目名 deleted and takes it off the list.</summary>
+    Private Sub DeleteHistory(ByVal i更新キー As String, ByVal i項目名 As String, ByVal iCombo As ComboBox)
+        With fc.AdoObj_Upd
+            .GetRs_Update(MyHistoryCombo.TBL_選択項目)
+            Do Until .EOF
+                If .GetString("更新キー") = i更新キー AndAlso .GetString("項目名") = i項目名 Then
+                    .Delete()
+                    .Update()
+                End If
+                .MoveNext()
+            Loop
+        End With
+        iCombo.Items.Remove(iCombo.SelectedItem)
+    End Sub
+
     Private Sub btnキャンセル_Click(sender As Object, e As EventArgs) Handles btnキャンセル.Click
         値 = ""
         Me.Close()

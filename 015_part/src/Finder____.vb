@@ -91,7 +91,7 @@ Public Class Finder職員情報_施設長
     Inherits Finder職員情報
 
     Public Overrides Function isSatisfiedBy(ByVal データ_ログイン As cデータ_ログイン) As Boolean
-        Return データ_ログイン.職種_施設長()
+        Return データ_ログイン.職種_施設長
     End Function
 End Class
 
@@ -116,23 +116,23 @@ Public Class Finder職員情報_施設の職種
         ' Nothing, lets every staff member through.
         Select Case Target職種名
             Case 文字列_介護員
-                Return データ_ログイン.職種_介護員()
+                Return データ_ログイン.職種_介護員
             Case 文字列_看護師
-                Return データ_ログイン.職種_看護師()
+                Return データ_ログイン.職種_看護師
             Case 文字列_療法士
-                Return データ_ログイン.職種_療法士()
+                Return データ_ログイン.職種_療法士
             Case 文字列_介護支援専門員
-                Return データ_ログイン.職種_介護支援専門員()
+                Return データ_ログイン.職種_介護支援専門員
             Case 文字列_支援相談員
-                Return データ_ログイン.職種_支援相談員()
+                Return データ_ログイン.職種_支援相談員
             Case 文字列_管理栄養士
-                Return データ_ログイン.職種_管理栄養士()
+                Return データ_ログイン.職種_管理栄養士
             Case 文字列_医師
-                Return データ_ログイン.職種_医師()
+                Return データ_ログイン.職種_医師
             Case 文字列_施設長
-                Return データ_ログイン.職種_施設長()
+                Return データ_ログイン.職種_施設長
             Case 文字列_その他
-                Return データ_ログイン.職種_その他()
+                Return データ_ログイン.職種_その他
             Case Else
                 Return True
         End Select

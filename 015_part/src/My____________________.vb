@@ -25,7 +25,7 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
     End Property
 
     ''' <summary>
-    ''' Holds the caller's own objects, so Screen2Data writes gl straight back into the list passed
+    ''' Holds the caller's own objects, so Screen2Data writes 外出先_分類 straight back into the list passed
     ''' to データ_ロード.
     ''' </summary>
     Private myList As New List(Of cデータ_施設利用管理_事業所日報_外出外泊)
@@ -105,7 +105,7 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
             '2列目
             Dim tbGP As New MyHistoryCombo
             tbGP._Myヒストリ項目名 = mMyヒストリ項目名
-            tbGP._Myデータ取得または設定 = myList(行番号).gl
+            tbGP._Myデータ取得または設定 = myList(行番号).外出先_分類
             tbGP.Width = 75
             tbGP._Myかな漢字モード = True
             tbGP.BackColor = Color.White
@@ -113,7 +113,7 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
 
             '3列目
             Dim tbGQ As New Label
-            tbGQ.Text = myList(行番号).gm
+            tbGQ.Text = myList(行番号).外出先_詳細
             Me.TblDetailパネル.Controls.Add(tbGQ, 2, 行番号)
 
             '4,5列目
@@ -207,7 +207,7 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
             ' Row index must still match myList, which holds while the table is only rebuilt by
             ' データ_ロード.
             mh = DirectCast(Me.TblDetailパネル.GetControlFromPosition(CInt(列番号.gp), 行番号), MyHistoryCombo)
-            myList(行番号).gl = mh._Myデータ取得または設定
+            myList(行番号).外出先_分類 = mh._Myデータ取得または設定
             mh._Myデータ保存("")
 
         Next

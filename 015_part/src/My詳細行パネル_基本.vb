@@ -79,7 +79,7 @@ Public MustInherit Class My詳細行パネル_基本
         Me.OnTextChanged(e)
     End Sub
 
-    Protected Sub 上下移動(ByVal sender As Object, ByVal e As EventArgs, ByVal is上 As Boolean)
+    Public Sub 上下移動(ByVal sender As Object, ByVal e As EventArgs, ByVal is上 As Boolean)
         If 選択行 Is Nothing Then Return
         Dim i As Integer = 画面_Pnl追加行.Controls.GetChildIndex(選択行) + If(is上, -1, 1)
         If i < 0 OrElse 画面_Pnl追加行.Controls.Count <= i Then Return

@@ -72,7 +72,7 @@ Partial Public Class cV4_請求_基本
         For Each cur As cV4_提供票_月間DB_データ In iスケジュールリスト
             SchList事業所抽出と行展開済.Add(cur)
         Next
-        SchList事業所抽出と行展開済.Sort(New cソート_提供票_月間DBデータ)
+        SchList事業所抽出と行展開済.Sort(New cソート_提供票Load直後_居宅系時間_短期系_用具_親子順)
 
         Dim lstWith請求情報 As New List(Of cV4_請求_基本)
         For Each cur As cV4_提供票_月間DB_データ In SchList事業所抽出と行展開済
@@ -361,7 +361,7 @@ Partial Public Class cV4_請求_基本
                         親行.Is明細行 = True
                         lstWith請求情報.Add(親行)
                         For Each コード In 親行.Getオプション_サービスコード_リスト
-                            Dim オプション行 As cV4_月間スケジュール27_短期特定施設 = cV4_月間スケジュール27_短期特定施設.Cloneスケジュール(親行)
+                            Dim オプション行 As cV4_月間スケジュール28_短期地域特定施設 = cV4_月間スケジュール28_短期地域特定施設.Cloneスケジュール(親行)
                             オプション行.サービスコード = コード
                             Clear数値など_請求情報関連(オプション行)
                             オプション行.Is明細行 = True

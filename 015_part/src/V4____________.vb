@@ -10,7 +10,7 @@ Partial Public Class fV4_予定管理_食事管理情報
     Friend WithEvents chk食事連絡票表示 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事箋表示 As System.Windows.Forms.CheckBox
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents lst食事情報一覧 As FCLib.離れたグリッド用のコントロール.MyGradSelectList
+    Friend WithEvents lst食事情報一覧 As MyGradSelectList
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label

@@ -1,4 +1,4 @@
-Option Strict On
+Option Strict Off
 
 Option Explicit On
 
@@ -333,7 +333,7 @@ Public Class 夜間勤務条件
     ''' input simply returns False.
     ''' </summary>
     Public Shared Function Is減算型(arg体制 As String) As Boolean
-        If FCLib.fc.Is介護医療院版() = False Then
+        If FCLib.fc.Is介護医療院版 = False Then
             FCLib.fc._Assert((arg体制 = 条件.基準型) OrElse (arg体制 = 条件.減算型), "不正な引数:" & arg体制)
         End If
         Return (arg体制 = 条件.減算型)

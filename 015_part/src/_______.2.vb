@@ -130,7 +130,7 @@ Public Class cNew印刷_利用者一覧
                 , fc.d日付関係.和暦YMD(obj.clCashRiyosyaデータ.birth, False) _
                 , CStr(kanreki), nenreiMei _
                 , obj.cl被保険者証.Yokaigodo _
-                , fc.d日付関係.__和暦YMD_MyDate内部用(obj.cl被保険者証.get_syuryoBi(False), "") & " " & CStr(IIf(0 <= obj.int期限切れ月数, obj.int期限切れ月数, "")) _
+                , fc.d日付関係.__和暦YMD_MyDate内部用(obj.cl被保険者証.syuryoBi(False), "") & " " & CStr(IIf(0 <= obj.int期限切れ月数, obj.int期限切れ月数, "")) _
                 , fc.s文字関係.Mid_半角文字数指定(obj職員.氏名, 11, False) _
                 , str第n段階})
         End With
@@ -269,12 +269,12 @@ Public Class cNew印刷_利用者一覧
                 obj.clCashRiyosyaデータ = riyosya1
                 obj.cl被保険者証 = obj被保険者証
                 obj.int期限切れ月数 = -1
-                If Not mAdo.isNullDate(obj被保険者証.get_syuryoBi(False)) Then
+                If Not mAdo.isNullDate(obj被保険者証.syuryoBi(False)) Then
                     ' Only expiries 0, 1 or 2 calendar months after the print date are kept;
                     ' anything else stays -1 and prints blank. DateDiff counts month
                     ' boundaries, so printing on 3/31 with expiry 4/1 gives 1.
-                    If 0 <= DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.get_syuryoBi(False)) AndAlso DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.get_syuryoBi(False)) < 3 Then
-                        obj.int期限切れ月数 = CInt(DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.get_syuryoBi(False)))
+                    If 0 <= DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.syuryoBi(False)) AndAlso DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.syuryoBi(False)) < 3 Then
+                        obj.int期限切れ月数 = CInt(DateDiff(DateInterval.Month, iCls一覧_絞り込み条件.date印刷日付, obj被保険者証.syuryoBi(False)))
                     End If
                 End If
                 obj.cl負担額減額認定証 = obj負担額

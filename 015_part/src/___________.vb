@@ -60,7 +60,7 @@ Public Class c計画書_活動状況リスト
 
         Dim name As String
         Dim strQuery As String()
-        strQuery = hist活動状況30分コントロールリスト(0)._Myデータ読込み("")
+        hist活動状況30分コントロールリスト(0)._Myデータ読込み("")
         ' Drops the last character of the template's name so rows 2 to m行数 can be named by
         ' appending their number. Event_TextChanged reads that number back to find the row.
         name = Mid(ctl.Name, 1, Len(ctl.Name) - 1)

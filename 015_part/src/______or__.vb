@@ -33,7 +33,7 @@ Partial Public Class c画面_国保連or包括
         Dim clsClient請求_国保連or包括 As f請求_国保連or包括 = クライアントForm
         With clsClient請求_国保連or包括
 
-            If Is体験版ボタン押下による体験版モード() Then
+            If Is体験版ボタン押下による体験版モード Then
                 MsgBox("体験版では、この操作を行うことが出来ません")
                 Return False
             End If

@@ -284,7 +284,7 @@ Public Class cデータ_登録_有料サービス
     End Function
 
     Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, _
-                                           ByVal isNew As Boolean) As Boolean
+                                           Optional ByVal isNew As Boolean = False) As Boolean
         ' New records are placed after the highest cached sequence number, so the cache must be
         ' current. An empty cache gives -1 + 1 = 0.
         If isNew Then

@@ -315,7 +315,7 @@ Public Class cデータ_R4_12_見直し判定
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False
         ' Runs only after the base save succeeds, on the same adoObj.
         Call mCashManager.Update管理情報_利用者基本(adoObj, FK_利用者)

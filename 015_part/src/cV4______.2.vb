@@ -10,7 +10,9 @@ Partial Public Class cV4_請求_基本
     '　　請求関連の内部変数、プロパティをここに追加していく。
 
     Public Function 算定単位() As en.スケジュール_算定単位
-        Return 算定単位(Me.strサービス種類, Me.サービスコード, False)
+        ' No code master in the project holds the unit; terminal care and the month-billed kinds are per month.
+        If Isターミナルケア加算 OrElse Is請求_月単位_サービス Then Return en.スケジュール_算定単位.一月につき
+        Return en.スケジュール_算定単位.一回または一日につき
     End Function
 
     Public ReadOnly Property Is30日超スケジュール As Boolean

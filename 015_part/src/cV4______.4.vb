@@ -89,7 +89,7 @@ Partial Public Class cV4_請求_基本
     End Function
 #End Region
     Public Shared Function Get単位数単価(iサービス種類 As Object, i地域区分 As String) As Integer
-        Return 施設版.c地域区分_単価.f_Get地域区分_単価(iサービス種類, FCLib.fc.ToInt(i地域区分, False))
+        Return 施設版.c地域区分_単価.f_Get地域区分_単価(iサービス種類, CType(FCLib.fc.ToInt(i地域区分, False), c地域区分_単価.en地域区分))
     End Function
     ''' <summary>
     ''' Returns the monthly limit in units. The level must match exactly, with the full-width

@@ -263,7 +263,7 @@ Partial Public Class cV4_データ_売掛入金
         Dim isUpdateOK As Boolean = False
         ' Only records whose key comes back from the table are saved. A key that is not found is
         ' silently skipped.
-        For Each わたしのUpdate対象のAdoObj As cAdo In New __SelectAdoObj(cV4_データ_売掛入金._TBL名,
+        For Each わたしのUpdate対象のAdoObj As cAdo In New SelectUpdate(cV4_データ_売掛入金._TBL名,
                   UpdateSql.Text("更新キー", False),
                   adoObj)
 
@@ -272,7 +272,7 @@ Partial Public Class cV4_データ_売掛入金
                 Dim w更新キー As String = .GetString("更新キー")
                 For Each わたしの請求情報 As cV4_データ_売掛入金 In m更新用_売掛入金データ_リスト
                     If わたしの請求情報.更新キー = w更新キー Then
-                        isUpdateOK = .Save_1レコード(わたしの請求情報, cV4_データ_売掛入金._MyPublicFieldList)
+                        .Save_1レコード(わたしの請求情報, cV4_データ_売掛入金._MyPublicFieldList) : isUpdateOK = True
 
                         If "" <> わたしの請求情報.FK_利用者 Then
                             Dim w请求人銀行情報 = mCashManager.Get利用者情報(わたしの請求情報.FK_利用者)

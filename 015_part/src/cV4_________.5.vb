@@ -93,7 +93,7 @@ Partial Public Class cV4_データ_売掛入金
             .height = 30
             .width = W開始位置
         End With
-        pCellリスト = New List(Of FCLib.c印刷_Cell)
+        pCellリスト = New List(Of c印刷_Cell)
         Dim p見出し_No As c印刷_Cell
         p見出し_No = New c印刷_Cell(pdList)
         With p見出し_No
@@ -347,7 +347,7 @@ Partial Public Class cV4_データ_売掛入金
         End With
 
     End Sub
-    Private Shared Sub print一覧印刷_Detail(ByRef pdList As System.Collections.Generic.List(Of c印刷_Cell), printWidth As Integer, gyoHeight As Integer, 行番号 As Integer, data As cV4_データ_売掛入金, 項目リスト As List(Of FCLib.c印刷_Cell))
+    Private Shared Sub print一覧印刷_Detail(ByRef pdList As System.Collections.Generic.List(Of c印刷_Cell), printWidth As Integer, gyoHeight As Integer, 行番号 As Integer, data As cV4_データ_売掛入金, 項目リスト As List(Of c印刷_Cell))
         Dim p明細Cell As New c印刷_Cell
         Dim gray212 As Color = Color.FromArgb(212, 212, 212)
         Dim 利用者 As cCashRiyosya = mCashManager.Get利用者情報(data.FK_利用者)

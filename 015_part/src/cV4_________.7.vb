@@ -58,7 +58,7 @@ Partial Public Class cV4_請求_利用者情報
     End Property
 
     ' 緊急短期入所-----------------------------------------------------------------------------------
-    Public Property 月単位_種類21_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類21_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -87,7 +87,7 @@ Partial Public Class cV4_請求_利用者情報
     ''' Type 21 remarks are stored in the 短期生活 and 短期入所 fields. The type code in the property name
     ''' does not appear in the stored field name.
     ''' </summary>
-    Public Property 月単位_種類21_医療連携強化加算_摘要(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類21_医療連携強化加算_摘要(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -112,7 +112,7 @@ Partial Public Class cV4_請求_利用者情報
     End Property
 
     ' 緊急短期入所（予防）-----------------------------------------------------------------------------------
-    Public Property 月単位_種類24_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類24_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             ' Type 24 maps to the 予防短期生活 field.
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
@@ -139,7 +139,7 @@ Partial Public Class cV4_請求_利用者情報
 
     ' 短期入所療養介護_老健短期入所
 
-    Public Property 月単位_種類22_重度療養加算_摘要(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類22_重度療養加算_摘要(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             ' Type 22 maps to the 短期老健 fields.
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
@@ -164,7 +164,7 @@ Partial Public Class cV4_請求_利用者情報
         End Set
     End Property
 
-    Public Property 月単位_種類22_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類22_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -189,7 +189,7 @@ Partial Public Class cV4_請求_利用者情報
     End Property
 
     ' 短期入所療養介護_老健（予防）-----------------------------------------------------------------------------------
-    Public Property 月単位_種類25_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類25_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             ' Type 25 maps to the 予防短期老健 field.
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
@@ -218,7 +218,7 @@ Partial Public Class cV4_請求_利用者情報
     ''' Types 51, 52, 2A, 2B and 55 map to the 福祉施設, 保健施設, 短期医療院, 予防短期医療院 and 介護医療院 fields
     ''' respectively.
     ''' </summary>
-    Public Property 月単位_種類51_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類51_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -242,7 +242,7 @@ Partial Public Class cV4_請求_利用者情報
         End Set
     End Property
 
-    Public Property 月単位_種類52_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類52_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -266,7 +266,7 @@ Partial Public Class cV4_請求_利用者情報
         End Set
     End Property
 
-    Public Property 月単位_種類2A_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類2A_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -289,7 +289,7 @@ Partial Public Class cV4_請求_利用者情報
             o_DB月単位情報.短期医療院_摘要理由 = value
         End Set
     End Property
-    Public Property 月単位_種類2B_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類2B_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績
@@ -312,7 +312,7 @@ Partial Public Class cV4_請求_利用者情報
             o_DB月単位情報.予防短期医療院_摘要理由 = value
         End Set
     End Property
-    Public Property 月単位_種類55_摘要理由(ByVal i予定または実績 As FCLib.en.プランまたは実績) As String
+    Public Property 月単位_種類55_摘要理由(Optional ByVal i予定または実績 As FCLib.en.プランまたは実績 = FCLib.en.プランまたは実績.実績) As String
         Get
             Dim o_DB月単位情報 As cV4_請求_月単位情報 = DB月単位情報_プラン
             If i予定または実績 = FCLib.en.プランまたは実績.実績 Then o_DB月単位情報 = DB月単位情報_実績

@@ -882,7 +882,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
         ' The first pass rewrites only rows whose keys were collected in InvokeSaveData. It then
         ' deletes rows, appends new ones, and writes care notes in that order.
         For Each ado In New SelectUpdate("T_日常業務_排泄記録", mUpdSql.Text("[更新キー]"), adoObj)
-            For Each data In Me.排泄集計_リスト
+            For Each data As c排泄_Data In Me.排泄集計_リスト
                 If data.IsUpdate AndAlso data.更新キー = ado.GetString("更新キー") Then
 
                     ado.SetString("設定画面ID", data.設定画面ID)
@@ -914,7 +914,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
         If 0 < UpdSql.List.Length Then
             For Each ado In New SelectUpdate("T_日常業務_排泄記録", UpdSql.Text("[更新キー]"), adoObj)
 
-                For Each data In 排泄削除_リスト
+                For Each data As c排泄_Data In 排泄削除_リスト
 
                     With data
                         If .IsDelete AndAlso .更新キー = ado.GetString("更新キー") Then
@@ -937,7 +937,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
 
         ' This recordset is used only to append the new rows in the loop below.
         adoObj.GetRs_Update("T_日常業務_排泄記録", mV4_Ado.SQL_検索_更新キー(""))
-        For Each data In Me.排泄集計_リスト
+        For Each data As c排泄_Data In Me.排泄集計_リスト
             With data
 
                 If .IsAdd Then
@@ -970,7 +970,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
             End With
         Next
 
-        For Each data In 排泄集計_リスト
+        For Each data As c排泄_Data In 排泄集計_リスト
             With data
 
                 If .IsAdd OrElse .IsUpdate Then
@@ -985,7 +985,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
 
         ' The flags and note fields are cleared only after every step succeeded, so the next save
         ' does not send the same changes again. An early False return leaves them set.
-        For Each data In 排泄集計_リスト
+        For Each data As c排泄_Data In 排泄集計_リスト
             With data
                 .IsUpdate = False
                 .IsAdd = False
@@ -1061,7 +1061,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
             m検索後_排泄集計_リスト.Reverse()
 
 
-            For Each Data In m検索後_排泄集計_リスト
+            For Each Data As c排泄_Data In m検索後_排泄集計_リスト
 
 
                 Dim is移動中 As Boolean = False
@@ -1117,7 +1117,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
 
 
             If 0 < List排泄警告データ.Count Then
-                For Each Data In List排泄警告データ
+                For Each Data As c排泄警告Class In List排泄警告データ
                     ' Warning rows are keyed by resident, so a click selects that resident.
                     Dim miData As New FCLib.cComboData("", Data.排泄データ.FK_利用者)
 

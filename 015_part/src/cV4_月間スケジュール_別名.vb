@@ -29,3 +29,10 @@ Public Class cV4_月間スケジュール2B_短期医療院 : Inherits cV4_月�
         MyBase.New(i提供票_月間DB_データ)
     End Sub
 End Class
+''' <summary>Type 22 at a sanatorium-type facility; its own add-on is the overnight-stay charge.</summary>
+Public Class cV4_月間スケジュール22_介護療養型 : Inherits cV4_月間スケジュール22_短期老健
+    Public Shared Code外泊時算定 As String
+    Public Sub New(i提供票_月間DB_データ As cV4_提供票_月間DB_データ)
+        MyBase.New(i提供票_月間DB_データ)
+    End Sub
+End Class

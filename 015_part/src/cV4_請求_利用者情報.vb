@@ -30,11 +30,5 @@ Partial Public Class cV4_請求_利用者情報
     Public Function get_月単位_ターミナルケア加算_開始日(ByVal iプランまたは実績 As en.プランまたは実績) As Date
         Return get月単位(iプランまたは実績).ターミナルケア加算_開始日
     End Function
-    Public Function get_月単位_ターミナルケア加算_終了日(ByVal iプランまたは実績 As en.プランまたは実績) As Date
-        Return get月単位(iプランまたは実績).ターミナルケア加算_終了日
-    End Function
-    Public Function get_月単位_種類22_重度療養加算_摘要(ByVal iプランまたは実績 As en.プランまたは実績) As String
-        Return get月単位(iプランまたは実績).短期老健_摘要_重度療養加算
-    End Function
 
 End Class

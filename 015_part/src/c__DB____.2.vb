@@ -1144,7 +1144,7 @@ Public Class c月間DB_データ
   '
   ' 作成日    : 2016/11/04
   '-----------------------------------------------------------------------------
-  Public Shared Sub Make日割情報(ByVal isメッセージあり As Boolean, i請求_利用者情報 As c請求_利用者情報, ByRef ioスケジュール As c月間DB_データ, ByRef i月間DBリスト As List(Of c月間DB_データ), ByRef o日割_月間テーブル() As String, ByRef io月単位情報 As c請求_月単位情報)
+  Public Shared Sub Make日割情報(ByVal isメッセージあり As Boolean, i請求_利用者情報 As cV4_請求_利用者情報, ByRef ioスケジュール As c月間DB_データ, ByRef i月間DBリスト As List(Of c月間DB_データ), ByRef o日割_月間テーブル() As String, ByRef io月単位情報 As c請求_月単位情報)
 
     Dim w月末日 As Integer
     Dim w日 As Integer = 0

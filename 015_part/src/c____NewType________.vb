@@ -93,6 +93,13 @@ Public Class cデータ_NewType_登録_部屋情報
         lu = 4
         lw = 5
         lx = 6
+        ' Full names where the code ties them: the new-room dialog (dlg利用者追加) gives a 個室 or 多床室 code "J",
+        ' a 認知症専門棟 one "N", a unit one "U", and _p居住区分 reads those codes back as below.
+        従来型個室 = lr
+        多床室 = ls
+        認知症専門棟個室 = lt
+        認知症専門棟多床室 = lu
+        ユニット型個室 = lw
     End Enum
 
 
@@ -210,7 +217,7 @@ Public Class cデータ_NewType_登録_部屋情報
     End Function
 
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew Then
             ' A key is generated only for new records that have none, so an existing key is
             ' kept.

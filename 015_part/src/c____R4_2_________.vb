@@ -26,7 +26,7 @@ Public Class cデータ_R4_2_適正アセスメント
         データ添付ファイルリスト = New List(Of cデータ_R4_添付ファイル)(cデータ_基本.MakeList(Of cデータ_R4_添付ファイル)("T_施設利用管理_R4_1_インテーク_添付ファイル", String.Format("[FK_作成ID] = '{0}'", Me.PK_作成ID_入所前), "[ソート番号]"))
 
     End Function
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         ' The cached management information is refreshed only after the base save succeeds,
         ' through the same adoObj and keyed by FK_利用者.
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False

@@ -66,7 +66,7 @@ Public Class cデータ_R4_3_専門職コメント
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False
         ' The resident's cached management info is refreshed only after the base save succeeds.
         Call mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)

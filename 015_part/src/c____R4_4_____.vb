@@ -58,13 +58,13 @@ Public Class cデータ_R4_4_判定会議
 				.区分 = "利用"
 			End With
 		Next
-		cデータ_R4_1_インテーク.SaveData複数行(Of cデータ_R4_4_判定会議_出席者)(adoObj, データ出席者リスト, "T_施設利用管理_R4_4_判定会議_出席者", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '利用'", "T_施設利用管理_R4_4_判定会議_出席者", mAdo.AdoMakeSqlWhere(""), PK_作成ID_入所前))
+		cデータ_R4_1_インテーク.SaveData複数行(Of cデータ_R4_4_判定会議_出席者)(adoObj, データ出席者リスト, "T_施設利用管理_R4_4_判定会議_出席者", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '利用'", "T_施設利用管理_R4_4_判定会議_出席者", mAdo.AdoMakeSqlWhere(""), PK_作成ID_入所前), "")
 
 
 		Return True
 	End Function
 
-	Public Overrides Function SaveData_Ado(adoObj As cAdo, isNew As Boolean) As Boolean
+	Public Overrides Function SaveData_Ado(adoObj As cAdo, Optional isNew As Boolean = False) As Boolean
 
 		If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
 

@@ -72,7 +72,7 @@ Public Class cデータ_R4_8_総合計画書2
 
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
 
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False
 

@@ -148,6 +148,21 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
 
     End Class
 
+    ''' <summary>
+    ''' The record kinds of cTMS_売上情報データ.enレコード区分 under the names the totals use.
+    ''' </summary>
+    Public Enum レコード区分
+        _1_サービス提供 = cTMS_売上情報データ.enレコード区分.介護保険
+        _2_特定入所者サービス費 = cTMS_売上情報データ.enレコード区分.特定入所者サービス費
+        _3_特定治療 = cTMS_売上情報データ.enレコード区分.特定治療
+        _4_特別療養費 = cTMS_売上情報データ.enレコード区分.特別療養費
+        _5_医療保険分 = cTMS_売上情報データ.enレコード区分.医療
+        _6_付帯サービス = cTMS_売上情報データ.enレコード区分.付帯
+        _7_単独サービス = cTMS_売上情報データ.enレコード区分.保険外
+        _8_居住サービス = cTMS_売上情報データ.enレコード区分.居住
+        _9_30日超ショートステイ = cTMS_売上情報データ.enレコード区分.ショートステイ30日超
+    End Enum
+
     Private m認証_クラウドID As String
     Private m請求計算結果_利用者リスト As New List(Of cデータ_請求_利用者請求書)
     Private mアップロード用CSVデータ As New List(Of String)
@@ -563,8 +578,8 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
                 Dim o医療費控除用アップロードデータ As cTMS_売上情報データ = cTMS_売上情報データ.Clone(o利用者共通情報)
                 With o医療費控除用アップロードデータ
                     .サービス種類 = i請求_利用者.getサービス種類_請求データの区分から
-                    .FK_事業所 = mCashManager.Get自社情報.get_自己_PK_事業者リスト(.サービス種類)
-                    .事業所番号 = mCashManager.Get自社情報().ItemT(.サービス種類)
+                    .FK_事業所 = mCashManager.Get自社情報.自己_PK_事業者リスト(.サービス種類)
+                    .事業所番号 = mCashManager.Get自社情報()(.サービス種類)
                     .レコード区分 = cTMS_売上情報データ.enレコード区分.医療費控除額
                     .名称 = "医療費控除額"
                     .費用総額 = i請求_利用者.医療費控除額

@@ -447,7 +447,7 @@ Partial Public Class c画面_国保連or包括
 
 				' Within one grouping key, the continuity-support add-on and the
 				' service-provision-system add-on cannot both be claimed.
-				If or継続支援加算真の開始と終了で区切る.Any(Function(val) Fix_種類.Contains(val.strサービス種類) = True) AndAlso or継続支援加算真の開始と終了で区切る.Any(Function(val) CALC計算済の定数.Fix定数_キー_サービス提供体制強化加算_種類.Contains(val.strサービス種類) = True) Then
+				If or継続支援加算真の開始と終了で区切る.Any(Function(val) Fix_種類.Contains(val.サービスコード) = True) AndAlso or継続支援加算真の開始と終了で区切る.Any(Function(val) CALC計算済の定数.Fix定数_キー_サービス提供体制強化加算_種類.Contains(val.サービスコード) = True) Then
 					jUser請求JOB.エラー要因 = en.請求_利用者JOB_定義.エラー_同時算定不可
 					jUser請求JOB.ErrMsg = ServiceCodeManager.Get継続支援加算名称() & "とサービス提供体制強化加算は同時に算定できません。"
 					jUser請求JOB.ErrMsg_リスト.Add(jUser請求JOB.ErrMsg)

@@ -533,4 +533,16 @@ Public Class c主治医意見書
 
     End Sub
 
+    ''' <summary>Fills iCombo with the hospital names the residents' records hold, once each, sorted.</summary>
+    Private Sub make病院名or薬局名リスト(ByVal iCombo As ComboBox)
+        Dim names As New SortedSet(Of String)
+        For Each r As cCashRiyosya In mCashManager.mRiyosya
+            If r Is Nothing Then Continue For
+            For Each s As String In {r.Syujii_ByoinMei, r.歯科医_病院名, r.医療情報3_病院名}
+                If s <> "" Then names.Add(s)
+            Next
+        Next
+        iCombo.Items.AddRange(names.ToArray)
+    End Sub
+
 End Class

@@ -747,7 +747,7 @@ Public Class cレポート一覧
     ''' "0 = 0" lets every appended fragment begin with And. Both ends of the range are inclusive,
     ''' and Load検索条件 sets EndDate to 23:59 so the whole end day is covered.
     ''' </summary>
-    Private Function execSQLmakeDataList(Of T As New)(ByVal TableName As String, ByVal SQLString As String, ByVal FieldName記録日時 As String) As List(Of T)
+    Private Function execSQLmakeDataList(Of T As {cデータ_基本, New})(ByVal TableName As String, ByVal SQLString As String, ByVal FieldName記録日時 As String) As List(Of T)
         Dim iList As New List(Of T)(cデータ_基本.MakeリストOf基本データ(Of T)(
             TableName,
             String.Format(" 0 = 0 {0} AND [{1}]  >= '{2}' AND [{1}]  <= '{3}' ", SQLString, FieldName記録日時, StartDate, EndDate), "", ""))
@@ -812,7 +812,7 @@ Public Class cレポート一覧
     End Sub
 
 
-    Private Sub Load経過記録(Of T As New)(ByVal argListImp As List(Of Iデータ_レポート),
+    Private Sub Load経過記録(Of T As {cデータ_基本, New})(ByVal argListImp As List(Of Iデータ_レポート),
                                                                              ByVal BunruiString As String,
                                                                              ByVal FieldName内容 As String,
                                                                              ByVal FieldName報告者 As String,
@@ -896,7 +896,7 @@ Public Class cレポート一覧
     ''' Str分類 is {名称, 選択} from get個別分類. 選択 "2" leaves this table out, "1" also requires non-empty
     ''' content, and any other value loads with the shared conditions.
     ''' </summary>
-    Private Sub Loadレポート(Of T As New)(
+    Private Sub Loadレポート(Of T As {cデータ_基本, New})(
                                                                     ByVal argListImp As List(Of Iデータ_レポート),
                                                                     ByVal BunruiString As String,
                                                                     ByVal FieldName内容 As String,
@@ -1299,7 +1299,7 @@ Public Class cレポート一覧
                     DirectCast(.dgv申し送り(GetImage内容, nRowCount), MyBackColorCustomCell).SetChangedLocation(True, 0, .dgv申し送り.Columns(GetString内容).Width)
                 End If
 
-                Dim DireplayTarget As String = CType(displayList(nRowCount), Iデータ_ケア記録)(Getソート列)
+                Dim DireplayTarget As String = CStr(CallByName(displayList(nRowCount), Getソート列, CallType.Get))
                 DirectCast(.dgv申し送り(GetString職種, nRowCount), DataGridViewTextBoxCell).Value = DireplayTarget
 
                 Dim colors() As Color = {Color.Pink, Color.Yellow, Color.LightSkyBlue, Color.RosyBrown, Color.LightGreen, Color.LightSteelBlue, Color.HotPink, Color.Plum, Color.DarkViolet, Color.Gray}

@@ -71,7 +71,7 @@ Public Class cデータ_登録_保険者
     Return False
   End Function
 
-  Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+  Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
     If isNew Then
       'If isOKを返すためのif条件
     End If

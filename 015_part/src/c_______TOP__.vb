@@ -79,6 +79,25 @@ Public Class c施設利用管理_TOP画面
         Sum合計_施設_問合せ情報(人数_電話, 人数_来所, 人数_その他, 人数_要回答, 人数_処理済)
     End Sub
 
+    ''' <summary>
+    ''' Counts the inquiries by contact type (電話, 来所, the rest as その他) and by result: replies
+    ''' still pending (要回答 and not 処理済) and 処理済.
+    ''' </summary>
+    Private Sub Sum合計_施設_問合せ情報(ByRef 電話 As Integer, ByRef 来所 As Integer, ByRef その他 As Integer, ByRef 要回答 As Integer, ByRef 処理済 As Integer)
+        電話 = 0 : 来所 = 0 : その他 = 0 : 要回答 = 0 : 処理済 = 0
+        For Each d As cデータ_施設利用管理_問合せ In cデータ_基本.MakeList(Of cデータ_施設利用管理_問合せ)(mV4_Ado.TBL_施設_問合せ, "")
+            Select Case d.連絡区分
+                Case "電話" : 電話 += 1
+                Case "来所" : 来所 += 1
+                Case Else : その他 += 1
+            End Select
+            If d.処理済 Then
+                処理済 += 1
+            ElseIf d.要回答 Then
+                要回答 += 1
+            End If
+        Next
+    End Sub
 #End Region
 
 
@@ -212,8 +231,8 @@ Public Class c施設利用管理_TOP画面
                 .lbl総合計.Text = c統計情報.EditNum(人数_電話 + 人数_来所 + 人数_その他, "#,##0", " 件")
                 ' Counts, labels and colours are matched by index, so all three arrays must keep
                 ' the same order and length.
-                .My円グラフ_施設_問合せ_方法.Draw円グラフと統計情報(New Integer() {人数_電話, 人数_来所, 人数_その他}, New Label() {.Label58, .Label56, .Label54}, New Color() {.Panel5.BackColor, .Panel6.BackColor, .Panel7.BackColor}, New Label() {.Label66, .Label64, .Label62}, "", "")
-                .My円グラフ_施設_問合せ_対応結果.Draw円グラフと統計情報(New Integer() {人数_処理済, 人数_要回答}, New Label() {.Label95, .Label93}, New Color() {.Panel20.BackColor, .Panel21.BackColor}, New Label() {.Label97, .Label101}, "", "")
+                c統計情報.Draw円グラフと統計情報(.My円グラフ_施設_問合せ_方法, New Integer() {人数_電話, 人数_来所, 人数_その他}, New Label() {.Label58, .Label56, .Label54}, New Color() {.Panel5.BackColor, .Panel6.BackColor, .Panel7.BackColor}, New Label() {.Label66, .Label64, .Label62}, "", "")
+                c統計情報.Draw円グラフと統計情報(.My円グラフ_施設_問合せ_対応結果, New Integer() {人数_処理済, 人数_要回答}, New Label() {.Label95, .Label93}, New Color() {.Panel20.BackColor, .Panel21.BackColor}, New Label() {.Label97, .Label101}, "", "")
             End If
         End With
     End Sub

@@ -53,7 +53,7 @@ Public Class cデータ_登録_ViNurse病棟
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
 
         If isNew Then
             ' A new record keeps an update key already set; only an empty one gets a fresh GUID,

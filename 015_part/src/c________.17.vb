@@ -537,71 +537,8 @@ Public Class c利用者_お薬手帳
                    "　」で、ご確認ください。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-
-        クライアントForm.Enabled = False
-        Dim form_name As String
-
-        Const px As String = "Form"
-
-        ' Builds the field name to look for. For example "薬局登録" gives "f薬局登録Form".
-        form_name = "f" & clickText & px
-
-        Dim form As Form = Nothing
-        Dim flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        ' The first field whose name contains form_name wins. GetFields returns fields in no
-        ' guaranteed order, so form_name must match one field only.
-        For Each m In Me.GetType().GetFields(flags)
-            If m.Name.Contains(form_name) Then
-                form = m.GetValue(Me)
-                Exit For
-            End If
-        Next
-
-        Dim frmClient_お薬手帳 As New f利用者_お薬手帳
-        On Error Resume Next
-        Select Case clickText
-
-            Case "薬局登録", "お薬情報ダウンロード", "手帳一覧・ダウンロード"
-                ' No matching field means nothing opens and no message is shown.
-                If form Is Nothing Then Exit Select
-
-                If clickText = "手帳一覧・ダウンロード" Then
-                Else
-                    Dim はい_いいえ = MsgBox(form.Text & "画面を開きます。" & vbCrLf & "データを手動で取得しますか？（はい を選ぶと取得開始）", MsgBoxStyle.YesNo, form.Text)
-                    If はい_いいえ = vbYes Then
-                        ' A non-empty message means re-login failed. The form is re-enabled
-                        ' here before leaving, because this path bypasses the rest.
-                        Dim msg = EmnProvider.EnsureReLogin(vbCrLf & form.Text & "画面が開きます（データを手動で取得することは可能）" & vbCrLf)
-                        If Not String.IsNullOrEmpty(msg) Then
-                            MsgBox(msg, MsgBoxStyle.Exclamation, form.Text)
-                            クライアントForm.Enabled = True
-                            Exit Sub
-                        End If
-                    End If
-
-
-                    ' A pharmacy-list retrieval form is opened first, owned by a fresh hidden
-                    ' f利用者_お薬手帳 and titled like the target form.
-                    Dim _tmp As Form
-                    _tmp = New f薬局一覧取得.Form
-                    frmClient_お薬手帳.SubForm_AddOwnedForm(_tmp, False)
-                    _tmp.Text = form.Text
-
-                    f薬局一覧情報の取得(_tmp, form)
-                End If
-            Case Else
-
-                frmClient_お薬手帳.SubForm_AddOwnedForm(form, False)
-        End Select
-
-        If Err.Number = 0 Then
-            If Not form Is Nothing Then
-                Call クライアントForm_フォーム_dbClick(form)
-            End If
-        Else
-            MsgBox("エラーが発生しました（ " & Err.Description & " ）")
-
-        End If
+        ' The clicked caption picks the EmnProvider action for the row's resident.
+        spread_CellClick(clickText, pk_riyosya)
     End Sub
 
     Private Sub btnお薬情報ダウンロード_Click(sender As Object, e As System.EventArgs)
@@ -619,10 +556,10 @@ Public Class c利用者_お薬手帳
                 'nop
             Else
                 Dim form_name = ""
-                If .dgv利用者一覧.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing Then
-                    ' The clicked cell's text becomes clickText, so the button caption itself
-                    ' selects which form opens.
-                    form_name = .dgv利用者一覧.Item(e.ColumnIndex, e.RowIndex).Value.ToString
+                If .dgv利用者一覧.Item(e.ColumnIndex, e.RowIndex).FormattedValue IsNot Nothing Then
+                    ' The clicked cell's caption (a column's button text included) becomes
+                    ' clickText, so the button caption itself selects the action.
+                    form_name = .dgv利用者一覧.Item(e.ColumnIndex, e.RowIndex).FormattedValue.ToString
                 End If
                 Dim pk_riyosya = ""
                 If .dgv利用者一覧.Item(0, e.RowIndex).Value IsNot Nothing Then

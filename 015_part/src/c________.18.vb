@@ -190,7 +190,7 @@ Public Class cデータ_予約情報
   Public Overrides Sub SaveData_直前の処理()
     f_Save初期値リスト()
   End Sub
-  Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+  Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
     ' Fails when the room code is empty, or when the user key is empty on a confirmed reservation.
     ' An unconfirmed reservation may have no user key.
     FCLib.fc._Assert(If(FK_部屋コード = "" OrElse (FK_利用者 = "" AndAlso 予約確定フラグ), 0, 1), "FK_部屋コードまたはFK_利用者がNULL")
@@ -723,5 +723,6 @@ Public Class cデータ_予約情報
     加算 = 1
     付帯 = 2
     居住 = 3
+    _08_療養食加算回数初期 = 8
   End Enum
 End Class

@@ -336,7 +336,7 @@ Partial Public Class cデータ_認定調査
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         ' The owning resident is set only on insert, so an existing record never moves to
         ' another resident.
         If (isNew) Then

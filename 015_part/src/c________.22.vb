@@ -368,7 +368,7 @@ Public Class cデータ_居住利用
     End Function
 
     ' セーブ
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew Then
             'save時の更新キー更新はメソッド内で行われているため
             'ここでは不要

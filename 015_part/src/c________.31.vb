@@ -8,13 +8,12 @@ Partial Public Class c利用者_お薬手帳
     Inherits c一覧表示_基本クラス
 
     ''' <summary>
-    ''' スプレッドのセルがクリックされた時に処理を行う
+    ''' スプレッドのセルがクリックされた時に処理を行う: mLinkText is the clicked caption, pk_riyosya the row's resident.
     ''' </summary>
-    Protected Overrides Async Sub spread_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Async Sub spread_CellClick(mLinkText As String, pk_riyosya As String)
 
-        ' Acts only when a link cell was clicked and the spread view exists; other clicks do
-        ' nothing.
-        If mLinkText IsNot Nothing AndAlso mSpreadView IsNot Nothing Then
+        ' Acts only when a link cell was clicked; other clicks do nothing.
+        If mLinkText IsNot Nothing Then
             Dim permission As Boolean = False
 
             ' The login ID "admin" gets rights without a staff record lookup.
@@ -22,7 +21,7 @@ Partial Public Class c利用者_お薬手帳
                 permission = True
             Else
                 '職員登録削除などの権限を設定する
-                For Each r As R_Base In New FCLib.SelectAll("M_登録情報_職員", $"[職員コード] = '{Replace(PropRes.LoginUserId, "'", "''")}'")
+                For Each r As cAdo In New FCLib.SelectAll("M_登録情報_職員", $"[職員コード] = '{Replace(PropRes.LoginUserId, "'", "''")}'")
                     If r.GetString("権限_Admin") = "1" OrElse r.GetString("権限_お薬手帳管理") = "1" Then
                         permission = True
                     End If
@@ -31,11 +30,11 @@ Partial Public Class c利用者_お薬手帳
                 Next
             End If
 
-            Dim simei = mCashManager.Get利用者情報(Me.mLinkText).simei
+            Dim simei = mCashManager.Get利用者情報(pk_riyosya).simei
             Dim result As EmnResult
             Dim resultCode As EmnResultCode
             Dim msgStr As String = ""
-            If mLinkText.Equals(Me.セル名_お薬手帳.かかりつけ薬局一覧) Then
+            If mLinkText.Equals(セル名_かかりつけ薬局一覧) Then
                 ' The flag blocks a second pharmacy-list request while one is being awaited. It is
                 ' cleared after the await whether or not the result is Error.
                 If Me.isかかりつけ薬局一覧取得中 = True Then Return
@@ -45,17 +44,17 @@ Partial Public Class c利用者_お薬手帳
                 End If
 
                 Me.isかかりつけ薬局一覧取得中 = True
-                result = Await EmnProvider.ShowPharmacyListForm(Me.mLinkText)
+                result = Await EmnProvider.ShowPharmacyListForm(pk_riyosya)
                 If result.Result = EmnResultCode.Error Then
                     MsgBox("かかりつけ薬局一覧の表示に失敗しました。")
                 End If
 
                 Me.isかかりつけ薬局一覧取得中 = False
 
-            ElseIf mLinkText.Equals(Me.セル名_お薬手帳.お薬手帳一覧) Then
+            ElseIf mLinkText.Equals(セル名_お薬手帳一覧) Then
                 ' Needs no permission and is not awaited.
-                EmnProvider.ShowMedicineNoteListForm(Me.mLinkText)
-            ElseIf mLinkText.Equals(Me.セル名_お薬手帳.ユーザー登録) Then
+                EmnProvider.ShowMedicineNoteListForm(pk_riyosya)
+            ElseIf mLinkText.Equals(セル名_ユーザー登録) Then
                 If permission = False Then
                     MsgBox("お薬手帳の利用権限がありません。")
                     Return
@@ -65,7 +64,7 @@ Partial Public Class c利用者_お薬手帳
                 ' text.
                 Dim key = MsgBox($"{simei} 様をユーザーとして登録します。よろしいですか？", MsgBoxStyle.YesNo)
                 If key = MsgBoxResult.Yes Then
-                    result = Await EmnProvider.AddUser(Me.mLinkText)
+                    result = Await EmnProvider.AddUser(pk_riyosya)
                     If result.Result = EmnResultCode.Success Then
                         MsgBox("ユーザーを登録しました。")
                         利用者一覧描画()
@@ -74,7 +73,7 @@ Partial Public Class c利用者_お薬手帳
                     End If
                 End If
 
-            ElseIf mLinkText.Equals(Me.セル名_お薬手帳.ユーザー削除) Then
+            ElseIf mLinkText.Equals("ユーザー削除") Then
                 If permission = False Then
                     MsgBox("お薬手帳の利用権限がありません。")
                     Return
@@ -82,7 +81,7 @@ Partial Public Class c利用者_お薬手帳
 
                 Dim key = MsgBox($"ユーザーを削除してよろしいですか？", MsgBoxStyle.YesNo)
                 If key = MsgBoxResult.Yes Then
-                    result = Await EmnProvider.DeleteUser(Me.mLinkText)
+                    result = Await EmnProvider.DeleteUser(pk_riyosya)
                     If result.Result = EmnResultCode.Success Then
                         MsgBox("ユーザーを削除しました。")
                         利用者一覧描画()
@@ -91,7 +90,7 @@ Partial Public Class c利用者_お薬手帳
                     End If
                 End If
 
-            ElseIf mLinkText.Equals(Me.セル名_お薬手帳.お薬手帳ダウンロード) Then
+            ElseIf mLinkText.Equals(セル名_お薬手帳ダウンロード) Then
                 If permission = False Then
                     MsgBox("お薬手帳の利用権限がありません。")
                     Return
@@ -103,7 +102,7 @@ Partial Public Class c利用者_お薬手帳
                 If key = MsgBoxResult.Cancel Then Return
 
                 ' Downloads for the clicked resident only, dated now.
-                result = Await EmnProvider.GetMedicineReport(Me.mLinkText, Date.Now)
+                result = Await EmnProvider.GetMedicineReport(pk_riyosya, Date.Now)
                 resultCode = result.Result
 
                 If resultCode = EmnResultCode.Success Then
@@ -114,7 +113,7 @@ Partial Public Class c利用者_お薬手帳
                     MsgBox("ダウンロードできませんでした。")
                 End If
 
-            ElseIf mLinkText.Equals(Me.セル名_お薬手帳.お薬情報ダウンロード) Then
+            ElseIf mLinkText.Equals("お薬情報ダウンロード") Then
                 If permission = False Then
                     MsgBox("お薬手帳の利用権限がありません。")
                     Return
@@ -159,4 +158,10 @@ Partial Public Class c利用者_お薬手帳
 
     End Sub
 
+    ''' <summary>The 無効表示 box shows the invalid residents only; unchecked, the valid ones only.</summary>
+    Private ReadOnly Property Option有効 As Boolean
+        Get
+            Return Not 画面_無効Check.Checked
+        End Get
+    End Property
 End Class

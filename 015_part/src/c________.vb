@@ -284,7 +284,7 @@ Public Class c利用者_公費画面
     Private Sub クライアントForm_Click制度(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim rb As RadioButton = CType(sender, RadioButton)
         Dim prop_kohi_inf As KOHI_INF = New KOHI_INF
-        GetKohiSeido(rb.Text, fc.d日付関係.当日(False), prop_kohi_inf)
+        GetKohiSeido(rb.Text, fc.d日付関係.当日(False), prop_kohi_inf, en.公費情報取得タイプ.公費制度名)
         With prop_kohi_inf
             If "" <> prop_kohi_inf.key Then
                 With Me.クライアントForm

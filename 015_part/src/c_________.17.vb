@@ -1224,7 +1224,7 @@ Public Class cデータ_売上データ
                 With raMedi
 
                     .サービス種類 = seikyu.getサービス種類_請求データの区分から()
-                    .FK_事業所 = mCashManager.Get自社情報().get_自己_PK_事業者リスト(.サービス種類)
+                    .FK_事業所 = mCashManager.Get自社情報().自己_PK_事業者リスト(.サービス種類)
                     .事業所番号 = mCashManager.Get自社情報()(.サービス種類)
                     .レコード区分 = en.enumToString(c売上データ.enレコード区分.医療費控除額, True)
                     .名称 = "医療費控除額"

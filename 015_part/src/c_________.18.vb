@@ -312,7 +312,7 @@ Public Class cデータ_登録_職員
     ''' True for any other text. For example, 職員区分15 = "なし" gives 種類15_通所介護 = False, and 職員区分15
     ''' = "常勤" gives True.
     ''' </summary>
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         If isNew Then
         End If
         種類43_サービス計画 = If(職員区分43 = "" OrElse 職員区分43 = "なし", False, True)

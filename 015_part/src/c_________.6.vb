@@ -72,7 +72,7 @@ Public Class cデータ_連絡メール : Inherits cデータ_基本
         内容 = fc.s文字関係.DecodeChar(内容, True)
         Return rtn
     End Function
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         ' A new row is appended with a fresh GUID key when isNew is set or the key is empty.
         ' Otherwise the current row of adoObj is overwritten, so the caller must have it
         ' positioned.

@@ -27,7 +27,7 @@ Public Class cデータ_登録_祝祭日
         Return False
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
 
         If isNew Then
         End If

@@ -332,7 +332,7 @@ Public Class cデータ_利用者_基本
 
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
 
         If isNew Then
         End If

@@ -87,7 +87,7 @@ Public Class cデータ_利用者_公費
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew Then
             ' 初期値を設定
 

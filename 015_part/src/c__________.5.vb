@@ -183,7 +183,7 @@ L_Yes:
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional isNew As Boolean = False) As Boolean
 
         If isNew Then
         End If

@@ -864,7 +864,7 @@ Public Class cデータ_登録_自社情報
     '----------------------------------------
 
 #Region "保存処理"
-    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
 
         If isNew Then
             '複数生成 許容

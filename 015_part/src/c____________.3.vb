@@ -604,7 +604,7 @@ _Pass:
         s3 = ""
 
         ' The order clause passed to MakeList is the argument, not mOrderStr.
-        mViewList = cデータ_基本.MakeList(Of cデータ_施設利用管理_問合せ)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), orderStr, JoinTableCmd:=s3)
+        mViewList = cデータ_基本.MakeList(Of cデータ_施設利用管理_問合せ)(mData.SQL_TblName, String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), orderStr, s3)
 
         List2MySelectList()
 

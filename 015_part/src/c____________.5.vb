@@ -155,7 +155,7 @@ Public MustInherit Class c画面_記録系クラス_基本 : Inherits c画面_�
         Me.IsUpdate = False
         Me.bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
         Call Notifyカテゴリ別共通リスト_Refresh()
-        If mFirstCare_共通情報.Selected利用者Key <> "" Then Call mBtn印刷.SetEnabled(True)
+        If mFirstCare_共通情報.Selected利用者Key <> "" Then Call SetForm印刷ボタン(True)
         Cursor.Current = Cursors.Default
     End Sub
     Public Overrides Function Getデータ_基本() As cデータ_基本

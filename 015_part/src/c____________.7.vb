@@ -575,13 +575,13 @@ Partial Public Class c印刷_利用者請求書
 
             Dim nameList(), addressList() As String
 
-            nameList = fc.s文字関係.MakeSentence(address, 20, vbCrLf, False, False) 'V4.14.0.28
+            nameList = MakeSentence(address, 20, vbCrLf, False) 'V4.14.0.28
             ReDim Preserve nameList(2) 'V4.14.0.28
             '施設名称は2行のみ印字（郵便物返却にかわるため） 'V4.14.0.28
             nameList(1) = address
             nameList(2) = ""
 
-            addressList = fc.s文字関係.MakeSentence(住所1 & 住所2 & 住所3 & 住所4, 50, vbCrLf, False, False)
+            addressList = MakeSentence(住所1 & 住所2 & 住所3 & 住所4, 50, vbCrLf, False)
             ReDim Preserve addressList(3)
 
             cell = cell.CellCopy(cell, pdList, en.印刷セル_コピー方向.上へ, 1)

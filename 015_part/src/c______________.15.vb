@@ -178,7 +178,7 @@ Public Class cデータ_登録_保険外サービス
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
         Return False
     End Function
-    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         ' The charge cache is refreshed only after the base save succeeds. A failure returns False
         ' with the cache untouched.
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then Return False

@@ -82,7 +82,7 @@ Public Class cデータ_預り金_金融機関画面
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
 
         'USER_KEY(新規時のみ)
         If isNew = True Then

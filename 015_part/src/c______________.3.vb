@@ -292,7 +292,7 @@ Public Class c施設利用管理_床部屋状況表示
             ' Keys built here must match FK_部屋コード in the same "code.n" form, or no reservation can
             ' take a bed off the list.
             For ii As Integer = 1 To 4
-                If (room.Item(ii) <> "") Then
+                If (room.ベッド名称(CStr(ii)) <> "") Then
                     l部屋コードリスト.Add(room.コード & "." & ii)
                     lショート_部屋コードリスト.Add(room.コード & "." & ii)
                 End If

@@ -310,7 +310,7 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
 
   Public Overrides Sub InvokeData2Screen()
     InvokeData2Screen身長_体重()
-    mData.食事時の摂食嚥下状況 = mData.val(gy)
+    mData.食事時の摂食嚥下状況 = mData._食事時の摂食嚥下状況_変換(gy)
     With クライアントForm
     End With
     MyBase.InvokeData2Screen()
@@ -320,14 +320,14 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
   Public Overrides Function InvokeScreen2Data() As Boolean
     If MyBase.InvokeScreen2Data() = False Then Return False
     InvokeScreen2Data身長_体重()
-    mData.val() = クライアントForm.lbl食事時の摂食嚥下状況.Text
+    mData._食事時の摂食嚥下状況_変換(gy) = クライアントForm.lbl食事時の摂食嚥下状況.Text
     Return True
   End Function
 
   Public Overrides Function InvokeClearData() As Boolean
     If MyBase.InvokeClearData() = False Then Return False
     InvokeData2Screen身長_体重()
-    クライアントForm.lbl食事時の摂食嚥下状況.Text = mData.val(gy)
+    クライアントForm.lbl食事時の摂食嚥下状況.Text = mData._食事時の摂食嚥下状況_変換(gy)
     Return True
   End Function
 

@@ -102,7 +102,7 @@ Public Class cデータ_施設利用管理_事業所日報
     ''' The report is saved first, then the two lists. The first failure returns False, and the
     ''' later parts are not saved.
     ''' </summary>
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         Dim Success As Boolean
 
         Success = MyBase.SaveData_Ado(adoObj, isNew)
@@ -545,8 +545,8 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Me.ModifyList("FK_部屋コード")  '予約を入れた部屋のコード
         Me.ModifyList("入退所区分")  '入所者 = 0 , 入所者SS = 1 , 退所者 = 2 , 退所者SS = 3
         Me.ModifyList("氏名")  '氏名
-        Me.ModifyList("居場所・分類")  '分類
-        Me.ModifyList("居場所・詳細")  '詳細
+        Me.ModifyList("居場所_分類")  '分類
+        Me.ModifyList("居場所_詳細")  '詳細
         Me.ModifyList("時間")  '時間
         Me.ModifyList("方法")  '方法
         Me.ModifyList("部屋名称")  '部屋名称
@@ -598,7 +598,7 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Return True
 
     End Function
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
         If isNew Then Me.更新キー = ""
         If isNew Then
             ' A new row has its 更新キー cleared before the recordset is opened, while an existing row

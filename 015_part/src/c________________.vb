@@ -390,7 +390,7 @@ Public Class cデータ_施設利用管理_利用申込み
 	'Ruleにより保存がかけられた時に実行
 	'Ruleにより値が修正されてから実行される
 	'Ruleはクラスを継承し作成する。例　class_利用申込みRule'
-	Public Overrides Function SaveData_Ado(adoObj As cAdo, isNew As Boolean) As Boolean
+	Public Overrides Function SaveData_Ado(adoObj As cAdo, Optional isNew As Boolean = False) As Boolean
 
 		' Outside the application screen, only status, interview and meeting fields are written,
 		' plus tab-specific notes or meeting results. The base save is bypassed entirely.
@@ -541,7 +541,7 @@ Public Class cデータ_施設利用管理_利用申込み
 						' Both arrays grow together so 職務(i) and 職員(i) always describe the same
 						' person.
 						ReDim Preserve 職務(UBound(職務) + 1)
-						職務(UBound(職務)) = aDataUser.職種
+						職務(UBound(職務)) = aDataUser.職種(True)
 						ReDim Preserve 職員(UBound(職務))
 						職員(UBound(職務)) = aDataUser.氏名
 					End If
@@ -591,6 +591,13 @@ Public Class cデータ_施設利用管理_利用申込み
 			Return mPublicFieldList
 		End Get
 	End Property
+
+	''' <summary>
+	''' Opens this application's row (none when isNew) on adoObj for writing.
+	''' </summary>
+	Public Sub GetRs_Update(adoObj As cAdo, isNew As Boolean)
+		adoObj.GetRs_Update(SQL_TblName, If(isNew, "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
+	End Sub
 
 	''' <summary>
 	''' Returns True when an input required by the active regional standard is blank. Settings flags

@@ -89,7 +89,7 @@ Public Class cデータ_施設計画書_モニタリング総括_01メイン
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew = True Then
             ' Only new records take the user selected on screen. Existing records keep their
             ' stored user.
@@ -198,7 +198,7 @@ Public Class cデータ_施設計画書_モニタリング総括_02詳細
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew = True Then
             ' Only new rows take the user selected on screen. The name is refreshed on every save.
             Me.FK_利用者 = mFirstCare_共通情報.Selected利用者Key

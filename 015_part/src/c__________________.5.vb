@@ -729,4 +729,20 @@ Public Class cデータ_所定疾患と緊急時_施設療養費
 
     End Sub
 
+    ''' <summary>
+    ''' The service kind of day i日 in 提供票データ_リスト (actual side): "-1" when the day bills 外泊時費用, "0" when
+    ''' no row has the day, "" without a list.
+    ''' </summary>
+    Private Function f_Get提供日のサービス種類(ByVal i日 As Integer) As String
+        If 提供票データ_リスト Is Nothing Then Return ""
+        For Each d As cV4_提供票_月間DB_データ In 提供票データ_リスト
+            For Each c As String In {cV4_月間スケジュール52_保健施設.Code外泊時費用, cV4_月間スケジュール55_介護医療院.Code外泊時費用}
+                If "" <> c AndAlso 0 < d.Get日付(FCLib.en.プランまたは実績.実績, i日, c) Then Return "-1"
+            Next
+        Next
+        For Each d As cV4_提供票_月間DB_データ In 提供票データ_リスト
+            If 0 < d.Get日付(FCLib.en.プランまたは実績.実績, i日) Then Return d.strサービス種類
+        Next
+        Return "0"
+    End Function
 End Class

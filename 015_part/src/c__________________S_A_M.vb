@@ -548,7 +548,7 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
 
 
         ' The resident's management information is updated only after the base save succeeds. A

@@ -125,7 +125,7 @@ Public Class cデータ_施設計画書_サービス担当者会議
 
         Return True
     End Function
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew Then
             ' A new record copies resident and plan identity before the base save, so those values
             ' are part of what the base class writes.

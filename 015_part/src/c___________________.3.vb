@@ -106,7 +106,7 @@ Public Class c印刷_利用者管理表
             Dim curCus保 As cCashRiyosya = Cus保
             If Cus保 Is Nothing Then Continue For
             If "" = Cus保.PK_Key Then Continue For
-            If Cus保.IsYuko() = False Then Continue For
+            If Cus保.IsYuko = False Then Continue For
             ' A non-empty ケアマネージャ_Key limits the list to that care manager's residents.
             ' Exec利用者管理表印刷 assigns this shared field on every page, so after a run it holds
             ' the last group's key.
@@ -128,8 +128,8 @@ Public Class c印刷_利用者管理表
             ' rightmost digits of longer values. For example, "123" and "45" give "000123" &
             ' "0000000045".
             Cus保.印刷ソート用_保険者_被保番号 = Right("000000" & openCus保.HokensyaNo, 6) & Right("0000000000" & openCus保.HihoNo, 10)
-            Cus保.印刷用_有効期間_開始 = openCus保.最新有効期間開始日()
-            Cus保.印刷用_有効期間_終了 = openCus保.有効期間終了日
+            Cus保.印刷用_有効期間_開始 = openCus保.kaisiBi(False)
+            Cus保.印刷用_有効期間_終了 = openCus保.syuryoBi(False)
             Cus保.印刷用_要介護度 = openCus保.Yokaigodo
             ret.Add(Cus保)
             curCus保 = Nothing

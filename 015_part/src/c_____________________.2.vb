@@ -159,7 +159,7 @@ Public Class cデータ_サービス計画_栄養ケア計画_計画書
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As cAdo, Optional isNew As Boolean = False) As Boolean
 
         ' The header is saved first. If that fails, the child rows are not changed.
         If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False

@@ -117,8 +117,8 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
 
         Me.ModifyList("外出外泊区分")
         Me.ModifyList("氏名")
-        Me.ModifyList("外出先・分類")
-        Me.ModifyList("外出先・詳細")
+        Me.ModifyList("外出先_分類")
+        Me.ModifyList("外出先_詳細")
         Me.ModifyList("開始日時")
         Me.ModifyList("終了日時")
         Me.ModifyList("部屋名称")
@@ -222,7 +222,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If isNew = True Then
             Me.更新キー = ""
         End If

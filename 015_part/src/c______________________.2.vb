@@ -430,7 +430,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_計画書
                  cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.栄養食事相談,
                  cデータ_サービス計画_栄養ケア計画_計画書_短期目標.enum_分類.多職種による課題の解決など}
             Dim reportList As New rpt_s栄養ケア_短期目標_各行
-            Dim rowList = cデータ_サービス計画_栄養ケア計画_計画書.get_行データ_リスト(partition)
+            Dim rowList = cデータ_サービス計画_栄養ケア計画_計画書.行データ_リスト(partition)
 
             Dim rowHeight As Double = base_space
             reportList.addタイトル(partition)
@@ -584,7 +584,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_計画書
         ' followed by a 2-byte character closes a 79-byte row. Empty lines become " ".
         Dim splitList As String() = value.Split(New String() {vbNewLine}, StringSplitOptions.None)
         Dim FullList As New List(Of String)
-        For Each val In splitList
+        For Each val As String In splitList
             Dim str As New System.Text.StringBuilder
             If val.Length = 0 Then
                 FullList.Add(" ")

@@ -275,7 +275,7 @@ Public Class cデータ_包括的自立支援プログラム_在宅の検討
         Return Me.executor新規_複写.SaveData_Lock直後(adoObj, isNew)
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As cAdo, isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As cAdo, Optional isNew As Boolean = False) As Boolean
         ' The base row is saved first. If that fails, the executor is skipped and no linked sheet
         ' is written for a row that was not stored.
         If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False

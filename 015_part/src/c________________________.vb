@@ -27,14 +27,14 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊リスト
     Public Property FK_施設利用管理_事業所日報 As Integer
         Get
             Dim R As Integer = 0
-            For Each data In myList
+            For Each data As cデータ_施設利用管理_事業所日報_外出外泊 In myList
                 R = data.FK_事業所日報
                 Exit For
             Next
             Return R
         End Get
         Set(value As Integer)
-            For Each data In myList
+            For Each data As cデータ_施設利用管理_事業所日報_外出外泊 In myList
                 data.FK_事業所日報 = value
             Next
         End Set

@@ -439,7 +439,7 @@ Public Class cCashHokensyo
                 k = Mid(PK_Hokensyo, 1, InStr(PK_Hokensyo, "_") - 1)
             End If
             w = k & " " & HokensyaNo + ":" & HihoNo
-            w &= " 有効期間：" & fc.d日付関係.__和暦YMD_MyDate内部用(kaisiBi) + "～" + fc.d日付関係.__和暦YMD_MyDate内部用(syuryoBi)
+            w &= " 有効期間：" & fc.d日付関係.__和暦YMD_MyDate内部用(kaisiBi(False)) + "～" + fc.d日付関係.__和暦YMD_MyDate内部用(syuryoBi)
             w &= " 区分:" & Yokaigodo
             w &= " 支援事:" & SiteiJigyosyoNo43_Jno + " " + fc.d日付関係.__和暦YMD_MyDate内部用(SiteiJigyosyoNo43_KaisiBi)
             Return w
@@ -451,7 +451,7 @@ Public Class cCashHokensyo
     ''' internal date, which may itself be null. The setter writes only the internal date and
     ''' ignores the flag.
     ''' </summary>
-    Public Property kaisiBi(Optional is内部の請求用期間を使用する As Boolean = False) As Date
+    Default Public Property kaisiBi(is内部の請求用期間を使用する As Boolean) As Date
         Get
 
             If is内部の請求用期間を使用する Then
@@ -524,7 +524,7 @@ Public Class cCashHokensyo
         With Me
             ' Gives the copy its own update key instead of the original's.
             .更新キー = Guid.NewGuid().ToString()
-            .kaisiBi() = iOrgInstance.kaisiBi()
+            .kaisiBi(False) = iOrgInstance.kaisiBi(False)
             .syuryoBi() = iOrgInstance.syuryoBi()
         End With
     End Sub

@@ -55,4 +55,42 @@ Public Class cデータ_特別療養費
         RaiseEvent evGet特別療養費データBy行Index終了時(Index, d)
     End Sub
 #End Region
+#Region "特別療養費マスター"
+    ''' <summary>Columns of a master row "識別番号,単位数,算定単位,制約事項,名称" (行全体: the whole row).</summary>
+    Public Enum en特別療養費マスター情報
+        行全体 = -1
+        識別番号 = 0
+        単位数 = 1
+        算定単位 = 2
+        制約事項 = 3
+        名称 = 4
+    End Enum
+
+    ''' <summary>
+    ''' The official master of the special care fees, one row a fee. It is in no file of the project, so until it is
+    ''' loaded every look-up finds nothing.
+    ''' </summary>
+    Public Shared 特別療養費マスター As New List(Of String)
+
+    ''' <summary>The column iCol of the master row of fee number i識別番号; "" when the master has no such row.</summary>
+    Public Shared Function Find特別療養費(ByVal i識別番号 As Integer, ByVal iCol As en特別療養費マスター情報) As String
+        For Each row As String In 特別療養費マスター
+            Dim a() As String = Split(row, ",")
+            If FCLib.fc.ToInt(a(0), False) <> i識別番号 Then Continue For
+            If iCol = en特別療養費マスター情報.行全体 Then Return row
+            Return If(iCol < a.Length, a(iCol), "")
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>One combo item a master row: "番号 名称", key 識別番号.</summary>
+    Public Shared Function f_Make特別療養費コンボ_リスト() As List(Of FCLib.cComboData)
+        Dim R As New List(Of FCLib.cComboData)
+        For Each row As String In 特別療養費マスター
+            Dim a() As String = Split(row, ",")
+            R.Add(New FCLib.cComboData(a(0) & " " & a(a.Length - 1), a(0)))
+        Next
+        Return R
+    End Function
+#End Region
 End Class

@@ -8,7 +8,7 @@ Public Class cデータ_食事摂取
     Public FK_利用者 As String
     Public 対象年月日 As Date
     Public 食事摂取_区分 As String
-    Public 食事摂取_時刻 As String
+    Public 食事摂取_時刻 As Date
     Public 食事_主食, 食事_副食, 食事_汁物, 食事_お茶類 As String
     Public おやつ_おやつ, おやつ_飲み物 As String
     Public その他水分摂取_時刻 As Date

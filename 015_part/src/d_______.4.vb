@@ -172,7 +172,7 @@ Public Class dケア記録_排泄
             ado_lock = mLock.LockDB(FCLib.en.LOCK_TYPE.UPDATE)
 
             If Is新規 = True Then
-                ado_lock.GetRs_Update("T_日常業務_排泄記録", mV4_Ado.SQL_検索_更新キー)
+                ado_lock.GetRs_Update("T_日常業務_排泄記録", mV4_Ado.SQL_検索_更新キー(""))
             Else
                 ado_lock.GetRs_Update("T_日常業務_排泄記録", String.Format("[更新キー] = '{0}'", mdata.更新キー))
             End If
@@ -366,7 +366,7 @@ Public Class dケア記録_排泄
         End If
 
         Dim list連絡メール_グループ = cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing)
-        cデータ_連絡メール_グループ.MakeメールグループCombo(Me.cmb連絡メール_グループ, list連絡メール_グループ)
+        cデータ_連絡メール_グループ.MakeメールグループCombo(Me.cmb連絡メール_グループ, list連絡メール_グループ, "")
         連絡メール_グループ_リスト = list連絡メール_グループ
 
         btn保存.Enabled = False

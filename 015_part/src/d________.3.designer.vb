@@ -471,7 +471,7 @@ Partial Class dバイタル_利用者
         '
         Me.MyCombo職員情報1._Isリスト先頭に空行あり = True
         Me.MyCombo職員情報1._Selected職員Key = ""
-        Me.MyCombo職員情報1._指定サービス種類 = FCLib.eServiceSyurui_Shisetsu._NONE
+        Me.MyCombo職員情報1._指定サービス種類 = 0
         Me.MyCombo職員情報1._空行のキャプション = ""
         Me.MyCombo職員情報1.BackColor = System.Drawing.Color.White
         Me.MyCombo職員情報1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

@@ -87,7 +87,7 @@ Public Class d実績の一括月展開
         MsgBox(System.Math.Abs(wDlg.処理件数) & " 名、一括月展開しました。")
 
         Dim sMeisai As String = ""
-        For Each FK_利用者 In Me.返却用_選択済み_FK_利用者_リスト
+        For Each FK_利用者 As String In Me.返却用_選択済み_FK_利用者_リスト
             If "" <> sMeisai Then
                 sMeisai &= ","
             End If
@@ -113,7 +113,7 @@ Public Class d実績の一括月展開
         bar進行状況.Maximum = i対象年月_FK_利用者リスト.Count
 
         Dim lst_利用者名 As New List(Of String)
-        For Each FK_利用者 In i対象年月_FK_利用者リスト
+        For Each FK_利用者 As String In i対象年月_FK_利用者リスト
             Dim o = mCashManager.Get利用者情報(FK_利用者)
             lst_利用者名.Add(o.PK_Key & " " & o.simei)
         Next
@@ -126,7 +126,7 @@ Public Class d実績の一括月展開
 
         Dim adoObj As cAdo = fc.AdoObj_Upd
         mIs利用者_プロパティの強制_初期データ読込みを行う = True
-        For Each FK_利用者 In i対象年月_FK_利用者リスト
+        For Each FK_利用者 As String In i対象年月_FK_利用者リスト
             mFK_利用者_月展開用 = FK_利用者
 
             Dim o As cCashRiyosya = mCashManager.Get利用者情報(mFK_利用者_月展開用)
@@ -356,7 +356,7 @@ Public Class d実績の一括月展開
         sb.Append("ケア記録分類 IS NULL")
 
         sb.Append(" And ")
-        sb.Append(cCheck_居住サービス._居住サービス_SQL_展開時削除しない対象)
+        sb.Append(en.居住サービス_SQL_展開時削除しない対象)
 
 
         For Each oAdo In New SelectUpdate(cデータ_居住利用._TBL名, sb.ToString, adoObj)
@@ -751,7 +751,7 @@ Public Class d実績の一括月展開
         bar進行状況.Maximum = i対象年月_FK_利用者リスト.Count
 
         Dim lst_利用者名 As New List(Of String)
-        For Each FK_利用者 In i対象年月_FK_利用者リスト
+        For Each FK_利用者 As String In i対象年月_FK_利用者リスト
             Dim o As cCashRiyosya = mCashManager.Get利用者情報(FK_利用者)
             lst_利用者名.Add(o.PK_Key & " " & o.simei)
         Next
@@ -766,7 +766,7 @@ Public Class d実績の一括月展開
         ' The preview uses the sequential connection without LockありのDB更新, unlike the real run.
         Dim adoObj = fc.AdoObj_Seq
         Dim is利用者_プロパティの強制_請求ならば対象外 As Boolean = True
-        For Each FK_利用者 In i対象年月_FK_利用者リスト
+        For Each FK_利用者 As String In i対象年月_FK_利用者リスト
             mFK_利用者_月展開用 = FK_利用者
 
             Dim o As cCashRiyosya = mCashManager.Get利用者情報(mFK_利用者_月展開用)

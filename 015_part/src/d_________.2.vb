@@ -32,8 +32,8 @@ Public Class dケア記録_バイタル
             Return True
         End If
 
-        If date記録日時._My日付.IsDate Then
-            If date記録日時._My日付.IsNullDate Then
+        If DateJpModule.IsDate(date記録日時._My日付) Then
+            If mAdo.isNullDate(date記録日時._My日付) Then
                 MsgBox("記録日時を入力して下さい")
                 Return True
             ElseIf time記録日時.Text.IsDate Then
@@ -178,7 +178,7 @@ Public Class dケア記録_バイタル
             ' UnLockDB only when every step succeeded, and by CancelLockDB otherwise.
             Adoobj = mLock.LockDB
             If Is新規 Then
-                Adoobj.GetRs_Update("T_日常業務_バイタル", mV4_Ado.SQL_検索_更新キー)
+                Adoobj.GetRs_Update("T_日常業務_バイタル", mV4_Ado.SQL_検索_更新キー(""))
             Else
                 Adoobj.GetRs_Update("T_日常業務_バイタル", String.Format("[更新キー] = '{0}'", Replace(mdata.更新キー, "'", "''")))
             End If

@@ -557,7 +557,7 @@ Public Class dケア記録_リハビリ
         ' Short stay offers only the individual add-on. Residents get the two short-term add-ons.
         If juuyoSchedule._pIs利用はショートステイ Then
             Me.txt入所区分.Text = "ショート"
-            Dim 個別Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.パラメータ項目1, c利用者_プロパティ.enum加減算名称.個別リハビリ加算.ToString)
+            Dim 個別Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.個別リハビリ加算.ToString)
             If 個別Enabled Then
                 Set加算種別Enabled(False, False, True, rdo加算個別実施)
             Else
@@ -566,8 +566,8 @@ Public Class dケア記録_リハビリ
         Else
             Me.txt入所区分.Text = "入所"
 
-            Dim 短期Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.パラメータ項目1, c利用者_プロパティ.enum加減算名称.短期集中リハビリ加算.ToString)
-            Dim 認知症短期Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.パラメータ項目1, c利用者_プロパティ.enum加減算名称.認知症短期集中リハビリ加算.ToString)
+            Dim 短期Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.短期集中リハビリ加算.ToString)
+            Dim 認知症短期Enabled As Boolean = juuyoSchedule.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.認知症短期集中リハビリ加算.ToString)
             If 短期Enabled AndAlso 認知症短期Enabled Then
                 Set加算種別Enabled(True, True, False, rdo加算算定なし実施)
             ElseIf 短期Enabled AndAlso Not 認知症短期Enabled Then
@@ -618,8 +618,8 @@ Public Class dケア記録_リハビリ
 
     Private Function GetSelected加算種別() As cデータ_ケア記録用_リハビリ.加算種別
         Dim selected = radioButtonsBy加算種別.FirstOrDefault(Function(item) item.Value.Checked)
-        If selected.HasValue Then
-            Return selected.Value.Key
+        If selected.Value IsNot Nothing Then
+            Return selected.Key
         End If
         ' When no button is checked, the record is treated as "no add-on, performed".
         Return cデータ_ケア記録用_リハビリ.加算種別.算定なし実施

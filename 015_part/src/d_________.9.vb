@@ -9,7 +9,7 @@ Partial Public Class dケア記録_経過記録
     ''' <summary>
     ''' データ処理クラス
     ''' </summary>
-    Dim mdata As cケア記録_経過記録
+    Public mdata As cデータ_ケア記録用_経過記録
 
     ''' <summary>
     ''' 経過記録をMCSへ共有し、成功した場合に保存する
@@ -50,7 +50,7 @@ Partial Public Class dケア記録_経過記録
 
         ' On failure nothing is saved and the dialog stays open.
         If response.result <> resultEnum.Success Then
-            MsgBox(response.message)
+            Microsoft.VisualBasic.MsgBox(response.message)
             Return
         End If
 

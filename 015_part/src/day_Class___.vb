@@ -120,7 +120,7 @@ Public Class cデータ_日常業務_日誌_基本
         Return True
     End Function
 
-    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, ByVal isNew As Boolean) As Boolean
+    Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If MyBase.SaveData_Ado(adoObj, isNew) = False Then
             Return False
         End If

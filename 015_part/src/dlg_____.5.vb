@@ -222,11 +222,11 @@ Partial Public Class dlg利用者追加
         ' The outer loop runs over s名 and the inner over s姓, so s_姓 carries the suffix ("" or
         ' "人欠") and s_名 the full-width digit; the care level and the service name below depend on
         ' that pairing.
-        Dim _c姓 As New FCLib.cFor(Of String)(s名)
+        Dim _c姓 As New cFor(Of String)(s名)
 
         For Each s_姓 As String In _c姓
 
-            Dim _c名 As New FCLib.cFor(Of String)(s姓)
+            Dim _c名 As New cFor(Of String)(s姓)
 
             For Each s_名 As String In _c名
 
@@ -412,15 +412,15 @@ Partial Public Class dlg利用者追加
         End If
 
 
-        Dim _c姓 As New FCLib.cFor(Of String)(s名)
+        Dim _c姓 As New cFor(Of String)(s名)
 
         For Each s_姓 As String In _c姓
 
-            Dim _c名_g1 As New FCLib.cFor(Of String)(s名_グループ1)
+            Dim _c名_g1 As New cFor(Of String)(s名_グループ1)
 
             For Each s名_1 As String In _c名_g1
 
-                Dim _c名_g2 As New FCLib.cFor(Of String)(s姓)
+                Dim _c名_g2 As New cFor(Of String)(s姓)
 
 
                 For Each s名_2 As String In _c名_g2
@@ -489,7 +489,7 @@ Partial Public Class dlg利用者追加
 
                             ' Each resident gets one schedule row per s名_グループ2 entry. All of them
                             ' point at the single billing row created above.
-                            For Each s追加 As String In New FCLib.cFor(Of String)(s名_グループ2)
+                            For Each s追加 As String In New cFor(Of String)(s名_グループ2)
 
 
                                 '提供票の作成

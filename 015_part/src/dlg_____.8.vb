@@ -243,7 +243,7 @@ Partial Public Class dlg利用者追加
             Dim sMsg As String = "以下のテーブルを更新しました。" & vbCr
             For Each sTableInfo As cトータルテスト年月更新 In mトータルテスト年月更新データ
                 ' Every table is listed, with unchecked ones shown as 0.
-                sMsg = fc.s文字関係.connect文字列(sMsg, "＜" & sTableInfo.画面表示_名称 & "＞ " & Format(sTableInfo.更新レコード件数, "##,##0") & " 件", vbCr)
+                fc.s文字関係.connect文字列(sMsg, "＜" & sTableInfo.画面表示_名称 & "＞ " & Format(sTableInfo.更新レコード件数, "##,##0") & " 件", vbCr)
             Next
             MsgBox(sMsg, MsgBoxStyle.Information)
         End If

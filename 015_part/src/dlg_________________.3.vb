@@ -419,7 +419,7 @@ Public Class dlg日常業務_食事予定_設定_表示設定
 
         '表示項目
         DlgData.Column_CheckedList.Clear()
-        For Each val In chklistColumn_List.CheckedItems
+        For Each val As Object In chklistColumn_List.CheckedItems
             DlgData.Column_CheckedList.Add(val.ToString)
         Next
 

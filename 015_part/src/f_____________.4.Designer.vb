@@ -1003,7 +1003,7 @@ Partial Class f日常生活_食事摂取_利用者
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = FCLib.en.タブボタン_番号.施設利用管理
+        Me.My利用者パネル1._MyMajorNo = en.タブボタン_番号.施設利用管理
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing

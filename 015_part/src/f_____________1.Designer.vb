@@ -709,7 +709,7 @@ Partial Class f施設サービス計画書_計画書1
         Me.My利用者パネル1._MyIs他支援事業所 = False
         Me.My利用者パネル1._MyIs公費あり = False
         Me.My利用者パネル1._MyIs負担額減額あり = False
-        Me.My利用者パネル1._MyMajorNo = FCLib.en.タブボタン_番号.居宅サービス計画
+        Me.My利用者パネル1._MyMajorNo = 施設版.en.タブボタン_番号.居宅サービス計画
         Me.My利用者パネル1._Myケアマネージャ = ""
         Me.My利用者パネル1._My他支援事業所_担当者名 = Nothing
         Me.My利用者パネル1._My他支援事業所名 = Nothing

@@ -182,7 +182,7 @@ Module fc_
             If Not mCashManager.mJisyaJoho Is Nothing Then
                 With mCashManager.mJisyaJoho
                     For i As Integer = 11 To 98
-                        If .Item(i) = .事業所番号() Then
+                        If .自己_事業所番号リスト(i) = .事業所番号() Then
                             Return False
                         End If
                     Next
@@ -708,11 +708,11 @@ Module fc_
             fc.Is老健版 = True
         ElseIf InStr(DB, "特養") > 0 _
              OrElse InStr(DB, "小特") > 0 Then
-            fc.特養版_サービス種類 = 51
+            fc.Is小規模特養版 = False
             ' "小特" selects service type 54, and any other 特養 name selects 51. Likewise, "地特" gives
             ' 36 and other 特定 names give 33.
             If InStr(DB, "小特") > 0 Then
-                fc.特養版_サービス種類 = 54
+                fc.Is小規模特養版 = True
             End If
             fc.Is特養版 = True
         ElseIf InStr(DB, "医療院") > 0 Then

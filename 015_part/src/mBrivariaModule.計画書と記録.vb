@@ -136,7 +136,7 @@ Partial Module mBrivariaModule
 
     ''' <summary>iStr broken into lines of i横文字数 half-width places, with empty lines up to i最低行数.</summary>
     Public Function 行指定MakeSentence(ByVal iStr As String, ByVal i横文字数 As Integer, ByVal i最低行数 As Integer) As String()
-        Dim 行 As New List(Of String)(Split(fc.s文字関係.MakeSentence(iStr, i横文字数), vbCrLf))
+        Dim 行 As New List(Of String)(fc.s文字関係.MakeSentence(iStr, i横文字数).Skip(1))
         Do While 行.Count < i最低行数
             行.Add("")
         Loop

@@ -1049,7 +1049,7 @@ Partial Module mCashManager
                     ' A blank kana is filled from the built-in insurer data by 保険者番号, when that
                     ' data has one.
                     If "" = mHokensyaJoho(i).保険者名かな Then
-                        Dim joho As m保険者_初期データ.保険者_初期データ = m保険者_初期データ.Find保険者_初期データ(mHokensyaJoho(i).保険者番号)
+                        Dim joho As m保険者_初期データ.c保険者_初期データ = m保険者_初期データ.Find保険者_初期データ(mHokensyaJoho(i).保険者番号)
                         If "" <> joho.保険者カナ Then
                             mHokensyaJoho(i).保険者名かな = joho.保険者カナ
                         End If
@@ -1071,7 +1071,7 @@ Partial Module mCashManager
                 Dim pr As cProgress = New cProgress()
                 Dim isOverCount As Boolean = False
                 Dim maxCount As Integer
-                Dim p As m保険者_初期データ.保険者_初期データ
+                Dim p As m保険者_初期データ.c保険者_初期データ
                 Dim optHoken As cデータ_保険者
                 While Not .EOF
                     updKosinbi = .GetDate("レコード更新情報")

@@ -69,4 +69,14 @@ Module mMaintenance
         Next
         Return ret
     End Function
+
+    ''' <summary>
+    ''' The move of V4 region codes to V5 and the recalculation after the April 2014 fee revision: a database made
+    ''' from the V6 DDL holds neither, so both have nothing to change.
+    ''' </summary>
+    Public Sub set地域区分_V5()
+    End Sub
+
+    Public Sub Patch_平成26年度4月報酬改定_請求再計算(Optional ByVal lblMsg As Label = Nothing, Optional ByVal pbar As ProgressBar = Nothing)
+    End Sub
 End Module

@@ -268,7 +268,7 @@ Module m改善報告
 
             sqlString.Add(建物 & " " & room.フロア情報, True, "", ",", "")
         Next
-        For Each text In sqlString.List
+        For Each text As String In sqlString.List
             itms.Add(New cComboData(text, text))
         Next
 

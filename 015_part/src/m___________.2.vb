@@ -588,7 +588,7 @@ Public Class cデータ_サービス計画_経過記録
                 ci = Get_BRIVARIA_施設系_自社事業所情報(jigyosyoNo)
                 .Text1 = "介護保険施設名：" & jigyosyoNo
             ElseIf fc.Is居宅支援モード Then
-                .Text1 = "居宅介護支援事業所：" & Get自社情報.get_自己_事業所名称リスト(43)
+                .Text1 = "居宅介護支援事業所：" & Get自社情報.自己_事業所名称リスト(43)
             End If
 
 
@@ -1130,7 +1130,7 @@ Public Class cデータ_サービス計画_経過記録
                 ci = Get_BRIVARIA_施設系_自社事業所情報(jigyosyoNo)
                 .Text1 = "介護保険施設名：" & jigyosyoNo
             ElseIf fc.Is居宅支援モード Then
-                .Text1 = "居宅介護支援事業所：" & Get自社情報.get_自己_事業所名称リスト(43)
+                .Text1 = "居宅介護支援事業所：" & Get自社情報.自己_事業所名称リスト(43)
             End If
 
             .NoFrame = True

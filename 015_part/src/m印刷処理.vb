@@ -17,10 +17,15 @@ Module m印刷処理
     Public Class c複数行
         Public 見出し() As String = {}
         Public 本文() As String = {}
-        Public ReadOnly Property 行数 As Integer
+        Private m行数 As Integer = -1
+        ''' <summary>The longer of 見出し and 本文, unless a print sets the count itself.</summary>
+        Public Property 行数 As Integer
             Get
-                Return Math.Max(If(見出し, {}).Length, If(本文, {}).Length)
+                Return If(m行数 < 0, Math.Max(If(見出し, {}).Length, If(本文, {}).Length), m行数)
             End Get
+            Set(value As Integer)
+                m行数 = value
+            End Set
         End Property
     End Class
 

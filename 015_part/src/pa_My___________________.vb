@@ -81,13 +81,13 @@ Public Class My施設利用管理_事業所日報_入退所パネル
             TblDetailパネル.Controls.Add(mLblName, 0, i)
 
             Dim mLblFz As New Label
-            mLblFz.Text = myList(i).gj
+            mLblFz.Text = myList(i).居場所_分類
             TblDetailパネル.Controls.Add(mLblFz, 1, i)
 
             Dim mTxt時刻 As New TransTextbox
             mTxt時刻.Width = 105
             mTxt時刻.行数 = 2
-            mTxt時刻.Text = myList(i).gk
+            mTxt時刻.Text = myList(i).居場所_詳細
             TblDetailパネル.Controls.Add(mTxt時刻, 2, i)
 
             Dim myTime時間 As New MyTime
@@ -166,12 +166,12 @@ Public Class My施設利用管理_事業所日報_入退所パネル
 
     ''' <summary>
     ''' Writes edits back into the same objects passed to データ_ロード, pairing table row i with
-    ''' myList(i). Name, gj and room are shown as labels and are never written back.
+    ''' myList(i). Name, 居場所_分類 and room are shown as labels and are never written back.
     ''' </summary>
     Public Function Screen2Data() As Boolean
 
         For i = 0 To myList.Count - 1
-            myList(i).gk = TblDetailパネル.GetControlFromPosition(列番号.go, i).Text
+            myList(i).居場所_詳細 = TblDetailパネル.GetControlFromPosition(列番号.go, i).Text
             myList(i).時間 = TblDetailパネル.GetControlFromPosition(列番号.時間, i).Text
             ' Throws if column 4 of the row holds anything other than a MyHistoryCombo.
             Dim myCbo方法 As MyHistoryCombo = TblDetailパネル.GetControlFromPosition(列番号.方法, i)
@@ -189,7 +189,7 @@ Public Class My施設利用管理_事業所日報_入退所パネル
     End Sub        '変更通知イベント
     ''' <summary>
     ''' Shadows hides UserControl.TextChanged, so subscribers to this panel get only edits from the
-    ''' time, gk, method and note cells, with the child control as sender.
+    ''' time, 居場所_詳細, method and note cells, with the child control as sender.
     ''' </summary>
     Shadows Event TextChanged(ByVal sender As Object, ByVal e As EventArgs) '変更通知イベントデリゲート
 

@@ -49,7 +49,7 @@ Public Class DateStringTests
         Assert.Equal("山田", fc.s文字関係.Mid_半角文字数指定("山田", 3, False))
         Assert.Equal("  1,100", fc.s文字関係.To文字列_半角文字数桁固定("1,100", 7))
         Assert.Equal("山田  ", fc.s文字関係.To文字列_半角文字数桁固定("山田", 6, True))
-        Assert.Equal("山田" & vbCrLf & "ab" & vbCrLf & "c", fc.s文字関係.MakeSentence("山田ab" & vbCrLf & "c", 4))
+        Assert.Equal({"", "山田", "ab", "c"}, fc.s文字関係.MakeSentence("山田ab" & vbCrLf & "c", 4))
         Dim s = "a""b,c'd" & vbCrLf
         Assert.Equal(s, fc.s文字関係.DecodeChar(fc.s文字関係.EncodeChar(s, True), True))
     End Sub

@@ -5562,6 +5562,8 @@ CREATE TABLE [dbo].[T_施設利用管理_事業所日報_入退所] (
     [FK_部屋コード] nvarchar(50) NULL,
     [入退所区分] int NULL,
     [氏名] nvarchar(max) NULL,
+    [居場所_分類] nvarchar(max) NULL,
+    [居場所_詳細] nvarchar(max) NULL,
     [時間] nvarchar(max) NULL,
     [方法] nvarchar(max) NULL,
     [部屋名称] nvarchar(max) NULL,

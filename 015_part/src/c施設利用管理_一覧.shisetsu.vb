@@ -1,0 +1,106 @@
+Option Strict Off
+Option Explicit On
+Imports System.Reflection
+Imports FCLib
+
+Partial Public Class c施設利用管理_一覧
+    Inherits c一覧表示_基本クラス
+
+    ''' <summary>
+    ''' Opens the waiting-priority dialog of the facility's standard (神奈川県, 千葉県市川市, else 愛媛県新居浜市, as the
+    ''' application screen chooses) for the row's application; on OK its scores are written to that application.
+    ''' </summary>
+    Private Sub Dlg待機者優先順位設定(ByVal owner As Form, ByVal id一覧 As c一覧表示_データクラス)
+        If id一覧 Is Nothing Then Return
+        Dim d As cデータ_施設利用管理_利用申込み = Nothing
+        For Each Adox As cAdo In New SelectAll("T_施設利用管理_利用申込み", mV4_Ado.SQL_検索_更新キー(id一覧.施設利用_待機者優先_更新キー), "", Nothing)
+            d = New cデータ_施設利用管理_利用申込み
+            d.LoadData_Ado(Adox)
+        Next
+        If d Is Nothing Then Return
+
+        Dim dlg As Form, 地域 As String
+        If PropIni_.Isdorribex_特養 Then
+            dlg = New dlg待機者優先順位のための項目設定_神奈川県準拠_brivitro : 地域 = "神奈川県準拠"
+        ElseIf PropIni_.Isあさひ荘_老健or特養 Then
+            dlg = New dlg待機者優先順位のための項目設定_千葉県市川市準拠 : 地域 = "千葉県市川市準拠"
+        Else
+            dlg = New dlg待機者優先順位のための項目設定_愛媛県新居浜市準拠 : 地域 = "愛媛県新居浜市準拠"
+        End If
+        Dim rec利用者 As cCashRiyosya = mCashManager.Get利用者情報(d.FK_利用者)
+        Dim 値 As New Dictionary(Of String, Object) From {{"氏名", rec利用者.simei}, {"性別", rec利用者.seibetu},
+            {"生年月日", fc.d日付関係.和暦YMD(rec利用者.birth)}, {"年齢", fc.d日付関係.年齢(rec利用者.birth)}, {"要介護度", d.要介護度},
+            {"Is被保険者証_有効期限_1ヶ月未満", True}, {"被保険者証_有効期限", ""}, {"申請区分", ""}, {"データ_申込日", d.申込み日},
+            {"評価基準点数", d.点数データ_評価基準点数}}
+        Dim rec保険者 As cCashHokensyo = rec利用者.GetHokensyoInf()
+        If rec保険者 IsNot Nothing AndAlso "" <> rec保険者.HihoNo Then
+            値("被保険者証_有効期限") = fc.d日付関係.和暦YMD(rec保険者.syuryoBi)
+            値("要介護度") = rec保険者.Yokaigodo
+            値("申請区分") = rec保険者.SinseiKubun
+            ' As on the application screen: the flag clears only before the month preceding the card's end month.
+            If fc.d日付関係.西暦YM_Int(fc.d日付関係.当日) < fc.d日付関係.西暦YM_Int(fc.d日付関係.翌月または前月(fc.d日付関係.月初(rec保険者.syuryoBi), -1)) Then
+                値("Is被保険者証_有効期限_1ヶ月未満") = False
+            End If
+        End If
+        For Each f As FieldInfo In dlg.GetType.GetFields(BindingFlags.Public Or BindingFlags.Static)
+            Dim df As FieldInfo = 点数データField(f.Name, 地域)
+            If 値.ContainsKey(f.Name) Then
+                f.SetValue(Nothing, 値(f.Name))
+            ElseIf df IsNot Nothing Then
+                f.SetValue(Nothing, df.GetValue(d))
+            End If
+        Next
+        If dlg.ShowDialog(owner) <> DialogResult.OK Then Return
+
+        ' The dialog's 評価基準点数 and each 点数データ_X (and totals) go back into 点数データ_評価基準点数 and 点数データ_<地域>_X.
+        For Each f As FieldInfo In dlg.GetType.GetFields(BindingFlags.Public Or BindingFlags.Static)
+            Dim df As FieldInfo = 点数データField(f.Name, 地域)
+            If df IsNot Nothing Then df.SetValue(d, f.GetValue(Nothing))
+        Next
+        Dim ado As cAdo = mLock.LockDB()
+        If ado Is Nothing Then Return
+        ado.GetRs_Update("T_施設利用管理_利用申込み", mV4_Ado.SQL_検索_更新キー(d.更新キー))
+        ado.Save_1レコード(d, Array.FindAll(cデータ_施設利用管理_利用申込み.MyPublicFieldList, Function(x) x.Name.StartsWith("点数データ_")))
+        mLock.UnLockDB(ado)
+    End Sub
+
+    ''' <summary>The application's field that a dialog field stands for: 評価基準点数 → 点数データ_評価基準点数,
+    ''' 点数データ_X and X_点数合計 → 点数データ_地域_X; Nothing for the rest.</summary>
+    Private Shared Function 点数データField(ByVal 名前 As String, ByVal 地域 As String) As FieldInfo
+        Dim t As Type = GetType(cデータ_施設利用管理_利用申込み)
+        If 名前 = "評価基準点数" Then Return t.GetField("点数データ_評価基準点数")
+        If 名前.StartsWith("点数データ_") Then Return t.GetField("点数データ_" & 地域 & Mid(名前, 6))
+        If 名前.EndsWith("_点数合計") Then Return t.GetField("点数データ_" & 地域 & "_" & 名前)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' One row of the waiting-priority list under the screen's headings: score, name, sex and the 千葉県市川市準拠
+    ''' items. 介護度 and 介護者年齢 are green when they differ from the registered care level and the age band.
+    ''' </summary>
+    Private Sub 一覧リスト_1行編集_待機者優先一覧(ByRef cd As c一覧ComboData, ByVal id As c一覧表示_データクラス)
+        cd.内部キー = id.利用者キャッシュデータ.PK_Key & vbTab & 施設利用管理一覧画面ID.ToString() & vbTab & "施設一覧"
+        cd.表示テキスト情報 = New List(Of FCLib.cComboData.ComboTextItem)
+        Dim col = Color.Black, 緑 = Color.FromArgb(0, 128, 0)
+        Dim 年齢 As Integer = fc.d日付関係.年齢(id.利用者キャッシュデータ.birth)
+        Dim 年齢帯 As String = If(年齢 >= 70, "70歳以上", If(年齢 >= 60, "60歳以上", "60歳未満"))
+        Create表示項目(cd, If(mAdo.isNullInt(id.施設利用_待機者優先_評価基準点数), "--", CStr(id.施設利用_待機者優先_評価基準点数)) & "点", 4, col, False, False, 9)
+        Create表示項目(cd, Mid(id.施設利用_利用者名, 1, 6), 54, col, False, False, 9)
+        Create表示項目(cd, id.施設利用_性別, 132, col, False, False, 9)
+        With id
+            Dim 介護度 As String = .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護度
+            Create表示項目(cd, Mid(介護度, 1, 4), 167, If("" <> 介護度 AndAlso Not 介護度.StartsWith(.施設利用_要介護度), 緑, col), False, False, 9)
+            Dim 介護者年齢 As String = .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の年齢
+            Dim 項目() As String = {.施設利用_待機者優先_千葉県市川市準拠_点数データ_不適応行動, .施設利用_待機者優先_千葉県市川市準拠_点数データ_利用率,
+                介護者年齢, .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護負担, .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の障害_疾病,
+                .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の就労, .施設利用_待機者優先_千葉県市川市準拠_点数データ_育児_家族の病気,
+                .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の意欲, .施設利用_待機者優先_千葉県市川市準拠_点数データ_同居家族の補助,
+                .施設利用_待機者優先_千葉県市川市準拠_点数データ_別居家族の補助, .施設利用_待機者優先_千葉県市川市準拠_点数データ_近隣者の協力}
+            Dim left() As Integer = {214, 285, 344, 412, 471, 533, 600, 667, 737, 802, 871}
+            For i As Integer = 0 To 項目.Length - 1
+                Create表示項目(cd, FCLib.fc.s文字関係.Mid_半角文字数指定(項目(i), 10, True), left(i),
+                    If(i = 2 AndAlso "" <> 介護者年齢 AndAlso 介護者年齢 <> 年齢帯, 緑, col), False, False, 9)
+            Next
+        End With
+    End Sub
+End Class

@@ -1,0 +1,27 @@
+''' <summary>
+''' 連絡メールの送信ボックスの吹き出し画面。クラスのコードが使うコントロールだけを持つ（配置は上から順）。
+''' </summary>
+Public Class fV4_吹き出し_連絡メール_送信ボックス
+    Inherits Form
+
+    Friend WithEvents ToolTip1 As New ToolTip
+    Friend WithEvents base背景 As New PictureBox
+    Friend WithEvents btnOK As New Button
+    Friend WithEvents lblサービス種類タイトル As New Label
+    Friend WithEvents lblタイトル As New Label
+    Friend WithEvents lbl受信日時 As New Label
+    Friend WithEvents lst送信先 As New MyGradSelectList
+    Friend WithEvents picタイトル As New PictureBox
+    Friend WithEvents txt内容 As New TextBox
+
+    Public Sub New()
+        AutoScroll = True
+        ClientSize = New Size(820, 600)
+        Dim y As Integer = 0
+        For Each c As Control In New Control() {base背景, btnOK, lblサービス種類タイトル, lblタイトル, lbl受信日時, lst送信先, picタイトル, txt内容}
+            c.SetBounds(8, y, 400, If(TypeOf c Is MyGradSelectList OrElse TypeOf c Is UserControl, 160, 20))
+            y += c.Height + 2
+            Controls.Add(c)
+        Next
+    End Sub
+End Class
