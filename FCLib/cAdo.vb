@@ -338,9 +338,9 @@ Partial Public Class cAdo
 
     ''' <summary>
     ''' The public fields of iObj (iFields, or all when Nothing) that name columns, save the
-    ''' レコード*情報 stamps, go into the current row; Update then writes it.
+    ''' レコード*情報 stamps, go into the current row; Update then writes it (unless isUpdate is False).
     ''' </summary>
-    Public Sub Save_1レコード(ByVal iObj As Object, Optional ByVal iFields As Reflection.FieldInfo() = Nothing)
+    Public Sub Save_1レコード(ByVal iObj As Object, Optional ByVal iFields As Reflection.FieldInfo() = Nothing, Optional ByVal isUpdate As Boolean = True)
         For Each f As Reflection.FieldInfo In If(iFields, iObj.GetType.GetFields)
             If f.IsStatic OrElse f.IsInitOnly OrElse Not mRs.Columns.Contains(f.Name) OrElse f.Name.StartsWith("レコード") Then Continue For
             Dim v As Object = f.GetValue(iObj)
@@ -352,7 +352,7 @@ Partial Public Class cAdo
                 setValue(f.Name, v)
             End If
         Next
-        Update()
+        If isUpdate Then Update()
     End Sub
 
     ''' <summary>

@@ -1,4 +1,7 @@
 Partial Public Module fc
+    ''' <summary>The full-width space (U+3000) that may part family and given names.</summary>
+    Public Const FC_U3000 As String = ChrW(&H3000)
+
     ''' <summary>
     ''' Drops the three cursors so that the next use opens them again; with isPropResを使う False the server and
     ''' database are read again from the ini ([MSEE]), as the login screen has just changed them there.

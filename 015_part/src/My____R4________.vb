@@ -683,7 +683,7 @@ Public Class Myビュー_R4_一日の過ごし方
 
             Me.ModifyList(NameOf(FK_利用者))
             Me.ModifyList(NameOf(FK_作成ID))
-            Me.ModifyList(NameOf(個人作成番号))
+            Me.ModifyList(NameOf(cデータ_R4_1_インテーク.個人作成番号))
         End Sub
 
         Public Sub Addスケジュール情報(ioリスト As List(Of Myビュー_スケジュール_Data), i更新キー As String, iサービス情報区分 As String, iサービス名称 As String, i担当者名 As String, i開始時間 As DateTime, i終了時間 As DateTime)

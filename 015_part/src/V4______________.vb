@@ -74,7 +74,7 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
                     If Not m利用者日付別_全利用者List Is Nothing Then
                         ' On page 1, a resident without a row in the day list gets a message
                         ' rather than an empty screen.
-                        Dim r2 As CCareReceptionProvider.cCashRiyosya = mCashManager.Get利用者情報(PK_Key)
+                        Dim r2 As cCashRiyosya = mCashManager.Get利用者情報(PK_Key)
                         Dim Is利用者発見 As Boolean = False
                         For Each d1 As c一覧_日常業務_日付別 In m利用者日付別_全利用者List
                             If r2.PK_Key = d1.FK_利用者 Then
@@ -115,7 +115,7 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
         Return ""
     End Function
     Private Sub show氏名()
-        Dim r2 As CCareReceptionProvider.cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+        Dim r2 As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
         With クライアントForm
             .lbl姓_かな.Text = r2.KanaSei
             .lbl名_かな.Text = r2.KanaMei

@@ -424,6 +424,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                                                     ' day.
                                                     If 主対象サービス.Is短期系 OrElse 主対象サービス.Is入所系 Then
                                                         Dim クリック日 As Date = fc.d日付関係.西暦YM_Int2Date日指定(fc.d日付関係.西暦YM_Int(dtMonth), click日付)
+                                                        m利用者_外出外泊_スケジュール情報 = New cデータ_利用者_スケジュール情報(fc.d日付関係.西暦YM_Int(dtMonth))
                                                         Dim m外出外泊 As cデータ_利用者_スケジュール情報.cスケジュール情報 = m利用者_外出外泊_スケジュール情報.Find利用者(mSelected利用者Key, クリック日, False, False, True)
                                                         If Not m外出外泊 Is Nothing Then
                                                             If True = m外出外泊.Is個室 OrElse True = m外出外泊.Is多床室 Then

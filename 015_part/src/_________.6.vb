@@ -88,6 +88,9 @@ Partial Public Class c利用者_プロパティ
         重度認知症疾患療養体制加算    'R6.4運用開始
         移行定着支援加算    'R6.4運用開始
         夜間勤務等看護加算    'R6.6運用開始
+        ' The room-booking bubble reads these two with 初期加算 (the add-ons that take 初期加算_開始日).
+        新規入所
+        新規開始加算
 
     End Enum
 

@@ -264,7 +264,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
             '特養版で 医療連携強化加算なら 入所者の状態　必須
             If fc.Is特養版 Then
                 If mData._pIs利用はショートステイ Then
-                    If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加減算, c利用者_プロパティ.enum加減算名称.医療連携強化加算.ToString, Nothing, Nothing) Then
+                    If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.医療連携強化加算.ToString, Nothing, Nothing) Then
                         If "" = mData.入所者の状態 Then
                             MsgBox("医療連携強化加算を算定する場合は、「入所者の状態」を選択してください。")
                             Return False
@@ -277,7 +277,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
             '老健版で 重度療養管理加算なら 入所者の状態　必須
             If fc.Is老健版 Then
                 If mData._pIs利用はショートステイ Then
-                    If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加減算, c利用者_プロパティ.enum加減算名称.重度療養管理加算.ToString, Nothing, Nothing) Then
+                    If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.重度療養管理加算.ToString, Nothing, Nothing) Then
                         If "" = mData.入所者の状態 Then
                             MsgBox("重度療養管理加算を算定する場合は、「入所者の状態」を選択してください。")
                             Return False
@@ -466,7 +466,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
             If mAdo.isNullDate(mData.初期加算_開始日) Then
             Else
                 Dim err As Boolean = False
-                If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加減算, c利用者_プロパティ.enum加減算名称.初期加算.ToString, Nothing, Nothing) Then
+                If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.初期加算.ToString, Nothing, Nothing) Then
                     ' For room transfers the start date must match the source room's, and when the
                     ' source has none there is nothing to compare. Otherwise it must equal the
                     ' admission start. A mismatch only asks, and the user may continue.
@@ -496,8 +496,8 @@ Partial Public Class cV4_吹き出し_New予約_部屋
             If mAdo.isNullDate(mData.短期集中リハビリ_開始日) Then
             Else
                 Dim err As Boolean = False
-                If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加減算, c利用者_プロパティ.enum加減算名称.短期集中リハビリ加算.ToString, Nothing, Nothing) OrElse
-                     mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加減算, c利用者_プロパティ.enum加減算名称.認知症短期集中リハビリ加算.ToString, Nothing, Nothing) Then
+                If mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.短期集中リハビリ加算.ToString, Nothing, Nothing) OrElse
+                     mData.f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, c利用者_プロパティ.enum加減算名称.認知症短期集中リハビリ加算.ToString, Nothing, Nothing) Then
                     If enスケジュールの登録方法 = enumスケジュールの登録方法.転室登録 OrElse mData._pIs開始日は転室日 Then
                         If Not mAdo.isNullDate(m転室元のリハビリ起算日) Then
                             If m転室元のリハビリ起算日 = mData.短期集中リハビリ_開始日 Then

@@ -560,15 +560,20 @@ Public Class cV4_吹き出し_月間_16_通所リハ
     ''' Stores the provider's times, unit times and add-on settings used for defaults, warnings and
     ''' the 日常生活上の世話 rule.
     ''' </summary>
+    ''' <summary>A provider's time setting as a time; an empty or unreadable one is no time.</summary>
+    Private Shared Function f時刻(ByVal i時刻 As String) As Date
+        Return If(IsDate(i時刻), CDate(i時刻), New Date)
+    End Function
+
     Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
-        Me.m開始時間_デフォルト値 = jjV2.詳細_通所リハ_開始時間
-        Me.m終了時間_デフォルト値 = jjV2.詳細_通所リハ_終了時間
-        Me.m単位1_提供時間_開始_デフォルト値 = jjV2.詳細_通所リハ_単位1_開始時間
-        Me.m単位1_提供時間_終了_デフォルト値 = jjV2.詳細_通所リハ_単位1_終了時間
-        Me.m単位2_提供時間_開始_デフォルト値 = jjV2.詳細_通所リハ_単位2_開始時間
-        Me.m単位2_提供時間_終了_デフォルト値 = jjV2.詳細_通所リハ_単位2_終了時間
-        Me.m単位3_提供時間_開始_デフォルト値 = jjV2.詳細_通所リハ_単位3_開始時間
-        Me.m単位3_提供時間_終了_デフォルト値 = jjV2.詳細_通所リハ_単位3_終了時間
+        Me.m開始時間_デフォルト値 = f時刻(jjV2.詳細_通所リハ_開始時間)
+        Me.m終了時間_デフォルト値 = f時刻(jjV2.詳細_通所リハ_終了時間)
+        Me.m単位1_提供時間_開始_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位1_開始時間)
+        Me.m単位1_提供時間_終了_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位1_終了時間)
+        Me.m単位2_提供時間_開始_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位2_開始時間)
+        Me.m単位2_提供時間_終了_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位2_終了時間)
+        Me.m単位3_提供時間_開始_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位3_開始時間)
+        Me.m単位3_提供時間_終了_デフォルト値 = f時刻(jjV2.詳細_通所リハ_単位3_終了時間)
         Me.m時間延長体制_デフォルト値 = jjV2.詳細_H15_通所リハ_時間延長
         Me.m減算区分_デフォルト値 = jjV2.詳細_H15_通所リハ_職員欠員
 
@@ -577,8 +582,7 @@ Public Class cV4_吹き出し_月間_16_通所リハ
         With クライアントForm
             mData2 = CType(Me.mData.スケジュールデータ, cV4_月間スケジュール16_通所リハ)
 
-            ' The facility category depends on the service start date.
-            Me.m施設区分_デフォルト値 = jjV2.詳細_通所リハ_施設区分(mData2.サービス開始_日時)
+            Me.m施設区分_デフォルト値 = jjV2.詳細_通所リハ_施設区分
 
             If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(FCLib.fc.ToInt(mData2.サービス種類, False)) Then
                 If jjV2.PK_サービス事業者 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(FCLib.fc.ToInt(mData2.サービス種類, False)) Then

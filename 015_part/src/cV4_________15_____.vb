@@ -124,10 +124,10 @@ Public Class cV4_月間スケジュール15_通所介護
                 If FCLib.mAdo.isNullDate(i終了時間) Or i開始時間 >= i終了時間 Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービス終了_日時)
             End If
 
-            ' Master lookups and facility details are taken for the first day of the target month.
+            ' Master lookups are taken for the first day of the target month.
             Dim d対象年月 As Date = FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月)
             ' 日常生活上の世話 is passed as True only when its value converts to 2.
-            ServiceCodeManager.Get_15_ServiceCode(d対象年月, i減算区分, 2 = FCLib.fc.ToInt(i有無_日常生活上の世話), i対象日_要介護度, FCLib.DateJp.CDate(.開始時間), FCLib.DateJp.CDate(.終了時間), strサービスコード名称, strサービスコード, strエラーメッセージ, iCash事業所情報.詳細_通所介護_施設区分(d対象年月), iCash事業所情報.詳細_通所介護_大規模事業所(d対象年月))
+            ServiceCodeManager.Get_15_ServiceCode(d対象年月, i減算区分, 2 = FCLib.fc.ToInt(i有無_日常生活上の世話), i対象日_要介護度, FCLib.DateJp.CDate(.開始時間), FCLib.DateJp.CDate(.終了時間), strサービスコード名称, strサービスコード, strエラーメッセージ, iCash事業所情報.詳細_通所介護_施設区分, iCash事業所情報.詳細_通所介護_大規模事業所)
 
             ' Same codes in the same order as MakeオプションコードList. Change both together.
             .オプション_サービスコード_リスト = Code入浴介助加算 & vbCr & _

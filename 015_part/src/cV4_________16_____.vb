@@ -43,6 +43,17 @@ Public Class cV4_月間スケジュール16_通所リハ
     ''' </summary>
     Public 退院日 As Date = New Date
 
+    Public ReadOnly Property Is加減算M_通所系_日常生活上の世話 As Boolean
+        Get
+            Return 有無_日常生活上の世話
+        End Get
+    End Property
+    Public ReadOnly Property Is加減算M_通所リハ_准資格者 As Boolean
+        Get
+            Return 有無_准資格者サービス提供
+        End Get
+    End Property
+
     Public Sub New(ByVal iプランまたは実績 As FCLib.en.プランまたは実績, ByVal iサービス種類_番号 As Integer, ByVal isErrAssertなし As Boolean, _
                    ByVal i更新キー As String, _
                    ByVal iメインKey As String, _
@@ -147,7 +158,7 @@ Public Class cV4_月間スケジュール16_通所リハ
             Dim d対象年月 As Date = FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月)
             ' Whether an assistant-qualified staff member provided the service changes the code
             ' that is returned.
-            ServiceCodeManager.Get_16_ServiceCode(d対象年月, i減算区分, i有無_日常生活上の世話, i対象日_要介護度, FCLib.DateJp.CDate(.開始時間), FCLib.DateJp.CDate(.終了時間), i有無_准資格者サービス提供, strサービスコード名称, strサービスコード, strエラーメッセージ, iCash事業所情報.詳細_通所リハ_施設区分(d対象年月))
+            ServiceCodeManager.Get_16_ServiceCode(d対象年月, i減算区分, i有無_日常生活上の世話, i対象日_要介護度, FCLib.DateJp.CDate(.開始時間), FCLib.DateJp.CDate(.終了時間), i有無_准資格者サービス提供, strサービスコード名称, strサービスコード, strエラーメッセージ, iCash事業所情報.詳細_通所リハ_施設区分)
 
             ' The option list comes from MakeオプションコードList, so the stored order follows that
             ' function.

@@ -451,7 +451,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
             ' itself go to the grid list.
             For Each ado In New SelectSQL("T_日常業務_排泄記録", "", "[記録日時] >= '" & fc.d日付関係.西暦YMD_SQL形式111_Slash(.date対象年月日._My日付.AddDays(-4)) & " 00:00:00' And [記録日時] <= '" & fc.d日付関係.西暦YMD_SQL形式111_Slash(.date対象年月日._My日付) & " 23:59:59'")
 
-                排泄集計_リスト.Add(New c排泄_Data(ado.GetString("更新キー"), _
+                c排泄_Data.Add(ado.GetString("更新キー"), _
                 ado.GetString("設定画面ID"), _
                 ado.GetString("FK_利用者"), _
                 ado.GetDate("記録日時"), _
@@ -463,7 +463,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
                 fc.s文字関係.DecodeChar(ado.GetString("排便形態")), _
                 fc.s文字関係.DecodeChar(ado.GetString("コメント")), _
                 ado.GetString("失禁"), _
-                排泄集計_リスト))
+                排泄集計_リスト)
             Next
 
             mData.更新キー = "dammy"

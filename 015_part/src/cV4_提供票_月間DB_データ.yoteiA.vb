@@ -5,6 +5,9 @@ Imports FCLib
 
 Partial Public Class cV4_提供票_月間DB_データ
 
+    Public 対象_16_月単位_退院日 As Date
+    Public 対象99_時間重複チェック As String
+
     ''' <summary>
     ''' An option follows its parent row's days (is cleared with them) unless it is billed per month or is itself
     ''' an away-type charge, which takes the parent's place on that day.
@@ -78,6 +81,13 @@ Partial Public Class cV4_提供票_月間DB_データ
             Next
         Next
     End Sub
+
+    ''' <summary>The row's service is the night-shift reduced one: its name carries "・夜減" (as ServiceCodeManager builds such names).</summary>
+    Public ReadOnly Property Is加減算M_夜間勤務条件_減算型 As Boolean
+        Get
+            Return 0 < InStr(サービスコード名称 & "", "・夜減")
+        End Get
+    End Property
 
     ''' <summary>The care level a service name ends in (its last digit): 要支援 for the preventive types; "" when none.</summary>
     Public Shared Function Get要介護度fromサービス名称(ByVal i対象年月 As Integer, ByVal iサービス種類 As String, ByVal iサービス名称 As String) As String

@@ -37,14 +37,6 @@ Partial Public Class cV4_請求_基本
         Return Get月内_最高支給限度額(i要介護度)
     End Function
 
-    ''' <summary>As cV4_提供票_画面や印刷など: the option code follows its parent row's days / the other-department fee.</summary>
-    Public Function Isオプション行_親と連動(ByVal iCode As String) As Boolean
-        Return cV4_提供票_月間DB_データ.Isオプション行_親と連動_サービス種類(strサービス種類, iCode)
-    End Function
-    Public Function Isオプション行_他科受診時費用と連動(ByVal iCode As String) As Boolean
-        Return cV4_提供票_月間DB_データ.Isオプション行_他科受診時費用と連動_サービス種類(strサービス種類, iCode)
-    End Function
-
     ''' <summary>A row of the 生活介護版 services (認知GH 32/37/38/39, 特定施設 33/35/36/27/28).</summary>
     Public ReadOnly Property Is生活介護スケジュール As Boolean
         Get

@@ -100,6 +100,11 @@ Public Class cデータ_NewType_登録_部屋情報
         認知症専門棟個室 = lt
         認知症専門棟多床室 = lu
         ユニット型個室 = lw
+        ' Names the code uses that no line ties to a code: members of their own (the room dialog stores and reads them back).
+        ユニット型準個室 = 7
+        ユニット型準従来個室 = 8
+        従来型多床室 = 9
+        従来型準個室 = 10
     End Enum
 
 

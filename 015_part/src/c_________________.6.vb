@@ -126,7 +126,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             ' applying and recreating. Plan mode only asks yes or no.
             If Is実績 Then
                 updated = True
-                Dim form = New d付帯サービスと居住サービスの再作成(m利用者_プロパティ, m請求計算情報, m請求計算情報.DB月単位情報_実績.継続支援加算Orサービス提供体制強化加算)
+                Dim form = New d付帯サービスと居住サービスの再作成(m利用者_プロパティ, m請求計算情報, fc.ToInt(m請求計算情報.DB月単位情報_実績.継続支援加算Orサービス提供体制強化加算, False))
 
                 With (form)
                     ' Copies the current month's 付帯 entries into the backup so the list read on
@@ -251,7 +251,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                     updated = .RadioButton2.Checked
                     ' The dialog's choice of 加算 is written back to the actual monthly info even
                     ' when the user only applies.
-                    m請求計算情報.DB月単位情報_実績.継続支援加算Orサービス提供体制強化加算 = .継続支援加算Orサービス提供体制強化加算
+                    m請求計算情報.DB月単位情報_実績.継続支援加算Orサービス提供体制強化加算 = CStr(.継続支援加算Orサービス提供体制強化加算)
                 End With
             Else
                 If MsgBox("［部屋予約］情報を反映しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then

@@ -5,8 +5,8 @@ Imports FCLib
 ''' period (without one, the last 50 years up to today), the keywords (any one, matched as
 ''' cケア記録's highlight matches them), the reporter (or the staff of the chosen 職種), and per
 ''' category 選択 0 all, 1 only with content, 2 none (a category missing from the conditions is left
-''' out); 経過記録 also by its own display flag and 分類/場所 lists. Values go to the SQL as parameters;
-''' the rest is checked row by row.
+''' out); 経過記録 also by its own display flag and 分類/場所 lists; the linked systems' records by theirs.
+''' Values go to the SQL as parameters; the rest is checked row by row.
 ''' </summary>
 Public Class cケア記録_データ_取得
     Private ReadOnly m条件 As cケア記録_データ_検索条件.検索条件
@@ -22,7 +22,6 @@ Public Class cケア記録_データ_取得
     Public Function CreateListImpケア記録(ByVal is降順 As Boolean, ByVal oKeywords As List(Of String)) As List(Of Iデータ_ケア記録)
         Dim list As New List(Of Iデータ_ケア記録)
         oKeywords.Clear()
-        If m条件 Is Nothing Then Return list
         With m条件
             If .期間指定有 Then
                 mStart = If(mAdo.isNullDate(.開始日), DateJp.CDate("2000/1/1"), .開始日)
@@ -54,6 +53,10 @@ Public Class cケア記録_データ_取得
             Load(Of cデータ_ケア記録用_食事摂取記録)(list, "食事/水分摂取記録", "T_日常業務_食事摂取記録", "メモ", "職員コード", "対象年月日")
             Load(Of cデータ_ケア記録用_排泄記録)(list, "排泄記録", "T_日常業務_排泄記録", "コメント", "記録者", "記録日時")
             Load(Of cデータ_ケア記録用_入浴記録)(list, "入浴記録", "T_日常業務_入浴記録", "メモ", "職員コード", "対象年月日")
+            Load(Of cデータ_ケア記録_経口移行加算)(list, "食事箋/経口移行加算", "T_日常業務_経口移行加算_記録", "メモ", "職員コード", "記録日時")
+            Load(Of cデータ_ケア記録_経口維持加算)(list, "食事箋/経口維持加算", "T_日常業務_経口維持加算_記録", "メモ", "職員コード", "記録日時")
+            Load(Of cデータ_服やっくん服薬情報)(list, "服薬記録", "T_服やっくん服薬情報", "投薬メモ", "職員コード", "投薬日時")
+            If .連携記録_表示 Then Load連携記録(list)
         End With
         list.Sort(New cケア記録.compareケア記録by記録日時(is降順))
         Return list
@@ -78,17 +81,56 @@ Public Class cケア記録_データ_取得
             Dim 内容 As String = ado.GetString(fld内容)
             Dim 報告者 As String = ado.GetString(fld報告者)
             If (選択 <> 1 OrElse 内容 <> "") AndAlso
-               (If(m条件.報告者番号, "") <> "" AndAlso 報告者 = m条件.報告者番号 OrElse If(m条件.報告者番号, "") = "" AndAlso (m報告者List.Count = 0 OrElse m報告者List.Contains(報告者))) AndAlso
-               (mKeywords.Count = 0 OrElse mKeywords.Any(Function(k) Text.RegularExpressions.Regex.IsMatch(内容, cケア記録.Make正規表現_RichText_検索文字列(k)))) AndAlso
+               Is報告者(報告者) AndAlso IsKeyword(内容) AndAlso
                (分類名 <> "" OrElse Is経過記録条件(ado)) Then
                 Dim d As New T
                 d.SQL_TblName = tbl
+                ' Classes that register no fields (the meal additions) take the columns by name.
+                ado.Load_1レコード(d, Nothing)
                 d.LoadData_Ado(ado)
                 list.Add(d)
             End If
             ado.MoveNext()
         Loop
     End Sub
+
+    ''' <summary>
+    ''' Records of the linked systems (M_連携: all, or those whose 連携ファイルID the conditions list), each with its
+    ''' system name and the labels of its shown custom items (M_連携_独自項目, 表示フラグ 1) for its content.
+    ''' </summary>
+    Private Sub Load連携記録(list As List(Of Iデータ_ケア記録))
+        Dim ado As cAdo = fc.AdoObj_Seq
+        Dim systems As New List(Of String())
+        For Each v In New SelectAll("M_連携", "", "[ソート順]")
+            Dim id As String = v.GetString("連携ファイルID")
+            If m条件.連携記録_全て OrElse (m条件.連携記録_リスト IsNot Nothing AndAlso m条件.連携記録_リスト.Any(Function(c) c IsNot Nothing AndAlso c.ID = id)) Then systems.Add({v.GetString("連携先ID"), id, v.GetString("連携機器名称")})
+        Next
+        For Each sys As String() In systems
+            Dim names As New Dictionary(Of String, String)
+            ado.GetRs("Select * From [M_連携_独自項目] Where [レコード削除情報] Is Null And [連携先ID] = @p0 And [連携ファイルID] = @p1 And [表示フラグ] = '1' Order By [独自項目_ID]", sys(0), sys(1))
+            Do Until ado.EOF
+                names(ado.GetString("独自項目_ID")) = ado.GetString("独自項目_名称")
+                ado.MoveNext()
+            Loop
+            ado.GetRs("Select * From [T_記録_共通] Where [レコード削除情報] Is Null And [PK_利用者] = @p0 And [連携先ID] = @p1 And [連携ファイルID] = @p2 And [記録日時] >= @p3 And [記録日時] <= @p4",
+                      mFirstCare_共通情報.Selected利用者Key, sys(0), sys(1), mStart, mEnd)
+            Do Until ado.EOF
+                Dim d As New cデータ_連携情報 With {._pDic独自項目名 = names, ._p連携システム名 = sys(2)}
+                ado.Load_1レコード(d, Nothing)
+                If Is報告者(d.職員コード) AndAlso IsKeyword(d.GetString内容) Then list.Add(d)
+                ado.MoveNext()
+            Loop
+        Next
+    End Sub
+
+    Private Function Is報告者(報告者 As String) As Boolean
+        If If(m条件.報告者番号, "") <> "" Then Return 報告者 = m条件.報告者番号
+        Return m報告者List.Count = 0 OrElse m報告者List.Contains(報告者)
+    End Function
+
+    Private Function IsKeyword(内容 As String) As Boolean
+        Return mKeywords.Count = 0 OrElse mKeywords.Any(Function(k) Text.RegularExpressions.Regex.IsMatch(内容, cケア記録.Make正規表現_RichText_検索文字列(k)))
+    End Function
 
     ''' <summary>Names in the 分類 and 場所 lists (any one of each); without a list, the single 分類 unless it is 経過記録のみ.</summary>
     Private Function Is経過記録条件(ado As cAdo) As Boolean

@@ -19,6 +19,8 @@ Public Class cデータ_基本
     ''' </summary>
     Public 最終更新日 As Date
     Protected mItemList As List(Of cItemData)
+    ' Made without a screen's item list: every public field that names a column loads and saves.
+    Private mIs全項目 As Boolean
 
     Public Sub New()
         Me.New(Nothing, "")
@@ -26,6 +28,7 @@ Public Class cデータ_基本
 
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         mItemList = If(itemList, New List(Of cItemData))
+        mIs全項目 = itemList Is Nothing
         SQL_TblName = tblName
         ' Items bound by a control's Tag come without their field: it is the field of the column's name.
         For Each item As cItemData In mItemList
@@ -94,6 +97,7 @@ Public Class cデータ_基本
     Public Overridable Function LoadData_Ado(ByVal adoObj As cAdo) As Boolean
         更新キー = adoObj.GetString("更新キー")
         最終更新日 = adoObj.GetDate("レコード更新情報")
+        If mIs全項目 Then adoObj.Load_1レコード(Me, Nothing)
         For Each item As cItemData In mItemList
             If item.FI_項目 Is Nothing OrElse item.DB_項目名 = "" Then Continue For
             Dim t As Type = item.FI_項目.FieldType
@@ -177,6 +181,10 @@ Public Class cデータ_基本
     Public Overridable Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
         If 更新キー = "" Then 更新キー = Guid.NewGuid.ToString
         Dim log As New List(Of String)
+        If mIs全項目 Then
+            adoObj.Save_1レコード(Me, Nothing, False)
+            log.Add("*")
+        End If
         For Each item As cItemData In mItemList
             If item.FI_項目 IsNot Nothing AndAlso item.DB_項目名 <> "" Then cItemData.SaveVal(adoObj, item, Me, log)
         Next

@@ -35,4 +35,22 @@ Public Class c伝送データ_フォーマット
             Return False
         End Try
     End Function
+
+    ''' <summary>The claim file of an office's claim: the 様式第一 lines, then each resident's records form by form.</summary>
+    Public Shared Function Make(ByVal i国保連 As cデータ_請求_国保連) As c伝送データ_フォーマット
+        Dim d As New c伝送データ_フォーマット With {.事業所番号 = i国保連.事業所番号}
+        d.対象年月List.Add(i国保連.請求対象年月)
+        d.ファイル名 = "H" & fc.d日付関係.__和暦YYYYMM_内部用(i国保連.請求対象年月) & "01.csv"
+        If i国保連.V4_様式第一 IsNot Nothing Then d.行リスト.AddRange(i国保連.V4_様式第一.Get伝送出力データ)
+        For Each l As List(Of cV4_データ_様式_共通) In {i国保連.V4_様式第二_リスト, i国保連.V4_様式第三_リスト, i国保連.V4_様式第四_リスト, i国保連.V4_様式第六_リスト, i国保連.V4_様式第六_短期_リスト, i国保連.V4_様式第八_リスト, i国保連.V4_様式第九_リスト}
+            For Each y As cV4_データ_様式_共通 In l
+                d.行リスト.Add(y.伝送_01_基本情報.Get伝送出力データ)
+                d.行リスト.AddRange(y.伝送_02_明細情報_リスト.Select(Function(r) r.Get伝送出力データ))
+                d.行リスト.AddRange(y.伝送_10_集計情報_リスト.Select(Function(r) r.Get伝送出力データ))
+                d.行リスト.AddRange(y.伝送_11_特定入所者情報_リスト.Select(Function(r) r.Get伝送出力データ))
+                d.行リスト.AddRange(y.伝送_12_社会福祉法人_リスト.Select(Function(r) r.Get伝送出力データ))
+            Next
+        Next
+        Return d
+    End Function
 End Class

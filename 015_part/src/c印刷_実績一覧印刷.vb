@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Choices of the service-record list print, set by its dialog before printing; i利用者_一覧データ sorts by
-''' mソート種類 and Isソート名前順. (Exec実績一覧印刷 and Exec実績一覧印刷_施設系 are not written yet.)
+''' mソート種類 and Isソート名前順. The print itself is in c印刷_実績一覧印刷.yoteiB.vb.
 ''' </summary>
 Partial Public Class c印刷_実績一覧印刷
     Inherits cデータ_基本

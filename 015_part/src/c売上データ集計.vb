@@ -25,7 +25,7 @@ Public Class c売上データ集計
 
     ''' <summary>
     ''' Aggregates 期間 months from 開始年月 (and, with is前年同月も集計, the same months a year earlier)
-    ''' into dc売上データ. False when the user stopped the calculation.
+    ''' into dc売上データ. False when the calculation was stopped or failed.
     ''' </summary>
     Public Shared Function 売上データ集計(ByVal 開始年月 As Date, ByVal 期間 As Integer, ByVal is前年同月も集計 As Boolean, ByVal is進行状況表示 As Boolean) As Boolean
         dc売上データ = New Dictionary(Of Date, cデータ_売上データ)
@@ -38,7 +38,7 @@ Public Class c売上データ集計
                     If ri IsNot Nothing AndAlso ri.IsYuko Then jobs.Add(New cデータ_請求手順_利用者別 With {.FK_利用者 = ri.PK_Key, .氏名 = ri.simei, .氏名_フリガナ = ri.simeiKana, .Is選択済み = True})
                 Next
                 Dim 請求書 As List(Of cデータ_請求_利用者請求書) = cTMS_請求計算.Exec請求計算(fc.d日付関係.西暦YM_Int(月), jobs.ToArray, Not is進行状況表示)
-                If c印刷_利用者請求書.Is処理中断 Then Return False
+                If c印刷_利用者請求書.Is処理中断 OrElse Not c印刷_利用者請求書.Is処理完了 Then Return False
                 Dim 計算結果 As New Dictionary(Of 請求計算結果Key, cV4_請求_利用者情報)
                 For Each rd As cV4_請求_利用者情報 In If(c印刷_利用者請求書.請求計算結果_利用者リスト, New List(Of cV4_請求_利用者情報))
                     計算結果(New 請求計算結果Key With {.FK_利用者 = rd._FK_利用者, .請求_入所または短期または通所_指定 = rd._請求_入所または短期または通所_指定, .保険者番号 = rd._保険者番号, .被保険者番号 = rd._被保険者番号}) = rd

@@ -15,7 +15,8 @@ Partial Public Class c施設利用管理_一覧
         Dim d As cデータ_施設利用管理_利用申込み = Nothing
         For Each Adox As cAdo In New SelectAll("T_施設利用管理_利用申込み", mV4_Ado.SQL_検索_更新キー(id一覧.施設利用_待機者優先_更新キー), "", Nothing)
             d = New cデータ_施設利用管理_利用申込み
-            d.LoadData_Ado(Adox)
+            Adox.Load_1レコード(d, cデータ_施設利用管理_利用申込み.MyPublicFieldList)
+            If PropIni_.Isdorribex_特養 Then d.点数データ_評価基準点数 = d._p点数データ_評価基準点数
         Next
         If d Is Nothing Then Return
 
@@ -57,11 +58,11 @@ Partial Public Class c施設利用管理_一覧
             Dim df As FieldInfo = 点数データField(f.Name, 地域)
             If df IsNot Nothing Then df.SetValue(d, f.GetValue(Nothing))
         Next
-        Dim ado As cAdo = mLock.LockDB()
-        If ado Is Nothing Then Return
-        ado.GetRs_Update("T_施設利用管理_利用申込み", mV4_Ado.SQL_検索_更新キー(d.更新キー))
-        ado.Save_1レコード(d, Array.FindAll(cデータ_施設利用管理_利用申込み.MyPublicFieldList, Function(x) x.Name.StartsWith("点数データ_")))
-        mLock.UnLockDB(ado)
+        fc.AdoObj_Upd.LockありのDB更新(Function(ado As cAdo)
+                                          ado.GetRs_Update("T_施設利用管理_利用申込み", mV4_Ado.SQL_検索_更新キー(id一覧.施設利用_待機者優先_更新キー))
+                                          ado.Save_1レコード(d, Array.FindAll(cデータ_施設利用管理_利用申込み.MyPublicFieldList, Function(x) x.Name.StartsWith("点数データ_")))
+                                          Return True
+                                      End Function)
     End Sub
 
     ''' <summary>The application's field that a dialog field stands for: 評価基準点数 → 点数データ_評価基準点数,
@@ -89,7 +90,7 @@ Partial Public Class c施設利用管理_一覧
         Create表示項目(cd, id.施設利用_性別, 132, col, False, False, 9)
         With id
             Dim 介護度 As String = .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護度
-            Create表示項目(cd, Mid(介護度, 1, 4), 167, If("" <> 介護度 AndAlso Not 介護度.StartsWith(.施設利用_要介護度), 緑, col), False, False, 9)
+            Create表示項目(cd, Mid(介護度, 1, 4), 167, If("" <> 介護度 AndAlso Not 介護度.StartsWith(If(.施設利用_要介護度, "")), 緑, col), False, False, 9)
             Dim 介護者年齢 As String = .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の年齢
             Dim 項目() As String = {.施設利用_待機者優先_千葉県市川市準拠_点数データ_不適応行動, .施設利用_待機者優先_千葉県市川市準拠_点数データ_利用率,
                 介護者年齢, .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護負担, .施設利用_待機者優先_千葉県市川市準拠_点数データ_介護者の障害_疾病,

@@ -109,4 +109,19 @@ Partial Public Class c画面_国保連or包括
         Next
         Return i利用者リスト
     End Function
+
+    ''' <summary>
+    ''' Writes the claim file of each office under 請求temp\(method) next to the program, where the claim viewer
+    ''' reads them; False when there is nothing to write or a file could not be written.
+    ''' </summary>
+    Public Shared Function Write請求CSV(ByVal i請求計算方法 As en請求計算方法, ByVal i国保連データ_リスト As List(Of cデータ_請求_国保連)) As Boolean
+        Dim フォルダ As String = fc.aシステム関係.実行時のEXEパス() & "\請求temp\" & i請求計算方法.ToString
+        If IO.Directory.Exists(フォルダ) Then IO.Directory.Delete(フォルダ, True)
+        If i国保連データ_リスト Is Nothing OrElse 0 = i国保連データ_リスト.Count Then Return False
+        For Each k As cデータ_請求_国保連 In i国保連データ_リスト
+            Dim d As c伝送データ_フォーマット = c伝送データ_フォーマット.Make(k)
+            If Not c伝送データ_フォーマット.Save_File(True, フォルダ & "\J" & d.事業所番号 & "\" & d.ファイル名, "", d) Then Return False
+        Next
+        Return True
+    End Function
 End Class

@@ -20,7 +20,7 @@ Partial Public Class c統計情報
         Public 要介護度List As New List(Of String)
     End Class
 
-    Private Shared ReadOnly 要介護度順 As String() = {"要支援１", "要支援２", "経過的要介護", "要介護１", "要介護２", "要介護３", "要介護４", "要介護５"}
+    Private Shared ReadOnly 要介護度順 As String() = {"要支援１", "要支援２", "経過介護", "要介護１", "要介護２", "要介護３", "要介護４", "要介護５"}
 
     ''' <summary>The monthly schedules of the month: per care manager, residents with a confirmed, provisional or no schedule.</summary>
     Public Shared Sub Make月間スケジュール作成状況リスト(ByVal iMode As en.居宅介護支援事業所_指定, ByVal i対象年月 As Date, ByRef o全利用者数 As Integer, ByVal iList As List(Of cCareManager))
@@ -93,7 +93,7 @@ Partial Public Class c統計情報
     End Sub
 
     ''' <summary>
-    ''' The residents of the care manager iKey ("": all) by sex and care level (要支援1, 2, 経過的要介護, 要介護1-5,
+    ''' The residents of the care manager iKey ("": all) by sex and care level (要支援1, 2, 経過介護, 要介護1-5,
     ''' men then women), by household type, and the care managers' working hours summed.
     ''' </summary>
     Public Shared Sub Sum合計_ケアマネごと(ByVal iList As List(Of cCareManager), ByVal iKey As String,
@@ -145,13 +145,13 @@ Partial Public Class c統計情報
         o要支援 = 0 : o要介護 = 0 : o不明 = 0
         For Each r As cCashRiyosya In 在籍者(i基準日)
             Dim h As cCashHokensyo = r.GetHokensyoInf(i基準日, True, "")
-            Dim s As String = If(h Is Nothing, "", h.Yokaigodo)
-            If s Like "要支援*" Then
-                o要支援 += 1
-            ElseIf s Like "*要介護*" Then
-                o要介護 += 1
-            Else
+            Dim i As Integer = Array.IndexOf(要介護度順, If(h Is Nothing, "", h.Yokaigodo))
+            If i < 0 Then
                 o不明 += 1
+            ElseIf i < 2 Then
+                o要支援 += 1
+            Else
+                o要介護 += 1
             End If
         Next
     End Sub

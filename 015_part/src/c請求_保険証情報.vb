@@ -9,7 +9,7 @@ Public Class c請求_保険証情報
     Public 対象年月 As Date
     Public 要介護リスト(31) As String
     Public 保険者番号, 被保険者番号, 申請区分, 月末の要介護度, 月内_最高要介護度 As String
-    Public SiteiJigyosyoNo43_Jno, 居宅サービス計画, 居宅サービス計画_担当, 居宅介護支援事業所の状態_43, 包括支援センター等の状態_44 As String
+    Public 月末の居宅サービス計画_事業所番号, 月末の居宅サービス計画_事業所名, 居宅サービス計画_担当, 居宅介護支援事業所の状態_43, 包括支援センター等の状態_44 As String
     Public 月末の包括支援センター_FK_事業所番号, 月末の包括支援センター_事業所名, 包括支援センター_専門員番号 As String
     Public 月末の居宅サービス計画_事業区分, 月末の包括支援センター_事業区分 As String
     Public 種類別制限給付サービス種類1, 種類別制限給付サービス種類2, 種類別制限給付サービス種類3 As String
@@ -32,14 +32,12 @@ Public Class c請求_保険証情報
         If o保険証情報 Is Nothing OrElse o保険証情報.対象年月 <> 月初 Then o保険証情報 = New c請求_保険証情報 With {.対象年月 = 月初}
         With o保険証情報
             Dim 末日 As Integer = Date.DaysInMonth(月初.Year, 月初.Month)
-            Dim 自 As Integer = If(i開始日 <= 月初, 1, Math.Min(末日 + 1, fc.d日付関係.日付D_Int(i開始日)))
-            Dim 至 As Integer = If(mAdo.isNullDate(i終了日) OrElse i終了日 >= 月初.AddDays(末日 - 1), 末日, fc.d日付関係.日付D_Int(i終了日))
-            If i終了日 < 月初 AndAlso Not mAdo.isNullDate(i終了日) Then 至 = 0
-            For d As Integer = 自 To 至
-                .要介護リスト(d) = i要介護度
+            For d As Integer = 1 To 末日
+                Dim 日 As Date = 月初.AddDays(d - 1)
+                If (mAdo.isNullDate(i開始日) OrElse i開始日.Date <= 日) AndAlso (mAdo.isNullDate(i終了日) OrElse 日 <= i終了日.Date) Then .要介護リスト(d) = i要介護度
             Next
             .保険者番号 = i保険者番号 : .被保険者番号 = i被保険者番号 : .申請区分 = i申請区分 : .Is月初受給者証複数 = i月初受給者証複数
-            .SiteiJigyosyoNo43_Jno = i居宅事業所番号 : .居宅サービス計画 = i居宅サービス計画 : .居宅サービス計画_担当 = i担当 : .居宅サービス計画_開始日 = i居宅開始日 : .居宅サービス計画単位 = i居宅単位
+            .月末の居宅サービス計画_事業所番号 = i居宅事業所番号 : .月末の居宅サービス計画_事業所名 = i居宅サービス計画 : .居宅サービス計画_担当 = i担当 : .居宅サービス計画_開始日 = i居宅開始日 : .居宅サービス計画単位 = i居宅単位
             .居宅介護支援事業所の状態_43 = i状態_43 : .包括支援センター等の状態_44 = i状態_44
             .月末の包括支援センター_FK_事業所番号 = i包括事業所番号 : .月末の包括支援センター_事業所名 = i包括 : .包括支援センター_専門員番号 = i包括専門員番号 : .包括支援センター単位 = i包括単位
             .種類別制限給付サービス種類1 = i種類1 : .種類別制限給付単位数1 = i限度1
@@ -72,6 +70,12 @@ Public Class c請求_保険証情報
     Private Shared Function is予防度(ByVal i要介護度 As String) As Boolean
         Return 0 < InStr(i要介護度 & "", "要支援") OrElse 0 < InStr(i要介護度 & "", "事業対象")
     End Function
+    Public ReadOnly Property 月末の包括支援センター_事業所番号 As String
+        Get
+            If "" = 月末の包括支援センター_FK_事業所番号 & "" Then Return ""
+            Return mCashManager.Get_サービス事業所情報_PK_Key(月末の包括支援センター_FK_事業所番号).事業所番号
+        End Get
+    End Property
     Public ReadOnly Property Is予防 As Boolean
         Get
             Return is予防度(月末の要介護度)

@@ -936,7 +936,7 @@ Public Class d実績の一括月展開
 
             .提供票_月間スケジュールリスト = .Make提供票リスト(en_プランまたは実績, o請求計算情報.DB提供票_月間_リスト)
 
-            Dim lst別表 As List(Of cV4_請求_別表DB_データ) = .Make別表リスト(en_プランまたは実績, .提供票_月間スケジュールリスト, o単位数管理リスト, False)
+            Dim lst別表 As List(Of cV4_請求_基本) = .Make別表リスト(en_プランまたは実績, .提供票_月間スケジュールリスト, o単位数管理リスト, False)
 
         End With
     End Sub

@@ -23,16 +23,16 @@ Public Class dlg保険者県別設定
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         If cmb県.SelectedItem Is Nothing Then Return
-        Dim ado As cAdo = mLock.LockDB()
-        If ado Is Nothing Then Return
-        For Each h As m保険者_初期データ.c保険者_初期データ In 保険者リスト
-            If Strings.Left(h.保険者番号, 2) <> CStr(cmb県.SelectedItem) OrElse "" <> mCashManager.Get保険者情報(h.保険者番号).更新キー Then Continue For
-            ado.GetRs_Update(c登録_保険者画面.DB_TBL_NAME, "1 = 0")
-            ado.Append()
-            ado.Save_1レコード(New cデータ_登録_保険者 With {.更新キー = Guid.NewGuid.ToString, .保険者番号 = h.保険者番号, .保険者名 = h.保険者名称, .保険者名_フリガナ = h.保険者カナ, .有効フラグ = True})
-        Next
-        mCashManager.Update管理情報_保険者情報(ado)
-        mLock.UnLockDB(ado)
+        fc.AdoObj_Upd.LockありのDB更新(Function(ado As cAdo)
+                                          For Each h As m保険者_初期データ.c保険者_初期データ In 保険者リスト
+                                              If Strings.Left(h.保険者番号, 2) <> CStr(cmb県.SelectedItem) OrElse "" <> mCashManager.Get保険者情報(h.保険者番号).更新キー Then Continue For
+                                              ado.GetRs_Update(c登録_保険者画面.DB_TBL_NAME, "1 = 0")
+                                              ado.Append()
+                                              ado.Save_1レコード(New cデータ_登録_保険者 With {.更新キー = Guid.NewGuid.ToString, .保険者番号 = h.保険者番号, .保険者名 = h.保険者名称, .保険者名_フリガナ = h.保険者カナ, .有効フラグ = True})
+                                          Next
+                                          mCashManager.Update管理情報_保険者情報(ado)
+                                          Return True
+                                      End Function)
         DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class dlg実績_一括CSV出力
     End Sub
 
     Private Sub dlg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        c統計情報.MakeCombo基準年月(cmb対象年月, FCLib.fc.d日付関係.西暦YM_Int(対象年月YYYYMMDD))
+        c統計情報.MakeCombo基準年月(cmb対象年月, If(FCLib.mAdo.isNullDate(対象年月YYYYMMDD), 0, FCLib.fc.d日付関係.西暦YM_Int(対象年月YYYYMMDD)))
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click

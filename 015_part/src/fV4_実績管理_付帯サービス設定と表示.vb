@@ -84,20 +84,23 @@ Public Class fV4_実績管理_付帯サービス設定と表示
         Dim 金額() As Label = {Label23, Label22, Label21, Label18, Label16, Label15}
         Dim 一括() As Button = {btn一括設定1, btn一括設定2, btn一括設定3, btn一括設定4, btn一括設定5, btn一括設定6}
         Dim 列() As ComboBox = {cmb付帯サービス1, cmb付帯サービス2, cmb付帯サービス3, cmb付帯サービス4, cmb付帯サービス5, cmb付帯サービス6}
+        ' 列のコンボは左端 0 のパネルに入れる（コントローラは コンボの Left + Parent.Left を一覧の列の位置にする）
+        Dim 列見出し As New Panel With {.Bounds = New Rectangle(0, 274, 1020, 26)}
         For i = 0 To 5
             Dim x As Integer = 400 + i * 100
             一括(i).SetBounds(x, 2, 96, 22)
             件数(i).SetBounds(x, 2, 96, 20)
             金額(i).SetBounds(x, 22, 96, 20)
-            列(i).SetBounds(x, 276, 96, 22)
+            列(i).SetBounds(x, 2, 96, 22)
             zBase一括設定.Controls.Add(一括(i))
             zBase合計.Controls.AddRange({件数(i), 金額(i)})
-            Controls.Add(列(i))
+            列見出し.Controls.Add(列(i))
         Next
-        lbl利用者名_月日.SetBounds(8, 278, 120, 20)
-        lbl開始時間.SetBounds(130, 278, 120, 20)
-        lbl介護保険サービス名称.SetBounds(250, 278, 140, 20)
+        lbl利用者名_月日.SetBounds(8, 4, 120, 20)
+        lbl開始時間.SetBounds(130, 4, 120, 20)
+        lbl介護保険サービス名称.SetBounds(250, 4, 140, 20)
+        列見出し.Controls.AddRange({lbl利用者名_月日, lbl開始時間, lbl介護保険サービス名称})
         My一覧SelectList1.SetBounds(8, 302, 1004, 358)
-        Controls.AddRange({zBase一括設定, zBase合計, lbl利用者名_月日, lbl開始時間, lbl介護保険サービス名称, My一覧SelectList1})
+        Controls.AddRange({zBase一括設定, zBase合計, 列見出し, My一覧SelectList1})
     End Sub
 End Class

@@ -39,7 +39,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_分 = New System.Windows.Forms.Label()
         Me.lbl年月_元号 = New System.Windows.Forms.Label()
         Me.baseビュー_日常業務 = New System.Windows.Forms.Panel()
-        Me.Myビュー_日常業務デイ1 = New 施設版.Myビュー_日常業務デイ()
+        Me.Myビュー_日常業務デイ1 = New 施設版.Myビュー_施設_日課計画表()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.mark報告連絡 = New System.Windows.Forms.Panel()
         Me.lbl件数_ヒヤリハット = New System.Windows.Forms.Label()
@@ -1113,7 +1113,7 @@ Partial Class f日常業務_デイスケジュール
     Friend WithEvents MyGradSelectList1 As 施設版.MyGradSelectList
     Friend WithEvents lbl年月_元号 As System.Windows.Forms.Label
     Friend WithEvents baseビュー_日常業務 As System.Windows.Forms.Panel
-    Friend WithEvents Myビュー_日常業務デイ1 As 施設版.Myビュー_日常業務デイ
+    Friend WithEvents Myビュー_日常業務デイ1 As 施設版.Myビュー_施設_日課計画表
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents mark報告連絡 As System.Windows.Forms.Panel
     Friend WithEvents lbl件数_ヒヤリハット As System.Windows.Forms.Label

@@ -33,7 +33,8 @@ Public Class fケア実績_利用者別_一覧
     Public Sub New()
         ClientSize = New Size(1020, 667)
         mフォーム配置.Place(Me, My一覧SelectList1, My施設_サービス種類ボタン1, btnサービス計画証明書印刷, btn事業所_利用者別一覧, btn利用票確定印刷, btn利用者_事業所別一覧, btn利用者別一覧, btn在所者集計, btn実績データCSV出力, btn実績一括月展開, btn実績一覧CSV出力, btn実績集計表印刷, btn特定事業所集中一覧表印刷, cmb受付年月, grp絞込み条件, lbl表示件数, lbl見出し_担当者, lbl見出し_更新日時)
+        grp絞込み条件.SetBounds(8, 140, 1000, 60)
+        My一覧SelectList1.SetBounds(8, 210, 1000, 450)
         mフォーム配置.Place(grp絞込み条件, lbl担当者指定, cmb担当者, MySelectYomi1, MyBtn居宅, MyBtn予防, chk無効)
-        My一覧SelectList1.SetBounds(8, 260, 1000, 400)
     End Sub
 End Class

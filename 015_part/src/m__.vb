@@ -225,6 +225,13 @@ Module m認証
 
     End Function
 
+    ''' <summary>The cloud ID of a cloud code (its two four-digit parts joined); "" when the code is not valid.</summary>
+    Public Function GetCloudId(ByVal iクラウドコード As String) As String
+        Dim id As String = ""
+        Checkクラウドコードの妥当性(Left(iクラウドコード, 4), Mid(iクラウドコード, 5), id)
+        Return id
+    End Function
+
 
     ''' <summary>
     ''' TMSアップロードが認証されているか
