@@ -19,6 +19,7 @@ Public Class cComboData
     ''' (text1, text2, position2, key) or (text1, colour1, position1, text2, colour2, position2, key).
     ''' </summary>
     Public Sub New(ByVal p表示テキスト1 As String, ParamArray ByVal args() As Object)
+        If args Is Nothing Then args = {Nothing} ' one Nothing passed as the key
         表示テキスト情報.Add(New ComboTextItem With {.表示テキスト = p表示テキスト1})
         For i As Integer = 0 To args.Length - 2
             Dim item As ComboTextItem = 表示テキスト情報(表示テキスト情報.Count - 1)

@@ -21,15 +21,15 @@ Module mデータベース作成
         End Try
     End Function
 
-    ''' <summary>Each CREATE TABLE of iDDL run in the ini's database; False when one fails.</summary>
+    ''' <summary>Each batch of iDDL (its tables and the row a start needs, split at GO lines) run in the ini's database; False when one fails.</summary>
     Public Function CreateFirstCareTables(ByVal iDDL As String) As Boolean
         Dim ds As String = "", db As String = ""
         fc.get_DsDb(ds, db, False)
         Try
             Dim ado As New cAdo(True)
             ado.OpenAdo(ds, db)
-            For Each m As Match In Regex.Matches(iDDL, "CREATE TABLE \[dbo\]\.\[([^\]]+)\] \([\s\S]*?\n\)")
-                ado.ExecCmd(m.Value)
+            For Each batch As String In Regex.Split(iDDL, "^\s*GO\s*$", RegexOptions.Multiline)
+                If batch.Trim <> "" Then ado.ExecCmd(batch)
             Next
             ado.Close()
             Return True

@@ -188,8 +188,7 @@ Public Class BulkRegistrationTests
     ''' the tool's [MSEE] ini pointing at it.
     ''' </summary>
     Private Shared Function NewDb(edition As String, seed As String) As String
-        Dim initial = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "015_part", "src", "Resources", "InitialData.sql"))
-        Dim db = SqlStandIn.NewDatabase("FirstCareV7_" & edition, SqlStandIn.DDL() & vbLf & "GO" & vbLf & initial & vbLf & "GO" & vbLf & seed)
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_" & edition, SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "一括登録ツール.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
         fc.IniFc = New cIniFile(ini)

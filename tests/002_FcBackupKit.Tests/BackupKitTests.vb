@@ -14,7 +14,7 @@ Public Class BackupKitTests
         PropRes.SQL_ServerName = "127.0.0.1" : PropRes.SQL_Instance = "SQLEXPRESS" : PropRes.SQL_DbName = Db
         mMaintenance.Keep.Clear()
         SqlStandIn.exec(Db, "Delete From [K_管理情報] Delete From [M_文例設定] Delete From [t_lantatec_corporations] " &
-            File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "015_part", "src", "Resources", "InitialData.sql")).Replace(vbLf & "GO", vbLf) &
+            Text.RegularExpressions.Regex.Match(SqlStandIn.DDL(), "INSERT INTO \[dbo\]\.\[K_管理情報\].*").Value &
             " Insert Into [M_文例設定] ([テーブル名]) Values (N'文例A'), (NULL)" &
             " Insert Into [t_lantatec_corporations] ([id], [created_at], [corporation_name]) Values (1, NULL, N'法人1'), (2, '2024-04-01 09:30', N'法人2')" &
             " Delete From [t_lantatec_corporations] Where [id] = 1")

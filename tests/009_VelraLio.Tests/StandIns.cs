@@ -37,7 +37,7 @@ namespace VelraLio.Tests
             File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FirstCare.ini"), "[MSEE]\r\nds=127.0.0.1\r\ninstance=SQLEXPRESS\r\ndb=" + Db + "\r\n");
             SqlOn("master", "CREATE DATABASE [" + Db + "]");
             string resources = Path.Combine(Repo, "015_part", "src", "Resources");
-            string sql = File.ReadAllText(Path.Combine(resources, "CreateTable_SQL_V6_施設版.sql")) + "\nGO\n" + File.ReadAllText(Path.Combine(resources, "InitialData.sql"));
+            string sql = File.ReadAllText(Path.Combine(resources, "CreateTable_SQL_V6_施設版.sql"));
             foreach (var batch in Regex.Split(sql, @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase).Where(b => b.Trim() != ""))
                 SqlOn(Db, batch);
             Directory.CreateDirectory(McsDir);

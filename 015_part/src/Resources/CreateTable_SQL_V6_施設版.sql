@@ -4083,6 +4083,7 @@ CREATE TABLE [dbo].[T_予定管理_月間個人予定_月単位] (
     [FK_利用者] nvarchar(50) NULL,
     [対象年月] int NULL,
     [状態] nvarchar(max) NULL,
+    [担当者コード] nvarchar(50) NULL,
     [PK_メイン] nvarchar(50) NULL,
     [ログ更新情報] nvarchar(100) NULL,
     [最終確定日時] datetime NULL,
@@ -4793,6 +4794,7 @@ CREATE TABLE [dbo].[T_実績管理_月間個人実績_月単位] (
     [対象年月] int NULL,
     [PK_メイン] nvarchar(50) NULL,
     [状態] nvarchar(max) NULL,
+    [担当者コード] nvarchar(50) NULL,
     [ログ更新情報] nvarchar(100) NULL,
     [最終確定日時] datetime NULL,
     [施設系指定_外泊日数] int NULL,
@@ -6773,4 +6775,8 @@ CREATE TABLE [dbo].[銀行マスタTBL] (
     [銀行コード] nvarchar(50) NULL,
     [銀行名] nvarchar(max) NULL
 )
+GO
+
+-- The one row a start needs.
+INSERT INTO [dbo].[K_管理情報] ([レコード作成情報], [レコード更新情報], [登録番号], [前回標準バックアップ日時]) VALUES (CONVERT(varchar, GETDATE(), 121), CONVERT(varchar, GETDATE(), 121), 0, GETDATE())
 GO
