@@ -44,6 +44,7 @@ Partial Public Class cAdo
     End Sub
 
     Private Sub open()
+        If mDb = "" Then fc.get_DsDb(mDs, mDb) ' a cursor never opened reads the program's database
         If con Is Nothing Then con = New SqlConnection(makeConnectionString(mDs, mDb))
         If con.State <> ConnectionState.Open Then con.Open()
     End Sub

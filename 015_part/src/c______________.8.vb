@@ -755,7 +755,7 @@ Public Class cケア記録_画面制御_検索設定
 		With WriteClass
 			Dim Count分類 As Integer = fm.pnl分類_サブ.Controls.Count
 			Dim Count職種 As Integer = fm.pnl職種_サブ.Controls.Count
-			InitXmlClass_ALL(WriteClass, Count分類, Count職種)	'Createの中にも存在
+			InitXmlClass_Control(WriteClass, Count分類, Count職種)	'Createの中にも存在
 
 			.職員番号 = ""										'一度Classにしてしまえば、このFormを使う人=ユーザー本人だから。
 			.期間指定有 = fm.rb期間指定有.Checked

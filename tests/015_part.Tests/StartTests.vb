@@ -1,0 +1,62 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' 015's start: the login rules, the edition taken from the database's name, and each TOP button's tab
+''' (Run.DispatchPage) creating its screen's controller and form — behind the licence check, in trial mode.
+''' </summary>
+<Collection("015 start")>
+Public Class StartTests
+    Private Shared Function NewDb(name As String, seed As String) As String
+        Dim db = SqlStandIn.NewDatabase(name, SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed)
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        Return db
+    End Function
+
+    <Fact>
+    Public Sub Login_StaffPasswordMustFit_AdminOnlyWhileNoStaffIsAdmin()
+        NewDb("FirstCareV7_特養", "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[権限_Admin]) Values ('S1',N'山田',N'花子','pw','1')")
+        Assert.False(RunTOP画面.Isパスワード一致("S1", "x"))
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        Assert.Equal("山田 花子", PropRes.LoginUserName)
+        Assert.True(PropRes.IsUserAdmin)
+        Assert.True(RunTOP画面.Isパスワード一致("admin", "admin"))
+        Assert.False(RunTOP画面.Isパスワード一致("admin", "pw"))
+        Assert.False(RunTOP画面.Isパスワード一致("S2", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Edition_ComesFromTheDatabaseName()
+        NewDb("FirstCareV7_GH", "")
+        fc_.s_DB名からエディションを再設定()
+        Assert.True(fc_.Is生活介護版_起動時パラメータ_GH版)
+        NewDb("FirstCareV7_地特", "")
+        fc_.s_DB名からエディションを再設定()
+        Assert.True(fc_.Is生活介護版_起動時パラメータ_地域密着型特定施設版 AndAlso Not fc_.Is生活介護版_起動時パラメータ_GH版)
+        Assert.Equal(36, fc_.特定施設版_サービス種類)
+        NewDb("FirstCareV7_小特", "")
+        fc_.s_DB名からエディションを再設定()
+        Assert.True(fc.Is特養版 AndAlso fc.Is小規模特養版)
+    End Sub
+
+    <Fact>
+    Public Sub EachTopButton_DispatchesItsTabsFirstScreen()
+        NewDb("FirstCareV7_特養", "")
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        Assert.True(RunTOP画面.IsVisible_TOP画面)
+        For Each major In {en.タブボタン_番号.利用者情報, en.タブボタン_番号.施設利用管理, en.タブボタン_番号.施設サービス計画, en.タブボタン_番号.施設予定管理,
+                           en.タブボタン_番号.施設日常業務, en.タブボタン_番号.施設実績管理, en.タブボタン_番号.請求, en.タブボタン_番号.各種登録情報, en.タブボタン_番号.維持管理}
+            Run.DispatchPage(major, RunNew_タブボタン_タブシート.Get最初のタブシート(major), 0)
+            Assert.Equal(major, Run.MajorNo)
+            Assert.NotNull(Run.クライアントClass)
+            Assert.True(Run.クライアントForm IsNot Nothing AndAlso Run.クライアントForm.MdiParent Is Run.メインフレームForm AndAlso Not Run.クライアントForm.IsDisposed, major.ToString)
+        Next
+    End Sub
+End Class
