@@ -5,7 +5,6 @@ Imports Xunit
 ''' 015's start: the login rules, the edition taken from the database's name, and each TOP button's tab
 ''' (Run.DispatchPage) creating its screen's controller and form — behind the licence check, in trial mode.
 ''' </summary>
-<Collection("015 start")>
 Public Class StartTests
     Private Shared Function NewDb(name As String, seed As String) As String
         Dim db = SqlStandIn.NewDatabase(name, SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed)
@@ -41,6 +40,35 @@ Public Class StartTests
         NewDb("FirstCareV7_小特", "")
         fc_.s_DB名からエディションを再設定()
         Assert.True(fc.Is特養版 AndAlso fc.Is小規模特養版)
+    End Sub
+
+    <Fact>
+    Public Sub LoginsCreateDatabasePath_MakesTheTablesAndTheRowAStartNeeds()
+        Dim db = "FirstCareV7_特養" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        NewDb("FirstCareV7_", "")
+        fc.IniFc.PutString("MSEE", "db", db)
+        PropRes.SQL_DbName = ""
+        Assert.True(mデータベース作成.MSEE_CreateDataBase(db, False))
+        Assert.True(mデータベース作成.CreateFirstCareTables(Global.施設版.My.Resources.Resources.CreateTable_SQL_V6_施設版))
+        fc._AdoObj_ReNew(False)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("K_管理情報", ""))
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_職員", ""))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceDialog_RefusesAKeyItCannotShowRight()
+        NewDb("FirstCareV7_特養", "")
+        Using d As New d認証
+            d.Show()
+            d.txtNum事業所番号.Text = "1370000001"
+            For Each t In {d.txt認証番号0, d.txt認証番号1, d.txt認証番号2, d.txt認証番号3, d.txt認証番号4, d.txt認証番号5, d.txt認証番号6, d.txt認証番号7}
+                t.Text = "1234"
+            Next
+            Assert.False(d.btn製品版登録.Enabled)
+            d.btn製品版登録.PerformClick()
+            Assert.Equal(DialogResult.None, d.DialogResult)
+        End Using
+        Assert.Equal("", PropDB.FC_認証番号)
     End Sub
 
     <Fact>
