@@ -1,0 +1,26 @@
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' The form's controls, created and laid out in declaration order (see m宣言順レイアウト); then, as
+''' their names tell, the column headings go into their tab's column body, the rows and sentence
+''' frames into its detail body (headings and rows at its top left: the screen stacks them), and the
+''' panels of each row's two texts into that row.
+''' </summary>
+Partial Class fリハビリテーション実施計画書
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub InitializeComponent()
+        Dim ctls As List(Of Control) = 宣言コントロール作成(Me)
+        宣言順に配置(Me, ctls, {}, {})
+        Dim byName As Func(Of String, Control) = Function(n) ctls.Find(Function(x) x.Name = n)
+        For Each c As Control In ctls
+            Dim m As Match = Regex.Match(c.Name, "^(Pnlcolum|PnlLines|PnlSentFrame)(\d)_")
+            If m.Success Then 置く(byName(If(m.Groups(1).Value = "Pnlcolum", "PnlColumBody", "PnlDetailBody") & m.Groups(2).Value), c, m.Groups(1).Value <> "PnlSentFrame")
+            m = Regex.Match(c.Name, "^TrnsTxt(\d_\d+)[ab]$")
+            If m.Success AndAlso c.Parent.GetType Is GetType(Panel) Then 置く(byName("PnlLines" & m.Groups(1).Value), c.Parent)
+        Next
+    End Sub
+End Class
