@@ -53,10 +53,11 @@ Partial Public Class PropIni
     End Sub
 
     ''' <summary>
-    ''' "r,g,b" as a colour.
+    ''' "r,g,b" as a colour; a colour not set in color.ini ("") is Color.Empty, the control's own colour.
     ''' </summary>
     Public Shared Function ToRGB(ByVal iRGB As String, Optional ByVal iAlpha As Integer = 255) As Drawing.Color
         Dim v As String() = iRGB.Split(","c)
+        If v.Length < 3 Then Return Drawing.Color.Empty
         Return Drawing.Color.FromArgb(iAlpha, fc.ToInt(v(0)), fc.ToInt(v(1)), fc.ToInt(v(2)))
     End Function
 

@@ -115,7 +115,8 @@ Partial Public Class cAdo
         If iWhere <> "" Then w.Add("(" & iWhere & ")")
         Dim sql As String = "Select " & If(iColumns = "", "*", iColumns) & " From [" & iTblName & "]"
         If 0 < w.Count Then sql &= " Where " & String.Join(" And ", w)
-        If iOrder <> "" Then sql &= " Order By " & iOrder
+        ' Callers pass the order either bare or with its own "Order By".
+        If iOrder <> "" Then sql &= If(iOrder.TrimStart.StartsWith("Order By", StringComparison.OrdinalIgnoreCase), " ", " Order By ") & iOrder
         Return sql
     End Function
 

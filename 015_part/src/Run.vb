@@ -231,6 +231,8 @@ Module Run
         If クライアントClass Is Nothing = False Then
 
             If クライアントForm Is Nothing = False Then
+                ' Mono closes no disabled form: enabled again, the old form closes (and its timers stop).
+                クライアントForm.Enabled = True
                 クライアントForm.Close()
             End If
 

@@ -333,7 +333,8 @@ Public Class cレポート一覧
             ' lookups such as Columns(GetImage内容) work by name.
             cWork.DataPropertyName = Field(Num)
             cWork.HeaderText = Caption(Num)
-            cWork.Width = CellWidth(Num)
+            ' A width under MinimumWidth (the hidden columns' 0) takes MinimumWidth, as .NET does; Mono would throw.
+            cWork.Width = Math.Max(CellWidth(Num), cWork.MinimumWidth)
 
             ' 93 + 90 = 183, so the row keeps its width when 職種 is hidden.
             If fc.Is生活介護版 AndAlso Field(Num) = GetString記録者 Then

@@ -13,31 +13,35 @@ Public Class cデータ_施設利用管理_事業所日報
     Public fd As String　'                   　SS　　　計　
     Public fe As String　'　　　　　　　　　　退所　入所　計
     Public ff As String　'                                SS　　　　　　　　計
-    Public fg As String　'　○外出・外泊　申請　6名　　　　　　                                                            　計　　　　　　         　人
-    Public fh As String　'　　　　　　　　　　　　　　　名前　縦書き
-    Public fj As String　'　　　　　　　　　　　入所　　　　床　　　　　　入所　　　　　　　　　　　　   　床
-    Public fk As String　'　　　　　　　　　　ｼｮｰﾄｽﾃｲ　 　　　　　　          ｼｮｰﾄｽﾃｲ　　　　　　　　　 床
-    Public fl As String　'　　　　　　　　　　　　　　              床
-    Public fn As String　'　　　　　　　キープール　　　　　床			空き解除予定　　　　　　　　　　　　　から
-    Public fo As String　'　○見学　など　申請　6名　　　名前　縦書き
-    Public fp As String　'　○外部利用　申請　6名　　　名前　縦書き
-    Public fq As String　'　○体験利用　申請　6名　　　名前　縦書き
-    Public fr As String　'　○その他　　申請　6名　　　名前　縦書き
-    Public fs As String　'　○勤務状況　　　　　　　深夜勤務　6名　　　名前　縦書き
-    Public ft As String　'　　　　　　　　　　　　　夜勤　　　6名　　　名前　縦書き
-    Public fu As String　'　　　　　　　　　　　　　日勤　　　6名　　　名前　縦書き
-    Public fv As String　'　　　　　　　　　　　　　通勤　　　6名　　　名前　縦書き
-    Public fw As String　'　　　　　　　　　　　　　早出　　　6名　　　名前　縦書き
-    Public fx As String　'　　　　　　　　　　　　　遅出　　　6名　　　名前　縦書き
-    Public fy As String　'　　　　　　　　　　　　　他　　　　6名　　　名前　縦書き
-    Public fz As String　'　　　　　　　　　　　　　　　　　　　　名前　縦書き
+    Public 日勤帯_天気 As String
+    Public 夜勤帯_天気 As String
+    Public 日勤帯_湿度 As String
+    Public 夜勤帯_湿度 As String
+    Public 全体_特記事項 As String
+    Public 出勤者_早出 As String
+    Public 出勤者_日勤 As String
+    Public 出勤者_遅出 As String
+    Public 出勤者_夜勤入 As String
+    Public 出勤者_夜勤明 As String
+    Public 業務_午前 As String
+    Public 業務_午後 As String
+    Public 業務_夜勤帯 As String
+    Public 施設内_レク As String
+    Public 施設内_リハ As String
+    Public 施設内_面会者 As String
+    Public 園内治療_内科 As String
+    Public 園内治療_外科 As String
+    Public 園内治療_皮膚科 As String
+    Public 園内治療_耳鼻科 As String
+    Public 園内治療_眼科 As String
+    Public 園内治療_その他 As String
     Public 物品購入 As String　'　　　　　　　　　　　　　　　　　　　名前　縦書き
-    Public ga As String　'　○事故・怪我　怪我（ヒヤリハット）　　　　　　　名前　縦書き
-    Public ge As String　'　　　　　　　　事故　　　　　　　　　　　　　　　名前　縦書き
-    Public gf As String　'　　　　　　　　朝の体温　　　　　　　　　　　　名前　数字３つ
-    Public gg As String　'　　　　　　　　　　　　　　　　　　　　　　　　　　　　 ～　　　　　
-    Public gh As String　'　○記　不在　　指導記録のみ（進行中の分）」
-    Public gi As String　'　○　　　　　　　　　×日（　）健康診断　病院名　
+    Public 特記事項_介護_日勤 As String
+    Public 特記事項_看護_日勤 As String
+    Public 備考_日勤 As String
+    Public 夜勤帯_引き継ぎ事項 As String
+    Public 健康状態_巡視状況 As String
+    Public 備考_夜勤 As String
     Public 更新履歴 As String　　　　                     '更新履歴
     Public 最終発行日時 As Date               '最終発行日時
     Private m施設利用管理_事業所日報_入退所リスト As New cデータ_施設利用管理_事業所日報_入退所リスト

@@ -509,7 +509,7 @@ Public Class cデータ_施設利用管理_利用申込み
 		End If
 
 		' Screens other than the application screen stop here, after the meeting record and status
-		' update. The base save and the opinion reset are skipped.
+		' update. The opinion reset below is skipped.
 		If Me.Is利用申込み画面以外の画面 = True Then
 			Return True
 		End If

@@ -30,9 +30,10 @@ Public Class cデータ_基本
         mItemList = If(itemList, New List(Of cItemData))
         mIs全項目 = itemList Is Nothing
         SQL_TblName = tblName
-        ' Items bound by a control's Tag come without their field: it is the field of the column's name.
+        ' Items bound by a control's Tag come without their field: it is the field of the column's name
+        ' (a column's ・, which no VB name takes, stands as _ in the field's).
         For Each item As cItemData In mItemList
-            If item.FI_項目 Is Nothing AndAlso item.DB_項目名 <> "" Then item.FI_項目 = GetDataClassType.GetField(item.DB_項目名)
+            If item.FI_項目 Is Nothing AndAlso item.DB_項目名 <> "" Then item.FI_項目 = GetDataClassType.GetField(item.DB_項目名.Replace("・", "_"))
         Next
     End Sub
 
@@ -156,6 +157,14 @@ Public Class cデータ_基本
         Dim ok As Boolean = False
         Try
             ok = SaveData_Lock直後(ado, isNew)
+            If ok Then
+                ado.GetRs_Update(SQL_TblName, If(isNew OrElse 更新キー = "", "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
+                If ado.EOF Then
+                    ado.Append()
+                    isNew = True
+                End If
+                ok = SaveData_Ado(ado, isNew)
+            End If
         Finally
             If ok Then mLock.UnLockDB(ado) Else mLock.CancelLockDB(ado)
         End Try
@@ -163,15 +172,11 @@ Public Class cデータ_基本
     End Function
 
     ''' <summary>
-    ''' Finds the row by 更新キー (a new row when isNew or none is found) and writes it with SaveData_Ado.
+    ''' What a class does under the lock before its row is written (keys, numbers); False stops the save. SaveData
+    ''' then finds the row by 更新キー (a new row when isNew or none is found) and writes it with SaveData_Ado.
     ''' </summary>
     Public Overridable Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
-        adoObj.GetRs_Update(SQL_TblName, If(isNew OrElse 更新キー = "", "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
-        If adoObj.EOF Then
-            adoObj.Append()
-            isNew = True
-        End If
-        Return SaveData_Ado(adoObj, isNew)
+        Return True
     End Function
 
     ''' <summary>

@@ -7,6 +7,65 @@ Partial Public Class c施設利用管理_一覧
     Inherits c一覧表示_基本クラス
 
     ''' <summary>
+    ''' The list of page Run.PageNo (the order of the five list buttons every list form carries): its form, its
+    ''' search controls and buttons, and its rows.
+    ''' </summary>
+    Public Sub New()
+        施設利用管理一覧画面ID = CType(Run.PageNo, en施設利用管理一覧画面)
+        Select Case 施設利用管理一覧画面ID
+            Case en施設利用管理一覧画面.面談状況一覧画面 : クライアントForm = New f施設管理_面談状況_一覧
+            Case en施設利用管理一覧画面.判定会事前評価一覧画面 : クライアントForm = New f施設管理_判定会事前評価_一覧
+            Case en施設利用管理一覧画面.待機者状況一覧画面 : クライアントForm = New f施設管理_待機者状況_一覧
+            Case en施設利用管理一覧画面.待機者優先一覧画面
+                Dim f As New f施設管理_待機者優先_一覧
+                mChk未入力ありの待機者は表示する = f.chk未入力有りの待機者は表示する : mChk男性 = f.chk男性 : mChk女性 = f.chk女性
+                mChk面談待ち = f.chk面談待ち : mChk判定会待ち = f.chk判定会待ち : mChk入所待ち = f.chk入所待ち : mChkその他 = f.chkその他
+                mCmb待機者優先_点数_最低 = f.cmb点数_最低 : mCmb待機者優先_点数_最高 = f.cmb点数_最高
+                For Each c As CheckBox In {f.chk未入力有りの待機者は表示する, f.chk男性, f.chk女性, f.chk面談待ち, f.chk判定会待ち, f.chk入所待ち, f.chkその他}
+                    AddHandler c.CheckedChanged, AddressOf クライアントForm_検索条件Changed
+                Next
+                AddHandler f.cmb点数_最低.TextChanged, AddressOf クライアントForm_検索条件Changed
+                AddHandler f.cmb点数_最高.TextChanged, AddressOf クライアントForm_検索条件Changed
+                クライアントForm = f
+            Case Else
+                Dim f As New f施設管理_申込み状況_一覧
+                m画面_申込み状態combo = f.cmb申込み状態
+                makeCombo申込み状態()
+                クライアントForm = f
+        End Select
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        m申込み状況一覧 = 部品(Of MyButton)("btn申込み状況一覧") : m面談状況一覧 = 部品(Of MyButton)("btn面談状況一覧")
+        m入所判定事前評価一覧 = 部品(Of MyButton)("btn入所判定状況一覧") : m待機者状況一覧 = 部品(Of MyButton)("btn待機者状況一覧")
+        m待機者優先一覧 = 部品(Of MyButton)("btn待機者優先一覧")
+        For Each b As MyButton In {m申込み状況一覧, m面談状況一覧, m入所判定事前評価一覧, m待機者状況一覧, m待機者優先一覧}
+            AddHandler b._MyClick, AddressOf クライアントForm_btn一覧Click
+        Next
+        AddHandler 画面_SelectList._MyListDoubleClick, AddressOf クライアントForm_lst一覧DoubleClick
+        AddHandler 画面_よみSelect._MySelectYomi, Sub(i) Reload画面上のリスト(True)
+        Make初期データリスト(Nothing)
+    End Sub
+
+    Private Function 部品(Of T As Control)(ByVal name As String) As T
+        Return DirectCast(クライアントForm.Controls.Find(name, True)(0), T)
+    End Function
+    Public Overrides ReadOnly Property 画面_SelectList As My一覧SelectList
+        Get
+            Return 部品(Of My一覧SelectList)("My一覧SelectList1")
+        End Get
+    End Property
+    Public Overrides ReadOnly Property 画面_lbl表示件数 As Label
+        Get
+            Return 部品(Of Label)("lbl表示件数")
+        End Get
+    End Property
+    Public Overrides ReadOnly Property 画面_よみSelect As MySelectYomi
+        Get
+            Return 部品(Of MySelectYomi)("MySelectYomi1")
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Opens the waiting-priority dialog of the facility's standard (神奈川県, 千葉県市川市, else 愛媛県新居浜市, as the
     ''' application screen chooses) for the row's application; on OK its scores are written to that application.
     ''' </summary>

@@ -10,6 +10,8 @@ Partial Public Class c画面_国保連or包括
 
     Public Sub New()
         クライアントForm = New f請求_国保連or包括
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
         With クライアントForm
             AddHandler .btn請求計算対象の登録と計算.Click, AddressOf クライアントForm_btn請求計算対象の登録と計算Click
             AddHandler .btn請求データ保存先の指定と出力.Click, Sub() disp請求データ出力先の指定と出力()

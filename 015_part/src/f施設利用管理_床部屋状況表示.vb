@@ -14,6 +14,8 @@ Public Class f施設利用管理_床部屋状況表示
     Friend Myビュー_予約管理_ベッド単位1 As New Myビュー_施設利用管理_対象日の部屋別 With {.Dock = DockStyle.Fill}
 
     Public Sub New()
+        ' The clock stops with the form, so no tick reaches the screen after it is closed.
+        AddHandler FormClosed, Sub() Timer1.Dispose()
         baseビュー_日常業務.Controls.Add(Myビュー_予約管理_ベッド単位1)
         Controls.AddRange(New Control() {dateカレンダー, My日付表示パネル1, usr入所抽出条件, lbl件数_全スケジュール, baseビュー_日常業務})
         ClientSize = New Size(1014, 630)

@@ -46,6 +46,8 @@ Public Class f施設利用管理_送迎一覧
     End Function
 
     Public Sub New()
+        ' The clock stops with the form, so no tick reaches the screen after it is closed.
+        AddHandler FormClosed, Sub() Timer1.Dispose()
         ' Vehicles and drivers: all, each registered one, or none set.
         cbo送迎車.Items.Add(New cComboData("（すべて）", Int32.MinValue))
         For Each r As cデータ_登録_送迎車 In cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_送迎車)("M_登録情報_送迎車", Nothing, "表示順", "")

@@ -145,44 +145,44 @@ Public Class rpt施設利用管理_事業所日報
             Me.レイアウト.Txtヘッダ右上.Text = "対象日：" & d日付関係.和暦YMD(c施設利用管理_事業所日報.年月日, False) & " " & d日付関係.曜日_カッコつき1文字(c施設利用管理_事業所日報.年月日)
             With c施設利用管理_事業所日報
 
-                Me.sr_全体的な特記事項.Report = コントロール1("■全体的な特記事項", .fg, 0.3, 0.19)
+                Me.sr_全体的な特記事項.Report = コントロール1("■全体的な特記事項", .全体_特記事項, 0.3, 0.19)
 
                 ' Title height 0.35 instead of 0.19 makes room for the two-line title joined by
                 ' vbCrLf.
-                Dim rpt出勤者 As FcReports.rpt_sテーブル = コントロール2("■業務内容" & vbCrLf & "　□出勤者", "早　出", .fh, 0.3, 0.35)
+                Dim rpt出勤者 As FcReports.rpt_sテーブル = コントロール2("■業務内容" & vbCrLf & "　□出勤者", "早　出", .出勤者_早出, 0.3, 0.35)
                 ' Rows print in the order they are added, after the row コントロール2 creates.
-                rpt出勤者._AddRowデータ(New String() {"日　勤", .fj})
-                rpt出勤者._AddRowデータ(New String() {"遅　出", .fk})
-                rpt出勤者._AddRowデータ(New String() {"夜勤入", .fl})
-                rpt出勤者._AddRowデータ(New String() {"夜勤明", .fn})
+                rpt出勤者._AddRowデータ(New String() {"日　勤", .出勤者_日勤})
+                rpt出勤者._AddRowデータ(New String() {"遅　出", .出勤者_遅出})
+                rpt出勤者._AddRowデータ(New String() {"夜勤入", .出勤者_夜勤入})
+                rpt出勤者._AddRowデータ(New String() {"夜勤明", .出勤者_夜勤明})
                 Me.sr_業務内容_出勤者.Report = rpt出勤者
 
-                Dim rpt一般業務 As FcReports.rpt_sテーブル = コントロール2("　□一般業務", "午　前", .fo, 0.3, 0.19)
-                rpt一般業務._AddRowデータ(New String() {"午　後", .fp})
-                rpt一般業務._AddRowデータ(New String() {"夜勤帯", .fq})
+                Dim rpt一般業務 As FcReports.rpt_sテーブル = コントロール2("　□一般業務", "午　前", .業務_午前, 0.3, 0.19)
+                rpt一般業務._AddRowデータ(New String() {"午　後", .業務_午後})
+                rpt一般業務._AddRowデータ(New String() {"夜勤帯", .業務_夜勤帯})
 
                 Me.sr_業務内容_一般業務.Report = rpt一般業務
 
-                Dim rpt施設内の動き As FcReports.rpt_sテーブル = コントロール2("■施設内の動き", "レ　ク", .fr, 0.3, 0.19)
-                rpt施設内の動き._AddRowデータ(New String() {"リ　ハ", .fs})
-                rpt施設内の動き._AddRowデータ(New String() {"面会者", .ft})
+                Dim rpt施設内の動き As FcReports.rpt_sテーブル = コントロール2("■施設内の動き", "レ　ク", .施設内_レク, 0.3, 0.19)
+                rpt施設内の動き._AddRowデータ(New String() {"リ　ハ", .施設内_リハ})
+                rpt施設内の動き._AddRowデータ(New String() {"面会者", .施設内_面会者})
                 Me.sr_施設内の動き.Report = rpt施設内の動き
 
-                Dim rpt園内治療 As FcReports.rpt_sテーブル = コントロール2("■園内治療", "内　科", .fu, 0.3, 0.19)
-                rpt園内治療._AddRowデータ(New String() {"外　科", .fv})
-                rpt園内治療._AddRowデータ(New String() {"皮膚科", .fw})
-                rpt園内治療._AddRowデータ(New String() {"耳鼻科", .fx})
-                rpt園内治療._AddRowデータ(New String() {"眼　科", .fy})
-                rpt園内治療._AddRowデータ(New String() {"その他", .fz})
+                Dim rpt園内治療 As FcReports.rpt_sテーブル = コントロール2("■園内治療", "内　科", .園内治療_内科, 0.3, 0.19)
+                rpt園内治療._AddRowデータ(New String() {"外　科", .園内治療_外科})
+                rpt園内治療._AddRowデータ(New String() {"皮膚科", .園内治療_皮膚科})
+                rpt園内治療._AddRowデータ(New String() {"耳鼻科", .園内治療_耳鼻科})
+                rpt園内治療._AddRowデータ(New String() {"眼　科", .園内治療_眼科})
+                rpt園内治療._AddRowデータ(New String() {"その他", .園内治療_その他})
                 Me.sr_園内治療.Report = rpt園内治療
 
-                Me.sr_介護特記事項日勤.Report = コントロール1("■介護特記事項", .ga, 0.3, 0.19)
-                Me.sr_看護特記事項日勤.Report = コントロール1("■看護特記事項", .ge, 0.3, 0.19)
+                Me.sr_介護特記事項日勤.Report = コントロール1("■介護特記事項", .特記事項_介護_日勤, 0.3, 0.19)
+                Me.sr_看護特記事項日勤.Report = コントロール1("■看護特記事項", .特記事項_看護_日勤, 0.3, 0.19)
                 Me.sr_物品購入.Report = コントロール1("■物品購入", .物品購入, 0.3, 0.19)
-                Me.sr_日勤備考.Report = コントロール1("■日勤備考", .gf, 0.3, 0.19)
-                Me.sr_夜勤引継ぎ事項.Report = コントロール1("■夜勤帯引き継ぎ事項", .gg, 0.3, 0.19)
-                Me.sr_健康状態巡視状況.Report = コントロール1("■健康状態巡視状況", .gh, 0.3, 0.19)
-                Me.sr_夜勤備考.Report = コントロール1("■夜勤備考", .gi, 0.3, 0.19)
+                Me.sr_日勤備考.Report = コントロール1("■日勤備考", .備考_日勤, 0.3, 0.19)
+                Me.sr_夜勤引継ぎ事項.Report = コントロール1("■夜勤帯引き継ぎ事項", .夜勤帯_引き継ぎ事項, 0.3, 0.19)
+                Me.sr_健康状態巡視状況.Report = コントロール1("■健康状態巡視状況", .健康状態_巡視状況, 0.3, 0.19)
+                Me.sr_夜勤備考.Report = コントロール1("■夜勤備考", .備考_夜勤, 0.3, 0.19)
             End With 'c施設利用管理_事業所日報
         End If
     End Sub

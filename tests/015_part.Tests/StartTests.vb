@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 ''' <summary>
-''' 015's start: the login rules, the edition taken from the database's name, and each TOP button's tab
+''' 015's start: the login rules, the edition taken from the database's name, and each tab sheet
 ''' (Run.DispatchPage) creating its screen's controller and form — behind the licence check, in trial mode.
 ''' </summary>
 Public Class StartTests
@@ -72,19 +72,36 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub EachTopButton_DispatchesItsTabsFirstScreen()
-        NewDb("FirstCareV7_特養", "")
+    Public Sub EachTabSheet_DispatchesItsScreen()
+        NewDb("FirstCareV7_特養", "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')")
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         Call New _fプログラム開始().Show()
         mCashManager.ReloadCashData(True)
         Assert.True(RunTOP画面.IsVisible_TOP画面)
-        For Each major In {en.タブボタン_番号.利用者情報, en.タブボタン_番号.施設利用管理, en.タブボタン_番号.施設サービス計画, en.タブボタン_番号.施設予定管理,
-                           en.タブボタン_番号.施設日常業務, en.タブボタン_番号.施設実績管理, en.タブボタン_番号.請求, en.タブボタン_番号.各種登録情報, en.タブボタン_番号.維持管理}
-            Run.DispatchPage(major, RunNew_タブボタン_タブシート.Get最初のタブシート(major), 0)
-            Assert.Equal(major, Run.MajorNo)
-            Assert.NotNull(Run.クライアントClass)
-            Assert.True(Run.クライアントForm IsNot Nothing AndAlso Run.クライアントForm.MdiParent Is Run.メインフレームForm AndAlso Not Run.クライアントForm.IsDisposed, major.ToString)
+        ' The report list of an empty database says so in a message box, closed here as a user would.
+        Dim boxes = 0
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        boxes += 1 : f.Close()
+                                    Next
+                                End Sub
+        Dim failed As New List(Of String)
+        For Each t In RunNew_タブボタン_タブシート.Getタブボタン定義()
+            For Each sheet In t.タブシート_定義
+                Try
+                    Run.DispatchPage(t.MajorNo, sheet.MinorNo, sheet.PageNo)
+                    Application.DoEvents()
+                    If Run.MinorNo <> sheet.MinorNo OrElse Run.クライアントForm Is Nothing OrElse Run.クライアントForm.MdiParent IsNot Run.メインフレームForm Then failed.Add(sheet.MinorNo.ToString)
+                Catch ex As Exception
+                    failed.Add(sheet.MinorNo.ToString & ": " & ex.ToString)
+                    Run.クライアントClassの多重呼出し禁止 = False
+                End Try
+            Next
         Next
+        closer.Dispose()
+        Assert.Empty(failed)
+        Assert.Equal(1, boxes)
     End Sub
 End Class

@@ -8,7 +8,16 @@ Partial Public Class MyComboButton
 
     Public Event SelectedIndexChanged(sender As Object, e As EventArgs)
 
-    Public Property Items As List(Of cComboData) = New List(Of cComboData)
+    Private mItems As New List(Of cComboData)
+    ''' <summary>The forms' designers set Nothing (no items at design time): the list stays, empty.</summary>
+    Public Property Items As List(Of cComboData)
+        Get
+            Return mItems
+        End Get
+        Set(value As List(Of cComboData))
+            mItems = If(value, New List(Of cComboData))
+        End Set
+    End Property
     Public Property _MyTag As String
     Public Property _MyIs非選択状態なし As Boolean
     ''' <summary>Clicking past the last item comes back to no selection.</summary>
