@@ -17,11 +17,7 @@ Public Class SelectAll
     End Sub
 
     Friend Shared Function newAdo(ByVal isUpdate As Boolean) As cAdo
-        Dim ds As String = "", db As String = ""
-        fc.get_DsDb(ds, db)
-        Dim ret As New cAdo(isUpdate)
-        ret.OpenAdo(ds, db)
-        Return ret
+        Return New cAdo(isUpdate) ' opens the program's database at its first read
     End Function
 
     Public Iterator Function GetEnumerator() As IEnumerator(Of cAdo) Implements IEnumerable(Of cAdo).GetEnumerator

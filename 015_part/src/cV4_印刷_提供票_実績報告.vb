@@ -12,10 +12,7 @@ Public Class cV4_印刷_提供票_実績報告
 
     Public Sub Exec提供票_実績報告印刷(ByVal formx As d印刷中, ByVal lblMsg As Label, ByVal pBar As ProgressBar)
         Dim iYM As Integer = mFirstCare_共通情報.Selected基準年月
-        Dim ds As String = "", db As String = ""
-        fc.get_DsDb(ds, db)
         Dim ado As New cAdo(False)
-        ado.OpenAdo(ds, db)
         ado.GetRs("Select P.* From [T_予定管理_提供票_月間] P Inner Join [T_実績管理_月間個人実績_月単位] M On M.[PK_メイン] = P.[FK_メイン] And M.[レコード削除情報] Is Null " &
                   "Where P.[レコード削除情報] Is Null And M.[対象年月] = @p0 Order By M.[FK_利用者], P.[サービス種類]", iYM)
         ado.Close()

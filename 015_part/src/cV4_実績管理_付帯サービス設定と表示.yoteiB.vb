@@ -39,10 +39,7 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
         Dim iYM As Integer = fc.d日付関係.西暦YM_Int(d月初)
         If isReload OrElse iYM <> m読込み年月 Then
             m月間データList = New List(Of cV4_提供票_月間DB_データ)
-            Dim ds As String = "", db As String = ""
-            fc.get_DsDb(ds, db)
             Dim ado As New cAdo(False)
-            ado.OpenAdo(ds, db)
             ado.GetRs("Select P.* From [T_予定管理_提供票_月間] P Inner Join [T_実績管理_月間個人実績_月単位] M On M.[PK_メイン] = P.[FK_メイン] And M.[レコード削除情報] Is Null Where P.[レコード削除情報] Is Null And M.[対象年月] = @p0", iYM)
             Do Until ado.EOF
                 Dim md As New cV4_提供票_月間DB_データ
@@ -198,10 +195,7 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
 
     ''' <summary>付帯サービスを変えた月間データの 付帯_サービスコード_リスト と 付帯日付_リスト を書き戻す</summary>
     Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
-        Dim ds As String = "", db As String = ""
-        fc.get_DsDb(ds, db)
         Dim ado As New cAdo(True)
-        ado.OpenAdo(ds, db)
         For Each md As cV4_提供票_月間DB_データ In m月間データList.FindAll(Function(m) m.Is編集したスケジュール)
             ado.GetRs_Update("T_予定管理_提供票_月間", SQL_検索_更新キー(md.更新キー))
             If ado.EOF Then Continue For

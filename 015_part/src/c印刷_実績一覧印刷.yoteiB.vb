@@ -25,10 +25,7 @@ Partial Public Class c印刷_実績一覧印刷
 
     Private Sub exec印刷(ByVal is施設系 As Boolean, ByVal formx As d印刷中, ByVal pBar As ProgressBar)
         Dim iYM As Integer = mFirstCare_共通情報.Selected基準年月
-        Dim ds As String = "", db As String = ""
-        fc.get_DsDb(ds, db)
         Dim ado As New cAdo(False)
-        ado.OpenAdo(ds, db)
         ado.GetRs("Select P.* From [T_予定管理_提供票_月間] P Inner Join [T_実績管理_月間個人実績_月単位] M On M.[PK_メイン] = P.[FK_メイン] And M.[レコード削除情報] Is Null " &
                   "Where P.[レコード削除情報] Is Null And M.[対象年月] = @p0 And (@p1 = '' Or M.[FK_利用者] = @p1) Order By M.[FK_利用者]", iYM, 選択利用者Key & "")
         ado.Close()
