@@ -42,9 +42,13 @@ Public Class EditionButtonTests
             Next
             Assert.True(pos.Success)
             ' A busy machine may take the first click before the window answers: click again until it ends.
-            ' Other tests' windows may share the display: the installer's window is raised before each click.
-            Dim form = Text.RegularExpressions.Regex.Match(Run("xwininfo", "-root -tree"), "^\s*(0x[0-9a-f]+) ""[^""]*製品選択""", Text.RegularExpressions.RegexOptions.Multiline)
+            ' Other tests' windows may share the display: the installer's window is raised before each click, and the
+            ' button is found again each time (a centred form may still move after its button first shows).
             For i = 1 To 20
+                Dim tree = Run("xwininfo", "-root -tree")
+                Dim now = Text.RegularExpressions.Regex.Match(tree, """" & button & """:.*\+(\d+)\+(\d+)\s*$", Text.RegularExpressions.RegexOptions.Multiline)
+                If now.Success Then pos = now
+                Dim form = Text.RegularExpressions.Regex.Match(tree, "^\s*(0x[0-9a-f]+) ""[^""]*製品選択""", Text.RegularExpressions.RegexOptions.Multiline)
                 If form.Success Then Run("xdotool", "windowraise " & form.Groups(1).Value)
                 Run("xdotool", String.Format("mousemove {0} {1} click 1", CInt(pos.Groups(1).Value) + 20, CInt(pos.Groups(2).Value) + 10))
                 If p.WaitForExit(3000) Then Exit For
