@@ -532,7 +532,7 @@ Partial Public Class en
     End Enum
 
     Public Enum 請求_初期DB読込み_オプション
-        全データ = 0
+        全データ = 7
         請求 = 1
         請求計算のため = 2
         請求明細1件 = 3

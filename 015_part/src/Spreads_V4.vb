@@ -1,6 +1,6 @@
 Partial Public Class cV4_月間スケジュール51_福祉施設
     Inherits cV4_請求_基本
-    Public Const SERVICE_TYPE As String = "51"
+    Public Shared ReadOnly Property SERVICE_TYPE As String = "51" ' a property: the clone below copies every public field
 
     ''' <summary>
     ''' These codes are Shared, so every instance reads the same values.

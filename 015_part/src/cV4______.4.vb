@@ -6,6 +6,7 @@ Partial Public Class cV4_請求_基本
 #Region "クローン用メソッド--完全クローン"
     Public Shared Function Clone完全(orgInstance As cV4_請求_基本) As cV4_請求_基本
         Dim newInstance As cV4_請求_基本 = Clone数値項目以外(orgInstance)
+        Clear数値など_請求情報関連(newInstance)
         Dim i As Integer = 0
 
         ' Clone数値項目以外 has already copied every field that is not Int32, Int32[] or 日付リスト,
@@ -19,9 +20,9 @@ Partial Public Class cV4_請求_基本
                 ElseIf "Double" = .FieldType.Name Then
                     .SetValue(newInstance, .GetValue(orgInstance))
                 ' Int32[] fields are matched by name, so a new Int32[] field must get its own
-                ' branch here. Otherwise the clone keeps whatever array the constructor gave
-                ' it. Each branch copies element by element into the clone's existing array,
-                ' so that array must be at least as long as the original's.
+                ' branch here. Otherwise the clone keeps the zeroed array Clear数値など_請求情報関連
+                ' gave it. Each branch copies element by element into the clone's array, so
+                ' that array must be at least as long as the original's.
                 ElseIf .Name = "公費含む回数" Then
                     For i = 0 To orgInstance.公費含む回数.Length - 1
                         newInstance.公費含む回数(i) = orgInstance.公費含む回数(i)

@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class cV4_月間スケジュール21_短期生活
     Inherits cV4_請求_基本
-    Public Const SERVICE_TYPE As String = "21"
+    Public Shared ReadOnly Property SERVICE_TYPE As String = "21" ' a property: the clone below copies every public field
 
     '必要な越えが出たらどんどん追加してください
 

@@ -7,7 +7,7 @@ Imports FCLib
 ''' </summary>
 Public Class cV4_月間スケジュール38_短期認知GH
     Inherits cV4_請求_基本
-    Public Const SERVICE_TYPE As String = "38"
+    Public Shared ReadOnly Property SERVICE_TYPE As String = "38" ' a property: the clone below copies every public field
 
     ''' <summary> 看護連携体制加算－Ｉ</summary>
     Public Shared Code医療連携体制加算Ⅰ As String

@@ -7,7 +7,7 @@ Imports FCLib
 ''' </summary>
 Public Class cV4_月間スケジュール54_小規模特養
     Inherits cV4_請求_基本
-    Public Const SERVICE_TYPE As String = "54"
+    Public Shared ReadOnly Property SERVICE_TYPE As String = "54" ' a property: the clone below copies every public field
 
 #Region " コンストラクタ "
     Public Sub New(ByVal iプランまたは実績 As en.プランまたは実績, _

@@ -139,6 +139,7 @@ Partial Public Class cV4_請求_月単位情報
                 adoObj.SetBoolean(f.Name, CBool(f.GetValue(Me)))
             End If
         Next
+        adoObj.Update()
     End Sub
 
 End Class

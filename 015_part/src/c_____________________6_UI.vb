@@ -56,6 +56,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         ' A different resident clears the selected date and the month combo and restarts the
         ' screen, and the date sync below is skipped.
         If Me.mSelected利用者Key <> PK_Riyosya Then
+            Me.mSelected利用者Key = PK_Riyosya
             mFirstCare_共通情報.Selected対象年月日 = Nothing
             Me.クライアントForm.cmb対象年月.SelectedIndex = -1
             Me.クライアントForm_Myプログラム開始()

@@ -3,8 +3,9 @@ Imports FCLib
 
 ''' <summary>
 ''' The resident's month: the constructor loads the month's caches and builds one c利用者_一日単位の情報 a day from
-''' the room bookings, insurance cards, reduction certificates and outings; the room expansion's offices and
-''' add-on codes; the 居住 services of the room bookings.
+''' the room bookings, insurance cards, reduction certificates and outings, and the month's provision rows
+''' expanded from them (with and without the records); the room expansion's offices and add-on codes; the
+''' 居住 services of the room bookings.
 ''' </summary>
 Partial Public Class c利用者_プロパティ
 
@@ -16,6 +17,7 @@ Partial Public Class c利用者_プロパティ
         制度改正による適用開始日 = fc.d日付関係.西暦YM_Int2Date月初(i対象年月YYYYMM_Int)
         s_データ読込み_対象年月切替り時のみ(i予定または実績, is月間個人予定画面などで提供票データの読込みをしない, is常に初期データ読込みを行う, i対象年月YYYYMM_Int, iFK_利用者)
         s_Make日々の情報()
+        DB提供票_記録から反映後_リスト = f_Make提供票_月展開_記録反映後()
     End Sub
 
     ''' <summary>Forgets the loaded month and the charges of the 第n段階 found in it.</summary>

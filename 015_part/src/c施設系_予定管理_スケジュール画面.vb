@@ -41,8 +41,20 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             For d As Integer = 0 To 31
                 objCmb外泊日数指定.Items.Add(New cComboData(d & "日", CStr(d)))
             Next
-            .Controls.AddRange(New Control() {objChk提供票1行表示, objCmb外泊日数指定})
+            ' The sheet is shown in the one-page facility form; the 加算 and 特別療養費 dialogs open from their buttons.
+            mView表示形式 = en.View表示形式._99_施設系1枚印刷用
+            objLbl居住種類の理由 = New Label With {.Visible = False}
+            objCmb居住種類の理由 = New ComboBox With {.Visible = False}
+            objBtnターミナルケア加算算定 = New Button With {.Text = "加算情報の登録", .AutoSize = True, .Left = 920, .Top = 6}
+            objBtn特別療養費 = New Button With {.Text = "特別療養費", .AutoSize = True, .Left = 920, .Top = 34}
+            pic月間ビュー_青い横線_上段 = New PictureBox
+            pic月間ビュー_青い横線_下段 = New PictureBox With {.Visible = False}
+            pic月間ビュー_青い縦線 = New PictureBox
+            .Controls.AddRange(New Control() {objChk提供票1行表示, objCmb外泊日数指定, objLbl居住種類の理由, objCmb居住種類の理由, objBtnターミナルケア加算算定, objBtn特別療養費,
+                               pic月間ビュー_青い横線_上段, pic月間ビュー_青い横線_下段, pic月間ビュー_青い縦線})
         End With
+        AddHandler objBtnターミナルケア加算算定.Click, AddressOf クライアントForm_btn加算情報の登録Click
+        AddHandler objBtn特別療養費.Click, AddressOf クライアントForm_btn特別療養費算定Click
         AddHandler_Sub()
         AddHandler objCmb外泊日数指定.SelectedIndexChanged, AddressOf クライアントForm_cmb外泊日数指定Click
         Run.クライアントForm = クライアントForm
@@ -60,8 +72,8 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
     ''' <summary>
     ''' The month combo: every month the resident has a header row for (plan or actual table by mode) and this
-    ''' month and the next, newest first. A month without a row has an empty key and state ("(なし)"). The month
-    ''' chosen before stays chosen, otherwise this month.
+    ''' month and the next, newest first. A month without a row gets a new header (keys, 暫定, or 確定 for the actual)
+    ''' shown as "(なし)" until it is saved. The month chosen before stays chosen, otherwise this month.
     ''' </summary>
     Private Sub make対象年月Combo()
         Dim n前回 As Integer = If(propSelected_対象年月_なし, fc.d日付関係.西暦YM_Int(fc.d日付関係.当日()), fc.d日付関係.西暦YM_Int(propSelected_対象年月_年月日))
@@ -76,13 +88,15 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             ado.MoveNext()
         Loop
         For Each d As Date In {fc.d日付関係.当日(), fc.d日付関係.当日().AddMonths(1)}
-            If cV4_請求_月単位情報.Find(mCmb対象年月リスト, d, en.プラン_状態.本番) Is Nothing Then mCmb対象年月リスト.Add(New cV4_請求_月単位情報(mSelected利用者Key, fc.d日付関係.西暦YM_Int(d)) With {.更新キー = "", .状態 = ""})
+            Dim ym As Integer = fc.d日付関係.西暦YM_Int(d)
+            If cV4_請求_月単位情報.Find(mCmb対象年月リスト, d, en.プラン_状態.本番) Is Nothing Then mCmb対象年月リスト.Add(New cV4_請求_月単位情報(mSelected利用者Key, ym) With {
+                .更新キー = Guid.NewGuid.ToString, .PK_メイン = mSelected利用者Key & "_" & ym & "_0", .状態 = If(Is実績, "確定", "暫定"), .Is新規スケジュール = True})
         Next
         mCmb対象年月リスト.Sort(Function(a, b) b.対象年月.CompareTo(a.対象年月))
         With クライアントForm.cmb対象年月
             .Items.Clear()
             For Each o As cV4_請求_月単位情報 In mCmb対象年月リスト
-                .Items.Add(pEdit_Selected_Cmb対象年月(o, o.状態))
+                .Items.Add(pEdit_Selected_Cmb対象年月(o, If(o.Is新規スケジュール, "", o.状態)))
             Next
             .SelectedIndex = Math.Max(0, mCmb対象年月リスト.FindIndex(Function(o) o.対象年月 = n前回))
         End With
@@ -123,6 +137,9 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             .Calc前月までの短期利用日数情報(nモード, d対象年月)
             .Set前月までのサービス種類別利用事業所情報(d対象年月, nモード)
             If IsStatus空で読込み AndAlso .DB月単位情報_プラン IsNot Nothing Then .DB月単位情報_プラン.状態 = ""
+            ' A month not stored yet saves its rows under the new header the month combo made.
+            Dim o新規 As cV4_請求_月単位情報 = cV4_請求_月単位情報.Find(mCmb対象年月リスト, propSelected_Cmb対象年月.内部キー)
+            If Not Is実績 AndAlso o新規 IsNot Nothing AndAlso o新規.Is新規スケジュール Then .DB月単位情報_プラン = o新規
         End With
         m利用者_プロパティ = New c利用者_プロパティ(nモード, True, True, mSelected利用者Key, fc.d日付関係.西暦YM_Int(d対象年月))
         mIsNeed請求計算_予定 = True

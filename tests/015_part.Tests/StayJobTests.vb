@@ -1,0 +1,63 @@
+Imports Xunit
+
+''' <summary>
+''' The jobs of 施設利用管理 and 施設予定管理 from the program's start: the month's provision sheet of a resident made from
+''' the room booking, saved and read again.
+''' </summary>
+Public Class StayJobTests
+    Private Shared 月初 As Date = New Date(Today.Year, Today.Month, 1)
+
+    ' Opens the program on a database holding one staff member, resident U1 (要介護３) and U1's booking of room 101 from the 1st.
+    Private Shared Sub Start()
+        StartTests.NewDb("FirstCareV7_特養", String.Format(
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('U1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
+            "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称]) Values ('J1','1370000001',N'本館')" & vbLf &
+            "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51]) Values ('J1')" & vbLf &
+            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')", 月初))
+        ' The one entry of the official service master (not in the project) that the booking's stay needs.
+        With 国保連サービスコード.get介護保険マスタDictionary()
+            .Remove("51") : .Add("51", {"1131   800 福祉施設Ⅰ３"})
+        End With
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        RunTOP画面.Isパスワード一致("admin", "admin")
+        Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+    End Sub
+
+    ' Answers every message box and dialog with its Yes (or OK) button, as a user who goes ahead; returns their texts.
+    Private Shared Function AnswerYes() As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   Dim all = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).ToList
+                                   Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                   texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
+                                   Dim b = all.OfType(Of Button).OrderBy(Function(x) If(x.DialogResult = DialogResult.Yes, 0, If(x.DialogResult = DialogResult.OK, 1, 2))).FirstOrDefault
+                                   If b IsNot Nothing AndAlso b.DialogResult <> DialogResult.None Then b.PerformClick() Else f.Close()
+                               Next
+                           End Sub
+        Return texts
+    End Function
+
+    <Fact>
+    Public Sub MonthPlan_FromTheRoomBooking_SavedAndReadAgain()
+        Start()
+        Dim boxes = AnswerYes()
+        Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+        Dim f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+        mFirstCare_共通情報.Selected利用者Key = "U1"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+        f.btn外泊情報を反映.PerformClick()
+        Application.DoEvents()
+        f.btn保存.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("［部屋予約］情報を反映しますか？", boxes(0))
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
+        Assert.True(0 < fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
+    End Sub
+End Class
