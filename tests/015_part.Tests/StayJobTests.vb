@@ -8,8 +8,8 @@ Public Class StayJobTests
     Private Shared 月初 As Date = New Date(Today.Year, Today.Month, 1)
 
     ' Opens the program on a database holding one staff member, resident U1 (要介護３) and U1's booking of room 101 from the 1st.
-    Private Shared Sub Start()
-        StartTests.NewDb("FirstCareV7_特養", String.Format(
+    Private Shared Sub Start(Optional more As String = "")
+        StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('U1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
@@ -24,7 +24,7 @@ Public Class StayJobTests
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
-        Call New _fプログラム開始().Show()
+        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process, as StartTests
         mCashManager.ReloadCashData(True)
     End Sub
 
@@ -44,6 +44,11 @@ Public Class StayJobTests
         Return texts
     End Function
 
+    ' A button's click as the user's, also while the frame another test class left is hidden (PerformClick needs it shown).
+    Private Shared Sub Click(b As Button)
+        b.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub MonthPlan_FromTheRoomBooking_SavedAndReadAgain()
         Start()
@@ -52,12 +57,29 @@ Public Class StayJobTests
         Dim f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
         mFirstCare_共通情報.Selected利用者Key = "U1"
         Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
-        f.btn外泊情報を反映.PerformClick()
+        Click(f.btn外泊情報を反映)
         Application.DoEvents()
-        f.btn保存.PerformClick()
+        Click(f.btn保存)
         Application.DoEvents()
         Assert.Equal("［部屋予約］情報を反映しますか？", boxes(0))
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
-        Assert.True(0 < fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
+
+        ' Opened again, the month is 暫定 and its sheet has the stay on every day of the month.
+        Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+        f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+        Assert.Contains("暫定", f.cmb対象年月.Text)
+        Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "1131")
+        Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.予定_請求回数)
+    End Sub
+
+    <Fact>
+    Public Sub BedView_ShowsTheBookedResidentAwayOvernight()
+        Start(String.Format("Insert Into [T_日常業務_外出外泊] ([FK_利用者],[開始日時],[終了日時]) Values ('U1','{0:yyyy-MM-dd} 10:00','{1:yyyy-MM-dd} 10:00')", Today.AddDays(-1), Today.AddDays(1)))
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
+        Dim v = DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1
+        Dim bed = v.Items.Single(Function(r) r.コード = "101.1")
+        Assert.True(bed.FK_利用者 = "U1" AndAlso bed.Is外泊中)
+        Assert.Equal(1, v.表示中_ベッド数)
     End Sub
 End Class
