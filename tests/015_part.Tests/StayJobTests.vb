@@ -24,24 +24,23 @@ Public Class StayJobTests
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
-        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process, as StartTests
+        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
         mCashManager.ReloadCashData(True)
     End Sub
 
-    ' Answers every message box and dialog with its Yes (or OK) button, as a user who goes ahead; returns their texts.
-    Private Shared Function AnswerYes() As List(Of String)
-        Dim texts As New List(Of String)
+    ' Answers every message box and dialog with its Yes (or OK) button, as a user who goes ahead, and notes their texts.
+    Private Shared Function AnswerYes(texts As List(Of String)) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                   Dim all = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).ToList
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
-                                   Dim b = all.OfType(Of Button).OrderBy(Function(x) If(x.DialogResult = DialogResult.Yes, 0, If(x.DialogResult = DialogResult.OK, 1, 2))).FirstOrDefault
-                                   If b IsNot Nothing AndAlso b.DialogResult <> DialogResult.None Then b.PerformClick() Else f.Close()
+                                   Dim b = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button).
+                                       Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK).OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                   If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                Next
                            End Sub
-        Return texts
+        Return t
     End Function
 
     ' A button's click as the user's, also while the frame another test class left is hidden (PerformClick needs it shown).
@@ -52,21 +51,23 @@ Public Class StayJobTests
     <Fact>
     Public Sub MonthPlan_FromTheRoomBooking_SavedAndReadAgain()
         Start()
-        Dim boxes = AnswerYes()
-        Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
-        Dim f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
-        mFirstCare_共通情報.Selected利用者Key = "U1"
-        Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
-        Click(f.btn外泊情報を反映)
-        Application.DoEvents()
-        Click(f.btn保存)
-        Application.DoEvents()
+        Dim boxes As New List(Of String)
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+            Dim sheet = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+            mFirstCare_共通情報.Selected利用者Key = "U1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+            Click(sheet.btn外泊情報を反映)
+            Application.DoEvents()
+            Click(sheet.btn保存)
+            Application.DoEvents()
+        End Using
         Assert.Equal("［部屋予約］情報を反映しますか？", boxes(0))
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
 
         ' Opened again, the month is 暫定 and its sheet has the stay on every day of the month.
         Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
-        f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+        Dim f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
         Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
         Assert.Contains("暫定", f.cmb対象年月.Text)
         Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "1131")
