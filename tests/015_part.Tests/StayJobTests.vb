@@ -72,6 +72,16 @@ Public Class StayJobTests
         Assert.Contains("暫定", f.cmb対象年月.Text)
         Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "1131")
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.予定_請求回数)
+
+        ' Saved again, the stored month and its rows are updated in place.
+        Dim n As Integer = fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", "")
+        Using AnswerYes(boxes)
+            Click(f.btn保存)
+            Application.DoEvents()
+        End Using
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
+        Assert.Equal(n, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
+        Assert.Equal(2, boxes.Where(Function(x) x = "保存確認").Count)
     End Sub
 
     <Fact>
