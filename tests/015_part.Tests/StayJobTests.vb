@@ -82,6 +82,14 @@ Public Class StayJobTests
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
         Assert.Equal(n, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
         Assert.Equal(2, boxes.Where(Function(x) x = "保存確認").Count)
+
+        ' The schedule TOP, turned to this month, counts it among the 暫定 plans.
+        Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_TOP, 0)
+        Dim top = DirectCast(Run.クライアントClass, c予定管理_TOP画面)
+        With DirectCast(Run.クライアントForm, f予定管理_TOP画面).cmb対象年月
+            .SelectedItem = .Items.Cast(Of cComboData).Single(Function(c) DateJp.CDate(c.内部キー) = 月初)
+        End With
+        Assert.Equal({1, 0, 1}, {top.人数_暫定_要介護, top.人数_確定_要介護, top.全利用者数})
     End Sub
 
     <Fact>
