@@ -987,8 +987,8 @@ Next_fld:
                         ' 1) 既存のデータを除外
                         If .更新キー = d保存リスト_連結.更新キー Then
                             ' A matched row that is no longer valid stays in both copies: the
-                            ' stored record is deleted and this row is appended again under the
-                            ' same key.
+                            ' stored record is deleted (marked, so its key stays taken) and this
+                            ' row is appended again under a new key.
                             If d保存リスト_連結.Is有効なデータ Then
                                 ' List.Remove uses Object.Equals, which this class does not
                                 ' override, so exactly these instances are removed.
@@ -1036,8 +1036,8 @@ Next_fld:
                 For Each w新規データ In i保存リスト
                     With w新規データ
                         ' Rows from the public constructor already carry a GUID, so these owner
-                        ' fields are filled only for rows whose key is empty.
-                        If "" = .更新キー Then
+                        ' fields are filled only for rows whose key is empty or was the deleted record's.
+                        If "" = .更新キー OrElse o削除され_新規追加で保存される対象リスト.Exists(Function(x) x.更新キー = w新規データ.更新キー) Then
                             .更新キー = System.Guid.NewGuid.ToString()
                             .利用者名 = i利用者情報.氏名
                             .FK_メイン = i月単位情報.PK_メイン

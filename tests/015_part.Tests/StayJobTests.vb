@@ -44,7 +44,7 @@ Public Class StayJobTests
     End Function
 
     ' A button's click as the user's, also while the frame another test class left is hidden (PerformClick needs it shown).
-    Private Shared Sub Click(b As Button)
+    Private Shared Sub Click(b As Control)
         b.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
@@ -73,23 +73,22 @@ Public Class StayJobTests
         Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "1131")
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.予定_請求回数)
 
-        ' Saved again, the stored month and its rows are updated in place.
+        ' Confirmed (確定), the month is saved again: the stored month and its rows are updated in place.
         Dim n As Integer = fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", "")
         Using AnswerYes(boxes)
-            Click(f.btn保存)
+            Click(f.btn状態_確定)
             Application.DoEvents()
         End Using
-        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", ""))
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_月間個人予定_月単位", "[状態] = N'確定'"))
         Assert.Equal(n, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
-        Assert.Equal(2, boxes.Where(Function(x) x = "保存確認").Count)
 
-        ' The schedule TOP, turned to this month, counts it among the 暫定 plans.
+        ' The schedule TOP, turned to this month, counts it among the confirmed plans.
         Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_TOP, 0)
         Dim top = DirectCast(Run.クライアントClass, c予定管理_TOP画面)
         With DirectCast(Run.クライアントForm, f予定管理_TOP画面).cmb対象年月
             .SelectedItem = .Items.Cast(Of cComboData).Single(Function(c) DateJp.CDate(c.内部キー) = 月初)
         End With
-        Assert.Equal({1, 0, 1}, {top.人数_暫定_要介護, top.人数_確定_要介護, top.全利用者数})
+        Assert.Equal({0, 1, 1}, {top.人数_暫定_要介護, top.人数_確定_要介護, top.全利用者数})
     End Sub
 
     <Fact>
