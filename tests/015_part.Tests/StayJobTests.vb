@@ -1,8 +1,8 @@
 Imports Xunit
 
 ''' <summary>
-''' The jobs of 施設利用管理 and 施設予定管理 from the program's start: the month's provision sheet of a resident made from
-''' the room booking, saved and read again.
+''' The jobs of 施設利用管理 and 施設予定管理 from the program's start: a resident's month plan (provision sheet) made from
+''' the room booking, saved, read again, confirmed and counted on the schedule TOP; the beds of the day with the booking.
 ''' </summary>
 Public Class StayJobTests
     Private Shared 月初 As Date = New Date(Today.Year, Today.Month, 1)
