@@ -92,6 +92,20 @@ Public Class StayJobTests
     End Sub
 
     <Fact>
+    Public Sub MonthPlan_UnconfirmedBookingIsNotCarriedIn()
+        Start()
+        fc.AdoObj_Seq.ExecCmd("Update [T_施設利用管理_部屋予約] Set [予約確定フラグ] = '0'")
+        Dim boxes As New List(Of String)
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+            Click(DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).btn外泊情報を反映)
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"部屋の予約が確定していないため、反映できません。"}, boxes.ToArray)
+    End Sub
+
+    <Fact>
     Public Sub BedView_ShowsTheBookedResidentAwayOvernight()
         Start(String.Format("Insert Into [T_日常業務_外出外泊] ([FK_利用者],[開始日時],[終了日時]) Values ('U1','{0:yyyy-MM-dd} 10:00','{1:yyyy-MM-dd} 10:00')", Today.AddDays(-1), Today.AddDays(1)))
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
