@@ -21,6 +21,9 @@ Partial Class f登録_職員画面
             Dim c As Control = If(GetType(Control).IsAssignableFrom(p.PropertyType), CType(p.GetValue(Me, Nothing), Control), Nothing)
             If c IsNot Nothing AndAlso c.Name = "" Then c.Name = p.Name
         Next
+        ' The staff code and name boxes bind to their M_登録情報_職員 columns by their tags.
+        Me.txt職員コード.Tag = "職員コード,varchar,50" : Me.txt姓.Tag = "職員名称_姓,varchar,50" : Me.txt名.Tag = "職員名称_名,varchar,50"
+        Me.txt姓_かな.Tag = "職員名称_姓F,varchar,50" : Me.txt名_かな.Tag = "職員名称_名F,varchar,50"
     End Sub
 
     Private Sub InitializeComponentPart3()

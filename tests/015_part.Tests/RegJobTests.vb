@@ -1,0 +1,80 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' 各種登録情報: a record entered on its sheet (opened as the TOP button does), saved with the sheet's own buttons,
+''' listed in the side list and shown again when the sheet is opened anew. Only the save's own question may come up.
+''' </summary>
+Public Class RegJobTests
+    Implements IDisposable
+    ' The message boxes shown, answered with their first button (Yes, OK).
+    Private mBoxes As New List(Of String)
+    Private closer As New Timer With {.Interval = 200}
+
+    Private Sub Start()
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL()) & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        fc.IsUnitTesting = True
+        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        Threading.Thread.Sleep(2000) ' the cache's stamps are whole seconds, a save's stamp one second back: a user takes a moment
+        closer.Enabled = True
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        mBoxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                        f.Controls.OfType(Of Button).First.PerformClick()
+                                    Next
+                                End Sub
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+    End Sub
+
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, page)
+        Application.DoEvents()
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
+    Private Shared Sub Click(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+        RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub Staff_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Click(f.btn新規作成)
+        f.txt職員コード.Text = "S7" : f.txt姓.Text = "佐藤" : f.txt名.Text = "一郎" : f.txt姓_かな.Text = "さとう" : f.txt名_かな.Text = "いちろう"
+        f.chk施設長.Checked = True
+        Click(f.Button2)
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Contains(m職員リスト.SyokuinList, Function(x) x IsNot Nothing AndAlso x.SyokuinCode = "S7" AndAlso x.Sei = "佐藤")
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Assert.Equal({"S7", "一郎", "いちろう"}, {f.txt職員コード.Text, f.txt名.Text, f.txt名_かな.Text})
+        Assert.True(f.chk施設長.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub Insurer_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
+        Click(f.Controls.OfType(Of Button).First(Function(b) "新規".Equals(b.Tag)))
+        f.txt保険者番号.Text = "131011" : f.txtふりがな.Text = "ちよだく" : f.txt保険者名.Text = "千代田区"
+        Click(f.Controls.OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Contains(m保険者リスト.HokensyaList, Function(x) x.保険者番号 = "131011")
+        Open(Of Form)(en.タブシート_番号.各種登録情報_職員)
+        f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
+        Assert.Equal({"131011", "千代田区"}, {f.txt保険者番号.Text, f.txt保険者名.Text})
+    End Sub
+End Class
