@@ -7,7 +7,7 @@ Imports Xunit
 ''' </summary>
 Public Class RegJobTests
     Implements IDisposable
-    ' The message boxes shown, answered with their first button (Yes, OK).
+    ' The message boxes and dialogs shown, answered with their first button (Yes, OK).
     Private mBoxes As New List(Of String)
     Private closer As New Timer With {.Interval = 200}
 
@@ -26,7 +26,7 @@ Public Class RegJobTests
         closer.Enabled = True
         AddHandler closer.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                        mBoxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                        mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         f.Controls.OfType(Of Button).First.PerformClick()
                                     Next
                                 End Sub
@@ -76,5 +76,19 @@ Public Class RegJobTests
         Open(Of Form)(en.タブシート_番号.各種登録情報_職員)
         f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
         Assert.Equal({"131011", "千代田区"}, {f.txt保険者番号.Text, f.txt保険者名.Text})
+    End Sub
+
+    <Fact>
+    Public Sub ServiceOutsideTheInsurance_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
+        Click(f.btn新規作成)
+        f.txt課金コード.Text = "K01" : f.txt名称.Text = "理美容" : f.txt名称_かな.Text = "りびよう" : f.txt金額.Text = "1500"
+        Click(f.Button2)
+        Assert.Equal({"新規作成", "保存しますか？"}, mBoxes) ' blank or copy, then the save's question
+        Assert.Contains(m保険外サービスリスト.HokengaiList, Function(x) x.課金コード = "K01" AndAlso x.金額 = 1500)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
+        Assert.Equal({"K01", "理美容"}, {f.txt課金コード.Text, f.txt名称.Text})
     End Sub
 End Class
