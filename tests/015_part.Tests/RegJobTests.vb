@@ -32,8 +32,10 @@ Public Class RegJobTests
                                 End Sub
     End Sub
 
+    ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
+        RunTOP画面.Top画面_Show()
     End Sub
 
     Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
