@@ -11,9 +11,9 @@ Public Class RegJobTests
     Private mBoxes As New List(Of String)
     Private closer As New Timer With {.Interval = 200}
 
-    Private Sub Start()
+    Private Sub Start(Optional seed As String = "")
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
-        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL()) & vbCrLf)
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed) & vbCrLf)
         fc.IniFc = New cIniFile(ini)
         PropRes.SQL_DbName = ""
         fc._AdoObj_ReNew(False)
@@ -64,6 +64,19 @@ Public Class RegJobTests
         f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
         Assert.Equal({"S7", "一郎", "いちろう"}, {f.txt職員コード.Text, f.txt名.Text, f.txt名_かな.Text})
         Assert.True(f.chk施設長.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub Staff_DeletedFromTheSheet_UnlessAResidentHasThemInCharge()
+        Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_施設長]) Values ('S1',N'山田',N'花子','1','1'), ('S2',N'川上',N'次郎','1','1')" & vbLf &
+              "Insert Into [M_利用者_個人] ([姓],[担当者コード_利用者],[有効フラグ]) Values (N'入所',N'S1','1')")
+        mFirstCare_共通情報.Selected職員Key = "S1"
+        Dim f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Click(f.Button3)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("S2")
+        Click(f.Button3)
+        Assert.Equal({"削除しますか？", "この職員は、利用者の担当者として指定されているので削除できません。", "削除しますか？"}, mBoxes)
+        Assert.Equal({"S1"}, m職員リスト.SyokuinList.Where(Function(x) x IsNot Nothing AndAlso x.Sei <> "").Select(Function(x) x.SyokuinCode))
     End Sub
 
     <Fact>
