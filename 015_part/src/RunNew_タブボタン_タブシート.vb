@@ -123,8 +123,8 @@ Module RunNew_タブボタン_タブシート
     End Function
 
     ''' <summary>
-    ''' The main frame's timer (each second): the clock in the tab row, and with Is強制キャッシュ the cache is read again (once no save holds the lock) and
-    ''' the lists take its changes.
+    ''' The main frame's timer (each second): the clock in the tab row, and with Is強制キャッシュ, once no save
+    ''' holds the lock, the cache is read again and the lists take its changes.
     ''' </summary>
     Public Sub Myタブボタン_時刻表示(ByVal sender As Object, ByVal e As EventArgs)
         If m時刻 IsNot Nothing Then m時刻.Text = Now.ToString("HH:mm")

@@ -3,7 +3,7 @@ Imports Xunit
 
 ''' <summary>
 ''' 各種登録情報: a record entered on its sheet (opened as the TOP button does), saved with the sheet's own buttons,
-''' listed in the side list and shown again when the sheet is opened anew. Only the save's own question may come up.
+''' listed in the side list and shown again when the sheet is opened anew; the boxes that come up are checked.
 ''' </summary>
 Public Class RegJobTests
     Implements IDisposable
@@ -38,8 +38,8 @@ Public Class RegJobTests
         RunTOP画面.Top画面_Show()
     End Sub
 
-    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
-        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, page)
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, 0)
         Application.DoEvents()
         Return CType(Run.クライアントForm, T)
     End Function
