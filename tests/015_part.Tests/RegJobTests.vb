@@ -17,6 +17,7 @@ Public Class RegJobTests
         fc.IniFc = New cIniFile(ini)
         PropRes.SQL_DbName = ""
         fc._AdoObj_ReNew(False)
+        fc_.s_DB名からエディションを再設定()
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         fc.IsUnitTesting = True
@@ -35,6 +36,7 @@ Public Class RegJobTests
     ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
+        fc.Is体験版ボタン押下による体験版モード = False
         RunTOP画面.Top画面_Show()
     End Sub
 
@@ -77,6 +79,21 @@ Public Class RegJobTests
         Click(f.Button3)
         Assert.Equal({"削除しますか？", "この職員は、利用者の担当者として指定されているので削除できません。", "削除しますか？"}, mBoxes)
         Assert.Equal({"S1"}, m職員リスト.SyokuinList.Where(Function(x) x IsNot Nothing AndAlso x.Sei <> "").Select(Function(x) x.SyokuinCode))
+    End Sub
+
+    <Fact>
+    Public Sub OwnFacility_TakesTheRegisteredOfficeOfItsServiceType()
+        Start("Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類51_老人福祉施設],[種類51_名称],[種類51_老人福祉施設_名称]) Values ('J1','1370000001',N'青空ホーム','1','1',N'青空ホーム',N'青空ホーム')")
+        fc.Is体験版ボタン押下による体験版モード = True ' the trial's button: all service types open
+        Dim f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Dim cmb = CType(f.Controls.Find("cmb事業所51", True)(0), ComboBox)
+        cmb.SelectedIndex = 1
+        Click(mComSub.GetChildControlsList(f, True).OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Equal("J1", mCashManager.mJisyaJoho.自己_PK_事業者リスト(51))
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Assert.Equal("1370000001 青空ホーム", CType(f.Controls.Find("cmb事業所51", True)(0), ComboBox).Text)
     End Sub
 
     <Fact>
