@@ -181,9 +181,10 @@ Public Class cデータ_基本
 
     ''' <summary>
     ''' The items' fields go into the cursor's current row, which is written when new, changed, or
-    ''' when SaveData_Extra says so. A new row without 更新キー gets one.
+    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new on an empty cursor appends the row.
     ''' </summary>
     Public Overridable Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
+        If isNew AndAlso adoObj.EOF Then adoObj.Append()
         If 更新キー = "" Then 更新キー = Guid.NewGuid.ToString
         Dim log As New List(Of String)
         If mIs全項目 Then

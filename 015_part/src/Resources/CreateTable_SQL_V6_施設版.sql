@@ -515,7 +515,15 @@ CREATE TABLE [dbo].[M_利用者_個人] (
     [認定調査_最新作成番号] int NULL,
     [通所介護計画書_最新作成番号] int NULL,
     [通所介護計画書_最終更新日] datetime NULL,
-    [預り金台帳_最新年月日] datetime NULL
+    [預り金台帳_最新年月日] datetime NULL,
+    [サービス計画書_最新作成日] datetime NULL,
+    [サービス計画書_最新作成番号] int NULL,
+    [会議要点_最新作成日] datetime NULL,
+    [会議要点_回数] int NULL,
+    [照会内容_最新作成日] datetime NULL,
+    [照会内容_回数] int NULL,
+    [サービス計画書_支援経過_最終更新日] datetime NULL,
+    [サービス計画書_支援経過_回数] int NULL
 )
 GO
 

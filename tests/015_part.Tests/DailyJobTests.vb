@@ -1,0 +1,69 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>The daily-work jobs (施設日常業務) from the program's start: care records entered through their dialogs, saved and listed again.</summary>
+Public Class DailyJobTests
+    ''' <summary>Starts on a fresh database with staff S1 logged in and resident KY1 staying in room 101 this month.</summary>
+    Private Shared Sub Start()
+        Dim today = Date.Today.ToString("yyyy-MM-dd"), first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')")
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+    End Sub
+
+    ''' <summary>While a WinForms timer runs, each modal form of type T is handed to fill; other modal boxes are closed and counted.</summary>
+    Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        If Not seen.Add(f) Then
+                                            f.Close()
+                                        ElseIf TypeOf f Is T Then
+                                            f.BeginInvoke(Sub() fill(CType(f, T)))
+                                        Else
+                                            boxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Return closer
+    End Function
+
+    <Fact>
+    Public Sub CareRecord_VitalsEnteredInTheDialog_AreSavedAndListed()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Dim f = CType(Run.クライアントForm, fケア記録)
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of dケア記録_バイタル)(Sub(d)
+                                                     d.time記録日時.Text = "09:30"
+                                                     d.cmb脈拍.Text = "72" : d.cmb血圧_高.Text = "128" : d.cmb血圧_低.Text = "76" : d.cmb体温.Text = "36.4"
+                                                     d.cmb体重.Text = "52" : d.cmb体重_小数点第一位.Text = "5"
+                                                     d.btn保存.PerformClick()
+                                                 End Sub, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            f.btnバイタル.PerformClick()
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+        Assert.True(row.Visible)
+        Assert.Equal("バイタル記録", row.lbl分類.Text)
+        Assert.Contains("128", row.rtxt内容.Text)
+        Dim v = CType(row.mデータ, cデータ_バイタル)
+        Assert.Equal(Date.Today.AddHours(9.5), v.記録日時)
+        Assert.Equal("052.5", v.体重)
+        Assert.Equal("S1", v.職員コード)
+    End Sub
+End Class
