@@ -16,6 +16,8 @@ Partial Public Class c利用者_プロパティ
         制度改正による適用開始日 = fc.d日付関係.西暦YM_Int2Date月初(i対象年月YYYYMM_Int)
         s_データ読込み_対象年月切替り時のみ(i予定または実績, is月間個人予定画面などで提供票データの読込みをしない, is常に初期データ読込みを行う, i対象年月YYYYMM_Int, iFK_利用者)
         s_Make日々の情報()
+        ' Unless told not to, the month's slips from the rooms (and with the records) are made here for their readers.
+        If Not is月間個人予定画面などで提供票データの読込みをしない Then DB提供票_記録から反映後_リスト = f_Make提供票_月展開_記録反映後()
     End Sub
 
     ''' <summary>Forgets the loaded month and the charges of the 第n段階 found in it.</summary>

@@ -3,13 +3,22 @@ Imports Xunit
 
 ''' <summary>The daily-work jobs (施設日常業務) from the program's start: care records entered through their dialogs, saved and listed again.</summary>
 Public Class DailyJobTests
+    Implements IDisposable
+
+    ''' <summary>The program knows one main frame: one shown before (or by) a test is closed, so the next new frame is the program's one.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run.メインフレームForm?.Dispose()
+        Global.施設版.My.MyProject.Forms._fプログラム開始 = Nothing
+    End Sub
+
     ''' <summary>Starts on a fresh database with staff S1 logged in and resident KY1 staying in room 101 this month.</summary>
-    Private Shared Sub Start()
+    Private Sub Start()
         Dim today = Date.Today.ToString("yyyy-MM-dd"), first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')")
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[予約確定フラグ],[初期値項目01],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','1','1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KY1','131003','0000000001',N'要介護３','2020-01-01','2030-12-31','2020-01-01','2030-12-31')")
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
         fc.IniFc = New cIniFile(ini)
@@ -18,22 +27,30 @@ Public Class DailyJobTests
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
-        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        Dispose()
+        Call New _fプログラム開始().Show()
         mCashManager.ReloadCashData(True)
     End Sub
 
-    ''' <summary>While a WinForms timer runs, each modal form of type T is handed to fill; other modal boxes are closed and counted.</summary>
+    ''' <summary>While a WinForms timer runs, each modal form of type T is handed once to fill (its own boxes are closed too); other modal boxes are answered Yes (or closed) and their texts kept.</summary>
     Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
         Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
         AddHandler closer.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
                                         If Not seen.Add(f) Then
                                             f.Close()
-                                        ElseIf TypeOf f Is T Then
-                                            f.BeginInvoke(Sub() fill(CType(f, T)))
+                                        ElseIf TypeOf f Is T AndAlso fill IsNot Nothing Then
+                                            f.BeginInvoke(Sub()
+                                                              Try
+                                                                  fill(CType(f, T))
+                                                              Catch ex As Exception
+                                                                  boxes.Add(ex.ToString)
+                                                              End Try
+                                                          End Sub)
                                         Else
                                             boxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
-                                            f.Close()
+                                            Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
+                                            If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                                         End If
                                     Next
                                 End Sub
@@ -65,5 +82,26 @@ Public Class DailyJobTests
         Assert.Equal(Date.Today.AddHours(9.5), v.記録日時)
         Assert.Equal("052.5", v.体重)
         Assert.Equal("S1", v.職員コード)
+    End Sub
+
+    <Fact>
+    Public Sub Report_RowAddedAndSaved_IsShownWhenTheScreenOpensAgain()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Dim f = CType(Run.クライアントForm, f日常業務_報告連絡)
+            f.btn行追加.PerformClick()
+            Dim row = CType(f.Panel追加行.Controls(0), My記録系_行_基本)
+            row.画面_分類.ComboBox1.Text = "申し送り"
+            row.画面_内容.TextBox1.Text = "夜間は良眠"
+            f.btn保存.PerformClick()
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+        Dim shown = CType(CType(Run.クライアントForm, f日常業務_報告連絡).Panel追加行.Controls(0), My記録系_行_基本)
+        Assert.Equal("夜間は良眠", shown.画面_内容.TextBox1.Text)
+        Assert.Equal("申し送り", shown.画面_分類.ComboBox1.Text)
     End Sub
 End Class
