@@ -366,7 +366,7 @@ Public Class dケア記録_排泄
         End If
 
         Dim list連絡メール_グループ = cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing)
-        cデータ_連絡メール_グループ.MakeメールグループCombo(Me.cmb連絡メール_グループ, list連絡メール_グループ, "")
+        cデータ_連絡メール_グループ.MakeメールグループCombo(Me.cmb連絡メール_グループ, list連絡メール_グループ, "", True)
         連絡メール_グループ_リスト = list連絡メール_グループ
 
         btn保存.Enabled = False

@@ -104,4 +104,26 @@ Public Class DailyJobTests
         Assert.Equal("夜間は良眠", shown.画面_内容.TextBox1.Text)
         Assert.Equal("申し送り", shown.画面_分類.ComboBox1.Text)
     End Sub
+
+    <Fact>
+    Public Sub CareRecord_ExcretionEnteredInTheDialog_IsSavedAndListed()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Dim f = CType(Run.クライアントForm, fケア記録)
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of dケア記録_排泄)(Sub(d)
+                                                   d.time記録日時.Text = "06:10"
+                                                   d.chk失禁.Checked = True : d.txtコメント.Text = "夜間に失禁"
+                                                   d.btn保存.PerformClick()
+                                               End Sub, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            f.btn排泄.PerformClick()
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+        Assert.Equal("排泄記録", row.lbl分類.Text)
+        Assert.Contains("夜間に失禁", row.rtxt内容.Text)
+        Assert.Equal(Date.Today.AddHours(6).AddMinutes(10), CType(row.mデータ, cデータ_排泄管理).記録日時)
+    End Sub
 End Class
