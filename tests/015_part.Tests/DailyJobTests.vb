@@ -126,4 +126,28 @@ Public Class DailyJobTests
         Assert.Contains("夜間に失禁", row.rtxt内容.Text)
         Assert.Equal(Date.Today.AddHours(6).AddMinutes(10), CType(row.mデータ, cデータ_排泄管理).記録日時)
     End Sub
+
+    <Fact>
+    Public Sub CareRecord_MealEnteredInTheDialog_IsSavedAndListed()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Dim f = CType(Run.クライアントForm, fケア記録)
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of dケア記録_食事水分)(Sub(d)
+                                                    d.rb昼食.Checked = True : d.time記録日時.Text = "12:00"
+                                                    For Each c In {"主食", "副食"}
+                                                        CType(d.GetType.GetField("MyComboBtn" & c, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MyComboButton).Text = If(c = "主食", "8 割", "7 割")
+                                                    Next
+                                                    d.btn保存.PerformClick()
+                                                End Sub, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            f.btn食事水分.PerformClick()
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+        Assert.Equal("食事/水分摂取記録", row.lbl分類.Text)
+        Dim m = CType(row.mデータ, cデータ_食事摂取)
+        Assert.Equal({"昼食", "8", "7"}, {m.食事摂取_区分, m.食事_主食, m.食事_副食})
+    End Sub
 End Class
