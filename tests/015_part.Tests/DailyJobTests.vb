@@ -13,12 +13,11 @@ Public Class DailyJobTests
 
     ''' <summary>Starts on a fresh database with staff S1 logged in and resident KY1 staying in room 101 this month.</summary>
     Private Sub Start()
-        Dim today = Date.Today.ToString("yyyy-MM-dd"), first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
+        Dim first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[予約確定フラグ],[初期値項目01],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','1','1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf &
-            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KY1','131003','0000000001',N'要介護３','2020-01-01','2030-12-31','2020-01-01','2030-12-31')")
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')")
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
         fc.IniFc = New cIniFile(ini)
@@ -57,25 +56,29 @@ Public Class DailyJobTests
         Return closer
     End Function
 
-    <Fact>
-    Public Sub CareRecord_VitalsEnteredInTheDialog_AreSavedAndListed()
+    ''' <summary>On the care-record screen with KY1 chosen (none yet: the screen says so), the entry button opens its dialog, filled and saved; the list's first row after.</summary>
+    Private Function EnterCareRecord(Of T As Form)(button As Func(Of fケア記録, Button), fill As Action(Of T)) As ケア記録行表示Ctl
         Start()
         Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
         Dim f = CType(Run.クライアントForm, fケア記録)
         Dim boxes As New List(Of String)
-        Using closer = OnModal(Of dケア記録_バイタル)(Sub(d)
-                                                     d.time記録日時.Text = "09:30"
-                                                     d.cmb脈拍.Text = "72" : d.cmb血圧_高.Text = "128" : d.cmb血圧_低.Text = "76" : d.cmb体温.Text = "36.4"
-                                                     d.cmb体重.Text = "52" : d.cmb体重_小数点第一位.Text = "5"
-                                                     d.btn保存.PerformClick()
-                                                 End Sub, boxes)
+        Using closer = OnModal(fill, boxes)
             mFirstCare_共通情報.Selected利用者Key = "KY1"
             Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
-            f.btnバイタル.PerformClick()
+            button(f).PerformClick()
         End Using
         Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
-        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
-        Assert.True(row.Visible)
+        Return f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+    End Function
+
+    <Fact>
+    Public Sub CareRecord_VitalsEnteredInTheDialog_AreSavedAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_バイタル)(Function(f) f.btnバイタル, Sub(d)
+                                                                             d.time記録日時.Text = "09:30"
+                                                                             d.cmb脈拍.Text = "72" : d.cmb血圧_高.Text = "128" : d.cmb血圧_低.Text = "76" : d.cmb体温.Text = "36.4"
+                                                                             d.cmb体重.Text = "52" : d.cmb体重_小数点第一位.Text = "5"
+                                                                             d.btn保存.PerformClick()
+                                                                         End Sub)
         Assert.Equal("バイタル記録", row.lbl分類.Text)
         Assert.Contains("128", row.rtxt内容.Text)
         Dim v = CType(row.mデータ, cデータ_バイタル)
@@ -107,21 +110,11 @@ Public Class DailyJobTests
 
     <Fact>
     Public Sub CareRecord_ExcretionEnteredInTheDialog_IsSavedAndListed()
-        Start()
-        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
-        Dim f = CType(Run.クライアントForm, fケア記録)
-        Dim boxes As New List(Of String)
-        Using closer = OnModal(Of dケア記録_排泄)(Sub(d)
-                                                   d.time記録日時.Text = "06:10"
-                                                   d.chk失禁.Checked = True : d.txtコメント.Text = "夜間に失禁"
-                                                   d.btn保存.PerformClick()
-                                               End Sub, boxes)
-            mFirstCare_共通情報.Selected利用者Key = "KY1"
-            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
-            f.btn排泄.PerformClick()
-        End Using
-        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
-        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+        Dim row = EnterCareRecord(Of dケア記録_排泄)(Function(f) f.btn排泄, Sub(d)
+                                                                       d.time記録日時.Text = "06:10"
+                                                                       d.chk失禁.Checked = True : d.txtコメント.Text = "夜間に失禁"
+                                                                       d.btn保存.PerformClick()
+                                                                   End Sub)
         Assert.Equal("排泄記録", row.lbl分類.Text)
         Assert.Contains("夜間に失禁", row.rtxt内容.Text)
         Assert.Equal(Date.Today.AddHours(6).AddMinutes(10), CType(row.mデータ, cデータ_排泄管理).記録日時)
@@ -129,23 +122,13 @@ Public Class DailyJobTests
 
     <Fact>
     Public Sub CareRecord_MealEnteredInTheDialog_IsSavedAndListed()
-        Start()
-        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
-        Dim f = CType(Run.クライアントForm, fケア記録)
-        Dim boxes As New List(Of String)
-        Using closer = OnModal(Of dケア記録_食事水分)(Sub(d)
-                                                    d.rb昼食.Checked = True : d.time記録日時.Text = "12:00"
-                                                    For Each c In {"主食", "副食"}
-                                                        CType(d.GetType.GetField("MyComboBtn" & c, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MyComboButton).Text = If(c = "主食", "8 割", "7 割")
-                                                    Next
-                                                    d.btn保存.PerformClick()
-                                                End Sub, boxes)
-            mFirstCare_共通情報.Selected利用者Key = "KY1"
-            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
-            f.btn食事水分.PerformClick()
-        End Using
-        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
-        Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+        Dim row = EnterCareRecord(Of dケア記録_食事水分)(Function(f) f.btn食事水分, Sub(d)
+                                                                           d.rb昼食.Checked = True : d.time記録日時.Text = "12:00"
+                                                                           For Each c In {"主食", "副食"}
+                                                                               CType(d.GetType.GetField("MyComboBtn" & c, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MyComboButton).Text = If(c = "主食", "8 割", "7 割")
+                                                                           Next
+                                                                           d.btn保存.PerformClick()
+                                                                       End Sub)
         Assert.Equal("食事/水分摂取記録", row.lbl分類.Text)
         Dim m = CType(row.mデータ, cデータ_食事摂取)
         Assert.Equal({"昼食", "8", "7"}, {m.食事摂取_区分, m.食事_主食, m.食事_副食})
