@@ -12,12 +12,12 @@ Public Class DailyJobTests
     End Sub
 
     ''' <summary>Starts on a fresh database with staff S1 logged in and resident KY1 staying in room 101 this month.</summary>
-    Private Sub Start()
+    Private Sub Start(Optional seed As String = "")
         Dim first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')")
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
         fc.IniFc = New cIniFile(ini)
@@ -47,7 +47,7 @@ Public Class DailyJobTests
                                                               End Try
                                                           End Sub)
                                         Else
-                                            boxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                            boxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.GetType.Name))
                                             Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
                                             If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                                         End If
@@ -132,5 +132,30 @@ Public Class DailyJobTests
         Assert.Equal("食事/水分摂取記録", row.lbl分類.Text)
         Dim m = CType(row.mデータ, cデータ_食事摂取)
         Assert.Equal({"昼食", "8", "7"}, {m.食事摂取_区分, m.食事_主食, m.食事_副食})
+    End Sub
+
+    <Fact>
+    Public Sub CareInfo_MealTypesChosenAndSaved_AreShownAgainForTheirDate()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称],[無効]) Values (1,0,N'常食','1'), (2,1,N'米飯','1'), (3,2,N'刻み','1')")
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d新規作成)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, f日常常務_ケア情報)
+            f.btn新規.PerformClick()
+            For Each c In {f.cbx食事区分_朝食, f.cbx主食形態_朝食, f.cbx副食形態_朝食, f.cbx食事区分_昼食, f.cbx主食形態_昼食, f.cbx副食形態_昼食, f.cbx食事区分_夕食, f.cbx主食形態_夕食, f.cbx副食形態_夕食}
+                c.SelectedIndex = 0
+            Next
+            f.txt備考.Text = "汁物にとろみ"
+            f.btn保存.PerformClick()
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+        End Using
+        Assert.Empty(boxes)
+        Dim shown = CType(Run.クライアントForm, f日常常務_ケア情報)
+        Assert.Equal(1, shown.cbx作成日.Items.Count)
+        Assert.Equal("汁物にとろみ", shown.txt備考.Text)
+        Assert.Equal("米飯", shown.cbx主食形態_昼食.Text)
     End Sub
 End Class
