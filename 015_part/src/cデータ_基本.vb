@@ -152,13 +152,15 @@ Public Class cデータ_基本
         If defaultTblName <> "" Then SQL_TblName = defaultTblName
         If defaultUniqueKey <> "" Then 更新キー = defaultUniqueKey
         SaveData_直前の処理()
+        ' A row never stored (no 更新キー) is new whatever the caller says: screens save it with "保存".
+        If 更新キー = "" Then isNew = True
         Dim ado As cAdo = mLock.LockDB()
         If ado Is Nothing Then Return False
         Dim ok As Boolean = False
         Try
             ok = SaveData_Lock直後(ado, isNew)
             If ok Then
-                ado.GetRs_Update(SQL_TblName, If(isNew OrElse 更新キー = "", "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
+                ado.GetRs_Update(SQL_TblName, If(isNew, "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
                 If ado.EOF Then
                     ado.Append()
                     isNew = True

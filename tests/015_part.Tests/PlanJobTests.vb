@@ -1,0 +1,59 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' The care-plan screens (施設サービス計画) and the maintenance screen (維持管理) as a user works them:
+''' opened by Run.DispatchPage after the program's start, filled in, saved, opened again.
+''' </summary>
+Public Class PlanJobTests
+    ' Modal boxes answered as a user would: their first button (OK, Yes).
+    Private Shared ReadOnly Answerer As New Timer With {.Interval = 150}
+
+    Shared Sub New()
+        AddHandler Answerer.Tick, Sub()
+                                      For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                          Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
+                                          If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                      Next
+                                  End Sub
+    End Sub
+
+    Private Shared Sub Start(seed As String)
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0001',N'佐藤',N'一郎')" & vbLf & seed)
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        Assert.True(RunTOP画面.Isパスワード一致("admin", "admin"))
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Answerer.Enabled = True
+    End Sub
+
+    Private Shared Function Open(Of T As Form)(major As en.タブボタン_番号, minor As en.タブシート_番号, page As Integer) As T
+        Run.DispatchPage(major, minor, page)
+        Application.DoEvents()
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    <Fact>
+    Public Sub Plan1_NewPlanIsNumbered_SavedAndShownAgain()
+        Start("")
+        Dim f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
+        Assert.Equal(0, f.cmb計画作成日.Items.Count)
+        f.btn新規.PerformClick()
+        f.txt居宅S計画1_意向.Text = "自宅に帰りたい"
+        f.btn保存.PerformClick()
+        f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
+        Assert.Equal(1, f.cmb計画作成日.Items.Count)
+        Assert.Equal("自宅に帰りたい", f.txt居宅S計画1_意向.Text)
+        Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
+        Assert.Equal({1, 1}, {k1.FK_計画_基準, k1.計画書番号})
+    End Sub
+End Class
