@@ -10,7 +10,8 @@ Partial Public Class cデータ_施設計画書_計画書2
     Public Shared 行データ_リスト As New List(Of cデータ_施設計画書_計画書2_行)
 
     Public Sub New()
-        Me.New(Nothing, "T_サービス計画_施設サービス計画_計画書2")
+        ' Its head is the plan's sheet-1 row (the screen finds it by that row's 更新キー); the rows are sheet 2's.
+        Me.New(Nothing, mAdo.TBL_KEIKAKUSYO_1)
     End Sub
 
     Public Sub New(itemList As List(Of cItemData), tblName As String)

@@ -56,4 +56,20 @@ Public Class PlanJobTests
         Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
         Assert.Equal({1, 1}, {k1.FK_計画_基準, k1.計画書番号})
     End Sub
+
+    <Fact>
+    Public Sub Plan2_RowsOfThePlan_SavedInTheirOrder_AndShownAgain()
+        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
+        Dim f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
+        Dim rows = f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).ToArray
+        Assert.Equal(4, rows.Length)
+        rows(0).ttb居宅_計画書2_課題.Text = "歩きたい"
+        rows(1).ttb居宅_計画書2_課題.Text = "食べたい"
+        rows(1)._MySelected = True
+        f.btn上移動.PerformClick()
+        f.btn保存.PerformClick()
+        f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
+        Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
+        Assert.Equal({1, 2, 3, 4}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]").Select(Function(r) r.計画書2番号).ToArray)
+    End Sub
 End Class
