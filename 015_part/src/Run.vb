@@ -549,6 +549,8 @@ Module Run
                         Dispatchクライアント(New c維持管理_TOP画面())
                     Case en.タブシート_番号.維持管理_ユーザログイン
                         Dispatchクライアント(New c登録_ユーザログイン())
+                        ' Its staff list is the one 各種登録情報_職員 shows: without it no staff member can be chosen.
+                        m職員リスト.RenewSyokuinList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
                     Case en.タブシート_番号.維持管理_スマート伝送申込
                         Dispatchクライアント(New LantaTec())
                     Case Else

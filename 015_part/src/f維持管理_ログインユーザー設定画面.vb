@@ -17,6 +17,7 @@ Public Class f維持管理_ログインユーザー設定画面
     Friend txtパスワード As New TextBox With {.Tag = "パスワード,varchar,20", .UseSystemPasswordChar = True, .Location = New Point(90, 12), .Width = 160}
     Friend chkAdmin As New CheckBox With {.Text = "管理者（Admin）", .Tag = "権限_Admin,varchar,1", .Location = New Point(280, 12), .AutoSize = True}
     Friend Button1 As New Button With {.Text = "ログインできないようにする", .Location = New Point(440, 8), .Size = New Size(190, 26)}
+    Friend btn保存 As New Button With {.Text = "保存", .Tag = "保存", .Location = New Point(650, 8), .Size = New Size(80, 26)}
 
     Friend grpサービス種類毎の機能利用権限 As New GroupBox With {.Text = "サービス種類毎の機能利用権限", .Location = New Point(10, 44), .Size = New Size(480, 60)}
     Friend CheckBox1 As New CheckBox With {.Text = "CheckBox1", .Location = New Point(12, 24), .AutoSize = True}
@@ -76,7 +77,7 @@ Public Class f維持管理_ログインユーザー設定画面
             New DataGridViewCheckBoxColumn With {.HeaderText = "FC伝送", .DataPropertyName = "FC伝送", .Width = 60}})
         grp請求処理機能.Controls.AddRange(New Control() {chk売上データ出力, chk売掛入金管理, dgv事業所請求権限})
         grp日誌の閲覧.Controls.Add(RadioButton1)
-        Tab設定.Controls.AddRange(New Control() {New Label With {.Text = "パスワード", .Location = New Point(12, 15), .AutoSize = True}, txtパスワード, chkAdmin, Button1,
+        Tab設定.Controls.AddRange(New Control() {New Label With {.Text = "パスワード", .Location = New Point(12, 15), .AutoSize = True}, txtパスワード, chkAdmin, Button1, btn保存,
                                   grpサービス種類毎の機能利用権限, grp担当する介護サービス, grp機能毎の利用権限, grp請求処理機能, grp日誌の閲覧})
         Tab利用状況.Controls.AddRange(New Control() {lblログイン数, btn選択行のPCを削除, MyGradSelectList1})
         TabMain.TabPages.AddRange(New TabPage() {Tab設定, Tab利用状況})

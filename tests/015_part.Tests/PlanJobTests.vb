@@ -72,4 +72,20 @@ Public Class PlanJobTests
         Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
         Assert.Equal({1, 2, 3, 4}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]").Select(Function(r) r.計画書2番号).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub LoginUsers_StaffPasswordSaved_AndAPCTakenOffTheLoginCount()
+        Start("Insert Into [M_ログインユーザー情報] ([ログイン名],[ログイン情報]) Values ('PC1','2024-04-01 09:00'), ('PC2','2024-04-01 10:00')")
+        Dim f = Open(Of f維持管理_ログインユーザー設定画面)(en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_ユーザログイン, 0)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+        f.txtパスワード.Text = "new"
+        f.CheckBox22.Checked = True
+        f.btn保存.PerformClick()
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "new"))
+        Assert.Equal("2 名", f.lblログイン数.Text)
+        f.MyGradSelectList1.ListIndex = 0
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.btn選択行のPCを削除, {EventArgs.Empty})
+        Assert.Equal("1 名", f.lblログイン数.Text)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_ログインユーザー情報", ""))
+    End Sub
 End Class
