@@ -6,6 +6,7 @@ Imports Xunit
 ''' opened by Run.DispatchPage after the program's start, filled in, saved, opened again.
 ''' </summary>
 Public Class PlanJobTests
+    Implements IDisposable
     ' Modal boxes answered as a user would: their first button (OK, Yes).
     Private Shared ReadOnly Answerer As New Timer With {.Interval = 150}
 
@@ -36,6 +37,18 @@ Public Class PlanJobTests
         Answerer.Enabled = True
     End Sub
 
+    ' The program ends after each test as a user closes it, so the next test (of any class) starts it afresh.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run.メインフレームForm.Close()
+        Application.DoEvents()
+        Answerer.Enabled = False
+    End Sub
+
+    ' A click as the button raises it (a screen left hidden by an earlier test's frame takes no PerformClick).
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Private Shared Function Open(Of T As Form)(major As en.タブボタン_番号, minor As en.タブシート_番号, page As Integer) As T
         Run.DispatchPage(major, minor, page)
         Application.DoEvents()
@@ -47,9 +60,9 @@ Public Class PlanJobTests
         Start("")
         Dim f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
         Assert.Equal(0, f.cmb計画作成日.Items.Count)
-        f.btn新規.PerformClick()
+        Click(f.btn新規)
         f.txt居宅S計画1_意向.Text = "自宅に帰りたい"
-        f.btn保存.PerformClick()
+        Click(f.btn保存)
         f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
         Assert.Equal(1, f.cmb計画作成日.Items.Count)
         Assert.Equal("自宅に帰りたい", f.txt居宅S計画1_意向.Text)
@@ -66,8 +79,8 @@ Public Class PlanJobTests
         rows(0).ttb居宅_計画書2_課題.Text = "歩きたい"
         rows(1).ttb居宅_計画書2_課題.Text = "食べたい"
         rows(1)._MySelected = True
-        f.btn上移動.PerformClick()
-        f.btn保存.PerformClick()
+        Click(f.btn上移動)
+        Click(f.btn保存)
         f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
         Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
         Assert.Equal({1, 2, 3, 4}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]").Select(Function(r) r.計画書2番号).ToArray)
@@ -80,11 +93,11 @@ Public Class PlanJobTests
         Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
         f.txtパスワード.Text = "new"
         f.CheckBox22.Checked = True
-        f.btn保存.PerformClick()
+        Click(f.btn保存)
         Assert.True(RunTOP画面.Isパスワード一致("S1", "new"))
         Assert.Equal("2 名", f.lblログイン数.Text)
         f.MyGradSelectList1.ListIndex = 0
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.btn選択行のPCを削除, {EventArgs.Empty})
+        Click(f.btn選択行のPCを削除)
         Assert.Equal("1 名", f.lblログイン数.Text)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_ログインユーザー情報", ""))
     End Sub
