@@ -101,4 +101,20 @@ Public Class PlanJobTests
         Assert.Equal("1 名", f.lblログイン数.Text)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_ログインユーザー情報", ""))
     End Sub
+
+    <Fact>
+    Public Sub Meeting_NewMeetingOfThePlanIsNumbered_SavedAndShownAgain()
+        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
+        Dim f = Open(Of f施設計画書_サービス担当者会議)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 3)
+        Click(f.btn新規)
+        f.txt検討内容.Text = "食事形態の変更"
+        f.cmb出席者2.ComboBox1.Text = "看護師 田中"
+        Click(f.btn保存)
+        f = Open(Of f施設計画書_サービス担当者会議)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 3)
+        Assert.Equal(1, f.cmb会議作成日.Items.Count)
+        Assert.Equal("食事形態の変更", f.txt検討内容.Text)
+        Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
+        Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
+        Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
+    End Sub
 End Class
