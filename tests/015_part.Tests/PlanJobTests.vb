@@ -7,13 +7,15 @@ Imports Xunit
 ''' </summary>
 Public Class PlanJobTests
     Implements IDisposable
-    ' Modal boxes answered as a user would: their first button (OK, Yes).
+    ' Modal boxes answered as a user would: their first button (OK, Yes), unless OnDialog fills the box.
     Private Shared ReadOnly Answerer As New Timer With {.Interval = 150}
+    Private Shared OnDialog As Func(Of Form, Boolean) = Function(d) False
 
     Shared Sub New()
         AddHandler Answerer.Tick, Sub()
                                       For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
                                           Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
+                                          If OnDialog(f) Then Continue For
                                           If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                       Next
                                   End Sub
@@ -42,6 +44,7 @@ Public Class PlanJobTests
         Run.メインフレームForm.Close()
         Application.DoEvents()
         Answerer.Enabled = False
+        OnDialog = Function(d) False
     End Sub
 
     ' A click as the button raises it (a screen left hidden by an earlier test's frame takes no PerformClick).
@@ -116,5 +119,27 @@ Public Class PlanJobTests
         Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
         Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
         Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
+    End Sub
+
+    <Fact>
+    Public Sub MonitoringEvaluation_OfAGoal_EnteredInItsDialog_ShownUnderTheGoal()
+        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')" & vbLf &
+              "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
+        Dim f = Open(Of f施設計画書_モニタリング_評価)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 8)
+        Dim goal = f.Pnl行.Controls.OfType(Of My施設計画書_モニタリング_評価_目標).Single
+        Assert.Equal(0, goal.get件数)
+        OnDialog = Function(d)
+                       Dim r = TryCast(d, d施設計画書_モニタリング_評価_登録)
+                       If r Is Nothing Then Return False
+                       r.MyCombo職員情報1._Selected職員Key = "S1"
+                       r.txt所見.Text = "杖で歩けている"
+                       r.btn保存.PerformClick()
+                       Return True
+                   End Function
+        Click(goal.lbl長期目標)
+        goal = f.Pnl行.Controls.OfType(Of My施設計画書_モニタリング_評価_目標).Single
+        Assert.Equal(1, goal.get件数)
+        Dim e = cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング評価)("T_サービス計画_施設サービス計画_モニタリング評価", "").Single
+        Assert.Equal({"5", "S1", "杖で歩けている"}, {e.FK_計画書2, e.評価者, fc.s文字関係.DecodeChar(e.所見, True)})
     End Sub
 End Class
