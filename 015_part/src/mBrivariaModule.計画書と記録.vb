@@ -67,6 +67,8 @@ Partial Module mBrivariaModule
             End If
             adoObj.MoveNext()
         Loop
+        ' The management row's stamp makes the resident cache (and its list) read the resident again.
+        mCashManager.Update管理情報_利用者基本(adoObj, iFK_利用者)
     End Sub
 
     ''' <summary>

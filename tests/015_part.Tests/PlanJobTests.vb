@@ -71,6 +71,7 @@ Public Class PlanJobTests
         Assert.Equal("自宅に帰りたい", f.txt居宅S計画1_意向.Text)
         Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
         Assert.Equal({1, 1}, {k1.FK_計画_基準, k1.計画書番号})
+        Assert.Equal(1, mCashManager.Get利用者情報("KY0001").K_サービス計画書_最新作成番号)
     End Sub
 
     <Fact>
