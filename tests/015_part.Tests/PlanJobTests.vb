@@ -10,12 +10,14 @@ Public Class PlanJobTests
     ' Modal boxes answered as a user would: their first button (OK, Yes), unless OnDialog fills the box.
     Private Shared ReadOnly Answerer As New Timer With {.Interval = 150}
     Private Shared OnDialog As Func(Of Form, Boolean) = Function(d) False
+    ' The resident's plan (sheet 1) number 1, FK_計画_基準 7.
+    Private Const Plan7 As String = "Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')"
 
     Shared Sub New()
         AddHandler Answerer.Tick, Sub()
                                       For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                          Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
                                           If OnDialog(f) Then Continue For
+                                          Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
                                           If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                       Next
                                   End Sub
@@ -52,7 +54,7 @@ Public Class PlanJobTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Function Open(Of T As Form)(major As en.タブボタン_番号, minor As en.タブシート_番号, page As Integer) As T
+    Private Shared Function Open(Of T As Form)(page As Integer, Optional major As en.タブボタン_番号 = en.タブボタン_番号.施設サービス計画, Optional minor As en.タブシート_番号 = en.タブシート_番号.施設サービス計画書_施設) As T
         Run.DispatchPage(major, minor, page)
         Application.DoEvents()
         Return CType(Run.クライアントForm, T)
@@ -61,12 +63,12 @@ Public Class PlanJobTests
     <Fact>
     Public Sub Plan1_NewPlanIsNumbered_SavedAndShownAgain()
         Start("")
-        Dim f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
         Assert.Equal(0, f.cmb計画作成日.Items.Count)
         Click(f.btn新規)
         f.txt居宅S計画1_意向.Text = "自宅に帰りたい"
         Click(f.btn保存)
-        f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 0)
+        f = Open(Of f施設サービス計画書_計画書1)(0)
         Assert.Equal(1, f.cmb計画作成日.Items.Count)
         Assert.Equal("自宅に帰りたい", f.txt居宅S計画1_意向.Text)
         Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
@@ -76,8 +78,8 @@ Public Class PlanJobTests
 
     <Fact>
     Public Sub Plan2_RowsOfThePlan_SavedInTheirOrder_AndShownAgain()
-        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
-        Dim f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
+        Start(Plan7)
+        Dim f = Open(Of f施設計画書_計画書2)(1)
         Dim rows = f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).ToArray
         Assert.Equal(4, rows.Length)
         rows(0).ttb居宅_計画書2_課題.Text = "歩きたい"
@@ -85,7 +87,7 @@ Public Class PlanJobTests
         rows(1)._MySelected = True
         Click(f.btn上移動)
         Click(f.btn保存)
-        f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
+        f = Open(Of f施設計画書_計画書2)(1)
         Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
         Assert.Equal({1, 2, 3, 4}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]").Select(Function(r) r.計画書2番号).ToArray)
     End Sub
@@ -93,7 +95,7 @@ Public Class PlanJobTests
     <Fact>
     Public Sub LoginUsers_StaffPasswordSaved_AndAPCTakenOffTheLoginCount()
         Start("Insert Into [M_ログインユーザー情報] ([ログイン名],[ログイン情報]) Values ('PC1','2024-04-01 09:00'), ('PC2','2024-04-01 10:00')")
-        Dim f = Open(Of f維持管理_ログインユーザー設定画面)(en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_ユーザログイン, 0)
+        Dim f = Open(Of f維持管理_ログインユーザー設定画面)(0, en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_ユーザログイン)
         Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
         f.txtパスワード.Text = "new"
         f.CheckBox22.Checked = True
@@ -108,13 +110,13 @@ Public Class PlanJobTests
 
     <Fact>
     Public Sub Meeting_NewMeetingOfThePlanIsNumbered_SavedAndShownAgain()
-        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
-        Dim f = Open(Of f施設計画書_サービス担当者会議)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 3)
+        Start(Plan7)
+        Dim f = Open(Of f施設計画書_サービス担当者会議)(3)
         Click(f.btn新規)
         f.txt検討内容.Text = "食事形態の変更"
         f.cmb出席者2.ComboBox1.Text = "看護師 田中"
         Click(f.btn保存)
-        f = Open(Of f施設計画書_サービス担当者会議)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 3)
+        f = Open(Of f施設計画書_サービス担当者会議)(3)
         Assert.Equal(1, f.cmb会議作成日.Items.Count)
         Assert.Equal("食事形態の変更", f.txt検討内容.Text)
         Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
@@ -124,9 +126,8 @@ Public Class PlanJobTests
 
     <Fact>
     Public Sub MonitoringEvaluation_OfAGoal_EnteredInItsDialog_ShownUnderTheGoal()
-        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')" & vbLf &
-              "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
-        Dim f = Open(Of f施設計画書_モニタリング_評価)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 8)
+        Start(Plan7 & vbLf & "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
+        Dim f = Open(Of f施設計画書_モニタリング_評価)(8)
         Dim goal = f.Pnl行.Controls.OfType(Of My施設計画書_モニタリング_評価_目標).Single
         Assert.Equal(0, goal.get件数)
         OnDialog = Function(d)
