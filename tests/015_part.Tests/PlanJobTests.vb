@@ -61,7 +61,7 @@ Public Class PlanJobTests
     End Function
 
     <Fact>
-    Public Sub Plan1_NewPlanIsNumbered_SavedAndShownAgain()
+    Public Sub Plan1_NewPlanIsNumbered_SavedShownAgain_AndDeleted()
         Start("")
         Dim f = Open(Of f施設サービス計画書_計画書1)(0)
         Assert.Equal(0, f.cmb計画作成日.Items.Count)
@@ -74,6 +74,9 @@ Public Class PlanJobTests
         Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
         Assert.Equal({1, 1}, {k1.FK_計画_基準, k1.計画書番号})
         Assert.Equal(1, mCashManager.Get利用者情報("KY0001").K_サービス計画書_最新作成番号)
+        Click(f.btn削除)
+        Assert.Equal(0, f.cmb計画作成日.Items.Count)
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount(mAdo.TBL_KEIKAKUSYO_1, ""))
     End Sub
 
     <Fact>
