@@ -147,4 +147,18 @@ Public Class PlanJobTests
         Dim e = cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング評価)("T_サービス計画_施設サービス計画_モニタリング評価", "").Single
         Assert.Equal({"5", "S1", "杖で歩けている"}, {e.FK_計画書2, e.評価者, fc.s文字関係.DecodeChar(e.所見, True)})
     End Sub
+
+    <Fact>
+    Public Sub Plan1_NewPlanCopiedFromTheShownOne_TakesItsSheet2Rows()
+        Start(Plan7 & vbLf & "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
+        OnDialog = Function(d)
+                       Dim n = TryCast(d, d島村_新規作成_基本Dlg)
+                       If n IsNot Nothing Then n.RadioButton2.Checked = True
+                       Return False
+                   End Function
+        Click(f.btn新規)
+        Click(f.btn保存)
+        Assert.Equal({"7:歩く", "8:歩く"}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "", "[FK_計画_基準]").Select(Function(r) r.FK_計画_基準 & ":" & r.長期目標).ToArray)
+    End Sub
 End Class
