@@ -46,11 +46,13 @@ Partial Public Class cデータ_施設計画書_計画書2
         For Each r As cデータ_施設計画書_計画書2_行 In 行データ_リスト
             keys.Add(r.更新キー)
         Next
-        For Each old As cデータ_施設計画書_計画書2_行 In MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, find行(FK_計画_基準), "")
+        Dim stored As cデータ_施設計画書_計画書2_行() = MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, find行(FK_計画_基準), "")
+        For Each old As cデータ_施設計画書_計画書2_行 In stored
             If Not keys.Contains(old.更新キー) Then old.DeleteData(mAdo.TBL_KEIKAKUSYO_2, "")
         Next
+        ' A row the screen added (its key made there) is new: it then gets its PK_計画書2.
         For Each r As cデータ_施設計画書_計画書2_行 In 行データ_リスト
-            If Not r.SaveData(False, mAdo.TBL_KEIKAKUSYO_2, "") Then Return False
+            If Not r.SaveData(Not stored.Any(Function(o) o.更新キー = r.更新キー), mAdo.TBL_KEIKAKUSYO_2, "") Then Return False
         Next
         Return True
     End Function

@@ -92,7 +92,10 @@ Public Class PlanJobTests
         Click(f.btn保存)
         f = Open(Of f施設計画書_計画書2)(1)
         Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
-        Assert.Equal({1, 2, 3, 4}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]").Select(Function(r) r.計画書2番号).ToArray)
+        ' Each row is numbered in its order and keyed (PK_計画書2, which its monitorings point at) once, when new.
+        Dim saved = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]")
+        Assert.Equal({1, 2, 3, 4}, saved.Select(Function(r) r.計画書2番号).ToArray)
+        Assert.Equal(4, saved.Select(Function(r) r.PK_計画書2).Where(Function(k) k > 0).Distinct.Count)
     End Sub
 
     <Fact>
