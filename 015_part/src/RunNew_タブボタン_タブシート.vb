@@ -123,17 +123,13 @@ Module RunNew_タブボタン_タブシート
     End Function
 
     ''' <summary>
-    ''' The main frame's timer (each second): the clock in the tab row, and with Is強制キャッシュ the lists take
-    ''' the cache's changes at once.
+    ''' The main frame's timer (each second): the clock in the tab row, and with Is強制キャッシュ the cache reads
+    ''' what was saved and the lists take its changes, at the first tick after the saving lock is released.
     ''' </summary>
     Public Sub Myタブボタン_時刻表示(ByVal sender As Object, ByVal e As EventArgs)
         If m時刻 IsNot Nothing Then m時刻.Text = Now.ToString("HH:mm")
-        If Run.メインフレームForm Is Nothing OrElse Not Run.メインフレームForm.Is強制キャッシュ Then Exit Sub
+        If Run.メインフレームForm Is Nothing OrElse Not Run.メインフレームForm.Is強制キャッシュ OrElse cAdo.Isロック中 Then Exit Sub
         Run.メインフレームForm.Is強制キャッシュ = False
-        If Run.利用者リストForm IsNot Nothing Then m利用者リスト.キャッシュ自動更新(False)
-        If Run.職員リストForm IsNot Nothing Then m職員リスト.キャッシュ自動更新(False)
-        If Run.保険者リストForm IsNot Nothing Then m保険者リスト.キャッシュ自動更新(False)
-        If Run.事業所リストForm IsNot Nothing Then m事業所リスト.キャッシュ自動更新(False)
-        If Run.保険外サービスリストForm IsNot Nothing Then m保険外サービスリスト.キャッシュ自動更新(False)
+        mCashManager.自動キャッシュ更新()
     End Sub
 End Module

@@ -145,12 +145,13 @@ Public Class cデータ_基本
     End Sub
 
     ''' <summary>
-    ''' Writes the data (isNew: as a new row) under the write lock; False when the lock is held or
+    ''' Writes the data (isNew, or no 更新キー yet: as a new row) under the write lock; False when the lock is held or
     ''' SaveData_Lock直後 fails, and then nothing is written.
     ''' </summary>
     Public Overridable Function SaveData(ByVal isNew As Boolean, Optional ByVal defaultTblName As String = "", Optional ByVal defaultUniqueKey As String = "") As Boolean
         If defaultTblName <> "" Then SQL_TblName = defaultTblName
         If defaultUniqueKey <> "" Then 更新キー = defaultUniqueKey
+        isNew = isNew OrElse 更新キー = ""
         SaveData_直前の処理()
         Dim ado As cAdo = mLock.LockDB()
         If ado Is Nothing Then Return False

@@ -6,7 +6,7 @@ Imports Xunit
 ''' (Run.DispatchPage) creating its screen's controller and form — behind the licence check, in trial mode.
 ''' </summary>
 Public Class StartTests
-    Private Shared Function NewDb(name As String, seed As String) As String
+    Friend Shared Function NewDb(name As String, seed As String) As String
         Dim db = SqlStandIn.NewDatabase(name, SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
