@@ -3,8 +3,9 @@ Imports Xunit
 ''' <summary>The 利用者情報 tab's jobs from the program's start: a new resident on the basic screen.</summary>
 Public Class UserJobTests
     Private Shared Boxes As New List(Of String)
-    Private Shared Sub Start()
-        StartTests.NewDb("FirstCareV7_特養", "")
+    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')"
+    Private Shared Sub Start(Optional seed As String = "")
+        StartTests.NewDb("FirstCareV7_特養", seed)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         Global.施設版.My.MyProject.Forms._fプログラム開始.Show()
@@ -13,8 +14,9 @@ Public Class UserJobTests
         Dim t As New Timer With {.Interval = 300, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                   Boxes.Add(f.GetType.Name & ":" & CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)) & Environment.StackTrace)
-                                   f.Close()
+                                   Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
+                                   If text IsNot Nothing Then Boxes.Add(CStr(text))
+                                   If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
                                Next
                            End Sub
     End Sub
@@ -46,5 +48,26 @@ Public Class UserJobTests
         Assert.Equal({"山田", "太郎", "ﾔﾏﾀﾞ", "中央1-2-3"}, {f.txt姓.Text, f.txt名.Text, f.txt姓_かな.Text, f.txt住所１_本人.Text})
         Assert.Equal(#5/3/1940#, f.date生年月日._My日付)
         Assert.True(f.RadioButton1.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub PublicFund_NewEntrySavesIntoTheListAndLoadsBack()
+        Start(Resident)
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_公費, 0)
+        Dim f = DirectCast(Run.クライアントForm, f利用者_公費画面)
+        f.btn新規.PerformClick()
+        f.RadioButton17.PerformClick()
+        f.cmb負担者番号.Text = "12134567" : f.cmb受給者番号.Text = "1234567" : f.cmb支払い額.Text = "15000"
+        f.date有効期間_開始._My日付 = #4/1/2024# : f.date有効期間_終了._My日付 = #3/31/2025#
+        f.btn保存.PerformClick()
+        Assert.Equal("", String.Join(vbLf, Boxes))
+        Assert.Equal(1, f.lst公費.List.Count)
+        f.btn新規.PerformClick()
+        Assert.Equal("", f.cmb受給者番号.Text)
+        f.lst公費.ListIndex = 0
+        Assert.Equal({"12134567", "1234567", "15000"}, {f.cmb負担者番号.Text, f.cmb受給者番号.Text, f.cmb支払い額.Text})
+        Assert.True(f.RadioButton17.Checked)
+        Assert.Equal(#3/31/2025#, f.date有効期間_終了._My日付)
     End Sub
 End Class
