@@ -70,4 +70,14 @@ Public Class UserJobTests
         Assert.True(f.RadioButton17.Checked)
         Assert.Equal(#3/31/2025#, f.date有効期間_終了._My日付)
     End Sub
+    <Fact>
+    Public Sub InsuranceCards_GiveTheCareLevelAndInsurerOfADay()
+        Start(Resident & vbLf & "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
+              "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')")
+        Dim r = mCashManager.Get利用者情報("KY000001")
+        Assert.Equal("要介護１", r.GetHokensyoInf(#6/15/2024#, True).Yokaigodo)
+        Dim c = r.GetHokensyoInf(#11/1/2024#, True)
+        Assert.Equal({"要介護３", "131003", "0000000001"}, {c.Yokaigodo, c.HokensyaNo, c.HihoNo})
+        Assert.Equal(#3/31/2025#, c.hyojiSyuryoBi)
+    End Sub
 End Class
