@@ -23,8 +23,8 @@ Public Class UserJobTests
 
     ''' <summary>The main frame's timer ticks (each second) while the user looks at the screen.</summary>
     Private Shared Sub Wait()
-        Dim t = Now.AddSeconds(1.5)
-        While Now < t : Application.DoEvents() : End While
+        Dim t = Now.AddSeconds(3)
+        While Run.メインフレームForm.Is強制キャッシュ AndAlso Now < t : Application.DoEvents() : End While
     End Sub
 
     <Fact>
@@ -48,6 +48,11 @@ Public Class UserJobTests
         Assert.Equal({"山田", "太郎", "ﾔﾏﾀﾞ", "中央1-2-3"}, {f.txt姓.Text, f.txt名.Text, f.txt姓_かな.Text, f.txt住所１_本人.Text})
         Assert.Equal(#5/3/1940#, f.date生年月日._My日付)
         Assert.True(f.RadioButton1.Checked)
+        f.txt名.Text = "次郎"
+        f.Button2.PerformClick()
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+        Assert.Equal("次郎", DirectCast(Run.クライアントForm, f利用者_基本画面).txt名.Text)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者_個人", ""))
     End Sub
 
     <Fact>
