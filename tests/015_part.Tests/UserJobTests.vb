@@ -8,7 +8,7 @@ Public Class UserJobTests
         StartTests.NewDb("FirstCareV7_特養", seed)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
-        Global.施設版.My.MyProject.Forms._fプログラム開始.Show()
+        Call New _fプログラム開始().Show()
         fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "1")
         mCashManager.ReloadCashData(True)
         Dim t As New Timer With {.Interval = 300, .Enabled = True}
@@ -21,10 +21,10 @@ Public Class UserJobTests
                            End Sub
     End Sub
 
-    ''' <summary>The main frame's timer ticks (each second) while the user looks at the screen.</summary>
-    Private Shared Sub Wait()
-        Dim t = Now.AddSeconds(3)
-        While Run.メインフレームForm.Is強制キャッシュ AndAlso Now < t : Application.DoEvents() : End While
+    ''' <summary>The main frame's timer ticks while the user looks at the screen.</summary>
+    Private Shared Sub Tick()
+        Application.DoEvents()
+        RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Run.メインフレームForm.Timer1, EventArgs.Empty)
     End Sub
 
     <Fact>
@@ -37,7 +37,7 @@ Public Class UserJobTests
         f.RadioButton1.Checked = True
         f.txt住所１_本人.Text = "中央1-2-3"
         f.Button2.PerformClick()
-        Wait()
+        Tick()
         Dim rows = Run.利用者リストForm.MyNameList1.MySelectList1.List.Cast(Of cComboData).Select(Function(r) r.内部キー).ToList
         Assert.Equal("", String.Join(vbLf, Boxes))
         Assert.Contains("KY000001", rows)
