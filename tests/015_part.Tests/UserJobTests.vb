@@ -3,7 +3,9 @@ Imports Xunit
 ''' <summary>The 利用者情報 tab's jobs from the program's start: a new resident on the basic screen.</summary>
 Public Class UserJobTests
     Private Shared Boxes As New List(Of String)
-    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')"
+    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')" & vbLf &
+        "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
+        "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')"
     Private Shared Sub Start(Optional seed As String = "")
         StartTests.NewDb("FirstCareV7_特養", seed)
         fc_.__Isログインダイアログ表示済み = True
@@ -74,11 +76,14 @@ Public Class UserJobTests
         Assert.Equal({"12134567", "1234567", "15000"}, {f.cmb負担者番号.Text, f.cmb受給者番号.Text, f.cmb支払い額.Text})
         Assert.True(f.RadioButton17.Checked)
         Assert.Equal(#3/31/2025#, f.date有効期間_終了._My日付)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [M_利用者情報_公費]")
+        Assert.Equal({"KY000001", "131003", "0000000001", "12:1"}, {a.GetString("FK_利用者"), a.GetString("保険者番号"), a.GetString("被保険者番号"), a.GetString("制度")})
+        f.btn削除.PerformClick()
+        Assert.Equal(0, f.lst公費.List.Count)
     End Sub
     <Fact>
     Public Sub InsuranceCards_GiveTheCareLevelAndInsurerOfADay()
-        Start(Resident & vbLf & "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
-              "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')")
+        Start(Resident)
         Dim r = mCashManager.Get利用者情報("KY000001")
         Assert.Equal("要介護１", r.GetHokensyoInf(#6/15/2024#, True).Yokaigodo)
         Dim c = r.GetHokensyoInf(#11/1/2024#, True)
