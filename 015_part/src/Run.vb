@@ -1165,7 +1165,7 @@ L_担当者リスト非選択:
 
         'メインウィンドウForm & 子Controls 構築=========================
 
-        With メインフレームForm
+        With My.Forms._fプログラム開始
             ' The frame stays hidden while it is rebuilt. Controls placed in the designer are all
             ' hidden, and only the tab base is shown again.
             .Visible = False

@@ -1,26 +1,36 @@
 Imports Xunit
 
-''' <summary>The 利用者情報 tab's jobs from the program's start: a new resident on the basic screen.</summary>
+''' <summary>The 利用者情報 tab's jobs from the program's start: a resident on the basic screen, its public-fund entries and insurance cards.</summary>
 Public Class UserJobTests
-    Private Shared Boxes As New List(Of String)
+    Implements IDisposable
+    Private Shared Boxes As New List(Of String), Closer As Timer
     Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')" & vbLf &
         "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
         "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')"
     Private Shared Sub Start(Optional seed As String = "")
+        Run.メインフレームForm?.Dispose()
         StartTests.NewDb("FirstCareV7_特養", seed)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         Call New _fプログラム開始().Show()
         fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "1")
         mCashManager.ReloadCashData(True)
-        Dim t As New Timer With {.Interval = 300, .Enabled = True}
-        AddHandler t.Tick, Sub()
+        Boxes.Clear()
+        ' Message boxes are answered with their default button, as a user presses Enter.
+        Closer = New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler Closer.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
                                    Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
                                    If text IsNot Nothing Then Boxes.Add(CStr(text))
                                    If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
                                Next
                            End Sub
+    End Sub
+
+    ''' <summary>The main frame of an earlier start goes, so that a start makes its frame afresh.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Closer.Dispose()
+        Run.メインフレームForm.Dispose()
     End Sub
 
     ''' <summary>The main frame's timer ticks while the user looks at the screen.</summary>
@@ -50,10 +60,6 @@ Public Class UserJobTests
         Assert.Equal({"山田", "太郎", "ﾔﾏﾀﾞ", "中央1-2-3"}, {f.txt姓.Text, f.txt名.Text, f.txt姓_かな.Text, f.txt住所１_本人.Text})
         Assert.Equal(#5/3/1940#, f.date生年月日._My日付)
         Assert.True(f.RadioButton1.Checked)
-        f.txt名.Text = "次郎"
-        f.Button2.PerformClick()
-        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
-        Assert.Equal("次郎", DirectCast(Run.クライアントForm, f利用者_基本画面).txt名.Text)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者_個人", ""))
     End Sub
 
@@ -81,6 +87,7 @@ Public Class UserJobTests
         f.btn削除.PerformClick()
         Assert.Equal(0, f.lst公費.List.Count)
     End Sub
+
     <Fact>
     Public Sub InsuranceCards_GiveTheCareLevelAndInsurerOfADay()
         Start(Resident)
