@@ -1,0 +1,100 @@
+Imports Xunit
+
+''' <summary>The 利用者情報 tab's jobs from the program's start: a resident on the basic screen, its public-fund entries and insurance cards.</summary>
+Public Class UserJobTests
+    Implements IDisposable
+    Private Shared Boxes As New List(Of String), Closer As Timer
+    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')" & vbLf &
+        "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
+        "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')"
+    Private Shared Sub Start(Optional seed As String = "")
+        Run.メインフレームForm?.Dispose()
+        StartTests.NewDb("FirstCareV7_特養", seed)
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        Call New _fプログラム開始().Show()
+        fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "1")
+        mCashManager.ReloadCashData(True)
+        Boxes.Clear()
+        ' Message boxes are answered with their default button, as a user presses Enter.
+        Closer = New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler Closer.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
+                                   If text IsNot Nothing Then Boxes.Add(CStr(text))
+                                   If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                               Next
+                           End Sub
+    End Sub
+
+    ''' <summary>The main frame of an earlier start goes, so that a start makes its frame afresh.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Closer.Dispose()
+        Run.メインフレームForm.Dispose()
+    End Sub
+
+    ''' <summary>The main frame's timer ticks while the user looks at the screen.</summary>
+    Private Shared Sub Tick()
+        Application.DoEvents()
+        RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Run.メインフレームForm.Timer1, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub NewResident_SavesAndShowsInTheListAndOnReload()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+        Dim f = DirectCast(Run.クライアントForm, f利用者_基本画面)
+        f.txt姓.Text = "山田" : f.txt名.Text = "太郎" : f.txt姓_かな.Text = "ﾔﾏﾀﾞ" : f.txt名_かな.Text = "ﾀﾛｳ"
+        f.date生年月日._My日付 = #5/3/1940#
+        f.RadioButton1.Checked = True
+        f.txt住所１_本人.Text = "中央1-2-3"
+        f.Button2.PerformClick()
+        Tick()
+        Dim rows = Run.利用者リストForm.MyNameList1.MySelectList1.List.Cast(Of cComboData).Select(Function(r) r.内部キー).ToList
+        Assert.Equal("", String.Join(vbLf, Boxes))
+        Assert.Contains("KY000001", rows)
+        Assert.Equal("山田 太郎", mCashManager.Get利用者情報("KY000001").simei)
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+        f = DirectCast(Run.クライアントForm, f利用者_基本画面)
+        Assert.Equal({"山田", "太郎", "ﾔﾏﾀﾞ", "中央1-2-3"}, {f.txt姓.Text, f.txt名.Text, f.txt姓_かな.Text, f.txt住所１_本人.Text})
+        Assert.Equal(#5/3/1940#, f.date生年月日._My日付)
+        Assert.True(f.RadioButton1.Checked)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者_個人", ""))
+    End Sub
+
+    <Fact>
+    Public Sub PublicFund_NewEntrySavesIntoTheListAndLoadsBack()
+        Start(Resident)
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_公費, 0)
+        Dim f = DirectCast(Run.クライアントForm, f利用者_公費画面)
+        f.btn新規.PerformClick()
+        f.RadioButton17.PerformClick()
+        f.cmb負担者番号.Text = "12134567" : f.cmb受給者番号.Text = "1234567" : f.cmb支払い額.Text = "15000"
+        f.date有効期間_開始._My日付 = #4/1/2024# : f.date有効期間_終了._My日付 = #3/31/2025#
+        f.btn保存.PerformClick()
+        Assert.Equal("", String.Join(vbLf, Boxes))
+        Assert.Equal(1, f.lst公費.List.Count)
+        f.btn新規.PerformClick()
+        Assert.Equal("", f.cmb受給者番号.Text)
+        f.lst公費.ListIndex = 0
+        Assert.Equal({"12134567", "1234567", "15000"}, {f.cmb負担者番号.Text, f.cmb受給者番号.Text, f.cmb支払い額.Text})
+        Assert.True(f.RadioButton17.Checked)
+        Assert.Equal(#3/31/2025#, f.date有効期間_終了._My日付)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [M_利用者情報_公費]")
+        Assert.Equal({"KY000001", "131003", "0000000001", "12:1"}, {a.GetString("FK_利用者"), a.GetString("保険者番号"), a.GetString("被保険者番号"), a.GetString("制度")})
+        f.btn削除.PerformClick()
+        Assert.Equal(0, f.lst公費.List.Count)
+    End Sub
+
+    <Fact>
+    Public Sub InsuranceCards_GiveTheCareLevelAndInsurerOfADay()
+        Start(Resident)
+        Dim r = mCashManager.Get利用者情報("KY000001")
+        Assert.Equal("要介護１", r.GetHokensyoInf(#6/15/2024#, True).Yokaigodo)
+        Dim c = r.GetHokensyoInf(#11/1/2024#, True)
+        Assert.Equal({"要介護３", "131003", "0000000001"}, {c.Yokaigodo, c.HokensyaNo, c.HihoNo})
+        Assert.Equal(#3/31/2025#, c.hyojiSyuryoBi)
+    End Sub
+End Class
