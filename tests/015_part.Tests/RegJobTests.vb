@@ -21,7 +21,7 @@ Public Class RegJobTests
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         fc.IsUnitTesting = True
-        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show()
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
         mCashManager.ReloadCashData(True)
         Threading.Thread.Sleep(2000) ' the cache's stamps are whole seconds, a save's stamp one second back: a user takes a moment
         closer.Enabled = True
@@ -36,6 +36,7 @@ Public Class RegJobTests
     ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
+        fc.IsUnitTesting = False
         fc.Is体験版ボタン押下による体験版モード = False
         RunTOP画面.Top画面_Show()
     End Sub

@@ -76,7 +76,7 @@ Public Class StartTests
         NewDb("FirstCareV7_特養", "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')")
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
-        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
         mCashManager.ReloadCashData(True)
         Assert.True(RunTOP画面.IsVisible_TOP画面)
         ' The report list of an empty database says so in a message box, closed here as a user would.

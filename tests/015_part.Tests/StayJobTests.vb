@@ -24,7 +24,7 @@ Public Class StayJobTests
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
-        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
         mCashManager.ReloadCashData(True)
     End Sub
 

@@ -30,6 +30,7 @@ Public Class UserJobTests
     ''' <summary>The main frame of an earlier start goes, so that a start makes its frame afresh.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Closer.Dispose()
+        fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "")
         Run.メインフレームForm.Dispose()
     End Sub
 
