@@ -531,8 +531,9 @@ Partial Public Class en
         保存_施設系の会計 = 5
     End Enum
 
+    ' No member is 0: InitLoad reads the month's records for every option but 0.
     Public Enum 請求_初期DB読込み_オプション
-        全データ = 0
+        全データ = 7
         請求 = 1
         請求計算のため = 2
         請求明細1件 = 3

@@ -6,10 +6,11 @@ Partial Public Class cV4_請求_基本
 #Region "クローン用メソッド--完全クローン"
     Public Shared Function Clone完全(orgInstance As cV4_請求_基本) As cV4_請求_基本
         Dim newInstance As cV4_請求_基本 = Clone数値項目以外(orgInstance)
+        Clear数値など_請求情報関連(newInstance)
         Dim i As Integer = 0
 
         ' Clone数値項目以外 has already copied every field that is not Int32, Int32[] or 日付リスト,
-        ' sharing any reference-type values with the original. This loop copies only the
+        ' sharing any reference-type values with the original; the clone's arrays are new. This loop copies only the
         ' numeric fields by value. Double fields are copied in both passes with the same
         ' result.
         For Each pField As Reflection.FieldInfo In myPublicFieldList

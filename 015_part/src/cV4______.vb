@@ -67,7 +67,7 @@ Partial Public Class cV4_請求_基本
     Public 福祉用具用_連番 As Integer
     Public 福祉用具用_商品コード As String
     Public 保険外_単価 As Integer
-    Public 日付リスト As c請求_基本.c請求_日付
+    Public 日付リスト As New c請求_基本.c請求_日付
     Public 予定_サービスした最初の日付 As Integer
     Public 実績_サービスした最初の日付 As Integer
     Public 公費計算用_データ As c請求_基本.c公費計算用_データ

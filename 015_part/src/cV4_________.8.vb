@@ -5,7 +5,7 @@ Partial Public Class cV4_請求_利用者情報
 
     Public Isサービス提供証明書印刷中 As Boolean
 
-    Public 認証サービス種類() As Boolean
+    Public 認証サービス種類() As Boolean = New Boolean(99) {}
 
     Public 氏名_フリガナ As String
     Public 氏名 As String

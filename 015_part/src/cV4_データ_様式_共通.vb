@@ -29,22 +29,25 @@ Public Class cV4_データ_様式_共通
     End Function
 
     ''' <summary>
-    ''' Builds the resident's form per office from the bill rows (予防 rows for the 予防 form, the others
+    ''' Builds the resident's form per office from the bill rows (rows of a 予防 type for the 予防 form, the others
     ''' otherwise) and adds it to the office's claim (cデータ_請求_国保連) in the list of its 様式. False when
-    ''' the resident has no such row.
+    ''' the resident has no such row. Each total row is added to the office's claim summary (様式第一), the
+    ''' resident counted once. A type's only row is its detail and its total at once (Make別表).
     ''' </summary>
     Public Shared Function Add利用者(ByVal i様式 As en.伝送様式_タイプ, ByVal i請求計算方法 As c画面_国保連or包括.en請求計算方法, ByVal i利用者 As cV4_請求_利用者情報,
                                     ByVal i別表リスト As List(Of cV4_請求_基本), ByVal io国保連データ_リスト As List(Of cデータ_請求_国保連), ByVal is予防 As Boolean, ByVal is短期 As Boolean) As Boolean
-        Dim 行リスト As List(Of cV4_請求_基本) = i別表リスト.Where(Function(r) Not r.Is保険外サービス AndAlso cV4_請求_基本.Is予防サービス種類(r.intサービス種類) = is予防).ToList
+        Dim 行リスト As List(Of cV4_請求_基本) = i別表リスト.Where(Function(r) Not r.Is保険外サービス AndAlso (cV4_請求_基本.Get予防To居宅_サービス種類(r.strサービス種類) <> r.strサービス種類) = is予防).ToList
         If 0 = 行リスト.Count Then Return False
         Dim is公費() As Boolean = {0 < i利用者.公費リスト.Count, 1 < i利用者.公費リスト.Count, 2 < i利用者.公費リスト.Count}
         For Each 事業所番号 As String In 行リスト.Select(Function(r) r.事業所番号).Distinct
             Dim 様式 As New cV4_データ_様式_共通 With {.FK_利用者 = i利用者.FK_利用者, .Is予防 = is予防, .様式タイプ = i様式}
             Dim 事業所行 As List(Of cV4_請求_基本) = 行リスト.Where(Function(r) r.事業所番号 = 事業所番号).ToList
+            Dim 国保連 As cデータ_請求_国保連 = cデータ_請求_国保連.Add(i利用者, 事業所番号, io国保連データ_リスト)
+            If 国保連.V4_様式第一 Is Nothing Then 国保連.V4_様式第一 = New c伝送データ_様式第一(事業所行(0).FK_事業所, i利用者.請求年月_月初)
             Dim 実日数 As New Dictionary(Of String, Integer)
             For Each s As String In 事業所行.Select(Function(r) r.strサービス種類).Distinct
                 Dim 種類 As String = s
-                実日数(s) = Enumerable.Range(1, 31).Count(Function(d) 事業所行.Any(Function(r) r.strサービス種類 = 種類 AndAlso Not r.Is合計行 AndAlso 0 < r.Get日付(en.プランまたは実績.実績, d, "")))
+                実日数(s) = Enumerable.Range(1, 31).Count(Function(d) 事業所行.Any(Function(r) r.strサービス種類 = 種類 AndAlso r.Is明細行 AndAlso 0 < r.Get日付(en.プランまたは実績.実績, d, "")))
             Next
             Dim i実日数 As Integer = If(実日数.Count = 0, 0, 実日数.Values.Max)
             様式.伝送_01_基本情報 = New c伝送データ_01_基本情報(Get交換識別番号(i様式, is予防, False, is短期))
@@ -54,8 +57,11 @@ Public Class cV4_データ_様式_共通
                     Dim d10 As New c伝送データ_10_集計情報(i様式, is予防, False, is短期)
                     d10.Set請求_集計データから(i利用者, r, 実日数, is公費, CInt(i利用者.保険証情報.制限給付率))
                     d10.エラーチェック()
+                    国保連.V4_様式第一.Add保険請求_サービス費用(d10.項番14_保険_単位数合計, r.費用総額, d10.項番16_保険_請求額, d10.項番19_公費1_請求額 + d10.項番22_公費2_請求額 + d10.項番25_公費3_請求額,
+                                                      d10.項番17_保険_利用者負担額, 0 < 様式.伝送_10_集計情報_リスト.Count)
                     様式.伝送_10_集計情報_リスト.Add(d10)
-                Else
+                End If
+                If r.Is明細行 Then
                     Dim d02 As New c伝送データ_02_明細情報(i様式, is予防, False, is短期)
                     d02.Set請求データから(i利用者, r, 事業所行.FirstOrDefault(Function(t) t.Is合計行 AndAlso t.strサービス種類 = r.strサービス種類), is公費)
                     d02.エラーチェック(i実日数)
@@ -73,7 +79,6 @@ Public Class cV4_データ_様式_共通
                 Next
             End If
             様式.伝送_01_基本情報.エラーチェック()
-            Dim 国保連 As cデータ_請求_国保連 = cデータ_請求_国保連.Add(i利用者, 事業所番号, io国保連データ_リスト)
             Select Case CInt(i様式)
                 Case 3 : 国保連.V4_様式第三_リスト.Add(様式)
                 Case 4 : 国保連.V4_様式第四_リスト.Add(様式)

@@ -60,7 +60,8 @@ Partial Public Class cV4_請求_利用者情報
 
     ''' <summary>
     ''' Reads the month's plan and actual month records, the service rows of T_予定管理_提供票_月間 (under
-    ''' the actual record when it has rows, else under the plan record) and the unit-management rows.
+    ''' the actual record when it has rows, else under the plan record), the unit-management rows and the
+    ''' month's special care, special treatment and facility care-fee rows.
     ''' A month with no record gets an empty one. Non-insurance rows (99) only when asked for.
     ''' </summary>
     Private Sub loadDB(ByVal iプランまたは実績 As en.プランまたは実績, ByVal i初期化オプション As en.請求_初期DB読込み_オプション, ByVal is自社の利用者 As Boolean, ByVal adoObj As cAdo,
@@ -86,6 +87,10 @@ Partial Public Class cV4_請求_利用者情報
 
         DB単位数管理プラン_リスト = load単位数管理(adoObj, "T_予定管理_単位数管理", DB月単位情報_プラン, is自社の利用者)
         DB単位数管理実績_リスト = load単位数管理(adoObj, "T_実績管理_単位数管理", DB月単位情報_実績, is自社の利用者)
+        Dim find As String = mV4_Ado.SQL_検索_FK_利用者(FK_利用者) & " And " & mV4_Ado.SQL_検索_任意のキー("対象年月", ym)
+        DB特別療養費_リスト = New List(Of cデータ_特別療養費)(cデータ_基本.MakeList(Of cデータ_特別療養費)(cデータ_特別療養費._TBL名, find))
+        DB特定治療_リスト = New List(Of cデータ_特定治療)(cデータ_基本.MakeList(Of cデータ_特定治療)(cデータ_特定治療._TBL名, find))
+        DB所定疾患と緊急時_施設療養費_リスト = New List(Of cデータ_所定疾患と緊急時_施設療養費)(cデータ_基本.MakeList(Of cデータ_所定疾患と緊急時_施設療養費)(cデータ_所定疾患と緊急時_施設療養費._TBL名, find))
     End Sub
 
     Private Function load月単位(ByVal adoObj As cAdo, ByVal iTBL As String, ByVal ym As Integer) As cV4_請求_月単位情報

@@ -4,6 +4,14 @@ Partial Public Class cV4_請求_基本
 
     Public サービス単位数 As Integer
 
+    ''' <summary>The public fields of a billing row, its own amount arrays included (Clone完全, Clone数値項目以外).</summary>
+    Protected Shared Shadows ReadOnly Property myPublicFieldList() As Reflection.FieldInfo()
+        Get
+            If UBound(mPublicFieldList) < 0 Then mPublicFieldList = GetType(cV4_請求_基本).GetFields
+            Return mPublicFieldList
+        End Get
+    End Property
+
     ''' <summary>The provider's discount, under the name the screen data reads.</summary>
     Public ReadOnly Property 請求_事業所_割引率 As Double
         Get

@@ -20,7 +20,8 @@ Public Class c請求_保険証情報
     Public 居宅サービス計画_開始日, サービス開始年月日, サービス終了年月日, 認定有効期間_開始, 認定有効期間_終了 As Date
     Public 月末の印刷用_認定有効期間_開始, 月末の印刷用_認定有効期間_終了, 月末の印刷用_認定日 As Date
 
-    ''' <summary>Adds the certificate for i開始日..i終了日 (a new card for a new month); the last call holds the month-end values.</summary>
+    ''' <summary>Adds the certificate for i開始日..i終了日 (a new card for a new month); the last call holds the month-end values.
+    ''' A rate of 0 (no restriction on the card) is the usual 90; -1 (償還) leaves no benefit.</summary>
     Public Shared Sub Make保険証情報(ByRef o保険証情報 As c請求_保険証情報, ByVal i対象年月日 As Date, ByVal i開始日 As Date, ByVal i終了日 As Date,
             ByVal i保険者番号 As String, ByVal i被保険者番号 As String, ByVal i要介護度 As String, ByVal i月初受給者証複数 As Boolean,
             ByVal i居宅事業所番号 As String, ByVal i居宅サービス計画 As String, ByVal i担当 As String, ByVal i居宅開始日 As Date, ByVal i居宅単位 As Integer,
@@ -43,7 +44,7 @@ Public Class c請求_保険証情報
             .種類別制限給付サービス種類1 = i種類1 : .種類別制限給付単位数1 = i限度1
             .種類別制限給付サービス種類2 = i種類2 : .種類別制限給付単位数2 = i限度2
             .種類別制限給付サービス種類3 = i種類3 : .種類別制限給付単位数3 = i限度3
-            .制限給付率 = i給付率 : .サービス開始年月日 = iサービス開始年月日 : .サービス終了年月日 = iサービス終了年月日
+            .制限給付率 = If(0 = i給付率, 90, Math.Max(0, i給付率)) : .サービス開始年月日 = iサービス開始年月日 : .サービス終了年月日 = iサービス終了年月日
             .認定有効期間_開始 = i認定開始 : .認定有効期間_終了 = i認定終了
             .月末の印刷用_認定有効期間_開始 = If(mAdo.isNullDate(i表示開始), i認定開始, i表示開始)
             .月末の印刷用_認定有効期間_終了 = If(mAdo.isNullDate(i表示終了), i認定終了, i表示終了)

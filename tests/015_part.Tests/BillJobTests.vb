@@ -1,0 +1,41 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>The billing jobs (TOP button 請求): a month's claim of a resident from the month's results.</summary>
+Public Class BillJobTests
+    Private Shared Sub Start(seed As String)
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
+            "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51],[自己_事業所番号_51]) Values ('J1','1370000001')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[生年月日],[性別],[有効フラグ]) Values ('U1',N'佐藤',N'一郎',N'ｻﾄｳ',N'ｲﾁﾛｳ','1940-05-01',N'男','1')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2024-01-01','2025-12-31')" & vbLf &
+            "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン],[福祉施設_摘要理由]) Values ('U1',202404,'M1','1')" & vbLf &
+            "Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('M1','U1',202404,'J1','51','1111','" & New String("5"c, 30) & "00')" & vbLf & seed)
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        CType(国保連サービスコード.get介護保険マスタDictionary(), Dictionary(Of String, String()))("51") = {"1111000732 介護福祉施設サービス３"}
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+    End Sub
+
+    <Fact>
+    Public Sub MonthsClaim_ForTheKokuhoren_WritesTheClaimFile()
+        Start("Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[請求区分_様式２_区分]) Values (1,'U1','1')")
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_国保連_データ出力, 0)
+        cV4_データ_様式_共通.m交換識別番号("8|False|False|False") = "7181" : cV4_データ_様式_共通.m交換識別番号("200|False|False|False") = "7101"
+        Dim 結果 As New List(Of cV4_請求_利用者情報), エラー As New List(Of cデータ_請求手順_利用者別), 国保連 As New List(Of cデータ_請求_国保連)
+        c画面_国保連or包括.Calc請求計算_V4(c画面_国保連or包括.en請求計算方法.国保連, New cデータ_請求手順定義 With {.作成番号 = 1, .対象年月 = 202404}, 結果, エラー, 国保連, Nothing)
+        Assert.Equal("佐藤 一郎", 結果.Single.氏名)
+        Assert.True(c画面_国保連or包括.Write請求CSV(c画面_国保連or包括.en請求計算方法.国保連, 国保連))
+        Dim lines = File.ReadAllLines(fc.aシステム関係.実行時のEXEパス() & "\請求temp\国保連\J1370000001\HR060401.csv", Text.Encoding.GetEncoding(932))
+        File.WriteAllLines("/tmp/wt-bill/claim.txt", lines)
+        ' The office's summary: one claim of 30 days x 732 units at 10.00 yen, 90% from the insurer.
+        Assert.Equal("""7101"",""202404"",""1370000001"",""1"",""00"",""01"",""000001"",""00000021960"",""000000219600"",""000000197640"",""000000000000"",""000000021960""", String.Join(",", lines(0).Split(","c).Take(12)))
+    End Sub
+End Class
