@@ -9,7 +9,7 @@ Partial Public Class c印刷_利用者請求書
     ''' The invoice calculation of the month: for each resident of the job, loads the actual results,
     ''' runs calc請求計算 and, when the resident has billable rows of a service type with an invoice
     ''' office (i事業所), turns its 別表 rows into invoice lines (header, each detail row, each type's
-    ''' total row) and adds the type's totals to the dcサービス種類別_ dictionaries. A cancel on frm stops
+    ''' total row; a type's only row is both) and adds the type's totals to the dcサービス種類別_ dictionaries. A cancel on frm stops
     ''' the run with Is処理中断 set.
     ''' </summary>
     Private Shared Sub Calc請求計算_V4(ByVal i対象年月_Int As Integer, ByVal i請求_利用者List() As cデータ_請求手順_利用者別, ByVal i事業所 As Dictionary(Of String, String),
@@ -52,10 +52,10 @@ Partial Public Class c印刷_利用者請求書
                     .請求単位数 = r.公費含むサービス単位数_金額(en.保険分と公費分.保険給付分), .単位数単価 = r.単位数単価 / 100D, .保険請求額 = r.保険給付額,
                     .利用者負担額_保険対象分 = r.利用者負担額_保険対象分, .利用者負担額 = r.利用者負担額_保険対象分 + r.利用者負担額_全額自費分,
                     .見出し明細情報区分 = If(r.Is保険外サービス, en.利用者請求書_見出し明細情報区分.明細_保険外サービス, en.利用者請求書_見出し明細情報区分.明細_介護サービス),
-                    .明細または合計 = If(r.Is合計行, en.利用者請求書_行区分.合計行, en.利用者請求書_行区分.明細行), .サービス名称 = If(r.Is合計行, r.サービス種類名称, r.サービスコード名称)}
+                    .明細または合計 = If(r.Is合計行, en.利用者請求書_行区分.合計行, en.利用者請求書_行区分.明細行), .サービス名称 = If(r.Is合計行 AndAlso Not r.Is明細行, r.サービス種類名称, r.サービスコード名称)}
                 line.DB共有用_orgサービス名称 = line.サービス名称
                 s.行ごとの請求データ_リスト.Add(line)
-                If Not r.Is合計行 Then
+                If r.Is明細行 Then
                     For d As Integer = 1 To Date.DaysInMonth(月初.Year, 月初.Month)
                         If 0 < r.Get日付(en.プランまたは実績.実績, d, "") Then
                             If s.Isサービス種類_短期系 Then
@@ -67,8 +67,8 @@ Partial Public Class c印刷_利用者請求書
                             End If
                         End If
                     Next
-                    Continue For
                 End If
+                If Not r.Is合計行 Then Continue For
                 Dim 種類 As String = r.strサービス種類
                 Dim 公費 As Integer = r.公費請求額(0) + r.公費請求額(1) + r.公費請求額(2)
                 Dim 本人 As Integer = r.公費本人負担額(0) + r.公費本人負担額(1) + r.公費本人負担額(2)

@@ -1,13 +1,14 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>The billing jobs (TOP button 請求): a month's claim of a resident from the month's results.</summary>
+''' <summary>The billing jobs (TOP button 請求): a resident's month from the month's results, as the 国保連 claim file and as the resident's invoice.</summary>
 Public Class BillJobTests
     Private Shared Sub Start(seed As String)
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
             "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51],[自己_事業所番号_51]) Values ('J1','1370000001')" & vbLf &
+            "Update [K_管理情報] Set [自社情報_更新日] = GETDATE(), [サービス事業所情報_更新日] = GETDATE()" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[生年月日],[性別],[有効フラグ]) Values ('U1',N'佐藤',N'一郎',N'ｻﾄｳ',N'ｲﾁﾛｳ','1940-05-01',N'男','1')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2024-01-01','2025-12-31')" & vbLf &
             "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン],[福祉施設_摘要理由]) Values ('U1',202404,'M1','1')" & vbLf &
@@ -20,7 +21,7 @@ Public Class BillJobTests
         CType(国保連サービスコード.get介護保険マスタDictionary(), Dictionary(Of String, String()))("51") = {"1111000732 介護福祉施設サービス３"}
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
-        Call New _fプログラム開始().Show()
+        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show()
         mCashManager.ReloadCashData(True)
     End Sub
 
@@ -34,8 +35,24 @@ Public Class BillJobTests
         Assert.Equal("佐藤 一郎", 結果.Single.氏名)
         Assert.True(c画面_国保連or包括.Write請求CSV(c画面_国保連or包括.en請求計算方法.国保連, 国保連))
         Dim lines = File.ReadAllLines(fc.aシステム関係.実行時のEXEパス() & "\請求temp\国保連\J1370000001\HR060401.csv", Text.Encoding.GetEncoding(932))
-        File.WriteAllLines("/tmp/wt-bill/claim.txt", lines)
         ' The office's summary: one claim of 30 days x 732 units at 10.00 yen, 90% from the insurer.
         Assert.Equal("""7101"",""202404"",""1370000001"",""1"",""00"",""01"",""000001"",""00000021960"",""000000219600"",""000000197640"",""000000000000"",""000000021960""", String.Join(",", lines(0).Split(","c).Take(12)))
+        Assert.Equal("""7181"",""02"",""202404"",""1370000001"",""00131003"",""0000000001"",""51"",""1111"",0732,30", String.Join(",", lines(2).Split(","c).Take(10)))
+    End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoice_ChargesTheResidentsShare()
+        Start("")
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+        Dim job = c画面_国保連or包括.Remake請求JOB_利用者請求データ(202404, {New cデータ_請求手順_利用者別 With {.FK_利用者 = "U1"}})
+        Dim calc As New c印刷_利用者請求書
+        calc.Exec利用者請求書印刷_請求計算(202404, job, New Dictionary(Of String, Boolean) From {{"51", True}}, True, True)
+        Dim 請求書 = c印刷_利用者請求書.請求書データ_リスト.Single
+        Dim 行 = 請求書.行ごとの請求データ_リスト.Last
+        Assert.Equal({"介護福祉施設サービス３", "732", "30", "197640", "21960"}, {行.サービス名称, CStr(行.単位), CStr(行.回数), CStr(行.保険請求額), CStr(行.利用者負担額)})
+        Assert.Equal(30, 請求書.入所系_サービス利用日リスト.Count(Function(n) n > 0))
+        Assert.Equal("佐藤 一郎", 請求書.氏名)
+        Assert.Equal(21960, 請求書.合計_請求額)
+        Assert.Equal(21960, c印刷_利用者請求書.Getサービス種類別_利用者負担額合計("51"))
     End Sub
 End Class
