@@ -42,17 +42,22 @@ Public Class BillJobTests
 
     <Fact>
     Public Sub ResidentsInvoice_ChargesTheResidentsShare()
-        Start("")
+        ' U2 has the same month under a 償還 (reimbursement) restriction: the invoice charges the whole cost.
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('U2',N'鈴木',N'二郎')" & vbLf &
+              "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[給付制限_区分1],[給付制限_内容1開始日付]) Values ('U2','131003','0000000002',N'要介護３','2024-01-01','2025-12-31',N'2.償還','2024-01-01')" & vbLf &
+              "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン]) Values ('U2',202404,'M2')" & vbLf &
+              "Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('M2','U2',202404,'J1','51','1111','" & New String("5"c, 30) & "00')")
         Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
-        Dim job = c画面_国保連or包括.Remake請求JOB_利用者請求データ(202404, {New cデータ_請求手順_利用者別 With {.FK_利用者 = "U1"}})
+        Dim job = c画面_国保連or包括.Remake請求JOB_利用者請求データ(202404, {New cデータ_請求手順_利用者別 With {.FK_利用者 = "U1"}, New cデータ_請求手順_利用者別 With {.FK_利用者 = "U2"}})
         Dim calc As New c印刷_利用者請求書
         calc.Exec利用者請求書印刷_請求計算(202404, job, New Dictionary(Of String, Boolean) From {{"51", True}}, True, True)
-        Dim 請求書 = c印刷_利用者請求書.請求書データ_リスト.Single
+        Dim 請求書 = c印刷_利用者請求書.請求書データ_リスト(0)
+        Assert.Equal(219600, c印刷_利用者請求書.請求書データ_リスト(1).合計_請求額)
         Dim 行 = 請求書.行ごとの請求データ_リスト.Last
         Assert.Equal({"介護福祉施設サービス３", "732", "30", "197640", "21960"}, {行.サービス名称, CStr(行.単位), CStr(行.回数), CStr(行.保険請求額), CStr(行.利用者負担額)})
         Assert.Equal(30, 請求書.入所系_サービス利用日リスト.Count(Function(n) n > 0))
         Assert.Equal("佐藤 一郎", 請求書.氏名)
         Assert.Equal(21960, 請求書.合計_請求額)
-        Assert.Equal(21960, c印刷_利用者請求書.Getサービス種類別_利用者負担額合計("51"))
+        Assert.Equal(21960 + 219600, c印刷_利用者請求書.Getサービス種類別_利用者負担額合計("51"))
     End Sub
 End Class
