@@ -370,11 +370,13 @@ Partial Public Class en
         様式第八 = 8
         様式第九 = 9
         訪問看護 = 102
-        短期入所生活 = 103
-        短期入所療養 = 104
-        特定施設 = 106
-        地域密着型老人福祉 = 108
-        老人保健施設 = 109
+        ' The forms under the names the detail record (02) gives them by what they hold:
+        ' short stays 21/24 and 22/25, the 福祉施設 51 (特定施設), GH and 特定施設 32/33, 老健 and 医療院 52/55.
+        短期入所生活 = 様式第三
+        短期入所療養 = 様式第四
+        特定施設 = 様式第八
+        地域密着型老人福祉 = 様式第六
+        老人保健施設 = 様式第九
         伝送_施設 = 200
         V4_施設 = 201
         様式第0三 = 様式第三

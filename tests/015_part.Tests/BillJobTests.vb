@@ -33,6 +33,7 @@ Public Class BillJobTests
         Dim 結果 As New List(Of cV4_請求_利用者情報), エラー As New List(Of cデータ_請求手順_利用者別), 国保連 As New List(Of cデータ_請求_国保連)
         c画面_国保連or包括.Calc請求計算_V4(c画面_国保連or包括.en請求計算方法.国保連, New cデータ_請求手順定義 With {.作成番号 = 1, .対象年月 = 202404}, 結果, エラー, 国保連, Nothing)
         Assert.Equal("佐藤 一郎", 結果.Single.氏名)
+        Assert.Empty(エラー.SelectMany(Function(e) e.ErrMsg_リスト))
         Assert.True(c画面_国保連or包括.Write請求CSV(c画面_国保連or包括.en請求計算方法.国保連, 国保連))
         Dim lines = File.ReadAllLines(fc.aシステム関係.実行時のEXEパス() & "\請求temp\国保連\J1370000001\HR060401.csv", Text.Encoding.GetEncoding(932))
         ' The office's summary: one claim of 30 days x 732 units at 10.00 yen, 90% from the insurer.
