@@ -10,7 +10,7 @@ Partial Public Class cV4_請求_基本
         Dim i As Integer = 0
 
         ' Clone数値項目以外 has already copied every field that is not Int32, Int32[] or 日付リスト,
-        ' sharing any reference-type values with the original; the clone's arrays are new. This loop copies only the
+        ' sharing any reference-type values with the original. This loop copies only the
         ' numeric fields by value. Double fields are copied in both passes with the same
         ' result.
         For Each pField As Reflection.FieldInfo In myPublicFieldList
@@ -20,9 +20,9 @@ Partial Public Class cV4_請求_基本
                 ElseIf "Double" = .FieldType.Name Then
                     .SetValue(newInstance, .GetValue(orgInstance))
                 ' Int32[] fields are matched by name, so a new Int32[] field must get its own
-                ' branch here. Otherwise the clone keeps whatever array the constructor gave
-                ' it. Each branch copies element by element into the clone's existing array,
-                ' so that array must be at least as long as the original's.
+                ' branch here. Otherwise the clone keeps the zeroed array Clear数値など_請求情報関連
+                ' gave it. Each branch copies element by element into the clone's array, so
+                ' that array must be at least as long as the original's.
                 ElseIf .Name = "公費含む回数" Then
                     For i = 0 To orgInstance.公費含む回数.Length - 1
                         newInstance.公費含む回数(i) = orgInstance.公費含む回数(i)

@@ -4,7 +4,7 @@ Imports Xunit
 ''' <summary>The billing jobs (TOP button 請求): a resident's month from the month's results, as the 国保連 claim file and as the resident's invoice.</summary>
 Public Class BillJobTests
     Private Shared Sub Start(seed As String)
-        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+        StartTests.NewDb("FirstCareV7_特養",
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
             "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51],[自己_事業所番号_51]) Values ('J1','1370000001')" & vbLf &
@@ -13,11 +13,6 @@ Public Class BillJobTests
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2024-01-01','2025-12-31')" & vbLf &
             "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン],[福祉施設_摘要理由]) Values ('U1',202404,'M1','1')" & vbLf &
             "Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('M1','U1',202404,'J1','51','1111','" & New String("5"c, 30) & "00')" & vbLf & seed)
-        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
-        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
-        fc.IniFc = New cIniFile(ini)
-        PropRes.SQL_DbName = ""
-        fc._AdoObj_ReNew(False)
         CType(国保連サービスコード.get介護保険マスタDictionary(), Dictionary(Of String, String()))("51") = {"1111000732 介護福祉施設サービス３"}
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
