@@ -84,6 +84,9 @@ Partial Public Class c印刷_利用者請求書
                 If r.Is30日超スケジュール Then dcサービス種類別_30日超スケジュールのみ利用者負担額合計(種類) += line.利用者負担額
                 If Not 種類済み.Contains(種類) Then 種類済み.Add(種類) : dcサービス種類別_人数(種類) += 1
             Next
+            ' What the resident pays in full (over a limit, 30 days over, 償還) is its own row, as the layouts print it.
+            If 0 < s.合計_利用者負担額_全額自費分 Then s.行ごとの請求データ_リスト.Add(New cデータ_請求_利用者請求書.c請求_1行分_データ With {.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_支給限度基準超過分,
+                .サービス名称 = "支給限度基準超過分等（全額自己負担）", .利用者負担額 = s.合計_利用者負担額_全額自費分})
             s.施設専用フォーマット明細行リスト.AddRange(s.行ごとの請求データ_リスト)
             s.施設専用フォーマット明細行リスト中の介護保険合計行Idx = s.施設専用フォーマット明細行リスト.FindLastIndex(Function(l) l.明細または合計 = en.利用者請求書_行区分.合計行 AndAlso l.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_介護サービス)
             o請求書データ_リスト.Add(s)

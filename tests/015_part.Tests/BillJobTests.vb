@@ -55,5 +55,18 @@ Public Class BillJobTests
         Assert.Equal("佐藤 一郎", 請求書.氏名)
         Assert.Equal(21960, 請求書.合計_請求額)
         Assert.Equal(21960 + 219600, c印刷_利用者請求書.Getサービス種類別_利用者負担額合計("51"))
+        ' The invoices printed: a box would tell of a detail not adding up to the amount charged.
+        Dim boxes = 0
+        Dim closer As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        boxes += 1 : f.Close()
+                                    Next
+                                End Sub
+        c印刷_利用者請求書.Is印刷_請求書 = True
+        calc.Exec利用者請求書印刷_印刷処理()
+        closer.Dispose()
+        Assert.Equal(0, boxes)
+        Assert.Contains("219,600 円 ", m印刷処理.PrintDataListOfList(1).Select(Function(c) c.Text1))
     End Sub
 End Class
