@@ -3,6 +3,15 @@ Imports Xunit
 
 ''' <summary>The billing jobs (TOP button 請求): a resident's month from the month's results, as the 国保連 claim file and as the resident's invoice.</summary>
 Public Class BillJobTests
+    Implements IDisposable
+
+    ''' <summary>The caches keep this office when a later test's database has none: they are read again from an empty one.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StartTests.NewDb("FirstCareV7_特養", "")
+        mCashManager.ReloadCashData(True)
+        mCashManager.Load自社情報() : mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+    End Sub
+
     Private Shared Sub Start(seed As String)
         StartTests.NewDb("FirstCareV7_特養",
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
