@@ -145,12 +145,14 @@ Public Class cデータ_基本
     End Sub
 
     ''' <summary>
-    ''' Writes the data (isNew: as a new row) under the write lock; False when the lock is held or
+    ''' Writes the data (isNew, or no 更新キー yet: as a new row) under the write lock; False when the lock is held or
     ''' SaveData_Lock直後 fails, and then nothing is written.
     ''' </summary>
     Public Overridable Function SaveData(ByVal isNew As Boolean, Optional ByVal defaultTblName As String = "", Optional ByVal defaultUniqueKey As String = "") As Boolean
         If defaultTblName <> "" Then SQL_TblName = defaultTblName
         If defaultUniqueKey <> "" Then 更新キー = defaultUniqueKey
+        ' A row never stored (no 更新キー) is new whatever the caller says: screens save it with "保存".
+        isNew = isNew OrElse 更新キー = ""
         SaveData_直前の処理()
         Dim ado As cAdo = mLock.LockDB()
         If ado Is Nothing Then Return False
@@ -158,7 +160,7 @@ Public Class cデータ_基本
         Try
             ok = SaveData_Lock直後(ado, isNew)
             If ok Then
-                ado.GetRs_Update(SQL_TblName, If(isNew OrElse 更新キー = "", "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
+                ado.GetRs_Update(SQL_TblName, If(isNew, "1 = 0", mV4_Ado.SQL_検索_更新キー(更新キー)))
                 If ado.EOF Then
                     ado.Append()
                     isNew = True
@@ -181,9 +183,10 @@ Public Class cデータ_基本
 
     ''' <summary>
     ''' The items' fields go into the cursor's current row, which is written when new, changed, or
-    ''' when SaveData_Extra says so. A new row without 更新キー gets one.
+    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new on an empty cursor appends the row.
     ''' </summary>
     Public Overridable Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
+        If isNew AndAlso adoObj.EOF Then adoObj.Append()
         If 更新キー = "" Then 更新キー = Guid.NewGuid.ToString
         Dim log As New List(Of String)
         If mIs全項目 Then

@@ -1,0 +1,161 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>The daily-work jobs (施設日常業務) from the program's start: care records entered through their dialogs, saved and listed again.</summary>
+Public Class DailyJobTests
+    Implements IDisposable
+
+    ''' <summary>The program knows one main frame: one shown before (or by) a test is closed, so the next new frame is the program's one.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run.メインフレームForm?.Dispose()
+        Global.施設版.My.MyProject.Forms._fプログラム開始 = Nothing
+    End Sub
+
+    ''' <summary>Starts on a fresh database with staff S1 logged in and resident KY1 staying in room 101 this month.</summary>
+    Private Sub Start(Optional seed As String = "")
+        Dim first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf & seed)
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        Dispose()
+        Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+    End Sub
+
+    ''' <summary>While a WinForms timer runs, each modal form of type T is handed once to fill (its own boxes are closed too); other modal boxes are answered Yes (or closed) and their texts kept.</summary>
+    Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        If Not seen.Add(f) Then
+                                            f.Close()
+                                        ElseIf TypeOf f Is T AndAlso fill IsNot Nothing Then
+                                            f.BeginInvoke(Sub()
+                                                              Try
+                                                                  fill(CType(f, T))
+                                                              Catch ex As Exception
+                                                                  boxes.Add(ex.ToString)
+                                                              End Try
+                                                          End Sub)
+                                        Else
+                                            boxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.GetType.Name))
+                                            Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
+                                            If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Return closer
+    End Function
+
+    ''' <summary>On the care-record screen with KY1 chosen (none yet: the screen says so), the entry button opens its dialog, filled and saved; the list's first row after.</summary>
+    Private Function EnterCareRecord(Of T As Form)(button As Func(Of fケア記録, Button), fill As Action(Of T)) As ケア記録行表示Ctl
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Dim f = CType(Run.クライアントForm, fケア記録)
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(fill, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            button(f).PerformClick()
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Return f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
+    End Function
+
+    <Fact>
+    Public Sub CareRecord_VitalsEnteredInTheDialog_AreSavedAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_バイタル)(Function(f) f.btnバイタル, Sub(d)
+                                                                             d.time記録日時.Text = "09:30"
+                                                                             d.cmb脈拍.Text = "72" : d.cmb血圧_高.Text = "128" : d.cmb血圧_低.Text = "76" : d.cmb体温.Text = "36.4"
+                                                                             d.cmb体重.Text = "52" : d.cmb体重_小数点第一位.Text = "5"
+                                                                             d.btn保存.PerformClick()
+                                                                         End Sub)
+        Assert.Equal("バイタル記録", row.lbl分類.Text)
+        Assert.Contains("128", row.rtxt内容.Text)
+        Dim v = CType(row.mデータ, cデータ_バイタル)
+        Assert.Equal(Date.Today.AddHours(9.5), v.記録日時)
+        Assert.Equal("052.5", v.体重)
+        Assert.Equal("S1", v.職員コード)
+    End Sub
+
+    <Fact>
+    Public Sub Report_RowAddedAndSaved_IsShownWhenTheScreenOpensAgain()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Dim f = CType(Run.クライアントForm, f日常業務_報告連絡)
+            f.btn行追加.PerformClick()
+            Dim row = CType(f.Panel追加行.Controls(0), My記録系_行_基本)
+            row.画面_分類.ComboBox1.Text = "申し送り"
+            row.画面_内容.TextBox1.Text = "夜間は良眠"
+            f.btn保存.PerformClick()
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+        Dim shown = CType(CType(Run.クライアントForm, f日常業務_報告連絡).Panel追加行.Controls(0), My記録系_行_基本)
+        Assert.Equal("夜間は良眠", shown.画面_内容.TextBox1.Text)
+        Assert.Equal("申し送り", shown.画面_分類.ComboBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CareRecord_ExcretionEnteredInTheDialog_IsSavedAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_排泄)(Function(f) f.btn排泄, Sub(d)
+                                                                       d.time記録日時.Text = "06:10"
+                                                                       d.chk失禁.Checked = True : d.txtコメント.Text = "夜間に失禁"
+                                                                       d.btn保存.PerformClick()
+                                                                   End Sub)
+        Assert.Equal("排泄記録", row.lbl分類.Text)
+        Assert.Contains("夜間に失禁", row.rtxt内容.Text)
+        Assert.Equal(Date.Today.AddHours(6).AddMinutes(10), CType(row.mデータ, cデータ_排泄管理).記録日時)
+    End Sub
+
+    <Fact>
+    Public Sub CareRecord_MealEnteredInTheDialog_IsSavedAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_食事水分)(Function(f) f.btn食事水分, Sub(d)
+                                                                           d.rb昼食.Checked = True : d.time記録日時.Text = "12:00"
+                                                                           For Each c In {"主食", "副食"}
+                                                                               CType(d.GetType.GetField("MyComboBtn" & c, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MyComboButton).Text = If(c = "主食", "8 割", "7 割")
+                                                                           Next
+                                                                           d.btn保存.PerformClick()
+                                                                       End Sub)
+        Assert.Equal("食事/水分摂取記録", row.lbl分類.Text)
+        Dim m = CType(row.mデータ, cデータ_食事摂取)
+        Assert.Equal({"昼食", "8", "7"}, {m.食事摂取_区分, m.食事_主食, m.食事_副食})
+    End Sub
+
+    <Fact>
+    Public Sub CareInfo_MealTypesChosenAndSaved_AreShownAgainForTheirDate()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称],[無効]) Values (1,0,N'常食','1'), (2,1,N'米飯','1'), (3,2,N'刻み','1')")
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d新規作成)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, f日常常務_ケア情報)
+            f.btn新規.PerformClick()
+            For Each c In {f.cbx食事区分_朝食, f.cbx主食形態_朝食, f.cbx副食形態_朝食, f.cbx食事区分_昼食, f.cbx主食形態_昼食, f.cbx副食形態_昼食, f.cbx食事区分_夕食, f.cbx主食形態_夕食, f.cbx副食形態_夕食}
+                c.SelectedIndex = 0
+            Next
+            f.txt備考.Text = "汁物にとろみ"
+            f.btn保存.PerformClick()
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+        End Using
+        Assert.Empty(boxes)
+        Dim shown = CType(Run.クライアントForm, f日常常務_ケア情報)
+        Assert.Equal(1, shown.cbx作成日.Items.Count)
+        Assert.Equal("汁物にとろみ", shown.txt備考.Text)
+        Assert.Equal("米飯", shown.cbx主食形態_昼食.Text)
+    End Sub
+End Class

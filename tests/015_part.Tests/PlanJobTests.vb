@@ -1,0 +1,167 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' The care-plan screens (施設サービス計画) and the maintenance screen (維持管理) as a user works them:
+''' opened by Run.DispatchPage after the program's start, filled in, saved, opened again.
+''' </summary>
+Public Class PlanJobTests
+    Implements IDisposable
+    ' Modal boxes answered as a user would: their first button (OK, Yes), unless OnDialog fills the box.
+    Private Shared ReadOnly Answerer As New Timer With {.Interval = 150}
+    Private Shared OnDialog As Func(Of Form, Boolean) = Function(d) False
+    ' The resident's plan (sheet 1) number 1, FK_計画_基準 7.
+    Private Const Plan7 As String = "Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')"
+
+    Shared Sub New()
+        AddHandler Answerer.Tick, Sub()
+                                      For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                          If OnDialog(f) Then Continue For
+                                          Dim b = f.Controls.OfType(Of Button).FirstOrDefault()
+                                          If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                      Next
+                                  End Sub
+    End Sub
+
+    Private Shared Sub Start(seed As String)
+        Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0001',N'佐藤',N'一郎')" & vbLf & seed)
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        Assert.True(RunTOP画面.Isパスワード一致("admin", "admin"))
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Answerer.Enabled = True
+    End Sub
+
+    ' The program ends after each test as a user closes it, so the next test (of any class) starts it afresh.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run.メインフレームForm.Close()
+        Application.DoEvents()
+        Answerer.Enabled = False
+        OnDialog = Function(d) False
+    End Sub
+
+    ' A click as the button raises it (a screen left hidden by an earlier test's frame takes no PerformClick).
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Open(Of T As Form)(page As Integer, Optional major As en.タブボタン_番号 = en.タブボタン_番号.施設サービス計画, Optional minor As en.タブシート_番号 = en.タブシート_番号.施設サービス計画書_施設) As T
+        Run.DispatchPage(major, minor, page)
+        Application.DoEvents()
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    <Fact>
+    Public Sub Plan1_NewPlanIsNumbered_SavedShownAgain_AndDeleted()
+        Start("")
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
+        Assert.Equal(0, f.cmb計画作成日.Items.Count)
+        Click(f.btn新規)
+        f.txt居宅S計画1_意向.Text = "自宅に帰りたい"
+        Click(f.btn保存)
+        f = Open(Of f施設サービス計画書_計画書1)(0)
+        Assert.Equal(1, f.cmb計画作成日.Items.Count)
+        Assert.Equal("自宅に帰りたい", f.txt居宅S計画1_意向.Text)
+        Dim k1 = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書1)(mAdo.TBL_KEIKAKUSYO_1, "").Single
+        Assert.Equal({1, 1}, {k1.FK_計画_基準, k1.計画書番号})
+        Assert.Equal(1, mCashManager.Get利用者情報("KY0001").K_サービス計画書_最新作成番号)
+        Click(f.btn削除)
+        Assert.Equal(0, f.cmb計画作成日.Items.Count)
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount(mAdo.TBL_KEIKAKUSYO_1, ""))
+    End Sub
+
+    <Fact>
+    Public Sub Plan2_RowsOfThePlan_SavedInTheirOrder_AndShownAgain()
+        Start(Plan7)
+        Dim f = Open(Of f施設計画書_計画書2)(1)
+        Dim rows = f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).ToArray
+        Assert.Equal(4, rows.Length)
+        rows(0).ttb居宅_計画書2_課題.Text = "歩きたい"
+        rows(1).ttb居宅_計画書2_課題.Text = "食べたい"
+        rows(1)._MySelected = True
+        Click(f.btn上移動)
+        Click(f.btn保存)
+        f = Open(Of f施設計画書_計画書2)(1)
+        Assert.Equal({"食べたい", "歩きたい", "", ""}, f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).Select(Function(r) r.ttb居宅_計画書2_課題.Text).ToArray)
+        ' Each row is numbered in its order and keyed (PK_計画書2, which its monitorings point at) once, when new.
+        Dim saved = cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "[FK_計画_基準] = 7", "[計画書2番号]")
+        Assert.Equal({1, 2, 3, 4}, saved.Select(Function(r) r.計画書2番号).ToArray)
+        Assert.Equal(4, saved.Select(Function(r) r.PK_計画書2).Where(Function(k) k > 0).Distinct.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LoginUsers_StaffPasswordSaved_AndAPCTakenOffTheLoginCount()
+        Start("Insert Into [M_ログインユーザー情報] ([ログイン名],[ログイン情報]) Values ('PC1','2024-04-01 09:00'), ('PC2','2024-04-01 10:00')")
+        Dim f = Open(Of f維持管理_ログインユーザー設定画面)(0, en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_ユーザログイン)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+        f.txtパスワード.Text = "new"
+        f.CheckBox22.Checked = True
+        Click(f.btn保存)
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "new"))
+        Assert.Equal("2 名", f.lblログイン数.Text)
+        f.MyGradSelectList1.ListIndex = 0
+        Click(f.btn選択行のPCを削除)
+        Assert.Equal("1 名", f.lblログイン数.Text)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_ログインユーザー情報", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Meeting_NewMeetingOfThePlanIsNumbered_SavedAndShownAgain()
+        Start(Plan7)
+        Dim f = Open(Of f施設計画書_サービス担当者会議)(3)
+        Click(f.btn新規)
+        f.txt検討内容.Text = "食事形態の変更"
+        f.cmb出席者2.ComboBox1.Text = "看護師 田中"
+        Click(f.btn保存)
+        f = Open(Of f施設計画書_サービス担当者会議)(3)
+        Assert.Equal(1, f.cmb会議作成日.Items.Count)
+        Assert.Equal("食事形態の変更", f.txt検討内容.Text)
+        Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
+        Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
+        Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
+    End Sub
+
+    <Fact>
+    Public Sub MonitoringEvaluation_OfAGoal_EnteredInItsDialog_ShownUnderTheGoal()
+        Start(Plan7 & vbLf & "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
+        Dim f = Open(Of f施設計画書_モニタリング_評価)(8)
+        Dim goal = f.Pnl行.Controls.OfType(Of My施設計画書_モニタリング_評価_目標).Single
+        Assert.Equal(0, goal.get件数)
+        OnDialog = Function(d)
+                       Dim r = TryCast(d, d施設計画書_モニタリング_評価_登録)
+                       If r Is Nothing Then Return False
+                       r.MyCombo職員情報1._Selected職員Key = "S1"
+                       r.txt所見.Text = "杖で歩けている"
+                       r.btn保存.PerformClick()
+                       Return True
+                   End Function
+        Click(goal.lbl長期目標)
+        goal = f.Pnl行.Controls.OfType(Of My施設計画書_モニタリング_評価_目標).Single
+        Assert.Equal(1, goal.get件数)
+        Dim e = cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング評価)("T_サービス計画_施設サービス計画_モニタリング評価", "").Single
+        Assert.Equal({"5", "S1", "杖で歩けている"}, {e.FK_計画書2, e.評価者, fc.s文字関係.DecodeChar(e.所見, True)})
+    End Sub
+
+    <Fact>
+    Public Sub Plan1_NewPlanCopiedFromTheShownOne_TakesItsSheet2Rows()
+        Start(Plan7 & vbLf & "Insert Into [T_サービス計画_施設サービス計画_計画書2] ([FK_利用者],[FK_計画_基準],[PK_計画書2],[計画書2番号],[長期目標]) Values ('KY0001',7,5,1,N'歩く')")
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
+        OnDialog = Function(d)
+                       Dim n = TryCast(d, d島村_新規作成_基本Dlg)
+                       If n IsNot Nothing Then n.RadioButton2.Checked = True
+                       Return False
+                   End Function
+        Click(f.btn新規)
+        Click(f.btn保存)
+        Assert.Equal({"7:歩く", "8:歩く"}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "", "[FK_計画_基準]").Select(Function(r) r.FK_計画_基準 & ":" & r.長期目標).ToArray)
+    End Sub
+End Class

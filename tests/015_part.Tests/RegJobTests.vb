@@ -1,0 +1,126 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' 各種登録情報: a record entered on its sheet (opened as the TOP button does), saved with the sheet's own buttons,
+''' listed in the side list and shown again when the sheet is opened anew; the boxes that come up are checked.
+''' </summary>
+Public Class RegJobTests
+    Implements IDisposable
+    ' The message boxes and dialogs shown, answered with their first button (Yes, OK).
+    Private mBoxes As New List(Of String)
+    Private closer As New Timer With {.Interval = 200}
+
+    Private Sub Start(Optional seed As String = "")
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed) & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        fc_.s_DB名からエディションを再設定()
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        fc.IsUnitTesting = True
+        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        Threading.Thread.Sleep(2000) ' the cache's stamps are whole seconds, a save's stamp one second back: a user takes a moment
+        closer.Enabled = True
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
+                                        f.Controls.OfType(Of Button).First.PerformClick()
+                                    Next
+                                End Sub
+    End Sub
+
+    ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        fc.Is体験版ボタン押下による体験版モード = False
+        RunTOP画面.Top画面_Show()
+    End Sub
+
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, 0)
+        Application.DoEvents()
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
+    Private Shared Sub Click(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+        RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub Staff_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Click(f.btn新規作成)
+        f.txt職員コード.Text = "S7" : f.txt姓.Text = "佐藤" : f.txt名.Text = "一郎" : f.txt姓_かな.Text = "さとう" : f.txt名_かな.Text = "いちろう"
+        f.chk施設長.Checked = True
+        Click(f.Button2)
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Contains(m職員リスト.SyokuinList, Function(x) x IsNot Nothing AndAlso x.SyokuinCode = "S7" AndAlso x.Sei = "佐藤")
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Assert.Equal({"S7", "一郎", "いちろう"}, {f.txt職員コード.Text, f.txt名.Text, f.txt名_かな.Text})
+        Assert.True(f.chk施設長.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub Staff_DeletedFromTheSheet_UnlessAResidentHasThemInCharge()
+        Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_施設長]) Values ('S1',N'山田',N'花子','1','1'), ('S2',N'川上',N'次郎','1','1')" & vbLf &
+              "Insert Into [M_利用者_個人] ([姓],[担当者コード_利用者],[有効フラグ]) Values (N'入所',N'S1','1')")
+        mFirstCare_共通情報.Selected職員Key = "S1"
+        Dim f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        Click(f.Button3)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("S2")
+        Click(f.Button3)
+        Assert.Equal({"削除しますか？", "この職員は、利用者の担当者として指定されているので削除できません。", "削除しますか？"}, mBoxes)
+        Assert.Equal({"S1"}, m職員リスト.SyokuinList.Where(Function(x) x IsNot Nothing AndAlso x.Sei <> "").Select(Function(x) x.SyokuinCode))
+    End Sub
+
+    <Fact>
+    Public Sub OwnFacility_TakesTheRegisteredOfficeOfItsServiceType()
+        Start("Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類51_老人福祉施設],[種類51_名称],[種類51_老人福祉施設_名称]) Values ('J1','1370000001',N'青空ホーム','1','1',N'青空ホーム',N'青空ホーム')")
+        fc.Is体験版ボタン押下による体験版モード = True ' the trial's button: all service types open
+        Dim f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Dim cmb = CType(f.Controls.Find("cmb事業所51", True)(0), ComboBox)
+        cmb.SelectedIndex = 1
+        Click(mComSub.GetChildControlsList(f, True).OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Equal("J1", mCashManager.mJisyaJoho.自己_PK_事業者リスト(51))
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Assert.Equal("1370000001 青空ホーム", CType(f.Controls.Find("cmb事業所51", True)(0), ComboBox).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Insurer_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
+        Click(f.Controls.OfType(Of Button).First(Function(b) "新規".Equals(b.Tag)))
+        f.txt保険者番号.Text = "131011" : f.txtふりがな.Text = "ちよだく" : f.txt保険者名.Text = "千代田区"
+        Click(f.Controls.OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Contains(m保険者リスト.HokensyaList, Function(x) x.保険者番号 = "131011")
+        Open(Of Form)(en.タブシート_番号.各種登録情報_職員)
+        f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
+        Assert.Equal({"131011", "千代田区"}, {f.txt保険者番号.Text, f.txt保険者名.Text})
+    End Sub
+
+    <Fact>
+    Public Sub ServiceOutsideTheInsurance_SavedFromTheSheet_ListedAndShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
+        Click(f.btn新規作成)
+        f.txt課金コード.Text = "K01" : f.txt名称.Text = "理美容" : f.txt名称_かな.Text = "りびよう" : f.txt金額.Text = "1500"
+        Click(f.Button2)
+        Assert.Equal({"新規作成", "保存しますか？"}, mBoxes) ' blank or copy, then the save's question
+        Assert.Contains(m保険外サービスリスト.HokengaiList, Function(x) x.課金コード = "K01" AndAlso x.金額 = 1500)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
+        Assert.Equal({"K01", "理美容"}, {f.txt課金コード.Text, f.txt名称.Text})
+    End Sub
+End Class
