@@ -25,7 +25,7 @@ Public Class BillJobTests
         CType(国保連サービスコード.get介護保険マスタDictionary(), Dictionary(Of String, String()))("51") = {"1111000732 介護福祉施設サービス３"}
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
-        If Run.メインフレームForm Is Nothing Then Call New _fプログラム開始().Show()
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
         mCashManager.ReloadCashData(True)
     End Sub
 

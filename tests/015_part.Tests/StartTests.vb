@@ -78,6 +78,7 @@ Public Class StartTests
         fc_.Is体験版モード = True
         If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start() ' one frame a process: a second frame is no MDI container
         mCashManager.ReloadCashData(True)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing) ' the own offices of this database, as the start reads them
         Assert.True(RunTOP画面.IsVisible_TOP画面)
         ' The report list of an empty database says so in a message box, closed here as a user would.
         Dim boxes = 0
@@ -101,7 +102,7 @@ Public Class StartTests
             Next
         Next
         closer.Dispose()
-        Assert.Empty(failed)
+        Assert.True(failed.Count = 0, String.Join(vbLf, failed))
         Assert.Equal(1, boxes)
     End Sub
 End Class

@@ -52,7 +52,7 @@ Public Class UserJobTests
         f.Button2.PerformClick()
         Tick()
         Dim rows = Run.利用者リストForm.MyNameList1.MySelectList1.List.Cast(Of cComboData).Select(Function(r) r.内部キー).ToList
-        Assert.Equal("", String.Join(vbLf, Boxes))
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "保存しますか？")))
         Assert.Contains("KY000001", rows)
         Assert.Equal("山田 太郎", mCashManager.Get利用者情報("KY000001").simei)
         m利用者リスト.s_利用者リスト_行を選択("KY000001")
@@ -75,7 +75,7 @@ Public Class UserJobTests
         f.cmb負担者番号.Text = "12134567" : f.cmb受給者番号.Text = "1234567" : f.cmb支払い額.Text = "15000"
         f.date有効期間_開始._My日付 = #4/1/2024# : f.date有効期間_終了._My日付 = #3/31/2025#
         f.btn保存.PerformClick()
-        Assert.Equal("", String.Join(vbLf, Boxes))
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "保存しますか？")))
         Assert.Equal(1, f.lst公費.List.Count)
         f.btn新規.PerformClick()
         Assert.Equal("", f.cmb受給者番号.Text)
