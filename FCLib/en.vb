@@ -8,6 +8,9 @@ Partial Public Class en
         居宅_支援版
         居宅_提供版
         体験版
+        特養版
+        老健版
+        介護医療院版
     End Enum
 
     Public Enum タブボタン_番号

@@ -57,6 +57,7 @@ Public Class cお知らせ_画面
 
 			Dim reader = New IO.StreamReader(e.Result, System.Text.Encoding.UTF8)
 			html = reader.ReadToEnd
+			reader.Close() ' the feed's connection is free again for the next read
 
 			writer.Write(html)
 			writer.Flush()

@@ -706,6 +706,7 @@ Module fc_
         ' is matched case-insensitively.
         If InStr(DB, "老健") > 0 Then
             fc.Is老健版 = True
+            aシステム関係_DATA.__Edition = en.FC_エディション.老健版
         ElseIf InStr(DB, "特養") > 0 _
              OrElse InStr(DB, "小特") > 0 Then
             fc.Is小規模特養版 = False
@@ -715,13 +716,17 @@ Module fc_
                 fc.Is小規模特養版 = True
             End If
             fc.Is特養版 = True
+            aシステム関係_DATA.__Edition = en.FC_エディション.特養版
         ElseIf InStr(DB, "医療院") > 0 Then
             fc.Is介護医療院版 = True
+            aシステム関係_DATA.__Edition = en.FC_エディション.介護医療院版
         ElseIf InStr(UCase(DB), "GH") > 0 Then
             Is生活介護版_起動時パラメータ_GH版 = True
+            aシステム関係_DATA.__Edition = en.FC_エディション.生活介護版
         ElseIf InStr(DB, "特定") > 0 _
              OrElse InStr(DB, "地特") > 0 Then
             特定施設版_サービス種類 = 33
+            aシステム関係_DATA.__Edition = en.FC_エディション.生活介護版
             If InStr(DB, "地特") > 0 Then
                 特定施設版_サービス種類 = 36
                 Is生活介護版_起動時パラメータ_地域密着型特定施設版 = True

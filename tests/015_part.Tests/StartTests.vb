@@ -40,6 +40,29 @@ Public Class StartTests
         NewDb("FirstCareV7_小特", "")
         fc_.s_DB名からエディションを再設定()
         Assert.True(fc.Is特養版 AndAlso fc.Is小規模特養版)
+        NewDb("FirstCareV7_特養", "")
+        fc_.s_DB名からエディションを再設定()
+        Assert.Equal("特養版", fc_.__Edition文字列()) ' the edition in a backup's file name
+    End Sub
+
+    <Fact>
+    Public Sub NewsSheet_ShowsThePostsOfTheFeed()
+        NewDb("FirstCareV7_特養", "")
+        Dim title = "News " & Guid.NewGuid.ToString("N")
+        Using web As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
+            web.UploadString("http://127.0.0.1:18080/news/wp-json/posts", "{""date"":""2099-01-01T00:00:00"",""title"":""" & title & """,""content"":""<p>本文</p>""}")
+        End Using
+        Dim html = Path.Combine(fc.aシステム関係.実行時のEXEパス(), "osirase.html")
+        File.Delete(html)
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        Run.DispatchPage(en.タブボタン_番号.お知らせ, en.タブシート_番号.お知らせ_TOP, 0)
+        Dim waited = Stopwatch.StartNew
+        Do Until (File.Exists(html) AndAlso File.ReadAllText(html).Contains(title)) OrElse waited.ElapsedMilliseconds > 10000
+            Application.DoEvents() : Threading.Thread.Sleep(50)
+        Loop
+        Assert.Contains(title, File.ReadAllText(html))
     End Sub
 
     <Fact>

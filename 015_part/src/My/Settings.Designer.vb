@@ -55,7 +55,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://vendor.example/wp-json/posts?filter[category_name]=service-infos&filter[posts" & _ 
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18080/news/wp-json/posts?filter[category_name]=service-infos&filter[posts" & _ 
             "_per_page]="),  _
          Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Design", "CA1057")>  _
         Public Property GetJSonDataURL() As String
