@@ -149,7 +149,7 @@ Public Class c維持管理_データクリア
                 クライアントForm.pbar進行状況.Maximum = dbList.Length + 1
                 クライアントForm.pbar進行状況.Minimum = 0
                 For Each sTable In dbList
-                    If sTable <> "" Then
+                    If sTable <> "" AndAlso sTable <> "K_管理情報" Then ' the management row that a start reads stays
                         .ExeCmd_Truncate(UCase(sTable))
                     End If
                     クライアントForm.pbar進行状況.Value += 1

@@ -46,6 +46,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TrialDataClear_EmptiesTheDataAndTheProgramStartsAgain()
+        NewDb("FirstCareV7_特養", "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')")
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' the box that says the clear is done, closed as a user would
+        AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList.ForEach(Sub(f) f.Close())
+        Dim clear As New c維持管理_データクリア
+        Assert.True(CBool(GetType(c維持管理_データクリア).GetMethod("DeleteData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(clear, Nothing)))
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_職員", ""))
+        fc.__Is管理情報レコードなし = False
+        mCashManager.ReloadCashData(True) ' as the start after the clear reads its caches
+        closer.Dispose()
+        Assert.False(fc.__Is管理情報レコードなし)
+    End Sub
+
+    <Fact>
     Public Sub NewsSheet_ShowsThePostsOfTheFeed()
         NewDb("FirstCareV7_特養", "")
         Dim title = "News " & Guid.NewGuid.ToString("N")
