@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports _請求viewer
 Imports Xunit
 
@@ -35,5 +36,39 @@ Public Class LoadTests
         Assert.Equal("特養A本館", j.サービス別名称)
         Assert.Equal("東京都千代田区", j.住所)
         Assert.Null(cFC事業所データ.Get事業所情報From事業所AndサービスAnd識別番号("1310000001", "7173").事業所番号)
+    End Sub
+
+    ''' <summary>
+    ''' The viewer started as 015 starts it (the forms to show and -体験版 as its arguments) shows the offices and
+    ''' residents of the database its ini names.
+    ''' </summary>
+    <Fact>
+    Public Sub Start_ShowsTheOfficesAndResidentsOfTheDatabase()
+        Dim db = SqlStandIn.NewDatabase("VIEWER", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_保険者] ([保険者番号],[保険者名],[有効フラグ]) Values ('131016','千代田区','1')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('R1','高橋','一郎','1')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[認定の有効期間_開始]) Values ('R1','131016','0000000009','2024-04-01')" & vbLf &
+            "Insert Into [M_登録情報_サービス事業者] ([事業所番号],[名称],[有効フラグ],[種類51_老人福祉施設]) Values ('1310000009','特養B','1','1')")
+        Dim ini = Path.Combine(Path.GetTempPath(), db & ".ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = "" ' a new process reads the ini afresh
+        fc._AdoObj_ReNew(False)
+        Dim shown As New List(Of String), title = ""
+        Dim reader As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler reader.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).ToList
+                                        title = f.Text
+                                        For Each item As ListViewItem In f.Controls.OfType(Of ListView).Single.Items
+                                            shown.Add(item.Text & " " & item.SubItems(1).Text)
+                                        Next
+                                        f.Close()
+                                    Next
+                                End Sub
+        GetType(cFC事業所データ).Assembly.EntryPoint.Invoke(Nothing, {New String() {"-証明様式３", "-体験版"}}) ' the viewer's start
+        reader.Dispose()
+        Assert.Equal("請求viewer -証明様式３ -体験版", title)
+        Assert.Contains("1310000009 特養B", shown)
+        Assert.Contains(shown, Function(x) x.StartsWith("0000000009 "))
     End Sub
 End Class
