@@ -1328,6 +1328,10 @@ Public MustInherit Class c画面_基本
                     ElseIf cmd = "クリア" Then
                         fl = InvokeClearData
                         Return fl
+                    ElseIf cmd = "保存" AndAlso Not (IsDataOK(Getデータ_基本() Is Nothing OrElse Getデータ_基本.更新キー = "") AndAlso bc保存時に二重登録の可否確認()) Then
+                        ' The sheet's own check (a record without 更新キー is new) has shown what is wrong, or the user declined to
+                        ' register a double: nothing is written.
+                        Return False
                     Else
                         ' Only "登録" saves as new. "保存" and "変更" save as an update of the
                         ' current key.
