@@ -247,10 +247,15 @@ Partial Module mCashManager
     ''' Returns True when a refresh is forced, the cache has no date yet, or the cache date is older
     ''' than dbDate, and only if dbDate is not null. Otherwise the function ends without Return and
     ''' gives False. Both dates are formatted with 西暦YMDHMS and parsed back before comparing, so
-    ''' only what that format keeps takes part in the comparison.
+    ''' only what that format keeps takes part in the comparison. A stamp stands one second behind
+    ''' its save, and the cache date is the newest row's own whole second, so a save made within a
+    ''' second or two after the pass that read that row looks older than the cache: while a stamp
+    ''' is that recent (set within the last few seconds), the cache is read again from its own
+    ''' second on, as the incremental reads do (>=).
     ''' </summary>
     Private Function isUpdate(dbDate As Date, ByRef compareDate As Date) As Boolean
-        If mIsRefresh Or mAdo.isNullDate(compareDate) Or DateJp.CDate(fc.d日付関係.西暦YMDHMS(compareDate)) < DateJp.CDate(fc.d日付関係.西暦YMDHMS(dbDate)) Then
+        If mIsRefresh Or mAdo.isNullDate(compareDate) Or DateJp.CDate(fc.d日付関係.西暦YMDHMS(compareDate)) < DateJp.CDate(fc.d日付関係.西暦YMDHMS(dbDate)) _
+                Or fc.d日付関係.当日(False) < DateAdd(DateInterval.Second, 5, dbDate) Then
             compareDate = dbDate
             If Not mAdo.isNullDate(dbDate) Then
                 Return True
