@@ -129,7 +129,7 @@ Public Class CheckJobTests
     End Sub
 
     <Fact>
-    Public Sub Charges_TwoSavedWithinOneSecond_BothListedAfterTheirTimerPass()
+    Public Sub Charges_TwoSavedAndOneDeletedWithinOneSecond_ListedAsTheyAreAfterTheirTimerPass()
         Start()
         fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "1")
         Try
@@ -139,7 +139,10 @@ Public Class CheckJobTests
                 f.txt課金コード.Text = code : f.txt名称.Text = "理美容" & code : f.txt名称_かな.Text = "りびよう" : f.txt金額.Text = "1500"
                 Click(f.Button2)
             Next
-            Assert.Equal({"K01", "K02"}, m保険外サービスリスト.HokengaiList.Where(Function(x) x IsNot Nothing).Select(Function(x) x.課金コード).OrderBy(Function(x) x))
+            Dim listed = Function() String.Join(",", m保険外サービスリスト.HokengaiList.Where(Function(x) x IsNot Nothing).Select(Function(x) x.課金コード).OrderBy(Function(x) x))
+            Assert.Equal("K01,K02", listed())
+            Click(f.Button3) ' the charge shown, K02
+            Assert.Equal("K01", listed())
         Finally
             fc.IniFc.PutString("オプション", "Is保存確認メッセージなし", "")
         End Try
