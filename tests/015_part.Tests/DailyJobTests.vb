@@ -15,7 +15,7 @@ Public Class DailyJobTests
     Private Sub Start(Optional seed As String = "")
         Dim first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
-            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[有効フラグ]) Values ('S1',N'山田',N'花子','pw','1','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
             "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")

@@ -25,7 +25,7 @@ Public Class PlanJobTests
 
     Private Shared Sub Start(seed As String)
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
-            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0001',N'佐藤',N'一郎')" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
