@@ -13,16 +13,16 @@ Public Class cデータ_入浴記録
     Public メモ As String
     Public 職員コード As String
     Public 掲載期限日 As Date
+    Public 期間_選択項目 As Integer
     ''' <summary>Not stored: filled by the screen.</summary>
     Public 設定画面ID As Integer
     Public 氏名 As String
     Public 職員名 As String
     Public 連絡メール_グループ名 As String
-    Public 期間_選択項目 As Integer
 
     Public Sub New()
         MyBase.New(Nothing, "T_日常業務_入浴記録")
-        For Each n As String In {"FK_利用者", "対象年月日", "入浴時刻", "時間帯", "入浴方法", "入浴実施", "メモ", "職員コード", "掲載期限日"}
+        For Each n As String In {"FK_利用者", "対象年月日", "入浴時刻", "時間帯", "入浴方法", "入浴実施", "メモ", "職員コード", "掲載期限日", "期間_選択項目"}
             ModifyList(n)
         Next
     End Sub

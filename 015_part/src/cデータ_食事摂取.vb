@@ -16,13 +16,13 @@ Public Class cデータ_食事摂取
     Public メモ As String
     Public 職員コード As String
     Public 掲載期限日 As Date
+    Public 期間_選択項目 As Integer
     ''' <summary>Not stored: filled by the screen.</summary>
     Public 設定画面ID As Integer
     Public 利用者名, 本人_氏名, 職員名 As String
-    Public 期間_選択項目 As Integer
 
     Private Shared ReadOnly 列() As String = {"FK_利用者", "対象年月日", "食事摂取_区分", "食事摂取_時刻", "食事_主食", "食事_副食", "食事_汁物", "食事_お茶類",
-        "おやつ_おやつ", "おやつ_飲み物", "その他水分摂取_時刻", "その他水分摂取_水分", "その他水分摂取_内容", "メモ", "職員コード", "掲載期限日"}
+        "おやつ_おやつ", "おやつ_飲み物", "その他水分摂取_時刻", "その他水分摂取_水分", "その他水分摂取_内容", "メモ", "職員コード", "掲載期限日", "期間_選択項目"}
 
     Public Sub New()
         MyBase.New(Nothing, "T_日常業務_食事摂取記録")

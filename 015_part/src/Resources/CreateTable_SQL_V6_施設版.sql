@@ -6144,7 +6144,8 @@ CREATE TABLE [dbo].[T_日常業務_入浴記録] (
     [入浴実施] nvarchar(max) NULL,
     [メモ] nvarchar(1000) NULL,
     [職員コード] nvarchar(50) NULL,
-    [掲載期限日] datetime NULL
+    [掲載期限日] datetime NULL,
+    [期間_選択項目] int NULL
 )
 GO
 
@@ -6475,6 +6476,7 @@ CREATE TABLE [dbo].[T_日常業務_食事摂取記録] (
     [メモ] nvarchar(1000) NULL,
     [職員コード] nvarchar(50) NULL,
     [掲載期限日] datetime NULL,
+    [期間_選択項目] int NULL,
     [問合せ_内容] nvarchar(1000) NULL,
     [受付_時刻] datetime NULL,
     [副食形態_他_備考] nvarchar(50) NULL,
@@ -6822,4 +6824,8 @@ GO
 
 -- The one row a start needs.
 INSERT INTO [dbo].[K_管理情報] ([レコード作成情報], [レコード更新情報], [登録番号], [前回標準バックアップ日時]) VALUES (CONVERT(varchar, GETDATE(), 121), CONVERT(varchar, GETDATE(), 121), 0, GETDATE())
+GO
+
+-- The one row of initial values that the screens read (row 0) and the 初期値 sheet updates.
+INSERT INTO [dbo].[M_初期値情報] ([レコード作成情報], [レコード更新情報]) VALUES (CONVERT(varchar, GETDATE(), 121), CONVERT(varchar, GETDATE(), 121))
 GO
