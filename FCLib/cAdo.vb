@@ -73,6 +73,15 @@ Partial Public Class cAdo
         End Get
     End Property
 
+    ''' <summary>
+    ''' Whether the current row is one that Append made and Update has not written yet.
+    ''' </summary>
+    Public ReadOnly Property Is追加行 As Boolean
+        Get
+            Return Not EOF AndAlso mRs.Rows(mPos).RowState = DataRowState.Added
+        End Get
+    End Property
+
     Public Sub MoveNext()
         mPos += 1
     End Sub

@@ -183,10 +183,11 @@ Public Class cデータ_基本
 
     ''' <summary>
     ''' The items' fields go into the cursor's current row, which is written when new, changed, or
-    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new on an empty cursor appends the row.
+    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new appends a row (as each new row of a loop
+    ''' does), unless the current row is one appended and not yet written.
     ''' </summary>
     Public Overridable Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
-        If isNew AndAlso adoObj.EOF Then adoObj.Append()
+        If isNew AndAlso Not adoObj.Is追加行 Then adoObj.Append()
         If 更新キー = "" Then 更新キー = Guid.NewGuid.ToString
         Dim log As New List(Of String)
         If mIs全項目 Then

@@ -164,4 +164,26 @@ Public Class PlanJobTests
         Click(f.btn保存)
         Assert.Equal({"7:歩く", "8:歩く"}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "", "[FK_計画_基準]").Select(Function(r) r.FK_計画_基準 & ":" & r.長期目標).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub DailyRoutine_TimetableEntryAndAsNeededService_SavedAndShownAgain()
+        Start(Plan7)
+        Dim f = Open(Of fV4_計画書_施設_日課計画表)(7)
+        Assert.Equal(1, f.cmb計画作成日.Items.Count)
+        f.time開始時間.Text = "10:00" : f.time終了時間.Text = "10:30"
+        f.hist内容._Myデータ取得または設定 = "体操" : f.hist担当者._Myデータ取得または設定 = "介護職員"
+        Click(f.btnスケジュールの新規変更)
+        f.radio共通サービス.Checked = True
+        f.time開始時間.Text = "15:00" : f.time終了時間.Text = "15:30"
+        f.hist内容._Myデータ取得または設定 = "おやつ"
+        Click(f.btnスケジュールの新規変更)
+        f.txt随時実施_個別_サービス.Text = "水分補給"
+        f.txt居宅S計画3_週単位以外のサービス.Text = "月1回 理美容"
+        Click(f.btn保存)
+        f = Open(Of fV4_計画書_施設_日課計画表)(7)
+        Assert.Equal({"おやつ", "体操"}, f.Myビュー_施設_日課計画表1.Items.Select(Function(s) s.サービス名称).ToArray)
+        Assert.Equal({"水分補給", "月1回 理美容"}, {f.txt随時実施_個別_サービス.Text, f.txt居宅S計画3_週単位以外のサービス.Text})
+        Dim rows = cデータ_基本.MakeList(Of c施設DB_時間割_データ)(mV4_Ado.TBL_施設_時間割, "", "[対象_サービス名称]")
+        Assert.Equal({"0:おやつ", "7:体操"}, rows.Select(Function(r) r.FK_計画_基準 & ":" & r.対象_サービス名称).ToArray)
+    End Sub
 End Class
