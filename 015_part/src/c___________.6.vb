@@ -69,7 +69,7 @@ Public MustInherit Class c日常業務吹き出し_共通
 			.Region = wReg外枠
 
 			wGp外枠.Dispose()
-			wReg外枠.Dispose()
+			' wReg外枠 stays: the form keeps the region it is given and paints through it (Mono clips each paint with it).
 		End With
 	End Sub
 

@@ -9,15 +9,19 @@ Imports System.Reflection
 ''' </summary>
 Public Class cデータ_基本
     Public 更新キー As String = ""
-    Public SQL_TblName As String = ""
+    ''' <summary>
+    ''' The table. This and the two below are properties, not fields: the classes that write every public field of
+    ''' theirs as a column (GetFields) meet only 更新キー of this base.
+    ''' </summary>
+    Public Property SQL_TblName As String = ""
     ''' <summary>
     ''' The condition of the last LoadData.
     ''' </summary>
-    Public SQL_Find As String = ""
+    Public Property SQL_Find As String = ""
     ''' <summary>
     ''' The date [レコード更新情報] starts with, set by LoadData_Ado.
     ''' </summary>
-    Public 最終更新日 As Date
+    Public Property 最終更新日 As Date
     Protected mItemList As List(Of cItemData)
     ' Made without a screen's item list: every public field that names a column loads and saves.
     Private mIs全項目 As Boolean

@@ -6,7 +6,7 @@ Public Class fV4_吹き出し_連絡メール_受信ボックス
 
     Friend WithEvents ToolTip1 As New ToolTip
     Friend WithEvents base背景 As New PictureBox
-    Friend WithEvents btnOK As New Button
+    Friend WithEvents btnOK As New Button With {.Tag = "保存"} ' OK saves (Click_保存ボタン), then the balloon closes
     Friend WithEvents lblサービス種類タイトル As New Label
     Friend WithEvents lblタイトル As New Label
     Friend WithEvents lbl受信日時 As New Label

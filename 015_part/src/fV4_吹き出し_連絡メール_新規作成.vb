@@ -11,7 +11,7 @@ Public Class fV4_吹き出し_連絡メール_新規作成
     Friend WithEvents ToolTip1 As New ToolTip
     Friend WithEvents base背景 As New PictureBox
     Friend WithEvents btnCancel As New Button
-    Friend WithEvents btnOK As New Button
+    Friend WithEvents btnOK As New Button With {.Tag = "保存"} ' OK saves (Click_保存ボタン), then the balloon closes
     Friend WithEvents chk全員に送信 As New CheckBox
     Friend WithEvents cmbグループ選択 As New ComboBox
     Friend WithEvents histタイトル As New MyHistoryCombo

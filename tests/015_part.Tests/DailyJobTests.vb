@@ -158,4 +158,39 @@ Public Class DailyJobTests
         Assert.Equal("汁物にとろみ", shown.txt備考.Text)
         Assert.Equal("米飯", shown.cbx主食形態_昼食.Text)
     End Sub
+
+    ''' <summary>A click as the button raises it (a form the test frame keeps hidden takes no PerformClick).</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub Mail_WrittenOnTheSentPage_ShowsInTheReceiversBox_AndIsMarkedReadThere()
+        Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[有効フラグ]) Values ('S2',N'川上',N'次郎','pw2','1','1')")
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "1") ' the TOP's mail pages are shown with this setting
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 1)
+            Dim sent = CType(Run.クライアントForm, fV4_日常業務_TOP_送信メール画面)
+            Click(sent.btn新規作成)
+            Dim balloon = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_新規作成)
+            balloon.カテゴリ別共通リスト_Click("S2")
+            balloon.クライアントForm.histタイトル._Myデータ取得または設定 = "夜勤の件"
+            balloon.クライアントForm.txt内容.Text = "明日は交代です"
+            Click(balloon.クライアントForm.btnOK)
+            Assert.Equal(1, sent.lstメール.Items.Count)
+            Assert.True(RunTOP画面.Isパスワード一致("S2", "pw2"))
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 0)
+            Dim received = CType(Run.クライアントForm, fV4_日常業務_TOP_受信メール画面)
+            Assert.EndsWith("山田 花子  夜勤の件  (未読)", received.lstメール.Items(0).ToString)
+            received.lstメール.SelectedIndex = 0
+            Click(received.btn開く)
+            Dim box = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_受信ボックス)
+            Assert.Equal("明日は交代です", box.クライアントForm.txt内容.Text)
+            Click(box.クライアントForm.btnOK)
+            Assert.EndsWith("夜勤の件", received.lstメール.Items(0).ToString)
+        End Using
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "")
+        Assert.Equal({"送信しますか？"}, boxes.ToArray)
+    End Sub
 End Class
