@@ -186,4 +186,27 @@ Public Class PlanJobTests
         Dim rows = cデータ_基本.MakeList(Of c施設DB_時間割_データ)(mV4_Ado.TBL_施設_時間割, "", "[対象_サービス名称]")
         Assert.Equal({"0:おやつ", "7:体操"}, rows.Select(Function(r) r.FK_計画_基準 & ":" & r.対象_サービス名称).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub Plan1_PrintedOnANewDatabase_ShowsItsPagesInThePreview()
+        Start(Plan7)
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       If TypeOf d Is PrintPreviewDialog Then
+                           seen.Add("preview")
+                           d.Close()
+                           Return True
+                       End If
+                       Dim p = TryCast(d, Dlg印刷_サービス計画_施設サービス計画_1_2_3)
+                       If p Is Nothing OrElse seen.Contains("dialog") Then Return False
+                       seen.Add("dialog")
+                       p.rdo施設サービス計画書.Checked = True
+                       p.btnOK.PerformClick()
+                       Return True
+                   End Function
+        Click(f.btn印刷)
+        Assert.Equal({"dialog", "preview"}, seen.ToArray)
+        Assert.NotEmpty(m印刷処理.PrintDataListOfList)
+    End Sub
 End Class
