@@ -193,4 +193,40 @@ Public Class DailyJobTests
         fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "")
         Assert.Equal({"送信しますか？"}, boxes.ToArray)
     End Sub
+
+    <Fact>
+    Public Sub CareRecord_BathEnteredInTheDialog_IsSavedWithItsReporterAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_入浴)(Function(f) f.btn入浴, Sub(d)
+                                                                       d.time記録日時.Text = "14:00"
+                                                                       d.rb入浴実施.Checked = True : d.hist入浴方法._Myデータ取得または設定 = "一般浴"
+                                                                       d.btn保存.PerformClick()
+                                                                   End Sub)
+        Dim b = CType(row.mデータ, cデータ_入浴記録)
+        Assert.Equal({"実施", "一般浴", "S1"}, {b.入浴実施, b.入浴方法, b.職員コード})
+        Assert.Contains("一般浴", row.rtxt内容.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CareRecord_ProgressNoteEnteredInTheDialog_IsSavedWithItsReporterAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_経過記録)(Function(f) f.btn経過記録, Sub(d)
+                                                                           d.time記録時刻.Text = "10:15"
+                                                                           d.txt内容.Text = "家族と面会、表情良好"
+                                                                           d.btn保存.PerformClick()
+                                                                       End Sub)
+        Dim n = CType(row.mデータ, cデータ_ケア記録用_経過記録)
+        Assert.Equal("S1", n.報告者)
+        Assert.Contains("家族と面会", row.rtxt内容.Text)
+    End Sub
+
+    ''' <summary>The list reads every record table with its posting period (期間_選択項目), the bath and meal tables too.</summary>
+    <Fact>
+    Public Sub ReportList_OpensOnANewDatabase_WithItsEmptyResultNote()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_レポート一覧, 0)
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Assert.IsType(Of fレポート一覧)(Run.クライアントForm)
+    End Sub
 End Class
