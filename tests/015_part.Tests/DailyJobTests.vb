@@ -229,4 +229,24 @@ Public Class DailyJobTests
         Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
         Assert.IsType(Of fレポート一覧)(Run.クライアントForm)
     End Sub
+
+    <Fact>
+    Public Sub VitalsMealAndExcretion_OfAResident_AreListedPerResidentForTheMonth()
+        Dim t = Date.Today.ToString("yyyy-MM-dd")
+        Start("Insert Into [T_日常業務_バイタル] ([FK_利用者],[記録日時],[脈拍],[血圧_高],[血圧_低],[体温],[職員コード]) Values ('KY1','" & t & " 09:30','72','128','76','36.4','S1')" & vbLf &
+              "Insert Into [T_日常業務_食事摂取記録] ([FK_利用者],[対象年月日],[食事摂取_区分],[食事_主食],[食事_副食],[職員コード]) Values ('KY1','" & t & "',N'昼食','8','7','S1')" & vbLf &
+              "Insert Into [T_日常業務_排泄記録] ([FK_利用者],[記録日時],[排尿量],[コメント],[記録者]) Values ('KY1','" & t & " 06:10',N'多',N'夜間に失禁','S1')")
+        Dim shown As New List(Of String)
+        For Each page In {en.タブシート_番号.施設日常業務_バイタル, en.タブシート_番号.施設日常業務_食事_入浴, en.タブシート_番号.施設日常業務_排泄管理}
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, page, 1)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, f日常業務_利用者別記録一覧)
+            Assert.Equal("佐藤 一郎", f.lbl氏名.Text)
+            Assert.Equal(1, f.dgv記録.Rows.Count)
+            shown.Add(CStr(f.dgv記録.Rows(0).Cells(2).Value))
+        Next
+        Assert.Contains("128", shown(0))
+        Assert.Contains("【主食】8 割", shown(1))
+        Assert.Contains("夜間に失禁", shown(2))
+    End Sub
 End Class
