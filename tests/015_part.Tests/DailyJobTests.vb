@@ -249,4 +249,20 @@ Public Class DailyJobTests
         Assert.Contains("【主食】8 割", shown(1))
         Assert.Contains("夜間に失禁", shown(2))
     End Sub
+
+    <Fact>
+    Public Sub FaxSheet_Saved_IsShownAgainWhenThePageOpensAnew()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
+        Dim f = CType(Run.クライアントForm, f日常業務_FAX連絡票)
+        Click(f.btn新規)
+        f.txt送信先.Text = "山田クリニック" : f.txt表題.Text = "受診のお願い" : f.txt内容.Text = "発熱のため受診を希望します" : f.txtFAX.Text = "03-0000-0000"
+        Click(f.btn保存)
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
+        f = CType(Run.クライアントForm, f日常業務_FAX連絡票)
+        Assert.Equal(1, f.lst連絡票.Items.Count)
+        Assert.Equal({"山田クリニック", "受診のお願い", "発熱のため受診を希望します", "03-0000-0000"}, {f.txt送信先.Text, f.txt表題.Text, f.txt内容.Text, f.txtFAX.Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_FAX連絡票", "[作成者] = 'S1'"))
+    End Sub
 End Class
