@@ -265,4 +265,28 @@ Public Class DailyJobTests
         Assert.Equal({"山田クリニック", "受診のお願い", "発熱のため受診を希望します", "03-0000-0000"}, {f.txt送信先.Text, f.txt表題.Text, f.txt内容.Text, f.txtFAX.Text})
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_FAX連絡票", "[作成者] = 'S1'"))
     End Sub
+
+    <Fact>
+    Public Sub Journal_DayWrittenAndSaved_IsShownAgainForItsStaffMember()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d島村_新規作成_基本Dlg)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_業務日誌, 0)
+            mFirstCare_共通情報.Selected職員Key = "S1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+            Dim f = CType(Run.クライアントForm, f日常業務_日誌)
+            Click(f.btn新規)
+            Dim rows = f.My日常業務_日誌_パネル1.Panel追加行.Controls.OfType(Of My日常業務_日誌_行).ToArray
+            rows(0).項目.ComboBox1.Text = "朝の申し送り" : rows(0).内容.TextBox1.Text = "全員異常なし"
+            Click(f.btn保存)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_業務日誌, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+        End Using
+        Dim shown = CType(Run.クライアントForm, f日常業務_日誌)
+        Assert.Equal(1, shown.cmb作成日.Items.Count)
+        Dim first = shown.My日常業務_日誌_パネル1.Panel追加行.Controls.OfType(Of My日常業務_日誌_行).First
+        Assert.Equal({"朝の申し送り", "全員異常なし"}, {first.項目.ComboBox1.Text, first.内容.TextBox1.Text})
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+    End Sub
 End Class
