@@ -35,7 +35,7 @@ Public Class DailyJobTests
     Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
         Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
         AddHandler closer.Tick, Sub()
-                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal AndAlso x.IsHandleCreated).ToList
                                         If Not seen.Add(f) Then
                                             f.Close()
                                         ElseIf TypeOf f Is T AndAlso fill IsNot Nothing Then
@@ -288,5 +288,35 @@ Public Class DailyJobTests
         Dim first = shown.My日常業務_日誌_パネル1.Panel追加行.Controls.OfType(Of My日常業務_日誌_行).First
         Assert.Equal({"朝の申し送り", "全員異常なし"}, {first.項目.ComboBox1.Text, first.内容.TextBox1.Text})
         Assert.Equal({"保存しますか？"}, boxes.ToArray)
+    End Sub
+
+    ''' <summary>A pointer on the outing view's grid, as the mouse gives it (move, press, double click).</summary>
+    Private Shared Sub Mouse(c As Control, x As Integer, y As Integer, ParamArray events As String())
+        For Each ev In events
+            GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, If(ev = "OnMouseDoubleClick", 2, 1), x, y, 0)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Outing_EnteredOnAStayInTheView_IsSavedListedAndDrawn()
+        Start("Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')")
+        Dim boxes As New List(Of String)
+        Dim f As fV4_日常業務_外出外泊 = Nothing
+        Using closer = OnModal(Of d日常業務_外出外泊)(Sub(d)
+                                                       d.time開始.Text = "10:00" : d.time終了.Text = "15:00" : d.txt外出外泊先.Text = "長男宅"
+                                                       d.btnOK.PerformClick()
+                                                   End Sub, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_外出外泊管理, 0)
+            f = CType(Run.クライアントForm, fV4_日常業務_外出外泊)
+            Dim grid = f.Myビュー_日常業務_外出外泊.picスケジュール1
+            Mouse(grid, (Date.Today.Day - 1) * 21 + 18, 2, "OnMouseMove", "OnMouseDown", "OnMouseDoubleClick")
+        End Using
+        Assert.Empty(boxes)
+        Assert.Equal("1 件", f.lbl件数_外出外泊.Text)
+        Dim o = f.Myビュー_日常業務_外出外泊.Items_外出外泊.Single
+        Assert.Equal({"KY1", "長男宅"}, {o.FK_利用者, o.外出外泊先})
+        Assert.Equal(Date.Today.AddHours(10), o.開始日時)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_外出外泊", ""))
+        Mouse(f.Myビュー_日常業務_外出外泊.picスケジュール1, (Date.Today.Day - 1) * 21 + 10, 8, "OnMouseMove") ' the outing's tooltip
     End Sub
 End Class
