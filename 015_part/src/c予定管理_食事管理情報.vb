@@ -1,10 +1,113 @@
-Public Class c予定管理_食事管理情報
-    Inherits c画面_簡易(Of f予定管理_食事管理情報)
-    Public Sub New()
-        MyBase.New(en.XXリスト表示.リスト表示なし)
-    End Sub
-End Class
+Imports FCLib
 
-Public Class f予定管理_食事管理情報
-    Inherits Form
+''' <summary>
+''' A resident's meal forms (予定管理 食事_入浴 pages 0 and 1, fV4_予定管理_食事管理情報): page 0 the meal
+''' prescriptions (食事箋, 食事管理ID 1), page 1 the meal notes (連絡票, 2). The resident's forms of the page are
+''' listed (period, newest first); the one chosen is shown through the form's bound controls, 新規 starts one,
+''' 保存 and 削除 write it (cデータ_食事管理情報).
+''' </summary>
+Public Class c予定管理_食事管理情報
+    Inherits c画面_基本_利用者リストあり
+
+    Private WithEvents クライアントForm As fV4_予定管理_食事管理情報
+    Private mData As cデータ_食事管理情報
+    Private m食事管理ID As String
+    Private mリスト As New List(Of cデータ_食事管理情報)
+
+    Public Sub New()
+        m食事管理ID = If(Run.PageNo = 1, "2", "1")
+        クライアントForm = New fV4_予定管理_食事管理情報
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        mData = New cデータ_食事管理情報(CreateControlList(), "T_予定管理_食事箋_連絡票")
+        AddHandler クライアントForm.lst食事情報一覧._MyListClick, AddressOf 一覧_Click
+    End Sub
+
+    Public Overrides Function Getデータ_基本() As cデータ_基本
+        Return mData
+    End Function
+
+    Public Overrides Function Getフォーム_クライアント() As Form
+        Return クライアントForm
+    End Function
+
+    Public Overrides Sub クライアントForm_Nothing()
+        クライアントForm = Nothing
+    End Sub
+
+    Public Overrides Function IsDataOK(isNew As Boolean) As Boolean
+        Return True
+    End Function
+
+    Public Overrides ReadOnly Property Is新規作成の許可あり() As Boolean
+        Get
+            Return mFirstCare_共通情報.Selected利用者Key <> ""
+        End Get
+    End Property
+
+    ''' <summary>The resident's forms of this page listed, the first (newest) shown; none: an empty form.</summary>
+    Public Overrides Sub クライアントForm_Myプログラム開始()
+        mリスト = cデータ_食事管理情報.Make食事管理情報リスト(mFirstCare_共通情報.Selected利用者Key, 0, 0).
+            Where(Function(d) d.食事管理ID = m食事管理ID AndAlso mFirstCare_共通情報.Selected利用者Key <> "").
+            OrderByDescending(Function(d) d.期間_開始_年月日).ToList
+        With クライアントForm.lst食事情報一覧
+            .ListClear()
+            For Each d As cデータ_食事管理情報 In mリスト
+                .ListAdd(New cComboData(fc.d日付関係.和暦YMD(d.期間_開始_年月日, False) & " ～ " & If(mAdo.isNullDate(d.期間_終了_年月日), "", fc.d日付関係.和暦YMD(d.期間_終了_年月日, False)), d.更新キー))
+            Next
+        End With
+        If mリスト.Count = 0 Then
+            mData.ClearData()
+            InvokeData2Screen()
+        Else
+            表示(mリスト(0).更新キー)
+        End If
+        bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
+        IsUpdate = False
+    End Sub
+
+    Private Sub 表示(更新キー As String)
+        mData.LoadDataBy更新キー(更新キー)
+        InvokeData2Screen()
+        SetForm削除ボタン(True)
+        IsUpdate = False
+    End Sub
+
+    Private Sub 一覧_Click(Index As Integer, ByRef obj As cComboData)
+        Dim cancel As Boolean = False
+        カテゴリ別共通リスト_Clicking(cancel)
+        If Not cancel Then 表示(obj.内部キー)
+    End Sub
+
+    Public Overrides Sub カテゴリ別共通リスト_Click(PK_Key As String)
+        MyBase.カテゴリ別共通リスト_Click(PK_Key)
+        クライアントForm_Myプログラム開始()
+    End Sub
+
+    ''' <summary>A new form starts today, of this page's kind.</summary>
+    Public Overrides Sub InvokeData2Screen()
+        If mData.更新キー = "" AndAlso mAdo.isNullDate(mData.期間_開始_年月日) Then mData.期間_開始_年月日 = fc.d日付関係.当日(False).Date
+        MyBase.InvokeData2Screen()
+    End Sub
+
+    ''' <summary>The form is the chosen resident's, of this page's kind.</summary>
+    Public Overrides Function InvokeScreen2Data() As Boolean
+        If Not MyBase.InvokeScreen2Data() Then Return False
+        mData.食事管理ID = m食事管理ID
+        mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+        mData.利用者名 = mCashManager.Get利用者情報(mData.FK_利用者).simei
+        Return True
+    End Function
+
+    Public Overrides Sub bc保存成功()
+        Dim key As String = mData.更新キー
+        クライアントForm_Myプログラム開始()
+        If key <> "" AndAlso mData.更新キー <> key Then 表示(key)
+    End Sub
+
+    Public Overrides Function InvokeDeleteData() As Boolean
+        If Not MyBase.InvokeDeleteData() Then Return False
+        クライアントForm_Myプログラム開始()
+        Return True
+    End Function
 End Class

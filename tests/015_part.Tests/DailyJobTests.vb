@@ -319,4 +319,32 @@ Public Class DailyJobTests
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_外出外泊", ""))
         Mouse(f.Myビュー_日常業務_外出外泊.picスケジュール1, (Date.Today.Day - 1) * 21 + 10, 8, "OnMouseMove") ' the outing's tooltip
     End Sub
+
+    <Fact>
+    Public Sub MealForm_OfAResident_SavedAndShownAgain()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d新規作成)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, fV4_予定管理_食事管理情報)
+            Assert.Empty(f.lst食事情報一覧.List)
+            Click(f.btn新規)
+            f.RadioButton10.Checked = True
+            f.RadioButton17.Checked = True
+            f.TextBox1.Text = "刻み食で提供"
+            Click(f.btn保存)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+        Dim shown = CType(Run.クライアントForm, fV4_予定管理_食事管理情報)
+        Assert.Single(shown.lst食事情報一覧.List)
+        Assert.True(shown.RadioButton17.Checked)
+        Assert.Equal("刻み食で提供", shown.TextBox1.Text)
+        Dim saved = cデータ_食事管理情報.Make食事管理情報リスト("KY1", 0, 0).Single
+        Assert.Equal({"1", "開始", "全粥"}, {saved.食事管理ID, saved.区分, saved.主食区分})
+    End Sub
 End Class
