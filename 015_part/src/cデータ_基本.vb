@@ -9,15 +9,19 @@ Imports System.Reflection
 ''' </summary>
 Public Class cデータ_基本
     Public 更新キー As String = ""
-    Public SQL_TblName As String = ""
+    ''' <summary>
+    ''' The table. This and the two below are properties, not fields: the classes that write every public field of
+    ''' theirs as a column (GetFields) meet only 更新キー of this base.
+    ''' </summary>
+    Public Property SQL_TblName As String = ""
     ''' <summary>
     ''' The condition of the last LoadData.
     ''' </summary>
-    Public SQL_Find As String = ""
+    Public Property SQL_Find As String = ""
     ''' <summary>
     ''' The date [レコード更新情報] starts with, set by LoadData_Ado.
     ''' </summary>
-    Public 最終更新日 As Date
+    Public Property 最終更新日 As Date
     Protected mItemList As List(Of cItemData)
     ' Made without a screen's item list: every public field that names a column loads and saves.
     Private mIs全項目 As Boolean
@@ -183,10 +187,11 @@ Public Class cデータ_基本
 
     ''' <summary>
     ''' The items' fields go into the cursor's current row, which is written when new, changed, or
-    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new on an empty cursor appends the row.
+    ''' when SaveData_Extra says so. A new row without 更新キー gets one; new appends a row (as each new row of a loop
+    ''' does), unless the current row is one appended and not yet written.
     ''' </summary>
     Public Overridable Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
-        If isNew AndAlso adoObj.EOF Then adoObj.Append()
+        If isNew AndAlso Not adoObj.Is追加行 Then adoObj.Append()
         If 更新キー = "" Then 更新キー = Guid.NewGuid.ToString
         Dim log As New List(Of String)
         If mIs全項目 Then

@@ -15,7 +15,7 @@ Public Class DailyJobTests
     Private Sub Start(Optional seed As String = "")
         Dim first = Date.Today.AddDays(1 - Date.Today.Day).ToString("yyyy-MM-dd")
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
-            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員]) Values ('S1',N'山田',N'花子','pw','1')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[有効フラグ]) Values ('S1',N'山田',N'花子','pw','1','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
             "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & first & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
@@ -35,7 +35,7 @@ Public Class DailyJobTests
     Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
         Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
         AddHandler closer.Tick, Sub()
-                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal AndAlso x.IsHandleCreated).ToList
                                         If Not seen.Add(f) Then
                                             f.Close()
                                         ElseIf TypeOf f Is T AndAlso fill IsNot Nothing Then
@@ -157,5 +157,194 @@ Public Class DailyJobTests
         Assert.Equal(1, shown.cbx作成日.Items.Count)
         Assert.Equal("汁物にとろみ", shown.txt備考.Text)
         Assert.Equal("米飯", shown.cbx主食形態_昼食.Text)
+    End Sub
+
+    ''' <summary>A click as the button raises it (a form the test frame keeps hidden takes no PerformClick).</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub Mail_WrittenOnTheSentPage_ShowsInTheReceiversBox_AndIsMarkedReadThere()
+        Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[有効フラグ]) Values ('S2',N'川上',N'次郎','pw2','1','1')")
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "1") ' the TOP's mail pages are shown with this setting
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 1)
+            Dim sent = CType(Run.クライアントForm, fV4_日常業務_TOP_送信メール画面)
+            Click(sent.btn新規作成)
+            Dim balloon = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_新規作成)
+            balloon.カテゴリ別共通リスト_Click("S2")
+            balloon.クライアントForm.histタイトル._Myデータ取得または設定 = "夜勤の件"
+            balloon.クライアントForm.txt内容.Text = "明日は交代です"
+            Click(balloon.クライアントForm.btnOK)
+            Assert.Equal(1, sent.lstメール.Items.Count)
+            Assert.True(RunTOP画面.Isパスワード一致("S2", "pw2"))
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 0)
+            Dim received = CType(Run.クライアントForm, fV4_日常業務_TOP_受信メール画面)
+            Assert.EndsWith("山田 花子  夜勤の件  (未読)", received.lstメール.Items(0).ToString)
+            received.lstメール.SelectedIndex = 0
+            Click(received.btn開く)
+            Dim box = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_受信ボックス)
+            Assert.Equal("明日は交代です", box.クライアントForm.txt内容.Text)
+            Click(box.クライアントForm.btnOK)
+            Assert.EndsWith("夜勤の件", received.lstメール.Items(0).ToString)
+        End Using
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "")
+        Assert.Equal({"送信しますか？"}, boxes.ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CareRecord_BathEnteredInTheDialog_IsSavedWithItsReporterAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_入浴)(Function(f) f.btn入浴, Sub(d)
+                                                                       d.time記録日時.Text = "14:00"
+                                                                       d.rb入浴実施.Checked = True : d.hist入浴方法._Myデータ取得または設定 = "一般浴"
+                                                                       d.btn保存.PerformClick()
+                                                                   End Sub)
+        Dim b = CType(row.mデータ, cデータ_入浴記録)
+        Assert.Equal({"実施", "一般浴", "S1"}, {b.入浴実施, b.入浴方法, b.職員コード})
+        Assert.Contains("一般浴", row.rtxt内容.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CareRecord_ProgressNoteEnteredInTheDialog_IsSavedWithItsReporterAndListed()
+        Dim row = EnterCareRecord(Of dケア記録_経過記録)(Function(f) f.btn経過記録, Sub(d)
+                                                                           d.time記録時刻.Text = "10:15"
+                                                                           d.txt内容.Text = "家族と面会、表情良好"
+                                                                           d.btn保存.PerformClick()
+                                                                       End Sub)
+        Dim n = CType(row.mデータ, cデータ_ケア記録用_経過記録)
+        Assert.Equal("S1", n.報告者)
+        Assert.Contains("家族と面会", row.rtxt内容.Text)
+    End Sub
+
+    ''' <summary>The list reads every record table with its posting period (期間_選択項目), the bath and meal tables too.</summary>
+    <Fact>
+    Public Sub ReportList_OpensOnANewDatabase_WithItsEmptyResultNote()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_レポート一覧, 0)
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes.ToArray)
+        Assert.IsType(Of fレポート一覧)(Run.クライアントForm)
+    End Sub
+
+    <Fact>
+    Public Sub VitalsMealAndExcretion_OfAResident_AreListedPerResidentForTheMonth()
+        Dim t = Date.Today.ToString("yyyy-MM-dd")
+        Start("Insert Into [T_日常業務_バイタル] ([FK_利用者],[記録日時],[脈拍],[血圧_高],[血圧_低],[体温],[職員コード]) Values ('KY1','" & t & " 09:30','72','128','76','36.4','S1')" & vbLf &
+              "Insert Into [T_日常業務_食事摂取記録] ([FK_利用者],[対象年月日],[食事摂取_区分],[食事_主食],[食事_副食],[職員コード]) Values ('KY1','" & t & "',N'昼食','8','7','S1')" & vbLf &
+              "Insert Into [T_日常業務_排泄記録] ([FK_利用者],[記録日時],[排尿量],[コメント],[記録者]) Values ('KY1','" & t & " 06:10',N'多',N'夜間に失禁','S1')")
+        Dim shown As New List(Of String)
+        For Each page In {en.タブシート_番号.施設日常業務_バイタル, en.タブシート_番号.施設日常業務_食事_入浴, en.タブシート_番号.施設日常業務_排泄管理}
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, page, 1)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, f日常業務_利用者別記録一覧)
+            Assert.Equal("佐藤 一郎", f.lbl氏名.Text)
+            Assert.Equal(1, f.dgv記録.Rows.Count)
+            shown.Add(CStr(f.dgv記録.Rows(0).Cells(2).Value))
+        Next
+        Assert.Contains("128", shown(0))
+        Assert.Contains("【主食】8 割", shown(1))
+        Assert.Contains("夜間に失禁", shown(2))
+    End Sub
+
+    <Fact>
+    Public Sub FaxSheet_Saved_IsShownAgainWhenThePageOpensAnew()
+        Start()
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
+        Dim f = CType(Run.クライアントForm, f日常業務_FAX連絡票)
+        Click(f.btn新規)
+        f.txt送信先.Text = "山田クリニック" : f.txt表題.Text = "受診のお願い" : f.txt内容.Text = "発熱のため受診を希望します" : f.txtFAX.Text = "03-0000-0000"
+        Click(f.btn保存)
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
+        f = CType(Run.クライアントForm, f日常業務_FAX連絡票)
+        Assert.Equal(1, f.lst連絡票.Items.Count)
+        Assert.Equal({"山田クリニック", "受診のお願い", "発熱のため受診を希望します", "03-0000-0000"}, {f.txt送信先.Text, f.txt表題.Text, f.txt内容.Text, f.txtFAX.Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_FAX連絡票", "[作成者] = 'S1'"))
+    End Sub
+
+    <Fact>
+    Public Sub Journal_DayWrittenAndSaved_IsShownAgainForItsStaffMember()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d島村_新規作成_基本Dlg)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_業務日誌, 0)
+            mFirstCare_共通情報.Selected職員Key = "S1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+            Dim f = CType(Run.クライアントForm, f日常業務_日誌)
+            Click(f.btn新規)
+            Dim rows = f.My日常業務_日誌_パネル1.Panel追加行.Controls.OfType(Of My日常業務_日誌_行).ToArray
+            rows(0).項目.ComboBox1.Text = "朝の申し送り" : rows(0).内容.TextBox1.Text = "全員異常なし"
+            Click(f.btn保存)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_業務日誌, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("S1")
+        End Using
+        Dim shown = CType(Run.クライアントForm, f日常業務_日誌)
+        Assert.Equal(1, shown.cmb作成日.Items.Count)
+        Dim first = shown.My日常業務_日誌_パネル1.Panel追加行.Controls.OfType(Of My日常業務_日誌_行).First
+        Assert.Equal({"朝の申し送り", "全員異常なし"}, {first.項目.ComboBox1.Text, first.内容.TextBox1.Text})
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+    End Sub
+
+    ''' <summary>A pointer on the outing view's grid, as the mouse gives it (move, press, double click).</summary>
+    Private Shared Sub Mouse(c As Control, x As Integer, y As Integer, ParamArray events As String())
+        For Each ev In events
+            GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, If(ev = "OnMouseDoubleClick", 2, 1), x, y, 0)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Outing_EnteredOnAStayInTheView_IsSavedListedAndDrawn()
+        Start("Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')")
+        Dim boxes As New List(Of String)
+        Dim f As fV4_日常業務_外出外泊 = Nothing
+        Using closer = OnModal(Of d日常業務_外出外泊)(Sub(d)
+                                                       d.time開始.Text = "10:00" : d.time終了.Text = "15:00" : d.txt外出外泊先.Text = "長男宅"
+                                                       d.btnOK.PerformClick()
+                                                   End Sub, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_外出外泊管理, 0)
+            f = CType(Run.クライアントForm, fV4_日常業務_外出外泊)
+            Dim grid = f.Myビュー_日常業務_外出外泊.picスケジュール1
+            Mouse(grid, (Date.Today.Day - 1) * 21 + 18, 2, "OnMouseMove", "OnMouseDown", "OnMouseDoubleClick")
+        End Using
+        Assert.Empty(boxes)
+        Assert.Equal("1 件", f.lbl件数_外出外泊.Text)
+        Dim o = f.Myビュー_日常業務_外出外泊.Items_外出外泊.Single
+        Assert.Equal({"KY1", "長男宅"}, {o.FK_利用者, o.外出外泊先})
+        Assert.Equal(Date.Today.AddHours(10), o.開始日時)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_外出外泊", ""))
+        Mouse(f.Myビュー_日常業務_外出外泊.picスケジュール1, (Date.Today.Day - 1) * 21 + 10, 8, "OnMouseMove") ' the outing's tooltip
+    End Sub
+
+    <Fact>
+    Public Sub MealForm_OfAResident_SavedAndShownAgain()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of d新規作成)(Sub(d) d.AcceptButton.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Dim f = CType(Run.クライアントForm, fV4_予定管理_食事管理情報)
+            Assert.Empty(f.lst食事情報一覧.List)
+            Click(f.btn新規)
+            f.RadioButton10.Checked = True
+            f.RadioButton17.Checked = True
+            f.TextBox1.Text = "刻み食で提供"
+            Click(f.btn保存)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.ToArray)
+        Dim shown = CType(Run.クライアントForm, fV4_予定管理_食事管理情報)
+        Assert.Single(shown.lst食事情報一覧.List)
+        Assert.True(shown.RadioButton17.Checked)
+        Assert.Equal("刻み食で提供", shown.TextBox1.Text)
+        Dim saved = cデータ_食事管理情報.Make食事管理情報リスト("KY1", 0, 0).Single
+        Assert.Equal({"1", "開始", "全粥"}, {saved.食事管理ID, saved.区分, saved.主食区分})
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class PlanJobTests
 
     Private Shared Sub Start(seed As String)
         Dim db = SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
-            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0001',N'佐藤',N'一郎')" & vbLf & seed)
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
         File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
@@ -163,5 +163,50 @@ Public Class PlanJobTests
         Click(f.btn新規)
         Click(f.btn保存)
         Assert.Equal({"7:歩く", "8:歩く"}, cデータ_基本.MakeList(Of cデータ_施設計画書_計画書2_行)(mAdo.TBL_KEIKAKUSYO_2, "", "[FK_計画_基準]").Select(Function(r) r.FK_計画_基準 & ":" & r.長期目標).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub DailyRoutine_TimetableEntryAndAsNeededService_SavedAndShownAgain()
+        Start(Plan7)
+        Dim f = Open(Of fV4_計画書_施設_日課計画表)(7)
+        Assert.Equal(1, f.cmb計画作成日.Items.Count)
+        f.time開始時間.Text = "10:00" : f.time終了時間.Text = "10:30"
+        f.hist内容._Myデータ取得または設定 = "体操" : f.hist担当者._Myデータ取得または設定 = "介護職員"
+        Click(f.btnスケジュールの新規変更)
+        f.radio共通サービス.Checked = True
+        f.time開始時間.Text = "15:00" : f.time終了時間.Text = "15:30"
+        f.hist内容._Myデータ取得または設定 = "おやつ"
+        Click(f.btnスケジュールの新規変更)
+        f.txt随時実施_個別_サービス.Text = "水分補給"
+        f.txt居宅S計画3_週単位以外のサービス.Text = "月1回 理美容"
+        Click(f.btn保存)
+        f = Open(Of fV4_計画書_施設_日課計画表)(7)
+        Assert.Equal({"おやつ", "体操"}, f.Myビュー_施設_日課計画表1.Items.Select(Function(s) s.サービス名称).ToArray)
+        Assert.Equal({"水分補給", "月1回 理美容"}, {f.txt随時実施_個別_サービス.Text, f.txt居宅S計画3_週単位以外のサービス.Text})
+        Dim rows = cデータ_基本.MakeList(Of c施設DB_時間割_データ)(mV4_Ado.TBL_施設_時間割, "", "[対象_サービス名称]")
+        Assert.Equal({"0:おやつ", "7:体操"}, rows.Select(Function(r) r.FK_計画_基準 & ":" & r.対象_サービス名称).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub Plan1_PrintedOnANewDatabase_ShowsItsPagesInThePreview()
+        Start(Plan7)
+        Dim f = Open(Of f施設サービス計画書_計画書1)(0)
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       If TypeOf d Is PrintPreviewDialog Then
+                           seen.Add("preview")
+                           d.Close()
+                           Return True
+                       End If
+                       Dim p = TryCast(d, Dlg印刷_サービス計画_施設サービス計画_1_2_3)
+                       If p Is Nothing OrElse seen.Contains("dialog") Then Return False
+                       seen.Add("dialog")
+                       p.rdo施設サービス計画書.Checked = True
+                       p.btnOK.PerformClick()
+                       Return True
+                   End Function
+        Click(f.btn印刷)
+        Assert.Equal({"dialog", "preview"}, seen.ToArray)
+        Assert.NotEmpty(m印刷処理.PrintDataListOfList)
     End Sub
 End Class
