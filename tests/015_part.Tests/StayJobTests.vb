@@ -114,4 +114,62 @@ Public Class StayJobTests
         Assert.True(bed.FK_利用者 = "U1" AndAlso bed.Is外泊中)
         Assert.Equal(1, v.表示中_ベッド数)
     End Sub
+    ' Answers each message box and dialog with its first button (Yes, OK), as RegJobTests does, and notes their texts.
+    Private Shared Function AnswerFirst(texts As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   texts.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
+                                   f.Controls.OfType(Of Button).First.PerformClick()
+                               Next
+                           End Sub
+        Return t
+    End Function
+
+    ' The sheet's button tagged so (新規, 保存, 削除) on the client form.
+    Private Shared Function Button(tag As String) As Control
+        Return mComSub.GetChildControlsList(Run.クライアントForm, True).OfType(Of Button).First(Function(b) tag.Equals(b.Tag))
+    End Function
+
+    ' Resident KY1 (keys the side lists take begin with KY), 要介護２.
+    Private Const KY1 As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'鈴木',N'和子','1',N'女','1935-05-05')" & vbLf &
+        "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('KY1','131003','0000000002',N'要介護２','2020-01-01','2099-12-31')"
+
+    ' Opens the sheet as its tab does and picks KY1 in the side list.
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, minor, page)
+        Application.DoEvents()
+        mFirstCare_共通情報.Selected利用者Key = "KY1"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    ' 申込み管理 (the default screen): two applications of U1 entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub Applications_TwoSaved_ShownAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each name In {"一郎", "二郎"}
+                Dim f = Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理)
+                Click(Button("新規"))
+                f.MyDate3._My日付 = Today : f.txtフリガナ.Text = "さとう" : f.txt利用者氏名.Text = "佐藤" & name : f.txt緊急氏名.Text = "佐藤花子"
+                f.cmb受付担当.SelectedIndex = 1 : f.RadioButton47.Checked = True
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", "[FK_利用者] = 'KY1'"))
+        Dim g = Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理)
+        Assert.Equal(2, g.cmb受付日時.Items.Count)
+        Assert.Equal("佐藤二郎", g.txt利用者氏名.Text)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", ""))
+        Assert.Equal("佐藤一郎", Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理).txt利用者氏名.Text)
+    End Sub
 End Class
