@@ -172,4 +172,30 @@ Public Class StayJobTests
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", ""))
         Assert.Equal("佐藤一郎", Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理).txt利用者氏名.Text)
     End Sub
+    ' 預り金 金融機関: two accounts of KY1 entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub DepositBankAccounts_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each bank In {"みずほ", "りそな"}
+                Dim f = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+                Click(Button("新規"))
+                f.hist銀行名._Myデータ取得または設定 = bank : f.hist支店名._Myデータ取得または設定 = "本店" : f.cmb預金種類.SelectedIndex = 1
+                f.txt口座番号.Text = "1234567" : f.txt口座名義.Text = "スズキ カズコ"
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+        Assert.Equal({"1 みずほ 普通", "2 りそな 普通"}, g.lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", i.SubItems(1).Text, i.SubItems(3).Text, i.SubItems(6).Text)))
+        g.lst金融機関.Items(0).Selected = True
+        Assert.Equal("みずほ", g.hist銀行名._Myデータ取得または設定)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct) ' blank or copy, then the questions
+        Assert.Equal({"りそな"}, Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1).lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
+    End Sub
 End Class
