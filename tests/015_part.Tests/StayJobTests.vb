@@ -198,4 +198,36 @@ Public Class StayJobTests
         Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct) ' blank or copy, then the questions
         Assert.Equal({"りそな"}, Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1).lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
     End Sub
+    ' R4 専門職コメント: two comment sheets of KY1 made with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub R4StaffComments_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1 & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'川上',N'次郎','1')")
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each day In {Today.AddDays(-1), Today}
+                Dim f = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+                Click(Button("新規"))
+                f.MyDate1._My日付 = day : f.cmb担当者.SelectedIndex = f.cmb担当者.Items.Count - 1
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+        Dim shown As New List(Of Date)
+        For i = 0 To g.cmbアセスメント作成日.Items.Count - 1
+            g.cmbアセスメント作成日.SelectedIndex = i
+            Assert.Equal("S2", CType(g.cmb担当者.SelectedItem, FCLib.cComboData).内部キー)
+            shown.Add(g.MyDate1._My日付)
+        Next
+        Assert.Equal({Today.AddDays(-1), Today}, shown.OrderBy(Function(d) d))
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+        Assert.Equal(1, g.cmbアセスメント作成日.Items.Count)
+        g.cmbアセスメント作成日.SelectedIndex = 0
+        Assert.Equal(shown(0), g.MyDate1._My日付)
+    End Sub
 End Class
