@@ -230,4 +230,21 @@ Public Class StayJobTests
         g.cmbアセスメント作成日.SelectedIndex = 0
         Assert.Equal(shown(0), g.MyDate1._My日付)
     End Sub
+    ' R4 インテーク: with no resident picked, the sheet's 保存 stores no intake.
+    <Fact>
+    Public Sub R4Intake_SavedWithNoResident_StoresNothing()
+        Start(KY1)
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, 0)
+        Application.DoEvents()
+        mFirstCare_共通情報.Selected利用者Key = ""
+        Run.クライアントClass.クライアントForm_Myプログラム開始()
+        Dim f = DirectCast(Run.クライアントForm, fR4_1_インテーク)
+        f.MyDate2._My日付 = Today
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            Click(Button("保存"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_1_インテーク", ""))
+    End Sub
 End Class
