@@ -3,7 +3,7 @@ Imports FCLib
 ''' <summary>
 ''' The inquiry screen: the list of inquiries, and the chosen one's reception (date, time, staff, contact type),
 ''' the person concerned and the consultant (name, reading, phones, address), the services asked about, the
-''' content and its handling. The entry controls are bound to T_施設_問合せ by their tags; c施設利用管理_問合せ画面
+''' kind and content and its handling, and the tagged buttons (新規, 保存, 削除, 印刷). The entry controls are bound to T_施設_問合せ by their tags; c施設利用管理_問合せ画面
 ''' fills the list and registers the person as a client.
 ''' </summary>
 Public Class f施設利用管理_問い合わせ
@@ -13,6 +13,10 @@ Public Class f施設利用管理_問い合わせ
     Friend My利用者パネル1 As New My利用者パネル With {.Location = New Point(12, 4), .Size = New Size(400, 24)}
     Friend lst問合せ As New MyGradSelectList With {.Location = New Point(12, 36), .Size = New Size(990, 150)}
     Friend chk全表示 As New CheckBox With {.Text = "非表示も表示", .Location = New Point(880, 190), .AutoSize = True}
+    Friend btn新規 As New Button With {.Text = "新規", .Tag = "新規", .Location = New Point(560, 190), .Size = New Size(70, 22)}
+    Friend btn保存 As New Button With {.Text = "保存", .Tag = "保存", .Location = New Point(636, 190), .Size = New Size(70, 22)}
+    Friend btn削除 As New Button With {.Text = "削除", .Tag = "削除", .Location = New Point(712, 190), .Size = New Size(70, 22)}
+    Friend btn印刷 As New Button With {.Text = "印刷", .Tag = "印刷", .Location = New Point(788, 190), .Size = New Size(70, 22)}
     Friend MyDate2 As New MyDate With {.Tag = "受付_日付,datetime"}
     Friend MyTime2 As New MyTime With {.Tag = "受付_時刻,datetime"}
     Friend cmb受付担当 As New MyCombo職員情報 With {.Tag = "受付_担当者ID,varchar,20"}
@@ -42,6 +46,7 @@ Public Class f施設利用管理_問い合わせ
     ''' <summary>The services asked about; CheckBox3 is the facility's own (種類_52, retagged in the 特養 edition).</summary>
     Friend Panel1 As New FlowLayoutPanel With {.Size = New Size(300, 24)}
     Friend CheckBox3 As New CheckBox With {.Text = "入所", .Tag = "種類_52,varchar,1", .AutoSize = True}
+    Friend hist問合せ_区分 As New MyHistoryCombo With {.Tag = "問合せ_区分,varchar,50"}
     Friend txt問合せ_内容 As New TextBox With {.Tag = "問合せ_内容,varchar,2000", .Multiline = True, .ScrollBars = ScrollBars.Vertical, .Size = New Size(460, 90)}
     Friend chk処理済み As New CheckBox With {.Text = "処理済", .Tag = "処理済,varchar,1", .AutoSize = True}
     Friend MyDate1 As New MyDate With {.Tag = "処理済_年月日,datetime"}
@@ -63,7 +68,7 @@ Public Class f施設利用管理_問い合わせ
         ComboBox1.Items.AddRange(New Object() {New cComboData("", ""), New cComboData("男性", "男性"), New cComboData("女性", "女性")})
         Panel1.Controls.AddRange(New Control() {New CheckBox With {.Text = "通所", .Tag = "種類_16,varchar,1", .AutoSize = True},
             New CheckBox With {.Text = "ショート", .Tag = "種類_22,varchar,1", .AutoSize = True}, CheckBox3})
-        Controls.AddRange(New Control() {My利用者パネル1, PictureBox5, lst問合せ, chk全表示})
+        Controls.AddRange(New Control() {My利用者パネル1, PictureBox5, lst問合せ, chk全表示, btn新規, btn保存, btn削除, btn印刷})
         Dim y As Integer = Row(12, 214, "受付日時", MyDate2, MyTime2, cmb受付担当)
         y = Row(12, y, "連絡区分", radio連絡区分_電話, New RadioButton With {.Text = "来所", .Tag = "連絡区分,varchar,10,来所", .AutoSize = True},
                 New RadioButton With {.Text = "その他", .Tag = "連絡区分,varchar,10,その他", .AutoSize = True})
@@ -72,6 +77,7 @@ Public Class f施設利用管理_問い合わせ
         y = Row(12, y, "電話・携帯", MyTel1, MyTel2)
         y = Row(12, y, "本人住所", MyYubin1, MyHistoryCombo4, MyHistoryCombo1)
         y = Row(12, y, "", TextBox1, btn利用者基本情報に登録)
+        y = Row(12, y, "問合せ区分", hist問合せ_区分)
         y = Row(12, y, "問合せ内容", txt問合せ_内容)
         y = Row(12, y, "処理", chk処理済み, MyDate1)
         y = Row(520, 214, "相談者氏名", txt相談者氏名, txt相談者フリガナ)

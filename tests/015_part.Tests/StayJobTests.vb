@@ -247,4 +247,36 @@ Public Class StayJobTests
         End Using
         Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_1_インテーク", ""))
     End Sub
+    ' 問合せ: two inquiries entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub Inquiries_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each kind In {"入所相談", "見学希望"}
+                Dim f = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+                Click(Button("新規"))
+                f.MyDate2._My日付 = Today : f.MyTime2.Text = "10:00" : f.cmb受付担当._Selected職員Key = "S1" : f.radio連絡区分_電話.Checked = True
+                f.chk処理済み.Checked = True : f.hist問合せ_区分._Myデータ取得または設定 = kind : f.txt問合せ_内容.Text = kind & "の電話"
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+        Dim shown As New List(Of String)
+        For i = 0 To g.lst問合せ.List.Count - 1
+            g.lst問合せ.ListIndex = i
+            shown.Add(g.hist問合せ_区分._Myデータ取得または設定 & " " & g.txt問合せ_内容.Text)
+        Next
+        Assert.Equal({"入所相談 入所相談の電話", "見学希望 見学希望の電話"}, shown.OrderBy(Function(x) x, StringComparer.Ordinal))
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+        Assert.Equal(1, g.lst問合せ.List.Count)
+        g.lst問合せ.ListIndex = 0
+        Assert.Equal(shown(0), g.hist問合せ_区分._Myデータ取得または設定 & " " & g.txt問合せ_内容.Text)
+    End Sub
 End Class
