@@ -279,4 +279,34 @@ Public Class StayJobTests
         g.lst問合せ.ListIndex = 0
         Assert.Equal(shown(0), g.hist問合せ_区分._Myデータ取得または設定 & " " & g.txt問合せ_内容.Text)
     End Sub
+    ' Two applications of KY1 (numbers 1 and 2), as 申込み管理 stores them.
+    Private Const KY1の申込み As String = "Insert Into [T_施設利用管理_利用申込み] ([FK_利用者],[利用者名],[申込み番号],[申込み日],[受付_日付],[受付_時刻],[申込み状態]) Values " &
+        "('KY1',N'鈴木和子',1,'2026-01-05','2026-01-05','2026-01-05 10:00',N'面談待ち'), ('KY1',N'鈴木和子',2,'2026-02-05','2026-02-05','2026-02-05 10:00',N'面談待ち')"
+
+    ' 面談報告: the reports of KY1's two applications saved with 保存 and shown again (the form has no 新規 or 削除:
+    ' it reports on the applications that 申込み管理 makes and deletes).
+    <Fact>
+    Public Sub InterviewReports_OfTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設利用管理_面談報告)(en.タブシート_番号.施設管理_面談報告)
+                f.cmb面談日.SelectedIndex = i
+                f.TextBox2.Text = "自宅で生活 " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設利用管理_面談報告)(en.タブシート_番号.施設管理_面談報告)
+        Assert.Equal(2, g.cmb面談日.Items.Count)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb面談日.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.TextBox2.Text)
+        Next
+        Assert.Equal({"2026-02-05 自宅で生活 0", "2026-01-05 自宅で生活 1"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", "[FK_利用者] = 'KY1'"))
+    End Sub
 End Class
