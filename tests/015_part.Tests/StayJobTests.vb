@@ -309,4 +309,43 @@ Public Class StayJobTests
         Assert.Equal({"2026-02-05 自宅で生活 0", "2026-01-05 自宅で生活 1"}, shown)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", "[FK_利用者] = 'KY1'"))
     End Sub
+    ' The judgment meeting's members (初期値情報): S1, a nurse, and S2, a care worker.
+    Private Const 判定会メンバー As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_看護師]) Values ('S3',N'森',N'三郎','1','1')" & vbLf &
+        "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_介護員]) Values ('S2',N'川上',N'次郎','1','1')" & vbLf &
+        "Insert Into [M_初期値情報] ([判定会メンバー_職種別1],[判定会メンバー_職種別2]) Values ('S3','S2')"
+
+    ' The opinions by post shown on a judgment sheet.
+    Private Shared Function Opinions(g As My判定会_意見_グループ) As My判定会_意見()
+        Return g.Panel1.Controls.OfType(Of My判定会_意見).OrderBy(Function(c) c.Top).ToArray
+    End Function
+
+    ' 入所判定 事前: each post's opinion on KY1's two applications entered and saved with 保存, shown again (the form
+    ' has no 新規 or 削除: it judges the applications that 申込み管理 makes and deletes).
+    <Fact>
+    Public Sub JudgmentOpinions_OnTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み & vbLf & 判定会メンバー)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設利用管理_入所判定_事前)(en.タブシート_番号.施設管理_入所判定管理, 0)
+                f.cmb判定会予定日.SelectedIndex = i
+                Dim o = Opinions(f.My記録用コントロール_グループ1)
+                Assert.Equal(2, o.Length)
+                o(0).cmb判定.SelectedIndex = 1 : o(0).TransTextbox1.Text = "服薬管理が必要 " & i
+                o(1).TransTextbox1.Text = "問題なし " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設利用管理_入所判定_事前)(en.タブシート_番号.施設管理_入所判定管理, 0)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb判定会予定日.SelectedIndex = i
+            shown.AddRange(Opinions(g.My記録用コントロール_グループ1).Select(Function(c) c.lbl職務と氏名.Text & " " & c.Item.判定 & " " & c.TransTextbox1.Text))
+        Next
+        Dim 判定 = CType(Opinions(g.My記録用コントロール_グループ1)(0).cmb判定.Items(1), FCLib.cComboData).内部キー
+        Assert.Equal({"【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 0", "【介護員】 川上 次郎  問題なし 0",
+                      "【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 1", "【介護員】 川上 次郎  問題なし 1"}, shown)
+    End Sub
 End Class
