@@ -348,4 +348,31 @@ Public Class StayJobTests
         Assert.Equal({"【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 0", "【介護員】 川上 次郎  問題なし 0",
                       "【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 1", "【介護員】 川上 次郎  問題なし 1"}, shown)
     End Sub
+    ' 入所判定 実施: the meeting's result on KY1's two applications saved with 保存 and shown again; each meeting gets
+    ' its minutes row.
+    <Fact>
+    Public Sub JudgmentMeetings_OnTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設管理_入所判定_実施)(en.タブシート_番号.施設管理_入所判定管理, 1)
+                f.cmb判定会予定日.SelectedIndex = i
+                f.MyDate3._My日付 = Today.AddDays(i) : f.MyTime1.Text = "13:00" : f.MyTime2.Text = "14:00"
+                f.TextBox1.Text = "判定会 " & i
+                If i = 0 Then f.RadioButton3.Checked = True Else f.RadioButton2.Checked = True
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設管理_入所判定_実施)(en.タブシート_番号.施設管理_入所判定管理, 1)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb判定会予定日.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.TextBox1.Text & " " & g.RadioButton3.Checked & " " & g.RadioButton2.Checked)
+        Next
+        Assert.Equal({Today.ToString("yyyy-MM-dd") & " 判定会 0 True False", Today.AddDays(1).ToString("yyyy-MM-dd") & " 判定会 1 False True"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_判定会議事録", ""))
+    End Sub
 End Class
