@@ -375,4 +375,35 @@ Public Class StayJobTests
         Assert.Equal({Today.ToString("yyyy-MM-dd") & " 判定会 0 True False", Today.AddDays(1).ToString("yyyy-MM-dd") & " 判定会 1 False True"}, shown)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_判定会議事録", ""))
     End Sub
+    ' 入所判定 会議録: two meetings' minutes entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub JudgmentMinutes_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+                Click(Button("新規"))
+                f.MyDate3._My日付 = Today.AddDays(i) : f.MyTime1.Text = "13:00" : f.MyTime2.Text = "14:00"
+                f.MyHistoryCombo1._Myデータ取得または設定 = "会議室" : f.TextBox4.Text = "施設長、看護師" : f.TextBox1.Text = "議事 " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+        Dim shown As New List(Of String)
+        For i = 0 To g.cmb判定会実施日時.Items.Count - 1
+            g.cmb判定会実施日時.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.MyHistoryCombo1._Myデータ取得または設定 & " " & g.TextBox4.Text & " " & g.TextBox1.Text)
+        Next
+        Assert.Equal({Today.AddDays(1).ToString("yyyy-MM-dd") & " 会議室 施設長、看護師 議事 1", Today.ToString("yyyy-MM-dd") & " 会議室 施設長、看護師 議事 0"}, shown)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+        Assert.Equal(1, g.cmb判定会実施日時.Items.Count)
+        Assert.Equal("議事 1", g.TextBox1.Text) ' the one shown last (議事 0) was deleted
+    End Sub
 End Class

@@ -5664,6 +5664,9 @@ CREATE TABLE [dbo].[T_施設利用管理_判定会議事録] (
     [判定会実施_終了時間] datetime NULL,
     [判定会実施_開始時間] datetime NULL,
     [判定会実施日] datetime NULL,
+    [判定会実施_場所] nvarchar(50) NULL,
+    [判定会実施_出席者] nvarchar(500) NULL,
+    [判定会実施_議事要約] nvarchar(max) NULL,
     [申込み状態] nvarchar(max) NULL,
     [申込み状態_その他] nvarchar(max) NULL
 )
