@@ -406,4 +406,32 @@ Public Class StayJobTests
         Assert.Equal(1, g.cmb判定会実施日時.Items.Count)
         Assert.Equal("議事 1", g.TextBox1.Text) ' the one shown last (議事 0) was deleted
     End Sub
+    ' 預り金 台帳: two entries of KY1's account entered with 新規 and 保存, listed again with the running balance, one
+    ' deleted.
+    <Fact>
+    Public Sub DepositLedger_TwoEntriesSaved_ListedWithTheBalance_OneDeleted()
+        Start(KY1 & vbLf & "Insert Into [M_施設利用管理_預り金_金融機関情報] ([PK_金融機関],[FK_利用者],[銀行名],[支店名],[預金種類]) Values (1,'KY1',N'みずほ',N'本店',N'普通')")
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each e In {(1, 10000, 0, "入金"), (2, 0, 3000, "理美容代")}
+                Dim f = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+                Click(Button("新規"))
+                f.date年月日._My日付 = New Date(2026, 4, e.Item1) : f.txt収入.Text = CStr(e.Item2) : f.txt支出.Text = CStr(e.Item3) : f.txt摘要.Text = e.Item4
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+        Assert.Equal({"みずほ 7,000"}, g.lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(6).Text))
+        Assert.Equal({"4/1 入金 10,000  10,000", "4/2 理美容代  3,000 7,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
+        g.lst台帳.Items(0).Selected = True
+        Assert.Equal({"10000", "入金"}, {g.txt収入.Text, g.txt摘要.Text})
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+        Assert.Equal({"4/2 理美容代  3,000 -3,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
+    End Sub
 End Class

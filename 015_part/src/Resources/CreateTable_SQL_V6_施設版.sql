@@ -6049,7 +6049,14 @@ CREATE TABLE [dbo].[T_施設利用管理_預り金台帳] (
     [レコード作成情報] nvarchar(100) NULL,
     [レコード更新情報] nvarchar(100) NULL,
     [レコード削除情報] nvarchar(100) NULL,
-    [FK_利用者] nvarchar(50) NULL
+    [FK_利用者] nvarchar(50) NULL,
+    [FK_金融機関] int NULL,
+    [PK_台帳] int NULL,
+    [年月日] datetime NULL,
+    [収入] int NULL,
+    [支出] int NULL,
+    [摘要] nvarchar(100) NULL,
+    [備考] nvarchar(200) NULL
 )
 GO
 
