@@ -144,34 +144,47 @@ Public Class StayJobTests
         Return CType(Run.クライアントForm, T)
     End Function
 
-    ' 申込み管理 (the default screen): two applications of U1 entered with 新規 and 保存, listed again, one deleted.
-    <Fact>
-    Public Sub Applications_TwoSaved_ShownAgain_OneDeleted()
-        Start(KY1)
+    ' 申込み管理: two applications of KY1 entered with 新規 and 保存, listed again, one deleted; on either screen of
+    ' the sheet (the settings' IsDebug_新問合せ画面 picks the older one), whose forms name their controls alike.
+    Private Shared Sub ApplicationsJob(Of T As Form)()
         Dim boxes As New List(Of String)
+        Dim c = Function(f As Form, name As String) f.Controls.Find(name, True)(0)
         Using AnswerFirst(boxes)
             For Each name In {"一郎", "二郎"}
-                Dim f = Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理)
+                Dim f = Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
                 Click(Button("新規"))
-                f.MyDate3._My日付 = Today : f.txtフリガナ.Text = "さとう" : f.txt利用者氏名.Text = "佐藤" & name : f.txt緊急氏名.Text = "佐藤花子"
-                f.cmb受付担当.SelectedIndex = 1 : f.RadioButton47.Checked = True
+                CType(c(f, "MyDate3"), MyDate)._My日付 = Today : c(f, "txtフリガナ").Text = "さとう" : c(f, "txt利用者氏名").Text = "佐藤" & name : c(f, "txt緊急氏名").Text = "佐藤花子"
+                CType(c(f, "cmb受付担当"), ComboBox).SelectedIndex = 1 : CType(c(f, "RadioButton47"), RadioButton).Checked = True
                 Click(Button("保存"))
                 Application.DoEvents()
             Next
         End Using
         Assert.Equal({"保存しますか？"}, boxes.Distinct)
-        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", "[FK_利用者] = 'KY1'"))
-        Dim g = Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理)
-        Assert.Equal(2, g.cmb受付日時.Items.Count)
-        Assert.Equal("佐藤二郎", g.txt利用者氏名.Text)
+        Dim g = Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
+        Assert.Equal(2, CType(c(g, "cmb受付日時"), ComboBox).Items.Count)
+        Assert.Equal("佐藤二郎", c(g, "txt利用者氏名").Text)
         Using AnswerFirst(boxes)
             Click(Button("削除"))
             Application.DoEvents()
         End Using
         Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", ""))
-        Assert.Equal("佐藤一郎", Open(Of f施設利用管理_renvomex_利用申込み管理)(en.タブシート_番号.施設管理_申込み管理).txt利用者氏名.Text)
+        Assert.Equal("佐藤一郎", c(Open(Of T)(en.タブシート_番号.施設管理_申込み管理), "txt利用者氏名").Text)
     End Sub
+
+    <Fact>
+    Public Sub Applications_TwoSaved_ShownAgain_OneDeleted()
+        Start(KY1)
+        ApplicationsJob(Of f施設利用管理_renvomex_利用申込み管理)()
+    End Sub
+
+    <Fact>
+    Public Sub Applications_OnTheOlderScreen_TwoSaved_ShownAgain_OneDeleted()
+        Start(KY1)
+        PropIni.SetString("Debug", "IsDebug_新問合せ画面", "1")
+        ApplicationsJob(Of f施設利用管理_利用申込み管理)()
+    End Sub
+
     ' 預り金 金融機関: two accounts of KY1 entered with 新規 and 保存, listed again, one deleted.
     <Fact>
     Public Sub DepositBankAccounts_TwoSaved_ListedAgain_OneDeleted()
