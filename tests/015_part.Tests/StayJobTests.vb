@@ -146,12 +146,17 @@ Public Class StayJobTests
 
     ' 申込み管理: two applications of KY1 entered with 新規 and 保存, listed again, one deleted; on either screen of
     ' the sheet (the settings' IsDebug_新問合せ画面 picks the older one), whose forms name their controls alike.
-    Private Shared Sub ApplicationsJob(Of T As Form)()
+    Private Shared Sub ApplicationsJob(Of T As Form)(is旧画面 As Boolean)
         Dim boxes As New List(Of String)
         Dim c = Function(f As Form, name As String) f.Controls.Find(name, True)(0)
+        ' The setting is put again before each opening: the settings file of the tests lies in the shared temp folder.
+        Dim Open = Function() As T
+                       If is旧画面 Then PropIni.SetString("Debug", "IsDebug_新問合せ画面", "1")
+                       Return StayJobTests.Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
+                   End Function
         Using AnswerFirst(boxes)
             For Each name In {"一郎", "二郎"}
-                Dim f = Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
+                Dim f = Open()
                 Click(Button("新規"))
                 CType(c(f, "MyDate3"), MyDate)._My日付 = Today : c(f, "txtフリガナ").Text = "さとう" : c(f, "txt利用者氏名").Text = "佐藤" & name : c(f, "txt緊急氏名").Text = "佐藤花子"
                 CType(c(f, "cmb受付担当"), ComboBox).SelectedIndex = 1 : CType(c(f, "RadioButton47"), RadioButton).Checked = True
@@ -160,7 +165,7 @@ Public Class StayJobTests
             Next
         End Using
         Assert.Equal({"保存しますか？"}, boxes.Distinct)
-        Dim g = Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
+        Dim g = Open()
         Assert.Equal(2, CType(c(g, "cmb受付日時"), ComboBox).Items.Count)
         Assert.Equal("佐藤二郎", c(g, "txt利用者氏名").Text)
         Using AnswerFirst(boxes)
@@ -169,20 +174,19 @@ Public Class StayJobTests
         End Using
         Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", ""))
-        Assert.Equal("佐藤一郎", c(Open(Of T)(en.タブシート_番号.施設管理_申込み管理), "txt利用者氏名").Text)
+        Assert.Equal("佐藤一郎", c(Open(), "txt利用者氏名").Text)
     End Sub
 
     <Fact>
     Public Sub Applications_TwoSaved_ShownAgain_OneDeleted()
         Start(KY1)
-        ApplicationsJob(Of f施設利用管理_renvomex_利用申込み管理)()
+        ApplicationsJob(Of f施設利用管理_renvomex_利用申込み管理)(False)
     End Sub
 
     <Fact>
     Public Sub Applications_OnTheOlderScreen_TwoSaved_ShownAgain_OneDeleted()
         Start(KY1)
-        PropIni.SetString("Debug", "IsDebug_新問合せ画面", "1")
-        ApplicationsJob(Of f施設利用管理_利用申込み管理)()
+        ApplicationsJob(Of f施設利用管理_利用申込み管理)(True)
     End Sub
 
     ' 預り金 金融機関: two accounts of KY1 entered with 新規 and 保存, listed again, one deleted.
