@@ -114,4 +114,341 @@ Public Class StayJobTests
         Assert.True(bed.FK_利用者 = "U1" AndAlso bed.Is外泊中)
         Assert.Equal(1, v.表示中_ベッド数)
     End Sub
+    ' Answers each message box and dialog with its first button (Yes, OK), as RegJobTests does, and notes their texts.
+    Private Shared Function AnswerFirst(texts As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   texts.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
+                                   f.Controls.OfType(Of Button).First.PerformClick()
+                               Next
+                           End Sub
+        Return t
+    End Function
+
+    ' The sheet's button tagged so (新規, 保存, 削除) on the client form.
+    Private Shared Function Button(tag As String) As Control
+        Return mComSub.GetChildControlsList(Run.クライアントForm, True).OfType(Of Button).First(Function(b) tag.Equals(b.Tag))
+    End Function
+
+    ' Resident KY1 (keys the side lists take begin with KY), 要介護２.
+    Private Const KY1 As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY1',N'鈴木',N'和子','1',N'女','1935-05-05')" & vbLf &
+        "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('KY1','131003','0000000002',N'要介護２','2020-01-01','2099-12-31')"
+
+    ' Opens the sheet as its tab does and picks KY1 in the side list.
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, minor, page)
+        Application.DoEvents()
+        mFirstCare_共通情報.Selected利用者Key = "KY1"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    ' 申込み管理: two applications of KY1 entered with 新規 and 保存, listed again, one deleted; on either screen of
+    ' the sheet (the settings' IsDebug_新問合せ画面 picks the older one), whose forms name their controls alike.
+    Private Shared Sub ApplicationsJob(Of T As Form)(is旧画面 As Boolean)
+        Dim boxes As New List(Of String)
+        Dim c = Function(f As Form, name As String) f.Controls.Find(name, True)(0)
+        ' The setting is put again before each opening: the settings file of the tests lies in the shared temp folder.
+        Dim Open = Function() As T
+                       If is旧画面 Then PropIni.SetString("Debug", "IsDebug_新問合せ画面", "1")
+                       Return StayJobTests.Open(Of T)(en.タブシート_番号.施設管理_申込み管理)
+                   End Function
+        Using AnswerFirst(boxes)
+            For Each name In {"一郎", "二郎"}
+                Dim f = Open()
+                Click(Button("新規"))
+                CType(c(f, "MyDate3"), MyDate)._My日付 = Today : c(f, "txtフリガナ").Text = "さとう" : c(f, "txt利用者氏名").Text = "佐藤" & name : c(f, "txt緊急氏名").Text = "佐藤花子"
+                CType(c(f, "cmb受付担当"), ComboBox).SelectedIndex = 1 : CType(c(f, "RadioButton47"), RadioButton).Checked = True
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open()
+        Assert.Equal(2, CType(c(g, "cmb受付日時"), ComboBox).Items.Count)
+        Assert.Equal("佐藤二郎", c(g, "txt利用者氏名").Text)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", ""))
+        Assert.Equal("佐藤一郎", c(Open(), "txt利用者氏名").Text)
+    End Sub
+
+    <Fact>
+    Public Sub Applications_TwoSaved_ShownAgain_OneDeleted()
+        Start(KY1)
+        ApplicationsJob(Of f施設利用管理_renvomex_利用申込み管理)(False)
+    End Sub
+
+    <Fact>
+    Public Sub Applications_OnTheOlderScreen_TwoSaved_ShownAgain_OneDeleted()
+        Start(KY1)
+        ApplicationsJob(Of f施設利用管理_利用申込み管理)(True)
+    End Sub
+
+    ' 預り金 金融機関: two accounts of KY1 entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub DepositBankAccounts_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each bank In {"みずほ", "りそな"}
+                Dim f = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+                Click(Button("新規"))
+                f.hist銀行名._Myデータ取得または設定 = bank : f.hist支店名._Myデータ取得または設定 = "本店" : f.cmb預金種類.SelectedIndex = 1
+                f.txt口座番号.Text = "1234567" : f.txt口座名義.Text = "スズキ カズコ"
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+        Assert.Equal({"1 みずほ 普通", "2 りそな 普通"}, g.lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", i.SubItems(1).Text, i.SubItems(3).Text, i.SubItems(6).Text)))
+        g.lst金融機関.Items(0).Selected = True
+        Assert.Equal("みずほ", g.hist銀行名._Myデータ取得または設定)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct) ' blank or copy, then the questions
+        Assert.Equal({"りそな"}, Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1).lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
+    End Sub
+    ' R4 専門職コメント: two comment sheets of KY1 made with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub R4StaffComments_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1 & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'川上',N'次郎','1')")
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each day In {Today.AddDays(-1), Today}
+                Dim f = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+                Click(Button("新規"))
+                f.MyDate1._My日付 = day : f.cmb担当者.SelectedIndex = f.cmb担当者.Items.Count - 1
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+        Dim shown As New List(Of Date)
+        For i = 0 To g.cmbアセスメント作成日.Items.Count - 1
+            g.cmbアセスメント作成日.SelectedIndex = i
+            Assert.Equal("S2", CType(g.cmb担当者.SelectedItem, FCLib.cComboData).内部キー)
+            shown.Add(g.MyDate1._My日付)
+        Next
+        Assert.Equal({Today.AddDays(-1), Today}, shown.OrderBy(Function(d) d))
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of fR4_3_専門職コメント)(en.タブシート_番号.施設管理_R4, 2)
+        Assert.Equal(1, g.cmbアセスメント作成日.Items.Count)
+        g.cmbアセスメント作成日.SelectedIndex = 0
+        Assert.Equal(shown(0), g.MyDate1._My日付)
+    End Sub
+    ' R4 インテーク: with no resident picked, the sheet's 保存 stores no intake.
+    <Fact>
+    Public Sub R4Intake_SavedWithNoResident_StoresNothing()
+        Start(KY1)
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, 0)
+        Application.DoEvents()
+        mFirstCare_共通情報.Selected利用者Key = ""
+        Run.クライアントClass.クライアントForm_Myプログラム開始()
+        Dim f = DirectCast(Run.クライアントForm, fR4_1_インテーク)
+        f.MyDate2._My日付 = Today
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            Click(Button("保存"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_1_インテーク", ""))
+    End Sub
+    ' 問合せ: two inquiries entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub Inquiries_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each kind In {"入所相談", "見学希望"}
+                Dim f = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+                Click(Button("新規"))
+                f.MyDate2._My日付 = Today : f.MyTime2.Text = "10:00" : f.cmb受付担当._Selected職員Key = "S1" : f.radio連絡区分_電話.Checked = True
+                f.chk処理済み.Checked = True : f.hist問合せ_区分._Myデータ取得または設定 = kind : f.txt問合せ_内容.Text = kind & "の電話"
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+        Dim shown As New List(Of String)
+        For i = 0 To g.lst問合せ.List.Count - 1
+            g.lst問合せ.ListIndex = i
+            shown.Add(g.hist問合せ_区分._Myデータ取得または設定 & " " & g.txt問合せ_内容.Text)
+        Next
+        Assert.Equal({"入所相談 入所相談の電話", "見学希望 見学希望の電話"}, shown.OrderBy(Function(x) x, StringComparer.Ordinal))
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f施設利用管理_問い合わせ)(en.タブシート_番号.施設管理_問合せ管理)
+        Assert.Equal(1, g.lst問合せ.List.Count)
+        g.lst問合せ.ListIndex = 0
+        Assert.Equal(shown(0), g.hist問合せ_区分._Myデータ取得または設定 & " " & g.txt問合せ_内容.Text)
+    End Sub
+    ' Two applications of KY1 (numbers 1 and 2), as 申込み管理 stores them.
+    Private Const KY1の申込み As String = "Insert Into [T_施設利用管理_利用申込み] ([FK_利用者],[利用者名],[申込み番号],[申込み日],[受付_日付],[受付_時刻],[申込み状態]) Values " &
+        "('KY1',N'鈴木和子',1,'2026-01-05','2026-01-05','2026-01-05 10:00',N'面談待ち'), ('KY1',N'鈴木和子',2,'2026-02-05','2026-02-05','2026-02-05 10:00',N'面談待ち')"
+
+    ' 面談報告: the reports of KY1's two applications saved with 保存 and shown again (the form has no 新規 or 削除:
+    ' it reports on the applications that 申込み管理 makes and deletes).
+    <Fact>
+    Public Sub InterviewReports_OfTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設利用管理_面談報告)(en.タブシート_番号.施設管理_面談報告)
+                f.cmb面談日.SelectedIndex = i
+                f.TextBox2.Text = "自宅で生活 " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設利用管理_面談報告)(en.タブシート_番号.施設管理_面談報告)
+        Assert.Equal(2, g.cmb面談日.Items.Count)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb面談日.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.TextBox2.Text)
+        Next
+        Assert.Equal({"2026-02-05 自宅で生活 0", "2026-01-05 自宅で生活 1"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_利用申込み", "[FK_利用者] = 'KY1'"))
+    End Sub
+    ' The judgment meeting's members (初期値情報): S1, a nurse, and S2, a care worker.
+    Private Const 判定会メンバー As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_看護師]) Values ('S3',N'森',N'三郎','1','1')" & vbLf &
+        "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_介護員]) Values ('S2',N'川上',N'次郎','1','1')" & vbLf &
+        "Insert Into [M_初期値情報] ([判定会メンバー_職種別1],[判定会メンバー_職種別2]) Values ('S3','S2')"
+
+    ' The opinions by post shown on a judgment sheet.
+    Private Shared Function Opinions(g As My判定会_意見_グループ) As My判定会_意見()
+        Return g.Panel1.Controls.OfType(Of My判定会_意見).OrderBy(Function(c) c.Top).ToArray
+    End Function
+
+    ' 入所判定 事前: each post's opinion on KY1's two applications entered and saved with 保存, shown again (the form
+    ' has no 新規 or 削除: it judges the applications that 申込み管理 makes and deletes).
+    <Fact>
+    Public Sub JudgmentOpinions_OnTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み & vbLf & 判定会メンバー)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設利用管理_入所判定_事前)(en.タブシート_番号.施設管理_入所判定管理, 0)
+                f.cmb判定会予定日.SelectedIndex = i
+                Dim o = Opinions(f.My記録用コントロール_グループ1)
+                Assert.Equal(2, o.Length)
+                o(0).cmb判定.SelectedIndex = 1 : o(0).TransTextbox1.Text = "服薬管理が必要 " & i
+                o(1).TransTextbox1.Text = "問題なし " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設利用管理_入所判定_事前)(en.タブシート_番号.施設管理_入所判定管理, 0)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb判定会予定日.SelectedIndex = i
+            shown.AddRange(Opinions(g.My記録用コントロール_グループ1).Select(Function(c) c.lbl職務と氏名.Text & " " & c.Item.判定 & " " & c.TransTextbox1.Text))
+        Next
+        Dim 判定 = CType(Opinions(g.My記録用コントロール_グループ1)(0).cmb判定.Items(1), FCLib.cComboData).内部キー
+        Assert.Equal({"【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 0", "【介護員】 川上 次郎  問題なし 0",
+                      "【看護師】 森 三郎 " & 判定 & " 服薬管理が必要 1", "【介護員】 川上 次郎  問題なし 1"}, shown)
+    End Sub
+    ' 入所判定 実施: the meeting's result on KY1's two applications saved with 保存 and shown again; each meeting gets
+    ' its minutes row.
+    <Fact>
+    Public Sub JudgmentMeetings_OnTwoApplications_SavedAndShownAgain()
+        Start(KY1 & vbLf & KY1の申込み)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設管理_入所判定_実施)(en.タブシート_番号.施設管理_入所判定管理, 1)
+                f.cmb判定会予定日.SelectedIndex = i
+                f.MyDate3._My日付 = Today.AddDays(i) : f.MyTime1.Text = "13:00" : f.MyTime2.Text = "14:00"
+                f.TextBox1.Text = "判定会 " & i
+                If i = 0 Then f.RadioButton3.Checked = True Else f.RadioButton2.Checked = True
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"保存しますか？"}, boxes.Distinct)
+        Dim g = Open(Of f施設管理_入所判定_実施)(en.タブシート_番号.施設管理_入所判定管理, 1)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            g.cmb判定会予定日.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.TextBox1.Text & " " & g.RadioButton3.Checked & " " & g.RadioButton2.Checked)
+        Next
+        Assert.Equal({Today.ToString("yyyy-MM-dd") & " 判定会 0 True False", Today.AddDays(1).ToString("yyyy-MM-dd") & " 判定会 1 False True"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_判定会議事録", ""))
+    End Sub
+    ' 入所判定 会議録: two meetings' minutes entered with 新規 and 保存, listed again, one deleted.
+    <Fact>
+    Public Sub JudgmentMinutes_TwoSaved_ListedAgain_OneDeleted()
+        Start(KY1)
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For i = 0 To 1
+                Dim f = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+                Click(Button("新規"))
+                f.MyDate3._My日付 = Today.AddDays(i) : f.MyTime1.Text = "13:00" : f.MyTime2.Text = "14:00"
+                f.MyHistoryCombo1._Myデータ取得または設定 = "会議室" : f.TextBox4.Text = "施設長、看護師" : f.TextBox1.Text = "議事 " & i
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+        Dim shown As New List(Of String)
+        For i = 0 To g.cmb判定会実施日時.Items.Count - 1
+            g.cmb判定会実施日時.SelectedIndex = i
+            shown.Add(g.MyDate3._My日付.ToString("yyyy-MM-dd") & " " & g.MyHistoryCombo1._Myデータ取得または設定 & " " & g.TextBox4.Text & " " & g.TextBox1.Text)
+        Next
+        Assert.Equal({Today.AddDays(1).ToString("yyyy-MM-dd") & " 会議室 施設長、看護師 議事 1", Today.ToString("yyyy-MM-dd") & " 会議室 施設長、看護師 議事 0"}, shown)
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f施設管理_入所判定_議事録)(en.タブシート_番号.施設管理_入所判定管理, 2)
+        Assert.Equal(1, g.cmb判定会実施日時.Items.Count)
+        Assert.Equal("議事 1", g.TextBox1.Text) ' the one shown last (議事 0) was deleted
+    End Sub
+    ' 預り金 台帳: two entries of KY1's account entered with 新規 and 保存, listed again with the running balance, one
+    ' deleted.
+    <Fact>
+    Public Sub DepositLedger_TwoEntriesSaved_ListedWithTheBalance_OneDeleted()
+        Start(KY1 & vbLf & "Insert Into [M_施設利用管理_預り金_金融機関情報] ([PK_金融機関],[FK_利用者],[銀行名],[支店名],[預金種類]) Values (1,'KY1',N'みずほ',N'本店',N'普通')")
+        Dim boxes As New List(Of String)
+        Using AnswerFirst(boxes)
+            For Each e In {(1, 10000, 0, "入金"), (2, 0, 3000, "理美容代")}
+                Dim f = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+                Click(Button("新規"))
+                f.date年月日._My日付 = New Date(2026, 4, e.Item1) : f.txt収入.Text = CStr(e.Item2) : f.txt支出.Text = CStr(e.Item3) : f.txt摘要.Text = e.Item4
+                Click(Button("保存"))
+                Application.DoEvents()
+            Next
+        End Using
+        Dim g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+        Assert.Equal({"みずほ 7,000"}, g.lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(6).Text))
+        Assert.Equal({"4/1 入金 10,000  10,000", "4/2 理美容代  3,000 7,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
+        g.lst台帳.Items(0).Selected = True
+        Assert.Equal({"10000", "入金"}, {g.txt収入.Text, g.txt摘要.Text})
+        Using AnswerFirst(boxes)
+            Click(Button("削除"))
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
+        g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
+        Assert.Equal({"4/2 理美容代  3,000 -3,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
+    End Sub
 End Class

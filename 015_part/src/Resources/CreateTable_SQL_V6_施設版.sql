@@ -5643,7 +5643,13 @@ CREATE TABLE [dbo].[T_施設利用管理_判定会前_職務別意見] (
     [レコード削除情報] nvarchar(100) NULL,
     [判定会実施_判定結果] nvarchar(max) NULL,
     [利用者_フリガナ] nvarchar(max) NULL,
+    [FK_利用者] nvarchar(50) NULL,
+    [利用者名] nvarchar(max) NULL,
+    [申込み番号] int NULL,
+    [判定会予定日] datetime NULL,
+    [Seq番号] int NULL,
     [職務] nvarchar(max) NULL,
+    [職務_氏名] nvarchar(max) NULL,
     [判定] nvarchar(max) NULL,
     [意見] nvarchar(max) NULL,
     [報告者] nvarchar(50) NULL
@@ -5658,6 +5664,9 @@ CREATE TABLE [dbo].[T_施設利用管理_判定会議事録] (
     [判定会実施_終了時間] datetime NULL,
     [判定会実施_開始時間] datetime NULL,
     [判定会実施日] datetime NULL,
+    [判定会実施_場所] nvarchar(50) NULL,
+    [判定会実施_出席者] nvarchar(500) NULL,
+    [判定会実施_議事要約] nvarchar(max) NULL,
     [申込み状態] nvarchar(max) NULL,
     [申込み状態_その他] nvarchar(max) NULL
 )
@@ -5853,6 +5862,9 @@ CREATE TABLE [dbo].[T_施設利用管理_利用申込み] (
     [点数データ_神奈川県準拠_自由項目1] nvarchar(max) NULL,
     [点数データ_神奈川県準拠_自由項目2] nvarchar(max) NULL,
     [点数データ_神奈川県準拠_自由項目3] nvarchar(max) NULL,
+    [点数データ_神奈川県準拠_自由項目1_点数] int NULL,
+    [点数データ_神奈川県準拠_自由項目2_点数] int NULL,
+    [点数データ_神奈川県準拠_自由項目3_点数] int NULL,
     [点数データ_神奈川県準拠_備考] nvarchar(max) NULL,
     [ケア記録用_状態] nvarchar(max) NULL,
     [ケア記録用_ソート用日付] datetime NULL,
@@ -6037,7 +6049,14 @@ CREATE TABLE [dbo].[T_施設利用管理_預り金台帳] (
     [レコード作成情報] nvarchar(100) NULL,
     [レコード更新情報] nvarchar(100) NULL,
     [レコード削除情報] nvarchar(100) NULL,
-    [FK_利用者] nvarchar(50) NULL
+    [FK_利用者] nvarchar(50) NULL,
+    [FK_金融機関] int NULL,
+    [PK_台帳] int NULL,
+    [年月日] datetime NULL,
+    [収入] int NULL,
+    [支出] int NULL,
+    [摘要] nvarchar(100) NULL,
+    [備考] nvarchar(200) NULL
 )
 GO
 
