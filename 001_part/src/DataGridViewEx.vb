@@ -22,6 +22,56 @@ Public Class DataGridViewEx
         エラー表示更新()
     End Sub
 
+    ''' <summary>
+    ''' Mono's grid writes its open editor back into the row whenever the cell or the grid is left,
+    ''' also when nothing was typed in it, and its check box editor holds only True/False, not the
+    ''' 1 of a ticked row: so a tick written through the view under an open 対象 box, or a row that
+    ''' moved under the editor, would take the editor's old value. .NET's grid writes back only what
+    ''' was changed; on Mono an unchanged editor is closed here before the cell or the grid is left.
+    ''' </summary>
+    Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+        変わっていない編集を閉じる()
+        Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+    End Function
+
+    Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+        変わっていない編集を閉じる()
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Sub OnLeave(e As EventArgs)
+        変わっていない編集を閉じる()
+        MyBase.OnLeave(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's combo box editor never marks itself changed; a pick of another item does here.
+    ''' </summary>
+    Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
+        MyBase.OnEditingControlShowing(e)
+        Dim combo = TryCast(e.Control, DataGridViewComboBoxEditingControl)
+        If combo Is Nothing Then Exit Sub
+        RemoveHandler combo.SelectedIndexChanged, AddressOf 選択された
+        AddHandler combo.SelectedIndexChanged, AddressOf 選択された
+    End Sub
+
+    Private Sub 選択された(sender As Object, e As EventArgs)
+        Dim combo = DirectCast(sender, DataGridViewComboBoxEditingControl)
+        If CurrentCell IsNot Nothing AndAlso Convert.ToString(combo.SelectedItem) <> Convert.ToString(CurrentCell.FormattedValue) Then combo.EditingControlValueChanged = True
+    End Sub
+
+    ''' <summary>
+    ''' Mono only: closes the open editor without writing it back when nothing was typed or picked
+    ''' in it.
+    ''' </summary>
+    Friend Sub 変わっていない編集を閉じる()
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not IsCurrentCellInEditMode Then Exit Sub
+        Dim editor = TryCast(EditingControl, IDataGridViewEditingControl)
+        Dim cell = TryCast(CurrentCell, IDataGridViewEditingCell)
+        If IsCurrentCellDirty OrElse (editor IsNot Nothing AndAlso editor.EditingControlValueChanged) OrElse (cell IsNot Nothing AndAlso cell.EditingCellValueChanged) Then Exit Sub
+        CancelEdit()
+    End Sub
+
     Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
         MyBase.OnCellValueChanged(e)
         エラー表示更新()

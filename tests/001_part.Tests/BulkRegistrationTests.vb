@@ -10,6 +10,7 @@ Imports 一括登録ツール
 ''' </summary>
 Public Class BulkRegistrationTests
     Private Const 保険外サービス = "INSERT INTO [M_登録情報_保険外サービス] ([課金コード], [課金名称], [名称カナ], [分類], [料金計算単位], [金額], [有効フラグ]) VALUES ('000001', N'おむつ代', N'ｵﾑﾂﾀﾞｲ', N'日用品', '1', 100, '1')"
+    Private Const 保険外サービス_3件 = "INSERT INTO [M_登録情報_保険外サービス] ([課金コード], [課金名称], [名称カナ], [分類], [料金計算単位], [金額], [有効フラグ]) VALUES ('000001', N'おむつ代', N'ｵﾑﾂﾀﾞｲ', N'日用品', '1', 100, '1'), ('000002', N'理美容代', N'ﾘﾋﾞﾖｳﾀﾞｲ', N'日用品', '1', 200, '1'), ('000003', N'電気代', N'ﾃﾞﾝｷﾀﾞｲ', N'日用品', '1', 300, '1')"
     Private Const 居住サービス = "INSERT INTO [M_登録情報_居住サービス] ([課金コード], [課金名称], [名称カナ], [課金単位], [料金計算単位], [金額], [有効フラグ], [対象_サービス種類], [表示順SEQ番号]) VALUES ('J00001', N'家賃', N'ﾔﾁﾝ', '1', '1', 30000, '1', '5', 1)"
     Private Const 福祉用具 = "INSERT INTO [M_登録情報_福祉用具] ([商品コード], [商品名], [商品名_カナ], [価格], [価格適用開始年月], [税区分], [貸与品の種類], [有効フラグ], [レコード更新情報], [更新ユーザー情報]) VALUES " &
         "('A1', N'車いすA', N'ｸﾙﾏｲｽA', 1000, '201810', N'課税', '1001', '1', '2019/01/01', 'PC\old'), ('B1', N'手すりB', N'ﾃｽﾘB', 2000, '201810', N'課税', '1007', '1', '2019/01/01', 'PC\old')" & vbLf &
@@ -76,6 +77,60 @@ Public Class BulkRegistrationTests
         Dim r = Query(db, "select [金額], [金額_本体], [税区分], [課金名称], [有効フラグ], [更新ユーザー情報] from [M_登録情報_保険外サービス_201910]")
         Assert.Equal({"1100", "1000", "課税", "おむつ代", "1"}, r.Take(5))
         Assert.EndsWith("\user", r(5))
+    End Sub
+
+    ''' <summary>
+    ''' 付帯または単独サービス: two rows priced and saved at once are both written; a row that the save
+    ''' refuses (no tax category) keeps its tick, so 保存 stays enabled and saves it once corrected.
+    ''' </summary>
+    <Fact>
+    Public Sub AddOnService_TwoRowsSavedAtOnce_AndARefusedRowOnceCorrected()
+        Dim db = NewDb("特養", 保険外サービス_3件)
+        Dim enabledAfterRefusal As Boolean
+        Ui.Run(Sub()
+                   Ui.When(Of 保険外サービス選択)(Sub(s) Click(s, "btn単独付帯サービス_施設版"))
+                   Ui.When(Of 保険外サービス_一括登録_単独付帯サービス)(Sub(f)
+                                                              Dim g = Ctl(Of DataGridView)(f, "grid保険外サービス")
+                                                              g.Rows(0).Cells("税区分").Value = "課税"
+                                                              g.Rows(0).Cells("新価格_本体").Value = "1000"
+                                                              g.Rows(1).Cells("税区分").Value = "課税"
+                                                              g.Rows(1).Cells("新価格_本体").Value = "2000"
+                                                              Type(g, 2, "新価格_本体", "3000")
+                                                              Press(f, "btn保存")
+                                                              enabledAfterRefusal = Ctl(Of Button)(f, "btn保存").Enabled
+                                                              Type(g, 0, "税区分", "非課税")
+                                                              Press(f, "btn保存")
+                                                          End Sub)
+                   Start("user")
+               End Sub)
+        Assert.True(enabledAfterRefusal)
+        Assert.Equal({"2件保存しました。", "1件保存しました。"}, Ui.Shown.Where(Function(m) m.EndsWith("件保存しました。")))
+        Assert.Contains(Ui.Shown, Function(m) m.StartsWith("1行目（電気代）") AndAlso m.Contains("「税区分」が入力されていません。"))
+        Assert.Equal({"1100", "課税"}, Query(db, "select [金額], [税区分] from [M_登録情報_保険外サービス_201910] where [課金コード] = '000001'"))
+        Assert.Equal({"2200", "課税"}, Query(db, "select [金額], [税区分] from [M_登録情報_保険外サービス_201910] where [課金コード] = '000002'"))
+        Assert.Equal({"3000", "非課税", "電気代"}, Query(db, "select [金額], [税区分], [課金名称] from [M_登録情報_保険外サービス_201910] where [課金コード] = '000003'"))
+    End Sub
+
+    ''' <summary>
+    ''' 金額の一括複写 pressed while a typed price is still in its cell: the other rows get their
+    ''' current price, and the row holding the cell keeps its tick and the typed price, so 保存 saves
+    ''' both.
+    ''' </summary>
+    <Fact>
+    Public Sub BulkCopy_KeepsTheCurrentRowsTypedPrice_AndSaveWritesEveryRow()
+        Dim db = NewDb("居宅", 福祉用具 & vbLf & 上限一覧_201910)
+        Ui.Run(Sub()
+                   Ui.When(Of 福祉用具貸与品情報画面)(Sub(f)
+                                                  Dim g = Ctl(Of DataGridView)(f, "grid福祉用具")
+                                                  Type(g, 0, "価格_201910", "1100")
+                                                  Press(f, "価格の一括複写")
+                                                  Press(f, "btn保存")
+                                              End Sub)
+                   Start("user", "福祉用具")
+               End Sub)
+        Assert.Contains("2件保存しました。", Ui.Shown)
+        Assert.Equal("1100", Query(db, "select [価格_201910] from [M_登録情報_福祉用具] where [商品コード] = 'A1'")(0))
+        Assert.Equal("2000", Query(db, "select [価格_201910] from [M_登録情報_福祉用具] where [商品コード] = 'B1'")(0))
     End Sub
 
     ''' <summary>
@@ -228,6 +283,29 @@ Public Class BulkRegistrationTests
     End Function
 
     Private Shared Sub Click(f As Form, name As String)
+        Ctl(Of Button)(f, name).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Types text into a cell as a user does: the cell is clicked (the grid takes the focus) and the
+    ''' text typed, or the item picked, in its editor; the editor stays open.
+    ''' </summary>
+    Private Shared Sub Type(g As DataGridView, row As Integer, column As String, text As String)
+        g.Focus()
+        g.CurrentCell = g.Rows(row).Cells(column)
+        If Not g.IsCurrentCellInEditMode Then g.BeginEdit(True)
+        If TypeOf g.EditingControl Is ComboBox Then
+            DirectCast(g.EditingControl, ComboBox).SelectedItem = text
+        Else
+            g.EditingControl.Text = text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button as the mouse does: the button takes the focus first.
+    ''' </summary>
+    Private Shared Sub Press(f As Form, name As String)
+        Ctl(Of Button)(f, name).Focus()
         Ctl(Of Button)(f, name).PerformClick()
     End Sub
 End Class

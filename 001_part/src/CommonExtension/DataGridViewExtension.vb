@@ -361,19 +361,27 @@ Namespace CommonExtension
 				Exit Sub
 			End If
 
+			If Type.GetType("Mono.Runtime") IsNot Nothing Then
+				' Mono's grid moves neither the current cell nor its open editor with the rows that are
+				' inserted and removed under them, so the blank row's 対象 box would be written into this
+				' row. On Mono the cell is left (what was typed in it is written) and entered again,
+				' which the blank row does on .NET.
+				Dim columnIndex As Integer = currectCell.ColumnIndex
+				Dim rowIndex As Integer = currectCell.RowIndex
+				dgv.CurrentCell = Nothing
+				dgv.CurrentCell = dgv(columnIndex, rowIndex)
+				Exit Sub
+			End If
+
 			' These are DataTable positions, which match grid rows only while the source is
 			' neither sorted nor filtered.
-			' The cell's place is taken before the insert and the cell found again by it, as Mono's grid
-			' neither moves the cell down with its row nor keeps it through the remove.
-			Dim columnIndex As Integer = currectCell.ColumnIndex
-			Dim rowIndex As Integer = currectCell.RowIndex
-			dt.Rows.InsertAt(dt.NewRow, rowIndex)
+			dt.Rows.InsertAt(dt.NewRow, currectCell.RowIndex)
 
-			dgv.CurrentCell = dgv(0, rowIndex)
+			dgv.CurrentCell = dgv(0, currectCell.RowIndex - 1)
 
-			dt.Rows.RemoveAt(rowIndex)
+			dt.Rows.RemoveAt(currectCell.RowIndex - 1)
 
-			dgv.CurrentCell = dgv(columnIndex, rowIndex)
+			dgv.CurrentCell = currectCell
 		End Sub
 
 		''' <summary>
@@ -485,6 +493,7 @@ Namespace CommonExtension
 		''' <remarks></remarks>
 		<Extension()>
 		Public Sub DeleteTargetRows(ByVal dgv As DataGridView, ByVal targetRowsIndex As List(Of Integer))
+			If TypeOf dgv Is DataGridViewEx Then DirectCast(dgv, DataGridViewEx).変わっていない編集を閉じる()
 			dgv.BeginControlUpdate()
 			' The grid is always shown at the end, even if it was hidden before the call.
 			dgv.Hide()

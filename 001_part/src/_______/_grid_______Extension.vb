@@ -80,6 +80,17 @@ Public Module _grid保険外サービスExtension
         Public Shared _サービス区分 As String = "付帯または単独サービス"
     End Class
 
+    ''' <summary>
+    ''' The columns that the form names: the row's changed (ticked) flag, its error flag (the
+    ''' 複写不要 box, a row that is always saved, checked beside the tick as the sibling screens check
+    ''' theirs) and the price typed in.
+    ''' </summary>
+    Public Enum Grid_保険外サービス_列定義
+        変更行 = grid保険外サービスExtension.ColumnIndex.checkbox
+        エラー発生有 = grid保険外サービスExtension.ColumnIndex.複写不要
+        単価 = grid保険外サービスExtension.ColumnIndex.新価格_本体
+    End Enum
+
     <System.Runtime.CompilerServices.Extension()>
     Public Sub DoubleBuffered有効化(dgv As DataGridView)
         Dim pi As Reflection.PropertyInfo

@@ -91,13 +91,13 @@ Public Module form保険外サービスExtension
 
             ' Passing True always checks every row, whatever the button caption says. Otherwise
             ' the caption is the only record of the toggle state.
-            frm.grid保険外サービス.SwitchCheckBox_AllRows(grid保険外サービスExtension.ColumnIndex.checkbox, True)
+            frm.grid保険外サービス.SwitchCheckBox_AllRows(Grid_保険外サービス_列定義.変更行, True)
             frm.btnチェック切り替え.Text = "全てのチェックを外す"
 
         ElseIf frm.btnチェック切り替え.Text = "全てのチェックを外す" Then
 
             'チェックをはずす
-            frm.grid保険外サービス.SwitchCheckBox_AllRows(grid保険外サービスExtension.ColumnIndex.checkbox, False)
+            frm.grid保険外サービス.SwitchCheckBox_AllRows(Grid_保険外サービス_列定義.変更行, False)
             frm.btnチェック切り替え.Text = "全てにチェックをつける"
 
         End If
@@ -113,8 +113,9 @@ Public Module form保険外サービスExtension
     <Runtime.CompilerServices.Extension>
     Public Sub 保存ボタン有効無効切り替え(ByVal frm As 保険外サービス_一括登録_単独付帯サービス)
 
-        ' A row counts as pending when it is ticked or marked 複写不要 (dropped from October on).
-        If frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.checkbox) OrElse frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.複写不要) Then
+        ' A row counts as pending if it is ticked in 変更行 or flagged in エラー発生有, so rows that failed
+        ' earlier keep the button enabled.
+        If frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.変更行) OrElse frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.エラー発生有) Then
 
             frm.btn保存.Enabled = True
 
@@ -134,7 +135,7 @@ Public Module form保険外サービスExtension
     <Runtime.CompilerServices.Extension>
     Public Function 変更内容保存確認(ByVal frm As 保険外サービス_一括登録_単独付帯サービス) As Boolean
 
-        If frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.checkbox) OrElse frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.複写不要) Then
+        If frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.変更行) OrElse frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.エラー発生有) Then
 
             ' Yes returns the save result, so a failed save also cancels closing.
             Select Case MessageBox.Show("変更されています。保存しますか？", "FirstCareV7", MessageBoxButtons.YesNoCancel)
@@ -171,7 +172,7 @@ Public Module form保険外サービスExtension
         Dim strErrors As String
         Dim blnDbTransactionResult As Boolean
 
-        If Not frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.checkbox) AndAlso Not frm.grid保険外サービス.HasCheckedRows(grid保険外サービスExtension.ColumnIndex.複写不要) Then
+        If Not frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.変更行) AndAlso Not frm.grid保険外サービス.HasCheckedRows(Grid_保険外サービス_列定義.エラー発生有) Then
 
             MessageBox.Show("保存対象がありません。", "FirstCareV7")
 
@@ -230,7 +231,7 @@ Public Module form保険外サービスExtension
             RemoveHandler editor.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
 
             '特定の列だけ許可する場合は、列でフィルターをかける
-            If frm.grid保険外サービス.CurrentCell.ColumnIndex = grid保険外サービスExtension.ColumnIndex.新価格_本体 Then
+            If frm.grid保険外サービス.CurrentCell.ColumnIndex = Grid_保険外サービス_列定義.単価 Then
 
                 AddHandler editor.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
 
