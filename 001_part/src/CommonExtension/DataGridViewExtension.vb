@@ -364,12 +364,18 @@ Namespace CommonExtension
 			If Type.GetType("Mono.Runtime") IsNot Nothing Then
 				' Mono's grid moves neither the current cell nor its open editor with the rows that are
 				' inserted and removed under them, so the blank row's 対象 box would be written into this
-				' row. On Mono the cell is left (what was typed in it is written) and entered again,
-				' which the blank row does on .NET.
+				' row. On Mono the open editor is closed (what was typed in it is written, an unchanged
+				' one is dropped) and the cell entered again, which the blank row does on .NET; the
+				' editor opens again only while the grid has the focus, as EditOnEnter does.
 				Dim columnIndex As Integer = currectCell.ColumnIndex
 				Dim rowIndex As Integer = currectCell.RowIndex
-				dgv.CurrentCell = Nothing
+				' An editor removed while it has the focus hands it to the next control (the sort
+				' buttons), so the grid takes it first.
+				If dgv.EditingControl IsNot Nothing AndAlso dgv.EditingControl.ContainsFocus Then dgv.Focus()
+				If TypeOf dgv Is DataGridViewEx Then DirectCast(dgv, DataGridViewEx).変わっていない編集を閉じる()
+				dgv.EndEdit()
 				dgv.CurrentCell = dgv(columnIndex, rowIndex)
+				If dgv.EditMode = DataGridViewEditMode.EditOnEnter AndAlso dgv.ContainsFocus Then dgv.BeginEdit(True)
 				Exit Sub
 			End If
 
