@@ -361,19 +361,33 @@ Namespace CommonExtension
 				Exit Sub
 			End If
 
+			If Type.GetType("Mono.Runtime") IsNot Nothing Then
+				' Mono's grid moves neither the current cell nor its open editor with the rows that are
+				' inserted and removed under them, so the blank row's 対象 box would be written into this
+				' row. On Mono the open editor is closed (what was typed in it is written, an unchanged
+				' one is dropped) and the cell entered again, which the blank row does on .NET; the
+				' editor opens again only while the grid has the focus, as EditOnEnter does.
+				Dim columnIndex As Integer = currectCell.ColumnIndex
+				Dim rowIndex As Integer = currectCell.RowIndex
+				' An editor removed while it has the focus hands it to the next control (the sort
+				' buttons), so the grid takes it first.
+				If dgv.EditingControl IsNot Nothing AndAlso dgv.EditingControl.ContainsFocus Then dgv.Focus()
+				If TypeOf dgv Is DataGridViewEx Then DirectCast(dgv, DataGridViewEx).変わっていない編集を閉じる()
+				dgv.EndEdit()
+				dgv.CurrentCell = dgv(columnIndex, rowIndex)
+				If dgv.EditMode = DataGridViewEditMode.EditOnEnter AndAlso dgv.ContainsFocus Then dgv.BeginEdit(True)
+				Exit Sub
+			End If
+
 			' These are DataTable positions, which match grid rows only while the source is
 			' neither sorted nor filtered.
-			' The cell's place is taken before the insert and the cell found again by it, as Mono's grid
-			' neither moves the cell down with its row nor keeps it through the remove.
-			Dim columnIndex As Integer = currectCell.ColumnIndex
-			Dim rowIndex As Integer = currectCell.RowIndex
-			dt.Rows.InsertAt(dt.NewRow, rowIndex)
+			dt.Rows.InsertAt(dt.NewRow, currectCell.RowIndex)
 
-			dgv.CurrentCell = dgv(0, rowIndex)
+			dgv.CurrentCell = dgv(0, currectCell.RowIndex - 1)
 
-			dt.Rows.RemoveAt(rowIndex)
+			dt.Rows.RemoveAt(currectCell.RowIndex - 1)
 
-			dgv.CurrentCell = dgv(columnIndex, rowIndex)
+			dgv.CurrentCell = currectCell
 		End Sub
 
 		''' <summary>
@@ -485,6 +499,7 @@ Namespace CommonExtension
 		''' <remarks></remarks>
 		<Extension()>
 		Public Sub DeleteTargetRows(ByVal dgv As DataGridView, ByVal targetRowsIndex As List(Of Integer))
+			If TypeOf dgv Is DataGridViewEx Then DirectCast(dgv, DataGridViewEx).変わっていない編集を閉じる()
 			dgv.BeginControlUpdate()
 			' The grid is always shown at the end, even if it was hidden before the call.
 			dgv.Hide()
