@@ -304,9 +304,9 @@ Public MustInherit Class c島村_画面_基本_パターン01
 
 	Public Overrides Function InvokeSaveData(isNew As Boolean) As Boolean
 		' A record not stored yet (no 更新キー, as after 新規 or a copy) is saved as new: the save button saves with "保存".
-		' With no resident picked there is no such record (新規 needs one), and nothing is stored.
+		' On a resident's sheet with no resident picked there is no such record (新規 needs one), and nothing is stored.
 		If Getデータ_基本.更新キー = "" Then
-			If "" = mFirstCare_共通情報.Selected利用者Key Then Return False
+			If Me.画面_利用者パネル IsNot Nothing AndAlso "" = mFirstCare_共通情報.Selected利用者Key Then Return False
 			isNew = True
 		End If
 		Dim ret As Boolean = MyBase.InvokeSaveData(isNew)

@@ -329,7 +329,7 @@ Public Class StayJobTests
     ' The judgment meeting's members (初期値情報): S1, a nurse, and S2, a care worker.
     Private Const 判定会メンバー As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_看護師]) Values ('S3',N'森',N'三郎','1','1')" & vbLf &
         "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[職種_介護員]) Values ('S2',N'川上',N'次郎','1','1')" & vbLf &
-        "Insert Into [M_初期値情報] ([判定会メンバー_職種別1],[判定会メンバー_職種別2]) Values ('S3','S2')"
+        "Update [M_初期値情報] Set [判定会メンバー_職種別1] = 'S3', [判定会メンバー_職種別2] = 'S2'"
 
     ' The opinions by post shown on a judgment sheet.
     Private Shared Function Opinions(g As My判定会_意見_グループ) As My判定会_意見()
