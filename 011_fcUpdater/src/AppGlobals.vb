@@ -83,7 +83,7 @@ Module AppGlobals
             ' The server and database come from PropRes once it holds a database name. Before that
             ' they come from IniFc, and this call saves them into PropRes.
             get_DsDb(aDs, aDb, True)
-            If mAdoObj_Seq Is Nothing Then
+            If mAdoObj Is Nothing Then
                 mAdoObj = New cAdo(True) ''ADOデータベースを操作　すべてのテーブルはこちらのみが触ること
                 mAdoObj.OpenAdo(aDs, aDb)
             Else

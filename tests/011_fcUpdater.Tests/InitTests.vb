@@ -31,4 +31,15 @@ Public Class InitTests
         AppGlobals.コマンドライン = {"-u1", Nothing}
         Assert.False(AppGlobals._Is直接ページ指定(major, minor))
     End Sub
+
+    <Fact>
+    Public Sub AdoObjReNew_KeepsOneRowIn管理情報()
+        Dim db = SqlStandIn.NewDatabase("UPD", SqlStandIn.DDL())
+        WriteIni(db)
+        AppGlobals._Init()
+        AppGlobals._AdoObj_ReNew()
+        AppGlobals.AdoObj.GetRs_Update("管理情報", "")
+        Assert.False(AppGlobals.AdoObj.EOF)
+        Assert.Equal(0, AppGlobals.AdoObj.GetInt("登録番号"))
+    End Sub
 End Class
