@@ -4,14 +4,12 @@ Imports Xunit
 
 Public Class LoadTests
     ''' <summary>
-    ''' 015's DDL differs from the database the viewer reads: its certificate table has name columns that hide the
-    ''' resident's and the insurer's in the viewer's "Select *" join.
+    ''' On 015's DDL as it ships: the viewer's "Select *" join reads the resident's and the insurer's names.
     ''' </summary>
     <Fact>
     Public Sub Load_ResidentsAndOfficesFromTheDatabase()
         Dim hex姓 = String.Concat(Text.Encoding.UTF8.GetBytes("髙橋").Select(Function(b) b.ToString("X2")))
         Dim db = SqlStandIn.NewDatabase("VIEWER", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
-            String.Concat({"姓", "名", "姓_16進文字列", "名_16進文字列", "保険者名"}.Select(Function(c) "Alter Table [M_利用者情報_被保険者証] Drop Column [" & c & "]" & vbLf)) &
             "Insert Into [M_登録情報_保険者] ([保険者番号],[保険者名],[有効フラグ]) Values ('131016','千代田区','1')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_16進文字列],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('R1','高橋','一郎','" & hex姓 & "','ﾀｶﾊｼ','1')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[認定の有効期間_開始]) Values ('R1','131016','0000000001','2024-04-01')" & vbLf &

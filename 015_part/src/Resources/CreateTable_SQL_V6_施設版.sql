@@ -618,12 +618,7 @@ CREATE TABLE [dbo].[M_利用者情報_被保険者証] (
     [介護保険施設_2種類] nvarchar(max) NULL,
     [介護保険施設_2名称] nvarchar(max) NULL,
     [介護保険施設_2入所年月日] nvarchar(max) NULL,
-    [介護保険施設_2退所年月日] nvarchar(max) NULL,
-    [保険者名] nvarchar(max) NULL,
-    [名] nvarchar(max) NULL,
-    [名_16進文字列] nvarchar(max) NULL,
-    [姓] nvarchar(max) NULL,
-    [姓_16進文字列] nvarchar(max) NULL
+    [介護保険施設_2退所年月日] nvarchar(max) NULL
 )
 GO
 
