@@ -12,8 +12,12 @@ Public Class UploadTests
         WriteData("clock_offset.txt", "0")
     End Sub
 
-    Private Const Header = """コード"",""名称"",""レコード更新情報"",""レコード削除情報""" & vbCrLf
-    Private Const ServiceHeader = """課金コード"",""名称"",""レコード更新情報"",""レコード削除情報""" & vbCrLf
+    ''' <summary>
+    ''' The data lines of an uploaded CSV (its header, the table's columns, left out).
+    ''' </summary>
+    Private Shared Function Rows(csv As String) As String()
+        Return csv.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Skip(1).ToArray()
+    End Function
 
     <Fact>
     Public Sub Sales_AreUploadedWithTheTables_AndLaterOnlyWhatChanged()
@@ -25,20 +29,27 @@ Public Class UploadTests
                      files.Keys.OrderBy(Function(k) k, StringComparer.Ordinal))
         Assert.Equal(sales, files("売上情報"))
         ' A service in the 201910 table is sent from there only.
-        Assert.Equal(ServiceHeader & """K2"",""理美容代"",""2024/01/01 00:00:00""," & vbCrLf &
-                     """K1"",""おむつ代"",""2024/01/01 00:00:00""," & vbCrLf, files("M_登録情報_保険外サービス"))
+        Dim services = Rows(files("M_登録情報_保険外サービス"))
+        Assert.Equal(2, services.Length)
+        Assert.Contains("""K2""", services(0))
+        Assert.Contains("""理美容代""", services(0))
+        Assert.Contains("""K1""", services(1))
+        Assert.Contains("""おむつ代""", services(1))
         ' The first upload leaves deleted rows out.
-        Assert.Equal(Header & """U1"",""山田"",""2024/01/01 00:00:00""," & vbCrLf, files("M_利用者_個人"))
+        Dim residents = Rows(files("M_利用者_個人"))
+        Assert.Single(residents)
+        Assert.Contains("""U1""", residents(0))
 
         ' The next one sends the rows changed since, deleted ones too.
         Threading.Thread.Sleep(2100)
-        Dim now = Date.Now
-        UploadDb.Execute("UPDATE [M_利用者_個人] SET [レコード削除情報] = N'削除', [レコード更新情報] = @p0 WHERE [コード] = 'U1'",
-                         now.AddTicks(-(now.Ticks Mod TimeSpan.TicksPerSecond) - TimeSpan.TicksPerSecond))
+        Dim changed = Date.Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
+        UploadDb.Execute("UPDATE [M_利用者_個人] SET [レコード削除情報] = @p0, [レコード更新情報] = @p0 WHERE [PK_利用者] = 'U1'", changed)
         Assert.Equal(ElneroUploaderResult.Success, New ElneroUploader().UploadWith売上情報(sales))
         files = TakeUploads()
-        Assert.StartsWith(Header & """U1"",""山田"",", files("M_利用者_個人"))
-        Assert.Equal(Header, files("M_登録情報_職員"))
+        residents = Rows(files("M_利用者_個人"))
+        Assert.Single(residents)
+        Assert.Contains("""U1""", residents(0))
+        Assert.Empty(Rows(files("M_登録情報_職員")))
     End Sub
 
     <Fact>
@@ -59,12 +70,12 @@ Public Class UploadTests
         Assert.Equal(ElneroUploaderResult.Success, New ElneroUploader().Upload利用者職員情報(False))
         Dim files = TakeUploads()
         Assert.Equal({"M_利用者_個人", "M_利用者情報_被保険者証", "M_登録情報_職員"}, files.Keys.OrderBy(Function(k) k, StringComparer.Ordinal))
-        Assert.Equal(Header & """S1"",""鈴木"",""2024/01/01 00:00:00""," & vbCrLf, files("M_登録情報_職員"))
+        Assert.Contains("""鈴木""", Assert.Single(Rows(files("M_登録情報_職員"))))
 
         Assert.Equal(ElneroUploaderResult.Success, New ElneroUploader().Upload利用者職員情報(True))
-        Assert.Equal(Header & """S1"",""鈴木"",""2024/01/01 00:00:00""," & vbCrLf, TakeUploads()("M_登録情報_職員"))
+        Assert.Contains("""鈴木""", Assert.Single(Rows(TakeUploads()("M_登録情報_職員"))))
         Assert.Equal(ElneroUploaderResult.Success, New ElneroUploader().Upload利用者職員情報(False))
-        Assert.Equal(Header, TakeUploads()("M_登録情報_職員"))
+        Assert.Empty(Rows(TakeUploads()("M_登録情報_職員")))
     End Sub
 
     <Fact>

@@ -46,6 +46,8 @@ CREATE TABLE [dbo].[K_管理情報] (
     [レコード削除情報] nvarchar(100) NULL,
     [登録番号] int NULL,
     [前回標準バックアップ日時] datetime NULL,
+    [前回アップロード日時_売上] datetime NULL,
+    [前回アップロード日時_利用者職員] datetime NULL,
     [事業所番号] nvarchar(max) NULL,
     [クラウドID] nvarchar(50) NULL,
     [クラウドコード1] nvarchar(max) NULL,
