@@ -12,6 +12,20 @@ Partial Public Class dケア記録_経過記録
     Public mdata As cデータ_ケア記録用_経過記録
 
     ''' <summary>
+    ''' 共有して登録: the share's button, below the dialog's own buttons; a click runs Mcs共有登録.
+    ''' </summary>
+    Friend WithEvents btnMcs共有登録 As New Button With {.Text = "MCS共有登録"}
+
+    Private Sub btnMcs共有登録_Load(sender As Object, e As EventArgs) Handles Me.Load
+        btnMcs共有登録.SetBounds(btn閉じる.Left, btn閉じる.Bottom + 4, btn閉じる.Width, btn閉じる.Height)
+        Controls.Add(btnMcs共有登録)
+    End Sub
+
+    Private Sub btnMcs共有登録_Click(sender As Object, e As EventArgs) Handles btnMcs共有登録.Click
+        Mcs共有登録()
+    End Sub
+
+    ''' <summary>
     ''' 経過記録をMCSへ共有し、成功した場合に保存する
     ''' </summary>
     Private Async Sub Mcs共有登録()
