@@ -19,11 +19,12 @@ namespace FcDalriroMedicineNoteProvider.Tests
     /// <summary>
     /// Starts the web stand-in and the SQL Server stand-in (built) unless they already listen, makes a fresh
     /// database from 015's DDL and points FirstCare.ini beside the tests at it. The web stand-in's default data
-    /// folder holds what the service knows (account, pharmacy, reports).
+    /// folder holds what the service knows (pharmacy, reports); the facility account is the stand-in's plain one.
     /// </summary>
     public class StandIns : IDisposable
     {
-        public const string Email = "emn@example.jp", Password = "pass-1", ClientCode = "FC0001";
+        /// <summary>The plain facility account that the web stand-in signs in (stubs/WebServer/Services/Emn.cs, README).</summary>
+        public const string Email = "facility@example.jp", Password = "password", ClientCode = "FC0001";
         static readonly string Repo = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."));
         public static readonly string EmnDir = Path.Combine(Repo, "stubs", "WebServer", "bin", "Debug", "data", "emn");
         static readonly string Db = "EmnTest" + DateTime.Now.ToString("yyyyMMddHHmmss");
@@ -39,7 +40,6 @@ namespace FcDalriroMedicineNoteProvider.Tests
             foreach (var batch in Regex.Split(ddl, @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase).Where(b => b.Trim() != ""))
                 SqlOn(Db, batch);
             Directory.CreateDirectory(EmnDir);
-            File.WriteAllText(Path.Combine(EmnDir, "accounts.json"), $"[{{\"email\":\"{Email}\",\"password\":\"{Password}\",\"client_code\":\"{ClientCode}\"}}]");
             File.WriteAllText(Path.Combine(EmnDir, "pharmacies.json"), "[{\"shop_id\":\"S001\",\"shop_name\":\"さくら薬局\"}]");
         }
 

@@ -1,6 +1,7 @@
 // Stand-in for the medicine-notebook web service that 006 (FcDalriroMedicineNoteProvider) calls.
 // Not the real service. It keeps its data as JSON arrays in <dataDir>/emn/:
-//   accounts.json   facility accounts {email, password, client_code}
+//   accounts.json   facility accounts {email, password, client_code}; besides them the service always knows one plain
+//                   account (PlainAccount below: facility@example.jp / password, 施設コード FC0001), the sign-in to use on a fresh stand-in
 //   pharmacies.json pharmacies {shop_id, shop_name}
 //   reports.json    medicine reports, each as the detail answer {medicine_report_id, user_id, origin, dispensing_date, ..., prescriptions}
 //   sioris.json     leaflets {medicine_type, medicine_code, ...}
@@ -25,6 +26,9 @@ namespace WebServer.Services
 
         string dir;
 
+        /// <summary>The facility account that a fresh stand-in signs in (the README names it).</summary>
+        static readonly JObject PlainAccount = new JObject { ["email"] = "facility@example.jp", ["password"] = "password", ["client_code"] = "FC0001" };
+
         JArray Load(string name)
         {
             string file = Path.Combine(dir, name + ".json");
@@ -44,9 +48,9 @@ namespace WebServer.Services
             var tokens = Load("tokens");
             if (path == "api/v3/token")
             {
-                var account = Load("accounts").FirstOrDefault(a => (string)a["client_code"] == q["client_code"]);
-                if (account == null) { Error(c, "施設コードが存在しません"); return; }
-                if ((string)account["email"] != q["email"] || (string)account["password"] != q["password"]) { Error(c, "ID・パスワードに一致する情報がありません"); return; }
+                var facility = Load("accounts").Append(PlainAccount).Where(a => (string)a["client_code"] == q["client_code"]).ToList();
+                if (facility.Count == 0) { Error(c, "施設コードが存在しません"); return; }
+                if (!facility.Any(a => (string)a["email"] == q["email"] && (string)a["password"] == q["password"])) { Error(c, "ID・パスワードに一致する情報がありません"); return; }
                 string token = Guid.NewGuid().ToString("N");
                 tokens.Add(token);
                 Save("tokens", tokens);
