@@ -44,6 +44,16 @@ namespace SeltaLor.Views
                 : new ProgressPost().GetOfficeLists(new ProgressOfficeListsParameter(session.User.AccessToken, session.SelectedOffice.Id));
         }
 
+        private void NoticeClick(object sender, RoutedEventArgs e)
+        {
+            NavigationService.Navigate(new NoticePage());
+        }
+
+        private void ServiceEndClick(object sender, RoutedEventArgs e)
+        {
+            NavigationService.Navigate(new ServiceEndPage());
+        }
+
         private void SendClick(object sender, RoutedEventArgs e)
         {
             var session = Session.Instance;

@@ -1,4 +1,8 @@
+using System.Linq;
+using SeltaLor.ViewModels;
 using SeltaLor.Views.Shared;
+using SeltaLorProvider.Json;
+using SeltaLorProvider.Transmission;
 
 namespace SeltaLor.Views
 {
@@ -10,7 +14,10 @@ namespace SeltaLor.Views
         public ProgressPreCheckInfoPage(int kokuhoseikyuDataId)
         {
             InitializeComponent();
-            DataContext = kokuhoseikyuDataId;
+            // The claim's row in the selected office's progress list (ProgressMonthControlViewModel's list).
+            var session = Session.Instance;
+            DataContext = new ProgressPost().GetOfficeLists(new ProgressOfficeListsParameter(session.User.AccessToken, session.SelectedOffice.Id))
+                .valderia_map_list?.FirstOrDefault(m => m.kokuhoseikyu_data_id == kokuhoseikyuDataId);
         }
     }
 }
