@@ -35,6 +35,13 @@ Public Class ShareJobTests
         RunTOP画面.Top画面_Show()
     End Sub
 
+    ''' <summary>The posts that the timeline service keeps for the resident's timeline TL-015.</summary>
+    Private Shared Function Timeline() As List(Of Newtonsoft.Json.Linq.JToken)
+        Dim file = Path.Combine(McsDir, "messages.json")
+        If Not IO.File.Exists(file) Then Return New List(Of Newtonsoft.Json.Linq.JToken)
+        Return Newtonsoft.Json.Linq.JArray.Parse(IO.File.ReadAllText(file)).Where(Function(m) CStr(m("timeline_id")) = "TL-015").ToList
+    End Function
+
     <Fact>
     Public Sub ProgressNote_SharedFromItsDialog_IsPostedToTheTimelineAndSaved()
         Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[McsLoginAppId],[McsLoginAppPass]) Values ('S1',N'山田',N'花子','pw','1','mcs-015','pass-015')" & vbLf &
@@ -44,6 +51,7 @@ Public Class ShareJobTests
         File.WriteAllText(Path.Combine(McsDir, "accounts.json"), "[{""loginAppId"":""mcs-015"",""loginAppPass"":""pass-015"",""name"":""山田 花子"",""stationId"":""ST15""}]")
         File.WriteAllText(Path.Combine(McsDir, "users.json"), "[{""userUidField"":""U-015"",""nameField"":""佐藤 一郎"",""stationId"":""ST15"",""project"":{""timeline_c1_idField"":""TL-015"",""timeline_c2_idField"":""TL-015B""}}]")
         Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        Dim before = Timeline().Count
         Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
         Dim f = CType(Run.クライアントForm, fケア記録)
 
@@ -67,10 +75,12 @@ Public Class ShareJobTests
                                 End Sub
         mFirstCare_共通情報.Selected利用者Key = "KY1"
         Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
-        f.btn経過記録.PerformClick()
+        ' the screen's button as the user clicks it, also while the frame another test class left is hidden (PerformClick needs it shown)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.btn経過記録, {EventArgs.Empty})
 
-        Dim posted = Newtonsoft.Json.Linq.JArray.Parse(File.ReadAllText(Path.Combine(McsDir, "messages.json"))).Last
-        Assert.Equal("TL-015", CStr(posted("timeline_id")))
+        Dim posts = Timeline()
+        Assert.Equal(before + 1, posts.Count)
+        Dim posted = posts.Last
         Assert.Equal("【分類】" & vbCrLf & "食事" & vbCrLf & vbCrLf & "完食されました", CStr(posted("commentField")))
         Assert.Equal("山田 花子", CStr(posted("writeUserNameField")))
         Dim row = f.pnl表示部_内.Controls.OfType(Of ケア記録行表示Ctl).First
