@@ -46,6 +46,8 @@ CREATE TABLE [dbo].[K_管理情報] (
     [レコード削除情報] nvarchar(100) NULL,
     [登録番号] int NULL,
     [前回標準バックアップ日時] datetime NULL,
+    [前回アップロード日時_売上] datetime NULL,
+    [前回アップロード日時_利用者職員] datetime NULL,
     [事業所番号] nvarchar(max) NULL,
     [クラウドID] nvarchar(50) NULL,
     [クラウドコード1] nvarchar(max) NULL,
@@ -618,12 +620,7 @@ CREATE TABLE [dbo].[M_利用者情報_被保険者証] (
     [介護保険施設_2種類] nvarchar(max) NULL,
     [介護保険施設_2名称] nvarchar(max) NULL,
     [介護保険施設_2入所年月日] nvarchar(max) NULL,
-    [介護保険施設_2退所年月日] nvarchar(max) NULL,
-    [保険者名] nvarchar(max) NULL,
-    [名] nvarchar(max) NULL,
-    [名_16進文字列] nvarchar(max) NULL,
-    [姓] nvarchar(max) NULL,
-    [姓_16進文字列] nvarchar(max) NULL
+    [介護保険施設_2退所年月日] nvarchar(max) NULL
 )
 GO
 
