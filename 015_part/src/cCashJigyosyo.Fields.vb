@@ -98,7 +98,7 @@ Partial Public Class cCashJigyosyo
     ''' <summary>
     ''' The service columns of the table: 種類NN_… holds "1" when the office provides service NN.
     ''' </summary>
-    Private Shared ReadOnly 種類列() As String = {"種類11_訪問介護", "種類12_訪問入浴", "種類13_訪問看護", "種類14_訪問リハ", "種類15_通所介護", "種類16_通所リハ",
+    Friend Shared ReadOnly 種類列() As String = {"種類11_訪問介護", "種類12_訪問入浴", "種類13_訪問看護", "種類14_訪問リハ", "種類15_通所介護", "種類16_通所リハ",
         "種類17_用具貸与", "種類21_短期生活", "種類22_短期老健", "種類23_短期医療", "種類31_療養指導", "種類32_痴呆共同", "種類33_特定施設", "種類38_短期痴呆共同",
         "種類43_サービス計画", "種類51_老人福祉施設", "種類71_夜間対応型訪問介護", "種類72_地域密着通所介護", "種類73_小規模多機能", "種類61_介護予防訪問介護",
         "種類62_介護予防訪問入浴", "種類63_介護予防訪問看護", "種類64_介護予防訪問リハ", "種類65_介護予防通所介護", "種類66_介護予防通所リハ", "種類67_介護予防用具貸与",
@@ -122,6 +122,15 @@ Partial Public Class cCashJigyosyo
         Return ret
     End Function
 
+    ''' <summary>
+    ''' The column of the office's name for the service of a 種類列 column.
+    ''' </summary>
+    Friend Shared Function 名称列Of(ByVal i列 As String) As String
+        Dim key As String = Mid(i列, 3, 2)
+        If "74" = key Then Return "種類74_介護予防地域密着通所介護_名称"
+        Return If(0 < InStr(種類NN_名称の種類, key), "種類" & key & "_名称", i列 & "_名称")
+    End Function
+
     Public Sub LoadData_Ado(ByVal adoObj As cAdo)
         adoObj.Load_1レコード(Me, MyPublicFieldList)
         For Each f As FieldInfo In MyPublicFieldList
@@ -129,8 +138,7 @@ Partial Public Class cCashJigyosyo
         Next
         For Each 列 As String In 種類列
             Dim key As String = Mid(列, 3, 2)
-            Dim 名称列 As String = If(0 < InStr(種類NN_名称の種類, key), "種類" & key & "_名称", 列 & "_名称")
-            If "74" = key Then 名称列 = "種類74_介護予防地域密着通所介護_名称"
+            Dim 名称列 As String = 名称列Of(列)
             TantoService(CInt(key)) = adoObj.GetBoolean(列)
             KobetuMeisyo(CInt(key)) = adoObj.GetString(名称列)
             dcTantoService(key) = TantoService(CInt(key))

@@ -94,19 +94,14 @@ Module m事業所リスト
     End Sub
 
     ''' <summary>
-    ''' Takes up a change of the office cache once: a change of values repaints, any other change
-    ''' rebuilds the list (not with isNoUpdate). True when there was a change.
+    ''' Takes up a change of the office cache once: the list is rebuilt (not with isNoUpdate). True when there was a change.
     ''' </summary>
     Public Function キャッシュ自動更新(ByVal isNoUpdate As Boolean) As Boolean
         Dim 更新状態 As FCLib.en.キャッシュ更新状態 = mCashManager.IsCash更新あり_事業所情報
         mCashManager.IsCash更新あり_事業所情報 = FCLib.en.キャッシュ更新状態.更新なし
         If 更新状態 = FCLib.en.キャッシュ更新状態.更新なし Then Return False
-        If isNoUpdate Then Return True
-        If 更新状態 = FCLib.en.キャッシュ更新状態.更新あり Then
-            RefreshJigyosyoList()
-        Else
-            Renew事業所リスト(True)
-        End If
+        ' 更新あり and 更新削除有り are one value: a row added or deleted is only known by rebuilding the list.
+        If Not isNoUpdate Then Renew事業所リスト(True)
         Return True
     End Function
 

@@ -49,6 +49,7 @@ Public Class RegJobTests
 
     ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
     Private Shared Sub Click(b As Button)
+        Threading.Thread.Sleep(1100) ' a user takes a moment between clicks: the cache's stamps are whole seconds
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
@@ -123,5 +124,33 @@ Public Class RegJobTests
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
         f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
         Assert.Equal({"K01", "理美容"}, {f.txt課金コード.Text, f.txt名称.Text})
+    End Sub
+
+    <Fact>
+    Public Sub Office_TwoRegisteredOneEditedOneDeleted_ShownAgainFromTheDatabase()
+        Start()
+        Dim f = Open(Of f登録_事業所画面)(en.タブシート_番号.各種登録情報_サービス事業所)
+        For Each o In {({"1370000001", "青空ホーム", "あおぞら"}), ({"1370000002", "白雲荘", "はくうん"})}
+            Click(f.btn新規作成)
+            f.txt事業所番号.Text = o(0) : f.txt名称.Text = o(1) : f.txt名称ふりがな.Text = o(2)
+            f.Panel14.Controls.OfType(Of CheckBox).First(Function(c) c.Text.StartsWith("51 ")).Checked = True
+            Click(f.Button2)
+        Next
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000001_0")
+        f.txt名称.Text = "青空ホーム本館"
+        Click(f.Button2)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000002_0")
+        Click(f.Button3)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Assert.Equal({"青空ホーム本館"}, m事業所リスト.JigyosyoList.Where(Function(j) j.事業所番号 <> "9999999999").Select(Function(j) j.名称))
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_事業所画面)(en.タブシート_番号.各種登録情報_サービス事業所)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000001_0")
+        Assert.Equal({"1370000001", "青空ホーム本館", "あおぞら"}, {f.txt事業所番号.Text, f.txt名称.Text, f.txt名称ふりがな.Text})
+        Assert.True(f.Panel14.Controls.OfType(Of CheckBox).First(Function(c) c.Text.StartsWith("51 ")).Checked)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select [名称],[種類51_老人福祉施設] From [M_登録情報_サービス事業者] Where [レコード削除情報] Is Null And [事業所番号] <> '9999999999'")
+        Assert.Equal({"青空ホーム本館", "True"}, {a.GetString("名称"), CStr(a.GetBoolean("種類51_老人福祉施設"))})
+        a.MoveNext()
+        Assert.True(a.EOF)
     End Sub
 End Class
