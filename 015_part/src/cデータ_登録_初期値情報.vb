@@ -33,6 +33,12 @@ Public Class cデータ_登録_初期値情報
     Public 通所_65_アクティビティ実施, 通所_65_運動器機能向上, 通所_65_栄養改善, 通所_65_口腔機能向上, 通所_65_事業所評価 As Boolean
     Public 通所_66_運動器機能向上, 通所_66_栄養改善, 通所_66_口腔機能向上, 通所_66_事業所評価 As Boolean
     Public 短期_22_認知症ケア加算 As Boolean
+    Public 短期_22_送迎, 短期_25_送迎 As String
+    Public 各種登録情報_部屋情報に体制加算を設定する, 経過記録_内容_FCP入力方法, 経過記録_履歴保存 As Boolean
+    Public 利用者請求_ショートステイ限度単位数超過時の食費居住費は保険単価で請求する As Boolean
+    Public 施設_食事_主食区分1, 施設_食事_主食区分2, 施設_食事_主食区分3, 施設_食事_主食区分4, 施設_食事_主食区分5, 施設_食事_主食区分6, 施設_食事_主食区分7 As String
+    Public 施設_食事_主食区分_パン食時1, 施設_食事_主食区分_パン食時2, 施設_食事_主食区分_パン食時3, 施設_食事_主食区分_パン食時4 As String
+    Public 施設_食事_副食形態1, 施設_食事_副食形態2, 施設_食事_副食形態3, 施設_食事_副食形態4, 施設_食事_副食形態5, 食事_目安などコメント As String
 
     Public Sub New()
         Me.New(Nothing, "M_初期値情報")
@@ -61,6 +67,15 @@ Public Class cデータ_登録_初期値情報
             LoadData_Ado(ado)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The row is written, then the cache is told the initial values changed.
+    ''' </summary>
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
+        mCashManager.Update管理情報_初期値情報(adoObj)
+        Return True
+    End Function
 
     ''' <summary>
     ''' Nothing in the program tells which of these values follow the office; none is changed.

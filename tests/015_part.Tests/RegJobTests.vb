@@ -162,4 +162,21 @@ Public Class RegJobTests
         a.MoveNext()
         Assert.True(a.EOF)
     End Sub
+
+    <Fact>
+    Public Sub InitialValues_SavedTwiceFromTheSheet_OneRowShownAgain()
+        Start()
+        Dim f = Open(Of f登録_初期値情報画面)(en.タブシート_番号.各種登録情報_初期値)
+        f.MyNumeric1.TextBox1.Text = "90" : f.MyNumeric2.TextBox1.Text = "50" : f.CheckBox15.Checked = True
+        Click(f.Button2)
+        f.MyNumeric2.TextBox1.Text = "55"
+        Click(f.Button2)
+        Assert.Equal({"保存しますか？", "保存しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_初期値情報画面)(en.タブシート_番号.各種登録情報_初期値)
+        Assert.Equal({"90", "55"}, {f.MyNumeric1.TextBox1.Text, f.MyNumeric2.TextBox1.Text})
+        Assert.True(f.CheckBox15.Checked)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_初期値情報", ""))
+        Assert.Equal("90", mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)
+    End Sub
 End Class
