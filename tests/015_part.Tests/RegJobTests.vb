@@ -179,4 +179,27 @@ Public Class RegJobTests
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_初期値情報", ""))
         Assert.Equal("90", mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)
     End Sub
+
+    <Fact>
+    Public Sub Room_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start()
+        Dim f = Open(Of f登録_NewType_部屋情報画面)(en.タブシート_番号.各種登録情報_部屋情報)
+        For Each r In {({"J101", "101号室", "2"}), ({"J102", "102号室", "1"})}
+            Click(f.btn新規)
+            f.txtコード.Text = r(0) : f.txt部屋名称.Text = r(1) : f.txt人数.Text = r(2) : f.txt棟名.Text = "本館"
+            Click(f.btn保存)
+        Next
+        f.lst部屋.SelectedIndex = 0
+        f.txt家賃.Text = "30000"
+        Click(f.btn保存)
+        f.lst部屋.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_NewType_部屋情報画面)(en.タブシート_番号.各種登録情報_部屋情報)
+        Assert.Equal({"J101001 101号室"}, f.lst部屋.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst部屋.SelectedIndex = 0
+        Assert.Equal({"J101001", "101号室", "2", "30000", "本館"}, {f.txtコード.Text, f.txt部屋名称.Text, f.txt人数.Text, f.txt家賃.Text, f.txt棟名.Text})
+        Assert.Equal({"101号室"}, mCashManager.mRoom.Where(Function(x) x IsNot Nothing).Select(Function(x) x.部屋名称))
+    End Sub
 End Class
