@@ -41,8 +41,8 @@ Public Class RegJobTests
         RunTOP画面.Top画面_Show()
     End Sub
 
-    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
-        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, 0)
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, page)
         Application.DoEvents()
         Return CType(Run.クライアントForm, T)
     End Function
@@ -201,5 +201,30 @@ Public Class RegJobTests
         f.lst部屋.SelectedIndex = 0
         Assert.Equal({"J101001", "101号室", "2", "30000", "本館"}, {f.txtコード.Text, f.txt部屋名称.Text, f.txt人数.Text, f.txt家賃.Text, f.txt棟名.Text})
         Assert.Equal({"101号室"}, mCashManager.mRoom.Where(Function(x) x IsNot Nothing).Select(Function(x) x.部屋名称))
+    End Sub
+
+    <Fact>
+    Public Sub MealCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'常食'), (2,0,N'糖尿食'), (3,1,N'米飯'), (4,2,N'普通')" & vbLf &
+              "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K02',N'昼食',N'ちゅうしょく','1',500), ('K03',N'夕食',N'ゆうしょく','1',600)")
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Dim pick = Sub(c As ComboBox, key As String) c.SelectedItem = c.Items.Cast(Of cComboData).First(Function(x) x.内部キー = key)
+        For Each 食事区分 In {"1", "2"}
+            Click(f.btn新規)
+            pick(f.cmb食事区分, 食事区分) : pick(f.cmb主食形態, "3") : pick(f.cmb副食形態, "4")
+            pick(f.cmb朝食_課金コード, "K01") : pick(f.cmb昼食_課金コード, "K02") : pick(f.cmb夕食_課金コード, "K02")
+            Click(f.btn保存)
+        Next
+        f.lst食事課金.SelectedIndex = 0
+        pick(f.cmb夕食_課金コード, "K03")
+        Click(f.btn保存)
+        f.lst食事課金.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Assert.Equal({"常食・米飯・普通 K01/K02/K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst食事課金.SelectedIndex = 0
+        Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
     End Sub
 End Class

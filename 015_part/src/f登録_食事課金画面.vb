@@ -1,0 +1,30 @@
+''' <summary>
+''' The meal charge screen (the first commit holds its data class, cデータ_登録_食事課金, and the monthly expansion that reads
+''' it, and no form): the list of meal types with their charges, and the chosen one's meal type (食事区分, 主食形態,
+''' 副食形態 of 食種) and the charge codes of breakfast, lunch and supper, each control tagged with its column.
+''' c登録_食事課金画面 fills it and saves through its tagged buttons.
+''' </summary>
+Public Class f登録_食事課金画面
+    Inherits Form
+
+    Friend lst食事課金 As New ListBox With {.Location = New Point(12, 12), .Size = New Size(400, 600)}
+    Friend cmb食事区分 As New ComboBox With {.Tag = "FK食種_食事区分,int", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 12), .Size = New Size(240, 20)}
+    Friend cmb主食形態 As New ComboBox With {.Tag = "FK食種_主食形態,int", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 40), .Size = New Size(240, 20)}
+    Friend cmb副食形態 As New ComboBox With {.Tag = "FK食種_副食形態,int", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 68), .Size = New Size(240, 20)}
+    Friend cmb朝食_課金コード As New ComboBox With {.Tag = "朝食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 108), .Size = New Size(300, 20)}
+    Friend cmb昼食_課金コード As New ComboBox With {.Tag = "昼食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 136), .Size = New Size(300, 20)}
+    Friend cmb夕食_課金コード As New ComboBox With {.Tag = "夕食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 164), .Size = New Size(300, 20)}
+    Friend btn新規 As New Button With {.Tag = "新規", .Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)}
+    Friend btn保存 As New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)}
+    Friend btn削除 As New Button With {.Tag = "削除", .Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}
+
+    Public Sub New()
+        For Each l In {({"食事区分", "14"}), ({"主食形態", "42"}), ({"副食形態", "70"}), ({"朝食の課金", "110"}), ({"昼食の課金", "138"}), ({"夕食の課金", "166"})}
+            Controls.Add(New Label With {.Text = l(0), .Location = New Point(440, CInt(l(1))), .AutoSize = True})
+        Next
+        Controls.AddRange(New Control() {lst食事課金, cmb食事区分, cmb主食形態, cmb副食形態, cmb朝食_課金コード, cmb昼食_課金コード, cmb夕食_課金コード, btn新規, btn保存, btn削除})
+        ClientSize = New Size(1014, 630)
+        FormBorderStyle = FormBorderStyle.None
+        Text = "食事課金"
+    End Sub
+End Class
