@@ -225,7 +225,7 @@ Partial Public Module xData
         End Function
 
         Public Shared Function __西暦YYYY_MM_DD_HH_MM_SS_内部用(ByVal iDate As Date) As String
-            Return iDate.ToString("yyyy_MM_dd_HH_mm_ss")
+            Return 西暦YMDHMS(iDate) ' the form of the レコード*情報 stamps, which its callers compare with
         End Function
 
         Public Shared Function __西暦MMDD_内部用_スラッシュ付き(ByVal iDate As Date) As String

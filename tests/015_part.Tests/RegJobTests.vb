@@ -227,4 +227,27 @@ Public Class RegJobTests
         f.lst食事課金.SelectedIndex = 0
         Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
     End Sub
+
+    <Fact>
+    Public Sub StayCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        For Each k In {({"R01", "電気代", "100"}), ({"R02", "水道代", "50"})}
+            Click(f.btn新規)
+            f.txt課金コード.Text = k(0) : f.txt課金名称.Text = k(1) : f.txt金額.Text = k(2) : f.cmb課金単位.SelectedIndex = 1
+            Click(f.btn保存)
+        Next
+        f.lst居住サービス.SelectedIndex = 0
+        f.txt金額.Text = "120"
+        Click(f.btn保存)
+        f.lst居住サービス.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        Assert.Equal({"R01 電気代"}, f.lst居住サービス.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst居住サービス.SelectedIndex = 0
+        Assert.Equal({"R01", "電気代", "120", "2.日単位"}, {f.txt課金コード.Text, f.txt課金名称.Text, f.txt金額.Text, f.cmb課金単位.Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_居住サービス", ""))
+    End Sub
 End Class
