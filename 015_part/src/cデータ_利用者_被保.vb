@@ -32,4 +32,19 @@ Public Class cデータ_利用者_被保
     Public Overrides Function GetDataClassType() As Type
         Return Me.GetType
     End Function
+
+    ''' <summary>
+    ''' The row is written, then the cache is told the resident changed (as the other rows of a resident tell it).
+    ''' </summary>
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, Optional ByVal isNew As Boolean = False) As Boolean
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
+        mCashManager.Update管理情報_利用者基本(adoObj, FK_利用者)
+        Return True
+    End Function
+
+    Public Overrides Function DeleteData_Ado(ByVal adoObj As cAdo) As Boolean
+        If Not MyBase.DeleteData_Ado(adoObj) Then Return False
+        mCashManager.Update管理情報_利用者基本(adoObj, FK_利用者)
+        Return True
+    End Function
 End Class

@@ -4,7 +4,8 @@ Imports Xunit
 Public Class UserJobTests
     Implements IDisposable
     Private Shared Boxes As New List(Of String), Closer As Timer
-    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')" & vbLf &
+    Private Const ResidentOnly As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')"
+    Private Const Resident As String = ResidentOnly & vbLf &
         "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
         "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')"
     Private Shared Sub Start(Optional seed As String = "")
@@ -97,5 +98,38 @@ Public Class UserJobTests
         Dim c = r.GetHokensyoInf(#11/1/2024#, True)
         Assert.Equal({"要介護３", "131003", "0000000001"}, {c.Yokaigodo, c.HokensyaNo, c.HihoNo})
         Assert.Equal(#3/31/2025#, c.hyojiSyuryoBi)
+    End Sub
+
+    ''' <summary>Opens a sheet of the resident picked in the side list.</summary>
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, minor, 0)
+        Return DirectCast(Run.クライアントForm, T)
+    End Function
+
+    <Fact>
+    Public Sub InsuranceCards_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_被保画面)(en.タブシート_番号.利用者情報_被保)
+        For Each c In {({"要介護１", "2024/04/01", "2024/09/30"}), ({"要介護２", "2024/10/01", "2025/03/31"})}
+            f.btn新規.PerformClick()
+            f.txt保険者番号.Text = "131003" : f.txt被保険者番号.Text = "0000000001" : f.cmb要介護状態区分等.Text = c(0)
+            f.date表示_有効期間_開始._My日付 = CDate(c(1)) : f.date表示_有効期間_終了._My日付 = CDate(c(2))
+            f.date認定の有効期間_開始._My日付 = CDate(c(1)) : f.date認定の有効期間_終了._My日付 = CDate(c(2))
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 0
+        f.cmb要介護状態区分等.Text = "要介護３"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 1
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_被保画面)(en.タブシート_番号.利用者情報_被保)
+        Assert.Equal({"2024/10/01～2025/03/31 要介護３ 131003 0000000001"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal({"要介護３", "131003"}, {f.cmb要介護状態区分等.Text, f.txt保険者番号.Text})
+        Assert.Equal("要介護３", mCashManager.Get利用者情報("KY000001").GetHokensyoInf(#11/1/2024#, True).Yokaigodo)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者情報_被保険者証", ""))
     End Sub
 End Class
