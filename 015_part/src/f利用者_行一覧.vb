@@ -33,7 +33,7 @@ Public Class f利用者_行一覧
                 c.Width = If(TypeOf c Is TextBox AndAlso CType(c, TextBox).Multiline, 300, 200)
             End If
             Controls.Add(c)
-            mY += If(TypeOf c Is TextBox AndAlso CType(c, TextBox).Multiline, c.Height + 8, 26)
+            mY += If(TypeOf c Is TextBox AndAlso CType(c, TextBox).Multiline, c.Height + 8, 24)
         Next
     End Sub
 End Class

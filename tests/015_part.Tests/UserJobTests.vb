@@ -132,4 +132,29 @@ Public Class UserJobTests
         Assert.Equal("要介護３", mCashManager.Get利用者情報("KY000001").GetHokensyoInf(#11/1/2024#, True).Yokaigodo)
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者情報_被保険者証", ""))
     End Sub
+
+    <Fact>
+    Public Sub Burden_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(Resident)
+        Dim f = Open(Of f利用者_負担画面)(en.タブシート_番号.利用者情報_負担額)
+        For Each c In {({"4.特定入所者介護サービス費等", "2024/04/01", "2025/07/31"}), ({"2.社会福祉法人等による利用者負担の減免措置", "2024/04/01", "2025/06/30"})}
+            f.btn新規.PerformClick()
+            f.cmb制度.Text = c(0) : f.date有効期間_開始._My日付 = CDate(c(1)) : f.date有効期間_終了._My日付 = CDate(c(2)) : f.chk種類51_老人福祉施設.Checked = True
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 0
+        f.txt特定負担限度額_食費.Text = "390"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 1
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_負担画面)(en.タブシート_番号.利用者情報_負担額)
+        Assert.Equal({"2024/04/01～2025/07/31 4.特定入所者介護サービス費等"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal("390", f.txt特定負担限度額_食費.Text)
+        Assert.True(f.chk種類51_老人福祉施設.Checked)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_負担額] Where [レコード削除情報] Is Null")
+        Assert.Equal({"KY000001", "131003", "390"}, {a.GetString("FK_利用者"), a.GetString("保険者番号"), a.GetString("特定負担限度額_食費")})
+    End Sub
 End Class
