@@ -157,4 +157,26 @@ Public Class UserJobTests
         Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_負担額] Where [レコード削除情報] Is Null")
         Assert.Equal({"KY000001", "131003", "390"}, {a.GetString("FK_利用者"), a.GetString("保険者番号"), a.GetString("特定負担限度額_食費")})
     End Sub
+
+    <Fact>
+    Public Sub Precautions_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_注意事項)(en.タブシート_番号.利用者情報_注意事項)
+        For Each c In {({"2024/05/01", "転倒に注意"}), ({"2024/06/01", "えびアレルギー"})}
+            f.btn新規.PerformClick()
+            f.date年月日._My日付 = CDate(c(0)) : f.txt内容.Text = c(1) : f.cmb分類.Text = "生活"
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 1
+        f.txt内容.Text = "夜間の転倒に注意"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 0
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_注意事項)(en.タブシート_番号.利用者情報_注意事項)
+        Assert.Equal({"2024/05/01 生活 夜間の転倒に注意"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_注意事項] Where [レコード削除情報] Is Null")
+        Assert.Equal({"KY000001", "1", "山田 花子"}, {a.GetString("FK_利用者"), a.GetString("Seq番号"), a.GetString("姓名")})
+    End Sub
 End Class

@@ -4271,7 +4271,9 @@ CREATE TABLE [dbo].[T_利用者情報_注意事項] (
     [年月日] datetime NULL,
     [FK_利用者] nvarchar(50) NULL,
     [区分] nvarchar(max) NULL,
-    [報告者] nvarchar(max) NULL
+    [報告者] nvarchar(max) NULL,
+    [Seq番号] int NULL,
+    [姓名] nvarchar(max) NULL
 )
 GO
 
