@@ -179,4 +179,27 @@ Public Class UserJobTests
         Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_注意事項] Where [レコード削除情報] Is Null")
         Assert.Equal({"KY000001", "1", "山田 花子"}, {a.GetString("FK_利用者"), a.GetString("Seq番号"), a.GetString("姓名")})
     End Sub
+
+    <Fact>
+    Public Sub CareLevelSurveys_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f認定調査)(en.タブシート_番号.利用者情報_認定調査)
+        For Each c In {({"2024/05/01", "自宅"}), ({"2024/11/01", "施設"})}
+            f.btn新規.PerformClick()
+            CType(f.項目("作成年月日"), MyDate)._My日付 = CDate(c(0)) : f.項目("P11_実施場所").Text = c(1) : f.項目("D1_短期記憶").Text = "1.できる"
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 1
+        f.項目("P11_実施場所").Text = "病院"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 0
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f認定調査)(en.タブシート_番号.利用者情報_認定調査)
+        Assert.Equal({"2024/05/01 1 病院"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal({"病院", "1.できる"}, {f.項目("P11_実施場所").Text, f.項目("D1_短期記憶").Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_利用者情報_認定調査票", "[FK_利用者] = 'KY000001'"))
+    End Sub
 End Class
