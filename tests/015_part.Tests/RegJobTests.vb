@@ -41,14 +41,16 @@ Public Class RegJobTests
         RunTOP画面.Top画面_Show()
     End Sub
 
-    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
-        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, 0)
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, minor, page)
         Application.DoEvents()
         Return CType(Run.クライアントForm, T)
     End Function
 
     ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
     Private Shared Sub Click(b As Button)
+        ' A user takes a moment before saving or deleting: the cache's stamps are whole seconds, a save's one second back.
+        If {"保存", "削除"}.Contains(CStr(b.Tag)) Then Threading.Thread.Sleep(2000)
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
@@ -112,16 +114,141 @@ Public Class RegJobTests
     End Sub
 
     <Fact>
-    Public Sub ServiceOutsideTheInsurance_SavedFromTheSheet_ListedAndShownAgain()
+    Public Sub ServiceOutsideTheInsurance_TwoRegisteredOneEditedOneDeleted_ShownAgain()
         Start()
         Dim f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
-        Click(f.btn新規作成)
-        f.txt課金コード.Text = "K01" : f.txt名称.Text = "理美容" : f.txt名称_かな.Text = "りびよう" : f.txt金額.Text = "1500"
+        For Each k In {({"K01", "理美容", "りびよう", "1500"}), ({"K02", "日用品", "にちようひん", "300"})}
+            Click(f.btn新規作成)
+            f.txt課金コード.Text = k(0) : f.txt名称.Text = k(1) : f.txt名称_かな.Text = k(2) : f.txt金額.Text = k(3)
+            Click(f.Button2)
+        Next
+        Run.クライアントClass.カテゴリ別共通リスト_Click("K01")
+        f.txt金額.Text = "1800"
         Click(f.Button2)
-        Assert.Equal({"新規作成", "保存しますか？"}, mBoxes) ' blank or copy, then the save's question
-        Assert.Contains(m保険外サービスリスト.HokengaiList, Function(x) x.課金コード = "K01" AndAlso x.金額 = 1500)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("K02")
+        Click(f.Button3)
+        Assert.Equal({"新規作成", "保存しますか？", "新規作成", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes) ' blank or copy, then the save's question
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
         f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
-        Assert.Equal({"K01", "理美容"}, {f.txt課金コード.Text, f.txt名称.Text})
+        Assert.Equal({"K01 1800"}, m保険外サービスリスト.HokengaiList.Select(Function(x) x.課金コード & " " & x.金額))
+        Run.クライアントClass.カテゴリ別共通リスト_Click("K01")
+        Assert.Equal({"K01", "理美容", "1800"}, {f.txt課金コード.Text, f.txt名称.Text, f.txt金額.Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_保険外サービス", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Office_TwoRegisteredOneEditedOneDeleted_ShownAgainFromTheDatabase()
+        Start()
+        Dim f = Open(Of f登録_事業所画面)(en.タブシート_番号.各種登録情報_サービス事業所)
+        For Each o In {({"1370000001", "青空ホーム", "あおぞら"}), ({"1370000002", "白雲荘", "はくうん"})}
+            Click(f.btn新規作成)
+            f.txt事業所番号.Text = o(0) : f.txt名称.Text = o(1) : f.txt名称ふりがな.Text = o(2)
+            f.Panel14.Controls.OfType(Of CheckBox).First(Function(c) c.Text.StartsWith("51 ")).Checked = True
+            Click(f.Button2)
+        Next
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000001_0")
+        f.txt名称.Text = "青空ホーム本館"
+        Click(f.Button2)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000002_0")
+        Click(f.Button3)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Assert.Equal({"青空ホーム本館"}, m事業所リスト.JigyosyoList.Where(Function(j) j.事業所番号 <> "9999999999").Select(Function(j) j.名称))
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_事業所画面)(en.タブシート_番号.各種登録情報_サービス事業所)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("1370000001_0")
+        Assert.Equal({"1370000001", "青空ホーム本館", "あおぞら"}, {f.txt事業所番号.Text, f.txt名称.Text, f.txt名称ふりがな.Text})
+        Assert.True(f.Panel14.Controls.OfType(Of CheckBox).First(Function(c) c.Text.StartsWith("51 ")).Checked)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select [名称],[種類51_老人福祉施設] From [M_登録情報_サービス事業者] Where [レコード削除情報] Is Null And [事業所番号] <> '9999999999'")
+        Assert.Equal({"青空ホーム本館", "True"}, {a.GetString("名称"), CStr(a.GetBoolean("種類51_老人福祉施設"))})
+        a.MoveNext()
+        Assert.True(a.EOF)
+    End Sub
+
+    <Fact>
+    Public Sub InitialValues_SavedTwiceFromTheSheet_OneRowShownAgain()
+        Start()
+        Dim f = Open(Of f登録_初期値情報画面)(en.タブシート_番号.各種登録情報_初期値)
+        f.MyNumeric1.TextBox1.Text = "90" : f.MyNumeric2.TextBox1.Text = "50" : f.CheckBox15.Checked = True
+        Click(f.Button2)
+        f.MyNumeric2.TextBox1.Text = "55"
+        Click(f.Button2)
+        Assert.Equal({"保存しますか？", "保存しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_初期値情報画面)(en.タブシート_番号.各種登録情報_初期値)
+        Assert.Equal({"90", "55"}, {f.MyNumeric1.TextBox1.Text, f.MyNumeric2.TextBox1.Text})
+        Assert.True(f.CheckBox15.Checked)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_初期値情報", ""))
+        Assert.Equal("90", mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)
+    End Sub
+
+    <Fact>
+    Public Sub Room_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start()
+        Dim f = Open(Of f登録_NewType_部屋情報画面)(en.タブシート_番号.各種登録情報_部屋情報)
+        For Each r In {({"J101", "101号室", "2"}), ({"J102", "102号室", "1"})}
+            Click(f.btn新規)
+            f.txtコード.Text = r(0) : f.txt部屋名称.Text = r(1) : f.txt人数.Text = r(2) : f.txt棟名.Text = "本館"
+            Click(f.btn保存)
+        Next
+        f.lst部屋.SelectedIndex = 0
+        f.txt家賃.Text = "30000"
+        Click(f.btn保存)
+        f.lst部屋.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_NewType_部屋情報画面)(en.タブシート_番号.各種登録情報_部屋情報)
+        Assert.Equal({"J101001 101号室"}, f.lst部屋.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst部屋.SelectedIndex = 0
+        Assert.Equal({"J101001", "101号室", "2", "30000", "本館"}, {f.txtコード.Text, f.txt部屋名称.Text, f.txt人数.Text, f.txt家賃.Text, f.txt棟名.Text})
+        Assert.Equal({"101号室"}, mCashManager.mRoom.Where(Function(x) x IsNot Nothing).Select(Function(x) x.部屋名称))
+    End Sub
+
+    <Fact>
+    Public Sub MealCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'常食'), (2,0,N'糖尿食'), (3,1,N'米飯'), (4,2,N'普通')" & vbLf &
+              "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K02',N'昼食',N'ちゅうしょく','1',500), ('K03',N'夕食',N'ゆうしょく','1',600)")
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Dim pick = Sub(c As ComboBox, key As String) c.SelectedItem = c.Items.Cast(Of cComboData).First(Function(x) x.内部キー = key)
+        For Each 食事区分 In {"1", "2"}
+            Click(f.btn新規)
+            pick(f.cmb食事区分, 食事区分) : pick(f.cmb主食形態, "3") : pick(f.cmb副食形態, "4")
+            pick(f.cmb朝食_課金コード, "K01") : pick(f.cmb昼食_課金コード, "K02") : pick(f.cmb夕食_課金コード, "K02")
+            Click(f.btn保存)
+        Next
+        f.lst食事課金.SelectedIndex = 0
+        pick(f.cmb夕食_課金コード, "K03")
+        Click(f.btn保存)
+        f.lst食事課金.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Assert.Equal({"常食・米飯・普通 K01/K02/K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst食事課金.SelectedIndex = 0
+        Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
+    End Sub
+
+    <Fact>
+    Public Sub StayCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start()
+        Dim f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        For Each k In {({"R01", "電気代", "100"}), ({"R02", "水道代", "50"})}
+            Click(f.btn新規)
+            f.txt課金コード.Text = k(0) : f.txt課金名称.Text = k(1) : f.txt金額.Text = k(2) : f.cmb課金単位.SelectedIndex = 1
+            Click(f.btn保存)
+        Next
+        f.lst居住サービス.SelectedIndex = 0
+        f.txt金額.Text = "120"
+        Click(f.btn保存)
+        f.lst居住サービス.SelectedIndex = 1
+        Click(f.btn削除)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        Assert.Equal({"R01 電気代"}, f.lst居住サービス.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst居住サービス.SelectedIndex = 0
+        Assert.Equal({"R01", "電気代", "120", "2.日単位"}, {f.txt課金コード.Text, f.txt課金名称.Text, f.txt金額.Text, f.cmb課金単位.Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_居住サービス", ""))
     End Sub
 End Class

@@ -4,7 +4,8 @@ Imports Xunit
 Public Class UserJobTests
     Implements IDisposable
     Private Shared Boxes As New List(Of String), Closer As Timer
-    Private Const Resident As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')" & vbLf &
+    Private Const ResidentOnly As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','2024/01/01')"
+    Private Const Resident As String = ResidentOnly & vbLf &
         "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
         "('KY000001','131003','0000000001',N'要介護１','2024-04-01','2024-09-30','2024-04-01','2024-09-30'), ('KY000001','131003','0000000001',N'要介護３','2024-10-01','2025-03-31','2024-10-01','2025-03-31')"
     Private Shared Sub Start(Optional seed As String = "")
@@ -97,5 +98,123 @@ Public Class UserJobTests
         Dim c = r.GetHokensyoInf(#11/1/2024#, True)
         Assert.Equal({"要介護３", "131003", "0000000001"}, {c.Yokaigodo, c.HokensyaNo, c.HihoNo})
         Assert.Equal(#3/31/2025#, c.hyojiSyuryoBi)
+    End Sub
+
+    ''' <summary>Opens a sheet of the resident picked in the side list.</summary>
+    Private Shared Function Open(Of T As Form)(minor As en.タブシート_番号) As T
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, minor, 0)
+        Return DirectCast(Run.クライアントForm, T)
+    End Function
+
+    <Fact>
+    Public Sub InsuranceCards_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_被保画面)(en.タブシート_番号.利用者情報_被保)
+        For Each c In {({"要介護１", "2024/04/01", "2024/09/30"}), ({"要介護２", "2024/10/01", "2025/03/31"})}
+            f.btn新規.PerformClick()
+            f.txt保険者番号.Text = "131003" : f.txt被保険者番号.Text = "0000000001" : f.cmb要介護状態区分等.Text = c(0)
+            f.date表示_有効期間_開始._My日付 = CDate(c(1)) : f.date表示_有効期間_終了._My日付 = CDate(c(2))
+            f.date認定の有効期間_開始._My日付 = CDate(c(1)) : f.date認定の有効期間_終了._My日付 = CDate(c(2))
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 0
+        f.cmb要介護状態区分等.Text = "要介護３"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 1
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_被保画面)(en.タブシート_番号.利用者情報_被保)
+        Assert.Equal({"2024/10/01～2025/03/31 要介護３ 131003 0000000001"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal({"要介護３", "131003"}, {f.cmb要介護状態区分等.Text, f.txt保険者番号.Text})
+        Assert.Equal("要介護３", mCashManager.Get利用者情報("KY000001").GetHokensyoInf(#11/1/2024#, True).Yokaigodo)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_利用者情報_被保険者証", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Burden_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(Resident)
+        Dim f = Open(Of f利用者_負担画面)(en.タブシート_番号.利用者情報_負担額)
+        For Each c In {({"4.特定入所者介護サービス費等", "2024/04/01", "2025/07/31"}), ({"2.社会福祉法人等による利用者負担の減免措置", "2024/04/01", "2025/06/30"})}
+            f.btn新規.PerformClick()
+            f.cmb制度.Text = c(0) : f.date有効期間_開始._My日付 = CDate(c(1)) : f.date有効期間_終了._My日付 = CDate(c(2)) : f.chk種類51_老人福祉施設.Checked = True
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 0
+        f.txt特定負担限度額_食費.Text = "390"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 1
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_負担画面)(en.タブシート_番号.利用者情報_負担額)
+        Assert.Equal({"2024/04/01～2025/07/31 4.特定入所者介護サービス費等"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal("390", f.txt特定負担限度額_食費.Text)
+        Assert.True(f.chk種類51_老人福祉施設.Checked)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_負担額] Where [レコード削除情報] Is Null")
+        Assert.Equal({"KY000001", "131003", "390"}, {a.GetString("FK_利用者"), a.GetString("保険者番号"), a.GetString("特定負担限度額_食費")})
+    End Sub
+
+    <Fact>
+    Public Sub Precautions_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_注意事項)(en.タブシート_番号.利用者情報_注意事項)
+        For Each c In {({"2024/05/01", "転倒に注意"}), ({"2024/06/01", "えびアレルギー"})}
+            f.btn新規.PerformClick()
+            f.date年月日._My日付 = CDate(c(0)) : f.txt内容.Text = c(1) : f.cmb分類.Text = "生活"
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 1
+        f.txt内容.Text = "夜間の転倒に注意"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 0
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f利用者_注意事項)(en.タブシート_番号.利用者情報_注意事項)
+        Assert.Equal({"2024/05/01 生活 夜間の転倒に注意"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_注意事項] Where [レコード削除情報] Is Null")
+        Assert.Equal({"KY000001", "1", "山田 花子"}, {a.GetString("FK_利用者"), a.GetString("Seq番号"), a.GetString("姓名")})
+    End Sub
+
+    <Fact>
+    Public Sub CareLevelSurveys_TwoRegisteredOneEditedOneDeleted_ShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f認定調査)(en.タブシート_番号.利用者情報_認定調査)
+        For Each c In {({"2024/05/01", "自宅"}), ({"2024/11/01", "施設"})}
+            f.btn新規.PerformClick()
+            CType(f.項目("作成年月日"), MyDate)._My日付 = CDate(c(0)) : f.項目("P11_実施場所").Text = c(1) : f.項目("D1_短期記憶").Text = "1.できる"
+            f.btn保存.PerformClick()
+        Next
+        f.lst行.SelectedIndex = 1
+        f.項目("P11_実施場所").Text = "病院"
+        f.btn保存.PerformClick()
+        f.lst行.SelectedIndex = 0
+        f.btn削除.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "削除しますか？")))
+        f = Open(Of f認定調査)(en.タブシート_番号.利用者情報_認定調査)
+        Assert.Equal({"2024/05/01 1 病院"}, f.lst行.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        f.lst行.SelectedIndex = 0
+        Assert.Equal({"病院", "1.できる"}, {f.項目("P11_実施場所").Text, f.項目("D1_短期記憶").Text})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_利用者情報_認定調査票", "[FK_利用者] = 'KY000001'"))
+    End Sub
+
+    <Fact>
+    Public Sub List_ShowsTheResidentsWithTheirCertificate_TheInvalidOnesWhenAsked()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[生年月日],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','1940-05-03','2024/01/01'), ('KY000002',N'川上',N'次郎',N'ｶﾜｶﾐ','0','1938-01-01','2024/01/01')" & vbLf &
+              "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
+              "('KY000001','131003','0000000001',N'要介護２','2020-04-01','2099-03-31','2020-04-01','2099-03-31')")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧, 0)
+        Dim f = DirectCast(Run.クライアントForm, f利用者_一覧)
+        Assert.Equal({"KY000001"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー))
+        Dim texts = f.My一覧SelectList1.List(0).表示テキスト情報.Select(Function(t) t.表示テキスト).ToList
+        Assert.Equal({"山田 花子", "0000000001", CStr(fc.d日付関係.年齢(#5/3/1940#, fc.d日付関係.当日(True))), "要介護２", "2020/04/01～2099/03/31"}, {texts(0), texts(1), texts(2), texts(4), texts(6)})
+        f.chk無効.Checked = True
+        Assert.Equal({"KY000001", "KY000002"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー).OrderBy(Function(k) k))
+        Assert.Equal("表示件数：2 件", f.lbl表示件数.Text)
     End Sub
 End Class
