@@ -9,6 +9,25 @@ Option Explicit On
 Partial Module ServiceCodeManager
     Public m国保連マスタ As 国保連サービスコード
 
+    ''' <summary>
+    ''' The add-on codes of the monthly schedules from the master just loaded: each Shared Code&lt;name&gt; field of a
+    ''' cV4_月間スケジュールNN_… class gets the code of the entry &lt;name&gt; of type NN (a field without one keeps its
+    ''' value); type 33 then by the order of its master (InitServiceCodeTable_33).
+    ''' </summary>
+    Public Sub InitServiceCodeTable()
+        For Each t As Type In GetType(ServiceCodeManager).Assembly.GetTypes()
+            If Not t.Name.StartsWith("cV4_月間スケジュール") OrElse t.Name.Length < 14 Then Continue For
+            Dim マスタ() As String = 国保連サービスコード.get介護保険マスタDictionary()(t.Name.Substring(12, 2))
+            For Each f As Reflection.FieldInfo In t.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.DeclaredOnly)
+                If f.FieldType IsNot GetType(String) OrElse f.IsLiteral OrElse f.IsInitOnly OrElse Not f.Name.StartsWith("Code") Then Continue For
+                Dim oCode As String = "", oMeisyo As String = "", oMsg As String = ""
+                FindサービスコードFromサービス名称(f.Name.Substring(4), マスタ, oCode, oMeisyo, oMsg)
+                If "" <> oCode Then f.SetValue(Nothing, oCode)
+            Next
+        Next
+        If 国保連サービスコード.get介護保険マスタDictionary()("33").Any(Function(e) 0 < InStr(e, "加算")) Then InitServiceCodeTable_33()
+    End Sub
+
     ''' <summary>The entry whose name is iサービス名称: its code and name, or a message.</summary>
     Public Sub FindサービスコードFromサービス名称(ByVal iサービス名称 As String, ByVal iマスタ() As String, ByRef oCode As String, ByRef oMeisyo As String, ByRef oMsg As String)
         oCode = "" : oMeisyo = "" : oMsg = ""

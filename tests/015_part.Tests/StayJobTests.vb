@@ -17,10 +17,6 @@ Public Class StayJobTests
             "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51]) Values ('J1')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
             "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')", 月初))
-        ' The one entry of the official service master (not in the project) that the booking's stay needs.
-        With 国保連サービスコード.get介護保険マスタDictionary()
-            .Remove("51") : .Add("51", {"1131   800 福祉施設Ⅰ３"})
-        End With
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
@@ -70,7 +66,7 @@ Public Class StayJobTests
         Dim f = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
         Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
         Assert.Contains("暫定", f.cmb対象年月.Text)
-        Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "1131")
+        Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3003") ' 福祉施設Ⅰ３ in the shipped master
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.予定_請求回数)
 
         ' Confirmed (確定), the month is saved again: the stored month and its rows are updated in place.
