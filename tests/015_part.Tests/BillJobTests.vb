@@ -30,8 +30,8 @@ Public Class BillJobTests
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U2','131003','0000000002',N'要介護４','2020-01-01','2099-12-31')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'従来型個室')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')", 月初))
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1','dummy')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1','dummy')", 月初))
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
@@ -82,8 +82,17 @@ Public Class BillJobTests
     <Fact>
     Public Sub MonthResults_OfTwoResidentsAndTwoMonths_ExpandedAndSaved()
         Start()
-        Dim boxes As New List(Of String)
-        ExpandAndSaveMonths(boxes)
+        Dim boxes As New List(Of String), faults As New List(Of Exception)
+        Dim onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) faults.Add(e.Exception)
+        AddHandler Application.ThreadException, onFault
+        Try
+            ExpandAndSaveMonths(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_TOP, 0) ' the month screen left
+            For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(30) : Next
+        Finally
+            RemoveHandler Application.ThreadException, onFault
+        End Try
+        Assert.Equal("", String.Join(vbLf, faults.Select(Function(x) x.ToString))) ' the screen painted without a fault
         ' Each run asked only which way to expand and whether to save: no error box.
         Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 4).SelectMany(Function(x) x), boxes)
         Assert.Equal(4, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
@@ -94,5 +103,29 @@ Public Class BillJobTests
                 Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", String.Format("[FK_利用者] = '{0}' And [対象年月] = {1:yyyyMM} And [サービス種類] = '51' And [サービスコード] = '{2}'", r(0), m, r(1))))
             Next
         Next
+    End Sub
+
+    <Fact>
+    Public Sub BulkMonthExpansion_AllChecked_ExpandsEveryResident()
+        Start()
+        Dim boxes As New List(Of String), 件数 As String = Nothing
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
+        Application.DoEvents()
+        ' The bulk dialog: 全員にチェックを入れる, its count noted, then OK; every later box answered Yes.
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.OfType(Of d実績の一括月展開).FirstOrDefault
+                               If d IsNot Nothing AndAlso 件数 Is Nothing Then
+                                   If d.btn全員のチェック.Text.Contains("入れる") Then Click(d.btn全員のチェック)
+                                   件数 = d.lbl件数.Text
+                                   Click(d.OK_Button)
+                               End If
+                           End Sub
+        Using t2 = t, t3 = AnswerYes(boxes)
+            Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
+            Application.DoEvents()
+        End Using
+        Assert.StartsWith("選択済:2件", 件数)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
     End Sub
 End Class
