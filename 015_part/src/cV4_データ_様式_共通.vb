@@ -65,7 +65,8 @@ Public Class cV4_データ_様式_共通
                     Dim d02 As New c伝送データ_02_明細情報(i様式, is予防, False, is短期)
                     d02.Set請求データから(i利用者, r, 事業所行.FirstOrDefault(Function(t) t.Is合計行 AndAlso t.strサービス種類 = r.strサービス種類), is公費)
                     d02.エラーチェック(i実日数)
-                    様式.伝送_02_明細情報_リスト.Add(d02)
+                    ' An add-on registered on the month's row but given on no day is no claim line.
+                    If 0 < d02.項番10_日数または回数 OrElse Not r.Isオプション行 Then 様式.伝送_02_明細情報_リスト.Add(d02)
                 End If
             Next
             If Not is予防 AndAlso i利用者.特定入所者サービス費_リスト IsNot Nothing Then

@@ -231,6 +231,7 @@ Partial Public Class cV4_提供票_月間DB_データ
         Next
     End Sub
 
+    ''' <summary>The fields go into the cursor's current row, which is written (the bulk month expansion appends row after row).</summary>
     Public Sub SaveData_Ado(ByVal adoObj As FCLib.cAdo)
         For Each f As Reflection.FieldInfo In myPublicFieldList
             Dim fld As String = cデータ_基本.Convertフィールド名(en.フィールド名_変換モード.en項目名_アンダーバー, f.Name)
@@ -242,6 +243,7 @@ Partial Public Class cV4_提供票_月間DB_データ
                 adoObj.SetDate(fld, DateJp.CDate(f.GetValue(Me)))
             End If
         Next
+        adoObj.Update()
     End Sub
 
     ''' <summary>

@@ -14,6 +14,7 @@ Partial Public Class c画面_国保連or包括
         Run.クライアントFormLoadCompeted = True
         With クライアントForm
             AddHandler .btn請求計算対象の登録と計算.Click, AddressOf クライアントForm_btn請求計算対象の登録と計算Click
+            AddHandler .btn請求計算対象の登録と計算.Click, AddressOf exec調定
             AddHandler .btn請求データ保存先の指定と出力.Click, Sub() disp請求データ出力先の指定と出力()
             For Each r As RadioButton In {.radio国保連伝送ソフトへ引継ぎ, .radio国保連伝送ソフトへ引継ぎ_インターネット請求, .radioMOフロッピィ, .radioCD_R用データ作成, .radioファーストケア伝送へ引き継ぎ, .radioTMSへ引き継ぎ}
                 AddHandler r.Click, AddressOf クライアントForm_radio請求オプション_Click
@@ -39,6 +40,68 @@ Partial Public Class c画面_国保連or包括
     ''' <summary>The screen keeps no record of its own to check.</summary>
     Public Overrides Function IsDataOK(ByVal isNew As Boolean) As Boolean
         Return True
+    End Function
+
+    ''' <summary>
+    ''' 調定 (after the button's own handler has reset the screen): the claim calculation for the 国保連 of last month's
+    ''' residents (those with the month's results), for the forms checked. The offices' claims and their claim files are
+    ''' kept for the output, each office's forms are recorded in the claim history (T_請求管理_請求履歴一覧), whose keys
+    ''' the output marks, and the files are listed; then the output can be chosen.
+    ''' </summary>
+    Private Sub exec調定(sender As Object, e As EventArgs)
+        Dim 当日 As Date = fc.d日付関係.当日(False)
+        Dim job As New cデータ_請求手順定義 With {.対象年月 = fc.d日付関係.西暦YM_Int(New Date(当日.Year, 当日.Month, 1).AddMonths(-1))}
+        m請求JOBリスト = {job}
+        m伝送データ_リスト = New List(Of c伝送データ_フォーマット)
+        m国保連データ_リスト = New List(Of cデータ_請求_国保連)
+        Dim 利用者リスト As New List(Of cデータ_請求手順_利用者別)
+        Dim ado As cAdo = fc.AdoObj_Seq
+        ado.GetRs("Select Distinct [FK_利用者] From [T_実績管理_月間個人実績_月単位] Where [対象年月] = @p0 And [レコード削除情報] Is Null", job.対象年月)
+        Do Until ado.EOF
+            利用者リスト.Add(New cデータ_請求手順_利用者別 With {.作成番号 = job.作成番号, .FK_利用者 = ado.GetString("FK_利用者"), .請求区分_様式２_区分 = クライアントForm.chk様式2_3_6_8.Checked})
+            ado.MoveNext()
+        Loop
+        Dim 結果 As New List(Of cV4_請求_利用者情報), エラー As New List(Of cデータ_請求手順_利用者別)
+        Dim dlg As New d請求計算_進行状況
+        dlg.Show()
+        Try
+            Calc請求計算_V4(en請求計算方法.国保連, job, 結果, エラー, m国保連データ_リスト, dlg, 利用者リスト)
+        Finally
+            dlg.Close()
+        End Try
+        If dlg.Is強制終了 Then
+            m国保連データ_リスト.Clear()
+            Return
+        End If
+        For Each k As cデータ_請求_国保連 In m国保連データ_リスト
+            k.請求履歴_様式第二_更新キー = save請求履歴(k, "様式第二", k.V4_様式第二_リスト)
+            k.請求履歴_様式第三_更新キー = save請求履歴(k, "様式第三", k.V4_様式第三_リスト)
+            k.請求履歴_様式第四_更新キー = save請求履歴(k, "様式第四", k.V4_様式第四_リスト)
+            k.請求履歴_様式第六_更新キー = save請求履歴(k, "様式第六", k.V4_様式第六_リスト.Concat(k.V4_様式第六_短期_リスト).ToList)
+            k.請求履歴_様式第八_更新キー = save請求履歴(k, "様式第八", k.V4_様式第八_リスト)
+            k.請求履歴_様式第九_更新キー = save請求履歴(k, "様式第九", k.V4_様式第九_リスト)
+            m伝送データ_リスト.Add(c伝送データ_フォーマット.Make(k))
+        Next
+        With クライアントForm
+            Dim n As Integer = 0
+            For Each d As c伝送データ_フォーマット In m伝送データ_リスト
+                n += 1
+                .lst国保連ファイル.ListAdd(New cComboData("●　[" & n & "." & fc.d日付関係.和暦YM(d.対象年月_開始, False) & "]　J" & d.事業所番号 & "\" & d.ファイル名, CStr(n)))
+            Next
+            .lst国保連ファイル.Refresh()
+            .btn請求データ保存先の指定と出力.Enabled = 0 < m伝送データ_リスト.Count
+            .btn請求データ保存先の指定と出力.Refresh()
+        End With
+        MsgBox("調定が終了しました。 (請求ファイル：" & m伝送データ_リスト.Count & " 件、エラー人数：" & エラー.Where(Function(u) 0 < u.ErrMsg_リスト.Count).Count & " 名)" &
+               String.Concat(エラー.SelectMany(Function(u) u.ErrMsg_リスト).Take(10).Select(Function(s) vbCr & s)))
+    End Sub
+
+    ''' <summary>The claim history record of one form of an office's claim (its residents in コメント); its key, or "" when the form holds no one.</summary>
+    Private Shared Function save請求履歴(ByVal i国保連 As cデータ_請求_国保連, ByVal i内容 As String, ByVal i様式リスト As List(Of cV4_データ_様式_共通)) As String
+        If 0 = i様式リスト.Count Then Return ""
+        Dim h As New cデータ_請求履歴 With {.請求対象年月 = i国保連.請求対象年月, .請求先 = "国保連", .事業所番号 = i国保連.事業所番号, .該当者数 = i様式リスト.Select(Function(y) y.FK_利用者).Distinct.Count, .内容 = i内容}
+        h.SetToコメント(i様式リスト)
+        Return If(h.SaveData(True, "T_請求管理_請求履歴一覧"), h.更新キー, "")
     End Function
 
     ''' <summary>Claim data is made once the months are over: every job's month is before the current one.</summary>

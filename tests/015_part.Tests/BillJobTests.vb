@@ -17,8 +17,8 @@ Public Class BillJobTests
         mCashManager.Load自社情報() : mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
     End Sub
 
-    ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of rooms 101 and 102 from this month's 1st.
-    Private Shared Sub Start(Optional more As String = "")
+    ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of multi-bed rooms 101 and 102 (as the booking dialog makes them) from this month's 1st (or 予約開始).
+    Private Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing)
         StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
@@ -28,10 +28,10 @@ Public Class BillJobTests
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[有効フラグ],[性別],[生年月日]) Values ('U2',N'鈴木',N'二郎',N'ｽｽﾞｷ',N'ｼﾞﾛｳ','1',N'男','1938-01-01')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U2','131003','0000000002',N'要介護４','2020-01-01','2099-12-31')" & vbLf &
-            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
-            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'従来型個室')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1','dummy')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1','dummy')", 月初))
+            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',2,'A',N'多床室')" & vbLf &
+            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',2,'A',N'多床室')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1')", If(予約開始 = Nothing, 月初, 予約開始)))
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
@@ -39,15 +39,16 @@ Public Class BillJobTests
         mCashManager.ReloadCashData(True)
     End Sub
 
-    ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button, as a user who goes ahead, and notes their texts.
-    Private Shared Function AnswerYes(texts As List(Of String)) As Timer
+    ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button (No to a text holding noTo), as a user who goes ahead, and notes their texts.
+    Private Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
-                                   Dim b = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button).
-                                       Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                   Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
+                                   Dim b = buttons.Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                   If noTo IsNot Nothing AndAlso texts.Last.Contains(noTo) Then b = buttons.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No OrElse x.Text.Replace("&", "") = "No" OrElse x.Text.Contains("いいえ"))
                                    If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                Next
                            End Sub
@@ -97,9 +98,9 @@ Public Class BillJobTests
         Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 4).SelectMany(Function(x) x), boxes)
         Assert.Equal(4, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
         ' Each month of each resident holds the base service of the shipped master for the room and care level:
-        ' 福祉施設Ⅰ３ (3003) for U1, 福祉施設Ⅰ４ (3004) for U2.
+        ' 福祉施設Ⅱ３ (3013) for U1, 福祉施設Ⅱ４ (3014) for U2.
         For Each m In {月初, 月初.AddMonths(1)}
-            For Each r In {({"U1", "3003"}), ({"U2", "3004"})}
+            For Each r In {({"U1", "3013"}), ({"U2", "3014"})}
                 Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", String.Format("[FK_利用者] = '{0}' And [対象年月] = {1:yyyyMM} And [サービス種類] = '51' And [サービスコード] = '{2}'", r(0), m, r(1))))
             Next
         Next
@@ -108,10 +109,19 @@ Public Class BillJobTests
     <Fact>
     Public Sub BulkMonthExpansion_AllChecked_ExpandsEveryResident()
         Start()
-        Dim boxes As New List(Of String), 件数 As String = Nothing
+        Dim boxes As New List(Of String)
+        Assert.StartsWith("選択済:2件", BulkExpand(月初, boxes))
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", String.Format("[対象年月] = {0:yyyyMM}", 月初)))
+    End Sub
+
+    ' 施設実績管理 → 一覧表示 of the month (chosen in the side list's month): 実績の一括月展開 with everyone checked; notes the dialog's count.
+    Private Shared Function BulkExpand(月 As Date, boxes As List(Of String)) As String
+        Dim 件数 As String = Nothing
         Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
         Application.DoEvents()
-        ' The bulk dialog: 全員にチェックを入れる, its count noted, then OK; every later box answered Yes.
+        m利用者リスト.Select基準年月(月)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
+        Application.DoEvents()
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                Dim d = Application.OpenForms.OfType(Of d実績の一括月展開).FirstOrDefault
@@ -125,7 +135,43 @@ Public Class BillJobTests
             Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
             Application.DoEvents()
         End Using
-        Assert.StartsWith("選択済:2件", 件数)
-        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
+        Return 件数
+    End Function
+
+    <Fact>
+    Public Sub KokuhorenClaim_OfLastMonth_WrittenFromItsScreen()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        ' 請求 → 国保連 データ出力: 調定を開始する for the forms 二・三・六・八, then the CD-R folder as the destination.
+        Using AnswerYes(boxes, "開きますか")
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_国保連_データ出力, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f請求_国保連or包括)
+            f.chk様式2_3_6_8.Checked = True
+            Click(f.btn請求計算対象の登録と計算)
+            Application.DoEvents()
+            Assert.Equal(1, f.lst国保連ファイル.List.Count)
+            Click(f.btn請求データ保存先の指定と出力)
+            f.radioCD_R用データ作成.Checked = True
+            Click(f.radioCD_R用データ作成)
+            Click(f.btn選択先へ出力)
+            Application.DoEvents()
+        End Using
+        Assert.StartsWith("調定が終了しました。 (請求ファイル：1 件", boxes(0))
+        ' The office's file: its summary (two claims of 30 days: 650 and 700 units at 10 yen, 90% from the insurer), then
+        ' each resident's basic record, the detail line of the base service of the shipped master and the total.
+        Dim file = IO.Path.Combine(PropIni.請求オプション_CD_R出力フォルダ, "特養版", fc.d日付関係.和暦YM(先月, False) & "分", "J1370000001", "H" & fc.d日付関係.__和暦YYYYMM_内部用(先月) & "01.csv")
+        Dim lines = IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(932)).Select(Function(l) l.Split(","c)).ToList
+        Dim 年月 = """" & 先月.ToString("yyyyMM") & """"
+        Assert.Equal({"""9200""", 年月, """1370000001""", """1""", """00""", """01""", """000002""", """00000040500""", """000000405000""", """000000364500"""}, lines(0).Take(10))
+        Assert.Equal(7, lines.Count)
+        Assert.Equal({"""0000000001""", """51""", """3013""", "0650", "30"}, lines(2).Skip(5).Take(5))
+        Assert.Equal({"""0000000002""", """51""", """3014""", "0700", "30"}, lines(5).Skip(5).Take(5))
+        ' The claim history holds the office's form, marked as written to CD-R.
+        Dim 履歴 = cデータ_基本.MakeList(Of cデータ_請求履歴)("T_請求管理_請求履歴一覧", "").Single
+        Assert.Equal({"1370000001", "2", "様式第八", "True"}, {履歴.事業所番号, CStr(履歴.該当者数), 履歴.内容, CStr(履歴.CD_R出力済み)})
     End Sub
 End Class
