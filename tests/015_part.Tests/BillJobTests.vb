@@ -174,4 +174,27 @@ Public Class BillJobTests
         Dim 履歴 = cデータ_基本.MakeList(Of cデータ_請求履歴)("T_請求管理_請求履歴一覧", "").Single
         Assert.Equal({"1370000001", "2", "様式第八", "True"}, {履歴.事業所番号, CStr(履歴.該当者数), 履歴.内容, CStr(履歴.CD_R出力済み)})
     End Sub
+    <Fact>
+    Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f画面_利用者請求)
+            Click(f.btn請求計算)
+            Application.DoEvents()
+            Click(f.btn印刷)
+            Application.DoEvents()
+        End Using
+        ' The month's two residents calculated, their invoices shown in the print preview: 10% of 30 days x 650 and x 700 units.
+        Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求書"}, boxes)
+        Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 21000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
+        Dim 印字 = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList
+        Assert.Contains("19,500 円 ", 印字)
+        Assert.Contains("21,000 円 ", 印字)
+    End Sub
 End Class
