@@ -173,6 +173,12 @@ Public Class BillJobTests
         ' The claim history holds the office's form, marked as written to CD-R.
         Dim 履歴 = cデータ_基本.MakeList(Of cデータ_請求履歴)("T_請求管理_請求履歴一覧", "").Single
         Assert.Equal({"1370000001", "2", "様式第八", "True"}, {履歴.事業所番号, CStr(履歴.該当者数), 履歴.内容, CStr(履歴.CD_R出力済み)})
+        ' 請求 → 履歴一覧 lists it.
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_履歴一覧, 0)
+        Application.DoEvents()
+        Dim h = DirectCast(Run.クライアントForm, f請求_履歴一覧)
+        Assert.Equal("表示件数：1件", h.lbl表示件数.Text)
+        Assert.Equal({"国保連", "1370000001", "2名", "様式第八", "    .CD.    "}, h.My一覧SelectList1.Items.Single.表示テキスト情報.Skip(2).Take(5).Select(Function(t) t.表示テキスト))
     End Sub
     <Fact>
     Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
