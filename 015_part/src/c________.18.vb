@@ -87,6 +87,7 @@ Public Class cデータ_予約情報
   End Property
   Public Sub New(ByVal adoObj As FCLib.cAdo)
     MyBase.New(adoObj)
+    LoadData_直後の処理() ' read from the cursor as by LoadData: the 初期値項目 (加算, 付帯, 居住) into their list
   End Sub
   Public Sub New()
     Me.New(Nothing, "T_施設利用管理_部屋予約")

@@ -18,7 +18,7 @@ Public Class BillJobTests
     End Sub
 
     ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of multi-bed rooms 101 and 102 (as the booking dialog makes them) from this month's 1st (or 予約開始).
-    Private Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing)
+    Private Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing, Optional 予約の居住サービス As String = "")
         StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
@@ -30,12 +30,13 @@ Public Class BillJobTests
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U2','131003','0000000002',N'要介護４','2020-01-01','2099-12-31')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',2,'A',N'多床室')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',2,'A',N'多床室')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1')", If(予約開始 = Nothing, 月初, 予約開始)))
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由],[初期値項目02]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1',N'{1}')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由],[初期値項目02]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1',N'{1}')", If(予約開始 = Nothing, 月初, 予約開始), 予約の居住サービス))
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
         If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start()
+        Run.メインフレームForm.Show() ' shown as to a user, also when another test class left it hidden (the month combo acts only while visible)
         mCashManager.ReloadCashData(True)
     End Sub
 
@@ -60,34 +61,32 @@ Public Class BillJobTests
         b.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    ' 施設実績管理 → 月間個人予定: for each month (this month and the next) and each resident, 外泊情報を反映, then 保存.
-    Private Shared Sub ExpandAndSaveMonths(boxes As List(Of String))
+    ' 施設実績管理 → 月間個人予定 on this month (the one it opens on): for each resident 外泊情報を反映, then 保存.
+    Private Shared Sub ExpandAndSaveThisMonth(boxes As List(Of String))
         Using AnswerYes(boxes)
             Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_月間個人予定, 0)
             Application.DoEvents()
             Dim sheet = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
-            For Each 翌月 In {False, True}
-                For Each 利用者 In {"U1", "U2"}
-                    mFirstCare_共通情報.Selected利用者Key = 利用者
-                    Run.クライアントClass.カテゴリ別共通リスト_Click(利用者)
-                    sheet.cmb対象年月.SelectedIndex = If(翌月, 0, 1) ' newest first: next month, this month
-                    Click(sheet.btn外泊情報を反映)
-                    Application.DoEvents()
-                    Click(sheet.btn保存)
-                    Application.DoEvents()
-                Next
+            For Each 利用者 In {"U1", "U2"}
+                mFirstCare_共通情報.Selected利用者Key = 利用者
+                Run.クライアントClass.カテゴリ別共通リスト_Click(利用者)
+                Click(sheet.btn外泊情報を反映)
+                Application.DoEvents()
+                Click(sheet.btn保存)
+                Application.DoEvents()
             Next
         End Using
     End Sub
 
     <Fact>
     Public Sub MonthResults_OfTwoResidentsAndTwoMonths_ExpandedAndSaved()
-        Start()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
         Dim boxes As New List(Of String), faults As New List(Of Exception)
         Dim onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) faults.Add(e.Exception)
         AddHandler Application.ThreadException, onFault
         Try
-            ExpandAndSaveMonths(boxes)
+            ExpandAndSaveThisMonth(boxes)
             Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_TOP, 0) ' the month screen left
             For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(30) : Next
         Finally
@@ -95,23 +94,18 @@ Public Class BillJobTests
         End Try
         Assert.Equal("", String.Join(vbLf, faults.Select(Function(x) x.ToString))) ' the screen painted without a fault
         ' Each run asked only which way to expand and whether to save: no error box.
-        Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 4).SelectMany(Function(x) x), boxes)
+        Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 2).SelectMany(Function(x) x), boxes)
+        ' Last month by the bulk expansion (実績の一括月展開, everyone checked).
+        boxes.Clear()
+        Assert.StartsWith("選択済:2件", BulkExpand(先月, boxes))
         Assert.Equal(4, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
         ' Each month of each resident holds the base service of the shipped master for the room and care level:
         ' 福祉施設Ⅱ３ (3013) for U1, 福祉施設Ⅱ４ (3014) for U2.
-        For Each m In {月初, 月初.AddMonths(1)}
+        For Each m In {先月, 月初}
             For Each r In {({"U1", "3013"}), ({"U2", "3014"})}
                 Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", String.Format("[FK_利用者] = '{0}' And [対象年月] = {1:yyyyMM} And [サービス種類] = '51' And [サービスコード] = '{2}'", r(0), m, r(1))))
             Next
         Next
-    End Sub
-
-    <Fact>
-    Public Sub BulkMonthExpansion_AllChecked_ExpandsEveryResident()
-        Start()
-        Dim boxes As New List(Of String)
-        Assert.StartsWith("選択済:2件", BulkExpand(月初, boxes))
-        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", String.Format("[対象年月] = {0:yyyyMM}", 月初)))
     End Sub
 
     ' 施設実績管理 → 一覧表示 of the month (chosen in the side list's month): 実績の一括月展開 with everyone checked; notes the dialog's count.
@@ -202,5 +196,21 @@ Public Class BillJobTests
         Dim 印字 = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList
         Assert.Contains("19,500 円 ", 印字)
         Assert.Contains("21,000 円 ", 印字)
+    End Sub
+    <Fact>
+    Public Sub ResidenceUse_ByResident_ShowsTheMonth()
+        ' A residence service (daily, its price given with the booking: 1,000 yen) that both bookings carry, as the booking dialog records it.
+        Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','2',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
+        Dim boxes As New List(Of String)
+        BulkExpand(月初, boxes)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, 4)
+        Application.DoEvents()
+        Dim f = DirectCast(Run.クライアントForm, f利用管理_居住利用_月別利用者毎_一覧)
+        Dim t = DirectCast(f.MyGridDet.DataSource, DataTable)
+        ' Each resident's row: the residence service on every day of the month, its amount and count, and the month's total.
+        Dim 日数 = Date.DaysInMonth(月初.Year, 月初.Month)
+        Dim 金額 = "\" & Format(日数 * 1000, "##,##0")
+        Assert.Equal({"佐藤 一郎", "鈴木 二郎"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("居住者名"))))
+        Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({金額 & Environment.NewLine & 日数 & "個", 金額}, {CStr(r("K1")), CStr(r("当月請求合計"))}))
     End Sub
 End Class
