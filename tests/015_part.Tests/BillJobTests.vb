@@ -198,6 +198,24 @@ Public Class BillJobTests
         Assert.Contains("21,000 円 ", 印字)
     End Sub
     <Fact>
+    Public Sub ResidentsInvoice_UnderReimbursement_ChargesTheWholeCost()
+        ' U2's card restricts the benefit to 償還 (reimbursement): the invoice charges U2 the whole cost.
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者情報_被保険者証] Set [給付制限_区分1] = N'2.償還', [給付制限_内容1開始日付] = '2020-01-01' Where [FK_利用者] = 'U2'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Click(DirectCast(Run.クライアントForm, f画面_利用者請求).btn請求計算)
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 210000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
+    End Sub
+
+    <Fact>
     Public Sub ResidenceUse_ByResident_ShowsTheMonth()
         ' A residence service (daily, its price given with the booking: 1,000 yen) that both bookings carry, as the booking dialog records it.
         Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','2',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
