@@ -1,10 +1,148 @@
+Imports FCLib
+
+''' <summary>
+''' 請求 → 売掛入金管理: the month's receivables (T_請求管理_売掛入金管理, cV4_データ_売掛入金) resident by resident, a list
+''' screen whose rows carry their 売掛入金管理_データ as the first commit's printing reads them. 請求額の取込み makes or
+''' updates each resident's receivable from the month's invoices (c印刷_利用者請求書: the insured part and the rest);
+''' 入金 records a payment of the chosen resident under the resident's payment method. Each save recalculates the
+''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり).
+''' </summary>
 Public Class cV4_請求_売掛入金管理
-    Inherits c画面_簡易(Of fV4_請求_売掛入金管理)
+    Inherits c一覧表示_基本クラス
+    Private WithEvents クライアントForm As fV4_請求_売掛入金管理
+    Private m全データ As New List(Of cV4_データ_売掛入金)
+
     Public Sub New()
-        MyBase.New(en.XXリスト表示.リスト表示なし)
+        クライアントForm = New fV4_請求_売掛入金管理
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        With クライアントForm
+            Dim 当月 As Date = fc.d日付関係.月初(fc.d日付関係.当日())
+            For i As Integer = 0 To 12
+                .cmb対象年月.Items.Add(New cComboData(fc.d日付関係.和暦YM(当月.AddMonths(-i), False), fc.d日付関係.西暦YM_Int(当月.AddMonths(-i))))
+            Next
+            .cmb対象年月.SelectedIndex = 1 ' last month, whose invoices are out
+            AddHandler .cmb対象年月.SelectedIndexChanged, Sub() Reload一覧()
+            AddHandler .btn請求額の取込み.Click, AddressOf btn請求額の取込み_Click
+            AddHandler .btn入金.Click, AddressOf btn入金_Click
+        End With
+    End Sub
+
+    Public Overrides Function Getフォーム_クライアント() As Form
+        Return クライアントForm
+    End Function
+    Public Overrides Sub クライアントForm_Nothing()
+        クライアントForm = Nothing
+    End Sub
+    Public Overrides ReadOnly Property 画面_SelectList As My一覧SelectList
+        Get
+            Return クライアントForm.My一覧SelectList1
+        End Get
+    End Property
+    Public Overrides ReadOnly Property 画面_lbl表示件数 As Label
+        Get
+            Return クライアントForm.lbl表示件数
+        End Get
+    End Property
+
+    Private ReadOnly Property 対象年月 As Integer
+        Get
+            Return fc.ToInt(CType(クライアントForm.cmb対象年月.SelectedItem, cComboData).内部キー & "", False)
+        End Get
+    End Property
+
+    Public Overrides Sub InitContorols()
+        Make初期データリスト()
+    End Sub
+
+    ''' <summary>Every stored receivable (recalculated), the rows of the chosen month in the list.</summary>
+    Public Overrides Sub Make初期データリスト(ByVal LoadList() As Object)
+        m全データ = cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり()
+        一覧データリスト = New List(Of c一覧表示_データクラス)
+        For Each d As cV4_データ_売掛入金 In m全データ.Where(Function(x) x.対象年月 = 対象年月)
+            Dim ld As New c一覧表示_データクラス With {.売掛入金管理_データ = d}
+            データセット_キャッシュ利用者(mCashManager.Get利用者情報(d.FK_利用者), ld)
+            一覧データリスト.Add(ld)
+        Next
+        データセット_現在情報更新()
+    End Sub
+
+    Private Sub Reload一覧()
+        Make初期データリスト()
+        Reload画面上のリスト(True)
+    End Sub
+
+    Public Overrides Sub Display1行分(ByRef cd As c一覧ComboData, ByVal id As c一覧表示_データクラス)
+        With id.売掛入金管理_データ
+            Create表示項目(cd, .氏名, 0, Color.Black)
+            Create表示項目(cd, "請求 " & Format(.合計_当月請求金額, "#,##0"), 200, Color.Black)
+            Create表示項目(cd, "入金 " & Format(.合計_回収済み金額, "#,##0"), 360, Color.Black)
+            Create表示項目(cd, "未収 " & Format(.当月時点_未収分累計, "#,##0"), 520, Color.Black)
+        End With
+    End Sub
+
+    ''' <summary>The month's invoices of the residents with results, as receivables (made where none is, else their amounts).</summary>
+    Private Sub btn請求額の取込み_Click(sender As Object, e As EventArgs)
+        Dim 利用者リスト As New List(Of cデータ_請求手順_利用者別)
+        Dim ado As cAdo = fc.AdoObj_Seq
+        ado.GetRs("Select Distinct [FK_利用者] From [T_実績管理_月間個人実績_月単位] Where [対象年月] = @p0 And [レコード削除情報] Is Null", 対象年月)
+        Do Until ado.EOF
+            利用者リスト.Add(New cデータ_請求手順_利用者別 With {.FK_利用者 = ado.GetString("FK_利用者")})
+            ado.MoveNext()
+        Loop
+        If 0 = 利用者リスト.Count Then
+            MsgBox("請求する利用者がいません。")
+            Return
+        End If
+        Dim 請求書 As List(Of cデータ_請求_利用者請求書) = cTMS_請求計算.Exec請求計算(対象年月, c画面_国保連or包括.Remake請求JOB_利用者請求データ(対象年月, 利用者リスト.ToArray), True)
+        For Each s As cデータ_請求_利用者請求書 In 請求書
+            Dim cr As cCashRiyosya = mCashManager.Get利用者情報(s.FK_利用者)
+            If cr Is Nothing Then Continue For
+            Dim n As New cV4_データ_売掛入金 With {.FK_利用者 = s.FK_利用者, .対象年月 = 対象年月}
+            Dim d As cV4_データ_売掛入金 = cV4_データ_売掛入金.Insertデータが存在しないときだけ(m全データ, n)
+            If d Is n Then d.Is新規作成 = True
+            d.Set初期設定(cr, "", "", 対象年月, fc.d日付関係.当日(False), 0, s.合計_請求額 - s.合計_利用者_保険外課金分, s.合計_利用者_保険外課金分)
+            d.Is更新あり = True
+        Next
+        cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
+        Reload一覧()
+    End Sub
+
+    ''' <summary>A payment of the chosen resident: the amount and day under the resident's payment method.</summary>
+    Private Sub btn入金_Click(sender As Object, e As EventArgs)
+        Dim k As String = Get選択済みキー情報()
+        If "" = k Then
+            MsgBox("利用者を選択してください。")
+            Return
+        End If
+        Dim d As cV4_データ_売掛入金 = 一覧データリスト(fc.ToInt(k, False)).売掛入金管理_データ
+        Dim 金額 As Integer = fc.ToInt(クライアントForm.txt入金額.Text, True)
+        Select Case d._p支払い方法
+            Case cV4_データ_売掛入金.en支払い方法.口座自動引落 : d.自動引落し_回収済み金額 = 金額
+            Case cV4_データ_売掛入金.en支払い方法.指定口座振込 : d.口座振込み_回収済み金額 = 金額
+            Case cV4_データ_売掛入金.en支払い方法.現金集金 : d.現金集金_回収済み金額 = 金額
+            Case Else : d.その他_回収済み金額 = 金額
+        End Select
+        d.Set支払い方法_回収日(クライアントForm.dt入金日.Value.Date)
+        d.Is更新あり = True
+        cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
+        Reload一覧()
     End Sub
 End Class
 
+''' <summary>The receivables sheet: the month, the list, the invoices' import, a payment's amount and day.</summary>
 Public Class fV4_請求_売掛入金管理
     Inherits Form
+    Friend cmb対象年月 As New ComboBox With {.Location = New Point(8, 8), .Width = 140, .DropDownStyle = ComboBoxStyle.DropDownList}
+    Friend btn請求額の取込み As New Button With {.Text = "請求額の取込み", .Location = New Point(160, 7), .Width = 130}
+    Friend lbl表示件数 As New Label With {.Location = New Point(300, 12), .AutoSize = True}
+    Friend My一覧SelectList1 As New My一覧SelectList With {.Location = New Point(8, 40), .Size = New Size(990, 520)}
+    Friend txt入金額 As New TextBox With {.Location = New Point(8, 570), .Width = 120}
+    Friend dt入金日 As New DateTimePicker With {.Location = New Point(140, 570), .Width = 150}
+    Friend btn入金 As New Button With {.Text = "入金", .Location = New Point(300, 569), .Width = 100}
+
+    Public Sub New()
+        FormBorderStyle = FormBorderStyle.None
+        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金})
+    End Sub
 End Class

@@ -216,6 +216,36 @@ Public Class BillJobTests
     End Sub
 
     <Fact>
+    Public Sub Receivables_FromTheInvoices_APaymentEntered()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        ' Both residents pay in cash (現金集金).
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'現金集金'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_売掛入金管理, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, fV4_請求_売掛入金管理)
+            Click(f.btn請求額の取込み)
+            Application.DoEvents()
+            Assert.Equal("表示件数：2件", f.lbl表示件数.Text)
+            ' 佐藤 一郎 pays the month's 19,500 yen.
+            f.My一覧SelectList1.SelectedItem = f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎")
+            f.txt入金額.Text = "19,500"
+            f.dt入金日.Value = 月初.AddDays(4)
+            Click(f.btn入金)
+            Application.DoEvents()
+        End Using
+        Dim 売掛 = cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり().OrderBy(Function(x) x.FK_利用者).ToList
+        ' The receivables of the month: charged, collected, outstanding (a cash receivable with no collection entered
+        ' and not marked uncollected counts nothing outstanding yet).
+        Assert.Equal({"U1 19500 19500 0", "U2 21000 0 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x.合計_当月請求金額 & " " & x.合計_回収済み金額 & " " & x.当月時点_未収分累計))
+    End Sub
+
+    <Fact>
     Public Sub ResidenceUse_ByResident_ShowsTheMonth()
         ' A residence service (daily, its price given with the booking: 1,000 yen) that both bookings carry, as the booking dialog records it.
         Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','2',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
