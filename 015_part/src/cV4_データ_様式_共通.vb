@@ -4,8 +4,8 @@ Imports FCLib
 ''' One resident's claim form (様式) of an office for the 国保連 transmission: the basic-information record
 ''' (01), the detail (02), total (10), 特定入所者 (11), 社会福祉法人 (12) and emergency-treatment (03) records.
 ''' The exchange identifiers (交換情報識別番号) are codes of the 国保連 specification that are in no file of the
-''' project: m交換識別番号 is empty until they are put in, so Get交換識別番号 returns "" and each record's check
-''' reports it (BF).
+''' project: m交換識別番号 holds those of the master file beside the program (国保連サービスコード loads them); a key
+''' it lacks gives "" and each record's check reports it (BF).
 ''' </summary>
 Public Class cV4_データ_様式_共通
     ''' <summary>Key: CInt(type) &amp; "|" &amp; is予防 &amp; "|" &amp; is特定施設 &amp; "|" &amp; is短期.</summary>
