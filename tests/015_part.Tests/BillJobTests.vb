@@ -1,9 +1,14 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>The billing jobs (TOP button 請求): a resident's month from the month's results, as the 国保連 claim file and as the resident's invoice.</summary>
+''' <summary>
+''' The results and billing jobs from the program's start, on the shipped service master: two residents' month results
+''' expanded from their room bookings and saved (施設実績管理), the 国保連 claim file, the resident's invoice, a payment,
+''' the claim history and the residence-use pages (請求, 施設実績管理).
+''' </summary>
 Public Class BillJobTests
     Implements IDisposable
+    Private Shared 月初 As Date = New Date(Today.Year, Today.Month, 1)
 
     ''' <summary>The caches keep this office when a later test's database has none: they are read again from an empty one.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -12,70 +17,248 @@ Public Class BillJobTests
         mCashManager.Load自社情報() : mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
     End Sub
 
-    Private Shared Sub Start(seed As String)
-        StartTests.NewDb("FirstCareV7_特養",
+    ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of multi-bed rooms 101 and 102 (as the booking dialog makes them) from this month's 1st (or 予約開始).
+    Private Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing, Optional 予約の居住サービス As String = "")
+        StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
             "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51],[自己_事業所番号_51]) Values ('J1','1370000001')" & vbLf &
             "Update [K_管理情報] Set [自社情報_更新日] = GETDATE(), [サービス事業所情報_更新日] = GETDATE()" & vbLf &
-            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[生年月日],[性別],[有効フラグ]) Values ('U1',N'佐藤',N'一郎',N'ｻﾄｳ',N'ｲﾁﾛｳ','1940-05-01',N'男','1')" & vbLf &
-            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2024-01-01','2025-12-31')" & vbLf &
-            "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン],[福祉施設_摘要理由]) Values ('U1',202404,'M1','1')" & vbLf &
-            "Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('M1','U1',202404,'J1','51','1111','" & New String("5"c, 30) & "00')" & vbLf & seed)
-        CType(国保連サービスコード.get介護保険マスタDictionary(), Dictionary(Of String, String()))("51") = {"1111000732 介護福祉施設サービス３"}
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[有効フラグ],[性別],[生年月日]) Values ('U1',N'佐藤',N'一郎',N'ｻﾄｳ',N'ｲﾁﾛｳ','1',N'男','1940-01-01')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[有効フラグ],[性別],[生年月日]) Values ('U2',N'鈴木',N'二郎',N'ｽｽﾞｷ',N'ｼﾞﾛｳ','1',N'男','1938-01-01')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U2','131003','0000000002',N'要介護４','2020-01-01','2099-12-31')" & vbLf &
+            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',2,'A',N'多床室')" & vbLf &
+            "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',2,'A',N'多床室')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由],[初期値項目02]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1',N'{1}')" & vbLf &
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ],[初期値項目01],[多床室摘要理由],[初期値項目02]) Values ('102.1','U2','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'多床室','1','dummy','1',N'{1}')", If(予約開始 = Nothing, 月初, 予約開始), 予約の居住サービス))
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
-        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        RunTOP画面.Isパスワード一致("admin", "admin")
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start()
+        Run.メインフレームForm.Show() ' shown as to a user, also when another test class left it hidden (the month combo acts only while visible)
         mCashManager.ReloadCashData(True)
     End Sub
 
-    <Fact>
-    Public Sub MonthsClaim_ForTheKokuhoren_WritesTheClaimFile()
-        Start("Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[請求区分_様式２_区分]) Values (1,'U1','1')")
-        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_国保連_データ出力, 0)
-        cV4_データ_様式_共通.m交換識別番号("8|False|False|False") = "7181" : cV4_データ_様式_共通.m交換識別番号("200|False|False|False") = "7101"
-        Dim 結果 As New List(Of cV4_請求_利用者情報), エラー As New List(Of cデータ_請求手順_利用者別), 国保連 As New List(Of cデータ_請求_国保連)
-        c画面_国保連or包括.Calc請求計算_V4(c画面_国保連or包括.en請求計算方法.国保連, New cデータ_請求手順定義 With {.作成番号 = 1, .対象年月 = 202404}, 結果, エラー, 国保連, Nothing)
-        Assert.Equal("佐藤 一郎", 結果.Single.氏名)
-        Assert.Empty(エラー.SelectMany(Function(e) e.ErrMsg_リスト))
-        Assert.True(c画面_国保連or包括.Write請求CSV(c画面_国保連or包括.en請求計算方法.国保連, 国保連))
-        Dim lines = File.ReadAllLines(fc.aシステム関係.実行時のEXEパス() & "\請求temp\国保連\J1370000001\HR060401.csv", Text.Encoding.GetEncoding(932))
-        ' The office's summary: one claim of 30 days x 732 units at 10.00 yen, 90% from the insurer.
-        Assert.Equal("""7101"",""202404"",""1370000001"",""1"",""00"",""01"",""000001"",""00000021960"",""000000219600"",""000000197640"",""000000000000"",""000000021960""", String.Join(",", lines(0).Split(","c).Take(12)))
-        Assert.Equal("""7181"",""02"",""202404"",""1370000001"",""00131003"",""0000000001"",""51"",""1111"",0732,30", String.Join(",", lines(2).Split(","c).Take(10)))
+    ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button (No to a text holding noTo), as a user who goes ahead, and notes their texts.
+    Private Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing) As Timer
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                   texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
+                                   Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
+                                   Dim b = buttons.Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                   If noTo IsNot Nothing AndAlso texts.Last.Contains(noTo) Then b = buttons.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No OrElse x.Text.Replace("&", "") = "No" OrElse x.Text.Contains("いいえ"))
+                                   If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                               Next
+                           End Sub
+        Return t
+    End Function
+
+    ' A button's click as the user's, also while the frame another test class left is hidden (PerformClick needs it shown).
+    Private Shared Sub Click(b As Control)
+        b.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ' 施設実績管理 → 月間個人予定 on this month (the one it opens on): for each resident 外泊情報を反映, then 保存.
+    Private Shared Sub ExpandAndSaveThisMonth(boxes As List(Of String))
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_月間個人予定, 0)
+            Application.DoEvents()
+            Dim sheet = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+            For Each 利用者 In {"U1", "U2"}
+                mFirstCare_共通情報.Selected利用者Key = 利用者
+                Run.クライアントClass.カテゴリ別共通リスト_Click(利用者)
+                Click(sheet.btn外泊情報を反映)
+                Application.DoEvents()
+                Click(sheet.btn保存)
+                Application.DoEvents()
+            Next
+        End Using
     End Sub
 
     <Fact>
-    Public Sub ResidentsInvoice_ChargesTheResidentsShare()
-        ' U2 has the same month under a 償還 (reimbursement) restriction: the invoice charges the whole cost.
-        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('U2',N'鈴木',N'二郎')" & vbLf &
-              "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[給付制限_区分1],[給付制限_内容1開始日付]) Values ('U2','131003','0000000002',N'要介護３','2024-01-01','2025-12-31',N'2.償還','2024-01-01')" & vbLf &
-              "Insert Into [T_実績管理_月間個人実績_月単位] ([FK_利用者],[対象年月],[PK_メイン]) Values ('U2',202404,'M2')" & vbLf &
-              "Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('M2','U2',202404,'J1','51','1111','" & New String("5"c, 30) & "00')")
-        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
-        Dim job = c画面_国保連or包括.Remake請求JOB_利用者請求データ(202404, {New cデータ_請求手順_利用者別 With {.FK_利用者 = "U1"}, New cデータ_請求手順_利用者別 With {.FK_利用者 = "U2"}})
-        Dim calc As New c印刷_利用者請求書
-        calc.Exec利用者請求書印刷_請求計算(202404, job, New Dictionary(Of String, Boolean) From {{"51", True}}, True, True)
-        Dim 請求書 = c印刷_利用者請求書.請求書データ_リスト(0)
-        Assert.Equal(219600, c印刷_利用者請求書.請求書データ_リスト(1).合計_請求額)
-        Dim 行 = 請求書.行ごとの請求データ_リスト.Last
-        Assert.Equal({"介護福祉施設サービス３", "732", "30", "197640", "21960"}, {行.サービス名称, CStr(行.単位), CStr(行.回数), CStr(行.保険請求額), CStr(行.利用者負担額)})
-        Assert.Equal(30, 請求書.入所系_サービス利用日リスト.Count(Function(n) n > 0))
-        Assert.Equal("佐藤 一郎", 請求書.氏名)
-        Assert.Equal(21960, 請求書.合計_請求額)
-        Assert.Equal(21960 + 219600, c印刷_利用者請求書.Getサービス種類別_利用者負担額合計("51"))
-        ' The invoices printed: a box would tell of a detail not adding up to the amount charged.
-        Dim boxes = 0
-        Dim closer As New Timer With {.Interval = 300, .Enabled = True}
-        AddHandler closer.Tick, Sub()
-                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                        boxes += 1 : f.Close()
-                                    Next
-                                End Sub
-        c印刷_利用者請求書.Is印刷_請求書 = True
-        calc.Exec利用者請求書印刷_印刷処理()
-        closer.Dispose()
-        Assert.Equal(0, boxes)
-        Assert.Contains("219,600 円 ", m印刷処理.PrintDataListOfList(1).Select(Function(c) c.Text1))
+    Public Sub MonthResults_OfTwoResidentsAndTwoMonths_ExpandedAndSaved()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        Dim boxes As New List(Of String), faults As New List(Of Exception)
+        Dim onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) faults.Add(e.Exception)
+        AddHandler Application.ThreadException, onFault
+        Try
+            ExpandAndSaveThisMonth(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_TOP, 0) ' the month screen left
+            For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(30) : Next
+        Finally
+            RemoveHandler Application.ThreadException, onFault
+        End Try
+        Assert.Equal("", String.Join(vbLf, faults.Select(Function(x) x.ToString))) ' the screen painted without a fault
+        ' Each run asked only which way to expand and whether to save: no error box.
+        Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 2).SelectMany(Function(x) x), boxes)
+        ' Last month by the bulk expansion (実績の一括月展開, everyone checked).
+        boxes.Clear()
+        Assert.StartsWith("選択済:2件", BulkExpand(先月, boxes))
+        Assert.Equal(4, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", ""))
+        ' Each month of each resident holds the base service of the shipped master for the room and care level:
+        ' 福祉施設Ⅱ３ (3013) for U1, 福祉施設Ⅱ４ (3014) for U2.
+        For Each m In {先月, 月初}
+            For Each r In {({"U1", "3013"}), ({"U2", "3014"})}
+                Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", String.Format("[FK_利用者] = '{0}' And [対象年月] = {1:yyyyMM} And [サービス種類] = '51' And [サービスコード] = '{2}'", r(0), m, r(1))))
+            Next
+        Next
+    End Sub
+
+    ' 施設実績管理 → 一覧表示 of the month (chosen in the side list's month): 実績の一括月展開 with everyone checked; notes the dialog's count.
+    Private Shared Function BulkExpand(月 As Date, boxes As List(Of String)) As String
+        Dim 件数 As String = Nothing
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
+        Application.DoEvents()
+        m利用者リスト.Select基準年月(月)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
+        Application.DoEvents()
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.OfType(Of d実績の一括月展開).FirstOrDefault
+                               If d IsNot Nothing AndAlso 件数 Is Nothing Then
+                                   If d.btn全員のチェック.Text.Contains("入れる") Then Click(d.btn全員のチェック)
+                                   件数 = d.lbl件数.Text
+                                   Click(d.OK_Button)
+                               End If
+                           End Sub
+        Using t2 = t, t3 = AnswerYes(boxes)
+            Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
+            Application.DoEvents()
+        End Using
+        Return 件数
+    End Function
+
+    <Fact>
+    Public Sub KokuhorenClaim_OfLastMonth_WrittenFromItsScreen()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        ' 請求 → 国保連 データ出力: 調定を開始する for the forms 二・三・六・八, then the CD-R folder as the destination.
+        Using AnswerYes(boxes, "開きますか")
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_国保連_データ出力, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f請求_国保連or包括)
+            f.chk様式2_3_6_8.Checked = True
+            Click(f.btn請求計算対象の登録と計算)
+            Application.DoEvents()
+            Assert.Equal(1, f.lst国保連ファイル.List.Count)
+            Click(f.btn請求データ保存先の指定と出力)
+            f.radioCD_R用データ作成.Checked = True
+            Click(f.radioCD_R用データ作成)
+            Click(f.btn選択先へ出力)
+            Application.DoEvents()
+        End Using
+        Assert.StartsWith("調定が終了しました。 (請求ファイル：1 件", boxes(0))
+        ' The office's file: its summary (two claims of 30 days: 650 and 700 units at 10 yen, 90% from the insurer), then
+        ' each resident's basic record, the detail line of the base service of the shipped master and the total.
+        Dim file = IO.Path.Combine(PropIni.請求オプション_CD_R出力フォルダ, "特養版", fc.d日付関係.和暦YM(先月, False) & "分", "J1370000001", "H" & fc.d日付関係.__和暦YYYYMM_内部用(先月) & "01.csv")
+        Dim lines = IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(932)).Select(Function(l) l.Split(","c)).ToList
+        Dim 年月 = """" & 先月.ToString("yyyyMM") & """"
+        Assert.Equal({"""9200""", 年月, """1370000001""", """1""", """00""", """01""", """000002""", """00000040500""", """000000405000""", """000000364500"""}, lines(0).Take(10))
+        Assert.Equal(7, lines.Count)
+        Assert.Equal({"""0000000001""", """51""", """3013""", "0650", "30"}, lines(2).Skip(5).Take(5))
+        Assert.Equal({"""0000000002""", """51""", """3014""", "0700", "30"}, lines(5).Skip(5).Take(5))
+        ' The claim history holds the office's form, marked as written to CD-R.
+        Dim 履歴 = cデータ_基本.MakeList(Of cデータ_請求履歴)("T_請求管理_請求履歴一覧", "").Single
+        Assert.Equal({"1370000001", "2", "様式第八", "True"}, {履歴.事業所番号, CStr(履歴.該当者数), 履歴.内容, CStr(履歴.CD_R出力済み)})
+        ' 請求 → 履歴一覧 lists it.
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_履歴一覧, 0)
+        Application.DoEvents()
+        Dim h = DirectCast(Run.クライアントForm, f請求_履歴一覧)
+        Assert.Equal("表示件数：1件", h.lbl表示件数.Text)
+        Assert.Equal({"国保連", "1370000001", "2名", "様式第八", "    .CD.    "}, h.My一覧SelectList1.Items.Single.表示テキスト情報.Skip(2).Take(5).Select(Function(t) t.表示テキスト))
+    End Sub
+    <Fact>
+    Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f画面_利用者請求)
+            Click(f.btn請求計算)
+            Application.DoEvents()
+            Click(f.btn印刷)
+            Application.DoEvents()
+        End Using
+        ' The month's two residents calculated, their invoices shown in the print preview: 10% of 30 days x 650 and x 700 units.
+        Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求書"}, boxes)
+        Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 21000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
+        Dim 印字 = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList
+        Assert.Contains("19,500 円 ", 印字)
+        Assert.Contains("21,000 円 ", 印字)
+    End Sub
+    <Fact>
+    Public Sub ResidentsInvoice_UnderReimbursement_ChargesTheWholeCost()
+        ' U2's card restricts the benefit to 償還 (reimbursement): the invoice charges U2 the whole cost.
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者情報_被保険者証] Set [給付制限_区分1] = N'2.償還', [給付制限_内容1開始日付] = '2020-01-01' Where [FK_利用者] = 'U2'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Click(DirectCast(Run.クライアントForm, f画面_利用者請求).btn請求計算)
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 210000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
+    End Sub
+
+    <Fact>
+    Public Sub Receivables_FromTheInvoices_APaymentEntered()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        ' Both residents pay in cash (現金集金).
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'現金集金'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_売掛入金管理, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, fV4_請求_売掛入金管理)
+            Click(f.btn請求額の取込み)
+            Application.DoEvents()
+            Assert.Equal("表示件数：2件", f.lbl表示件数.Text)
+            ' 佐藤 一郎 pays the month's 19,500 yen.
+            f.My一覧SelectList1.SelectedItem = f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎")
+            f.txt入金額.Text = "19,500"
+            f.dt入金日.Value = 月初.AddDays(4)
+            Click(f.btn入金)
+            Application.DoEvents()
+        End Using
+        Dim 売掛 = cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり().OrderBy(Function(x) x.FK_利用者).ToList
+        ' The receivables of the month: charged, collected, outstanding (a cash receivable with no collection entered
+        ' and not marked uncollected counts nothing outstanding yet).
+        Assert.Equal({"U1 19500 19500 0", "U2 21000 0 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x.合計_当月請求金額 & " " & x.合計_回収済み金額 & " " & x.当月時点_未収分累計))
+    End Sub
+
+    <Fact>
+    Public Sub ResidenceUse_ByResident_ShowsTheMonth()
+        ' A residence service (daily, its price given with the booking: 1,000 yen) that both bookings carry, as the booking dialog records it.
+        Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','2',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
+        Dim boxes As New List(Of String)
+        BulkExpand(月初, boxes)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, 4)
+        Application.DoEvents()
+        Dim f = DirectCast(Run.クライアントForm, f利用管理_居住利用_月別利用者毎_一覧)
+        Dim t = DirectCast(f.MyGridDet.DataSource, DataTable)
+        ' Each resident's row: the residence service on every day of the month, its amount and count, and the month's total.
+        Dim 日数 = Date.DaysInMonth(月初.Year, 月初.Month)
+        Dim 金額 = "\" & Format(日数 * 1000, "##,##0")
+        Assert.Equal({"佐藤 一郎", "鈴木 二郎"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("居住者名"))))
+        Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({金額 & Environment.NewLine & 日数 & "個", 金額}, {CStr(r("K1")), CStr(r("当月請求合計"))}))
     End Sub
 End Class
