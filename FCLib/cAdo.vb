@@ -319,10 +319,10 @@ Partial Public Class cAdo
     End Function
 
     ''' <summary>
-    ''' The "yyyy/MM/dd HH:mm:ss" stamp that the レコード*情報 columns start with.
+    ''' The stamp that the レコード*情報 columns start with (西暦YMDHMS).
     ''' </summary>
     Private Shared Function stamp() As String
-        Return Now.ToString("yyyy\/MM\/dd HH\:mm\:ss")
+        Return fc.d日付関係.西暦YMDHMS(Now)
     End Function
 
     ''' <summary>

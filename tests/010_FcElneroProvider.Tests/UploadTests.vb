@@ -42,8 +42,13 @@ Public Class UploadTests
 
         ' The next one sends the rows changed since, deleted ones too.
         Threading.Thread.Sleep(2100)
-        Dim changed = Date.Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
-        UploadDb.Execute("UPDATE [M_利用者_個人] SET [レコード削除情報] = @p0, [レコード更新情報] = @p0 WHERE [PK_利用者] = 'U1'", changed)
+        FCLib.fc.IniFc = New FCLib.cIniFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FirstCare.ini"))
+        FCLib.PropRes.SQL_DbName = ""
+        FCLib.fc._AdoObj_ReNew(False)
+        With FCLib.fc.AdoObj_Upd ' deleted as 015 deletes a resident: its data access stamps the row
+            .GetRs_Update("M_利用者_個人", "[PK_利用者] = 'U1'") : .Delete() : .Update()
+        End With
+        Threading.Thread.Sleep(1100) ' an upload takes what was stamped up to a second before it
         Assert.Equal(ElneroUploaderResult.Success, New ElneroUploader().UploadWith売上情報(sales))
         files = TakeUploads()
         residents = Rows(files("M_利用者_個人"))

@@ -33,7 +33,7 @@ Public Class DataAccessTests
         Assert.True(mAdo.isNullInt(rows(0).Seq番号) AndAlso mAdo.isNullDate(rows(1).年月日))
         Assert.Equal(#4/1/2024#, rows(0).年月日)
         Assert.Equal(36, rows(0).更新キー.Length)
-        Assert.StartsWith(Today.ToString("yyyy\/MM\/dd"), rows(0).レコード作成情報)
+        Assert.StartsWith(Today.ToString("yyyy\-MM\-dd"), rows(0).レコード作成情報)
 
         Dim keys As New fc.cSqlString
         keys.Add(rows(0).更新キー, "'", ",", "")
