@@ -305,8 +305,12 @@ Partial Public Module xData
             Return 西暦YM_Int2Date日指定(iYM, 1)
         End Function
 
+        ''' <summary>
+        ''' As VB's DateSerial reads it: the day before the first of the next month (a year-month not yet set, 0, gives
+        ''' 1999/12/31, as a record read before its month is set asks for it).
+        ''' </summary>
         Public Shared Function 西暦YM_Int2Date月末(ByVal iYM As Integer) As Date
-            Return 西暦YM_Int2Date月初(iYM).AddMonths(1).AddDays(-1)
+            Return DateSerial(iYM \ 100, iYM Mod 100 + 1, 0)
         End Function
 
         Public Shared Function 西暦YM_Int翌月または前月(ByVal iYM As Integer, ByVal i月数 As Integer) As Integer

@@ -247,8 +247,8 @@ Public Class BillJobTests
 
     <Fact>
     Public Sub ResidenceUse_ByResident_ShowsTheMonth()
-        ' A residence service (daily, its price given with the booking: 1,000 yen) that both bookings carry, as the booking dialog records it.
-        Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','2',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
+        ' A residence service (daily, at the fixed price of its master entry: 1,000 yen) that both bookings carry, as the booking dialog records it.
+        Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','1',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
         Dim boxes As New List(Of String)
         BulkExpand(月初, boxes)
         Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, 4)
