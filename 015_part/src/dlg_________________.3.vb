@@ -180,7 +180,8 @@ Public Class dlg日常業務_食事予定_設定_表示設定
         ' An empty saved mode means settings have never been saved, so built-in defaults are used.
         If String.IsNullOrWhiteSpace(PropIni.日常業務_食事予定_抽出モード) Then
             '初期値設定
-            cmbSearch_Mode.SelectedValue = EnumSearchMode.ユニット
+            ' The value lists give their values as Integer (a DataTable's enum column does on Mono), so they are chosen by Integer.
+            cmbSearch_Mode.SelectedValue = CInt(EnumSearchMode.ユニット)
             ' InitializeControl has just set this to False, so setting True raises CheckedChanged.
             ' That checks every item already loaded by the mode change above, so this must run
             ' after the mode is chosen.
@@ -432,7 +433,7 @@ Public Class dlg日常業務_食事予定_設定_表示設定
     Private Sub SetPropertyToControl()
 
         '抽出情報
-        cmbSearch_Mode.SelectedValue = DlgData.Search_Mode
+        cmbSearch_Mode.SelectedValue = CInt(DlgData.Search_Mode)
         ' Only sets checks and never clears them, so it relies on the list having just been
         ' reloaded unchecked. Saved names that are not in the list are ignored.
         For i As Integer = 0 To chklistSearch_List.Items.Count - 1
@@ -441,7 +442,7 @@ Public Class dlg日常業務_食事予定_設定_表示設定
 
             End If
         Next
-        cmbSearch_NyusyoKbn.SelectedValue = DlgData.Search_NyusyoKbn
+        cmbSearch_NyusyoKbn.SelectedValue = CInt(DlgData.Search_NyusyoKbn)
         txtSearch_RiyosyaShimeiKana.Text = DlgData.Search_RiyosyaShimeiKana
 
         '表示順
