@@ -41,8 +41,10 @@ Public Class c日常業務_食事予定_設定
                 AddHandler r.CheckedChanged, Sub() 列表示()
             Next
             AddHandler .view食事予定.CellClick, AddressOf view食事予定_CellClick
+            AddHandler .view食事予定.CellFormatting, AddressOf view食事予定_CellFormatting
             AddHandler .view食事予定.DataError, Sub(s, e) e.ThrowException = False
             AddHandler .view食事予定.CellValueChanged, Sub() IsUpdate = True
+            AddHandler .view食事予定.EditingControlShowing, AddressOf view食事予定_EditingControlShowing
             AddHandler .btn食事一括設定.Click, AddressOf btn食事一括設定_Click
             AddHandler .btn表示設定.Click, AddressOf btn表示設定_Click
         End With
@@ -193,6 +195,29 @@ Public Class c日常業務_食事予定_設定
             Return String.IsNullOrEmpty(.Search_RiyosyaShimeiKana) OrElse If(p.カナ, "").Contains(.Search_RiyosyaShimeiKana)
         End With
     End Function
+
+    ''' <summary>A 食種 cell shows its 食種's name (Mono's combo cell would show the number).</summary>
+    Private Sub view食事予定_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        Dim col = クライアントForm.view食事予定.Columns(e.ColumnIndex)
+        If Not TypeOf col Is DataGridViewComboBoxColumn OrElse Not TypeOf e.Value Is Integer Then Return
+        Dim name As String = Nothing
+        If m食種(Array.IndexOf(形態, col.Name.Split("_"c)(1))).TryGetValue(CInt(e.Value), name) Then
+            e.Value = name
+            e.FormattingApplied = True
+        End If
+    End Sub
+
+    ''' <summary>A 食種 chosen in the open list is the cell's value at once (Mono's list tells the grid nothing).</summary>
+    Private Sub view食事予定_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+        Dim cmb = TryCast(e.Control, ComboBox)
+        If cmb Is Nothing Then Return
+        RemoveHandler cmb.SelectionChangeCommitted, AddressOf 食種_SelectionChangeCommitted
+        AddHandler cmb.SelectionChangeCommitted, AddressOf 食種_SelectionChangeCommitted
+    End Sub
+
+    Private Sub 食種_SelectionChangeCommitted(sender As Object, e As EventArgs)
+        クライアントForm.view食事予定.CurrentCell.Value = CType(sender, ComboBox).SelectedValue
+    End Sub
 
     ''' <summary>The grid edits only by program: a 食種 cell clicked opens its list.</summary>
     Private Sub view食事予定_CellClick(sender As Object, e As DataGridViewCellEventArgs)

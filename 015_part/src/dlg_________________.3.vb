@@ -379,6 +379,8 @@ Public Class dlg日常業務_食事予定_設定_表示設定
 
         ' The caller must fill Column_NameList before the dialog initializes. An empty list leaves
         ' the column list empty.
+        ' SetDefaultValue and the Load event both initialize, so the list is filled afresh each time.
+        chklistColumn_List.Items.Clear()
         For Each 項目名 In DlgData.Column_NameList
             chklistColumn_List.Items.Add(項目名)
         Next
