@@ -5550,7 +5550,14 @@ CREATE TABLE [dbo].[T_施設利用管理_R4_9_週間サービス計画_詳細] (
     [ソート番号] int NULL,
     [個人作成番号] int NULL,
     [出席者ID] nvarchar(50) NULL,
-    [区分] nvarchar(max) NULL
+    [区分] nvarchar(max) NULL,
+    [PK_計画_居宅週間] nvarchar(50) NULL,
+    [サービス開始日時] datetime NULL,
+    [サービス終了日時] datetime NULL,
+    [対象_曜日] nvarchar(max) NULL,
+    [対象_サービス種類] nvarchar(max) NULL,
+    [対象_11_介護内容区分] nvarchar(max) NULL,
+    [対象_サービス事業所名] nvarchar(max) NULL
 )
 GO
 
