@@ -118,6 +118,10 @@ Public Class cR4_2_適正アセスメント
     Public Overrides Sub Invoke新規作成時DataSet(NewDate As Date, NewK1Data As cデータ_計画書_計画書1, NewService As String, Newひな型 As cデータ_日常業務_日誌_基本, NewSisetuK1Data As cデータ_施設計画書_計画書1)
         mData.作成基準日 = NewDate
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+        ' The intake's save made this sheet's row of each intake: a new record is the row of the intake chosen in the dialog.
+        For Each r As cデータ_R4_2_適正アセスメント In mViewList
+            If r.PK_作成ID_入所前 = d島村_新規作成_基本Dlg.新規R4_作成ID Then mData.更新キー = r.更新キー : mData.PK_作成ID_入所前 = r.PK_作成ID_入所前 : mData.個人作成番号 = r.個人作成番号
+        Next
     End Sub
 
     Public Overrides Sub 新規作成のデータ複写後の処理()

@@ -83,6 +83,10 @@ Public Class cR4_4_判定会議
 	Public Overrides Sub Invoke新規作成時DataSet(NewDate As Date, NewK1Data As cデータ_計画書_計画書1, NewService As String, Newひな型 As cデータ_日常業務_日誌_基本, NewSisetuK1Data As cデータ_施設計画書_計画書1)
 		mData.作成基準日 = NewDate
 		mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+		' The intake's save made this sheet's row of each intake: a new record is the row of the intake chosen in the dialog.
+		For Each r As cデータ_R4_4_判定会議 In mViewList
+			If r.PK_作成ID_入所前 = d島村_新規作成_基本Dlg.新規R4_作成ID Then mData.更新キー = r.更新キー : mData.PK_作成ID_入所前 = r.PK_作成ID_入所前 : mData.個人作成番号 = r.個人作成番号
+		Next
 	End Sub
 	Public Overrides Sub 新規作成のデータ複写後の処理()
 		Dim w画面 As fR4_4_判定会議
@@ -101,7 +105,7 @@ Public Class cR4_4_判定会議
 		wPK = mData.PK_作成ID_入所前
 		' The status and service labels come from the R4_1 intake record with the same
 		' PK_作成ID_入所前, not from this record's own fields.
-		w導入.LoadData("T_施設利用管理_R4_1_インテーク", String.Format("[PK_作成ID_入所前] = {0}", wPK))
+		w導入.LoadData("T_施設利用管理_R4_1_インテーク", String.Format("[PK_作成ID_入所前] = '{0}'", wPK))
 
 
 		w画面.lbl利用.Text = w導入.利用状態

@@ -93,6 +93,12 @@ Public Class cR4_7_総合計画書1
 
         mData.作成基準日 = NewDate
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+        ' The ICF assessment's save made this sheet's row of each series: a new record is the row of the series shown.
+        If 0 <= 画面_DataSelectList.SelectedIndex Then
+            With CType(mViewList(画面_DataSelectList.SelectedIndex), cデータ_R4_7_総合計画書1)
+                mData.更新キー = .更新キー : mData.PK_作成ID_入所後 = .PK_作成ID_入所後 : mData.個人作成番号 = .個人作成番号
+            End With
+        End If
 
 
     End Sub
@@ -292,7 +298,7 @@ Public Class cR4_7_総合計画書1
 
         data = New cデータ_R4_6_ICFアセスメント
 
-        data.LoadData("T_施設利用管理_R4_6_ICFアセスメント", String.Format("[PK_作成ID_入所後] = {0}", mData.PK_作成ID_入所後))
+        data.LoadData("T_施設利用管理_R4_6_ICFアセスメント", String.Format("[PK_作成ID_入所後] = '{0}'", mData.PK_作成ID_入所後))
 
         frm.lbl障害自立度.Text = data.障害老人自立度
         frm.lbl認知症自立度.Text = data.認知症自立度

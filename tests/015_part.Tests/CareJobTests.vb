@@ -68,4 +68,81 @@ Public Class CareJobTests
         Assert.Equal({"新規作成", "新規作成", "新規作成", "食種名は必須項目です。"}, mBoxes)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
     End Sub
+    Private Const Resident As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
+        "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY0001',N'佐藤',N'一郎','1',N'男','1940-01-01')"
+
+    ''' <summary>Opens an R4 page with the resident U1 chosen in the side list.</summary>
+    Private Shared Function OpenR4(Of T As Form)(page As Integer) As T
+        Dim f = Open(Of T)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, page)
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY0001")
+        Return f
+    End Function
+
+    ''' <summary>Saves two intakes on the intake sheet (each makes its row of the later sheets); the sheet's list then holds them.</summary>
+    Private Shared Sub TwoIntakes()
+        Dim intake = OpenR4(Of fR4_1_インテーク)(0)
+        For i = 1 To 2
+            Click(intake.btn新規)
+            Click(intake.btn保存)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub R4_Meeting_IntakesRowsAndANewOneSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        TwoIntakes()
+        Dim f = OpenR4(Of fR4_4_判定会議)(3)
+        For i = 0 To 1
+            f.cmbアセスメント作成日.SelectedIndex = i
+            f.MyDate1._My日付 = #2024-04-01#.AddDays(i)
+            f.txt会議録.Text = "会議" & i
+            Click(f.btn保存)
+        Next
+        Click(f.btn新規)
+        f.MyDate1._My日付 = #2024-04-03#
+        f.txt会議録.Text = "会議2"
+        Click(f.btn保存)
+        f.MyDate1._My日付 = Date.MinValue
+        f.txt会議録.Text = "日付なし"
+        Click(f.btn保存)
+        f = OpenR4(Of fR4_4_判定会議)(3)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            f.cmbアセスメント作成日.SelectedIndex = i
+            shown.Add(f.cmbアセスメント作成日.Text & " " & f.txt会議録.Text)
+        Next
+        Assert.Equal({"02　ID000002 令和06年04月03日 会議2", "01　ID000001 令和06年04月02日 会議1"}, shown)
+        Assert.Equal("開催日が入力されていません。 ", mBoxes.Last)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_4_判定会議", ""))
+    End Sub
+
+    <Fact>
+    Public Sub R4_Assessment_IntakesRowsAndANewOneSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        TwoIntakes()
+        Dim f = OpenR4(Of fR4_2_適正アセスメント)(1)
+        For i = 0 To 1
+            f.cmbアセスメント作成日.SelectedIndex = i
+            f.MyDate2._My日付 = #2024-04-01#.AddDays(i)
+            f.txt1_医療.Text = "医療" & i
+            Click(f.btn保存)
+        Next
+        Click(f.btn新規)
+        f.MyDate2._My日付 = #2024-04-03#
+        f.txt1_医療.Text = "医療2"
+        Click(f.btn保存)
+        f.MyDate2._My日付 = Date.MinValue
+        f.txt1_医療.Text = "日付なし"
+        Click(f.btn保存)
+        f = OpenR4(Of fR4_2_適正アセスメント)(1)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            f.cmbアセスメント作成日.SelectedIndex = i
+            shown.Add(f.cmbアセスメント作成日.Text & " " & f.txt1_医療.Text)
+        Next
+        Assert.Equal({"02　ID000002　令和06年04月03日 医療2", "01　ID000001　令和06年04月02日 医療1"}, shown)
+        Assert.Equal("作成開始日が入力されていません。 ", mBoxes.Last)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_2_適正アセスメント", ""))
+    End Sub
 End Class
