@@ -146,7 +146,8 @@ Public Class cR4_8_総合計画書2
         mData.作成基準日 = NewDate
 
         mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
-        ' The ICF assessment's save made this sheet's row of each series: a new record is the row of the series shown.
+        ' The ICF assessment's save made this sheet's row of each series: a new record is the row of the series shown, of the intake chosen in the dialog (as the assessment's own).
+        mData.FK_作成ID_入所前 = d島村_新規作成_基本Dlg.新規R4_作成ID
         If 0 <= 画面_DataSelectList.SelectedIndex Then
             With CType(mViewList(画面_DataSelectList.SelectedIndex), cデータ_R4_8_総合計画書2)
                 mData.更新キー = .更新キー : mData.PK_作成ID_入所後 = .PK_作成ID_入所後 : mData.個人作成番号 = .個人作成番号

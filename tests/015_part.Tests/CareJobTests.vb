@@ -145,4 +145,81 @@ Public Class CareJobTests
         Assert.Equal("作成開始日が入力されていません。 ", mBoxes.Last)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_2_適正アセスメント", ""))
     End Sub
+    ''' <summary>Saves an intake and two ICF assessments of it (each makes its row of the sheets after it).</summary>
+    Private Shared Sub TwoAssessments()
+        Dim intake = OpenR4(Of fR4_1_インテーク)(0)
+        Click(intake.btn新規)
+        Click(intake.btn保存)
+        Dim icf = OpenR4(Of fR4_6_ICFアセスメント)(5)
+        For i = 1 To 2
+            Click(icf.btn新規)
+            Click(icf.btn保存)
+        Next
+    End Sub
+
+    ''' <summary>Enters and saves both rows the assessments made, then a new one (the row of the series shown, the second); then the mistake, on the first.</summary>
+    Private Function SaveTwoAndNew(Of T As Form)(page As Integer, list As Func(Of T, ComboBox), fill As Action(Of T, Integer), read As Func(Of T, String), Optional checks As Boolean = True) As List(Of String)
+        Dim f = OpenR4(Of T)(page)
+        Assert.Equal(2, list(f).Items.Count)
+        For i = 0 To 1
+            list(f).SelectedIndex = i
+            fill(f, i)
+            Click(CType(f.Controls.Find("btn保存", True).First, Button))
+        Next
+        Click(CType(f.Controls.Find("btn新規", True).First, Button))
+        fill(f, 2)
+        Click(CType(f.Controls.Find("btn保存", True).First, Button))
+        If checks Then
+            fill(f, -1)
+            Click(CType(f.Controls.Find("btn保存", True).First, Button))
+        End If
+        f = OpenR4(Of T)(page)
+        Dim shown As New List(Of String)
+        For i = 0 To 1
+            list(f).SelectedIndex = i
+            shown.Add(read(f))
+        Next
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub R4_TotalPlan1_AssessmentsRowsAndANewOneSaved_ShownAgain()
+        Start(Resident)
+        TwoAssessments()
+        Dim shown = SaveTwoAndNew(Of fR4_7_総合計画書1)(6, Function(f) f.cmbアセスメント作成日,
+                                  Sub(f, i) f.txt1_原因疾患.Text = If(i < 0, "", "疾患" & i),
+                                  Function(f) f.cmbアセスメント作成日.Text.Split("　"c)(1) & " " & f.txt1_原因疾患.Text, checks:=False)
+        Assert.Equal({"ID000001 疾患0", "ID000001 疾患2"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_7_総合計画書1", ""))
+    End Sub
+
+    <Fact>
+    Public Sub R4_TotalPlan2_AssessmentsRowsAndANewOneSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        TwoAssessments()
+        Dim shown = SaveTwoAndNew(Of fR4_8_総合計画書2)(7, Function(f) f.cmbアセスメント作成日,
+                                  Sub(f, i)
+                                      f.MyDate1._My日付 = If(i < 0, Date.MinValue, #2024-04-01#.AddDays(i))
+                                      f.txt1_ケア目標長期.Text = "目標" & i
+                                  End Sub,
+                                  Function(f) f.cmbアセスメント作成日.Text & " " & f.txt1_ケア目標長期.Text)
+        Assert.Equal({"02　ID000001　令和06年04月01日 目標0", "01　ID000001　令和06年04月03日 目標2"}, shown)
+        Assert.Equal("作成日が入力されていません。 ", mBoxes.Last)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_8_総合計画書2", ""))
+    End Sub
+
+    <Fact>
+    Public Sub R4_Review_AssessmentsRowsAndANewOneSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        TwoAssessments()
+        Dim shown = SaveTwoAndNew(Of fR4_12_見直し判定)(11, Function(f) f.cmbアセスメント作成日,
+                                  Sub(f, i)
+                                      f.MyDate1._My日付 = If(i < 0, Date.MinValue, #2024-04-01#.AddDays(i))
+                                      f.txt判定理由.Text = "理由" & i
+                                  End Sub,
+                                  Function(f) f.cmbアセスメント作成日.Text & " " & f.txt判定理由.Text)
+        Assert.Equal({"02　ID000001　令和06年04月01日 理由0", "01　ID000001　令和06年04月03日 理由2"}, shown)
+        Assert.Equal("判定日が入力されていません。 ", mBoxes.Last)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_12_見直し判定", ""))
+    End Sub
 End Class
