@@ -142,11 +142,11 @@ Public Class cR4_9_週間サービス計画
         '請求はこれから作る場合がある為、DB1件で初期表示
         m請求計算情報.InitLoad(mFirstCare_共通情報.Selected利用者Key, fc.d日付関係.月初(fc.d日付関係.当日(False)), FCLib.en.請求_初期DB読込み_オプション.請求明細1件, True)
 
-        '初期表示 週間 14:00 
-        Me.クライアントForm.scrl主な日常生活上の活動.Value = 14
-
         'データリストの行を変更することによる再表示処理
         Me.dispView週間_計画書表示(c表示用スケジュール_共通.Create計画書_週間スケジュールリスト(cデータ_R4_9_週間サービス計画.計画書_週間リスト), m請求計算情報.DB週間計画書_活動状況リスト)
+
+        '初期表示 週間 14:00 (after the list is shown: the scroll's change shows the list shown again)
+        Me.クライアントForm.scrl主な日常生活上の活動.Value = 14
 
     End Sub
 
@@ -201,6 +201,13 @@ Public Class cR4_9_週間サービス計画
     Public Overrides Sub Invoke新規作成時DataSet(ByVal NewDate As Date, ByVal NewK1Data As cデータ_計画書_計画書1, ByVal NewService As String, ByVal Newひな型 As cデータ_日常業務_日誌_基本, ByVal NewSisetuK1Data As cデータ_施設計画書_計画書1)
         Me.mData.作成基準日 = NewDate
         Me.mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
+        ' The ICF assessment's save made this sheet's row of each series: a new record is the row of the series shown, of the intake chosen in the dialog (as the assessment's own).
+        mData.FK_作成ID_入所前 = d島村_新規作成_基本Dlg.新規R4_作成ID
+        If 0 <= 画面_DataSelectList.SelectedIndex Then
+            With CType(mViewList(画面_DataSelectList.SelectedIndex), cデータ_R4_9_週間サービス計画)
+                mData.更新キー = .更新キー : mData.PK_作成ID_入所後 = .PK_作成ID_入所後 : mData.個人作成番号 = .個人作成番号
+            End With
+        End If
     End Sub
 
     ''' <summary>

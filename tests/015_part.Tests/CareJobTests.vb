@@ -222,4 +222,14 @@ Public Class CareJobTests
         Assert.Equal("判定日が入力されていません。 ", mBoxes.Last)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_12_見直し判定", ""))
     End Sub
+    <Fact>
+    Public Sub R4_WeeklyPlan_AssessmentsRowsAndANewOneSaved_ShownAgain()
+        Start(Resident)
+        TwoAssessments()
+        Dim shown = SaveTwoAndNew(Of fR4_9_週間サービス計画)(8, Function(f) f.cmbアセスメント作成日,
+                                  Sub(f, i) f.txt注意点.Text = "注意" & i,
+                                  Function(f) f.cmbアセスメント作成日.Text & " " & f.txt注意点.Text, checks:=False)
+        Assert.Equal({"02　ID000001　 注意0", "01　ID000001　 注意2"}, shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_9_週間サービス計画", ""))
+    End Sub
 End Class
