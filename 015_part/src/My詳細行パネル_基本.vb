@@ -66,6 +66,8 @@ Public MustInherit Class My詳細行パネル_基本
         行_Init(r, 画面_Pnl追加行.Controls.Count)
         画面_Pnl追加行.Controls.Add(r)
         If 選択行 IsNot Nothing Then 画面_Pnl追加行.Controls.SetChildIndex(r, 画面_Pnl追加行.Controls.GetChildIndex(選択行) + 1)
+        ' The added row is the selected one (its callers deselect it or go on from it).
+        行_Click(r, EventArgs.Empty)
         行幅変更()
         Me.OnTextChanged(e)
     End Sub

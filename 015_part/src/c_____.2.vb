@@ -946,6 +946,8 @@ Public MustInherit Class c画面_基本
                     Exit Sub
                 End If
             End If
+            ' The dialog closed with OK: the sheets that go on after the base's new (and read this) go on.
+            m新規作成ダイアログ_Closeステータス = FCLib.en.保存ボタン_ステータス.正常終了
         End If
 
         If isNeedClear = True Then

@@ -71,9 +71,13 @@ Public Class CareJobTests
     Private Const Resident As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
         "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY0001',N'佐藤',N'一郎','1',N'男','1940-01-01')"
 
-    ''' <summary>Opens an R4 page with the resident U1 chosen in the side list.</summary>
+    ''' <summary>Opens an R4 page with the resident chosen in the side list.</summary>
     Private Shared Function OpenR4(Of T As Form)(page As Integer) As T
-        Dim f = Open(Of T)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, page)
+        Return OpenForResident(Of T)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, page)
+    End Function
+
+    Private Shared Function OpenForResident(Of T As Form)(major As en.タブボタン_番号, minor As en.タブシート_番号, page As Integer) As T
+        Dim f = Open(Of T)(major, minor, page)
         mFirstCare_共通情報.Selected利用者Key = "KY0001"
         Run.クライアントClass.カテゴリ別共通リスト_Click("KY0001")
         Return f
@@ -231,5 +235,47 @@ Public Class CareJobTests
                                   Function(f) f.cmbアセスメント作成日.Text & " " & f.txt注意点.Text, checks:=False)
         Assert.Equal({"02　ID000001　 注意0", "01　ID000001　 注意2"}, shown)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_9_週間サービス計画", ""))
+    End Sub
+    <Fact>
+    Public Sub NutritionPlan_TwoSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        Dim f As fサービス計画_栄養計画管理_計画書 = Nothing
+        For i = 0 To 2
+            f = OpenForResident(Of fサービス計画_栄養計画管理_計画書)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 2)
+            Click(f.btn新規)
+            f.date作成変更日._My日付 = If(i = 2, Date.MinValue, #2024-04-01#.AddDays(i))
+            f.TransTextbox2.Text = "課題" & i
+            Click(f.btn保存)
+        Next
+        f = OpenForResident(Of fサービス計画_栄養計画管理_計画書)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 2)
+        Dim shown As New List(Of String)
+        For i = 0 To f.cmb計画作成日.Items.Count - 1
+            f.cmb計画作成日.SelectedIndex = i
+            shown.Add(f.cmb計画作成日.Text & " " & f.TransTextbox2.Text)
+        Next
+        Assert.Equal({"02 令和06年04月02日 課題1", "01 令和06年04月01日 課題0"}, shown)
+        Assert.Equal("作成（変更）日が入力されていません。", mBoxes.Last)
+    End Sub
+    <Fact>
+    Public Sub NutritionScreening_TwoSaved_ShownAgain_DatelessRefused()
+        Start(Resident)
+        Dim f As fサービス計画_栄養計画管理_S_A_M_GridViewInput = Nothing
+        For i = 0 To 2
+            f = OpenForResident(Of fサービス計画_栄養計画管理_S_A_M_GridViewInput)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 0)
+            Click(f.btn新規)
+            Assert.True(f.txt要介護度_病名_特記事項等.Enabled)
+            Assert.Equal(Today, f.date実施日._My日付.Date)
+            f.date実施日._My日付 = If(i = 2, Date.MinValue, #2024-04-01#.AddDays(i))
+            f.txt要介護度_病名_特記事項等.Text = "特記" & i
+            Click(f.btn保存)
+        Next
+        f = OpenForResident(Of fサービス計画_栄養計画管理_S_A_M_GridViewInput)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 0)
+        Dim shown As New List(Of String)
+        For Each r As DataGridViewRow In f.dgView.Rows
+            r.Selected = True
+            shown.Add(f.date実施日._My日付.ToString("yyyy-MM-dd") & " " & f.txt要介護度_病名_特記事項等.Text)
+        Next
+        Assert.Equal({"2024-04-02 特記1", "2024-04-01 特記0"}, shown)
+        Assert.Equal("実施日が入力されていません。", mBoxes.Last)
     End Sub
 End Class
