@@ -37,8 +37,9 @@ Public Class c日常業務_ケア情報
          クライアントForm.cbx作成日.Enabled = False
          クライアントForm.btn新規.Enabled = False
       Else
-         setケア情報リスト()
+         ' Cleared before the list is read again: the list reselects the entry shown, whose index the newest's may already be.
          Newケア情報(False, True)
+         setケア情報リスト()
          With クライアントForm
             If .cbx作成日.Items.Count > 0 Then
                .cbx作成日.Enabled = True
@@ -275,13 +276,13 @@ Public Class c日常業務_ケア情報
 
       With クライアントForm
          If mData.更新キー = "" Then
-            ' Duplicate check for a new entry. The picked date's ToString must not equal any
-            ' stored 作成日 string.
-            If list作成日.Contains(.date作成日._My日付.ToString) = True Then
+            ' Duplicate check for a new entry. The picked date, written as it is stored (yyyy/MM/dd),
+            ' must not equal any stored 作成日 string.
+            If list作成日.Contains(.date作成日._My日付.ToString("yyyy/MM/dd")) = True Then
                msg.Add("指定した作成日のケア情報が既に存在していますので保存できません。")
             End If
          ElseIf (CDate(mData.作成日) <> .date作成日._My日付) Then
-            If list作成日.Contains(.date作成日._My日付.ToString) = True Then
+            If list作成日.Contains(.date作成日._My日付.ToString("yyyy/MM/dd")) = True Then
                msg.Add("指定した作成日のケア情報が既に存在していますので保存できません。")
             End If
          End If

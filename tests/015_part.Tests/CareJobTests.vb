@@ -278,4 +278,39 @@ Public Class CareJobTests
         Assert.Equal({"2024-04-02 特記1", "2024-04-01 特記0"}, shown)
         Assert.Equal("実施日が入力されていません。", mBoxes.Last)
     End Sub
+    ''' <summary>Registers one food type of each group (食事区分, 主食形態, 副食形態) on the 食種 sheet.</summary>
+    Private Shared Sub ThreeFoodTypes()
+        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        For Each g In {f.rbt食事区分, f.rbt主食形態, f.rbt副食形態}
+            Click(f.btn新規)
+            f.txt食種名.Text = g.Text & "A"
+            g.Checked = True
+            Click(f.btn保存)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CareInformation_TwoSaved_ShownAgain_SameDateRefused()
+        Start(Resident)
+        ThreeFoodTypes()
+        Dim f As f日常常務_ケア情報 = Nothing
+        For i = 0 To 2
+            f = OpenForResident(Of f日常常務_ケア情報)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+            Click(f.btn新規)
+            f.date作成日._My日付 = #2024-04-01#.AddDays(Math.Min(i, 1))
+            For Each c In {f.cbx食事区分_朝食, f.cbx主食形態_朝食, f.cbx副食形態_朝食, f.cbx食事区分_昼食, f.cbx主食形態_昼食, f.cbx副食形態_昼食, f.cbx食事区分_夕食, f.cbx主食形態_夕食, f.cbx副食形態_夕食}
+                c.SelectedIndex = 0
+            Next
+            f.txt備考.Text = "備考" & i
+            Click(f.btn保存)
+        Next
+        f = OpenForResident(Of f日常常務_ケア情報)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア情報, 0)
+        Dim shown As New List(Of String)
+        For i = 0 To f.cbx作成日.Items.Count - 1
+            f.cbx作成日.SelectedIndex = i
+            shown.Add(f.date作成日._My日付.ToString("MM-dd") & " " & f.txt備考.Text & " " & f.cbx食事区分_朝食.Text & f.cbx副食形態_夕食.Text)
+        Next
+        Assert.Equal({"04-02 備考1 食事区分A副食形態A", "04-01 備考0 食事区分A副食形態A"}, shown)
+        Assert.Equal("指定した作成日のケア情報が既に存在していますので保存できません。", mBoxes.Last)
+    End Sub
 End Class
