@@ -49,21 +49,18 @@ Public Class d改善報告登録
 
 
     ''' <summary>
-    ''' Returns True only when the user picks Cancel, which keeps the form open. Yes saves first and
-    ''' then lets it close. When saving is disabled, nothing is asked and the function falls through
-    ''' to False.
+    ''' Returns True when the user picks Cancel, or Yes and the save's checks refuse the report, which keeps
+    ''' the form open. Yes saves first and then lets it close. When saving is disabled, nothing is asked and
+    ''' the function falls through to False.
     ''' </summary>
     Private Function 保存確認() As Boolean
         If btn保存.Enabled = True Then
             Select Case MsgBox("保存しますか？", MsgBoxStyle.YesNoCancel)
                 Case MsgBoxResult.Yes
-                    Dim AdoObjSeq As cAdo = fc.AdoObj_Seq
-                    ' The key is read before Screen2Data and the locked update, the same way
-                    ' btn保存_Click does it.
-                    MaxPK_Key = Get最大_計画基準番号_改(AdoObjSeq, "T_日常業務_改善報告", "PK_改善報告Key", True, "")
-                    Screen2Data()
-                    fc.AdoObj_Upd.LockありのDB更新(AddressOf updateProc)
-                    Return False
+                    ' Saved as the save button saves, after its checks: a report they refuse is not written, and
+                    ' the form stays open (its save button stays on).
+                    btn保存_Click(Nothing, Nothing)
+                    Return btn保存.Enabled
                 Case MsgBoxResult.No
                     Return False
                 Case MsgBoxResult.Cancel

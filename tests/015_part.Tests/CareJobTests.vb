@@ -10,6 +10,11 @@ Public Class CareJobTests
     ' The message boxes and dialogs shown, answered with their first button (Yes, OK).
     Private mBoxes As New List(Of String)
     Private closer As New Timer With {.Interval = 200}
+    ' The report dialog (d改善報告登録) is filled and closed by the test's own hand, once each.
+    Private mFill As Action(Of d改善報告登録)
+    Private mFilled As New HashSet(Of Form)
+    ' Answers the message boxes with No where they have it (a user who discards).
+    Private mAnswerNo As Boolean
 
     Private Sub Start(Optional seed As String = "")
         StartTests.NewDb("FirstCareV7_特養", seed)
@@ -23,8 +28,13 @@ Public Class CareJobTests
         closer.Enabled = True
         AddHandler closer.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        If TypeOf f Is d改善報告登録 Then
+                                            If mFilled.Add(f) Then mBoxes.Add(f.Text) : Dim d = CType(f, d改善報告登録) : f.BeginInvoke(Sub() mFill(d))
+                                            Continue For
+                                        End If
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
-                                        f.Controls.OfType(Of Button).First.PerformClick()
+                                        Dim answer = If(If(mAnswerNo, f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "No"), Nothing), f.Controls.OfType(Of Button).First)
+                                        answer.PerformClick()
                                     Next
                                 End Sub
     End Sub
@@ -69,6 +79,7 @@ Public Class CareJobTests
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
     End Sub
     Private Const Resident As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
+        "Update [M_登録情報_職員] Set [パスワード] = 'pw'" & vbLf &
         "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY0001',N'佐藤',N'一郎','1',N'男','1940-01-01')"
 
     ''' <summary>Opens an R4 page with the resident chosen in the side list.</summary>
@@ -312,5 +323,33 @@ Public Class CareJobTests
         Next
         Assert.Equal({"04-02 備考1 食事区分A副食形態A", "04-01 備考0 食事区分A副食形態A"}, shown)
         Assert.Equal("指定した作成日のケア情報が既に存在していますので保存できません。", mBoxes.Last)
+    End Sub
+    <Fact>
+    Public Sub ImprovementReport_TwoSaved_ListedAgain_UndatedRefused()
+        Start(Resident)
+        Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        Dim f = Open(Of fV4_改善報告)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_改善管理, 0)
+        For i = 0 To 2
+            mFill = Sub(d)
+                        d.txt件名.Text = "報告" & i
+                        d.date発見日時._My日付 = If(i = 2, Date.MinValue, #2024-04-01#.AddDays(i))
+                        d.time記録日時.Text = "10:00"
+                        Click(d.btn保存)
+                        Click(d.Cancel_Button)
+                        If i = 2 Then
+                            ' Saving on closing refuses the undated report too (the form stays open); then No discards it.
+                            mAnswerNo = True
+                            Click(d.Cancel_Button)
+                            mAnswerNo = False
+                        End If
+                    End Sub
+            Click(f.btn新規)
+        Next
+        f = Open(Of fV4_改善報告)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_改善管理, 0)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_改善報告", ""))
+        Assert.Equal({"報告書登録・閲覧", "報告書登録・閲覧", "報告書登録・閲覧", "発見日が入力されていません。 "}, mBoxes.Take(4))
+        Assert.Equal({"保存しますか？", "発見日が入力されていません。 "}, mBoxes.Skip(4).Distinct()) ' each closing asks, and is refused until No
+        Assert.Equal(2, f.警告List.List.Count)
+        RunTOP画面.Isパスワード一致("admin", "admin")
     End Sub
 End Class
