@@ -352,4 +352,29 @@ Public Class CareJobTests
         Assert.Equal(2, f.警告List.List.Count)
         RunTOP画面.Isパスワード一致("admin", "admin")
     End Sub
+
+    <Fact>
+    Public Sub StaffGroup_TwoSaved_ShownAgain_NamelessRefused()
+        Start(Resident & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'鈴木',N'次郎','1')")
+        Dim f As f登録_職員グループ画面 = Nothing
+        For Each g In {({"介護", "S1", "S2"}), ({"看護", "S2"}), ({"", "S1"})}
+            f = Open(Of f登録_職員グループ画面)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 1)
+            Click(f.btn新規)
+            f.txtグループ名.Text = g(0)
+            For i = 0 To f.chklst職員.Items.Count - 1
+                f.chklst職員.SetItemChecked(i, g.Contains(CType(f.chklst職員.Items(i), cComboData).内部キー))
+            Next
+            Click(f.btn保存)
+        Next
+        f = Open(Of f登録_職員グループ画面)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 3)
+        Dim shown As New List(Of String)
+        For i = 0 To f.lstグループ.Items.Count - 1
+            f.lstグループ.SelectedIndex = i
+            shown.Add(f.txtグループ名.Text & ":" & String.Join(",", f.chklst職員.CheckedItems.Cast(Of cComboData).Select(Function(c) c.内部キー)))
+        Next
+        Assert.Equal({"介護:S1,S2", "看護:S2"}, shown)
+        Assert.Equal({"グループ名は必須項目です。"}, mBoxes)
+        ' The groups the care-record dialogs offer to send to.
+        Assert.Equal({"介護", "看護"}, cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing).Select(Function(g) g.グループ名))
+    End Sub
 End Class
