@@ -79,28 +79,20 @@ Public Class c登録_職員グループ画面
             Return
         End If
 
-        Dim ado As cAdo = Nothing
-        Dim isOK As Boolean = False
-        Try
-            ado = mLock.LockDB(en.LOCK_TYPE.データベース)
-            Delete(ado, mグループ名)
-            ado.GetRs_Update(TBL_NAME, mV4_Ado.SQL_検索_更新キー("", False))
-            With クライアントForm
-                For Each member As cComboData In .chklst職員.CheckedItems
-                    Dim row As New cデータ_連絡メール_グループ With {
-                        .有効フラグ = クライアントForm.chk有効.Checked, .グループ名 = クライアントForm.txtグループ名.Text.Trim,
-                        .グループ名_カナ = クライアントForm.txtグループ名_カナ.Text, .コメント = クライアントForm.txtコメント.Text,
-                        .職員コード = member.内部キー, .職員名 = mCashManager.Get職員情報(member.内部キー).氏名}
-                    ado.Append()
-                    row.SaveData_Ado(ado, True)
-                Next
-            End With
-            isOK = True
-        Catch ex As Exception
-            MsgBox("保存に失敗しました - " & ex.Message)
-        Finally
-            If isOK Then mLock.UnLockDB(ado, "", Date.MinValue) Else mLock.CancelLockDB(ado)
-        End Try
+        Dim isOK As Boolean = Locked("保存", Sub(ado)
+                                              Delete(ado, mグループ名)
+                                              ado.GetRs_Update(TBL_NAME, mV4_Ado.SQL_検索_更新キー("", False))
+                                              With クライアントForm
+                                                  For Each member As cComboData In .chklst職員.CheckedItems
+                                                      Dim row As New cデータ_連絡メール_グループ With {
+                                                          .有効フラグ = クライアントForm.chk有効.Checked, .グループ名 = クライアントForm.txtグループ名.Text.Trim,
+                                                          .グループ名_カナ = クライアントForm.txtグループ名_カナ.Text, .コメント = クライアントForm.txtコメント.Text,
+                                                          .職員コード = member.内部キー, .職員名 = mCashManager.Get職員情報(member.内部キー).氏名}
+                                                      ado.Append()
+                                                      row.SaveData_Ado(ado, True)
+                                                  Next
+                                              End With
+                                          End Sub)
         If isOK Then
             Listグループ()
             Newグループ()
@@ -109,20 +101,26 @@ Public Class c登録_職員グループ画面
 
     Private Sub Deleteグループ()
         If mグループ名 = "" OrElse MsgBox("削除しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Return
+        Locked("削除", Sub(ado) Delete(ado, mグループ名))
+        Listグループ()
+        Newグループ()
+    End Sub
+
+    ''' <summary>Runs the work under the database lock: released when it ends, cancelled (and told) when it fails.</summary>
+    Private Shared Function Locked(what As String, work As Action(Of cAdo)) As Boolean
         Dim ado As cAdo = Nothing
         Dim isOK As Boolean = False
         Try
             ado = mLock.LockDB(en.LOCK_TYPE.データベース)
-            Delete(ado, mグループ名)
+            work(ado)
             isOK = True
         Catch ex As Exception
-            MsgBox("削除に失敗しました - " & ex.Message)
+            MsgBox(what & "に失敗しました - " & ex.Message)
         Finally
             If isOK Then mLock.UnLockDB(ado, "", Date.MinValue) Else mLock.CancelLockDB(ado)
         End Try
-        Listグループ()
-        Newグループ()
-    End Sub
+        Return isOK
+    End Function
 
     ''' <summary>Deletes the rows of the group by its name (none for "").</summary>
     Private Shared Sub Delete(ado As cAdo, グループ名 As String)

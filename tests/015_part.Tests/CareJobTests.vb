@@ -328,6 +328,14 @@ Public Class CareJobTests
     Public Sub ImprovementReport_TwoSaved_ListedAgain_UndatedRefused()
         Start(Resident)
         Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
+        Try
+            ImprovementReports()
+        Finally
+            RunTOP画面.Isパスワード一致("admin", "admin")
+        End Try
+    End Sub
+
+    Private Sub ImprovementReports()
         Dim f = Open(Of fV4_改善報告)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_改善管理, 0)
         For i = 0 To 2
             mFill = Sub(d)
@@ -350,7 +358,6 @@ Public Class CareJobTests
         Assert.Equal({"報告書登録・閲覧", "報告書登録・閲覧", "報告書登録・閲覧", "発見日が入力されていません。 "}, mBoxes.Take(4))
         Assert.Equal({"保存しますか？", "発見日が入力されていません。 "}, mBoxes.Skip(4).Distinct()) ' each closing asks, and is refused until No
         Assert.Equal(2, f.警告List.List.Count)
-        RunTOP画面.Isパスワード一致("admin", "admin")
     End Sub
 
     <Fact>
