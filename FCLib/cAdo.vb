@@ -369,7 +369,8 @@ Partial Public Class cAdo
     ''' <summary>
     ''' Writes the columns set since GetRs_Update, Append or the last Update: an appended row is
     ''' inserted, another updated where its [更新キー] matches. [レコード更新情報] (and on insert
-    ''' [レコード作成情報] and a new text [更新キー]) get set unless the caller set them. No row: nothing.
+    ''' [レコード作成情報] and a new text [更新キー]) get set unless the caller set them (an empty key, as a new
+    ''' record's object holds it, is none). No row: nothing.
     ''' </summary>
     Public Sub Update()
         If EOF Then Return
@@ -377,7 +378,7 @@ Partial Public Class cAdo
         Dim isNew As Boolean = row.RowState = DataRowState.Added
         If mRs.Columns.Contains("レコード更新情報") AndAlso Not mSetCols.Contains("レコード更新情報") AndAlso (isNew OrElse 0 < mSetCols.Count) Then setValue("レコード更新情報", stamp)
         If isNew AndAlso mRs.Columns.Contains("レコード作成情報") AndAlso Not mSetCols.Contains("レコード作成情報") Then setValue("レコード作成情報", stamp)
-        If isNew AndAlso mRs.Columns.Contains("更新キー") AndAlso mRs.Columns("更新キー").DataType Is GetType(String) AndAlso IsDBNull(row("更新キー")) Then setValue("更新キー", Guid.NewGuid.ToString)
+        If isNew AndAlso mRs.Columns.Contains("更新キー") AndAlso mRs.Columns("更新キー").DataType Is GetType(String) AndAlso (IsDBNull(row("更新キー")) OrElse CStr(row("更新キー")) = "") Then setValue("更新キー", Guid.NewGuid.ToString)
         Dim sql As String
         Dim names As New List(Of String)
         For i As Integer = 0 To mSetCols.Count - 1

@@ -16,5 +16,6 @@ Public Class f包括的自立支援プログラム_ケアチェック表2
             y += c.Height + 2
             Controls.Add(c)
         Next
+        Add項目(Me, y + 8, GetType(cデータ_包括的自立支援プログラム_ケアチェック表2))
     End Sub
 End Class

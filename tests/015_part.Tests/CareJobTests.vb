@@ -384,4 +384,45 @@ Public Class CareJobTests
         ' The groups the care-record dialogs offer to send to.
         Assert.Equal({"介護", "看護"}, cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing).Select(Function(g) g.グループ名))
     End Sub
+
+    Private Shared Function Field(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True).First, T)
+    End Function
+
+    ''' <summary>The sheet's list of records (its only combo box).</summary>
+    Private Shared Function List(f As Form) As ComboBox
+        Return f.Controls.OfType(Of ComboBox).First
+    End Function
+
+    <Fact>
+    Public Sub CareCheckSheets_TwoSaved_ShownAgain()
+        Start(Resident)
+        Dim open = Function(page As Integer) OpenForResident(Of Form)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_アセスメント, page)
+        Dim f = open(0)
+        For i = 0 To 1
+            Click(Field(Of Button)(f, "btn新規"))
+            Field(Of TextBox)(f, "主介護者").Text = "介護者" & i
+            Click(Field(Of Button)(f, "btn保存"))
+        Next
+        For page = 1 To 7
+            f = open(page)
+            Dim box = mComSub.GetChildControlsList(f, True).OfType(Of CheckBox).First(Function(c) c.Tag IsNot Nothing)
+            For i = 0 To 1
+                List(f).SelectedIndex = i
+                box.Checked = (i = 0)
+                Click(Field(Of Button)(f, "btn保存"))
+            Next
+        Next
+        Dim shown As New List(Of String)
+        For page = 0 To 7
+            f = open(page)
+            Dim box = mComSub.GetChildControlsList(f, True).OfType(Of CheckBox).FirstOrDefault(Function(c) c.Tag IsNot Nothing)
+            For i = 0 To 1
+                List(f).SelectedIndex = i
+                shown.Add(page & ":" & If(page = 0, Field(Of TextBox)(f, "主介護者").Text, box.Checked.ToString))
+            Next
+        Next
+        Assert.Equal({"0:介護者1", "0:介護者0"}.Concat(Enumerable.Range(1, 7).SelectMany(Function(p) {p & ":True", p & ":False"})), shown)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_サービス計画_アセスメント_包括的自立支援_チェック7", ""))
+    End Sub
 End Class
