@@ -39,9 +39,11 @@ Public Class c印刷プレビュー
 
     Private Sub mDoc_PrintPage(sender As Object, e As PrintPageEventArgs) Handles mDoc.PrintPage
         Dim g As Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Millimeter
-        g.TranslateTransform(10, 10)
-        g.ScaleTransform(0.1F, 0.1F)
+        ' Points, not millimetres: Mono's printer graphics place and clip text in points whatever the page unit.
+        ' The margin (10 mm) and the cells' 0.1 mm become points.
+        g.PageUnit = GraphicsUnit.Point
+        g.TranslateTransform(720 / 25.4F, 720 / 25.4F)
+        g.ScaleTransform(7.2F / 25.4F, 7.2F / 25.4F)
         For Each c As c印刷_Cell In mPages(mPage)
             DrawCell(g, c)
         Next

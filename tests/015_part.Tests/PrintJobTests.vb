@@ -1,0 +1,108 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' Printing: a sheet's data entered or held, printed with the sheet's own print button to the default printer
+''' (cups-pdf, which .ci/run sets up: a job of root lands as a PDF in ~/PDF), the PDF read with pdftotext.
+''' </summary>
+Public Class PrintJobTests
+    Implements IDisposable
+    ' The message boxes and dialogs shown: a preview prints its pages as its print button does on .NET (Mono's does
+    ' nothing, README) and closes; any other is answered with its accept button or else its first (OK, Yes, 印刷).
+    Private mBoxes As New List(Of String)
+    Private closer As New Timer With {.Interval = 200}
+    Private Shared ReadOnly PdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+    Private mPdfsBefore As String()
+
+    Private Sub Start(Optional seed As String = "")
+        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & SqlStandIn.NewDatabase("FirstCareV7_特養", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0001',N'佐藤',N'一郎','1')" & vbLf & seed) & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+        fc_.s_DB名からエディションを再設定()
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        fc.IsUnitTesting = True
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        mCashManager.ReloadCashData(True)
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Threading.Thread.Sleep(2000) ' the cache's stamps are whole seconds, a save's stamp one second back: a user takes a moment
+        Directory.CreateDirectory(PdfDir)
+        mPdfsBefore = Directory.GetFiles(PdfDir, "*.pdf")
+        closer.Enabled = True
+        AddHandler closer.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                        mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
+                                        Dim preview = TryCast(f, PrintPreviewDialog)
+                                        If preview IsNot Nothing Then
+                                            preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
+                                            preview.Document.Print()
+                                            preview.Close()
+                                        Else
+                                            Call If(TryCast(f.AcceptButton, Button), f.Controls.OfType(Of Button).First).PerformClick()
+                                        End If
+                                    Next
+                                End Sub
+    End Sub
+
+    ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        fc.IsUnitTesting = False
+        RunTOP画面.Top画面_Show()
+    End Sub
+
+    Private Shared Function Open(Of T As Form)(major As en.タブボタン_番号, minor As en.タブシート_番号, Optional page As Integer = 0) As T
+        Run.DispatchPage(major, minor, page)
+        Application.DoEvents()
+        Return CType(Run.クライアントForm, T)
+    End Function
+
+    ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
+    Private Shared Sub Click(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+        RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The page size (points) and text (pdftotext -layout) of the one PDF the printer made since the start.</summary>
+    Private Function Printed() As (Width As Double, Height As Double, Text As String)
+        Dim pdf As String = Nothing
+        For i = 1 To 150
+            Application.DoEvents()
+            pdf = Directory.GetFiles(PdfDir, "*.pdf").Except(mPdfsBefore).SingleOrDefault
+            If pdf IsNot Nothing AndAlso Shell("lpstat", "-o").Trim = "" Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.True(pdf IsNot Nothing, "no PDF; boxes: " & String.Join(" | ", mBoxes))
+        Dim size = Shell("pdfinfo", pdf).Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("Page size:")).Split(" "c).Where(Function(w) IsNumeric(w)).Select(Function(w) Val(w)).ToArray
+        Return (size(0), size(1), Shell("pdftotext", "-layout """ & pdf & """ -"))
+    End Function
+
+    Private Shared Function Shell(exe As String, args As String) As String
+        Using p = Process.Start(New ProcessStartInfo(exe, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim out = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return out
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Plan1_PrintedLandscape_WithTheEnteredText()
+        Start()
+        Dim f = Open(Of f施設サービス計画書_計画書1)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設)
+        Click(f.btn新規)
+        f.txt居宅S計画1_意向.Text = "自宅に帰りたい"
+        f.txt居宅S計画1_方針.Text = "歩行の練習を続ける"
+        Click(f.btn保存)
+        Click(f.btn印刷)
+        Dim p = Printed()
+        Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
+        Assert.Contains("施設サービス計画書（１）", p.Text)
+        Assert.Contains("佐藤", p.Text)
+        Assert.Contains("自宅に帰りたい", p.Text)
+        Assert.Contains("歩行の練習を続ける", p.Text)
+    End Sub
+End Class
