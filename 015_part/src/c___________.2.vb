@@ -187,6 +187,61 @@ Public Class c施設利用管理_送迎一覧
     Public Overrides Function Getフォーム_クライアント() As Form
         Return クライアントForm
     End Function
+    ''' <summary>
+    ''' The day's transports from the schedule: each booking (T_施設利用管理_部屋予約) that begins on 対象日 by an
+    ''' admission or ends on it by a discharge (not a room change) is a row, with its room, its time and the transport
+    ''' registered for it (FK_送迎_入所 / FK_送迎_退所 → T_施設利用管理_送迎情報), sorted by the chosen order.
+    ''' </summary>
+    Public Overrides Sub Make初期データリスト(ByVal LoadList() As Object)
+        Dim 日 As Date = 対象日.Date
+        Dim 予約リスト As New List(Of cデータ_予約情報)
+        Dim ado As cAdo = fc.AdoObj_Seq
+        ado.GetRs("SELECT * FROM [T_施設利用管理_部屋予約] WHERE [開始日] <= @p0 AND [終了日] >= @p1 AND [レコード削除情報] IS NULL", 日.AddDays(1).AddSeconds(-1), 日)
+        Do Until ado.EOF
+            予約リスト.Add(New cデータ_予約情報(ado))
+            ado.MoveNext()
+        Loop
+        c施設利用管理_New加算見直し_入所期間管理.s_Set入退所または転室情報(fc.d日付関係.西暦YM_Int(日), 予約リスト)
+        Dim 送迎情報 As New Dictionary(Of Integer, cデータ_送迎情報)
+        For Each a As cAdo In New SelectAll("T_施設利用管理_送迎情報", "", "", Nothing)
+            Dim s As New cデータ_送迎情報(a)
+            送迎情報(s.PK_送迎) = s
+        Next
+        Dim 送迎車 = cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_送迎車)("M_登録情報_送迎車", Nothing, "表示順", "")
+        Dim l As New List(Of c一覧表示_データクラス)
+        For Each r As cデータ_予約情報 In 予約リスト
+            For Each 入所 As Boolean In {True, False}
+                If 入所 AndAlso Not (r.開始日.Date = 日 AndAlso r._pIs開始日は入所日) Then Continue For
+                If Not 入所 AndAlso Not (r.終了日.Date = 日 AndAlso r._pIs終了日は退所日) Then Continue For
+                Dim row As New c一覧表示_送迎管理 With {
+                    .利用者キャッシュデータ = mCashManager.Get利用者情報(r.FK_利用者), .予約情報 = r, .部屋情報 = mCashManager.Get部屋情報(r.FK_部屋コード),
+                    .入所区分 = If(r._pIs利用はショートステイ, c一覧表示_送迎管理.enum入所区分.ショート, c一覧表示_送迎管理.enum入所区分.入所),
+                    .入退所区分 = If(入所, c一覧表示_送迎管理.enum入退所区分.入所, c一覧表示_送迎管理.enum入退所区分.退所),
+                    .PK_送迎 = If(入所, r.FK_送迎_入所, r.FK_送迎_退所),
+                    .表示用_入退所時刻 = If(入所, r.開始時刻, r.終了時刻)}
+                row.表示用_ベッド = row.部屋情報(r.FK_部屋コード)
+                Dim t As TimeSpan
+                If TimeSpan.TryParse(row.表示用_入退所時刻 & "", t) Then row.入退所時刻 = t
+                ' The booking's 送迎加算 (迎えのみ, 送りのみ, 送迎) gives the way of this row, else なし.
+                Dim way As Integer = If(入所, en.送迎加算_タイプ.迎えのみあり, en.送迎加算_タイプ.送りのみあり)
+                row.送迎区分 = If(Not 送迎区分Visible, c一覧表示_送迎管理.enum送迎区分.対象外,
+                               If((r.en送迎区分 And way) <> 0, If(入所, c一覧表示_送迎管理.enum送迎区分.迎, c一覧表示_送迎管理.enum送迎区分.送), c一覧表示_送迎管理.enum送迎区分.なし))
+                Dim s As cデータ_送迎情報 = Nothing
+                If row.PK_送迎 > 0 AndAlso 送迎情報.TryGetValue(row.PK_送迎, s) Then
+                    row.送迎車情報 = 送迎車.FirstOrDefault(Function(c) c.PK_送迎車 = s.FK_送迎車)
+                    If s.運転手職員コード <> "" Then row.運転手情報 = mCashManager.Get職員情報(s.運転手職員コード)
+                    If row.運転手情報 IsNot Nothing Then row.表示用_運転手 = row.運転手情報.Sei & " " & row.運転手情報.Mei
+                    row.表示用_同行者 = String.Join("、", (s.同行者職員コードCSV & "").Split(","c).Where(Function(k) k <> "").Select(Function(k) mCashManager.Get職員情報(k)).Where(Function(k) k IsNot Nothing).Select(Function(k) k.Sei & " " & k.Mei))
+                    row.表示用_送迎時メモ = s.送迎時メモ
+                End If
+                l.Add(row)
+            Next
+        Next
+        l.Sort(c一覧表示_送迎管理.GetComparison(クライアントForm.Condition表示順))
+        一覧データリスト = l
+        データセット_現在情報更新()
+    End Sub
+
     Public Overrides Sub 一覧表示データ_読み直し()
 
         Me.Make初期データリスト()

@@ -27,7 +27,7 @@ Public Class f施設利用管理_送迎一覧
     Friend cbo表示順 As ComboBox = Combo(830, 118, 140, "利用者名", "入退所時刻", "送迎車", "運転手名")
     Friend txt氏名 As New TextBox With {.Location = New Point(630, 118), .Size = New Size(190, 20)}
     Friend lbl表示件数 As New Label With {.Location = New Point(230, 160), .AutoSize = True}
-    Friend btn印刷 As New Button With {.Text = "印刷", .Location = New Point(900, 156), .Size = New Size(90, 28)}
+    Friend btn印刷 As New Button With {.Text = "印刷", .Tag = "印刷", .Location = New Point(900, 156), .Size = New Size(90, 28)}
     Friend 送迎一覧BindingSource As New BindingSource
     Friend view送迎 As New DataGridView With {.Location = New Point(12, 200), .Size = New Size(990, 420), .AllowUserToAddRows = False, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
     Friend col入所区分, col送迎加算有無, col送迎車, col運転手, col同行者, col送迎時メモ As DataGridViewTextBoxColumn

@@ -49,7 +49,9 @@ namespace GrapeCity.ActiveReports.Data
                     foreach (System.Collections.DictionaryEntry e in d) this[e.Key.ToString()].Value = e.Value;
                     break;
                 default:
-                    foreach (PropertyDescriptor p in TypeDescriptor.GetProperties(record)) this[p.Name].Value = p.GetValue(record);
+                    // The engine reads only the bound fields; a property that can't be read here (it throws) stays empty.
+                    foreach (PropertyDescriptor p in TypeDescriptor.GetProperties(record))
+                        try { this[p.Name].Value = p.GetValue(record); } catch (Exception) { this[p.Name].Value = null; }
                     foreach (var f in record.GetType().GetFields()) this[f.Name].Value = f.GetValue(record);
                     break;
             }

@@ -57,10 +57,14 @@ namespace GrapeCity.ActiveReports.Document
                     using (var dlg = new PrintDialog { Document = pd, UseEXDialog = true })
                         if (dlg.ShowDialog() != DialogResult.OK) return false;
                 if (!showPrintProgressDialog) pd.PrintController = new StandardPrintController();
+                // A page wider than high (a landscape report) prints on landscape paper.
+                pd.DefaultPageSettings.Landscape = Pages.Count > 0 && Pages[0].Width > Pages[0].Height;
                 int n = 0;
                 pd.PrintPage += (s, e) =>
                 {
-                    if (Pages.Count > 0) Draw(Pages[n], e.Graphics, 100f);
+                    // In points: Mono's printer graphics place text in points whatever the page unit.
+                    e.Graphics.PageUnit = GraphicsUnit.Point;
+                    if (Pages.Count > 0) Draw(Pages[n], e.Graphics, 72f);
                     e.HasMorePages = ++n < Pages.Count;
                 };
                 pd.Print();

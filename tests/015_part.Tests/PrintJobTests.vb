@@ -7,9 +7,11 @@ Imports Xunit
 ''' </summary>
 Public Class PrintJobTests
     Implements IDisposable
-    ' The message boxes and dialogs shown: a preview prints its pages as its print button does on .NET (Mono's does
-    ' nothing, README) and closes; any other is answered with its accept button or else its first (OK, Yes, 印刷).
+    ' The message boxes and dialogs shown: a preview prints its pages (the report preview by its 印刷; the GDI preview as
+    ' its print button does on .NET, since Mono's does nothing, README) and closes; any other is answered with its
+    ' accept button or else its first (OK, Yes, 印刷).
     Private mBoxes As New List(Of String)
+    Private mAnswered As New HashSet(Of Form)
     Private closer As New Timer With {.Interval = 200}
     Private Shared ReadOnly PdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     Private mPdfsBefore As String()
@@ -34,13 +36,20 @@ Public Class PrintJobTests
         mPdfsBefore = Directory.GetFiles(PdfDir, "*.pdf")
         closer.Enabled = True
         AddHandler closer.Tick, Sub()
-                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                    For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal AndAlso Not mAnswered.Contains(x)).ToList
+                                        mAnswered.Add(f) ' a print runs its own dialogs inside this tick
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         Dim preview = TryCast(f, PrintPreviewDialog)
+                                        Dim bar = f.Controls.OfType(Of ToolStrip).FirstOrDefault
                                         If preview IsNot Nothing Then
                                             preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
                                             preview.Document.Print()
-                                            preview.Close()
+                                            f.Close()
+                                        ElseIf bar IsNot Nothing Then ' after this tick: its print dialog needs the timer
+                                            f.BeginInvoke(Sub()
+                                                              bar.Items.OfType(Of ToolStripItem).First(Function(i) i.Text = "印刷").PerformClick()
+                                                              f.Close()
+                                                          End Sub)
                                         Else
                                             Call If(TryCast(f.AcceptButton, Button), f.Controls.OfType(Of Button).First).PerformClick()
                                         End If
@@ -104,5 +113,20 @@ Public Class PrintJobTests
         Assert.Contains("佐藤", p.Text)
         Assert.Contains("自宅に帰りたい", p.Text)
         Assert.Contains("歩行の練習を続ける", p.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TransportList_ListsTheDaysAdmission_AndPrintsIt()
+        Dim today = Date.Today.ToString("yyyy-MM-dd")
+        Start("Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[開始日],[開始時刻],[終了日],[終了時刻],[FK_利用者],[予約確定フラグ],[利用形態],[FK_送迎_入所]) Values ('101.1','" & today & "','10:30','" & Date.Today.AddDays(30).ToString("yyyy-MM-dd") & "','',N'KY0001','1',N'入所',1)" & vbLf &
+              "Insert Into [T_施設利用管理_送迎情報] ([PK_送迎],[送迎区分],[FK_利用者],[運転手職員コード],[送迎時メモ]) Values (1,1,'KY0001','S1',N'車椅子で乗車')")
+        Dim f = Open(Of f施設利用管理_送迎一覧)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_送迎管理)
+        Dim rows = f.送迎一覧BindingSource.List.OfType(Of c一覧表示_送迎管理).ToArray
+        Assert.Equal({"佐藤 一郎|10:30|山田 花子|車椅子で乗車"}, rows.Select(Function(r) $"{r.表示用_利用者名}|{r.表示用_入退所時刻}|{r.表示用_運転手}|{r.表示用_送迎時メモ}").ToArray)
+        Click(f.btn印刷)
+        Dim p = Printed()
+        Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
+        Assert.Contains("佐藤 一郎", p.Text)
+        Assert.Contains("車椅子で乗車", p.Text)
     End Sub
 End Class

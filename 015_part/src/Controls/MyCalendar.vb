@@ -21,7 +21,17 @@ Partial Public Class MyCalendar
     Public Property _MyIs月固定 As Boolean
     Public Property _MyIs月移動時にクリックイベントを発生させる As Boolean
     Public Property Is選択済みの日付の再クリックを無視 As Boolean
+    ''' <summary>The day clicked; before any click, the picked day of the month shown (Nothing without one).</summary>
     Public Property _Myクリック年月日 As Date
+        Get
+            If mクリック年月日 = Nothing AndAlso m日付 >= 1 AndAlso m日付 <= Date.DaysInMonth(m年月.Year, m年月.Month) Then Return New Date(m年月.Year, m年月.Month, m日付)
+            Return mクリック年月日
+        End Get
+        Set(value As Date)
+            mクリック年月日 = value
+        End Set
+    End Property
+    Private mクリック年月日 As Date
     Public Property _My文字フォント As Font
     Public Property _My無効日付リスト As Boolean()
     Public Property _My選択日リスト As Boolean() = New Boolean(31) {}
