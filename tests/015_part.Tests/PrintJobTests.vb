@@ -40,7 +40,7 @@ Public Class PrintJobTests
                                         mAnswered.Add(f) ' a print runs its own dialogs inside this tick
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         Dim preview = TryCast(f, PrintPreviewDialog)
-                                        Dim bar = f.Controls.OfType(Of ToolStrip).FirstOrDefault
+                                        Dim bar = If(TypeOf f Is FcReports.dプレビュー_ActiveReports, f.Controls.OfType(Of ToolStrip).FirstOrDefault, Nothing)
                                         If preview IsNot Nothing Then
                                             preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
                                             preview.Document.Print()
@@ -51,11 +51,15 @@ Public Class PrintJobTests
                                                               f.Close()
                                                           End Sub)
                                         Else
-                                            Call If(TryCast(f.AcceptButton, Button), f.Controls.OfType(Of Button).First).PerformClick()
+                                            Call If(TryCast(f.AcceptButton, Button), Buttons(f).First).PerformClick()
                                         End If
                                     Next
                                 End Sub
     End Sub
+
+    Private Shared Function Buttons(c As Control) As IEnumerable(Of Button)
+        Return c.Controls.OfType(Of Control).SelectMany(Function(x) If(TypeOf x Is Button, {DirectCast(x, Button)}, Buttons(x)))
+    End Function
 
     ''' <summary>Leaves the program as its start does, on the TOP screen.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -128,5 +132,19 @@ Public Class PrintJobTests
         Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
         Assert.Contains("佐藤 一郎", p.Text)
         Assert.Contains("車椅子で乗車", p.Text)
+    End Sub
+
+    ''' <summary>Nothing in the first commit opens the statistics dialog (README): the test opens it, then uses its own buttons.</summary>
+    <Fact>
+    Public Sub Statistics_AdmissionsOfLastMonth_PrintedFromTheStatisticsDialog()
+        Dim day = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1).AddDays(4)
+        Start("Insert Into [T_利用者情報_入退所管理] ([FK_利用者],[氏名],[入所日],[入所前の状況]) Values ('KY0001',N'佐藤 一郎','" & day.ToString("yyyy/MM/dd") & "',N'2.医療機関入院')")
+        Using d As New d統計情報印刷
+            d.Show()
+            Click(d.BtnNyutaishoIchiran) ' its period dialog opens on last month
+        End Using
+        Dim p = Printed()
+        Assert.Contains("佐藤 一郎", p.Text)
+        Assert.Contains("医療機関入院", p.Text)
     End Sub
 End Class
