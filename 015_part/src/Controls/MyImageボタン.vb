@@ -80,8 +80,12 @@ Partial Public Class MyImageボタン
         PaintText(e.Graphics, st)
     End Sub
 
-    ''' <summary>The caption over the image, in the state st.</summary>
+    ''' <summary>The caption over the image, in the state st. The first commit holds no button images (their resources
+    ''' are blank placeholders): a button with no caption of its own and only such an image shows the name its designer
+    ''' gave it (My維持管理 → 維持管理, My利用者ボタン → 利用者).</summary>
     Protected Overridable Sub PaintText(g As Graphics, st As en.ボタン_表示状態)
-        If Text <> "" Then TextRenderer.DrawText(g, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+        Dim caption As String = Text
+        If caption = "" AndAlso (_Myイメージ_通常 Is Nothing OrElse _Myイメージ_通常.Width <= 16) AndAlso Name Like "My?*" AndAlso Not Mid(Name, 3) Like "*[A-Za-z0-9]*" Then caption = Mid(Name, 3).Replace("ボタン", "")
+        If caption <> "" Then TextRenderer.DrawText(g, caption, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
     End Sub
 End Class
