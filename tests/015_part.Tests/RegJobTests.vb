@@ -49,8 +49,6 @@ Public Class RegJobTests
 
     ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
     Private Shared Sub Click(b As Button)
-        ' A user takes a moment before saving or deleting: the cache's stamps are whole seconds, a save's one second back.
-        If {"保存", "削除"}.Contains(CStr(b.Tag)) Then Threading.Thread.Sleep(2000)
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
