@@ -20,7 +20,7 @@ Partial Public Module fc
         ''' <summary>
         ''' Adds iValue, to be written between iQuote and joined to the others by iSeparator.
         ''' </summary>
-        Public Sub Add(ByVal iValue As String, ByVal iQuote As String, ByVal iSeparator As String, ByVal iExtra As String)
+        Public Sub Add(ByVal iValue As String, ByVal iQuote As String, ByVal iSeparator As String, Optional ByVal iExtra As String = "")
             mList.Add(iValue)
             mQuoteList.Add(iQuote)
             mExtraList.Add(iExtra)
