@@ -280,7 +280,7 @@ Public Class cデータ_バイタル
         End If
 
         For Each ado As cAdo In New SelectAll("T_日常業務_バイタル", _
-            mV4_Ado.SQL_検索_任意のキー("", i設定画面ID) & " And " & mV4_Ado.SQL_検索_任意のキー("記録日時", FCLib.fc.d日付関係.西暦YMDHM(i記録日時)), _
+            mV4_Ado.SQL_検索_任意のキー("設定画面ID", i設定画面ID) & " And " & mV4_Ado.SQL_検索_任意のキー("記録日時", FCLib.fc.d日付関係.西暦YMDHM(i記録日時)), _
             "[FK_利用者]")
 
             Dim cur As cデータ_バイタル = New cデータ_バイタル(ado)
@@ -306,7 +306,7 @@ Public Class cデータ_バイタル
         Next
 
         If "" <> tbl Then
-            For Each adoUp As cAdo In New SelectUpdate(tbl, sqlUp.Text("更新キー", True), adoObj)
+            For Each adoUp As cAdo In New SelectUpdate(tbl, sqlUp.Text("更新キー"), adoObj)
                 For Each cur As cデータ_バイタル In iリスト
                     With cur
                         If .更新キー = adoUp.GetString("[更新キー]") Then
@@ -320,6 +320,7 @@ Public Class cデータ_バイタル
                     End With
                 Next
             Next
+        End If
 
             For Each cur As cデータ_バイタル In iリスト
                 With cur
@@ -339,7 +340,6 @@ Public Class cデータ_バイタル
                 End With
             Next
 
-        End If
     End Sub
 
     Private Shared mPublicFieldList() As System.Reflection.FieldInfo = New System.Reflection.FieldInfo() {}
