@@ -231,13 +231,12 @@ Public Class DailyJobTests
     End Sub
 
     <Fact>
-    Public Sub VitalsMealAndExcretion_OfAResident_AreListedPerResidentForTheMonth()
+    Public Sub VitalsAndExcretion_OfAResident_AreListedPerResidentForTheMonth()
         Dim t = Date.Today.ToString("yyyy-MM-dd")
         Start("Insert Into [T_日常業務_バイタル] ([FK_利用者],[記録日時],[脈拍],[血圧_高],[血圧_低],[体温],[職員コード]) Values ('KY1','" & t & " 09:30','72','128','76','36.4','S1')" & vbLf &
-              "Insert Into [T_日常業務_食事摂取記録] ([FK_利用者],[対象年月日],[食事摂取_区分],[食事_主食],[食事_副食],[職員コード]) Values ('KY1','" & t & "',N'昼食','8','7','S1')" & vbLf &
               "Insert Into [T_日常業務_排泄記録] ([FK_利用者],[記録日時],[排尿量],[コメント],[記録者]) Values ('KY1','" & t & " 06:10',N'多',N'夜間に失禁','S1')")
         Dim shown As New List(Of String)
-        For Each page In {en.タブシート_番号.施設日常業務_バイタル, en.タブシート_番号.施設日常業務_食事_入浴, en.タブシート_番号.施設日常業務_排泄管理}
+        For Each page In {en.タブシート_番号.施設日常業務_バイタル, en.タブシート_番号.施設日常業務_排泄管理}
             Run.DispatchPage(en.タブボタン_番号.施設日常業務, page, 1)
             Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
             Dim f = CType(Run.クライアントForm, f日常業務_利用者別記録一覧)
@@ -246,8 +245,70 @@ Public Class DailyJobTests
             shown.Add(CStr(f.dgv記録.Rows(0).Cells(2).Value))
         Next
         Assert.Contains("128", shown(0))
-        Assert.Contains("【主食】8 割", shown(1))
-        Assert.Contains("夜間に失禁", shown(2))
+        Assert.Contains("夜間に失禁", shown(1))
+    End Sub
+
+    ''' <summary>A row of the vitals list double-clicked, as the mouse gives it.</summary>
+    Private Shared Sub DoubleClickRow(f As fV4_日常業務_バイタル_一覧設定, row As Integer)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgv一覧, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
+
+    <Fact>
+    Public Sub VitalsList_TwoResidentsSetAtOneTime_AreSavedShownAgainAndChanged()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY2',N'鈴木',N'花子','1',N'女','1935-05-05')" & vbLf &
+              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('102.1','KY2','" & Date.Today.AddDays(-1).ToString("yyyy-MM-dd") & "','" & Date.Today.AddDays(5).ToString("yyyy-MM-dd") & "','特養用','個室')")
+        Dim boxes As New List(Of String), pulse = "72", f As fV4_日常業務_バイタル_一覧設定 = Nothing
+        Dim open = Sub()
+                       Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_バイタル, 0)
+                       f = CType(Run.クライアントForm, fV4_日常業務_バイタル_一覧設定)
+                       f.time記録時刻.Text = "09:00"
+                   End Sub
+        Using closer = OnModal(Of dバイタル_一覧設定)(Sub(d)
+                                                       d.cmb脈拍.Text = pulse : d.cmb血圧_高.Text = "128" : d.cmb血圧_低.Text = "76" : d.cmb体重.Text = "52"
+                                                       d.btnバイタル入力内容複写.PerformClick()
+                                                       d.OK_Button.PerformClick()
+                                                   End Sub, boxes)
+            open()
+            DoubleClickRow(f, 0) : DoubleClickRow(f, 1)
+            Click(f.btn保存)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            open()
+            Assert.Equal({"佐藤 一郎", "52", "72", "128/76", "山田 花子"}, {0, 1, 2, 4, 8}.Select(Function(c) CStr(f.dgv一覧.Rows(0).Cells(c).Value)).ToArray)
+            Assert.Equal({"鈴木 花子", "72"}, {0, 2}.Select(Function(c) CStr(f.dgv一覧.Rows(1).Cells(c).Value)).ToArray)
+            pulse = "80" : DoubleClickRow(f, 1)
+            Click(f.btn保存)
+            open()
+        End Using
+        Assert.Equal({"保存しますか？", "保存しますか？"}, boxes.ToArray)
+        Assert.Equal({"72", "80"}, {0, 1}.Select(Function(r) CStr(f.dgv一覧.Rows(r).Cells(2).Value)).ToArray)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_バイタル", "[設定画面ID] = '1'"))
+        Assert.Equal(3, fc.AdoObj_Seq.GetRs_SelectCount(mAdo.TBL_KAIGOSHIENKEIKA, "[分類] = N'バイタル記録'"))
+    End Sub
+
+    <Fact>
+    Public Sub MealIntake_AmountsOfAnEntryChangedOnTheResidentPage_AreSavedShownAgainAndDeleted()
+        Start("Insert Into [T_日常業務_食事摂取記録] ([FK_利用者],[対象年月日],[食事摂取_区分],[食事_主食],[食事_副食],[職員コード]) Values ('KY1','" & Date.Today.ToString("yyyy-MM-dd") & "',N'昼食','8','7','S1')")
+        Dim boxes As New List(Of String), f As fV4_日常生活_食事摂取_利用者 = Nothing
+        Dim open = Sub()
+                       Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_食事_入浴, 1)
+                       Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+                       f = CType(Run.クライアントForm, fV4_日常生活_食事摂取_利用者)
+                   End Sub
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            open()
+            Assert.Equal({"8 割", "7 割"}, {f.MyComboButton1.Text, f.MyComboButton2.Text})
+            Mouse(f.MyComboButton1, 5, 5, "OnMouseClick")
+            f.txtメモ.Text = "半分残す"
+            Click(f.Button2)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            open()
+            Assert.Single(f.lst食事一覧.List)
+            Assert.Equal({"7 割", "7 割", "半分残す"}, {f.MyComboButton1.Text, f.MyComboButton2.Text, f.txtメモ.Text})
+            Click(f.Button3)
+        End Using
+        Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.ToArray)
+        Assert.Empty(f.lst食事一覧.List)
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_食事摂取記録", ""))
     End Sub
 
     <Fact>
