@@ -15,7 +15,6 @@ Public Class cV4_日常業務_食事摂取_利用者
         cデータ_食事摂取.ComboData_食事_汁物, cデータ_食事摂取.ComboData_食事_お茶類, cデータ_食事摂取.ComboData_おやつ_おやつ,
         cデータ_食事摂取.ComboData_おやつ_飲み物, cデータ_食事摂取.ComboData_その他_水分摂取}
     Private Shared ReadOnly 量項目 As String() = {"食事_主食", "食事_副食", "食事_汁物", "食事_お茶類", "おやつ_おやつ", "おやつ_飲み物", "その他水分摂取_水分"}
-    Private Shared ReadOnly 量名 As String() = {"主食", "副食", "汁物", "お茶類", "おやつ", "飲み物", "水分"}
     ''' <summary>The kinds in the order of a day.</summary>
     Private Shared ReadOnly 区分順 As String() = {食事摂取記録_定数.ASA_SYOKU, 食事摂取記録_定数.AM_OYATSU, 食事摂取記録_定数.HIRU_SYOKU,
         食事摂取記録_定数.PM_OYATSU, 食事摂取記録_定数.YORU_SYOKU, 食事摂取記録_定数.SUIBUN}
@@ -94,31 +93,39 @@ Public Class cV4_日常業務_食事摂取_利用者
             If .CheckBox6.Checked Then 区分.Add(食事摂取記録_定数.SUIBUN)
             If 0 < 区分.Count Then mList.RemoveAll(Function(x) Not 区分.Contains(x.食事摂取_区分))
             mList = mList.OrderBy(Function(x) x.対象年月日.Date).ThenBy(Function(x) Array.IndexOf(区分順, x.食事摂取_区分)).ThenBy(Function(x) x.その他水分摂取_時刻).ToList
+            ' Each amount stands under its header (the header strip lies where the list does).
+            Dim 列位置 As Label() = {.Label8, .Label18, .Label32, .Label33, .Label9, .Label43, .Label20}
+            Dim 平均 As Label() = {.Label38, .Label39, .Label40, .Label41, .Label71, .Label70, .Label72}
+            .lst食事一覧.BeginUpdate()
             .lst食事一覧.ListClear()
             For Each d In mList
                 Dim cd As New cComboData("", d.更新キー)
-                cd._MyAddItem(d.対象年月日.ToString("MM/dd") & fc.d日付関係.曜日_カッコつき1文字(d.対象年月日), True, Color.Black, 1)
-                cd._MyAddItem(d.食事摂取_区分, True, Color.Black, 70)
-                cd._MyAddItem(量表示(d), True, Color.Black, 170)
+                cd._MyAddItem(d.対象年月日.ToString("MM/dd") & fc.d日付関係.曜日_カッコつき1文字(d.対象年月日) & " " & d.食事摂取_区分, True, Color.Black, 1)
+                For i As Integer = 0 To 量項目.Length - 1
+                    Dim v As String = cケア記録.Get食事摂取量From内部キー(量リスト(i), 量(d, i))
+                    If i = 量項目.Length - 1 AndAlso d.食事摂取_区分 = 食事摂取記録_定数.SUIBUN Then v = fc.d日付関係.時間HM(d.その他水分摂取_時刻) & " " & v & " " & d.その他水分摂取_内容
+                    cd._MyAddItem(v, True, Color.Black, 列位置(i).Left)
+                Next
+                cd._MyAddItem(d.メモ, True, Color.Black, .Label21.Left)
                 .lst食事一覧.ListAdd(cd)
             Next
+            .lst食事一覧.EndUpadte()
             .lst食事一覧.Refresh()
             .lbl表示件数.Text = "表示：" & mList.Count & " 件"
-            Dim i As Integer = Math.Max(0, mList.FindIndex(Function(x) x.更新キー = 更新キー))
-            If i < mList.Count Then .lst食事一覧.ListIndex = i Else 表示(Nothing)
+            ' 喫食率・平均喫飲量: the mean of the amounts entered, in % for the tenths (割), in ml for the drinks.
+            For i As Integer = 0 To 量項目.Length - 1
+                Dim n = mList.Select(Function(x) 量(x, i)).Where(Function(k) k <> "").Select(Function(k) Val(k)).ToList
+                Dim is割 As Boolean = 量リスト(i)(0).ToString.EndsWith("割")
+                平均(i).Text = If(n.Count = 0, "", Format(n.Average * If(is割, 10, 1), "0") & If(is割, " %", " ml"))
+            Next
+            Dim 選択 As Integer = Math.Max(0, mList.FindIndex(Function(x) x.更新キー = 更新キー))
+            If 選択 < mList.Count Then .lst食事一覧.ListIndex = 選択 Else 表示(Nothing)
         End With
     End Sub
 
-    ''' <summary>The entry's amounts as the list shows them: "主食 8 割  副食 7 割"; a fluid entry with its time and content.</summary>
-    Private Shared Function 量表示(d As cデータ_食事摂取) As String
-        Dim s As New List(Of String)
-        If d.食事摂取_区分 = 食事摂取記録_定数.SUIBUN Then s.Add(fc.d日付関係.時間HM(d.その他水分摂取_時刻) & " " & d.その他水分摂取_内容)
-        For i As Integer = 0 To 量項目.Length - 1
-            Dim v As String = cケア記録.Get食事摂取量From内部キー(量リスト(i), CStr(GetType(cデータ_食事摂取).GetField(量項目(i)).GetValue(d)))
-            If v <> "" Then s.Add(量名(i) & " " & v)
-        Next
-        If d.メモ <> "" Then s.Add("メモ：" & d.メモ)
-        Return String.Join("  ", s)
+    ''' <summary>The entry's amount i (of 量項目): the key of its list, "" when none.</summary>
+    Private Shared Function 量(d As cデータ_食事摂取, i As Integer) As String
+        Return If(CStr(GetType(cデータ_食事摂取).GetField(量項目(i)).GetValue(d)), "")
     End Function
 
     ''' <summary>The entry's day, kind, amounts and メモ (Nothing: empty); nothing changed yet.</summary>
@@ -127,12 +134,17 @@ Public Class cV4_日常業務_食事摂取_利用者
         m表示中 = True
         With クライアントForm
             If d IsNot Nothing Then .MyDate1._My日付 = d.対象年月日
+            ' The amounts of the entry's kind show: a meal's, a snack's or the fluid's.
+            Dim 区分 As String = If(d Is Nothing, "", d.食事摂取_区分)
+            .GroupBox3.Visible = 区分 = 食事摂取記録_定数.AM_OYATSU OrElse 区分 = 食事摂取記録_定数.PM_OYATSU
+            .GroupBox5.Visible = 区分 = 食事摂取記録_定数.SUIBUN
+            .GroupBox1.Visible = Not .GroupBox3.Visible AndAlso Not .GroupBox5.Visible
             For Each b In 区分ボタン
                 b._MyIs選択状態 = d IsNot Nothing AndAlso b._My文字列 = d.食事摂取_区分
                 b.Refresh()
             Next
             For i As Integer = 0 To 量ボタン.Length - 1
-                Dim key As String = If(d Is Nothing, "", CStr(GetType(cデータ_食事摂取).GetField(量項目(i)).GetValue(d)))
+                Dim key As String = If(d Is Nothing, "", 量(d, i))
                 量ボタン(i).SelectedIndex = 量ボタン(i).Items.FindIndex(Function(c) c.内部キー = key)
             Next
             .MyTime2.Text = If(d Is Nothing, "", fc.d日付関係.時間HM(d.その他水分摂取_時刻))
