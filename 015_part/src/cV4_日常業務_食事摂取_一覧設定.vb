@@ -2,6 +2,7 @@ Public Class cV4_日常業務_食事摂取_一覧設定
     Inherits c画面_簡易(Of fV4_日常業務_食事摂取_一覧設定)
     Public Sub New()
         MyBase.New(en.XXリスト表示.リスト表示なし)
+        AddHandler クライアントForm.btn利用者別設定.Click, Sub() Run.DispatchPage(Run.MajorNo, Run.MinorNo, 1)
     End Sub
 
     ''' <summary>A row of the meal entry sheet; the list sorts by フリガナ.</summary>
@@ -24,6 +25,13 @@ Public Class cV4_日常業務_食事摂取_一覧設定
     End Sub
 End Class
 
+''' <summary>The meal list page: for now only the way to the per-resident page.</summary>
 Public Class fV4_日常業務_食事摂取_一覧設定
     Inherits Form
+
+    Friend WithEvents btn利用者別設定 As New Button With {.Text = "利用者別設定", .Location = New Point(12, 8), .Size = New Size(110, 28)}
+
+    Public Sub New()
+        Controls.Add(btn利用者別設定)
+    End Sub
 End Class
