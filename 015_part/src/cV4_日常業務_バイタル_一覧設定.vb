@@ -13,12 +13,20 @@ Public Class cV4_日常業務_バイタル_一覧設定
     ''' <summary>One row a resident of the day, in the order shown.</summary>
     Private mList As New List(Of cデータ_バイタル)
     Private m記録日時 As Date
+    ''' <summary>The day and time last shown: the page opens on them again (at first: today's latest set on this page, else now).</summary>
+    Private Shared m前回記録日時 As Date
 
     Public Sub New()
         MyBase.New(en.XXリスト表示.リスト表示なし)
+        If m前回記録日時 = Nothing Then
+            Dim 本日 As Date = fc.d日付関係.当日(False).Date
+            Dim ado As New cAdo(False)
+            ado.GetRs("Select Max([記録日時]) As [記録日時] From [T_日常業務_バイタル] Where [設定画面ID] = @p0 And [記録日時] >= @p1 And [記録日時] < @p2 And [レコード削除情報] Is Null", m設定画面ID, 本日, 本日.AddDays(1))
+            m前回記録日時 = If(ado.EOF OrElse ado.GetString("記録日時") = "", fc.d日付関係.当日(False), ado.GetDate("記録日時"))
+        End If
         With クライアントForm
-            .date対象年月日._My日付 = fc.d日付関係.当日(False).Date
-            .time記録時刻.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(False))
+            .date対象年月日._My日付 = m前回記録日時.Date
+            .time記録時刻.Text = fc.d日付関係.時間HM(m前回記録日時)
             AddHandler .date対象年月日._MyTextChanged, AddressOf 記録日時_Changed
             AddHandler .time記録時刻._MyChange, AddressOf 記録日時_Changed
             AddHandler .dgv一覧.CellDoubleClick, AddressOf dgv一覧_CellDoubleClick
@@ -39,6 +47,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
     Private Sub 表示()
         With クライアントForm
             m記録日時 = DateJp.CDate(fc.d日付関係.西暦YMD(.date対象年月日._My日付) & " " & .time記録時刻.Text)
+            m前回記録日時 = m記録日時
             Dim 保存済 As List(Of cデータ_バイタル) = Nothing
             cデータ_バイタル.Loadデータ(保存済, m設定画面ID, m記録日時)
             mList = New List(Of cデータ_バイタル)
