@@ -4,7 +4,7 @@ Imports FCLib
 ''' A daily-work page that lists one resident's records of one kind (the care record's data class of that kind,
 ''' TData) for a month: the resident chosen in the resident list, the month in cmb対象年月; each row shows the
 ''' record's time, its reporter and its content as the care record shows them. The per-resident pages of
-''' vitals, meal intake and excretion are such pages.
+''' vitals and excretion are such pages.
 ''' </summary>
 Public MustInherit Class c日常業務_利用者別記録一覧(Of TForm As {f日常業務_利用者別記録一覧, New}, TData As {cデータ_基本, Iデータ_レポート, New})
     Inherits c画面_簡易(Of TForm)

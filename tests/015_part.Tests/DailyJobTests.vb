@@ -290,7 +290,8 @@ Public Class DailyJobTests
         Start("Insert Into [T_日常業務_食事摂取記録] ([FK_利用者],[対象年月日],[食事摂取_区分],[食事_主食],[食事_副食],[職員コード]) Values ('KY1','" & Date.Today.ToString("yyyy-MM-dd") & "',N'昼食','8','7','S1')")
         Dim boxes As New List(Of String), f As fV4_日常生活_食事摂取_利用者 = Nothing
         Dim open = Sub()
-                       Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_食事_入浴, 1)
+                       Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_食事_入浴, 0)
+                       Click(CType(Run.クライアントForm, fV4_日常業務_食事摂取_一覧設定).btn利用者別設定)
                        Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
                        f = CType(Run.クライアントForm, fV4_日常生活_食事摂取_利用者)
                    End Sub
@@ -303,7 +304,7 @@ Public Class DailyJobTests
             Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
             open()
             Assert.Single(f.lst食事一覧.List)
-            Assert.Equal({"7 割", "7 割", "半分残す"}, {f.MyComboButton1.Text, f.MyComboButton2.Text, f.txtメモ.Text})
+            Assert.Equal({"7 割", "7 割", "半分残す", "70 %"}, {f.MyComboButton1.Text, f.MyComboButton2.Text, f.txtメモ.Text, f.Label38.Text})
             Click(f.Button3)
         End Using
         Assert.Equal({"保存しますか？", "削除しますか？"}, boxes.ToArray)
