@@ -414,22 +414,26 @@ Public Class c利用者_お薬手帳
                 .Cells(セル名_備考).Value = 備考
                 .Cells(セル名_最新の調剤年月日).Value = 最新調剤年月日
 
+                ' Mono's .Cells(name) = cell inserts the cell before the one it replaces: the replaced one is removed.
                 If isUser登録済み = True Then
                     .Cells(セル名_ユーザー登録状況).Value = "登録済み"
                     ' A new button cell replaces the column's shared caption with its own
                     ' value "ユーザー削除".
                     .Cells(セル名_ユーザー登録) = New DataGridViewButtonCell
+                    If .Cells.Count > .DataGridView.ColumnCount Then .Cells.RemoveAt(.Cells(セル名_ユーザー登録).ColumnIndex + 1)
                     .Cells(セル名_ユーザー登録).Value = "ユーザー削除"
                 Else
                     .Cells(セル名_ユーザー登録状況).Value = ""
                     ' For unregistered residents the pharmacy column becomes plain text, so no
                     ' button is drawn.
                     .Cells(セル名_かかりつけ薬局一覧) = New DataGridViewTextBoxCell
+                    If .Cells.Count > .DataGridView.ColumnCount Then .Cells.RemoveAt(.Cells(セル名_かかりつけ薬局一覧).ColumnIndex + 1)
                     .Cells(セル名_かかりつけ薬局一覧).Value = "---"
                     ' The notebook-list button is hidden only when the resident is
                     ' unregistered and has no pharmacy either.
                     If isかかりつけ薬局有り = False Then
                         .Cells(セル名_お薬手帳一覧) = New DataGridViewTextBoxCell
+                        If .Cells.Count > .DataGridView.ColumnCount Then .Cells.RemoveAt(.Cells(セル名_お薬手帳一覧).ColumnIndex + 1)
                         .Cells(セル名_お薬手帳一覧).Value = "---"
                     End If
                 End If

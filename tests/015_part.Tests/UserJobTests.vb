@@ -217,4 +217,26 @@ Public Class UserJobTests
         Assert.Equal({"KY000001", "KY000002"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー).OrderBy(Function(k) k))
         Assert.Equal("表示件数：2 件", f.lbl表示件数.Text)
     End Sub
+    <Fact>
+    Public Sub MedicineNotebook_ListsTheResidentsWithTheirRooms_AndThePaintedSheetStays()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'女','1','2024/01/01'), ('KY000002',N'川上',N'次郎',N'男','1','2024/01/01')" & vbLf &
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
+              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[予約確定フラグ]) Values ('101.1','KY000001','2020-01-01','2099-12-31',N'特養用','1')")
+        ' The notebook link (006) reads the database's name from FirstCare.ini beside the program, as the program does.
+        Dim ini = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FirstCare.ini"), kept = IO.File.ReadAllText(ini)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetTempPath(), "015_part.Tests.ini"), ini, True)
+        Dim f As f利用者_お薬手帳
+        Try
+            Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_お薬手帳, 0)
+            f = DirectCast(Run.クライアントForm, f利用者_お薬手帳)
+            f.dgv利用者一覧.DrawToBitmap(New Bitmap(f.dgv利用者一覧.Width, f.dgv利用者一覧.Height), New Rectangle(Point.Empty, f.dgv利用者一覧.Size))
+            Tick()
+        Finally
+            IO.File.WriteAllText(ini, kept)
+        End Try
+        Assert.False(Run.メインフレームForm.IsDisposed)
+        Dim rows = f.dgv利用者一覧.Rows.Cast(Of DataGridViewRow).ToList
+        Assert.All(rows, Sub(r) Assert.Equal(12, r.Cells.Count))
+        Assert.Equal({"山田 花子|101号室", "川上 次郎|"}, rows.Select(Function(r) r.Cells("利用者名").Value & "|" & r.Cells("部屋番号").Value))
+    End Sub
 End Class
