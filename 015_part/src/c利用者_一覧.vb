@@ -2,6 +2,7 @@
 ''' The list of residents: each resident of the cache (the invalid ones too while 無効表示 is checked) with reading,
 ''' insured's number, age, application, care level, share, certificate's period, person in charge, stop and address
 ''' of the certificate in force today, under the form's column titles; a row clicked picks the resident in the side list.
+''' 統計情報 opens the statistics print dialog.
 ''' </summary>
 Partial Public Class c利用者_一覧
     Inherits c画面_簡易(Of f利用者_一覧)
@@ -9,6 +10,7 @@ Partial Public Class c利用者_一覧
         MyBase.New(en.XXリスト表示.利用者情報リスト)
         AddHandler クライアントForm.chk無効.CheckedChanged, Sub() make利用者一覧()
         AddHandler クライアントForm.My一覧SelectList1._MyListClick, Sub(i As Integer, ByRef obj As c一覧ComboData) m利用者リスト.s_利用者リスト_行を選択(obj.内部キー)
+        AddHandler クライアントForm.btn統計情報.Click, Sub() Call New d統計情報印刷().ShowDialog()
     End Sub
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
@@ -34,7 +36,7 @@ Partial Public Class c利用者_一覧
                 Next
                 .My一覧SelectList1.ListAdd(cd)
             Next
-            .My一覧SelectList1.Refresh()
+            .My一覧SelectList1.EndUpdate()
             .lbl表示件数.Text = "表示件数：" & .My一覧SelectList1.List.Count & " 件"
         End With
     End Sub

@@ -12,6 +12,7 @@ Public Class PrintJobTests
     ' accept button or else its first (OK, Yes, 印刷).
     Private mBoxes As New List(Of String)
     Private mAnswered As New HashSet(Of Form)
+    Private mPress As String ' the name of a dialog's button that the test asks for
     Private closer As New Timer With {.Interval = 200}
     Private Shared ReadOnly PdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     Private mPdfsBefore As String()
@@ -41,6 +42,7 @@ Public Class PrintJobTests
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         Dim preview = TryCast(f, PrintPreviewDialog)
                                         Dim bar = If(TypeOf f Is FcReports.dプレビュー_ActiveReports, f.Controls.OfType(Of ToolStrip).FirstOrDefault, Nothing)
+                                        Dim chosen = Buttons(f).FirstOrDefault(Function(b) b.Name = mPress)
                                         If preview IsNot Nothing Then
                                             preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
                                             preview.Document.Print()
@@ -48,6 +50,11 @@ Public Class PrintJobTests
                                         ElseIf bar IsNot Nothing Then ' after this tick: its print dialog needs the timer
                                             f.BeginInvoke(Sub()
                                                               bar.Items.OfType(Of ToolStripItem).First(Function(i) i.Text = "印刷").PerformClick()
+                                                              f.Close()
+                                                          End Sub)
+                                        ElseIf chosen IsNot Nothing Then ' after this tick too: its own dialogs need the timer
+                                            f.BeginInvoke(Sub()
+                                                              chosen.PerformClick()
                                                               f.Close()
                                                           End Sub)
                                         Else
@@ -134,15 +141,13 @@ Public Class PrintJobTests
         Assert.Contains("車椅子で乗車", p.Text)
     End Sub
 
-    ''' <summary>Nothing in the first commit opens the statistics dialog (README): the test opens it, then uses its own buttons.</summary>
+    ''' <summary>The statistics dialog opened by 利用者情報 一覧's 統計情報, then its own 入退所者一覧表 button.</summary>
     <Fact>
     Public Sub Statistics_AdmissionsOfLastMonth_PrintedFromTheStatisticsDialog()
         Dim day = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1).AddDays(4)
         Start("Insert Into [T_利用者情報_入退所管理] ([FK_利用者],[氏名],[入所日],[入所前の状況]) Values ('KY0001',N'佐藤 一郎','" & day.ToString("yyyy/MM/dd") & "',N'2.医療機関入院')")
-        Using d As New d統計情報印刷
-            d.Show()
-            Click(d.BtnNyutaishoIchiran) ' its period dialog opens on last month
-        End Using
+        mPress = "BtnNyutaishoIchiran" ' its period dialog opens on last month
+        Click(Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧).btn統計情報)
         Dim p = Printed()
         Assert.Contains("佐藤 一郎", p.Text)
         Assert.Contains("医療機関入院", p.Text)

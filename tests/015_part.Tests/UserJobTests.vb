@@ -204,7 +204,7 @@ Public Class UserJobTests
     End Sub
 
     <Fact>
-    Public Sub List_ShowsTheResidentsWithTheirCertificate_TheInvalidOnesWhenAsked()
+    Public Sub List_ShowsTheResidentsWithTheirCertificate_TheInvalidOnesWhenAsked_OneClickedIsPicked()
         Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[生年月日],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','1940-05-03','2024/01/01'), ('KY000002',N'川上',N'次郎',N'ｶﾜｶﾐ','0','1938-01-01','2024/01/01')" & vbLf &
               "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
               "('KY000001','131003','0000000001',N'要介護２','2020-04-01','2099-03-31','2020-04-01','2099-03-31')")
@@ -214,9 +214,14 @@ Public Class UserJobTests
         Dim texts = f.My一覧SelectList1.List(0).表示テキスト情報.Select(Function(t) t.表示テキスト).ToList
         Assert.Equal({"山田 花子", "0000000001", CStr(fc.d日付関係.年齢(#5/3/1940#, fc.d日付関係.当日(True))), "要介護２", "2020/04/01～2099/03/31"}, {texts(0), texts(1), texts(2), texts(4), texts(6)})
         f.chk無効.Checked = True
-        Assert.Equal({"KY000001", "KY000002"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー).OrderBy(Function(k) k))
+        Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.内部キー).ToList ' the rows a user sees
+        Assert.Equal({"KY000001", "KY000002"}, drawn.OrderBy(Function(k) k))
         Assert.Equal("表示件数：2 件", f.lbl表示件数.Text)
+        Dim row = f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("KY000001") + 1))
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(row, {EventArgs.Empty})
+        Assert.Equal("KY000001", mFirstCare_共通情報.Selected利用者Key)
     End Sub
+
     <Fact>
     Public Sub MedicineNotebook_ListsTheResidentsWithTheirRooms_AndThePaintedSheetStays()
         Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'女','1','2024/01/01'), ('KY000002',N'川上',N'次郎',N'男','1','2024/01/01')" & vbLf &
