@@ -13,6 +13,8 @@ Partial Public Class c利用者_基本画面
     Sub New()
         Me.クライアントForm = New f利用者_基本画面
         AddHandler クライアントForm.btn新規登録_TM.Click, AddressOf btn新規登録_TM_Click
+        ' The items a loaded 預金科目 is written as (cデータ_利用者_基本.LoadData_Ado), as the office's own screen lists them.
+        クライアントForm.cmb預金科目.Items.AddRange({New cComboData("1.普通預金", "1.普通預金"), New cComboData("2.当座預金", "2.当座預金")})
         Run.クライアントForm = Me.クライアントForm
         Run.クライアントFormLoadCompeted = True
         Me.mData = New cデータ_利用者_基本(MyBase.CreateControlList(), "M_利用者_個人")

@@ -48,6 +48,8 @@ Partial Public Class f利用者_基本画面
         Me.btn設定のクリア.Location = New Point(780, 15)
         Me.btn設定のクリア.Size = New Size(100, 25)
         Me.Panel4.Name = "Panel4" : Me.Panel5.Name = "Panel5" : Me.Panel6.Name = "Panel6"
+        ' The three panels hold nothing and no line gives their bounds: hidden, not over 集金, 口座自動引落 and the group's caption.
+        Me.Panel4.Visible = False : Me.Panel5.Visible = False : Me.Panel6.Visible = False
 
         Me.RadioButton3.Name = "RadioButton3" : Me.RadioButton3.AutoSize = True : Me.RadioButton3.Location = New Point(15, 15)
         Me.RadioButton4.Name = "RadioButton4" : Me.RadioButton4.AutoSize = True : Me.RadioButton4.Location = New Point(120, 15)
@@ -57,6 +59,7 @@ Partial Public Class f利用者_基本画面
         Me.GroupBox13.Size = New Size(906, 210)
         Me.chk種類_老人福祉施設.Name = "chk種類_老人福祉施設"
         Me.chk種類_老人福祉施設.Tag = "種類51_老人福祉施設,varchar,1"
+        Me.chk種類_老人福祉施設.Text = "老人福祉施設"
         Dim i As Integer = 0
         For Each c As CheckBox In {Me.chk種類_老人福祉施設, Me.CheckBox3, Me.CheckBox5, Me.CheckBox6, Me.CheckBox7, Me.CheckBox8, Me.CheckBox9, Me.CheckBox10,
                                    Me.CheckBox11, Me.CheckBox12, Me.CheckBox13, Me.CheckBox14, Me.CheckBox15, Me.CheckBox18, Me.CheckBox21, Me.CheckBox22, Me.CheckBox23}

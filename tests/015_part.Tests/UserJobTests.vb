@@ -66,6 +66,29 @@ Public Class UserJobTests
     End Sub
 
     <Fact>
+    Public Sub Basic_ServiceTypeAndBankTransfer_SavedAndShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_基本画面)(en.タブシート_番号.利用者情報_基本)
+        Assert.Equal("老人福祉施設", f.chk種類_老人福祉施設.Text)
+        f.TabControl1.SelectedTab = f.TabPage5 ' サービスの種類
+        f.chk種類_老人福祉施設.Checked = True
+        f.TabControl1.SelectedTab = f.TabPage4 ' 支払い関係
+        f.radioお支払い方法_口座自動引落.Checked = True
+        f.cmb預金科目.SelectedIndex = 0 : f.TextBox21.Text = "00123" : f.MyDate5._My日付 = #4/1/2024#
+        f.Button2.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "保存しますか？")))
+        f = Open(Of f利用者_基本画面)(en.タブシート_番号.利用者情報_基本)
+        Assert.True(f.chk種類_老人福祉施設.Checked)
+        Assert.True(f.radioお支払い方法_口座自動引落.Checked)
+        Assert.Equal({"1.普通預金", "00123"}, {f.cmb預金科目.Text, f.TextBox21.Text})
+        Assert.Equal(#4/1/2024#, f.MyDate5._My日付)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [M_利用者_個人]")
+        Assert.True(a.GetBoolean("種類51_老人福祉施設"))
+        Assert.Equal({"口座自動引落", "1.普通預金", "00123"}, {a.GetString("支払方法"), a.GetString("預金科目"), a.GetString("顧客番号")})
+    End Sub
+
+    <Fact>
     Public Sub PublicFund_NewEntrySavesIntoTheListAndLoadsBack()
         Start(Resident)
         m利用者リスト.s_利用者リスト_行を選択("KY000001")
