@@ -8,8 +8,8 @@ Imports Xunit
 Public Class PrintJobTests
     Implements IDisposable
     ' The message boxes and dialogs shown: a preview prints its pages (the report preview by its 印刷; the GDI preview as
-    ' its print button does on .NET, since Mono's does nothing, README) and closes; any other is answered with its
-    ' accept button or else its first (OK, Yes, 印刷).
+    ' its print button does on .NET, since Mono's does nothing, README) and closes; a dialog holding the button the test
+    ' asks for presses it and closes; any other is answered with its accept button or else its first (OK, Yes, 印刷).
     Private mBoxes As New List(Of String)
     Private mAnswered As New HashSet(Of Form)
     Private mPress As String ' the name of a dialog's button that the test asks for
@@ -42,7 +42,7 @@ Public Class PrintJobTests
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         Dim preview = TryCast(f, PrintPreviewDialog)
                                         Dim bar = If(TypeOf f Is FcReports.dプレビュー_ActiveReports, f.Controls.OfType(Of ToolStrip).FirstOrDefault, Nothing)
-                                        Dim chosen = Buttons(f).FirstOrDefault(Function(b) b.Name = mPress)
+                                        Dim chosen = Buttons(f).FirstOrDefault(Function(b) mPress IsNot Nothing AndAlso b.Name = mPress)
                                         If preview IsNot Nothing Then
                                             preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
                                             preview.Document.Print()
