@@ -250,9 +250,9 @@ Public Class UserJobTests
         Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'女','1','2024/01/01'), ('KY000002',N'川上',N'次郎',N'男','1','2024/01/01')" & vbLf &
               "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
               "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[予約確定フラグ]) Values ('101.1','KY000001','2020-01-01','2099-12-31',N'特養用','1')")
-        ' The notebook link (006) reads the database's name from FirstCare.ini beside the program, as the program does.
-        Dim ini = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FirstCare.ini"), kept = IO.File.ReadAllText(ini)
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetTempPath(), "015_part.Tests.ini"), ini, True)
+        ' The notebook link (006) reads the database's name from FirstCare.ini beside the program: the program's own ini once it has started.
+        Dim kept = fc.IniFc.GetString("MSEE", "db")
+        fc.IniFc.PutString("MSEE", "db", PropRes.SQL_DbName)
         Dim f As f利用者_お薬手帳
         Try
             Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_お薬手帳, 0)
@@ -260,7 +260,7 @@ Public Class UserJobTests
             f.dgv利用者一覧.DrawToBitmap(New Bitmap(f.dgv利用者一覧.Width, f.dgv利用者一覧.Height), New Rectangle(Point.Empty, f.dgv利用者一覧.Size))
             Tick()
         Finally
-            IO.File.WriteAllText(ini, kept)
+            fc.IniFc.PutString("MSEE", "db", kept)
         End Try
         Assert.False(Run.メインフレームForm.IsDisposed)
         Dim rows = f.dgv利用者一覧.Rows.Cast(Of DataGridViewRow).ToList
