@@ -66,6 +66,29 @@ Public Class UserJobTests
     End Sub
 
     <Fact>
+    Public Sub Basic_ServiceTypeAndBankTransfer_SavedAndShownAgain()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_基本画面)(en.タブシート_番号.利用者情報_基本)
+        Assert.Equal("老人福祉施設", f.chk種類_老人福祉施設.Text)
+        f.TabControl1.SelectedTab = f.TabPage5 ' サービスの種類
+        f.chk種類_老人福祉施設.Checked = True
+        f.TabControl1.SelectedTab = f.TabPage4 ' 支払い関係
+        f.radioお支払い方法_口座自動引落.Checked = True
+        f.cmb預金科目.SelectedIndex = 0 : f.TextBox21.Text = "00123" : f.MyDate5._My日付 = #4/1/2024#
+        f.Button2.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "保存しますか？")))
+        f = Open(Of f利用者_基本画面)(en.タブシート_番号.利用者情報_基本)
+        Assert.True(f.chk種類_老人福祉施設.Checked)
+        Assert.True(f.radioお支払い方法_口座自動引落.Checked)
+        Assert.Equal({"1.普通預金", "00123"}, {f.cmb預金科目.Text, f.TextBox21.Text})
+        Assert.Equal(#4/1/2024#, f.MyDate5._My日付)
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [M_利用者_個人]")
+        Assert.True(a.GetBoolean("種類51_老人福祉施設"))
+        Assert.Equal({"口座自動引落", "1.普通預金", "00123"}, {a.GetString("支払方法"), a.GetString("預金科目"), a.GetString("顧客番号")})
+    End Sub
+
+    <Fact>
     Public Sub PublicFund_NewEntrySavesIntoTheListAndLoadsBack()
         Start(Resident)
         m利用者リスト.s_利用者リスト_行を選択("KY000001")
@@ -204,7 +227,7 @@ Public Class UserJobTests
     End Sub
 
     <Fact>
-    Public Sub List_ShowsTheResidentsWithTheirCertificate_TheInvalidOnesWhenAsked()
+    Public Sub List_ShowsTheResidentsWithTheirCertificate_TheInvalidOnesWhenAsked_OneClickedIsPicked()
         Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[生年月日],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'ﾔﾏﾀﾞ','1','1940-05-03','2024/01/01'), ('KY000002',N'川上',N'次郎',N'ｶﾜｶﾐ','0','1938-01-01','2024/01/01')" & vbLf &
               "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values " &
               "('KY000001','131003','0000000001',N'要介護２','2020-04-01','2099-03-31','2020-04-01','2099-03-31')")
@@ -214,7 +237,34 @@ Public Class UserJobTests
         Dim texts = f.My一覧SelectList1.List(0).表示テキスト情報.Select(Function(t) t.表示テキスト).ToList
         Assert.Equal({"山田 花子", "0000000001", CStr(fc.d日付関係.年齢(#5/3/1940#, fc.d日付関係.当日(True))), "要介護２", "2020/04/01～2099/03/31"}, {texts(0), texts(1), texts(2), texts(4), texts(6)})
         f.chk無効.Checked = True
-        Assert.Equal({"KY000001", "KY000002"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー).OrderBy(Function(k) k))
+        Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.内部キー).ToList ' the rows a user sees
+        Assert.Equal({"KY000001", "KY000002"}, drawn.OrderBy(Function(k) k))
         Assert.Equal("表示件数：2 件", f.lbl表示件数.Text)
+        Dim row = f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("KY000001") + 1))
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(row, {EventArgs.Empty})
+        Assert.Equal("KY000001", mFirstCare_共通情報.Selected利用者Key)
+    End Sub
+
+    <Fact>
+    Public Sub MedicineNotebook_ListsTheResidentsWithTheirRooms_AndThePaintedSheetStays()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'女','1','2024/01/01'), ('KY000002',N'川上',N'次郎',N'男','1','2024/01/01')" & vbLf &
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
+              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[予約確定フラグ]) Values ('101.1','KY000001','2020-01-01','2099-12-31',N'特養用','1')")
+        ' The notebook link (006) reads the database's name from FirstCare.ini beside the program: the program's own ini once it has started.
+        Dim kept = fc.IniFc.GetString("MSEE", "db")
+        fc.IniFc.PutString("MSEE", "db", PropRes.SQL_DbName)
+        Dim f As f利用者_お薬手帳
+        Try
+            Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_お薬手帳, 0)
+            f = DirectCast(Run.クライアントForm, f利用者_お薬手帳)
+            f.dgv利用者一覧.DrawToBitmap(New Bitmap(f.dgv利用者一覧.Width, f.dgv利用者一覧.Height), New Rectangle(Point.Empty, f.dgv利用者一覧.Size))
+            Tick()
+        Finally
+            fc.IniFc.PutString("MSEE", "db", kept)
+        End Try
+        Assert.False(Run.メインフレームForm.IsDisposed)
+        Dim rows = f.dgv利用者一覧.Rows.Cast(Of DataGridViewRow).ToList
+        Assert.All(rows, Sub(r) Assert.Equal(12, r.Cells.Count))
+        Assert.Equal({"山田 花子|101号室", "川上 次郎|"}, rows.Select(Function(r) r.Cells("利用者名").Value & "|" & r.Cells("部屋番号").Value))
     End Sub
 End Class
