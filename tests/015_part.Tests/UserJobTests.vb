@@ -248,8 +248,9 @@ Public Class UserJobTests
     <Fact>
     Public Sub MedicineNotebook_ListsTheResidentsWithTheirRooms_AndThePaintedSheetStays()
         Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ],[レコード更新情報]) Values ('KY000001',N'山田',N'花子',N'女','1','2024/01/01'), ('KY000002',N'川上',N'次郎',N'男','1','2024/01/01')" & vbLf &
-              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
-              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[予約確定フラグ]) Values ('101.1','KY000001','2020-01-01','2099-12-31',N'特養用','1')")
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')")
+        ' The confirmed booking saved through the program's data access, as the booking bubble saves it.
+        Assert.True(New cデータ_予約情報 With {.FK_部屋コード = "101.1", .FK_利用者 = "KY000001", .開始日 = #2020-01-01#, .終了日 = #2099-12-31#, .利用形態 = "特養用", .予約確定フラグ = True}.SaveData(True))
         ' The notebook link (006) reads the database's name from FirstCare.ini beside the program: the program's own ini once it has started.
         Dim kept = fc.IniFc.GetString("MSEE", "db")
         fc.IniFc.PutString("MSEE", "db", PropRes.SQL_DbName)
