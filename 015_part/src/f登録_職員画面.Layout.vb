@@ -4,7 +4,9 @@ Imports System.Reflection
 ''' The designer's Part1 creates every control but places only some. Part2 to Part6 name the rest
 ''' after their fields, put the tab pages in their tab controls, and lay the others out plainly:
 ''' each control goes, in the order the controls are declared, into the empty group box or panel
-''' declared last before it (or the current tab page, or the form), one under another.
+''' declared last before it (or the current tab page, or the form); in each, the controls the
+''' designer did not place flow in rows below the placed ones, each field after a caption taken
+''' from its name (or its column), and the form scrolls.
 ''' </summary>
 Partial Class f登録_職員画面
 
@@ -44,11 +46,6 @@ Partial Class f登録_職員画面
             If c.Parent Is Nothing Then
                 Dim parent As Control = If(TypeOf c Is TabControl, Me, If(isBox, If(page, Me), If(box, If(page, CType(Me, Control)))))
                 If TypeOf c Is TabControl Then page = Nothing : box = Nothing
-                Dim y As Integer = 16
-                For Each s As Control In parent.Controls
-                    y = Math.Max(y, s.Bottom + 3)
-                Next
-                c.Location = New Point(6, y)
                 parent.Controls.Add(c)
             End If
             If isBox Then box = c
@@ -57,23 +54,89 @@ Partial Class f登録_職員画面
 
     Private Sub InitializeComponentPart5()
         For Each c As Control In 宣言順コントロール()
-            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then c.AutoSize = True
             If TypeOf c Is PictureBox Then CType(c, System.ComponentModel.ISupportInitialize).EndInit()
         Next
+        並べる(Me, 940)
+        Me.PictureBox1.SendToBack() ' the background picture
+        Me.AutoScroll = True
+    End Sub
+
+    ''' <summary>A field's caption: its name without the type prefix, or, for a name like TextBox2, its column.</summary>
+    Private Shared Function 見出し(c As Control) As String
+        If c.Name.Any(Function(ch) AscW(ch) > 127) Then Return c.Name.TrimStart("abcdefghijklmnopqrstuvwxyz".ToCharArray)
+        Return If(CStr(c.Tag) <> "", CStr(c.Tag).Split(","c)(0), c.Name)
+    End Function
+
+    Private Shared Function 入力欄(c As Control) As Boolean
+        Return TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox OrElse (TypeOf c Is UserControl AndAlso Not TypeOf c Is MyImage)
+    End Function
+
+    Private Shared Function 見える(c As Control) As Boolean
+        Return c.Dock = DockStyle.None AndAlso Not (TypeOf c Is Label AndAlso c.Text = "")
+    End Function
+
+    Private Function 見出しラベル(p As Control, c As Control) As Label
+        Dim l As New Label With {.Text = 見出し(c), .AutoSize = True}
+        p.Controls.Add(l)
+        l.Size = l.GetPreferredSize(Size.Empty)
+        Return l
+    End Function
+
+    ''' <summary>
+    ''' Lays out the boxes and pages inside p first, then p's own controls that the designer left
+    ''' unplaced, in rows no wider than w below the placed ones; a textless label holds nothing
+    ''' to see and is hidden. The designer adds a placed box's controls last one first.
+    ''' </summary>
+    Private Sub 並べる(p As Control, w As Integer)
+        Dim cs As List(Of Control) = p.Controls.Cast(Of Control).ToList()
+        For Each c As Control In cs
+            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then 並べる(c, If(c.Location.IsEmpty, 450, c.Width))
+            If TypeOf c Is TabControl Then
+                For Each pg As TabPage In CType(c, TabControl).TabPages
+                    If pg.Text = "" Then pg.Text = pg.Name
+                    並べる(pg, w - 12)
+                    For Each s As Control In pg.Controls.Cast(Of Control).Where(AddressOf 見える)
+                        c.Size = New Size(Math.Max(c.Width, s.Right + 14), Math.Max(c.Height, s.Bottom + 40))
+                    Next
+                Next
+            End If
+        Next
+        Dim placed As List(Of Control) = cs.Where(Function(c) Not c.Location.IsEmpty OrElse c.Dock <> DockStyle.None).ToList()
+        For Each c As Control In placed.Where(AddressOf 入力欄).ToList()
+            Dim l As Label = 見出しラベル(p, c)
+            l.Location = New Point(c.Left - l.Width - 3, c.Top + 3)
+            If l.Left < 0 OrElse cs.Any(Function(s) s IsNot c AndAlso 見える(s) AndAlso s.Bounds.IntersectsWith(l.Bounds)) Then p.Controls.Remove(l) : l.Dispose()
+        Next
+        Dim y As Integer = If(TypeOf p Is GroupBox, 16, 6), x As Integer = 6, rowH As Integer = 0
+        For Each c As Control In placed.Where(AddressOf 見える)
+            y = Math.Max(y, c.Bottom + 6)
+        Next
+        Dim items As List(Of Control) = cs.Except(placed).ToList()
+        If TypeOf p IsNot TabPage AndAlso TypeOf p IsNot Form AndAlso Not p.Location.IsEmpty Then items.Reverse()
+        Dim tabAt As Point = Point.Empty
+        For Each c As Control In items
+            If Not 見える(c) Then c.Visible = False : Continue For
+            If c.Text = "" AndAlso (TypeOf c Is ButtonBase OrElse TypeOf c Is GroupBox) Then c.Text = 見出し(c)
+            If TypeOf c Is ButtonBase OrElse TypeOf c Is Label Then c.Size = c.GetPreferredSize(Size.Empty)
+            If TypeOf c Is TabControl AndAlso Not tabAt.IsEmpty Then c.Location = tabAt : Continue For ' the edition's tabs share one place
+            Dim l As Label = If(入力欄(c), 見出しラベル(p, c), Nothing)
+            Dim lw As Integer = If(l Is Nothing, 0, l.Width + 3)
+            If x > 6 AndAlso x + lw + c.Width > w Then x = 6 : y += rowH + 6 : rowH = 0
+            If l IsNot Nothing Then l.Location = New Point(x, y + 3)
+            c.Location = New Point(x + lw, y)
+            If TypeOf c Is TabControl Then tabAt = c.Location
+            x += lw + c.Width + 12 : rowH = Math.Max(rowH, c.Height)
+        Next
+        If TypeOf p Is GroupBox OrElse TypeOf p Is Panel Then
+            For Each s As Control In p.Controls.Cast(Of Control).Where(AddressOf 見える)
+                p.Size = New Size(Math.Max(p.Width, s.Right + 10), Math.Max(p.Height, s.Bottom + 10))
+            Next
+        End If
     End Sub
 
     Private Sub InitializeComponentPart6()
         For Each c As Control In 宣言順コントロール()
             c.ResumeLayout(False)
-            If TypeOf c Is TabControl Then
-                Dim w As Integer = 400, h As Integer = 200
-                For Each pg As TabPage In CType(c, TabControl).TabPages
-                    For Each s As Control In pg.Controls
-                        w = Math.Max(w, s.Right + 30) : h = Math.Max(h, s.Bottom + 50)
-                    Next
-                Next
-                c.Size = New Size(w, h)
-            End If
         Next
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -53,15 +53,33 @@ Public Class RegJobTests
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
 
+    ''' <summary>The staff sheet as laid out: each field, scrolled to, lies inside the sheet, on top at its middle and on no other field; one entry refused without its 名.</summary>
     <Fact>
-    Public Sub Staff_SavedFromTheSheet_ListedAndShownAgain()
+    Public Sub Staff_EnteredOnTheSheetsFields_RefusedWithoutAName_ListedAndShownAgain()
         Start()
         Dim f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
+        f.Parent.Show() ' shown as to a user: the frame the tests start keeps its client area hidden
         Click(f.btn新規作成)
-        f.txt職員コード.Text = "S7" : f.txt姓.Text = "佐藤" : f.txt名.Text = "一郎" : f.txt姓_かな.Text = "さとう" : f.txt名_かな.Text = "いちろう"
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(p) p.Controls.Cast(Of Control).Where(Function(c) c.Visible AndAlso c.Left >= 0).SelectMany(Function(c) {c}.Concat(If(TypeOf c Is UserControl, Enumerable.Empty(Of Control), all(c))))
+        Dim fields = all(f).Where(Function(c) TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is UserControl).ToList
+        Assert.True(fields.Contains(f.txt名) AndAlso fields.Contains(f.chk施設長))
+        For Each c In fields
+            f.AutoScrollPosition = New Point(0, f.PointToClient(c.Parent.PointToScreen(c.Location)).Y - f.AutoScrollPosition.Y - 20) ' the scroll bar moved to it
+            Dim r = f.RectangleToClient(c.Parent.RectangleToScreen(c.Bounds)), hit As Control = f, n As Control = f
+            Assert.True(f.ClientRectangle.Contains(r), c.Name & " " & r.ToString)
+            Do While hit IsNot c AndAlso n IsNot Nothing
+                n = hit.GetChildAtPoint(hit.PointToClient(f.PointToScreen(r.Location + New Size(r.Width \ 2, r.Height \ 2))))
+                hit = If(n, hit)
+            Loop
+            Assert.Same(c, hit)
+            Assert.DoesNotContain(fields, Function(o) o IsNot c AndAlso o.Parent.RectangleToScreen(o.Bounds).IntersectsWith(c.Parent.RectangleToScreen(c.Bounds)))
+        Next
+        f.txt職員コード.Text = "S7" : f.txt姓.Text = "佐藤" : f.txt姓_かな.Text = "さとう" : f.txt名_かな.Text = "いちろう"
         f.chk施設長.Checked = True
         Click(f.Button2)
-        Assert.Equal({"保存しますか？"}, mBoxes)
+        f.txt名.Text = "一郎"
+        Click(f.Button2)
+        Assert.Equal({"保存しますか？", "名が入力されていません。 ", "保存しますか？"}, mBoxes)
         Assert.Contains(m職員リスト.SyokuinList, Function(x) x IsNot Nothing AndAlso x.SyokuinCode = "S7" AndAlso x.Sei = "佐藤")
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
         f = Open(Of f登録_職員画面)(en.タブシート_番号.各種登録情報_職員)
