@@ -89,13 +89,12 @@ Public Class c登録_祝祭日画面
     Sub initCombo()
         With クライアントForm.cmb和暦.Items
             .Clear()
-            .Add(New cComboData(fc.d日付関係.和暦Y(DateJp.CDate("2019/1/1"), False), 2019)) ' キー＝年
-            .Add(New cComboData(fc.d日付関係.和暦Y(DateJp.CDate("2018/1/1"), False), 2018)) ' キー＝年
-            .Add(New cComboData(fc.d日付関係.和暦Y(DateJp.CDate("2017/1/1"), False), 2017)) ' キー＝年
+            For y As Integer = Year(Now) To 2017 Step -1
+                .Add(New cComboData(fc.d日付関係.和暦Y(DateJp.CDate(y & "/1/1"), False), y)) ' キー＝年
+            Next
             Dim obj As cComboData
 
             For Each obj In クライアントForm.cmb和暦.Items
-                ' If the current year is not among the listed years, nothing is selected here.
                 If fc.ToInt(obj.内部キー, False) = Year(Now) Then
                     クライアントForm.cmb和暦.SelectedItem = obj
                     Exit For

@@ -39,6 +39,11 @@ Public Class cデータ_登録_祝祭日
         mCashManager.Update管理情報_祝祭日情報(adoObj)
         Return True
     End Function
+    ''' <summary>The date picked on the calendar, which no control of the sheet holds.</summary>
+    Public Overrides Function SaveData_Extra(ByVal adoObj As cAdo, ByRef isUpdate As Boolean) As Boolean
+        adoObj.SetDate("年月日", 年月日)
+        Return True
+    End Function
     Public Overrides Function DeleteData_Ado(ByVal adoObj As cAdo) As Boolean
 
         If MyBase.DeleteData_Ado(adoObj) = False Then Return False

@@ -48,8 +48,8 @@ Public Class RegJobTests
     End Function
 
     ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
-    Private Shared Sub Click(b As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    Private Shared Sub Click(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
 
@@ -266,5 +266,17 @@ Public Class RegJobTests
         f.lst居住サービス.SelectedIndex = 0
         Assert.Equal({"R01", "電気代", "120", "2.日単位"}, {f.txt課金コード.Text, f.txt課金名称.Text, f.txt金額.Text, f.cmb課金単位.Text})
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_居住サービス", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Holiday_OfThisYear_SavedAndListed()
+        Start()
+        Dim f = Open(Of f登録_祝祭日画面)(en.タブシート_番号.各種登録情報_その他情報, 2)
+        Assert.Equal(CStr(Year(Now)), CType(f.cmb和暦.SelectedItem, cComboData).内部キー)
+        Click(f.date05月.Controls.OfType(Of MyButton).First(Function(b) b._My文字列 = "3"))
+        f.TextBox1.Text = "創立記念日"
+        Click(f.Controls.OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Equal({"創立記念日 " & DateJp.CDate(Year(Now) & "/5/3").ToShortDateString}, f.lst祝祭日一覧.List.Select(Function(x) x.表示テキスト情報(1).表示テキスト & " " & DateJp.CDate(x.内部キー).ToShortDateString))
     End Sub
 End Class
