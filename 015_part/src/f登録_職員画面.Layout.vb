@@ -105,7 +105,7 @@ Partial Class f登録_職員画面
         For Each c As Control In placed.Where(AddressOf 入力欄).ToList()
             Dim l As Label = 見出しラベル(p, c)
             l.Location = New Point(c.Left - l.Width - 3, c.Top + 3)
-            If l.Left < 0 OrElse cs.Any(Function(s) s IsNot c AndAlso 見える(s) AndAlso s.Bounds.IntersectsWith(l.Bounds)) Then p.Controls.Remove(l) : l.Dispose()
+            If l.Left < 0 OrElse placed.Any(Function(s) s IsNot c AndAlso 見える(s) AndAlso s.Bounds.IntersectsWith(l.Bounds)) Then p.Controls.Remove(l) : l.Dispose()
         Next
         Dim y As Integer = If(TypeOf p Is GroupBox, 16, 6), x As Integer = 6, rowH As Integer = 0
         For Each c As Control In placed.Where(AddressOf 見える)
@@ -117,7 +117,7 @@ Partial Class f登録_職員画面
         For Each c As Control In items
             If Not 見える(c) Then c.Visible = False : Continue For
             If c.Text = "" AndAlso (TypeOf c Is ButtonBase OrElse TypeOf c Is GroupBox) Then c.Text = 見出し(c)
-            If TypeOf c Is ButtonBase OrElse TypeOf c Is Label Then c.Size = c.GetPreferredSize(Size.Empty)
+            If TypeOf c Is ButtonBase OrElse TypeOf c Is Label Then c.AutoSize = True : c.Size = c.GetPreferredSize(Size.Empty)
             If TypeOf c Is TabControl AndAlso Not tabAt.IsEmpty Then c.Location = tabAt : Continue For ' the edition's tabs share one place
             Dim l As Label = If(入力欄(c), 見出しラベル(p, c), Nothing)
             Dim lw As Integer = If(l Is Nothing, 0, l.Width + 3)
