@@ -1,7 +1,8 @@
 Partial Public Module xData
     Partial Public Class nネットワーク関係_DATA
+        ''' <summary>The computer's name in capitals, as Windows gives it (Mono gives the host name as it is).</summary>
         Public Shared Function コンピュータ名() As String
-            Return Environment.MachineName
+            Return UCase(Environment.MachineName)
         End Function
 
         ''' <summary>
