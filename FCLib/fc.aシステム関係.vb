@@ -34,9 +34,15 @@ Partial Public Module xData
 
         ''' <summary>
         ''' Runs a command line ("exe" args); with isWait the call returns when the program ends.
+        ''' The program's path goes to Shell with the system's separator, and with ".exe" where it has no extension,
+        ''' as Windows reads it: Mono's Shell takes "\" literally and adds no ".exe".
         ''' </summary>
         Public Shared Sub プログラムの起動(ByVal iコマンド As String, ByVal isWait As Boolean, ByVal iStyle As AppWinStyle)
-            Shell(iコマンド, iStyle, isWait)
+            Dim exe As String = If(iコマンド.StartsWith(""""), iコマンド.Split(""""c)(1), iコマンド.Split(" "c)(0))
+            Dim args As String = iコマンド.Substring(exe.Length + If(iコマンド.StartsWith(""""), 2, 0))
+            exe = exe.Replace("\"c, IO.Path.DirectorySeparatorChar)
+            If IO.Path.GetExtension(exe) = "" Then exe &= ".exe"
+            Shell("""" & exe & """" & args, iStyle, isWait)
         End Sub
 
         Public Shared Sub 強制終了()
