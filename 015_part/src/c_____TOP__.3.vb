@@ -499,7 +499,7 @@ Public Class c維持管理_TOP画面
 							End If
 							' Remembers the folder of the chosen file as the starting folder for
 							' next time.
-							PropIni.バックアップファイル_フォルダ名 = Mid(mBackup.mBackupRestoreFullPath, 1, InStrRev(mBackup.mBackupRestoreFullPath, "\") - 1)
+							PropIni.バックアップファイル_フォルダ名 = IO.Path.GetDirectoryName(mBackup.mBackupRestoreFullPath)
 							ret = True
 						End If
 					End If
