@@ -25,7 +25,7 @@ Public Class f維持管理_TOP画面
     Friend lbl初期インストール日時 As New Label With {.Location = New Point(120, 72), .AutoSize = True}
     Friend GroupBox1 As New GroupBox With {.Text = "サポート", .Location = New Point(360, 12), .Size = New Size(344, 200)}
     Friend GroupBox4 As New GroupBox With {.Text = "バージョンアップ", .Location = New Point(360, 220), .Size = New Size(344, 120)}
-    Friend GroupBox5 As New GroupBox With {.Text = "体験版", .Location = New Point(360, 348), .Size = New Size(344, 72)}
+    Friend GroupBox5 As New GroupBox With {.Text = "体験版", .Location = New Point(360, 428), .Size = New Size(344, 72)} ' below GroupBox4, which the 特養・老健・医療院 editions make as tall as GroupBox1
     Friend grpVer移行 As New GroupBox With {.Text = "Ver移行", .Location = New Point(12, 348), .Size = New Size(344, 114)}
     Friend SaveFileDialog1 As New SaveFileDialog
     Friend OpenFileDialog1 As New OpenFileDialog
