@@ -175,6 +175,32 @@ Public Class BillJobTests
         Assert.Equal({"国保連", "1370000001", "2名", "様式第八", "    .CD.    "}, h.My一覧SelectList1.Items.Single.表示テキスト情報.Skip(2).Take(5).Select(Function(t) t.表示テキスト))
     End Sub
     <Fact>
+    Public Sub ServiceCertificate_FromTheList_OpensTheViewer()
+        Start()
+        Dim boxes As New List(Of String)
+        BulkExpand(月初, boxes)
+        ' The program's ini is the FirstCare.ini beside it (its start reads it), which 請求viewer reads too: it names the test's database.
+        Dim ini = fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("FirstCare.ini"), 元 = File.ReadAllText(ini)
+        fc.IniFc = New cIniFile(ini)
+        fc.IniFc.PutString("MSEE", "db", PropRes.SQL_DbName)
+        Dim shown = False ' the program waits for the viewer: it is closed once its window (named after its data is read) shows
+        Dim watcher As New Threading.Thread(Sub()
+                                                shown = RestartJobTests.WindowShown("viewer -")
+                                                RestartJobTests.EndChildren("請求viewer.exe")
+                                            End Sub)
+        Try
+            watcher.Start()
+            Using AnswerYes(boxes)
+                Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btnサービス計画証明書印刷)
+            End Using
+            watcher.Join()
+        Finally
+            File.WriteAllText(ini, 元)
+        End Try
+        Assert.StartsWith("請求計算が終了しました。 (延べ人数：2 名", boxes.Last)
+        Assert.True(shown)
+    End Sub
+    <Fact>
     Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
         Dim 先月 = 月初.AddMonths(-1)
         Start(予約開始:=先月)
