@@ -10,14 +10,14 @@ Public Class fケア実績_利用者別_一覧
     Friend WithEvents My一覧SelectList1 As New My一覧SelectList
     Friend WithEvents My施設_サービス種類ボタン1 As New My施設_サービス種類ボタン
     Friend WithEvents SaveFileDialog1 As New SaveFileDialog
-    Friend WithEvents btnサービス計画証明書印刷 As New Button
+    Friend WithEvents btnサービス計画証明書印刷 As New Button With {.Text = "サービス提供証明書"}
     Friend WithEvents btn事業所_利用者別一覧 As New MyButton
     Friend WithEvents btn利用票確定印刷 As New Button
     Friend WithEvents btn利用者_事業所別一覧 As New Button
     Friend WithEvents btn利用者別一覧 As New Button
     Friend WithEvents btn在所者集計 As New Button
     Friend WithEvents btn実績データCSV出力 As New Button
-    Friend WithEvents btn実績一括月展開 As New Button
+    Friend WithEvents btn実績一括月展開 As New Button With {.Text = "実績の一括月展開"}
     Friend WithEvents btn実績一覧CSV出力 As New Button
     Friend WithEvents btn実績集計表印刷 As New Button
     Friend WithEvents btn特定事業所集中一覧表印刷 As New Button
