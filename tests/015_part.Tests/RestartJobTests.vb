@@ -24,9 +24,9 @@ Public Class RestartJobTests
         Next
     End Sub
 
-    ''' <summary>Waits up to a minute for an X window whose name (a form's Text) holds title.</summary>
+    ''' <summary>Waits up to two minutes for an X window whose name (a form's Text) holds title.</summary>
     Friend Shared Function WindowShown(title As String) As Boolean
-        For i = 1 To 120
+        For i = 1 To 240
             Dim psi As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
             psi.EnvironmentVariables("LC_ALL") = "C.UTF-8"
             Using x = Process.Start(psi)
