@@ -28,7 +28,8 @@ Public Class f施設利用管理_送迎一覧
     Friend txt氏名 As New TextBox With {.Location = New Point(630, 118), .Size = New Size(190, 20)}
     Friend lbl表示件数 As New Label With {.Location = New Point(230, 160), .AutoSize = True}
     Friend btn印刷 As New Button With {.Text = "印刷", .Tag = "印刷", .Location = New Point(900, 156), .Size = New Size(90, 28)}
-    Friend 送迎一覧BindingSource As New BindingSource
+    ' Typed by its row class from the start, so the grid's columns are bound to the row's properties before any row comes.
+    Friend 送迎一覧BindingSource As New BindingSource With {.DataSource = GetType(E)}
     Friend view送迎 As New DataGridView With {.Location = New Point(12, 200), .Size = New Size(990, 420), .AllowUserToAddRows = False, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
     Friend col入所区分, col送迎加算有無, col送迎車, col運転手, col同行者, col送迎時メモ As DataGridViewTextBoxColumn
 

@@ -123,10 +123,11 @@ Public Class PrintJobTests
     Public Sub TransportList_ListsTheDaysAdmission_AndPrintsIt()
         Dim today = Date.Today.ToString("yyyy-MM-dd")
         Start("Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[開始日],[開始時刻],[終了日],[終了時刻],[FK_利用者],[予約確定フラグ],[利用形態],[FK_送迎_入所]) Values ('101.1','" & today & "','10:30','" & Date.Today.AddDays(30).ToString("yyyy-MM-dd") & "','',N'KY0001','1',N'入所',1)" & vbLf &
-              "Insert Into [T_施設利用管理_送迎情報] ([PK_送迎],[送迎区分],[FK_利用者],[運転手職員コード],[送迎時メモ]) Values (1,1,'KY0001','S1',N'車椅子で乗車')")
+              "Insert Into [T_施設利用管理_送迎情報] ([PK_送迎],[送迎区分],[FK_利用者],[運転手職員コード],[送迎時メモ]) Values (1,1,'KY0001','S1',N'車椅子で乗車')" & vbLf &
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1]) Values ('101',N'本館',N'101号室',1,'A')")
         Dim f = Open(Of f施設利用管理_送迎一覧)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_送迎管理)
-        Dim rows = f.送迎一覧BindingSource.List.OfType(Of c一覧表示_送迎管理).ToArray
-        Assert.Equal({"佐藤 一郎|10:30|山田 花子|車椅子で乗車"}, rows.Select(Function(r) $"{r.表示用_利用者名}|{r.表示用_入退所時刻}|{r.表示用_運転手}|{r.表示用_送迎時メモ}").ToArray)
+        ' The grid's row as the user sees it.
+        Assert.Equal({"佐藤 一郎|101号室|10:30|山田 花子|車椅子で乗車"}, f.view送迎.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {"表示用_利用者名", "表示用_部屋", "表示用_入退所時刻", "表示用_運転手", "表示用_送迎時メモ"}.Select(Function(c) r.Cells(c).FormattedValue))).ToArray)
         Click(f.btn印刷)
         Dim p = Printed()
         Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
