@@ -18,7 +18,6 @@ Public Class My詳細行_R4_3_専門職コメント
         Call SetContextMenu("T_施設利用管理_R4_3_専門職コメント行", wList)
         mData = New cデータ_R4_3_専門職コメント行(wList, "T_施設利用管理_R4_3_専門職コメント行")
     End Sub
-    Private mData As cデータ_R4_3_専門職コメント行
 
     Public Overrides Sub SelectedChanged()
         MyBase.SelectedChanged()

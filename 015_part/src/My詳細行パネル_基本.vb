@@ -104,7 +104,8 @@ Public MustInherit Class My詳細行パネル_基本
         For Each d As cデータ_基本 In iデータ
             Dim r As My詳細行_基本 = InvokeMakeGyoData()
             行_Init(r, 画面_Pnl追加行.Controls.Count)
-            r.mData = d
+            ' The row keeps the record its controls are bound to (made with the row) and takes the read one's values.
+            cデータ_基本.CopyTo(d, r.mData)
             r.Data2Screen()
             画面_Pnl追加行.Controls.Add(r)
         Next

@@ -95,6 +95,15 @@ Public Class cR4_4_判定会議
 		w画面 = Nothing
 	End Sub
 
+	''' <summary>The attendee panel's ＋ adds a line; its changes and its size join the sheet as the other R4 sheets join their row panels.</summary>
+	Public Overrides Sub AddHandler_Sub()
+		MyBase.AddHandler_Sub()
+		With クライアントForm
+			AddHandler .MyButton1._MyClick, AddressOf .MyPanel_R4_判定会議_出席者1.Add
+			AddHandler .MyPanel_R4_判定会議_出席者1.TextChanged, AddressOf Event_値変更
+			AddHandler .MyPanel_R4_判定会議_出席者1.SizeChanged, AddressOf クライアントForm_Controls_SizeChanged
+		End With
+	End Sub
 
 	Public Overrides Sub InvokeData2Screen()
 		MyBase.InvokeData2Screen()

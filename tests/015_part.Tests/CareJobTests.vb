@@ -52,8 +52,8 @@ Public Class CareJobTests
     End Function
 
     ''' <summary>Clicks (the frame the tests start keeps its client forms hidden), then the main frame's timer ticks.</summary>
-    Private Shared Sub Click(b As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    Private Shared Sub Click(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
         RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Nothing, EventArgs.Empty)
     End Sub
 
@@ -196,6 +196,51 @@ Public Class CareJobTests
         Next
         Return shown
     End Function
+
+    ''' <summary>R4 pages 2 (専門職コメント), 4 (暫定ケアプラン) and 7 (総合計画書2): the lines of the sheet the intake or assessment made
+    ''' and one added with 行追加, typed and saved, show again; edited and saved, show the edit.</summary>
+    <Theory, InlineData(2), InlineData(4), InlineData(7)>
+    Public Sub R4_Lines_AddedAndEdited_SavedAndShownAgain(page As Integer)
+        Start(Resident)
+        TwoAssessments()
+        Dim f As Form = Nothing
+        Dim panel = Function() All(f).OfType(Of My詳細行パネル_基本).Single
+        Dim boxes = Function() panel().画面_Pnl追加行.Controls.Cast(Of Control).Select(Function(r) All(r).OfType(Of TransTextbox).First(Function(t) t.Enabled AndAlso t.Tag IsNot Nothing))
+        Dim open = Sub()
+                       f = OpenR4(Of Form)(page)
+                       Field(Of ComboBox)(f, "cmbアセスメント作成日").SelectedIndex = 0
+                   End Sub
+        open()
+        For Each d In f.Controls.Find("MyDate1", True).OfType(Of MyDate)
+            d._My日付 = #2024-04-01#
+        Next
+        Click(Field(Of Button)(panel(), "btn行追加"))
+        ' The lines the sheet came with and the added one typed and saved, shown again; then each edited, saved and shown again.
+        For Each word In {"行", "改"}
+            Dim n = 0
+            For Each t In boxes().ToList
+                t.Text = word & n : n += 1
+            Next
+            Click(Field(Of Button)(f, "btn保存"))
+            open()
+            Assert.Equal(Enumerable.Range(0, n).Select(Function(i) word & i), boxes().Select(Function(t) t.Text))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub R4_Meeting_AttendeeAddedWithPlus_SavedAndShownAgain()
+        Start(Resident)
+        TwoIntakes()
+        Dim f = OpenR4(Of fR4_4_判定会議)(3)
+        f.cmbアセスメント作成日.SelectedIndex = 0
+        f.MyDate1._My日付 = #2024-04-01#
+        Click(f.MyButton1)
+        f.MyPanel_R4_判定会議_出席者1.Controls.OfType(Of MyGyo_R4_判定会議_出席者).Single.ComboBox2.SelectedIndex = 1 ' S1
+        Click(f.btn保存)
+        f = OpenR4(Of fR4_4_判定会議)(3)
+        f.cmbアセスメント作成日.SelectedIndex = 0
+        Assert.Equal({"S1"}, f.MyPanel_R4_判定会議_出席者1.Controls.OfType(Of MyGyo_R4_判定会議_出席者).Select(Function(r) CType(r.ComboBox2.SelectedItem, cComboData).内部キー))
+    End Sub
 
     <Fact>
     Public Sub R4_TotalPlan1_AssessmentsRowsAndANewOneSaved_ShownAgain()
@@ -385,7 +430,11 @@ Public Class CareJobTests
         Assert.Equal({"介護", "看護"}, cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing).Select(Function(g) g.グループ名))
     End Sub
 
-    Private Shared Function Field(Of T As Control)(f As Form, name As String) As T
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
+
+    Private Shared Function Field(Of T As Control)(f As Control, name As String) As T
         Return CType(f.Controls.Find(name, True).First, T)
     End Function
 
