@@ -11,11 +11,12 @@ Public Class KeikakuTests
         Assert.Equal("A病院", row.Controls(0).Text)
         Assert.Equal("食事", row.Controls(2).Text)
         row.Controls(0).Text = "B病院"
-        Assert.Same(stored, p.行Screen2Data().Single)
-        Assert.Equal("B病院", stored.照会先)
+        ' The row's own record (bound to its controls) holds the stored row's key and the edit.
+        Dim read = CType(p.行Screen2Data().Single, cデータ_照会内容_詳細)
+        Assert.Equal({"k1", "B病院", "食事"}, {read.更新キー, read.照会先, read.照会内容})
         p.選択行 = CType(row, My詳細行_基本)
         p.行削除(Nothing, EventArgs.Empty)
         Assert.Empty(p.行Screen2Data())
-        Assert.Same(stored, p.削除行データ.Single)
+        Assert.Equal("k1", p.削除行データ.Single.更新キー)
     End Sub
 End Class
