@@ -803,7 +803,8 @@ Module Run
         End If
 
         'メインフォームにフォーカス
-        Win32API.SetForegroundWindow(メインフレームForm.Handle)
+        ' Through WinForms: Mono has no user32 (Win32API.SetForegroundWindow).
+        メインフレームForm.Activate()
 
     End Sub
 

@@ -43,7 +43,7 @@ Public MustInherit Class cV4_吹き出し_予約_共通 : Inherits c画面_基�
 		frm.Region = rgn
 		' The region is built from the path, so the path is not needed after this.
 		path.Dispose()
-		rgn.Dispose()
+		' The region is not disposed: Mono keeps the one given and clips each paint with it.
 	End Sub
 
 	''' <summary>

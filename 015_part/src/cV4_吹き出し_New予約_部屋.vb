@@ -38,6 +38,26 @@ Partial Public Class cV4_吹き出し_New予約_部屋
         mRoom = 部屋.部屋名称 & " " & 部屋(mData.FK_部屋コード)
         m初期表示_氏名 = ""
         クライアントForm = New f吹き出し_New部屋予約
+        ' 居住の種類, as the bookings keep it: index 1 the facility's single room (a unit facility's ユニット型個室), 2 多床室.
+        Dim isユニット As Boolean = cCashJigyosyo.f_Get施設区分_タイプ(0) = cCashJigyosyo.en施設区分_タイプ.ユニット施設
+        Dim 個室 As New cComboData("個室", "個室"), ユ個室 As New cComboData("ユニット型個室", "ユ個室")
+        ' The add-on panel's combos the add-on loops pass by name: 重度療養管理加算's 摘要 (入所者の状態), and 排せつ支援開始月, a
+        ' blank (no key) and the months, as the month lists give them (2018/4 to six months ahead, newest first).
+        mConst重度療養管理加算の摘要名称 = "重度療養管理加算の摘要"
+        With クライアントForm.cmb排せつ支援開始月.Items
+            .Add(New cComboData("", Nothing))
+            Dim 月 As Date = fc.d日付関係.月初(fc.d日付関係.当日(False)).AddMonths(6)
+            While #4/1/2018# <= 月
+                .Add(New cComboData(月.ToString("yyyy年MM月"), 月.ToString("yyyy/MM/dd")))
+                月 = 月.AddMonths(-1)
+            End While
+        End With
+        s_initコントロール_最初の段階の初期化() ' the add-on panel, read and shown by a change as by a new booking
+        クライアントForm.cmb居住の種類.Items.AddRange({New cComboData("", ""), If(isユニット, ユ個室, 個室), New cComboData("多床室", "多床室"), If(isユニット, 個室, ユ個室), New cComboData("ユニット型準個室", "準個室")})
+        ' The screen it opens over stays Run's saved form, as the other bubbles leave it.
+        Run.SaveクライアントForm = Run.クライアントForm
+        Run.クライアントForm = クライアントForm
+        CreateControlList()
     End Sub
 
 #Region "画面"

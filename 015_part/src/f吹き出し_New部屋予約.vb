@@ -34,7 +34,8 @@ Public Class f吹き出し_New部屋予約
     Public ReadOnly cmb居住の種類 As New ComboBox With {.Left = 220, .Top = 142, .Width = 120, .DropDownStyle = ComboBoxStyle.DropDownList}
     Public ReadOnly Label13 As New Label With {.Text = "多床室摘要理由", .Left = 350, .Top = 146, .AutoSize = True}
     Public ReadOnly cmb多床室摘要理由 As New ComboBox With {.Left = 440, .Top = 142, .Width = 110, .DropDownStyle = ComboBoxStyle.DropDownList}
-    Public ReadOnly cmb入所者の状態 As New ComboBox With {.Left = 440, .Top = 170, .Width = 110, .DropDownStyle = ComboBoxStyle.DropDownList}
+    ''' <summary>重度療養管理加算's 摘要: in pnl加減算, named so that the panel's loops fill it with the 摘要 and leave its value to the bubble.</summary>
+    Public ReadOnly cmb入所者の状態 As New ComboBox With {.Name = "cmb重度療養管理加算の摘要", .Left = 130, .Top = 44, .Width = 140, .DropDownStyle = ComboBoxStyle.DropDownList}
 
     Public ReadOnly dateカレンダー_開始日 As New MyCalendar With {.Left = 10, .Top = 200, .Width = 200, .Height = 160}
     Public ReadOnly dateカレンダー_終了日 As New MyCalendar With {.Left = 220, .Top = 200, .Width = 200, .Height = 160}
@@ -72,11 +73,11 @@ Public Class f吹き出し_New部屋予約
         FormBorderStyle = FormBorderStyle.None
         ClientSize = New Size(560, 640)
         pnl利用形態.Controls.AddRange({radioショート用, radio老健用})
-        pnl加減算.Controls.AddRange({chk21短期_医療連携強化加算, cmb短期21_利用者の状態, chk療養食加算, cmb療養食加算回数, cmb排せつ支援開始月})
+        pnl加減算.Controls.AddRange({chk21短期_医療連携強化加算, cmb短期21_利用者の状態, chk療養食加算, cmb療養食加算回数, cmb排せつ支援開始月, cmb入所者の状態})
         zBase保険者情報.Controls.AddRange({txt保険者番号, txt被保険者番号})
         base背景.Controls.AddRange({lblサービス種類タイトル, btnOK, btnCancel, btn削除, Label3, hist予約担当者, Label4, date予約有効期限, chk予約確定,
             chk氏名を直接入力, txt予約者氏名, cmb性別, zBase保険者情報, hist居宅介護支援事業所名, histケアマネ氏名, pnl利用形態, cmb居住の種類, Label13,
-            cmb多床室摘要理由, cmb入所者の状態, dateカレンダー_開始日, dateカレンダー_終了日, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
+            cmb多床室摘要理由, dateカレンダー_開始日, dateカレンダー_終了日, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
             lbl期間_開始日, lbl期間_終了日, lblDuration, MyDate1, RadioButton1, RadioButton3, RadioButton4, CheckBox1, CheckBox2, CheckBox3, CheckBox4,
             CheckBox16, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
         Controls.AddRange({picタイトル, base背景})

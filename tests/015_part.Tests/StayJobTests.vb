@@ -110,6 +110,75 @@ Public Class StayJobTests
         Assert.True(bed.FK_利用者 = "U1" AndAlso bed.Is外泊中)
         Assert.Equal(1, v.表示中_ベッド数)
     End Sub
+    ' A double-click on bed code's day of the 空床管理 view, as the user's mouse gives it (21 dots a day, 17 a row).
+    Private Shared Sub DoubleClickBed(code As String, day As Integer)
+        Dim v = DirectCast(Run.クライアントForm, f施設利用管理_空床管理).Myビュー_日常業務デイ1
+        Dim pic = v.Controls.Find("picスケジュール1", True)(0)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 2, (day - 1) * 21 + 10, v.表示用_Items.FindIndex(Function(b) b.コード = code) * 17 + 8, 0)
+        For Each m In {"OnMouseMove", "OnMouseDown", "OnMouseDoubleClick"}
+            pic.GetType.GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {e})
+        Next
+    End Sub
+
+    ' KY1's bookings of the bed's month in the view, and as stored.
+    Private Shared Function Bookings(code As String) As String()
+        Return DirectCast(Run.クライアントForm, f施設利用管理_空床管理).Myビュー_日常業務デイ1.Items.Single(Function(b) b.コード = code).予約情報リスト.
+            Where(Function(r) r.FK_利用者 = "KY1").Select(Function(r) $"{r.開始日:dd} {r.開始時刻}-{r.終了日:yyyy-MM-dd} {r.予約確定フラグ}").ToArray
+    End Function
+
+    ' 空床管理 (入所期間管理): the booking bubble from a double-click on an empty bed-day refuses a booking of no one;
+    ' KY1, picked in the list, booked from the 1st in room 102 and confirmed, is shown in the view and in 床部屋状況 and
+    ' carried into the month plan; changed (start time) and moved to room 103 on the 2nd, shown so.
+    <Fact>
+    Public Sub RoomBookings_MadeConfirmedChangedAndMovedInTheBubble()
+        Start(KY1 & vbLf & "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'1.従来型個室')" & vbLf &
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('103',N'本館',N'103号室',1,'A',N'1.従来型個室')")
+        Dim boxes As New List(Of String)
+        Dim Bubble = Function() DirectCast(Run.クライアントClass, cV4_吹き出し_New予約_部屋).クライアントForm
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
+        Using AnswerYes(boxes)
+            DoubleClickBed("102.1", 1)
+            Click(Bubble().btnOK)
+            Application.DoEvents()
+            Assert.Equal({"予約者氏名を入力してください。"}, boxes)
+            Click(Bubble().btnCancel)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            DoubleClickBed("102.1", 1)
+            Bubble().chk予約確定.Checked = True
+            Click(Bubble().btnOK)
+            Application.DoEvents()
+        End Using
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "[FK_利用者] = 'KY1'"))
+        Assert.Equal({"01 -2099-12-31 True"}, Bookings("102.1"))
+
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
+        Assert.Equal("KY1", DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1.Items.Single(Function(r) r.コード = "102.1").FK_利用者)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Click(DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).btn外泊情報を反映)
+            Application.DoEvents()
+        End Using
+        Assert.Equal("［部屋予約］情報を反映しますか？", boxes(0))
+        Assert.Contains(DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト, Function(r) r.予定_請求回数 = Date.DaysInMonth(月初.Year, 月初.Month))
+
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
+        Using AnswerYes(boxes)
+            DoubleClickBed("102.1", 1)
+            Bubble().time開始時刻.Text = "10:00"
+            Click(Bubble().btnOK)
+            Application.DoEvents()
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            DoubleClickBed("103.1", 2)
+            Click(Bubble().btnOK)
+            Application.DoEvents()
+        End Using
+        Dim 二日 As String = 月初.AddDays(1).ToString("yyyy-MM-dd")
+        Assert.Equal({"01 10:00-" & 二日 & " True"}, Bookings("102.1"))
+        Assert.Equal({"02 -2099-12-31 True"}, Bookings("103.1"))
+    End Sub
     ' Answers each message box and dialog with its first button (Yes, OK), as RegJobTests does, and notes their texts.
     Private Shared Function AnswerFirst(texts As List(Of String)) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
