@@ -130,9 +130,9 @@ Partial Public Class cV4_吹き出し_New予約_部屋
 
                 '性別
                 If mData.en性別 = FCLib.en.部屋情報_性別.女 Then
-                    .cmb性別.SelectedIndex = 1
+                    .cmb性別.SelectedIndex = 2 ' 女性 (the list: 不明, 男性, 女性)
                 ElseIf mData.en性別 = FCLib.en.部屋情報_性別.男 Then
-                    .cmb性別.SelectedIndex = 2
+                    .cmb性別.SelectedIndex = 1 ' 男性
                 End If
 
                 .hist居宅介護支援事業所名._Myデータ取得または設定 = mData.申込み支援事業所名

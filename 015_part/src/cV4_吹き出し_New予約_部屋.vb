@@ -32,7 +32,8 @@ Partial Public Class cV4_吹き出し_New予約_部屋
         End If
         ' The end date of an open-ended stay, as the room lists read it.
         m無期限_退所日 = #12/31/2099#
-        mIs退所日_デフォルト設定 = True
+        ' The default end date is only for a stay with none (open-ended) yet: a stored end date stays.
+        mIs退所日_デフォルト設定 = mData.終了日 = m無期限_退所日
         Dim 部屋 As cデータ_NewType_登録_部屋情報 = mCashManager.Get部屋情報(mData.FK_部屋コード)
         mFloor = 部屋.棟名 & " " & 部屋.フロア情報
         mRoom = 部屋.部屋名称 & " " & 部屋(mData.FK_部屋コード)
@@ -58,6 +59,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
         Run.SaveクライアントForm = Run.クライアントForm
         Run.クライアントForm = クライアントForm
         CreateControlList()
+        s_show退所日カレンダーなどの設定_非設定() ' the 退所日 button's caption (set or not) for the booking's end date
     End Sub
 
 #Region "画面"

@@ -120,10 +120,10 @@ Public Class StayJobTests
         Next
     End Sub
 
-    ' KY1's bookings of the bed's month in the view, and as stored.
+    ' KY1's bookings of the bed's month in the view, as stored (day, time, end, 予約確定, sex).
     Private Shared Function Bookings(code As String) As String()
         Return DirectCast(Run.クライアントForm, f施設利用管理_空床管理).Myビュー_日常業務デイ1.Items.Single(Function(b) b.コード = code).予約情報リスト.
-            Where(Function(r) r.FK_利用者 = "KY1").Select(Function(r) $"{r.開始日:dd} {r.開始時刻}-{r.終了日:yyyy-MM-dd} {r.予約確定フラグ}").ToArray
+            Where(Function(r) r.FK_利用者 = "KY1").Select(Function(r) $"{r.開始日:dd} {r.開始時刻}-{r.終了日:yyyy-MM-dd} {r.予約確定フラグ} {r.性別}").ToArray
     End Function
 
     ' 空床管理 (入所期間管理): the booking bubble from a double-click on an empty bed-day refuses a booking of no one;
@@ -150,7 +150,7 @@ Public Class StayJobTests
             Application.DoEvents()
         End Using
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "[FK_利用者] = 'KY1'"))
-        Assert.Equal({"01 -2099-12-31 True"}, Bookings("102.1"))
+        Assert.Equal({"01 -2099-12-31 True 女性"}, Bookings("102.1"))
 
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
         Assert.Equal("KY1", DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1.Items.Single(Function(r) r.コード = "102.1").FK_利用者)
@@ -176,8 +176,8 @@ Public Class StayJobTests
             Application.DoEvents()
         End Using
         Dim 二日 As String = 月初.AddDays(1).ToString("yyyy-MM-dd")
-        Assert.Equal({"01 10:00-" & 二日 & " True"}, Bookings("102.1"))
-        Assert.Equal({"02 -2099-12-31 True"}, Bookings("103.1"))
+        Assert.Equal({"01 10:00-" & 二日 & " True 女性"}, Bookings("102.1"))
+        Assert.Equal({"02 -2099-12-31 True 女性"}, Bookings("103.1"))
     End Sub
     ' Answers each message box and dialog with its first button (Yes, OK), as RegJobTests does, and notes their texts.
     Private Shared Function AnswerFirst(texts As List(Of String)) As Timer
