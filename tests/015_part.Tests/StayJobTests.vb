@@ -149,7 +149,7 @@ Public Class StayJobTests
             Click(Bubble().btnOK)
             Application.DoEvents()
         End Using
-        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "[FK_利用者] = 'KY1'"))
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "")) ' U1's and KY1's: none of no one
         Assert.Equal({"01 -2099-12-31 True 女性"}, Bookings("102.1"))
 
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
