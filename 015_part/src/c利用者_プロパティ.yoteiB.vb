@@ -52,6 +52,7 @@ Partial Public Class c利用者_プロパティ
             If a._部屋予約情報 Is Nothing Then Continue For
             a._部屋マスター = mCashManager.Get部屋情報(a._部屋予約情報.FK_部屋コード)
             a._p居住の種類 = CType(fc.ToInt(f_convert居住の種類(a._部屋予約情報.ベッドの種類), False), enum居住の種類)
+            a._p多床室の摘要理由 = CType(fc.ToInt(a._部屋予約情報.多床室摘要理由, False), enum多床室の摘要理由)
             a.s_Set加減算From部屋予約()
         Next
     End Sub

@@ -137,9 +137,9 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             .Calc前月までの短期利用日数情報(nモード, d対象年月)
             .Set前月までのサービス種類別利用事業所情報(d対象年月, nモード)
             If IsStatus空で読込み AndAlso .DB月単位情報_プラン IsNot Nothing Then .DB月単位情報_プラン.状態 = ""
-            ' A month not stored yet saves its rows under the new header the month combo made.
+            ' A month not stored yet saves its rows under the new header the month combo made (plan or actual by mode).
             Dim o新規 As cV4_請求_月単位情報 = cV4_請求_月単位情報.Find(mCmb対象年月リスト, propSelected_Cmb対象年月.内部キー)
-            If Not Is実績 AndAlso o新規 IsNot Nothing AndAlso o新規.Is新規スケジュール Then .DB月単位情報_プラン = o新規
+            If o新規 IsNot Nothing AndAlso o新規.Is新規スケジュール Then If Is実績 Then .DB月単位情報_実績 = o新規 Else .DB月単位情報_プラン = o新規
         End With
         m利用者_プロパティ = New c利用者_プロパティ(nモード, True, True, mSelected利用者Key, fc.d日付関係.西暦YM_Int(d対象年月))
         mIsNeed請求計算_予定 = True

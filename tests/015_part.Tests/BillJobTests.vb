@@ -95,6 +95,11 @@ Public Class BillJobTests
         Assert.Equal("", String.Join(vbLf, faults.Select(Function(x) x.ToString))) ' the screen painted without a fault
         ' Each run asked only which way to expand and whether to save: no error box.
         Assert.Equal(Enumerable.Repeat({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, 2).SelectMany(Function(x) x), boxes)
+        ' Reopened, the month not stored before shows its saved results (rows under the month's header, as 調定 reads them).
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_月間個人予定, 0)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+        Dim row = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3013")
+        Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.実績_請求回数)
         ' Last month by the bulk expansion (実績の一括月展開, everyone checked).
         boxes.Clear()
         Assert.StartsWith("選択済:2件", BulkExpand(先月, boxes))
@@ -154,7 +159,7 @@ Public Class BillJobTests
             Click(f.btn選択先へ出力)
             Application.DoEvents()
         End Using
-        Assert.StartsWith("調定が終了しました。 (請求ファイル：1 件", boxes(0))
+        Assert.StartsWith("調定が終了しました。 (請求ファイル：1 件、エラー人数：0 名)", boxes(0)) ' the bookings' 多床室摘要理由 in the claim
         ' The office's file: its summary (two claims of 30 days: 650 and 700 units at 10 yen, 90% from the insurer), then
         ' each resident's basic record, the detail line of the base service of the shipped master and the total.
         Dim file = IO.Path.Combine(PropIni.請求オプション_CD_R出力フォルダ, "特養版", fc.d日付関係.和暦YM(先月, False) & "分", "J1370000001", "H" & fc.d日付関係.__和暦YYYYMM_内部用(先月) & "01.csv")
