@@ -95,8 +95,23 @@ Public MustInherit Class c一覧表示_基本クラス
     Public Overrides Sub クライアントForm_Myプログラム開始()
         If Not Is初回のみ実行 Then
             InitContorols()
+            If 画面_基準年月combo IsNot Nothing Then
+                ' The screen's own month list, filled as the other month lists are, on the screen's month.
+                m利用者リスト.利用者リスト_make基準年月コンボ(画面_基準年月combo, 画面_基準年月, False)
+                m選択済_基準年月データ = CType(画面_基準年月combo.SelectedItem, cComboData)
+                AddHandler 画面_基準年月combo.SelectedIndexChanged, AddressOf 画面_基準年月combo_Click
+            End If
             Is初回のみ実行 = True
         End If
+        Reload画面上のリスト(True)
+    End Sub
+
+    ''' <summary>A month chosen in the screen's own month list becomes its 基準年月; the list is read again for it.</summary>
+    Private Sub 画面_基準年月combo_Click(sender As Object, e As EventArgs)
+        m選択済_基準年月データ = CType(画面_基準年月combo.SelectedItem, cComboData)
+        If m選択済_基準年月データ Is Nothing OrElse m選択済_基準年月データ.内部キー Is Nothing Then Return
+        画面_基準年月 = DateJp.CDate(m選択済_基準年月データ.内部キー)
+        一覧表示データ_読み直し()
         Reload画面上のリスト(True)
     End Sub
     Public Overrides Function Getフォーム_クライアント() As Form

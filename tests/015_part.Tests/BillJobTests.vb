@@ -113,14 +113,14 @@ Public Class BillJobTests
         Next
     End Sub
 
-    ' 施設実績管理 → 一覧表示 of the month (chosen in the side list's month): 実績の一括月展開 with everyone checked; notes the dialog's count.
+    ' 施設実績管理 → 一覧表示 of the month (chosen in its own month list): 実績の一括月展開 with everyone checked; notes the dialog's count.
     Private Shared Function BulkExpand(月 As Date, boxes As List(Of String)) As String
         Dim 件数 As String = Nothing
         Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
         Application.DoEvents()
-        m利用者リスト.Select基準年月(月)
-        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
-        Application.DoEvents()
+        With DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).cmb受付年月
+            .SelectedItem = .Items.Cast(Of cComboData).Single(Function(c) c.内部キー IsNot Nothing AndAlso DateJp.CDate(c.内部キー) = 月)
+        End With
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                Dim d = Application.OpenForms.OfType(Of d実績の一括月展開).FirstOrDefault
