@@ -39,11 +39,13 @@ Public Class c印刷プレビュー
 
     Private Sub mDoc_PrintPage(sender As Object, e As PrintPageEventArgs) Handles mDoc.PrintPage
         Dim g As Graphics = e.Graphics
-        ' Points, not millimetres: Mono's printer graphics place and clip text in points whatever the page unit.
-        ' The margin (10 mm) and the cells' 0.1 mm become points.
-        g.PageUnit = GraphicsUnit.Point
-        g.TranslateTransform(720 / 25.4F, 720 / 25.4F)
-        g.ScaleTransform(7.2F / 25.4F, 7.2F / 25.4F)
+        ' Printed: points, not millimetres: Mono's printer graphics place and clip text in points whatever the page unit.
+        ' The margin (10 mm) and the cells' 0.1 mm become points. The preview's page (a bitmap of 1/100 inch pixels)
+        ' keeps its default unit, where Mono places and clips text right: they become 1/100 inch.
+        Dim n As Single = If(mDoc.PrintController.IsPreview, 100, 72)
+        If Not mDoc.PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point
+        g.TranslateTransform(n * 10 / 25.4F, n * 10 / 25.4F)
+        g.ScaleTransform(n / 254.0F, n / 254.0F)
         For Each c As c印刷_Cell In mPages(mPage)
             DrawCell(g, c)
         Next

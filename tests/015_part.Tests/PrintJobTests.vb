@@ -15,6 +15,7 @@ Public Class PrintJobTests
     Private closer As New Timer With {.Interval = 200}
     Private Shared ReadOnly PdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     Private mPdfsBefore As String()
+    Private mPreview As Bitmap
 
     Private Sub Start(Optional seed As String = "")
         Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
@@ -42,6 +43,10 @@ Public Class PrintJobTests
                                         Dim preview = TryCast(f, PrintPreviewDialog)
                                         Dim bar = If(TypeOf f Is FcReports.dプレビュー_ActiveReports, f.Controls.OfType(Of ToolStrip).FirstOrDefault, Nothing)
                                         If preview IsNot Nothing Then
+                                            Dim shown As New Printing.PreviewPrintController ' the first page as the preview draws it
+                                            preview.Document.PrintController = shown
+                                            preview.Document.Print()
+                                            mPreview = New Bitmap(shown.GetPreviewPageInfo()(0).Image)
                                             preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
                                             preview.Document.Print()
                                             f.Close()
@@ -117,6 +122,14 @@ Public Class PrintJobTests
         Assert.Contains("佐藤", p.Text)
         Assert.Contains("自宅に帰りたい", p.Text)
         Assert.Contains("歩行の練習を続ける", p.Text)
+        ' The preview (its page in 1/100 inch, the cells' 0.1 mm from a 10 mm margin) shows the text at the start of the
+        ' 意向 cell: dark pixels there, not counting a frame's line across it.
+        Dim c = m印刷処理.PrintDataListOfList(0).First(Function(x) x.Text1 = "自宅に帰りたい")
+        Dim px = Function(v As Integer) CInt((100 + v) / 2.54)
+        Dim xs = Enumerable.Range(px(c.left) + 3, 200), ys = Enumerable.Range(px(c.top) + 3, px(c.top + c.height) - px(c.top) - 6)
+        Dim isDark = Function(x As Integer, y As Integer) mPreview.GetPixel(x, y).GetBrightness < 0.5
+        Dim dark = ys.Where(Function(y) xs.Count(Function(x) isDark(x, y)) < 150).Sum(Function(y) xs.Where(Function(x) ys.Count(Function(y2) isDark(x, y2)) < ys.Count - 2).Count(Function(x) isDark(x, y)))
+        Assert.True(dark > 20, $"{dark} dark pixels")
     End Sub
 
     <Fact>
