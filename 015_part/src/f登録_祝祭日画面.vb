@@ -10,6 +10,8 @@ Public Class f登録_祝祭日画面
     Friend panel日付 As New My3Dパネル With {.Location = New Point(12, 560), .Size = New Size(220, 24)}
     Friend TextBox1 As New TextBox With {.Tag = "コメント,varchar,40", .Location = New Point(240, 562), .Size = New Size(300, 20)}
     Friend TextBox2 As New TextBox With {.Location = New Point(548, 562), .Size = New Size(200, 20), .ReadOnly = True}
+    ' The sheet's pages (その他情報), as the first commit's page forms of this sheet hold them.
+    Friend My登録情報_その他情報PageButton1 As New My登録情報_その他情報PageButton With {.Location = New Point(12, 592), .Size = New Size(548, 36)}
     Friend date01月, date02月, date03月, date04月, date05月, date06月, date07月, date08月, date09月, date10月, date11月, date12月 As MyCalendar
 
     Public Sub New()
@@ -20,7 +22,7 @@ Public Class f登録_祝祭日画面
         date01月 = d(0) : date02月 = d(1) : date03月 = d(2) : date04月 = d(3) : date05月 = d(4) : date06月 = d(5)
         date07月 = d(6) : date08月 = d(7) : date09月 = d(8) : date10月 = d(9) : date11月 = d(10) : date12月 = d(11)
         Controls.AddRange(d)
-        Controls.AddRange(New Control() {cmb和暦, lst祝祭日一覧, panel日付, TextBox1, TextBox2,
+        Controls.AddRange(New Control() {My登録情報_その他情報PageButton1, cmb和暦, lst祝祭日一覧, panel日付, TextBox1, TextBox2,
             New Button With {.Tag = "新規", .Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)},
             New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)},
             New Button With {.Tag = "削除", .Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}})

@@ -17,12 +17,14 @@ Public Class f登録_食事課金画面
     Friend btn新規 As New Button With {.Tag = "新規", .Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)}
     Friend btn保存 As New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)}
     Friend btn削除 As New Button With {.Tag = "削除", .Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}
+    ' The sheet's pages (その他情報), as the first commit's page forms of this sheet hold them.
+    Friend My登録情報_その他情報PageButton1 As New My登録情報_その他情報PageButton With {.Location = New Point(440, 540), .Size = New Size(548, 36)}
 
     Public Sub New()
         For Each l In {({"食事区分", "14"}), ({"主食形態", "42"}), ({"副食形態", "70"}), ({"朝食の課金", "110"}), ({"昼食の課金", "138"}), ({"夕食の課金", "166"})}
             Controls.Add(New Label With {.Text = l(0), .Location = New Point(440, CInt(l(1))), .AutoSize = True})
         Next
-        Controls.AddRange(New Control() {lst食事課金, cmb食事区分, cmb主食形態, cmb副食形態, cmb朝食_課金コード, cmb昼食_課金コード, cmb夕食_課金コード, btn新規, btn保存, btn削除})
+        Controls.AddRange(New Control() {My登録情報_その他情報PageButton1, lst食事課金, cmb食事区分, cmb主食形態, cmb副食形態, cmb朝食_課金コード, cmb昼食_課金コード, cmb夕食_課金コード, btn新規, btn保存, btn削除})
         ClientSize = New Size(1014, 630)
         FormBorderStyle = FormBorderStyle.None
         Text = "食事課金"

@@ -271,12 +271,16 @@ Public Class RegJobTests
     <Fact>
     Public Sub Holiday_OfThisYear_SavedAndListed()
         Start()
-        Dim f = Open(Of f登録_祝祭日画面)(en.タブシート_番号.各種登録情報_その他情報, 2)
+        ' The sheet opens on page 1 (職員グループ); its page strip leads to 祝祭日.
+        Dim g = Open(Of f登録_職員グループ画面)(en.タブシート_番号.各種登録情報_その他情報, 1)
+        Click(g.My登録情報_その他情報PageButton1.Controls.OfType(Of MyButton).First(Function(b) b._My文字列 = "祝祭日"))
+        Dim f = CType(Run.クライアントForm, f登録_祝祭日画面)
         Assert.Equal(CStr(Year(Now)), CType(f.cmb和暦.SelectedItem, cComboData).内部キー)
         Click(f.date05月.Controls.OfType(Of MyButton).First(Function(b) b._My文字列 = "3"))
         f.TextBox1.Text = "創立記念日"
         Click(f.Controls.OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
         Assert.Equal({"保存しますか？"}, mBoxes)
         Assert.Equal({"創立記念日 " & DateJp.CDate(Year(Now) & "/5/3").ToShortDateString}, f.lst祝祭日一覧.List.Select(Function(x) x.表示テキスト情報(1).表示テキスト & " " & DateJp.CDate(x.内部キー).ToShortDateString))
+        Assert.Equal(0, f.lst祝祭日一覧._My行頭Index) ' its first row shows it
     End Sub
 End Class

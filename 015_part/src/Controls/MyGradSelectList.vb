@@ -138,11 +138,17 @@ Partial Public Class MyGradSelectList
 
     ''' <summary>Ends a change of List: the first row shows the first entry when none did.</summary>
     Public Sub EndUpadte()
+        ResumeLayout()
+        Refresh()
+    End Sub
+
+    ''' <summary>Shows List as it is now (the first commit's callers end a change of List with EndUpadte or Refresh).</summary>
+    Public Overrides Sub Refresh()
         mScroll.Maximum = Math.Max(List.Count - 1, 0)
         mScroll.LargeChange = Math.Max(mRows.Count, 1)
         If List.Count = 0 Then m行頭Index = -1 Else If m行頭Index < 0 OrElse m行頭Index >= List.Count Then m行頭Index = 0
-        ResumeLayout()
         _My行頭Index = m行頭Index
+        MyBase.Refresh()
     End Sub
 
     Protected Overrides Sub OnResize(e As EventArgs)
