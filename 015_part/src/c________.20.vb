@@ -322,23 +322,23 @@ Public Class cデータ_バイタル
             Next
         End If
 
-            For Each cur As cデータ_バイタル In iリスト
-                With cur
-                    If "" = .更新キー Then
-                        .更新キー = Guid.NewGuid.ToString
+        For Each cur As cデータ_バイタル In iリスト
+            With cur
+                If "" = .更新キー Then
+                    .更新キー = Guid.NewGuid.ToString
 
-                        '----------------------
-                        '   日付書式
-                        .記録日時 = FCLib.DateJp.CDate(FCLib.fc.d日付関係.西暦YMDHM(.記録日時))
+                    '----------------------
+                    '   日付書式
+                    .記録日時 = FCLib.DateJp.CDate(FCLib.fc.d日付関係.西暦YMDHM(.記録日時))
 
-                        .体重 = Format(Val(.体重), "000.0")
-                        adoObj.Insert_1レコード(cur)
+                    .体重 = Format(Val(.体重), "000.0")
+                    adoObj.Insert_1レコード(cur)
 
-                        .支援経過など_報告者 = ""
-                        .Is更新あり = False
-                    End If
-                End With
-            Next
+                    .支援経過など_報告者 = ""
+                    .Is更新あり = False
+                End If
+            End With
+        Next
 
     End Sub
 
