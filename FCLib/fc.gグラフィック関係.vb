@@ -137,8 +137,8 @@ Partial Public Module xData
                 End Using
             End If
             If is枠 Then
-                draw多角形(g, {p左下, p左上, p右上}, i3D.明影色)
-                draw多角形(g, {p右上, p右下, p左下}, i3D.暗影色)
+                draw直線(g, p左下.X, p左下.Y, p左上.X, p左上.Y, i3D.明影色) : draw直線(g, p左上.X, p左上.Y, p右上.X, p右上.Y, i3D.明影色)
+                draw直線(g, p右上.X, p右上.Y, p右下.X, p右下.Y, i3D.暗影色) : draw直線(g, p右下.X, p右下.Y, p左下.X, p左下.Y, i3D.暗影色)
             End If
             If Not is文字 OrElse i3D.文字列 Is Nothing OrElse i3D.文字列 = "" Then Return
             Dim f As Font = If(i3D.文字フォント, drawフォント作成("ＭＳ ゴシック", 9, False))
