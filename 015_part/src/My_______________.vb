@@ -32,6 +32,16 @@ Public Class Myビュー_提供票_1行表示
         End Set
     End Property
 
+    ''' <summary>
+    ''' Mono's Refresh invalidates the direct children only; the slot boxes sit in base提供票, so they are invalidated too.
+    ''' </summary>
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        For Each c As Control In base提供票.Controls
+            c.Invalidate()
+        Next
+    End Sub
+
     Public _Myエラー月表示 As Boolean
     Public _My提供票_ボタン表示 As FCLib.en.提供票_ボタン表示 = Nothing 'これを当初指定しておかないと未定義のため「False」「本実績_予定と実績」がデザイナーに入る、デザイナーでは未定義値は表せない
 
@@ -1111,7 +1121,7 @@ Public Class Myビュー_提供票_1行表示
             fc.gグラフィック関係.draw文字列(g, pic日付1.Width - sz.Width - 4, nify予定_y, sTemp3Day文字列, c色, font)
             font.Dispose()
             font = New Font("Times New Roman", 40, FontStyle.Bold)
-            sTemp3Day文字列 = fc.ToInt(Format(_My当月, "M"), False)
+            sTemp3Day文字列 = CStr(_My当月.Month)
             Dim size2 As SizeF = fc.gグラフィック関係.calc文字列_高さと幅(g, sTemp3Day文字列, font)
             fc.gグラフィック関係.draw文字列(g, pic日付1.Width - sz.Width - size2.Width - 4 - 4, nify予定_y - 14 + 2, sTemp3Day文字列, c色, font)
             font.Dispose()

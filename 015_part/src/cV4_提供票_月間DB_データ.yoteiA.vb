@@ -93,7 +93,8 @@ Partial Public Class cV4_提供票_月間DB_データ
     Public Shared Function Get要介護度fromサービス名称(ByVal i対象年月 As Integer, ByVal iサービス種類 As String, ByVal iサービス名称 As String) As String
         Dim 末尾 As String = StrConv(Right(Trim(iサービス名称 & ""), 1), VbStrConv.Wide)
         If "" = 末尾 OrElse 0 = InStr("１２３４５", 末尾) Then Return ""
-        Dim is予防 As Boolean = "2B" = Left(iサービス種類, 2) OrElse cV4_請求_基本.Is予防サービス種類(fc.ToInt(Left(iサービス種類, 2), False))
+        ' A type is preventive only when it has a home-care counterpart (Is予防サービス種類 also answers True for 51 and the like).
+        Dim is予防 As Boolean = Left(iサービス種類, 2) <> cV4_請求_基本.Get予防To居宅_サービス種類(Left(iサービス種類, 2))
         Return If(is予防, "要支援", "要介護") & 末尾
     End Function
 End Class

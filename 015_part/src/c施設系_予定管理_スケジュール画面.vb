@@ -47,9 +47,10 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             objCmb居住種類の理由 = New ComboBox With {.Visible = False}
             objBtnターミナルケア加算算定 = New Button With {.Text = "加算情報の登録", .AutoSize = True, .Left = 920, .Top = 6}
             objBtn特別療養費 = New Button With {.Text = "特別療養費", .AutoSize = True, .Left = 920, .Top = 34}
-            pic月間ビュー_青い横線_上段 = New PictureBox
+            ' The guide lines get their place and size in layout青い線 (a resident picked); till then they take no room.
+            pic月間ビュー_青い横線_上段 = New PictureBox With {.Size = Size.Empty}
             pic月間ビュー_青い横線_下段 = New PictureBox With {.Visible = False}
-            pic月間ビュー_青い縦線 = New PictureBox
+            pic月間ビュー_青い縦線 = New PictureBox With {.Size = Size.Empty}
             .Controls.AddRange(New Control() {objChk提供票1行表示, objCmb外泊日数指定, objLbl居住種類の理由, objCmb居住種類の理由, objBtnターミナルケア加算算定, objBtn特別療養費,
                                pic月間ビュー_青い横線_上段, pic月間ビュー_青い横線_下段, pic月間ビュー_青い縦線})
         End With
@@ -63,6 +64,8 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
         mIsプログラム開始_終了 = False
+        ' The screen starts on the resident the list highlights, as the first-commit screens do.
+        If "" = mSelected利用者Key Then mSelected利用者Key = mFirstCare_共通情報.Selected利用者Key
         enabledControls("" <> mSelected利用者Key)
         If "" <> mSelected利用者Key Then disp利用者_プラン情報()
         dispボタン_サービス種類()
