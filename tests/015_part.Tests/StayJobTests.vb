@@ -68,6 +68,7 @@ Public Class StayJobTests
         Assert.Contains("暫定", f.cmb対象年月.Text)
         Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3003") ' 福祉施設Ⅰ３ in the shipped master
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), row.予定_請求回数)
+        Assert.Equal("要介護３", row.要介護度fromサービス名称) ' the card's level, against which the row's days are painted
 
         ' Confirmed (確定), the month is saved again: the stored month and its rows are updated in place.
         Dim n As Integer = fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", "")
