@@ -10,10 +10,9 @@ Partial Public Class c利用者_プロパティ
 		Public サービスコード As String
 		Public サービス名称 As String
 		''' <summary>
-		''' Indexed by day 1 to 32 in both routines, so it must have at least 33 elements before it
-		''' is written.
+		''' Indexed by day 1 to 32 in both routines.
 		''' </summary>
-		Public 日付List() As Integer
+		Public 日付List(0 To 32) As Integer
 		Public ターミナルケア加算_死亡日 As Date
 		Public ターミナルケア加算_開始日 As Date
 		Public ターミナルケア加算_終了日 As Date

@@ -24,7 +24,7 @@ Public Class StayJobTests
         mCashManager.ReloadCashData(True)
     End Sub
 
-    ' Answers every message box and dialog with its Yes (or OK) button, as a user who goes ahead, and notes their texts.
+    ' Answers every message box and dialog with its Yes (or OK, or accept) button, as a user who goes ahead, and notes their texts.
     Private Shared Function AnswerYes(texts As List(Of String)) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
@@ -32,7 +32,7 @@ Public Class StayJobTests
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                                    Dim b = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button).
-                                       Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK).OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                       Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x Is f.AcceptButton).OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
                                    If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                Next
                            End Sub
@@ -515,5 +515,31 @@ Public Class StayJobTests
         Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct)
         g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
         Assert.Equal({"4/2 理美容代  3,000 -3,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
+    End Sub
+    ' 実績管理's month of the booked resident made with 外泊情報を反映 (再作成) and 保存, and made again so (the second
+    ' 反映 threw): the month and its row are stored, and shown again on reopening.
+    <Fact>
+    Public Sub MonthResults_FromTheRoomBooking_MadeTwice_SavedAndReadAgain()
+        Start()
+        Dim open = Function()
+                       Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_月間個人予定, 0)
+                       mFirstCare_共通情報.Selected利用者Key = "U1"
+                       Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+                       Return DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+                   End Function
+        Dim boxes As New List(Of String)
+        Using AnswerYes(boxes)
+            Dim f = open()
+            For Each b In {f.btn外泊情報を反映, f.btn保存, f.btn外泊情報を反映, f.btn保存}
+                Click(b)
+                Application.DoEvents()
+            Next
+        End Using
+        Assert.Equal({"実績スケジュール・付帯サービス・居住サービスの再作成", "保存確認"}, boxes.Distinct)
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_実績管理_月間個人実績_月単位", "[状態] = N'確定'"))
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_予定管理_提供票_月間", ""))
+        Dim g = open()
+        Assert.Contains("確定", g.cmb対象年月.Text)
+        Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), g.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3003").実績_請求回数)
     End Sub
 End Class
