@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The list of residents: each resident of the cache (the invalid ones too while 無効表示 is checked) with reading,
-''' insured's number, age, application, care level, share, certificate's period, person in charge, stop and address
+''' insured's number, application, care level, share, certificate's period, person in charge, stop and address
 ''' of the certificate in force today, under the form's column titles; a row clicked picks the resident in the side list.
 ''' 統計情報 opens the statistics print dialog.
 ''' </summary>
@@ -26,7 +26,7 @@ Partial Public Class c利用者_一覧
                 If r Is Nothing OrElse r.PK_Key = "" OrElse Not (r.IsYuko OrElse .chk無効.Checked) Then Continue For
                 Dim h As cCashHokensyo = r.GetHokensyoInf(当日, False, "")
                 Dim cd As New c一覧ComboData(False, False, "", "", r.simei, r.PK_Key)
-                For Each t In {Tuple.Create(h.HihoNo, CType(.被保険者番号, Control)), Tuple.Create(If(r.birth = Nothing, "", CStr(fc.d日付関係.年齢(r.birth, 当日))), CType(.Label13, Control)),
+                For Each t In {Tuple.Create(h.HihoNo, CType(.被保険者番号, Control)),
                                Tuple.Create(h.SinseiKubun, CType(.申請区分, Control)), Tuple.Create(h.Yokaigodo, CType(.Label9, Control)),
                                Tuple.Create(getSiteikyufuSeigen_Futanritu(r, h, 当日), CType(.Label2, Control)),
                                Tuple.Create(If(h.hyojiSyuryoBi = Nothing, "", fc.d日付関係.西暦YMD(h.hyojiKaisiBi) & "～" & fc.d日付関係.西暦YMD(h.hyojiSyuryoBi)), CType(.被保険者証有効期限, Control)),

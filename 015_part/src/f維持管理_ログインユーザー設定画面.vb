@@ -21,8 +21,8 @@ Public Class f維持管理_ログインユーザー設定画面
 
     Friend grpサービス種類毎の機能利用権限 As New GroupBox With {.Text = "サービス種類毎の機能利用権限", .Location = New Point(10, 44), .Size = New Size(480, 60)}
     Friend CheckBox1 As New CheckBox With {.Text = "CheckBox1", .Location = New Point(12, 24), .AutoSize = True}
-    Friend CheckBox20 As New CheckBox With {.Text = "CheckBox20", .Location = New Point(12, 24), .AutoSize = True, .Visible = False}
-    Friend CheckBox21 As New CheckBox With {.Text = "CheckBox21", .Location = New Point(12, 24), .AutoSize = True, .Visible = False}
+    Friend CheckBox20 As New CheckBox With {.Text = "通所介護", .Location = New Point(12, 24), .AutoSize = True, .Visible = False}
+    Friend CheckBox21 As New CheckBox With {.Text = "通所リハ", .Location = New Point(12, 24), .AutoSize = True, .Visible = False}
     Friend CheckBox22 As New CheckBox With {.Text = "CheckBox22", .Location = New Point(160, 24), .AutoSize = True, .Visible = False}
     Friend CheckBox25 As New CheckBox With {.Text = "CheckBox25", .Location = New Point(320, 24), .AutoSize = True, .Visible = False}
 
@@ -83,6 +83,7 @@ Public Class f維持管理_ログインユーザー設定画面
         TabMain.TabPages.AddRange(New TabPage() {Tab設定, Tab利用状況})
         Controls.AddRange(New Control() {lbl姓_かな, lbl名_かな, lbl姓, lbl名, TabMain})
         ClientSize = New Size(1020, 667)
+        FormBorderStyle = FormBorderStyle.None
         Text = "ログインユーザー設定"
     End Sub
 End Class

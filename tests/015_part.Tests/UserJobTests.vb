@@ -235,7 +235,7 @@ Public Class UserJobTests
         Dim f = DirectCast(Run.クライアントForm, f利用者_一覧)
         Assert.Equal({"KY000001"}, f.My一覧SelectList1.List.Select(Function(x) x.内部キー))
         Dim texts = f.My一覧SelectList1.List(0).表示テキスト情報.Select(Function(t) t.表示テキスト).ToList
-        Assert.Equal({"山田 花子", "0000000001", CStr(fc.d日付関係.年齢(#5/3/1940#, fc.d日付関係.当日(True))), "要介護２", "2020/04/01～2099/03/31"}, {texts(0), texts(1), texts(2), texts(4), texts(6)})
+        Assert.Equal({"山田 花子", "0000000001", "要介護２", "2020/04/01～2099/03/31"}, {texts(0), texts(1), texts(3), texts(5)}) ' no age: the 年齢 title is hidden
         f.chk無効.Checked = True
         Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.内部キー).ToList ' the rows a user sees
         Assert.Equal({"KY000001", "KY000002"}, drawn.OrderBy(Function(k) k))
