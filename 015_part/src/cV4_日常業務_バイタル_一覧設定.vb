@@ -163,7 +163,7 @@ Public Class fV4_日常業務_バイタル_一覧設定
         .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
 
     Public Sub New()
-        ClientSize = New Size(930, 580)
+        ClientSize = New Size(1020, 667)
         FormBorderStyle = FormBorderStyle.None
         For Each c In {"利用者名", "体重", "脈拍", "呼吸", "血圧(高/低)", "体温", "酸素", "コメント", "記録者"}
             dgv一覧.Columns.Add(c, c)
