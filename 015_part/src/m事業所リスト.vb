@@ -68,7 +68,7 @@ Module m事業所リスト
     End Sub
 
     Private Sub 事業所リストForm_MySelectYomi(ByVal Index As Integer)
-        JigyosyoListOptionYomi = Index
+        JigyosyoListOptionYomi = Index - 1   'MyNameList counts 1 as all
         Renew事業所リスト(True)
     End Sub
 

@@ -1,7 +1,8 @@
 Imports System.Drawing
 
 ''' <summary>A list of names: a header panel (My3Dパネル1), the kana index (MySelectYomi1), the list (MySelectList1)
-''' and a footer panel (My3Dパネル2). Its events are those of the parts, the row painting with the entry's index.</summary>
+''' and a footer panel (My3Dパネル2). Its events are those of the parts, the row painting with the entry's index,
+''' _MySelectYomi with the list managers' count: 1 全, 2 あ … 11 わ.</summary>
 Partial Public Class MyNameList
     Inherits UserControl
 
@@ -75,7 +76,7 @@ Partial Public Class MyNameList
     End Sub
 
     Private Sub MySelectYomi1__MySelectYomi(Index As Integer) Handles MySelectYomi1._MySelectYomi
-        RaiseEvent _MySelectYomi(Index)
+        RaiseEvent _MySelectYomi(Index + 1)
     End Sub
 
     Private Sub MySelectYomi1__MySelectYomiColor(ByRef o表面色 As Color, ByRef o明影色 As Color, ByRef o暗影色 As Color) Handles MySelectYomi1._MySelectYomiColor
