@@ -44,6 +44,8 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
                 AddHandler .hist空床期間._MyTextChanged, Sub() Renew()
             End With
         End With
+        m申込み者リスト.RenewCashAnd申込み者リスト(True) ' rebuilt on opening, as the application screens do: residents entered since are listed
+        m選択利用者 = mFirstCare_共通情報.Selected利用者Key ' the highlighted resident (a click on it is not passed on)
     End Sub
 
     Public Overrides Sub クライアントForm_Myプログラム開始()

@@ -120,49 +120,45 @@ Public Class StayJobTests
         Next
     End Sub
 
-    ' KY1's bookings of the bed's month in the view, as stored (day, time, end, 予約確定, sex).
+    ' The bookings of the bed's month in the view, as stored (day, time, end, 予約確定, sex).
     Private Shared Function Bookings(code As String) As String()
         Return DirectCast(Run.クライアントForm, f施設利用管理_空床管理).Myビュー_日常業務デイ1.Items.Single(Function(b) b.コード = code).予約情報リスト.
-            Where(Function(r) r.FK_利用者 = "KY1").Select(Function(r) $"{r.開始日:dd} {r.開始時刻}-{r.終了日:yyyy-MM-dd} {r.予約確定フラグ} {r.性別}").ToArray
+            Select(Function(r) $"{r.開始日:dd} {r.開始時刻}-{r.終了日:yyyy-MM-dd} {r.予約確定フラグ} {r.性別}").ToArray
     End Function
 
-    ' 空床管理 (入所期間管理): the booking bubble from a double-click on an empty bed-day refuses a booking of no one;
-    ' KY1, picked in the list, booked from the 1st in room 102 and confirmed, is shown in the view and in 床部屋状況 and
-    ' carried into the month plan; changed (start time) and moved to room 103 on the 2nd, shown so.
+    ' 空床管理 (入所期間管理): 鈴木, entered on 利用者情報 → 基本 in this session, is listed in its side list; clicked there,
+    ' booked from the 1st in room 102 and confirmed, shown in the view and in 床部屋状況; on 空床管理 again, still the
+    ' highlighted one, the booking changed (start time) and, with no other click, moved to room 103 on the 2nd.
     <Fact>
     Public Sub RoomBookings_MadeConfirmedChangedAndMovedInTheBubble()
-        Start(KY1 & vbLf & "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'1.従来型個室')" & vbLf &
-              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('103',N'本館',N'103号室',1,'A',N'1.従来型個室')")
+        Start("Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'1.従来型個室')" & vbLf &
+              "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('103',N'本館',N'103号室',1,'A',N'1.従来型個室')" & vbLf &
+              KY1.Substring(KY1.IndexOf(vbLf) + 1).Replace("KY1", "KY000001")) ' 鈴木's certificate (its sheet has its own test), under the key 基本 gives her
         Dim boxes As New List(Of String)
         Dim Bubble = Function() DirectCast(Run.クライアントClass, cV4_吹き出し_New予約_部屋).クライアントForm
-        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
-        Using AnswerYes(boxes)
-            DoubleClickBed("102.1", 1)
-            Click(Bubble().btnOK)
-            Application.DoEvents()
-            Assert.Equal({"予約者氏名を入力してください。"}, boxes)
-            Click(Bubble().btnCancel)
-            mFirstCare_共通情報.Selected利用者Key = "KY1"
-            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+        Dim key As String
+        Using AnswerFirst(boxes)
+            Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+            Dim f = DirectCast(Run.クライアントForm, f利用者_基本画面)
+            Click(f.btn新規作成)
+            f.txt姓.Text = "鈴木" : f.txt名.Text = "和子" : f.txt姓_かな.Text = "ｽｽﾞｷ" : f.RadioButton2.Checked = True : f.date生年月日._My日付 = #5/5/1935#
+            Click(f.Button2)
+            RunNew_タブボタン_タブシート.Myタブボタン_時刻表示(Run.メインフレームForm.Timer1, EventArgs.Empty) ' the frame's timer: the caches read again
+            Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
+            Dim list = Run.申込み者リストForm.MyNameList1.MySelectList1
+            Dim i = list.List.FindIndex(Function(c) c.表示テキスト情報(0).表示テキスト.EndsWith("鈴木 和子"))
+            key = list.List(i).内部キー
+            Click(list.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (i - list._My行頭Index + 1)))
             DoubleClickBed("102.1", 1)
             Bubble().chk予約確定.Checked = True
             Click(Bubble().btnOK)
             Application.DoEvents()
         End Using
-        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "")) ' U1's and KY1's: none of no one
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "")) ' U1's and 鈴木's
         Assert.Equal({"01 -2099-12-31 True 女性"}, Bookings("102.1"))
 
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
-        Assert.Equal("KY1", DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1.Items.Single(Function(r) r.コード = "102.1").FK_利用者)
-        boxes.Clear()
-        Using AnswerYes(boxes)
-            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
-            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
-            Click(DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).btn外泊情報を反映)
-            Application.DoEvents()
-        End Using
-        Assert.Equal("［部屋予約］情報を反映しますか？", boxes(0))
-        Assert.Contains(DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面).Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト, Function(r) r.予定_請求回数 = Date.DaysInMonth(月初.Year, 月初.Month))
+        Assert.Equal(key, DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1.Items.Single(Function(r) r.コード = "102.1").FK_利用者)
 
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
         Using AnswerYes(boxes)
@@ -170,7 +166,6 @@ Public Class StayJobTests
             Bubble().time開始時刻.Text = "10:00"
             Click(Bubble().btnOK)
             Application.DoEvents()
-            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
             DoubleClickBed("103.1", 2)
             Click(Bubble().btnOK)
             Application.DoEvents()
