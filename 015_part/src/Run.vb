@@ -154,6 +154,7 @@ Module Run
 
         'Parent指定でClient仮表示。後でZorder Back必要
         clientFrm.MdiParent = メインフレームForm
+        clientFrm.FormBorderStyle = FormBorderStyle.None ' a sheet fills the client rectangle (plain forms and designers that stop early set no border style)
         メインフレームForm.Panel1.Visible = True
         メインフレームForm.Panel1.Dock = System.Windows.Forms.DockStyle.None
         メインフレームForm.Panel1.Width = 4
