@@ -164,7 +164,6 @@ Public Class fV4_日常業務_バイタル_一覧設定
 
     Public Sub New()
         ClientSize = New Size(1020, 667)
-        FormBorderStyle = FormBorderStyle.None
         For Each c In {"利用者名", "体重", "脈拍", "呼吸", "血圧(高/低)", "体温", "酸素", "コメント", "記録者"}
             dgv一覧.Columns.Add(c, c)
         Next

@@ -83,7 +83,6 @@ Public Class f維持管理_ログインユーザー設定画面
         TabMain.TabPages.AddRange(New TabPage() {Tab設定, Tab利用状況})
         Controls.AddRange(New Control() {lbl姓_かな, lbl名_かな, lbl姓, lbl名, TabMain})
         ClientSize = New Size(1020, 667)
-        FormBorderStyle = FormBorderStyle.None
         Text = "ログインユーザー設定"
     End Sub
 End Class
