@@ -488,7 +488,7 @@ Public Class Myビュー_日常業務_外出外泊管理
 
 #Region "部屋見出し"
 
-    Private Sub pic部屋1_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub pic部屋1_MouseLeave(sender As Object, e As EventArgs) Handles pic見出し1.MouseLeave
         Me.ToolTip1.Hide(Me.pic見出し1)
     End Sub
 

@@ -101,10 +101,12 @@ Module RunNew_タブボタン_タブシート
             If t.MajorNo <> major Then Continue For
             Dim x As Integer = 0
             For Each s As cタブシート_定義 In t.タブシート_定義
+                s.Isタブ表示 = True : s.Isタブ有効 = True
+                mBrivaria_タブ表示権限設定.Brivaria_タブ表示権限設定(s.MinorNo, s.Isタブ表示) ' R4 and 改善管理 only where the ini allows them
+                If Not s.Isタブ表示 Then Continue For
                 s.タブシート = New MyPictureボタン With {._My文字列 = s.Text, .Bounds = New Rectangle(x, 19, 84, 19), ._MyIs選択状態 = (s.MinorNo = minor),
                                                      ._Myイメージ_通常 = t.タブシート_ブランク_Image_通常, ._Myイメージ_フォーカス = t.タブシート_ブランク_Image_フォーカス,
                                                      ._Myイメージ_クリック = t.タブシート_ブランク_Image_クリック, ._Myイメージ_選択 = t.タブシート_ブランク_Image_クリック}
-                s.Isタブ表示 = True : s.Isタブ有効 = True
                 Dim sheet = s
                 AddHandler s.タブシート._MyClick, Sub(o, e) Run.DispatchPage(major, sheet.MinorNo, sheet.PageNo)
                 mタブシート.Add(s.タブシート)

@@ -109,6 +109,15 @@ Public Class cR4_12_見直し判定
 
         End With
     End Sub
+    ''' <summary>The attendee panel's ＋ adds a line; its changes and its size join the sheet, as on 判定会議.</summary>
+    Public Overrides Sub AddHandler_Sub()
+        MyBase.AddHandler_Sub()
+        With クライアントForm
+            AddHandler .MyButton1._MyClick, AddressOf .MyPanel_R4_判定会議_出席者1.Add
+            AddHandler .MyPanel_R4_判定会議_出席者1.TextChanged, AddressOf Event_値変更
+            AddHandler .MyPanel_R4_判定会議_出席者1.SizeChanged, AddressOf クライアントForm_Controls_SizeChanged
+        End With
+    End Sub
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
         With クライアントForm

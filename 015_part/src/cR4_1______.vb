@@ -70,10 +70,38 @@ Public Class cR4_1_インテーク
         SetContextMenu(DB_TBL_NAME, List)
 
         mData = New cデータ_R4_1_インテーク(List, DB_TBL_NAME)
+        AddHandler mData._MySaveData_Lock直後, AddressOf クライアントForm_SaveData_Lock直後
         クライアントForm.Myビュー_R4_一日の過ごし方1.dispView時間割スケジュール()
 
         クライアントForm.MyR4_verticalPageButtion1.Scroll移動先ポイント = New List(Of MyR4_verticalPageButtion.c移動先ポイント)(GetScroll移動ポイント())
 
+    End Sub
+
+    ''' <summary>Each ＋ adds a line to its panel; the postal codes fill their addresses; growing boxes and panels move the
+    ''' sections below; the page button's jumps scroll, as the other R4 sheets join theirs.</summary>
+    Public Overrides Sub AddHandler_Sub()
+        MyBase.AddHandler_Sub()
+        With クライアントForm
+            AddHandler .btn同居家族._MyClick, AddressOf .MyPanel_R4_同居家族1.Add
+            AddHandler .btn既往歴追加._MyClick, AddressOf .My病歴1.Add
+            AddHandler .btn現病名_追加._MyClick, AddressOf .My病歴2.Add
+            AddHandler .btn介護サービス_追加._MyClick, AddressOf .MyPanel_R4_介護サービス1.Add
+            AddHandler .btn緊急連絡先追加._MyClick, AddressOf .MyPanel_R4_緊急連絡先1.Add
+            AddHandler .btn書類追加._MyClick, AddressOf .MyPanel_R4_添付ファイル1.Add
+            For Each zip As MyYubin In {.zip本人, .zip保証人, .zip連絡先1}
+                AddHandler zip.Searched, AddressOf クライアントForm_SearchedMyYubin
+            Next
+            For Each txt As TransTextbox In {.txt保険者意見, .txt既往歴_発症時日時1, .txt既往歴_治療状況1, .txt現病名_発症時日時1, .txt現病名_治療状況1, .txt生活史, .txt趣味嗜好, .txt一週間の過ごし方, .txt現在の居所, .txt特記事項, .txt在宅療養, .txt目標_日付, .txt目標_利用形態, .txt目標_本人, .txt目標_家族, .txt利用状況1, .txt備考1, .txtケアマネ連携}
+                AddHandler txt.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            Next
+            AddHandler .MyPanel_R4_緊急連絡先1.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .My病歴1.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .My病歴2.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .MyPanel_R4_介護サービス1.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .MyPanel_R4_添付ファイル1.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .MyPanel_R4_同居家族1.SizeChanged, AddressOf クライアントForm_txtboxSizeChanged
+            AddHandler .MyR4_verticalPageButtion1._My移動Click, AddressOf クライアントForm_MyScrollButton_Click
+        End With
     End Sub
 
     Private Function GetScroll移動ポイント() As MyR4_verticalPageButtion.c移動先ポイント()

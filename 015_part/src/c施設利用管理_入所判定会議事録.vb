@@ -23,6 +23,7 @@ Public Class c施設利用管理_入所判定会議事録
         mData = New cデータ_施設利用管理_判定会議事録(CreateControlList(), cデータ_施設利用管理_判定会議事録.DB_TBL_NAME)
         With クライアントForm
             AddHandler .cmb判定会実施日時.SelectedIndexChanged, AddressOf cmb判定会実施日時_SelectedIndexChanged
+            AddHandler .btn判定内容展開.Click, AddressOf btn判定内容展開_Click
             Dim buttons As MyButton() = {.btn判定会事前確認, .btn判定会実施, .btn判定会議事録}
             For i As Integer = 0 To buttons.Length - 1
                 Dim page As Integer = i
@@ -88,6 +89,16 @@ Public Class c施設利用管理_入所判定会議事録
         mData.LoadData(mData.SQL_TblName, String.Format("[更新キー] = '{0}'", Replace(mViewList(mSelectedIndex).更新キー, "'", "''")))
         InvokeData2Screen()
         クライアントForm.My判定会_結論_グループ1._MyLoadData(mData.判定会実施日)
+    End Sub
+
+    ''' <summary>判定内容展開: the judgments of the meeting's day (each applicant's name, 判定結果 and 結論) go into the summary.</summary>
+    Private Sub btn判定内容展開_Click(sender As Object, e As EventArgs)
+        With クライアントForm
+            .My判定会_結論_グループ1._MyLoadData(.MyDate3._My日付)
+            For Each r In .My判定会_結論_グループ1.Items
+                .TextBox1.AppendText(r.利用者_氏名 & "　" & r.判定会実施_判定結果 & vbCrLf & fc.s文字関係.DecodeChar(r.判定会実施_結論, True) & vbCrLf)
+            Next
+        End With
     End Sub
 
     Public Overrides Sub bc保存成功()

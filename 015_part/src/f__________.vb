@@ -12,6 +12,12 @@ Public Class f預り金_金融機関画面
 
     End Sub
 
+    ''' <summary>The code boxes take digits only: their inner ComboBox, which a Handles clause can't name.</summary>
+    Private Sub f預り金_金融機関画面_Load(sender As Object, e As EventArgs) Handles Me.Load
+        AddHandler hist金融機関コード.ComboBox1.KeyPress, AddressOf hist金融機関コード_KeyPress
+        AddHandler hist支店コード.ComboBox1.KeyPress, AddressOf hist支店コード_KeyPress
+    End Sub
+
     Private Sub hist金融機関コード_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
         Call 数字のみ_KeyPress(sender, e)
