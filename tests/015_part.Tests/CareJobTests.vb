@@ -15,14 +15,15 @@ Public Class CareJobTests
     Private mFilled As New HashSet(Of Form)
     ' Answers the message boxes with No where they have it (a user who discards).
     Private mAnswerNo As Boolean
+    ' The file a user picks in a file dialog.
+    Private mFile As String
 
-    Private Sub Start(Optional seed As String = "")
-        StartTests.NewDb("FirstCareV7_特養", seed)
-        fc_.s_DB名からエディションを再設定()
+    Private Sub Start(Optional seed As String = "", Optional db As String = "FirstCareV7_特養", Optional settings As String = "")
+        StartTests.NewDb(db, seed, settings)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         fc.IsUnitTesting = True
-        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show()
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Global.施設版.My.MyProject.Forms._fプログラム開始.Show() : fc.IniFc = New cIniFile(StartTests.Ini) ' the frame InitWindow shows; its start reads the ini beside the program
         mCashManager.ReloadCashData(True)
         Threading.Thread.Sleep(2000) ' the cache's stamps are whole seconds, a save's stamp one second back
         closer.Enabled = True
@@ -30,6 +31,12 @@ Public Class CareJobTests
                                     For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
                                         If TypeOf f Is d改善報告登録 Then
                                             If mFilled.Add(f) Then mBoxes.Add(f.Text) : Dim d = CType(f, d改善報告登録) : f.BeginInvoke(Sub() mFill(d))
+                                            Continue For
+                                        End If
+                                        If f.Text = "ファイルを選択してください。" Then ' MyFiles' file dialog: the file typed in, then Open
+                                            Dim dialog = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                            CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox).Text = mFile
+                                            CType(f.AcceptButton, Button).PerformClick()
                                             Continue For
                                         End If
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
@@ -94,6 +101,34 @@ Public Class CareJobTests
         Return f
     End Function
 
+    ''' <summary>The R4 sheets are a 老健's, offered with the ini's R4システム switch.</summary>
+    Private Sub StartR4()
+        Start(Resident, "FirstCareV7_老健", StartTests.R4システム)
+    End Sub
+
+    ''' <summary>R4 インテーク, opened from its tab: a file attached to the intake and one to a document line added with ＋, saved, shown again.</summary>
+    <Fact>
+    Public Sub R4_Intake_FilesAttachedAndSaved_ShownAgain()
+        StartR4()
+        mFile = Path.Combine(Path.GetTempPath(), "紹介状.txt")
+        File.WriteAllText(mFile, "紹介状の中身")
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_TOP, 0)
+        Click(Run.メインフレームForm.zBaseタブボタン.Controls.OfType(Of MyPictureボタン).Single(Function(b) b._My文字列 = "R4システム"))
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY0001")
+        Dim f = CType(Run.クライアントForm, fR4_1_インテーク)
+        Click(f.btn新規)
+        Click(f.MyFiles1.Button1)
+        Click(f.btn書類追加)
+        Click(f.MyPanel_R4_添付ファイル1.Controls.OfType(Of MyGyo_R4_添付ファイル).Single.MyFiles1.Button1)
+        Click(f.btn保存)
+        f = OpenR4(Of fR4_1_インテーク)(0)
+        For Each files In {f.MyFiles1, f.MyPanel_R4_添付ファイル1.Controls.OfType(Of MyGyo_R4_添付ファイル).Single.MyFiles1}
+            Assert.Equal("紹介状.txt", files.LinkLabel1.Text)
+            Assert.Equal("紹介状の中身", Text.Encoding.UTF8.GetString(files._MyBynary))
+        Next
+    End Sub
+
     ''' <summary>Saves two intakes on the intake sheet (each makes its row of the later sheets); the sheet's list then holds them.</summary>
     Private Shared Sub TwoIntakes()
         Dim intake = OpenR4(Of fR4_1_インテーク)(0)
@@ -105,7 +140,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_Meeting_IntakesRowsAndANewOneSaved_ShownAgain_DatelessRefused()
-        Start(Resident)
+        StartR4()
         TwoIntakes()
         Dim f = OpenR4(Of fR4_4_判定会議)(3)
         For i = 0 To 1
@@ -134,7 +169,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_Assessment_IntakesRowsAndANewOneSaved_ShownAgain_DatelessRefused()
-        Start(Resident)
+        StartR4()
         TwoIntakes()
         Dim f = OpenR4(Of fR4_2_適正アセスメント)(1)
         For i = 0 To 1
@@ -201,7 +236,7 @@ Public Class CareJobTests
     ''' and one added with 行追加, typed and saved, show again; edited and saved, show the edit.</summary>
     <Theory, InlineData(2), InlineData(4), InlineData(7)>
     Public Sub R4_Lines_AddedAndEdited_SavedAndShownAgain(page As Integer)
-        Start(Resident)
+        StartR4()
         TwoAssessments()
         Dim f As Form = Nothing
         Dim panel = Function() All(f).OfType(Of My詳細行パネル_基本).Single
@@ -229,7 +264,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_Meeting_AttendeeAddedWithPlus_SavedAndShownAgain()
-        Start(Resident)
+        StartR4()
         TwoIntakes()
         Dim f = OpenR4(Of fR4_4_判定会議)(3)
         f.cmbアセスメント作成日.SelectedIndex = 0
@@ -244,7 +279,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_TotalPlan1_AssessmentsRowsAndANewOneSaved_ShownAgain()
-        Start(Resident)
+        StartR4()
         TwoAssessments()
         Dim shown = SaveTwoAndNew(Of fR4_7_総合計画書1)(6, Function(f) f.cmbアセスメント作成日,
                                   Sub(f, i) f.txt1_原因疾患.Text = If(i < 0, "", "疾患" & i),
@@ -255,7 +290,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_TotalPlan2_AssessmentsRowsAndANewOneSaved_ShownAgain_DatelessRefused()
-        Start(Resident)
+        StartR4()
         TwoAssessments()
         Dim shown = SaveTwoAndNew(Of fR4_8_総合計画書2)(7, Function(f) f.cmbアセスメント作成日,
                                   Sub(f, i)
@@ -270,7 +305,7 @@ Public Class CareJobTests
 
     <Fact>
     Public Sub R4_Review_AssessmentsRowsAndANewOneSaved_ShownAgain_DatelessRefused()
-        Start(Resident)
+        StartR4()
         TwoAssessments()
         Dim shown = SaveTwoAndNew(Of fR4_12_見直し判定)(11, Function(f) f.cmbアセスメント作成日,
                                   Sub(f, i)
@@ -284,7 +319,7 @@ Public Class CareJobTests
     End Sub
     <Fact>
     Public Sub R4_WeeklyPlan_AssessmentsRowsAndANewOneSaved_ShownAgain()
-        Start(Resident)
+        StartR4()
         TwoAssessments()
         Dim shown = SaveTwoAndNew(Of fR4_9_週間サービス計画)(8, Function(f) f.cmbアセスメント作成日,
                                   Sub(f, i) f.txt注意点.Text = "注意" & i,

@@ -6,13 +6,20 @@ Imports Xunit
 ''' (Run.DispatchPage) creating its screen's controller and form — behind the licence check, in trial mode.
 ''' </summary>
 Public Class StartTests
-    Friend Shared Function NewDb(name As String, seed As String) As String
+    ''' <summary>The tests' ini; the program's start reads the one beside it instead.</summary>
+    Friend Shared ReadOnly Ini As String = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
+    ''' <summary>The ini's switch that offers the R4 sheets on a 老健 database.</summary>
+    Friend Const R4システム As String = "[Debug]" & vbCrLf & "R4システム=1" & vbCrLf
+
+    ''' <summary>A new database and ini (with the settings given); its name gives the edition, as at the program's start.</summary>
+    Friend Shared Function NewDb(name As String, seed As String, Optional settings As String = "") As String
         Dim db = SqlStandIn.NewDatabase(name, SqlStandIn.DDL() & vbLf & "GO" & vbLf & seed)
-        Dim ini = Path.Combine(Path.GetTempPath(), "015_part.Tests.ini")
-        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
-        fc.IniFc = New cIniFile(ini)
+        File.WriteAllText(Ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf & settings)
+        fc.IniFc = New cIniFile(Ini)
         PropRes.SQL_DbName = ""
         fc._AdoObj_ReNew(False)
+        fc.Is特養版 = False : fc.Is老健版 = False ' the program sets its edition once a process
+        fc_.s_DB名からエディションを再設定()
         Return db
     End Function
 
@@ -82,7 +89,7 @@ Public Class StartTests
     <Fact>
     Public Sub LoginsCreateDatabasePath_MakesTheTablesAndTheRowAStartNeeds()
         Dim db = "FirstCareV7_特養" & Guid.NewGuid.ToString("N").Substring(0, 8)
-        NewDb("FirstCareV7_", "")
+        NewDb("FirstCareV7_特養", "")
         fc.IniFc.PutString("MSEE", "db", db)
         PropRes.SQL_DbName = ""
         Assert.True(mデータベース作成.MSEE_CreateDataBase(db, False))
@@ -141,5 +148,8 @@ Public Class StartTests
         closer.Dispose()
         Assert.True(failed.Count = 0, String.Join(vbLf, failed))
         Assert.Equal(1, boxes)
+        ' The R4 sheets are a 老健's, with the ini's switch: the tab strip of a 特養 doesn't offer them.
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_TOP, 0)
+        Assert.DoesNotContain("R4システム", Run.メインフレームForm.zBaseタブボタン.Controls.OfType(Of MyPictureボタン).Select(Function(b) b._My文字列))
     End Sub
 End Class

@@ -8,15 +8,15 @@ Public Class StayJobTests
     Private Shared 月初 As Date = New Date(Today.Year, Today.Month, 1)
 
     ' Opens the program on a database holding one staff member, resident U1 (要介護３) and U1's booking of room 101 from the 1st.
-    Private Shared Sub Start(Optional more As String = "")
-        StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
+    Private Shared Sub Start(Optional more As String = "", Optional db As String = "FirstCareV7_特養", Optional settings As String = "")
+        StartTests.NewDb(db, more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('U1',N'佐藤',N'一郎','1',N'男','1940-01-01')" & vbLf &
             "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('U1','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称]) Values ('J1','1370000001',N'本館')" & vbLf &
             "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51]) Values ('J1')" & vbLf &
             "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('101',N'本館',N'101号室',1,'A',N'従来型個室')" & vbLf &
-            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')", 月初))
+            "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('101.1','U1','{0:yyyy-MM-dd}','2099-12-31',N'特養用',N'個室','1')", 月初), settings)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
@@ -279,7 +279,7 @@ Public Class StayJobTests
     ' R4 専門職コメント: two comment sheets of KY1 made with 新規 and 保存, listed again, one deleted.
     <Fact>
     Public Sub R4StaffComments_TwoSaved_ListedAgain_OneDeleted()
-        Start(KY1 & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'川上',N'次郎','1')")
+        Start(KY1 & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'川上',N'次郎','1')", "FirstCareV7_老健", StartTests.R4システム)
         Dim boxes As New List(Of String)
         Using AnswerFirst(boxes)
             For Each day In {Today.AddDays(-1), Today}
@@ -311,7 +311,7 @@ Public Class StayJobTests
     ' R4 インテーク: with no resident picked, the sheet's 保存 stores no intake.
     <Fact>
     Public Sub R4Intake_SavedWithNoResident_StoresNothing()
-        Start(KY1)
+        Start(KY1, "FirstCareV7_老健", StartTests.R4システム)
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_R4, 0)
         Application.DoEvents()
         mFirstCare_共通情報.Selected利用者Key = ""
