@@ -724,6 +724,7 @@ NextJigyosyo:
 
 
         With クライアントForm
+            .Panel1.AutoScrollPosition = Point.Empty ' Mono places a section inside Panel2 right only from the top
             .Panel1.ScrollControlIntoView(.MyR4_verticalPageButtion1.Scrollポイント)
         End With
 

@@ -42,6 +42,7 @@ Public Class c預り金_台帳画面
         Next
         クライアントForm.lst金融機関.Enabled = True
         クライアントForm.lst台帳.Enabled = True
+        クライアントForm.My預り金_PageButton1.Enabled = True ' 金融機関情報 is reached also before the first account
     End Sub
 
     Public Overrides Function Getフォーム_クライアント() As Form
