@@ -45,7 +45,8 @@ Partial Public Class cV4_吹き出し_New予約_部屋
         ' The add-on panel's combos the add-on loops pass by name: 重度療養管理加算's 摘要 (入所者の状態), and 排せつ支援開始月, a
         ' blank (no key) and the months, as the month lists give them (2018/4 to six months ahead, newest first).
         mConst重度療養管理加算の摘要名称 = "重度療養管理加算の摘要"
-        With クライアントForm.cmb排せつ支援開始月.Items
+        s_initコントロール_最初の段階の初期化() ' the add-on panel, read and shown by a change as by a new booking
+        With cmb排せつ支援開始月.Items
             .Add(New cComboData("", Nothing))
             Dim 月 As Date = fc.d日付関係.月初(fc.d日付関係.当日(False)).AddMonths(6)
             While #4/1/2018# <= 月
@@ -53,7 +54,6 @@ Partial Public Class cV4_吹き出し_New予約_部屋
                 月 = 月.AddMonths(-1)
             End While
         End With
-        s_initコントロール_最初の段階の初期化() ' the add-on panel, read and shown by a change as by a new booking
         クライアントForm.cmb居住の種類.Items.AddRange({New cComboData("", ""), If(isユニット, ユ個室, 個室), New cComboData("多床室", "多床室"), If(isユニット, 個室, ユ個室), New cComboData("ユニット型準個室", "準個室")})
         ' The screen it opens over stays Run's saved form, as the other bubbles leave it.
         Run.SaveクライアントForm = Run.クライアントForm
@@ -184,20 +184,46 @@ Partial Public Class cV4_吹き出し_New予約_部屋
     End Sub
 
 #Region "加算パネル"
-    ''' <summary>Takes the add-on panel and the controls the code handles by name, and clears the panel's choices.</summary>
+    ''' <summary>
+    ''' Takes the add-on panel and the controls the code handles by name, and clears the panel's choices. The panel is the
+    ''' edition's of the add-on parts form (f部屋吹き出し_加減算パーツ; GH's short stay has its own), in the place of the
+    ''' stand-in pnl加減算 and 初期加算's start, a control the parts lack staying the stand-in's; 老健 has none there and keeps
+    ''' the stand-ins.
+    ''' </summary>
     Private Sub s_initコントロール_最初の段階の初期化()
-        With クライアントForm
-            m加減算_背景パネル = .pnl加減算
-            chk21短期_医療連携強化加算 = .chk21短期_医療連携強化加算
-            cmb短期21_利用者の状態 = .cmb短期21_利用者の状態
-            chk療養食加算 = .chk療養食加算
-            cmb療養食加算回数 = .cmb療養食加算回数
-            cmb排せつ支援開始月 = .cmb排せつ支援開始月
-            m加減算_初期加算_開始日 = .date初期加算_開始日
-        End With
-        For Each c As Control In m加減算_背景パネル.Controls
+        If m加減算_背景パネル Is Nothing Then
+            Dim パーツ As New f部屋吹き出し_加減算パーツ
+            m加減算_背景パネル = クライアントForm.pnl加減算
+            If fc.Is特養版 Then m加減算_背景パネル = パーツ.zBase特養版_加減算
+            If fc.Is介護医療院版 Then m加減算_背景パネル = パーツ.zBase介護医療院版_加減算
+            If m認証.Is認証_生活介護版_GH Then m加減算_背景パネル = If(mData._pIs利用はショートステイ, パーツ.zBase生活介護_短期GH版_加減算, パーツ.zBase生活介護GH版_加減算)
+            If m認証.Is認証_生活介護版_特定施設 Then m加減算_背景パネル = パーツ.zBase生活介護特定施設版_加減算
+            With クライアントForm
+                If m加減算_背景パネル IsNot .pnl加減算 Then
+                    m加減算_背景パネル.Location = .pnl加減算.Location
+                    .base背景.Controls.Remove(.pnl加減算)
+                    .base背景.Controls.Remove(.date初期加算_開始日)
+                    .base背景.Controls.Add(m加減算_背景パネル)
+                End If
+                Dim find = Function(name As String, 既定 As Control) If(f_findコントロールByName(m加減算_背景パネル, name), 既定)
+                chk21短期_医療連携強化加算 = find("chk21短期_医療連携強化加算", .chk21短期_医療連携強化加算)
+                cmb短期21_利用者の状態 = find("cmb短期21_利用者の状態", .cmb短期21_利用者の状態)
+                chk療養食加算 = find("chk療養食加算", .chk療養食加算)
+                cmb療養食加算回数 = find("cmb療養食加算回数", .cmb療養食加算回数)
+                cmb排せつ支援開始月 = find("cmb排せつ支援開始月", .cmb排せつ支援開始月)
+                m加減算_初期加算_開始日 = find("date初期加算_開始日", .date初期加算_開始日)
+            End With
+            パーツ.Dispose() ' the panel taken is the bubble's now
+        End If
+        s_clear加減算(m加減算_背景パネル)
+    End Sub
+
+    ''' <summary>Unticks the check boxes and picks each combo's first item, in the panel and its groups.</summary>
+    Private Sub s_clear加減算(ByVal i親コンテナ As Control)
+        For Each c As Control In i親コンテナ.Controls
             If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = False
             If TypeOf c Is ComboBox AndAlso 0 < CType(c, ComboBox).Items.Count Then CType(c, ComboBox).SelectedIndex = 0
+            If TypeOf c Is GroupBox Then s_clear加減算(c)
         Next
     End Sub
 

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The room-booking bubble (cV4_吹き出し_New予約_部屋): the controls its code uses. The add-on panel pnl加減算 holds
-''' the add-on controls; besides the ones the code handles by name, which add-ons it offers is in no file.
+''' the stand-ins of the add-on controls the code handles by name; the bubble puts the edition's panel of the add-on parts
+''' form (f部屋吹き出し_加減算パーツ) in its place, and 老健, which has none there, keeps it.
 ''' </summary>
 Public Class f吹き出し_New部屋予約
     Inherits Form
@@ -9,9 +10,9 @@ Public Class f吹き出し_New部屋予約
     Public ReadOnly picタイトル As New PictureBox With {.Left = 0, .Top = 0, .Width = 560, .Height = 26}
     Public ReadOnly lblサービス種類タイトル As New Label With {.Left = 10, .Top = 6, .Width = 540}
     Public ReadOnly ToolTip1 As New ToolTip
-    Public ReadOnly btnOK As New Button With {.Text = "OK", .Left = 300, .Top = 604}
-    Public ReadOnly btnCancel As New Button With {.Text = "キャンセル", .Left = 385, .Top = 604}
-    Public ReadOnly btn削除 As New Button With {.Text = "削除", .Left = 470, .Top = 604}
+    Public ReadOnly btnOK As New Button With {.Text = "OK", .Left = 300, .Top = 748}
+    Public ReadOnly btnCancel As New Button With {.Text = "キャンセル", .Left = 385, .Top = 748}
+    Public ReadOnly btn削除 As New Button With {.Text = "削除", .Left = 470, .Top = 748}
 
     Public ReadOnly Label3 As New Label With {.Text = "予約担当者", .Left = 290, .Top = 40, .AutoSize = True}
     Public ReadOnly hist予約担当者 As New MyHistoryCombo With {.Left = 370, .Top = 36, .Width = 170, .Height = 22}
@@ -66,12 +67,12 @@ Public Class f吹き出し_New部屋予約
     ''' <summary>The start of 初期加算; outside pnl加減算, whose loops read plain check boxes and combos only.</summary>
     Public ReadOnly date初期加算_開始日 As New MyDate With {.Left = 10, .Top = 556}
     Public ReadOnly pnl加減算 As New Panel With {.Left = 10, .Top = 440, .Width = 260, .Height = 110, .AutoScroll = True}
-    Public ReadOnly My付帯サービス一覧リスト1 As New My部屋吹き出し_付帯サービス一覧リスト With {.Left = 280, .Top = 440, .Width = 130, .Height = 110}
-    Public ReadOnly My部屋吹き出し_居住サービス一覧リスト1 As New My部屋吹き出し_居住サービス一覧リスト With {.Left = 420, .Top = 440, .Width = 130, .Height = 110}
+    Public ReadOnly My付帯サービス一覧リスト1 As New My部屋吹き出し_付帯サービス一覧リスト With {.Left = 430, .Top = 440, .Width = 120, .Height = 145}
+    Public ReadOnly My部屋吹き出し_居住サービス一覧リスト1 As New My部屋吹き出し_居住サービス一覧リスト With {.Left = 430, .Top = 594, .Width = 120, .Height = 145}
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
-        ClientSize = New Size(560, 640)
+        ClientSize = New Size(560, 784)
         pnl利用形態.Controls.AddRange({radioショート用, radio老健用})
         pnl加減算.Controls.AddRange({chk21短期_医療連携強化加算, cmb短期21_利用者の状態, chk療養食加算, cmb療養食加算回数, cmb排せつ支援開始月, cmb入所者の状態})
         zBase保険者情報.Controls.AddRange({txt保険者番号, txt被保険者番号})

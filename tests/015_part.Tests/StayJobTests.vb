@@ -128,7 +128,7 @@ Public Class StayJobTests
     End Function
 
     ' 空床管理 (入所期間管理): 鈴木, entered on 利用者情報 → 基本 in this session, is listed in its side list; clicked there,
-    ' booked from the 1st in room 102 and confirmed, shown in the view and in 床部屋状況; on 空床管理 again, still the
+    ' booked from the 1st in room 102, confirmed and with 栄養マネジメント加算, shown in the view and in 床部屋状況; on 空床管理 again, still the
     ' highlighted one, the booking changed (start time) and, with no other click, moved to room 103 on the 2nd.
     <Fact>
     Public Sub RoomBookings_MadeConfirmedChangedAndMovedInTheBubble()
@@ -137,6 +137,7 @@ Public Class StayJobTests
               KY1.Substring(KY1.IndexOf(vbLf) + 1).Replace("KY1", "KY000001")) ' 鈴木's certificate (its sheet has its own test), under the key 基本 gives her
         Dim boxes As New List(Of String)
         Dim Bubble = Function() DirectCast(Run.クライアントClass, cV4_吹き出し_New予約_部屋).クライアントForm
+        Dim 栄養 = Function() DirectCast(Bubble().Controls.Find("chk栄養マネジメント加算51", True)(0), CheckBox) ' of the 特養 add-on parts
         Dim key As String
         Using AnswerFirst(boxes)
             Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
@@ -152,11 +153,13 @@ Public Class StayJobTests
             Click(list.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (i - list._My行頭Index + 1)))
             DoubleClickBed("102.1", 1)
             Bubble().chk予約確定.Checked = True
+            栄養().Checked = True
             Click(Bubble().btnOK)
             Application.DoEvents()
         End Using
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_部屋予約", "")) ' U1's and 鈴木's
         Assert.Equal({"01 -2099-12-31 True 女性"}, Bookings("102.1"))
+        Assert.True(DirectCast(Run.クライアントForm, f施設利用管理_空床管理).Myビュー_日常業務デイ1.Items.Single(Function(b) b.コード = "102.1").予約情報リスト(0).f_GetBoolean初期値項目(cデータ_予約情報.enum項目ID.加算, "栄養マネジメント加算"))
 
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_床部屋状況表示, 0)
         Assert.Equal(key, DirectCast(Run.クライアントForm, f施設利用管理_床部屋状況表示).Myビュー_予約管理_ベッド単位1.Items.Single(Function(r) r.コード = "102.1").FK_利用者)
@@ -164,6 +167,7 @@ Public Class StayJobTests
         Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_空床管理, 0)
         Using AnswerYes(boxes)
             DoubleClickBed("102.1", 1)
+            Assert.True(栄養().Checked)
             Bubble().time開始時刻.Text = "10:00"
             Click(Bubble().btnOK)
             Application.DoEvents()
