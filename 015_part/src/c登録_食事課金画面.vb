@@ -8,6 +8,7 @@ Imports FCLib
 Public Class c登録_食事課金画面
     Inherits c画面_行一覧(Of f登録_食事課金画面, cデータ_登録_食事課金)
     Private ReadOnly m食種名 As New Dictionary(Of Integer, String)
+    Private m一括設定 As List(Of cデータ_登録_食事課金) ' the rows 一括設定 changed, written with 保存
 
     Public Sub New()
         MyBase.New(cデータ_登録_食事課金.TBL_NAME)
@@ -22,7 +23,57 @@ Public Class c登録_食事課金画面
                     If s IsNot Nothing Then cmb.Items.Add(New cComboData(s.課金コード & " " & s.課金名称, s.課金コード))
                 Next
             Next
+            AddHandler .btn一括設定.Click, AddressOf btn一括設定_Click
         End With
+    End Sub
+
+    ''' <summary>
+    ''' 一括設定: the codes picked in dlg登録_食事課金_一括設定 (a meal left blank keeps its codes) set on every row of the
+    ''' list and on the screen's, written with 保存.
+    ''' </summary>
+    Private Sub btn一括設定_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim 課金 As New Dictionary(Of String, String)
+        For Each s In If(mCashManager.mHokengaiService, {})
+            If s IsNot Nothing Then 課金(s.課金コード) = s.課金コード & " " & s.課金名称
+        Next
+        Using dlg As New dlg登録_食事課金_一括設定(課金)
+            AddHandler dlg.SetServiceCode, AddressOf 一括設定
+            dlg.ShowDialog()
+        End Using
+    End Sub
+
+    Private Sub 一括設定(ByVal 朝 As String, ByVal 昼 As String, ByVal 夕 As String)
+        m一括設定 = 行リスト().ToList
+        For i As Integer = 0 To m一括設定.Count - 1
+            With m一括設定(i)
+                .朝食_課金コード = If(朝 = "", .朝食_課金コード, 朝)
+                .昼食_課金コード = If(昼 = "", .昼食_課金コード, 昼)
+                .夕食_課金コード = If(夕 = "", .夕食_課金コード, 夕)
+                リスト.Items(i) = New cComboData(行の表示(m一括設定(i)), .更新キー)
+            End With
+        Next
+        With クライアントForm
+            For Each c In {({.cmb朝食_課金コード, 朝}), ({.cmb昼食_課金コード, 昼}), ({.cmb夕食_課金コード, 夕})}
+                Dim item = CType(c(0), ComboBox).Items.Cast(Of cComboData).FirstOrDefault(Function(x) x.内部キー = CStr(c(1)))
+                If item IsNot Nothing Then CType(c(0), ComboBox).SelectedItem = item
+            Next
+        End With
+        IsUpdate = True
+    End Sub
+
+    ''' <summary>保存 writes the screen's row, then the other rows 一括設定 changed.</summary>
+    Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
+        InvokeSaveData = MyBase.InvokeSaveData(isNew)
+        If Not InvokeSaveData OrElse m一括設定 Is Nothing Then Return InvokeSaveData
+        For Each r In m一括設定.Where(Function(x) x.更新キー <> mData.更新キー)
+            r.SaveData(False)
+        Next
+    End Function
+
+    ''' <summary>A row read (picked, or again after 保存) drops what 一括設定 left unsaved.</summary>
+    Public Overrides Sub クライアントForm_Myプログラム開始()
+        m一括設定 = Nothing
+        MyBase.クライアントForm_Myプログラム開始()
     End Sub
 
     Protected Overrides ReadOnly Property リスト As ListBox

@@ -14,6 +14,8 @@ Public Class f登録_食事課金画面
     Friend cmb朝食_課金コード As New ComboBox With {.Tag = "朝食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 108), .Size = New Size(300, 20)}
     Friend cmb昼食_課金コード As New ComboBox With {.Tag = "昼食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 136), .Size = New Size(300, 20)}
     Friend cmb夕食_課金コード As New ComboBox With {.Tag = "夕食_課金コード,varchar,50", .DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(540, 164), .Size = New Size(300, 20)}
+    ''' <summary>Opens dlg登録_食事課金_一括設定: the three codes set on every row of the list, saved with 保存.</summary>
+    Friend btn一括設定 As New Button With {.Text = "一括設定", .Location = New Point(540, 196), .Size = New Size(100, 28)}
     Friend btn新規 As New Button With {.Tag = "新規", .Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)}
     Friend btn保存 As New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)}
     Friend btn削除 As New Button With {.Tag = "削除", .Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}
@@ -24,7 +26,7 @@ Public Class f登録_食事課金画面
         For Each l In {({"食事区分", "14"}), ({"主食形態", "42"}), ({"副食形態", "70"}), ({"朝食の課金", "110"}), ({"昼食の課金", "138"}), ({"夕食の課金", "166"})}
             Controls.Add(New Label With {.Text = l(0), .Location = New Point(440, CInt(l(1))), .AutoSize = True})
         Next
-        Controls.AddRange(New Control() {My登録情報_その他情報PageButton1, lst食事課金, cmb食事区分, cmb主食形態, cmb副食形態, cmb朝食_課金コード, cmb昼食_課金コード, cmb夕食_課金コード, btn新規, btn保存, btn削除})
+        Controls.AddRange(New Control() {My登録情報_その他情報PageButton1, lst食事課金, cmb食事区分, cmb主食形態, cmb副食形態, cmb朝食_課金コード, cmb昼食_課金コード, cmb夕食_課金コード, btn一括設定, btn新規, btn保存, btn削除})
         ClientSize = New Size(1014, 630)
         FormBorderStyle = FormBorderStyle.None
         Text = "食事課金"

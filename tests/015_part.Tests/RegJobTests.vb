@@ -232,15 +232,29 @@ Public Class RegJobTests
             pick(f.cmb朝食_課金コード, "K01") : pick(f.cmb昼食_課金コード, "K02") : pick(f.cmb夕食_課金コード, "K02")
             Click(f.btn保存)
         Next
+        ' 一括設定 with 朝食 alone picked: K03 for breakfast on both rows (the others kept), saved with 保存.
+        closer.Enabled = False
+        Using bulk As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler bulk.Tick, Sub()
+                                      For Each d In Application.OpenForms.OfType(Of dlg登録_食事課金_一括設定).ToList
+                                          d.cbxService_朝食.SelectedItem = d.cbxService_朝食.Items.Cast(Of KeyValuePair(Of String, String)).First(Function(x) x.Key = "K03")
+                                          d.btnOK.PerformClick()
+                                      Next
+                                  End Sub
+            Click(f.btn一括設定)
+        End Using
+        closer.Enabled = True
+        Click(f.btn保存)
+        Assert.Equal({"常食・米飯・普通 K03/K02/K02", "糖尿食・米飯・普通 K03/K02/K02"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
         f.lst食事課金.SelectedIndex = 0
         pick(f.cmb夕食_課金コード, "K03")
         Click(f.btn保存)
         f.lst食事課金.SelectedIndex = 1
         Click(f.btn削除)
-        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
+        Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
         f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
-        Assert.Equal({"常食・米飯・普通 K01/K02/K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        Assert.Equal({"常食・米飯・普通 K03/K02/K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
         f.lst食事課金.SelectedIndex = 0
         Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
     End Sub
