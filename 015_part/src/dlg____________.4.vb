@@ -524,7 +524,8 @@ Public Class dlg初期値情報_選択肢_設定
         ' starts.
         If txtBunrui.ForeColor = Color.Red Then
             txtBunrui.Focus()
-            setText("")
+            ' Not setText(""): on Mono the box is not yet Focused here, so setText would put the prompt back.
+            txtBunrui.Text = "" : txtBunrui.ForeColor = Color.Black
         End If
 
     End Sub

@@ -1,5 +1,5 @@
 ''' <summary>
-''' 排泄用具の選択：初期値情報の 排泄記録_排泄用具_項目名 の用具（と、いま選ばれている用具）から選ぶ。
+''' 排泄用具の選択：初期値の 排泄用具設定 で登録した用具（選択項目 排泄記録_排泄用具）と、いま選ばれている用具から選ぶ。
 ''' 排泄用具 は EncodeChar した用具名の配列で、渡すと印が付き、OK で選ばれたものに替わる。
 ''' </summary>
 Public Class d排泄_排泄用具
@@ -24,7 +24,7 @@ Public Class d排泄_排泄用具
     End Sub
 
     Private Sub d排泄_排泄用具_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim items As New List(Of String)(Split(fc.s文字関係.Null2String(mCashManager.m初期値情報.排泄記録_排泄用具_項目名), vbTab))
+        Dim items As New List(Of String)(MyHistoryCombo.Getヒストリ("排泄記録_排泄用具").Select(Function(c) fc.s文字関係.EncodeChar(c.ToString, True)))
         items.AddRange(排泄用具)
         For Each item As String In items
             If item = "" OrElse m用具.Contains(item) Then Continue For

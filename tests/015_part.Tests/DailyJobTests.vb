@@ -32,7 +32,7 @@ Public Class DailyJobTests
     End Sub
 
     ''' <summary>While a WinForms timer runs, each modal form of type T is handed once to fill (its own boxes are closed too); other modal boxes are answered Yes (or closed) and their texts kept.</summary>
-    Private Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
+    Friend Shared Function OnModal(Of T As Form)(fill As Action(Of T), boxes As List(Of String)) As Timer
         Dim closer As New Timer With {.Interval = 200, .Enabled = True}, seen As New HashSet(Of Form)
         AddHandler closer.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal AndAlso x.IsHandleCreated).ToList

@@ -197,6 +197,39 @@ Public Class RegJobTests
         Assert.Equal("90", mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)
     End Sub
 
+    ''' <summary>入浴方法 entered by admin through the editor of its 初期値 button: listed beside the button, offered in the bath record's 入浴方法 box.</summary>
+    <Fact>
+    Public Sub InitialValues_BathMethodsEnteredInTheirEditor_AreListedAndOfferedInTheBathRecord()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY1',N'佐藤',N'一郎','1')" & vbLf &
+              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類]) Values ('101.1','KY1','" & Date.Today.ToString("yyyy-MM-01") & "','" & Date.Today.AddDays(20).ToString("yyyy-MM-dd") & "','特養用','個室')")
+        closer.Enabled = False
+        Assert.True(RunTOP画面.Isパスワード一致("admin", "admin"))
+        Dim f = Open(Of f登録_初期値情報画面)(en.タブシート_番号.各種登録情報_初期値)
+        Dim boxes As New List(Of String), offered As String() = Nothing
+        Using editor = DailyJobTests.OnModal(Of dlg初期値情報_選択肢_設定)(Sub(d)
+                                                                               For Each s In {"個浴", "機械浴"}
+                                                                                   d.txtBunrui.Focus() ' entering the box clears its prompt
+                                                                                   d.txtBunrui.Text = s
+                                                                                   d.btn新規.PerformClick()
+                                                                               Next
+                                                                               d.btn保存.PerformClick()
+                                                                           End Sub, boxes)
+            Click(f.btn入浴記録_入浴方法)
+        End Using
+        Assert.Equal({"機械浴", "個浴"}, f.dgv入浴記録_入浴方法.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Using record = DailyJobTests.OnModal(Of dケア記録_入浴)(Sub(d)
+                                                                   offered = d.hist入浴方法.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray
+                                                                   d.Close()
+                                                               End Sub, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Click(CType(Run.クライアントForm, fケア記録).btn入浴)
+        End Using
+        Assert.Equal({"検索結果は0件でした。"}, boxes)
+        Assert.Equal({"機械浴", "個浴"}, offered)
+    End Sub
+
     <Fact>
     Public Sub Room_TwoRegisteredOneEditedOneDeleted_ShownAgain()
         Start()
