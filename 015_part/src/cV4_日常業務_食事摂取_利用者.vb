@@ -4,7 +4,8 @@ Imports FCLib
 ''' 食事摂取 page 1 (利用者別設定, the first commit's fV4_日常生活_食事摂取_利用者): the meal, snack and fluid entries
 ''' (T_日常業務_食事摂取記録, cデータ_食事摂取) of the resident chosen in the resident list, for the month of cmb基準年月,
 ''' in lst食事一覧 (those of the kinds checked; none checked: all). The entry clicked shows its day, kind, amounts and メモ;
-''' 保存 (the screen's confirmation) writes what was changed, 削除 takes the entry off, and the month is shown again.
+''' 保存 (the screen's confirmation) writes what was changed, 削除 takes the entry off, and the month is shown again;
+''' 水分摂取の追加 enters a new fluid intake in its care-record dialog.
 ''' </summary>
 Public Class cV4_日常業務_食事摂取_利用者
     Inherits c画面_簡易(Of fV4_日常生活_食事摂取_利用者)
@@ -45,6 +46,7 @@ Public Class cV4_日常業務_食事摂取_利用者
             Next
             AddHandler .lst食事一覧._MyListClick, AddressOf lst食事一覧_Click
             AddHandler .btn一覧設定._MyClick, Sub() Run.DispatchPage(Run.MajorNo, Run.MinorNo, 0)
+            AddHandler .btn水分摂取の追加.Click, AddressOf btn水分摂取の追加_Click
             .btn利用者別設定._MyIs選択状態 = True
         End With
         If mFirstCare_共通情報.Selected利用者Key <> "" Then カテゴリ別共通リスト_Click(mFirstCare_共通情報.Selected利用者Key)
@@ -163,6 +165,14 @@ Public Class cV4_日常業務_食事摂取_利用者
     Private Sub lst食事一覧_Click(Index As Integer, ByRef obj As cComboData)
         Dim key As String = obj.内部キー
         表示(mList.FirstOrDefault(Function(x) x.更新キー = key))
+    End Sub
+
+    ''' <summary>水分摂取の追加: a new fluid intake in its record dialog (as ケア記録's 食事水分 button opens it); OK lists the month again.</summary>
+    Private Sub btn水分摂取の追加_Click(sender As Object, e As EventArgs)
+        Dim mDat As New cデータ_ケア記録用_食事摂取記録
+        Dim dlg = CType(mDat.CreateDlgケア記録(True, en.設定画面ID.利用者別設定), dケア記録_食事水分)
+        AddHandler dlg.Shown, Sub() dlg.rbその他水分摂取.Checked = True
+        If dlg.ShowDialog(クライアントForm) = DialogResult.OK Then 一覧表示(dlg.mdata.更新キー)
     End Sub
 
     Private Sub 量_Changed(sender As Object, e As EventArgs)

@@ -21,6 +21,17 @@ Public Class c予定管理_食事管理情報
         Run.クライアントFormLoadCompeted = True
         mData = New cデータ_食事管理情報(CreateControlList(), "T_予定管理_食事箋_連絡票")
         AddHandler クライアントForm.lst食事情報一覧._MyListClick, AddressOf 一覧_Click
+        AddHandler クライアントForm.btn利用者情報から最新の注意事項を取得.Click, AddressOf btn利用者情報から最新の注意事項を取得_Click
+    End Sub
+
+    ''' <summary>The resident's newest 食事 note of 利用者情報 → 注意事項 goes into the form's 注意事項, saved with it (none: it stays).</summary>
+    Private Sub btn利用者情報から最新の注意事項を取得_Click(sender As Object, e As EventArgs)
+        Dim ado As New cAdo(False)
+        ado.GetRs(mAdo.AdoMakeSqlSelectAll("T_利用者情報_注意事項", "[FK_利用者] = @p0 And [分類] = @p1 Order By [年月日] Desc, [Seq番号] Desc", False), mFirstCare_共通情報.Selected利用者Key, "食事")
+        If ado.EOF Then Return
+        Dim 注意事項 As New cデータ_利用者_注意事項
+        注意事項.LoadData_Ado(ado)
+        クライアントForm.TextBox2.Text = 注意事項.内容
     End Sub
 
     Public Overrides Function Getデータ_基本() As cデータ_基本

@@ -2,7 +2,8 @@ Imports FCLib
 
 ''' <summary>
 ''' 請求 → 利用者請求: the residents' invoices of a month (the month's residents with results), calculated by
-''' c印刷_利用者請求書 over the office's service types, then printed (請求書, 領収書 and their copies) to the preview.
+''' c印刷_利用者請求書 over the office's service types, then printed (請求書, 領収書 and their copies) to the preview,
+''' listed (c印刷_利用者請求_一覧表) to the preview, or written as CSV (利用者請求個別CSVCreator).
 ''' The chosen month is the one the TMS upload reads (Selected利用者請求_対象年月日).
 ''' </summary>
 Public Class c画面_利用者請求
@@ -25,6 +26,8 @@ Public Class c画面_利用者請求
             mFirstCare_共通情報.Selected利用者請求_対象年月日 = 対象年月の月初()
             AddHandler .btn請求計算.Click, AddressOf btn請求計算_Click
             AddHandler .btn印刷.Click, AddressOf btn印刷_Click
+            AddHandler .btn請求一覧印刷.Click, AddressOf btn請求一覧印刷_Click
+            AddHandler .btnCSV.Click, AddressOf btnCSV_Click
         End With
     End Sub
 
@@ -32,7 +35,7 @@ Public Class c画面_利用者請求
         Return fc.d日付関係.西暦YM_Int2Date月初(fc.ToInt(CType(クライアントForm.cmb対象年月.SelectedItem, cComboData).内部キー & "", False))
     End Function
 
-    ''' <summary>The invoice calculation of the month's residents with results; the print button follows it.</summary>
+    ''' <summary>The invoice calculation of the month's residents with results; the print, list and CSV buttons follow it.</summary>
     Private Sub btn請求計算_Click(sender As Object, e As EventArgs)
         Dim 対象年月 As Integer = fc.d日付関係.西暦YM_Int(対象年月の月初())
         Dim 利用者リスト As New List(Of cデータ_請求手順_利用者別)
@@ -43,6 +46,8 @@ Public Class c画面_利用者請求
             ado.MoveNext()
         Loop
         クライアントForm.btn印刷.Enabled = False
+        クライアントForm.btn請求一覧印刷.Enabled = False
+        クライアントForm.btnCSV.Enabled = False
         If 0 = 利用者リスト.Count Then
             MsgBox("請求する利用者がいません。")
             Return
@@ -56,6 +61,8 @@ Public Class c画面_利用者請求
         If Not c印刷_利用者請求書.Is処理完了 Then Return
         Dim n As Integer = If(c印刷_利用者請求書.請求書データ_リスト, New List(Of cデータ_請求_利用者請求書)).Count
         クライアントForm.btn印刷.Enabled = 0 < n
+        クライアントForm.btn請求一覧印刷.Enabled = 0 < n
+        クライアントForm.btnCSV.Enabled = 0 < n
         MsgBox("請求計算が終了しました。 (" & n & " 名)")
     End Sub
 
@@ -73,9 +80,22 @@ Public Class c画面_利用者請求
         calc.Exec利用者請求書印刷_印刷処理()
         If c印刷_利用者請求書.Is処理完了 Then pv.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
     End Sub
+
+    ''' <summary>The list of the invoices calculated (each resident's amounts and the total) to the print preview.</summary>
+    Private Sub btn請求一覧印刷_Click(sender As Object, e As EventArgs)
+        Dim pv As New c印刷プレビュー(en.印刷_方向.縦, "利用者請求一覧表")
+        Call New c印刷_利用者請求_一覧表().Exec利用者請求一覧表_印刷(fc.d日付関係.西暦YM_Int(cデータ_請求_利用者請求書.請求対象年月), c印刷_利用者請求書.請求書データ_リスト, c印刷_利用者請求書.請求計算結果_利用者リスト)
+        pv.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
+    End Sub
+
+    ''' <summary>The invoices calculated as CSV, to the file the save dialog names; their 請求日 is today's, as the print's.</summary>
+    Private Sub btnCSV_Click(sender As Object, e As EventArgs)
+        c印刷_利用者請求書.請求日 = fc.d日付関係.当日(True)
+        Call New 利用者請求個別CSVCreator().exec()
+    End Sub
 End Class
 
-''' <summary>The invoice sheet: the month, the calculation, the kinds of sheet to print and the print button.</summary>
+''' <summary>The invoice sheet: the month, the calculation, the kinds of sheet to print and the print, list and CSV buttons.</summary>
 Public Class f画面_利用者請求
     Inherits Form
     Friend cmb対象年月 As New ComboBox With {.Location = New Point(12, 12), .Width = 140, .DropDownStyle = ComboBoxStyle.DropDownList}
@@ -85,9 +105,11 @@ Public Class f画面_利用者請求
     Friend chk領収書 As New CheckBox With {.Text = "領収書", .Location = New Point(200, 48), .AutoSize = True}
     Friend chk領収書控 As New CheckBox With {.Text = "領収書(控)", .Location = New Point(288, 48), .AutoSize = True}
     Friend btn印刷 As New Button With {.Text = "印刷", .Location = New Point(12, 80), .Width = 100, .Enabled = False}
+    Friend btn請求一覧印刷 As New Button With {.Text = "請求一覧印刷", .Location = New Point(124, 80), .Width = 100, .Enabled = False}
+    Friend btnCSV As New Button With {.Text = "CSV", .Location = New Point(236, 80), .Width = 100, .Enabled = False}
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
-        Controls.AddRange(New Control() {cmb対象年月, btn請求計算, chk請求書, chk請求書控, chk領収書, chk領収書控, btn印刷})
+        Controls.AddRange(New Control() {cmb対象年月, btn請求計算, chk請求書, chk請求書控, chk領収書, chk領収書控, btn印刷, btn請求一覧印刷, btnCSV})
     End Sub
 End Class

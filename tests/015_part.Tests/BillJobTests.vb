@@ -40,8 +40,9 @@ Public Class BillJobTests
         mCashManager.ReloadCashData(True)
     End Sub
 
-    ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button (No to a text holding noTo), as a user who goes ahead, and notes their texts.
-    Private Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing) As Timer
+    ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button (No to a text holding noTo), as a user who goes ahead, and notes their texts;
+    ' a save dialog is given the file saveAs (typed into its file-name box) and saves.
+    Private Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing, Optional saveAs As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
@@ -50,6 +51,8 @@ Public Class BillJobTests
                                    Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
                                    Dim b = buttons.Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
                                    If noTo IsNot Nothing AndAlso texts.Last.Contains(noTo) Then b = buttons.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No OrElse x.Text.Replace("&", "") = "No" OrElse x.Text.Contains("いいえ"))
+                                   Dim fileName = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   If saveAs IsNot Nothing AndAlso fileName IsNot Nothing Then fileName.Text = saveAs : b = DirectCast(f.AcceptButton, Button)
                                    If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                Next
                            End Sub
@@ -205,29 +208,66 @@ Public Class BillJobTests
         Assert.StartsWith("請求計算が終了しました。 (延べ人数：2 名", boxes.Last)
         Assert.True(shown)
     End Sub
-    <Fact>
-    Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
+    ' 請求 → 利用者請求 on last month's results of both residents: 請求計算, then the sheet's button given; the boxes' texts (a save dialog given saveAs).
+    Private Shared Function CalculateLastMonthAndPress(button As Func(Of f画面_利用者請求, Button), Optional saveAs As String = Nothing) As List(Of String)
         Dim 先月 = 月初.AddMonths(-1)
         Start(予約開始:=先月)
         Dim boxes As New List(Of String)
         BulkExpand(先月, boxes)
         boxes.Clear()
-        Using AnswerYes(boxes)
+        Using AnswerYes(boxes, saveAs:=saveAs)
             Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
             Application.DoEvents()
             Dim f = DirectCast(Run.クライアントForm, f画面_利用者請求)
             Click(f.btn請求計算)
             Application.DoEvents()
-            Click(f.btn印刷)
+            Click(button(f))
             Application.DoEvents()
         End Using
+        Return boxes
+    End Function
+
+    <Fact>
+    Public Sub ResidentsInvoice_OfLastMonth_CalculatedAndPrinted()
         ' The month's two residents calculated, their invoices shown in the print preview: 10% of 30 days x 650 and x 700 units.
-        Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求書"}, boxes)
+        Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求書"}, CalculateLastMonthAndPress(Function(f) f.btn印刷))
         Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 21000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
         Dim 印字 = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList
         Assert.Contains("19,500 円 ", 印字)
         Assert.Contains("21,000 円 ", 印字)
     End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoiceList_OfLastMonth_ListsBothResidentsInThePreview()
+        Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求一覧表"}, CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷))
+        ' One page: each resident's name, numbers, insured share (10% of 30 days x 650 and x 700 units), other charges and
+        ' amount billed, then the total.
+        Dim 印字 = m印刷処理.PrintDataListOfList.Single.Select(Function(c) c.Text1).ToList
+        For Each row In {({"佐藤 一郎", "131003・0000000001", "19,500円", "0円", "0円", "19,500円"}), ({"鈴木 二郎", "131003・0000000002", "21,000円", "0円", "0円", "21,000円"}), ({"総合計", "40,500円", "0円", "0円", "40,500円"})}
+            Assert.Equal(row, 印字.Skip(印字.IndexOf(row(0))).Take(row.Length))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoiceCsv_OfLastMonth_HoldsBothResidents()
+        Dim csv = Path.Combine(Path.GetTempPath(), "利用者請求.CSV")
+        File.Delete(csv)
+        Assert.Equal({"請求計算が終了しました。 (2 名)", "実績CSVデータを保存するフォルダとファイル名を指定してください。", "2 件を書き出しますが、よろしいですか？", "利用者請求CSVデータのCSV出力が完了しました。"},
+                     CalculateLastMonthAndPress(Function(f) f.btnCSV, csv))
+        ' The header (today, the month, 8 data rows, 2 residents), then each resident's name row, base-service row (its
+        ' units, days and share), total row and summary (billed today), and the trailer.
+        Dim lines = File.ReadAllLines(csv, Text.Encoding.GetEncoding(932)).Select(Function(l) l.Replace("""", "").Split(","c)).ToList
+        Assert.Equal({"01", Today.ToString("yyyyMMdd"), 月初.AddMonths(-1).ToString("yyyyMM"), "8", "2"}, lines(0))
+        Assert.Equal(10, lines.Count)
+        For Each r In {({"0000000001", "佐藤 一郎", "3013", "650", "19500"}), ({"0000000002", "鈴木 二郎", "3014", "700", "21000"})}
+            Dim i = lines.FindIndex(Function(l) l(2) = r(0))
+            Assert.Equal({"0", "0", r(1)}, lines(i).Skip(3).Take(3))
+            Assert.Equal({"1", "1", "51", r(2)}, lines(i + 1).Skip(3).Take(4))
+            Assert.Equal({r(3), "30", r(4)}, lines(i + 1).Skip(9).Take(3))
+            Assert.Equal({"9", "0", r(4), CStr(Today), r(4)}, lines(i + 3).Skip(3).Take(2).Concat(lines(i + 3).Skip(7).Take(3)))
+        Next
+    End Sub
+
     <Fact>
     Public Sub ResidentsInvoice_UnderReimbursement_ChargesTheWholeCost()
         ' U2's card restricts the benefit to 償還 (reimbursement): the invoice charges U2 the whole cost.

@@ -313,6 +313,32 @@ Public Class DailyJobTests
     End Sub
 
     <Fact>
+    Public Sub MealIntake_FluidAddedOnTheResidentPage_IsSavedAndListed()
+        Start()
+        Dim boxes As New List(Of String), kind As String = Nothing
+        Using closer = OnModal(Of dケア記録_食事水分)(Sub(d)
+                                                       kind = If(d.rbその他水分摂取.Checked, d.rbその他水分摂取.Text, "") ' the dialog opens on the fluid kind
+                                                       d.tim水分_時刻.Text = "15:00"
+                                                       CType(d.GetType.GetField("MyComboBtn水分", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MyComboButton).Text = "200 ml"
+                                                       d.histその他水分摂取_内容._Myデータ取得または設定 = "お茶"
+                                                       d.btn保存.PerformClick()
+                                                   End Sub, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_食事_入浴, 0)
+            Click(CType(Run.クライアントForm, fV4_日常業務_食事摂取_一覧設定).btn利用者別設定)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            Click(CType(Run.クライアントForm, fV4_日常生活_食事摂取_利用者).btn水分摂取の追加)
+        End Using
+        Assert.Empty(boxes)
+        Assert.Equal("その他水分摂取", kind)
+        ' Listed on the page (its day, kind, time, amount and content) and shown.
+        Dim f = CType(Run.クライアントForm, fV4_日常生活_食事摂取_利用者)
+        Assert.Equal({"15:00 200 ml お茶"}, f.lst食事一覧.List.Single.表示テキスト情報.Select(Function(t) t.表示テキスト).Where(Function(t) t.StartsWith("15:00")))
+        Assert.Equal({"15:00", "200 ml", "お茶"}, {f.MyTime2.Text, f.MyComboButton7.Text, f.histその他水分摂取_内容._Myデータ取得または設定})
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_日常業務_食事摂取記録", "[食事摂取_区分] = N'その他水分摂取' And [その他水分摂取_水分] = '200'"))
+    End Sub
+
+    <Fact>
     Public Sub FaxSheet_Saved_IsShownAgainWhenThePageOpensAnew()
         Start()
         Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
@@ -384,7 +410,8 @@ Public Class DailyJobTests
 
     <Fact>
     Public Sub MealForm_OfAResident_SavedAndShownAgain()
-        Start()
+        ' 利用者情報 → 注意事項: an older and the newest 食事 note, and a newer note of another kind.
+        Start("Insert Into [T_利用者情報_注意事項] ([FK_利用者],[Seq番号],[年月日],[分類],[内容]) Values ('KY1',1,'2024-04-01',N'食事',N'常食'), ('KY1',2,'2024-05-01',N'食事',N'刻み食'), ('KY1',3,'2024-06-01',N'入浴',N'シャワー浴')")
         Dim boxes As New List(Of String)
         Using closer = OnModal(Of d新規作成)(Sub(d) d.AcceptButton.PerformClick(), boxes)
             Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
@@ -396,6 +423,7 @@ Public Class DailyJobTests
             f.RadioButton10.Checked = True
             f.RadioButton17.Checked = True
             f.TextBox1.Text = "刻み食で提供"
+            Click(f.btn利用者情報から最新の注意事項を取得)
             Click(f.btn保存)
             Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
             Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴, 0)
@@ -405,7 +433,7 @@ Public Class DailyJobTests
         Dim shown = CType(Run.クライアントForm, fV4_予定管理_食事管理情報)
         Assert.Single(shown.lst食事情報一覧.List)
         Assert.True(shown.RadioButton17.Checked)
-        Assert.Equal("刻み食で提供", shown.TextBox1.Text)
+        Assert.Equal({"刻み食で提供", "刻み食"}, {shown.TextBox1.Text, shown.TextBox2.Text})
         Dim saved = cデータ_食事管理情報.Make食事管理情報リスト("KY1", 0, 0).Single
         Assert.Equal({"1", "開始", "全粥"}, {saved.食事管理ID, saved.区分, saved.主食区分})
     End Sub
