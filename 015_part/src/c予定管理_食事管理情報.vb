@@ -66,6 +66,7 @@ Public Class c予定管理_食事管理情報
             For Each d As cデータ_食事管理情報 In mリスト
                 .ListAdd(New cComboData(fc.d日付関係.和暦YMD(d.期間_開始_年月日, False) & " ～ " & If(mAdo.isNullDate(d.期間_終了_年月日), "", fc.d日付関係.和暦YMD(d.期間_終了_年月日, False)), d.更新キー))
             Next
+            .Refresh()
         End With
         If mリスト.Count = 0 Then
             mData.ClearData()
@@ -75,6 +76,10 @@ Public Class c予定管理_食事管理情報
         End If
         bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
         IsUpdate = False
+    End Sub
+
+    Public Overrides Sub bcShow利用者パネル(PK_Key As String)
+        m利用者パネル情報.Set利用者パネル情報(クライアントForm.My利用者パネル1, mCashManager.Get利用者情報(PK_Key))
     End Sub
 
     Private Sub 表示(更新キー As String)

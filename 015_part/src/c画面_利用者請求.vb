@@ -110,6 +110,7 @@ Public Class f画面_利用者請求
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
+        ClientSize = New Size(1020, 667)
         Controls.AddRange(New Control() {cmb対象年月, btn請求計算, chk請求書, chk請求書控, chk領収書, chk領収書控, btn印刷, btn請求一覧印刷, btnCSV})
     End Sub
 End Class
