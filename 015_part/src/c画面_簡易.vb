@@ -16,8 +16,8 @@ Public MustInherit Class c画面_簡易(Of TForm As {Form, New})
         CreateControlList()
     End Sub
 
+    ''' <summary>Nothing to load: the sheet keeps the client rectangle Run.Dispatchクライアント gave it.</summary>
     Public Overrides Sub クライアントForm_Myプログラム開始()
-        クライアントForm.ClientSize = Run.クライアントForm_初期ClientSize
     End Sub
     Public Overrides Function Getフォーム_クライアント() As Form
         Return クライアントForm
