@@ -35,7 +35,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             .baseサービス種類.Controls.AddRange(mサービス種類LabelList)
             m制限給付ボタン_List = {.btn制限給付1, .btn制限給付2, .btn制限給付3, .btn制限給付4}
             m実施チェックボックス_List = New CheckBox() {}
-            objChk提供票1行表示 = New CheckBox With {.Text = "提供票1行表示", .AutoSize = True, .Left = 8, .Top = 506 - 20}
+            objChk提供票1行表示 = New CheckBox With {.Text = "提供票1行表示", .AutoSize = True, .Left = 32, .Top = 390} ' below the view (baseビュー ends at 384), left of the limit buttons
             objCmb外泊日数指定 = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Left = 820, .Top = 8, .Width = 90}
             objCmb外泊日数指定.Items.Add(New cComboData("", ""))
             For d As Integer = 0 To 31

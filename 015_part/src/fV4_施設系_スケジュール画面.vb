@@ -18,19 +18,23 @@ Public Class fV4_施設系_スケジュール画面
     Friend WithEvents baseプラン状態 As New Panel With {.Location = New Point(196, 4), .Size = New Size(130, 30)}
     Friend WithEvents btn状態_暫定 As New MyButton With {._My文字列 = "暫定", .Location = New Point(2, 2), .Size = New Size(60, 26)}
     Friend WithEvents btn状態_確定 As New MyButton With {._My文字列 = "確定", .Location = New Point(66, 2), .Size = New Size(60, 26)}
-    Friend WithEvents baseサービス種類 As New Panel With {.Location = New Point(8, 40), .Size = New Size(60, 330)}
+    ' The one-page view (baseビュー from x 32) covers the service-type column; hovering a button would place a drag
+    ' copy this screen never makes, so the column stays hidden.
+    Friend WithEvents baseサービス種類 As New Panel With {.Location = New Point(8, 40), .Size = New Size(60, 330), .Visible = False}
     Friend WithEvents btn種類_15 As New MyButton With {._My文字列 = "15", .Location = New Point(2, 2), .Size = New Size(54, 40)}
     Friend WithEvents btn種類_16 As New MyButton With {._My文字列 = "16", .Location = New Point(2, 46), .Size = New Size(54, 40)}
     Friend WithEvents btn種類_21 As New MyButton With {._My文字列 = "21", .Location = New Point(2, 90), .Size = New Size(54, 40)}
     Friend WithEvents btn種類_22 As New MyButton With {._My文字列 = "22", .Location = New Point(2, 134), .Size = New Size(54, 40)}
     Friend WithEvents btn種類_2A As New MyButton With {._My文字列 = "2A", .Location = New Point(2, 178), .Size = New Size(54, 40)}
     Friend WithEvents btn種類_99 As New MyButton With {._My文字列 = "99", .Location = New Point(2, 222), .Size = New Size(54, 40)}
-    Friend WithEvents pic曜日_日付ゲージ As New PictureBox With {.Location = New Point(80, 40), .Size = New Size(680, 40)}
-    Friend WithEvents baseビュー As New Panel With {.Location = New Point(80, 80), .Size = New Size(680, 300)}
-    Friend WithEvents Myビュー_提供票_1行表示1 As New Myビュー_提供票_1行表示 With {.Location = New Point(80, 380), .Size = New Size(680, 120)}
-    Friend WithEvents Myビュー_施設系_提供票1 As New Myビュー_施設系_提供票 With {.Location = New Point(80, 380), .Size = New Size(680, 120)}
-    Friend WithEvents pic計画活動_提供回数 As New PictureBox With {.Location = New Point(764, 40), .Size = New Size(80, 40)}
-    Friend WithEvents lst週間活動_提供回数 As New c週間活動リスト With {.Location = New Point(764, 80), .Size = New Size(80, 300), .Visible = False}
+    ' The view area: the day gauge over the day columns, the provision sheet views below it and the count title
+    ' beside the gauge, in baseビュー's coordinates as layout曜日_日付ゲージ and dispViewMain place them.
+    Friend WithEvents baseビュー As New Panel With {.Location = New Point(32, 80), .Size = New Size(934, 304)}
+    Friend WithEvents pic曜日_日付ゲージ As New PictureBox With {.Location = New Point(232, 0), .Size = New Size(651, 34)}
+    Friend WithEvents Myビュー_提供票_1行表示1 As New Myビュー_提供票_1行表示 With {.Location = New Point(0, 34), .Size = New Size(930, 265)}
+    Friend WithEvents Myビュー_施設系_提供票1 As New Myビュー_施設系_提供票 With {.Location = New Point(0, 34), .Size = New Size(930, 265)}
+    Friend WithEvents pic計画活動_提供回数 As New PictureBox With {.Location = New Point(883, 0), .Size = New Size(48, 34)}
+    Friend WithEvents lst週間活動_提供回数 As New c週間活動リスト With {.Location = New Point(883, 34), .Size = New Size(48, 270), .Visible = False}
     Friend WithEvents base事業所別_単位数 As New Panel With {.Location = New Point(764, 80), .Size = New Size(230, 300)}
     Friend WithEvents lst事業所別_単位数 As New My一覧SelectList With {.Dock = DockStyle.Fill}
     Friend WithEvents btn制限給付1 As New MyButton With {.Location = New Point(764, 384), .Size = New Size(56, 22), .Visible = False}
@@ -55,8 +59,8 @@ Public Class fV4_施設系_スケジュール画面
         baseプラン状態.Controls.AddRange(New Control() {btn状態_暫定, btn状態_確定})
         baseサービス種類.Controls.AddRange(New Control() {btn種類_15, btn種類_16, btn種類_21, btn種類_22, btn種類_2A, btn種類_99})
         base事業所別_単位数.Controls.Add(lst事業所別_単位数)
-        Me.Controls.AddRange(New Control() {cmb対象年月, baseプラン状態, baseサービス種類, pic曜日_日付ゲージ, baseビュー, Myビュー_提供票_1行表示1, Myビュー_施設系_提供票1,
-                             pic計画活動_提供回数, lst週間活動_提供回数, base事業所別_単位数, btn制限給付1, btn制限給付2, btn制限給付3, btn制限給付4, lbl負担割合, lbl請求対象外, lbl上乗せサービス_設定中, grp単位数情報, grp負担額情報,
+        baseビュー.Controls.AddRange(New Control() {pic曜日_日付ゲージ, Myビュー_提供票_1行表示1, Myビュー_施設系_提供票1, pic計画活動_提供回数, lst週間活動_提供回数})
+        Me.Controls.AddRange(New Control() {cmb対象年月, baseプラン状態, baseサービス種類, baseビュー, base事業所別_単位数, btn制限給付1, btn制限給付2, btn制限給付3, btn制限給付4, lbl負担割合, lbl請求対象外, lbl上乗せサービス_設定中, grp単位数情報, grp負担額情報,
                              btn区分支給限度額変更, btn外泊情報を反映, btn食事情報を反映, btnプランの一括削除, btn印刷, btn保存})
     End Sub
 
