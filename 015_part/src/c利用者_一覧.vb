@@ -2,7 +2,7 @@
 ''' The list of residents: each resident of the cache (the invalid ones too while 無効表示 is checked) with reading,
 ''' insured's number, application, care level, share, certificate's period, person in charge, stop and address
 ''' of the certificate in force today, under the form's column titles; a row clicked picks the resident in the side list.
-''' 統計情報 opens the statistics print dialog.
+''' 統計情報 opens the statistics print dialog; 利用者一覧, 宛名ラベル印刷 and 注意事項一覧 their print dialogs.
 ''' </summary>
 Partial Public Class c利用者_一覧
     Inherits c画面_簡易(Of f利用者_一覧)
@@ -11,6 +11,9 @@ Partial Public Class c利用者_一覧
         AddHandler クライアントForm.chk無効.CheckedChanged, Sub() make利用者一覧()
         AddHandler クライアントForm.My一覧SelectList1._MyListClick, Sub(i As Integer, ByRef obj As c一覧ComboData) m利用者リスト.s_利用者リスト_行を選択(obj.内部キー)
         AddHandler クライアントForm.btn統計情報.Click, Sub() Call New d統計情報印刷().ShowDialog()
+        AddHandler クライアントForm.btn利用者一覧.Click, Sub() Call New cNew印刷_利用者一覧().s_一覧印刷()
+        AddHandler クライアントForm.btn宛名ラベル印刷.Click, Sub() Call New d宛名ラベル印刷().ShowDialog()
+        AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New Dlg印刷_利用者情報_注意事項().ShowDialog()
     End Sub
 
     Public Overrides Sub クライアントForm_Myプログラム開始()

@@ -187,7 +187,7 @@ Inherits GrapeCity.ActiveReports.SectionReport
     ''' alignment and colour, because the same control is formatted again for each record and would
     ''' otherwise keep the heading style.
     ''' </summary>
-    Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         '入所者数＆退所者数を表題に変更→boldだけじゃなく背景色もグレーにする。
         If Me.TxtSubCode.Text.Equals("99") Then
             TxtName.Alignment = TextAlignment.Center

@@ -159,7 +159,7 @@ Partial Public Class rpt入退所者数集計表
         End If
     End Sub
 
-    Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' Rows with code "99" are centred and shaded grey; all other rows are left-aligned with no
         ' background.
         If TxtSubCode.Text.Equals("99") Then

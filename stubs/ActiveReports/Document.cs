@@ -7,6 +7,7 @@ using System.Drawing;
 using System.Drawing.Printing;
 using System.Linq;
 using System.Windows.Forms;
+using TextAlignment = GrapeCity.ActiveReports.Document.Section.TextAlignment;
 
 namespace GrapeCity.ActiveReports.Document.Section
 {
@@ -18,14 +19,19 @@ namespace GrapeCity.ActiveReports.Document.Section
 
 namespace GrapeCity.ActiveReports.Document
 {
-    /// <summary>One printed control: its section and name, its place on the page (inches) and its text.</summary>
+    /// <summary>One printed control: its section and name, its place and size on the page (inches), its text, and for a text
+    /// control its alignment and background.</summary>
     public class PageItem
     {
         public string Section { get; set; }
         public string Name { get; set; }
         public float X { get; set; }
         public float Y { get; set; }
+        public float Width { get; set; }
+        public float Height { get; set; }
         public string Text { get; set; }
+        public TextAlignment Alignment { get; set; }
+        public Color BackColor { get; set; } = Color.Transparent;
         /// <summary>For a subreport: what its report printed there.</summary>
         public List<PageItem> Items { get; set; }
     }
@@ -72,12 +78,21 @@ namespace GrapeCity.ActiveReports.Document
             return true;
         }
 
-        /// <summary>Draws a page's texts at their places; dpi is the graphics units per inch.</summary>
+        /// <summary>Draws a page's texts at their places (on their background; centred or right-aligned in their width when
+        /// so aligned); dpi is the graphics units per inch.</summary>
         public static void Draw(Page page, Graphics g, float dpi)
         {
             using (var font = new Font("ＭＳ ゴシック", 9f))
                 foreach (var i in page.AllItems.Where(i => !string.IsNullOrEmpty(i.Text)))
-                    g.DrawString(i.Text, font, Brushes.Black, i.X * dpi, i.Y * dpi);
+                {
+                    var box = new RectangleF(i.X * dpi, i.Y * dpi, i.Width * dpi, i.Height * dpi);
+                    if (i.BackColor.A > 0) using (var b = new SolidBrush(i.BackColor)) g.FillRectangle(b, box);
+                    if (i.Alignment == TextAlignment.Center || i.Alignment == TextAlignment.Right)
+                        using (var f = new StringFormat { Alignment = i.Alignment == TextAlignment.Center ? StringAlignment.Center : StringAlignment.Far })
+                            g.DrawString(i.Text, font, Brushes.Black, box, f);
+                    else
+                        g.DrawString(i.Text, font, Brushes.Black, box.X, box.Y);
+                }
         }
     }
 }

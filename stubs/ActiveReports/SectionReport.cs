@@ -219,7 +219,8 @@ namespace GrapeCity.ActiveReports
                 {
                     if (!c.Visible) continue;
                     float dy = grown.Where(g => g.Key <= c.Top).Sum(g => g.Value);   // pushed down by subreports above it
-                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Text = c.PrintedText };
+                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Width = c.Width, Height = c.Height, Text = c.PrintedText };
+                    if (c is TextControl tc) { item.Alignment = tc.Alignment; item.BackColor = tc.BackColor; }
                     items.Add(item);
                     if (c is TextBox t && t.SummaryType == SummaryType.PageCount && t.SummaryRunning == SummaryRunning.None)
                         pageCounts.Add(new KeyValuePair<PageItem, TextBox>(item, t));

@@ -89,6 +89,37 @@ Public Class UserJobTests
     End Sub
 
     <Fact>
+    Public Sub Basic_StayEnteredSavedShownAgainChangedAndRemoved()
+        Start(ResidentOnly)
+        Dim f = Open(Of f利用者_基本画面)(en.タブシート_番号.利用者情報_基本)
+        Assert.Equal({"", ""}, {f.lbl入所日付.Text, f.lbl入所前の状況.Text}) ' no stay: not the designer's sample
+        f.TabControl1.SelectedTab = f.TabPage6 ' 入退所履歴
+        f.date入退所情報_入所日._My日付 = #4/1/2024#
+        f.cmb入退所情報_入所前の状況.SelectedItem = "2.医療機関入院"
+        f.btn入退所情報_新規.PerformClick()
+        Assert.Equal({"令和06年04月01日", "", "2.医療機関入院", ""}, f.lst入退所情報.List.Single.表示テキスト情報.Select(Function(t) t.表示テキスト))
+        f.Button2.PerformClick()
+        Tick()
+        Assert.Equal("", String.Join(vbLf, Boxes.Where(Function(b) b <> "保存しますか？")))
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY000001") ' the resident picked again in the side list: read back
+        Assert.Equal({"令和06年04月01日", "2.医療機関入院"}, {f.lbl入所日付.Text, f.lbl入所前の状況.Text}) ' the stay of today
+        f.lst入退所情報.ListIndex = 0
+        Assert.Equal(#4/1/2024#, f.date入退所情報_入所日._My日付)
+        f.cmb入退所情報_退所後の状況.SelectedItem = "3.医療機関入院"
+        f.btn入退所情報_更新.PerformClick()
+        f.Button2.PerformClick()
+        Dim a = fc.AdoObj_Seq : a.GetRs("Select * From [T_利用者情報_入退所管理] Where [レコード削除情報] Is Null")
+        Assert.Equal({"KY000001", "山田 花子", "2.医療機関入院", "3.医療機関入院"}, {a.GetString("FK_利用者"), a.GetString("氏名"), a.GetString("入所前の状況"), a.GetString("退所後の状況")})
+        Assert.Equal(#4/1/2024#, a.GetDate("入所日"))
+        f.lst入退所情報.ListIndex = 0
+        f.btn入退所情報_削除.PerformClick()
+        f.Button2.PerformClick()
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY000001")
+        Assert.Empty(f.lst入退所情報.List)
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_利用者情報_入退所管理", "[レコード削除情報] Is Null"))
+    End Sub
+
+    <Fact>
     Public Sub PublicFund_NewEntrySavesIntoTheListAndLoadsBack()
         Start(Resident)
         m利用者リスト.s_利用者リスト_行を選択("KY000001")
