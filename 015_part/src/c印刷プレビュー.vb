@@ -87,8 +87,9 @@ Public Class c印刷プレビュー
         Dim f As New StringFormat
         f.Alignment = CType(c.TextAlignH, StringAlignment)
         f.LineAlignment = If(c.NoTextalignV, StringAlignment.Near, CType(c.TextAlignV, StringAlignment))
-        ' The font's points become 0.1 mm: one point is 0.3528 mm.
-        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), Math.Max(1, c.Fontsize) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
+        ' The font's points become 0.1 mm: one point is 0.3528 mm. A cell made without the list (New c印刷_Cell) has no
+        ' font set: it takes the defaults the list's constructor gives (ＭＳ ゴシック, 8).
+        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), If(0 < c.Fontsize, c.Fontsize, 8) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
               b As New SolidBrush(c.FontColor)
             g.DrawString(text, fnt, b, New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height), f)
         End Using
