@@ -134,7 +134,7 @@ Inherits c画面_基本_利用者リストあり
         Dim myReg As New System.Drawing.Region(gpath)
         frm.Region = myReg
         gpath.Dispose()
-        myReg.Dispose()
+        ' The region is not disposed: Mono keeps the one given and clips each paint with it.
     End Sub
     Public Sub InitControls_週間()
         Const DEF_BTN_LEFT As Integer = 8

@@ -81,7 +81,9 @@ Public Class c印刷プレビュー
             End If
             If Not c.NoFrame Then g.DrawRectangle(pen, r)
         End Using
-        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)))
+        ' A blank line takes a zero-width space: Mono lays a line of white space alone out far too tall under the
+        ' scaled page (the weekly plan's padding line pushed a service's name out of its box).
+        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
         If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
         text = c.prefix & text & c.Suffix
         Dim f As New StringFormat

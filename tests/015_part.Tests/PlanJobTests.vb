@@ -209,4 +209,33 @@ Public Class PlanJobTests
         Assert.Equal({"dialog", "preview"}, seen.ToArray)
         Assert.NotEmpty(m印刷処理.PrintDataListOfList)
     End Sub
+
+    ' 週間計画表: その他 (99) dragged from its type button onto Tuesday 10:00 of the week view opens the plan bubble there;
+    ' named 「入浴」 and taken, it is listed, saved as the plan's weekly row and shown again.
+    <Fact>
+    Public Sub WeeklyPlan_ServiceDraggedOntoTheWeek_NamedInTheBubble_SavedAndShownAgain()
+        Start(Plan7)
+        Dim f = Open(Of f計画書_居宅_週間)(2)
+        Dim v = f.My週間ビュー1
+        DailyJobTests.Mouse(f.btn種類_99, 5, 9, "OnMouseEnter")
+        Dim box = f.Controls.OfType(Of PictureBox).Single(Function(p) p.Cursor Is Cursors.Hand) ' the type box, put on the button
+        ' Where the mouse lets it go: the box's middle on Tuesday, its top on 10:00.
+        Dim at As New Point(f.baseビュー.Left + v.Left + v._MyTimeWidth * 3 \ 2, f.baseビュー.Top + v.Top + (10 - v._MyTop時間) * 2 * v._MyTimeHeight + 9)
+        DailyJobTests.Mouse(box, 5, 9, "OnMouseDown")
+        DailyJobTests.Mouse(box, at.X - box.Left, at.Y - box.Top, "OnMouseMove")
+        DailyJobTests.Mouse(box, at.X - box.Left, at.Y - box.Top, "OnMouseMove", "OnMouseUp")
+        Dim bubble = DirectCast(Run.クライアントForm, f吹き出し_計画書_共通)
+        Assert.Equal({"10:00", "11:00"}, {bubble.time開始時間.Text, bubble.time終了時間.Text})
+        bubble.hist保険外サービス_名称._Myデータ取得または設定 = "入浴"
+        Click(bubble.btnOK)
+        Application.DoEvents()
+        Dim Listed = Function() f.lst種類別_週間スケジュール.List.Select(Function(c) c.表示テキスト情報(0).表示テキスト).ToArray
+        Assert.Equal({"火 10:00 入浴"}, Listed())
+        Click(f.btn保存)
+        f = Open(Of f計画書_居宅_週間)(2)
+        Assert.Equal({"火 10:00 入浴"}, Listed())
+        Assert.Equal({"入浴"}, f.My週間ビュー1._My表示ViewManager.表示用スケジュールリスト.Select(Function(s) s.サービスコード名称).ToArray)
+        Dim w = cデータ_計画書_計画書3.計画書_週間リスト.Single
+        Assert.Equal({"7", "火", "10:00", "11:00", "99.入浴"}, {CStr(w.FK_計画_基準), w.対象_曜日, fc.d日付関係.時間HM(w.サービス開始日時, False), fc.d日付関係.時間HM(w.サービス終了日時, False), w.対象_サービス種類})
+    End Sub
 End Class
