@@ -81,14 +81,17 @@ Public Class c印刷プレビュー
             End If
             If Not c.NoFrame Then g.DrawRectangle(pen, r)
         End Using
-        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)))
+        ' A blank line takes a zero-width space: Mono lays a line of white space alone out far too tall under the
+        ' scaled page (the weekly plan's padding line pushed a service's name out of its box).
+        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
         If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
         text = c.prefix & text & c.Suffix
         Dim f As New StringFormat
         f.Alignment = CType(c.TextAlignH, StringAlignment)
         f.LineAlignment = If(c.NoTextalignV, StringAlignment.Near, CType(c.TextAlignV, StringAlignment))
-        ' The font's points become 0.1 mm: one point is 0.3528 mm.
-        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), Math.Max(1, c.Fontsize) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
+        ' The font's points become 0.1 mm: one point is 0.3528 mm. A cell made without the list (New c印刷_Cell) has no
+        ' font set: it takes the defaults the list's constructor gives (ＭＳ ゴシック, 8).
+        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), If(0 < c.Fontsize, c.Fontsize, 8) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
               b As New SolidBrush(c.FontColor)
             g.DrawString(text, fnt, b, New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height), f)
         End Using
