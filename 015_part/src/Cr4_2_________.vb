@@ -226,6 +226,7 @@ Public Class cR4_2_適正アセスメント
 
     Private Sub クライアントForm_MyScrollButton_Click(sender As Object, e As EventArgs)
         With クライアントForm
+            .Panel1.AutoScrollPosition = Point.Empty ' Mono places a section inside Panel2 right only from the top
             .Panel1.ScrollControlIntoView(.MyR4_verticalPageButtion1.Scrollポイント)
 
         End With

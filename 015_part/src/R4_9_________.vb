@@ -320,6 +320,7 @@ Public Class cR4_9_週間サービス計画
     ''' <remarks></remarks>
     Private Sub クライアントForm_MyScrollButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         With Me.クライアントForm
+            .Panel1.AutoScrollPosition = Point.Empty ' Mono places a section inside Panel2 right only from the top
             .Panel1.ScrollControlIntoView(.MyR4_verticalPageButtion1.Scrollポイント)
         End With
     End Sub

@@ -428,6 +428,7 @@ Public Class cR4_6_ICFアセスメント : Inherits c島村_画面_基本_パタ
     Private Sub クライアントForm_MyScrollButton_Click(sender As Object, e As EventArgs)
 
         With Me.クライアントForm
+            .Panel1.AutoScrollPosition = Point.Empty ' Mono places a section inside Panel2 right only from the top
             .Panel1.ScrollControlIntoView(.MyR4_verticalPageButtion1.Scrollポイント)
         End With
     End Sub

@@ -313,6 +313,7 @@ Public Class cR4_7_総合計画書1
     ''' </summary>
     Private Sub クライアントForm_MyScrollButton_Click(sender As Object, e As EventArgs)
         With クライアントForm
+            .Panel1.AutoScrollPosition = Point.Empty ' Mono places a section inside Panel2 right only from the top
             .Panel1.ScrollControlIntoView(.MyR4_verticalPageButtion1.Scrollポイント)
         End With
     End Sub

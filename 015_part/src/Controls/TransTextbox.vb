@@ -1,7 +1,8 @@
 Imports System.Drawing
 
 ''' <summary>A multi-line text box on a transparent panel that grows with its text:
-''' its height is fontHeight × the larger of 行数 (rows shown) and 入力行数 (rows the text takes);
+''' its height is fontHeight × (the larger of 行数 (rows shown) and 入力行数 (rows the text takes), plus one), as the
+''' first commit's designers size it (one row 24, three rows 48, five rows 72 at a font height of 12);
 ''' in a group (グループ最大行数 set by the parent) the parent sizes it through ChangeHeight.</summary>
 Partial Public Class TransTextbox
     Inherits UserControl
@@ -85,7 +86,7 @@ Partial Public Class TransTextbox
     Public Sub ChangeHeight()
         Dim rows As Integer = Math.Max(m行数, 入力行数)
         If グループ最大行数 > 0 Then rows = If(_hasMaxHeight, Math.Min(rows, グループ最大行数), グループ最大行数)
-        Height = fontHeight * Math.Max(rows, 1) + (Height - ClientSize.Height)
+        Height = fontHeight * (Math.Max(rows, 1) + 1) + (Height - ClientSize.Height)
     End Sub
 
     ''' <summary>Rows the text takes at the box's width, wrapped lines counted.</summary>
