@@ -146,7 +146,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         Dim rgn As New Region(path)
         frm.Region = rgn
         path.Dispose()
-        rgn.Dispose()
+        ' The region is not disposed: Mono keeps the one given and clips each paint with it.
     End Sub
 
     ''' <summary>
@@ -164,7 +164,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             .Visible = True
             .Enabled = True
             ._MyIs日付複数選択可 = True
-            ._Myデフォルト年月 = s.サービス開始_日時
+            ._Myデフォルト年月 = 請求_利用者情報.請求年月_月初 ' the sheet's month (a schedule read from its row has no start date)
             For i As Integer = 1 To 31
                 If i提供票用_日付リスト IsNot Nothing Then ._My選択日リスト(i) = i提供票用_日付リスト(i)
             Next
@@ -175,9 +175,9 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             Me.画面_text開始時間.Text = fc.d日付関係.時間HM(s.サービス開始_日時, False)
             Me.画面_text終了時間.Text = fc.d日付関係.時間HM(s.サービス終了_日時, False)
         End If
-        ' 画面にある体制・加算はスケジュールの値を表示する
-        cVal.ToRadioButton_なし_定超_人欠(画面_減算指定_なし, 画面_減算指定_定員超過, 画面_減算指定_職員欠員, s.対象_XX_減算指定)
-        cVal.ToRadioButton_なし_Ⅰ_Ⅱ_Ⅲ(画面_サービス提供強化加算_なし, 画面_サービス提供強化加算_Ⅰ, 画面_サービス提供強化加算_Ⅱ, 画面_サービス提供強化加算_Ⅲ, s.対象_XX_サービス提供体制強化)
+        ' 画面にある体制・加算はスケジュールの値を表示する (a bubble without them, as 99's, leaves them out)
+        If 画面_減算指定_なし IsNot Nothing Then cVal.ToRadioButton_なし_定超_人欠(画面_減算指定_なし, 画面_減算指定_定員超過, 画面_減算指定_職員欠員, s.対象_XX_減算指定)
+        If 画面_サービス提供強化加算_Ⅰ IsNot Nothing Then cVal.ToRadioButton_なし_Ⅰ_Ⅱ_Ⅲ(画面_サービス提供強化加算_なし, 画面_サービス提供強化加算_Ⅰ, 画面_サービス提供強化加算_Ⅱ, 画面_サービス提供強化加算_Ⅲ, s.対象_XX_サービス提供体制強化)
         cVal.ToCheckBox_あり(画面_若年性認知症利用者受入加算, s.Is若年性認知症利用者受入加算)
         cVal.ToCheckBox_あり(画面_中山間地域利用者, s.Is中山間地域_利用者加算)
         cVal.ToCheckBox_あり(画面_短期_30日超スケジュール, s.Is30日超スケジュール)
@@ -220,7 +220,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             Me.画面_lblMsg.Text = "事業所を選択してください"
             Return s
         End If
-        If Not (IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text)) Then
+        If 画面_text開始時間.Enabled AndAlso Not (IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text)) Then ' 99's 指定なし takes none
             Me.画面_lblMsg.Text = "時間を入力してください"
             Return s
         End If
@@ -235,6 +235,8 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         Dim sc As cV4_請求_基本 = Createサービス種類別スケジュール(DateJp.CDate(d.ToShortDateString & " " & 画面_text開始時間.Text),
             DateJp.CDate(d.ToShortDateString & " " & 画面_text終了時間.Text), mCashManager.Get_サービス事業所情報_PK_Key(s.FK_事業所))
         If sc Is Nothing Then Return s
+        ' 99's schedule is built for one day: it takes the other days picked too.
+        If sc.Is保険外_スケジュール Then days.ForEach(Sub(dd) sc.Set日付(プランまたは実績, dd, 1))
         For i As Integer = 1 To 31
             クライアントForm_Setオプション日付(プランまたは実績, i, sc.Get日付(プランまたは実績, i, ""), sc)
         Next

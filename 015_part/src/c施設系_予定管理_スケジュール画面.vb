@@ -51,8 +51,12 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             pic月間ビュー_青い横線_上段 = New PictureBox With {.Size = Size.Empty}
             pic月間ビュー_青い横線_下段 = New PictureBox With {.Visible = False}
             pic月間ビュー_青い縦線 = New PictureBox With {.Size = Size.Empty}
+            ' The drag copy of a service-type button, shown over the button it is hovered on (set座標_開始_btnドラッグ中サービス種類).
+            ' It stands from the start with no size and no type to paint, so Mono has its window when set座標 brings it to the front.
+            btnドラッグ中サービス種類 = New PictureBox With {.Cursor = Cursors.Hand, .Size = Size.Empty}
+            mSyuruiFocusNo = ""
             .Controls.AddRange(New Control() {objChk提供票1行表示, objCmb外泊日数指定, objLbl居住種類の理由, objCmb居住種類の理由, objBtnターミナルケア加算算定, objBtn特別療養費,
-                               pic月間ビュー_青い横線_上段, pic月間ビュー_青い横線_下段, pic月間ビュー_青い縦線})
+                               pic月間ビュー_青い横線_上段, pic月間ビュー_青い横線_下段, pic月間ビュー_青い縦線, btnドラッグ中サービス種類})
         End With
         AddHandler objBtnターミナルケア加算算定.Click, AddressOf クライアントForm_btn加算情報の登録Click
         AddHandler objBtn特別療養費.Click, AddressOf クライアントForm_btn特別療養費算定Click
@@ -180,6 +184,8 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         If clickObj Is Nothing OrElse m請求計算情報 Is Nothing Then Return
         Dim s種類 As String = clickObj.対象_サービス種類 & ""
         Dim db As cV4_提供票_月間DB_データ = cV4_請求_利用者情報.Find提供票_月間DB_データ(clickObj.更新キー, m請求計算情報.DB提供票_月間_リスト)
+        ' A type button dropped on the sheet (btnドラッグ中サービス種類_MouseUp) brings a new schedule: a new row of the month.
+        If db Is Nothing AndAlso clickObj.Is変更中スケジュール Then db = New cV4_提供票_月間DB_データ With {.更新キー = clickObj.更新キー, .FK_利用者 = mSelected利用者Key, .対象年月 = fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初), .サービス種類 = s種類}
         Dim t吹き出し As Type = GetType(cV4_吹き出し_月間_99_保険外).Assembly.GetTypes.FirstOrDefault(Function(t) t.Name.StartsWith("cV4_吹き出し_月間_" & s種類 & "_"))
         Dim tスケジュール As Type = GetType(cV4_月間スケジュール99_保険外).Assembly.GetTypes.FirstOrDefault(Function(t) t.Name.StartsWith("cV4_月間スケジュール" & s種類 & "_") AndAlso GetType(cV4_請求_基本).IsAssignableFrom(t))
         If db Is Nothing OrElse t吹き出し Is Nothing OrElse tスケジュール Is Nothing Then Return
@@ -192,9 +198,9 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         Run.Showサービス種類吹き出し(DirectCast(Activator.CreateInstance(t吹き出し, New Object() {iモード, oスケジュール, m請求計算情報, a日付}), c画面_基本))
     End Sub
 
-    ''' <summary>A balloon closed with a schedule: it replaces the row of the same key (or is added), and the month is recalculated.</summary>
+    ''' <summary>A balloon closed with OK: its schedule replaces the row of the same key (or is added), and the month is recalculated.</summary>
     Public Overrides Sub サービス種類吹き出し_Closed_V4(ByRef iスケジュールデータ_基本 As cV4_請求_基本)
-        If iスケジュールデータ_基本 Is Nothing OrElse m請求計算情報 Is Nothing Then Return
+        If iスケジュールデータ_基本 Is Nothing OrElse m請求計算情報 Is Nothing OrElse Run.サービス種類吹き出し_戻り値 <> en.吹き出し_戻り値.OK Then Return
         Dim key As String = iスケジュールデータ_基本.更新キー
         Dim l As List(Of cV4_提供票_月間DB_データ) = m請求計算情報.DB提供票_月間_リスト
         Dim i As Integer = l.FindIndex(Function(o) o.更新キー = key)

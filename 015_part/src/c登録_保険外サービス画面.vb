@@ -59,10 +59,10 @@ Public Class c登録_保険外サービス画面
         If InvokeDeleteData Then m保険外サービスリスト.UnSelectHokengaiList()
     End Function
 
-    ''' <summary>The side list gives the charge's 課金コード; "" (a new row) loads nothing.</summary>
-    Public Overrides Sub カテゴリ別共通リスト_Click(ByVal 課金コード As String)
-        If 課金コード = "" Then Exit Sub
-        mFirstCare_共通情報.Selected保険外_更新Key = mCashManager.Get保険外サービス情報(課金コード).更新キー
+    ''' <summary>The side list gives the charge's 更新キー; "" (a new row) loads nothing.</summary>
+    Public Overrides Sub カテゴリ別共通リスト_Click(ByVal 更新キー As String)
+        If 更新キー = "" Then Exit Sub
+        mFirstCare_共通情報.Selected保険外_更新Key = 更新キー
         クライアントForm_Myプログラム開始()
     End Sub
 End Class

@@ -18,15 +18,13 @@ Public Class fV4_施設系_スケジュール画面
     Friend WithEvents baseプラン状態 As New Panel With {.Location = New Point(196, 4), .Size = New Size(130, 30)}
     Friend WithEvents btn状態_暫定 As New MyButton With {._My文字列 = "暫定", .Location = New Point(2, 2), .Size = New Size(60, 26)}
     Friend WithEvents btn状態_確定 As New MyButton With {._My文字列 = "確定", .Location = New Point(66, 2), .Size = New Size(60, 26)}
-    ' The one-page view (baseビュー from x 32) covers the service-type column; hovering a button would place a drag
-    ' copy this screen never makes, so the column stays hidden.
-    Friend WithEvents baseサービス種類 As New Panel With {.Location = New Point(8, 40), .Size = New Size(60, 330), .Visible = False}
-    Friend WithEvents btn種類_15 As New MyButton With {._My文字列 = "15", .Location = New Point(2, 2), .Size = New Size(54, 40)}
-    Friend WithEvents btn種類_16 As New MyButton With {._My文字列 = "16", .Location = New Point(2, 46), .Size = New Size(54, 40)}
-    Friend WithEvents btn種類_21 As New MyButton With {._My文字列 = "21", .Location = New Point(2, 90), .Size = New Size(54, 40)}
-    Friend WithEvents btn種類_22 As New MyButton With {._My文字列 = "22", .Location = New Point(2, 134), .Size = New Size(54, 40)}
-    Friend WithEvents btn種類_2A As New MyButton With {._My文字列 = "2A", .Location = New Point(2, 178), .Size = New Size(54, 40)}
-    Friend WithEvents btn種類_99 As New MyButton With {._My文字列 = "99", .Location = New Point(2, 222), .Size = New Size(54, 40)}
+    Friend WithEvents baseサービス種類 As New Panel With {.Location = New Point(32, 36), .Size = New Size(350, 44)}
+    Friend WithEvents btn種類_15 As New MyButton With {.Name = "btn種類_15", ._My文字列 = "15", .Location = New Point(2, 2), .Size = New Size(54, 40)}
+    Friend WithEvents btn種類_16 As New MyButton With {.Name = "btn種類_16", ._My文字列 = "16", .Location = New Point(60, 2), .Size = New Size(54, 40)}
+    Friend WithEvents btn種類_21 As New MyButton With {.Name = "btn種類_21", ._My文字列 = "21", .Location = New Point(118, 2), .Size = New Size(54, 40)}
+    Friend WithEvents btn種類_22 As New MyButton With {.Name = "btn種類_22", ._My文字列 = "22", .Location = New Point(176, 2), .Size = New Size(54, 40)}
+    Friend WithEvents btn種類_2A As New MyButton With {.Name = "btn種類_2A", ._My文字列 = "2A", .Location = New Point(234, 2), .Size = New Size(54, 40)}
+    Friend WithEvents btn種類_99 As New MyButton With {.Name = "btn種類_99", ._My文字列 = "99", .Location = New Point(292, 2), .Size = New Size(54, 40)}
     ' The view area: the day gauge over the day columns, the provision sheet views below it and the count title
     ' beside the gauge, in baseビュー's coordinates as layout曜日_日付ゲージ and dispViewMain place them.
     Friend WithEvents baseビュー As New Panel With {.Location = New Point(32, 80), .Size = New Size(934, 304)}
@@ -35,7 +33,7 @@ Public Class fV4_施設系_スケジュール画面
     Friend WithEvents Myビュー_施設系_提供票1 As New Myビュー_施設系_提供票 With {.Location = New Point(0, 34), .Size = New Size(930, 265)}
     Friend WithEvents pic計画活動_提供回数 As New PictureBox With {.Location = New Point(883, 0), .Size = New Size(48, 34)}
     Friend WithEvents lst週間活動_提供回数 As New c週間活動リスト With {.Location = New Point(883, 34), .Size = New Size(48, 270), .Visible = False}
-    Friend WithEvents base事業所別_単位数 As New Panel With {.Location = New Point(764, 80), .Size = New Size(230, 300)}
+    Friend WithEvents base事業所別_単位数 As New Panel With {.Location = New Point(764, 550), .Size = New Size(230, 110)}
     Friend WithEvents lst事業所別_単位数 As New My一覧SelectList With {.Dock = DockStyle.Fill}
     Friend WithEvents btn制限給付1 As New MyButton With {.Location = New Point(764, 384), .Size = New Size(56, 22), .Visible = False}
     Friend WithEvents btn制限給付2 As New MyButton With {.Location = New Point(822, 384), .Size = New Size(56, 22), .Visible = False}

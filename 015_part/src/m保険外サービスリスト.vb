@@ -2,7 +2,7 @@ Imports FCLib
 
 ''' <summary>
 ''' The list of services outside the insurance in the side window (f保険外サービスリスト): those of
-''' the cache, valid ones only unless 無効 is checked, keyed by 課金コード.
+''' the cache, valid ones only unless 無効 is checked, keyed by 課金コード; a click hands the screen the row's 更新キー.
 ''' </summary>
 Module m保険外サービスリスト
     Public HokengaiList() As cデータ_登録_保険外サービス = {}
@@ -43,7 +43,7 @@ Module m保険外サービスリスト
         If クライアントClass Is Nothing OrElse mIs再帰呼び出し回避 OrElse Click保険外サービス_課金コード = obj.内部キー Then Exit Sub
         mIs再帰呼び出し回避 = True
         Click保険外サービス_課金コード = obj.内部キー
-        クライアントClass.カテゴリ別共通リスト_Click(obj.内部キー)
+        クライアントClass.カテゴリ別共通リスト_Click(mCashManager.Get保険外サービス情報(obj.内部キー).更新キー)
         mIs再帰呼び出し回避 = False
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 ''' <summary>
-''' The care-plan screens (施設サービス計画) and the maintenance screen (維持管理) as a user works them:
+''' The care-plan screens (施設サービス計画), the month plan's service-type buttons and the maintenance screen (維持管理) as a user works them:
 ''' opened by Run.DispatchPage after the program's start, filled in, saved, opened again.
 ''' </summary>
 Public Class PlanJobTests
@@ -185,6 +185,28 @@ Public Class PlanJobTests
         Assert.Equal({"水分補給", "月1回 理美容"}, {f.txt随時実施_個別_サービス.Text, f.txt居宅S計画3_週単位以外のサービス.Text})
         Dim rows = cデータ_基本.MakeList(Of c施設DB_時間割_データ)(mV4_Ado.TBL_施設_時間割, "", "[対象_サービス名称]")
         Assert.Equal({"0:おやつ", "7:体操"}, rows.Select(Function(r) r.FK_計画_基準 & ":" & r.対象_サービス名称).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub MonthPlan_TypeButton99DroppedOnTheSheet_AddsTheServiceChosenInItsBubble()
+        Start("Update [M_利用者_個人] Set [有効フラグ] = '1', [性別] = N'男', [生年月日] = '1940-01-01'" & vbLf &
+              "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('KY0001','131003','0000000001',N'要介護３','2020-01-01','2099-12-31')" & vbLf &
+              "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称]) Values ('J1','1370000001',N'本館')" & vbLf &
+              "Insert Into [M_登録情報_自社] ([自己_PK_事業所_51]) Values ('J1')" & vbLf &
+              "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[有効フラグ],[金額],[料金計算単位],[FK_サービス事業者]) Values ('H1',N'理美容','1',1000,'1','J1')")
+        Dim f = Open(Of fV4_施設系_スケジュール画面)(0, en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定)
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY0001")
+        ' The pointer on 99 brings its drag copy over it; pressed and let go there, the copy opens 99's bubble.
+        DailyJobTests.Mouse(f.btn種類_99, 5, 5, "OnMouseEnter")
+        DailyJobTests.Mouse(f.Controls.OfType(Of PictureBox).Single(Function(p) p.Cursor Is Cursors.Hand), 5, 5, "OnMouseDown", "OnMouseUp")
+        Dim bubble = DirectCast(Run.クライアントForm, f吹き出し_99_保険外)
+        Click(Run.保険外サービスリストForm.MyNameList1.MySelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton1"))
+        Dim 月初 As New Date(Today.Year, Today.Month, 1)
+        Click(bubble.dateカレンダー.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (15 + 月初.DayOfWeek)))
+        Click(bubble.btnOK)
+        Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "H1")
+        Assert.Equal({"理美容", "1"}, {row.サービス名称, CStr(row.予定_請求回数)})
+        Assert.Equal(1, row.予定_日付List(15))
     End Sub
 
     <Fact>

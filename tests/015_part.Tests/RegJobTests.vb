@@ -138,16 +138,16 @@ Public Class RegJobTests
             f.txt課金コード.Text = k(0) : f.txt名称.Text = k(1) : f.txt名称_かな.Text = k(2) : f.txt金額.Text = k(3)
             Click(f.Button2)
         Next
-        Run.クライアントClass.カテゴリ別共通リスト_Click("K01")
+        Run.クライアントClass.カテゴリ別共通リスト_Click(mCashManager.Get保険外サービス情報("K01").更新キー)
         f.txt金額.Text = "1800"
         Click(f.Button2)
-        Run.クライアントClass.カテゴリ別共通リスト_Click("K02")
+        Run.クライアントClass.カテゴリ別共通リスト_Click(mCashManager.Get保険外サービス情報("K02").更新キー)
         Click(f.Button3)
         Assert.Equal({"新規作成", "保存しますか？", "新規作成", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes) ' blank or copy, then the save's question
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
         f = Open(Of f登録_保険外サービス画面)(en.タブシート_番号.各種登録情報_保険外サービス)
         Assert.Equal({"K01 1800"}, m保険外サービスリスト.HokengaiList.Select(Function(x) x.課金コード & " " & x.金額))
-        Run.クライアントClass.カテゴリ別共通リスト_Click("K01")
+        Run.クライアントClass.カテゴリ別共通リスト_Click(mCashManager.Get保険外サービス情報("K01").更新キー)
         Assert.Equal({"K01", "理美容", "1800"}, {f.txt課金コード.Text, f.txt名称.Text, f.txt金額.Text})
         Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_保険外サービス", ""))
     End Sub

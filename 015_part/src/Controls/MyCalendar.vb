@@ -3,7 +3,7 @@ Imports System.Drawing
 ''' <summary>A month calendar of MyButtons (MyButton1..MyButton42, days of the months next to it
 ''' included) under a title row with 前年, 前月, 翌月, 翌年 and close buttons. _Myデフォルト年月 is the month
 ''' shown; _My選択日リスト(day) the days selected (one, _Myデフォルト日付, unless _MyIs日付複数選択可);
-''' days set in _My無効日付リスト can't be picked. A click on a day raises _MyClick.
+''' with _My無効日付リスト set, only its days marked True can be picked (the 99 bubble's valid days). A click on a day raises _MyClick.
 ''' _MyPaint直前のリスト may change what a day is drawn with, _MyPainted draws over it.</summary>
 Partial Public Class MyCalendar
     Inherits UserControl
@@ -175,7 +175,7 @@ Partial Public Class MyCalendar
     Private Sub Day_Painting(sender As MyButton, g As Graphics, Status As en.ボタン_表示状態, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection)
         Dim d As Date = DayOf(Array.IndexOf(mDays, sender)), inMonth As Boolean = d.Month = m年月.Month
         Dim f As g3D_Data
-        If Not inMonth OrElse (_My無効日付リスト IsNot Nothing AndAlso d.Day < _My無効日付リスト.Length AndAlso _My無効日付リスト(d.Day)) Then
+        If Not inMonth OrElse (_My無効日付リスト IsNot Nothing AndAlso d.Day < _My無効日付リスト.Length AndAlso Not _My無効日付リスト(d.Day)) Then
             f = Face(_My無効_表面色, _My無効_左上枠色, _My無効_右下枠色, sender.Text, _My無効_文字色, 0)
         ElseIf _My選択日リスト IsNot Nothing AndAlso d.Day < _My選択日リスト.Length AndAlso _My選択日リスト(d.Day) Then
             f = Face(_My選択中_表面色, _My選択中_左上枠色, _My選択中_右下枠色, sender.Text, _My選択中_文字色, 0)
@@ -198,7 +198,7 @@ Partial Public Class MyCalendar
     Private Sub Day_Click(sender As Object, e As EventArgs)
         Dim d As Date = DayOf(Array.IndexOf(mDays, sender))
         If d.Month <> m年月.Month Then Return
-        If _My無効日付リスト IsNot Nothing AndAlso d.Day < _My無効日付リスト.Length AndAlso _My無効日付リスト(d.Day) Then Return
+        If _My無効日付リスト IsNot Nothing AndAlso d.Day < _My無効日付リスト.Length AndAlso Not _My無効日付リスト(d.Day) Then Return
         If _MyIs日付複数選択可 Then
             _My選択日リスト(d.Day) = Not _My選択日リスト(d.Day)
         ElseIf Is選択済みの日付の再クリックを無視 AndAlso m日付 = d.Day Then
