@@ -502,7 +502,7 @@ Partial Public Class en
         Daily = 100
         Weekly = 101
         Monthly = 102
-        Monthly施設 = 103
+        Monthly施設 = _99_施設系1枚印刷用 ' the facility month sheet, as its drop and guide-line paint name the format the layout sets
         単独サービス = 104
         プランのみ = 105
     End Enum

@@ -82,12 +82,12 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         '縦線
         Dim ClipStartX As Integer = 0
         ' The white points at x 232 and 884 are drawn only on repaints wider than 100 px, and only
-        ' in the one-page facility sheet.
+        ' in Monthly施設.
         If e.ClipRectangle.Width > 100 Then
             With Me.クライアントForm
                 Select Case Me.mView表示形式
                     Case en.View表示形式.Monthly
-                    Case en.View表示形式._99_施設系1枚印刷用
+                    Case en.View表示形式.Monthly施設
                         fc.gグラフィック関係.draw点(g, 232, 0, Color.White)
                         fc.gグラフィック関係.draw点(g, 884, 0, Color.White)
                 End Select
@@ -243,8 +243,8 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
         With Me
             Select Case Me.mView表示形式
-                Case en.View表示形式._99_施設系1枚印刷用
-                    ' Only the one-page facility sheet opens the day schedule. wSchedulre_ is the same object edited
+                Case en.View表示形式.Monthly施設
+                    ' Only Monthly施設 opens the day schedule. wSchedulre_ is the same object edited
                     ' above as wSchedule.
                     Me.クライアントForm_DoubleClick月間スケジュール(Nothing, wSchedulre_)
             End Select
