@@ -125,8 +125,10 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         AddHandler Me.画面_picタイトル.MouseMove, AddressOf picタイトル_MouseMove
         AddHandler Me.画面_picタイトル.MouseUp, AddressOf picタイトル_MouseUp
         AddHandler Me.画面_dateカレンダー._MyClick, AddressOf クライアントForm_Clickカレンダー日付
-        AddHandler Me.画面_text開始時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
-        AddHandler Me.画面_text終了時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+        If Me.画面_text開始時間 IsNot Nothing Then ' the short-stay bubbles have no times
+            AddHandler Me.画面_text開始時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+            AddHandler Me.画面_text終了時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+        End If
         ' 画面の加算・体制のコントロールは変更で再計算する
         For Each c As Control In New Control() {画面_減算指定_なし, 画面_減算指定_職員欠員, 画面_減算指定_定員超過,
                 画面_サービス提供強化加算_なし, 画面_サービス提供強化加算_Ⅰ, 画面_サービス提供強化加算_Ⅱ, 画面_サービス提供強化加算_Ⅲ,
@@ -171,7 +173,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             .Refresh()
         End With
         ' 派生クラスが既定の時間を入れていなければスケジュールの時間を表示する
-        If "" = Me.画面_text開始時間.Text AndAlso Not mAdo.isNullDate(s.サービス開始_日時) Then
+        If Me.画面_text開始時間 IsNot Nothing AndAlso "" = Me.画面_text開始時間.Text AndAlso Not mAdo.isNullDate(s.サービス開始_日時) Then
             Me.画面_text開始時間.Text = fc.d日付関係.時間HM(s.サービス開始_日時, False)
             Me.画面_text終了時間.Text = fc.d日付関係.時間HM(s.サービス終了_日時, False)
         End If
@@ -220,7 +222,9 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             Me.画面_lblMsg.Text = "事業所を選択してください"
             Return s
         End If
-        If 画面_text開始時間.Enabled AndAlso Not (IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text)) Then ' 99's 指定なし takes none
+        Dim t As Func(Of MyTime, String) = Function(c) If(c Is Nothing, "", c.Text) ' the short-stay bubbles have no times
+        ' A time begun must be whole; none is asked for (99's 指定なし, whose boxes it disables only after its first count).
+        If t(画面_text開始時間) & t(画面_text終了時間) <> "" AndAlso Not (IsDate(t(画面_text開始時間)) AndAlso IsDate(t(画面_text終了時間))) Then
             Me.画面_lblMsg.Text = "時間を入力してください"
             Return s
         End If
@@ -232,8 +236,8 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         End If
         Dim ym As Date = s.サービス開始_日時
         Dim d As Date = DateSerial(ym.Year, ym.Month, day)
-        Dim sc As cV4_請求_基本 = Createサービス種類別スケジュール(DateJp.CDate(d.ToShortDateString & " " & 画面_text開始時間.Text),
-            DateJp.CDate(d.ToShortDateString & " " & 画面_text終了時間.Text), mCashManager.Get_サービス事業所情報_PK_Key(s.FK_事業所))
+        Dim sc As cV4_請求_基本 = Createサービス種類別スケジュール(DateJp.CDate(d.ToShortDateString & " " & t(画面_text開始時間)),
+            DateJp.CDate(d.ToShortDateString & " " & t(画面_text終了時間)), mCashManager.Get_サービス事業所情報_PK_Key(s.FK_事業所))
         If sc Is Nothing Then Return s
         ' 99's schedule is built for one day: it takes the other days picked too.
         If sc.Is保険外_スケジュール Then days.ForEach(Sub(dd) sc.Set日付(プランまたは実績, dd, 1))

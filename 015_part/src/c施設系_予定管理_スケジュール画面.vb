@@ -184,8 +184,10 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         If clickObj Is Nothing OrElse m請求計算情報 Is Nothing Then Return
         Dim s種類 As String = clickObj.対象_サービス種類 & ""
         Dim db As cV4_提供票_月間DB_データ = cV4_請求_利用者情報.Find提供票_月間DB_データ(clickObj.更新キー, m請求計算情報.DB提供票_月間_リスト)
-        ' A type button dropped on the sheet (btnドラッグ中サービス種類_MouseUp) brings a new schedule: a new row of the month.
-        If db Is Nothing AndAlso clickObj.Is変更中スケジュール Then db = New cV4_提供票_月間DB_データ With {.更新キー = clickObj.更新キー, .FK_利用者 = mSelected利用者Key, .対象年月 = fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初), .サービス種類 = s種類}
+        ' A type button dropped on the sheet (btnドラッグ中サービス種類_MouseUp) brings a new schedule: a new row of the month, by the
+        ' facility's own office of the type (the facility offers no office list; 99's office is its 保険外 service's provider).
+        If db Is Nothing AndAlso clickObj.Is変更中スケジュール Then db = New cV4_提供票_月間DB_データ With {.更新キー = clickObj.更新キー, .FK_利用者 = mSelected利用者Key, .対象年月 = fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初), .サービス種類 = s種類,
+            .FK_事業所 = If(s種類 = "99", "", mCashManager.Get認証適用後のサービス種類別自社FK_事業所List(s種類))}
         Dim t吹き出し As Type = GetType(cV4_吹き出し_月間_99_保険外).Assembly.GetTypes.FirstOrDefault(Function(t) t.Name.StartsWith("cV4_吹き出し_月間_" & s種類 & "_"))
         Dim tスケジュール As Type = GetType(cV4_月間スケジュール99_保険外).Assembly.GetTypes.FirstOrDefault(Function(t) t.Name.StartsWith("cV4_月間スケジュール" & s種類 & "_") AndAlso GetType(cV4_請求_基本).IsAssignableFrom(t))
         If db Is Nothing OrElse t吹き出し Is Nothing OrElse tスケジュール Is Nothing Then Return
@@ -198,13 +200,17 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         Run.Showサービス種類吹き出し(DirectCast(Activator.CreateInstance(t吹き出し, New Object() {iモード, oスケジュール, m請求計算情報, a日付}), c画面_基本))
     End Sub
 
-    ''' <summary>A balloon closed with OK: its schedule replaces the row of the same key (or is added), and the month is recalculated.</summary>
+    ''' <summary>
+    ''' A balloon closed with OK: its schedule replaces the row of the same key (or is added); closed with 削除: the row of that
+    ''' key leaves the month (as the weekly sheet's close takes it). The month is recalculated.
+    ''' </summary>
     Public Overrides Sub サービス種類吹き出し_Closed_V4(ByRef iスケジュールデータ_基本 As cV4_請求_基本)
-        If iスケジュールデータ_基本 Is Nothing OrElse m請求計算情報 Is Nothing OrElse Run.サービス種類吹き出し_戻り値 <> en.吹き出し_戻り値.OK Then Return
+        If iスケジュールデータ_基本 Is Nothing OrElse m請求計算情報 Is Nothing OrElse Run.サービス種類吹き出し_戻り値 <> en.吹き出し_戻り値.OK AndAlso Run.サービス種類吹き出し_戻り値 <> en.吹き出し_戻り値.削除 Then Return
         Dim key As String = iスケジュールデータ_基本.更新キー
         Dim l As List(Of cV4_提供票_月間DB_データ) = m請求計算情報.DB提供票_月間_リスト
         Dim i As Integer = l.FindIndex(Function(o) o.更新キー = key)
-        If i < 0 Then l.Add(iスケジュールデータ_基本) Else l(i) = iスケジュールデータ_基本
+        If i >= 0 Then l.RemoveAt(i)
+        If Run.サービス種類吹き出し_戻り値 = en.吹き出し_戻り値.OK Then l.Insert(If(i < 0, l.Count, i), iスケジュールデータ_基本)
         If Is実績 Then mIsNeed請求計算_実績 = True Else mIsNeed請求計算_予定 = True
         calc請求計算()
         dispViewMain()
