@@ -5,8 +5,9 @@ Partial Public Class cV4_請求_利用者情報
     Public 特定入所者サービス費_リスト As List(Of cV4_データ_特定入所者サービス費)
     Public DB特別療養費_リスト As List(Of cデータ_特別療養費)
     Public DB特定治療_リスト As List(Of cデータ_特定治療)
-    Public 明細行_合計行_特定治療データ_リスト As List(Of cデータ_特定治療)
-    Public 明細行_合計行_特別療養費データ_リスト As List(Of cデータ_特別療養費)
+    ' Empty till Make別表リスト counts a 老健 or 医療院 month's results: the plan's count reads them too.
+    Public 明細行_合計行_特定治療データ_リスト As New List(Of cデータ_特定治療)
+    Public 明細行_合計行_特別療養費データ_リスト As New List(Of cデータ_特別療養費)
 
     ''' <summary>
     ''' 別表_明細行_合計行を作成するために必要な情報をまとめます

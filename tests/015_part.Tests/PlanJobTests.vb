@@ -207,6 +207,10 @@ Public Class PlanJobTests
         Dim row = f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "H1")
         Assert.Equal({"理美容", "1"}, {row.サービス名称, CStr(row.予定_請求回数)})
         Assert.Equal(1, row.予定_日付List(15))
+        ' The row's header double-clicked brings its bubble again; its 削除 (answered Yes) takes the row off the sheet.
+        DailyJobTests.Mouse(f.Myビュー_施設系_提供票1.pic見出し1, 5, 5, "OnMouseDown", "OnMouseDoubleClick")
+        Click(DirectCast(Run.クライアントForm, f吹き出し_99_保険外).btn削除)
+        Assert.Empty(f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Where(Function(r) r.サービスコード = "H1"))
     End Sub
 
     <Fact>
