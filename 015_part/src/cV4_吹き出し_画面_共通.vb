@@ -125,8 +125,10 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         AddHandler Me.画面_picタイトル.MouseMove, AddressOf picタイトル_MouseMove
         AddHandler Me.画面_picタイトル.MouseUp, AddressOf picタイトル_MouseUp
         AddHandler Me.画面_dateカレンダー._MyClick, AddressOf クライアントForm_Clickカレンダー日付
-        AddHandler Me.画面_text開始時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
-        AddHandler Me.画面_text終了時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+        If Me.画面_text開始時間 IsNot Nothing Then ' the short-stay bubbles have no times
+            AddHandler Me.画面_text開始時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+            AddHandler Me.画面_text終了時間.TextBox1.TextChanged, AddressOf クライアントForm_XX_時間_TextChanged
+        End If
         ' 画面の加算・体制のコントロールは変更で再計算する
         For Each c As Control In New Control() {画面_減算指定_なし, 画面_減算指定_職員欠員, 画面_減算指定_定員超過,
                 画面_サービス提供強化加算_なし, 画面_サービス提供強化加算_Ⅰ, 画面_サービス提供強化加算_Ⅱ, 画面_サービス提供強化加算_Ⅲ,
@@ -171,7 +173,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             .Refresh()
         End With
         ' 派生クラスが既定の時間を入れていなければスケジュールの時間を表示する
-        If "" = Me.画面_text開始時間.Text AndAlso Not mAdo.isNullDate(s.サービス開始_日時) Then
+        If Me.画面_text開始時間 IsNot Nothing AndAlso "" = Me.画面_text開始時間.Text AndAlso Not mAdo.isNullDate(s.サービス開始_日時) Then
             Me.画面_text開始時間.Text = fc.d日付関係.時間HM(s.サービス開始_日時, False)
             Me.画面_text終了時間.Text = fc.d日付関係.時間HM(s.サービス終了_日時, False)
         End If
@@ -182,6 +184,10 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         cVal.ToCheckBox_あり(画面_中山間地域利用者, s.Is中山間地域_利用者加算)
         cVal.ToCheckBox_あり(画面_短期_30日超スケジュール, s.Is30日超スケジュール)
         If 画面_事業所提供地域 IsNot Nothing Then 画面_事業所提供地域.Visible = s.Is中山間地域_事業所加算
+        If 画面_短期_居住の種類 IsNot Nothing Then ' the room kinds of the first commit's 25 bubble; the row's own chosen
+            画面_短期_居住の種類.Items.AddRange({"1.従来型個室", "2.多床室", "3.ユニット型個室", "4.ユニット型準個室"}.Select(Function(k) New cComboData(k, k)).ToArray)
+            cVal.ToComboBox_選択値(画面_短期_居住の種類, s.Get加減算M_短期系_居住の種類)
+        End If
     End Sub
 
     ''' <summary>画面の加算・体制を項目に読み込む。スケジュールの再作成は派生クラスが行う。</summary>
@@ -220,7 +226,9 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
             Me.画面_lblMsg.Text = "事業所を選択してください"
             Return s
         End If
-        If 画面_text開始時間.Enabled AndAlso Not (IsDate(画面_text開始時間.Text) AndAlso IsDate(画面_text終了時間.Text)) Then ' 99's 指定なし takes none
+        Dim t As Func(Of MyTime, String) = Function(c) If(c Is Nothing, "", c.Text) ' the short-stay bubbles have no times
+        ' A time begun must be whole; none is asked for (99's 指定なし, whose boxes it disables only after its first count).
+        If t(画面_text開始時間) & t(画面_text終了時間) <> "" AndAlso Not (IsDate(t(画面_text開始時間)) AndAlso IsDate(t(画面_text終了時間))) Then
             Me.画面_lblMsg.Text = "時間を入力してください"
             Return s
         End If
@@ -232,8 +240,8 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         End If
         Dim ym As Date = s.サービス開始_日時
         Dim d As Date = DateSerial(ym.Year, ym.Month, day)
-        Dim sc As cV4_請求_基本 = Createサービス種類別スケジュール(DateJp.CDate(d.ToShortDateString & " " & 画面_text開始時間.Text),
-            DateJp.CDate(d.ToShortDateString & " " & 画面_text終了時間.Text), mCashManager.Get_サービス事業所情報_PK_Key(s.FK_事業所))
+        Dim sc As cV4_請求_基本 = Createサービス種類別スケジュール(DateJp.CDate(d.ToShortDateString & " " & t(画面_text開始時間)),
+            DateJp.CDate(d.ToShortDateString & " " & t(画面_text終了時間)), mCashManager.Get_サービス事業所情報_PK_Key(s.FK_事業所))
         If sc Is Nothing Then Return s
         ' 99's schedule is built for one day: it takes the other days picked too.
         If sc.Is保険外_スケジュール Then days.ForEach(Sub(dd) sc.Set日付(プランまたは実績, dd, 1))
@@ -273,6 +281,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
     Public Sub 値ChangedSub(sender As Object, e As EventArgs)
         If IsData2Screen処理中 Then Exit Sub
         Check事業所情報_サービス提供体制や中山間地域関連(sender)
+        InvokeScreen2Data()
         m事業所リスト.RefreshJigyosyoList()
     End Sub
 
