@@ -34,9 +34,13 @@ Public Class CareJobTests
                                             Continue For
                                         End If
                                         If f.Text = "ファイルを選択してください。" Then ' MyFiles' file dialog: the file typed in, then Open
-                                            Dim dialog = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                            CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox).Text = mFile
-                                            CType(f.AcceptButton, Button).PerformClick()
+                                            ' Once a dialog, and after this tick: a box the dialog shows (Mono's "Desktop does not exist" on a
+                                            ' new machine) is answered by a later tick, which Mono fires only once this one has returned.
+                                            If mFilled.Add(f) Then
+                                                Dim dialog = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                                CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox).Text = mFile
+                                                f.BeginInvoke(Sub() CType(f.AcceptButton, Button).PerformClick())
+                                            End If
                                             Continue For
                                         End If
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
