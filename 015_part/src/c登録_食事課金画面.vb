@@ -52,11 +52,12 @@ Public Class c登録_食事課金画面
                 リスト.Items(i) = New cComboData(行の表示(m一括設定(i)), .更新キー)
             End With
         Next
+        Dim pick = Sub(cmb As ComboBox, key As String)
+                       Dim item = cmb.Items.Cast(Of cComboData).FirstOrDefault(Function(x) x.内部キー = key)
+                       If item IsNot Nothing Then cmb.SelectedItem = item
+                   End Sub
         With クライアントForm
-            For Each c In {({.cmb朝食_課金コード, 朝}), ({.cmb昼食_課金コード, 昼}), ({.cmb夕食_課金コード, 夕})}
-                Dim item = CType(c(0), ComboBox).Items.Cast(Of cComboData).FirstOrDefault(Function(x) x.内部キー = CStr(c(1)))
-                If item IsNot Nothing Then CType(c(0), ComboBox).SelectedItem = item
-            Next
+            pick(.cmb朝食_課金コード, 朝) : pick(.cmb昼食_課金コード, 昼) : pick(.cmb夕食_課金コード, 夕)
         End With
         IsUpdate = True
     End Sub
