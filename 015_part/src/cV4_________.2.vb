@@ -585,8 +585,8 @@ Partial Public Class cV4_データ_売掛入金
                                                     ) As Boolean
 
         m口座振替消込み_売掛入金データリスト = New List(Of cV4_データ_売掛入金)
-        ' Read with the system default code page.
-        Dim readAllText As String = My.Computer.FileSystem.ReadAllText(fullPath, System.Text.Encoding.Default)
+        ' Read in Shift-JIS, the encoding the request file is written in.
+        Dim readAllText As String = My.Computer.FileSystem.ReadAllText(fullPath, System.Text.Encoding.GetEncoding("shift_jis"))
         Dim arrayStr As String() = Split(readAllText, vbCrLf)
         ' Padding to at least four entries keeps the reads of the last lines in range for a short
         ' file. After a final CrLf the split leaves an empty last entry, so the last real line is

@@ -436,9 +436,9 @@ Partial Public Class cV4_データ_売掛入金
                     sw.Write(w_End & vbCrLf)
                 End Using
 
-                ' The written file is read back and checked. If the check fails, the file stays on
-                ' disk.
-                Dim テキストファイルTextデータ行_リスト() As String = System.IO.File.ReadAllLines(fullPath, System.Text.Encoding.Default)
+                ' The written file is read back in the encoding it is written in and checked. If the check
+                ' fails, the file stays on disk.
+                Dim テキストファイルTextデータ行_リスト() As String = System.IO.File.ReadAllLines(fullPath, System.Text.Encoding.GetEncoding("shift_jis"))
 
                 Dim チェック結果 As c集金代行業者_エラーチェック情報 = f_Verify自動引落し_振替依頼出力用Textファイル(i集金代行業者, テキストファイルTextデータ行_リスト, True)
                 If Not チェック結果.isチェックOK Then

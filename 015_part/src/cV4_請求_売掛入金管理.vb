@@ -5,7 +5,8 @@ Imports FCLib
 ''' screen whose rows carry their 売掛入金管理_データ as the first commit's printing reads them. 請求額の取込み makes or
 ''' updates each resident's receivable from the month's invoices (c印刷_利用者請求書: the insured part and the rest);
 ''' 入金 records a payment of the chosen resident under the resident's payment method. Each save recalculates the
-''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり).
+''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり). 口座振替依頼 writes the month's 口座自動引落
+''' receivables as the 自社's 集金代行会社's request file; 振替結果の消込み reads the bank's result file back into them.
 ''' </summary>
 Public Class cV4_請求_売掛入金管理
     Inherits c一覧表示_基本クラス
@@ -25,6 +26,8 @@ Public Class cV4_請求_売掛入金管理
             AddHandler .cmb対象年月.SelectedIndexChanged, Sub() Reload一覧()
             AddHandler .btn請求額の取込み.Click, AddressOf btn請求額の取込み_Click
             AddHandler .btn入金.Click, AddressOf btn入金_Click
+            AddHandler .btn口座振替依頼.Click, AddressOf btn口座振替依頼_Click
+            AddHandler .btn振替結果の消込み.Click, AddressOf btn振替結果の消込み_Click
         End With
     End Sub
 
@@ -78,6 +81,9 @@ Public Class cV4_請求_売掛入金管理
             Create表示項目(cd, "請求 " & Format(.合計_当月請求金額, "#,##0"), 200, Color.Black)
             Create表示項目(cd, "入金 " & Format(.合計_回収済み金額, "#,##0"), 360, Color.Black)
             Create表示項目(cd, "未収 " & Format(.当月時点_未収分累計, "#,##0"), 520, Color.Black)
+            Dim 状態 As String = "", 色 As Color
+            .Get状態_画面と印刷用_表示色も含む(状態, 色)
+            Create表示項目(cd, 状態, 680, 色)
         End With
     End Sub
 
@@ -128,9 +134,53 @@ Public Class cV4_請求_売掛入金管理
         cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
         Reload一覧()
     End Sub
+
+    ''' <summary>The month's 口座自動引落 receivables not yet cleared, checked, written where the file dialog says (the
+    ''' 自社's file name offered, debited on its 振替日 of the month after), then 振替依頼情報出力済み.</summary>
+    Private Sub btn口座振替依頼_Click(sender As Object, e As EventArgs)
+        Dim jj As cデータ_登録_自社情報 = mCashManager.mJisyaJoho
+        If Not cV4_データ_売掛入金.Check自社_自動引落し情報(jj) Then Return
+        Dim 依頼 As New List(Of cV4_データ_売掛入金)
+        For Each d As cV4_データ_売掛入金 In 一覧データリスト.Select(Function(x) x.売掛入金管理_データ)
+            If d._p支払い方法 <> cV4_データ_売掛入金.en支払い方法.口座自動引落 OrElse d._p状態 = cV4_データ_売掛入金.en状態.振替依頼情報消し込み済み Then Continue For
+            If Not d.Check利用者_自動引落し情報(jj) Then
+                MsgBox(d.氏名 & " さんの自動引落し情報に誤りがあります。" & vbCr & cV4_データ_売掛入金.エラー詳細_利用者_自動引落し情報)
+                Return
+            End If
+            依頼.Add(d)
+        Next
+        If 0 = 依頼.Count Then
+            MsgBox("口座自動引落の請求がありません。")
+            Return
+        End If
+        Dim 月 As Date = fc.d日付関係.西暦YM_Int2Date月初(対象年月).AddMonths(1)
+        Dim 振替年月日 As New Date(月.Year, 月.Month, Math.Min(jj.振替日, Date.DaysInMonth(月.Year, 月.Month)))
+        Using dlg As New SaveFileDialog With {.FileName = If("" = jj.引落しファイル名 & "", c集金代行業者_0基本._CreateInstance(jj, 対象年月, 振替年月日, True)._pデフォルト_口座振替出力用Textのファイル名, jj.引落しファイル名)}
+            If DialogResult.OK <> dlg.ShowDialog() OrElse Not cV4_データ_売掛入金.Write口座振替用テキストデータ(依頼, 振替年月日, dlg.FileName) Then Return
+        End Using
+        依頼.ForEach(Sub(d) d._p状態 = cV4_データ_売掛入金.en状態.振替依頼情報出力済み)
+        依頼.ForEach(Sub(d) d.Is更新あり = True)
+        cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
+        Reload一覧()
+    End Sub
+
+    ''' <summary>The bank's result file of the month, picked in the file dialog, checked, then its rows cleared and saved.</summary>
+    Private Sub btn振替結果の消込み_Click(sender As Object, e As EventArgs)
+        If Not cV4_データ_売掛入金.Check自社_自動引落し情報(mCashManager.mJisyaJoho) Then Return
+        Dim 業者 As c集金代行業者_0基本 = c集金代行業者_0基本._CreateInstance(mCashManager.mJisyaJoho, 対象年月, Nothing, False)
+        Dim 結果 As List(Of cV4_データ_売掛入金) = Nothing, 中止 As Boolean
+        Using dlg As New OpenFileDialog With {.Filter = "振替結果 (" & 業者._pデフォルト_消込み用Textのファイル名 & ")|" & 業者._pデフォルト_消込み用Textのファイル名}
+            If DialogResult.OK <> dlg.ShowDialog() Then Return
+            If Not cV4_データ_売掛入金.f_Verify自動引落し_振替結果消込用Textファイル(業者, IO.File.ReadAllLines(dlg.FileName, Text.Encoding.GetEncoding("shift_jis")), True).isチェックOK Then Return
+            If cV4_データ_売掛入金.Read口座振替消し込み用テキストデータ(対象年月, 一覧データリスト.Select(Function(x) x.売掛入金管理_データ).ToList, dlg.FileName, 結果, 中止) Then
+                MsgBox(結果.Count & " 名分の振替結果を消し込みました")
+            End If
+        End Using
+        Reload一覧()
+    End Sub
 End Class
 
-''' <summary>The receivables sheet: the month, the list, the invoices' import, a payment's amount and day.</summary>
+''' <summary>The receivables sheet: the month, the list, the invoices' import, a payment's amount and day, the auto-debit files.</summary>
 Public Class fV4_請求_売掛入金管理
     Inherits Form
     Friend cmb対象年月 As New ComboBox With {.Location = New Point(8, 8), .Width = 140, .DropDownStyle = ComboBoxStyle.DropDownList}
@@ -140,9 +190,11 @@ Public Class fV4_請求_売掛入金管理
     Friend txt入金額 As New TextBox With {.Location = New Point(8, 570), .Width = 120}
     Friend dt入金日 As New DateTimePicker With {.Location = New Point(140, 570), .Width = 150}
     Friend btn入金 As New Button With {.Text = "入金", .Location = New Point(300, 569), .Width = 100}
+    Friend btn口座振替依頼 As New Button With {.Text = "口座振替依頼", .Location = New Point(600, 569), .Width = 130, .Height = 25}
+    Friend btn振替結果の消込み As New Button With {.Text = "振替結果の消込み", .Location = New Point(740, 569), .Width = 150, .Height = 25}
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
-        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金})
+        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金, btn口座振替依頼, btn振替結果の消込み})
     End Sub
 End Class

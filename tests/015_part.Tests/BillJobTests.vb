@@ -332,4 +332,59 @@ Public Class BillJobTests
         Assert.Equal({"佐藤 一郎", "鈴木 二郎"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("居住者名"))))
         Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({金額 & Environment.NewLine & 日数 & "個", 金額}, {CStr(r("K1")), CStr(r("当月請求合計"))}))
     End Sub
+    <Fact>
+    Public Sub AutoDebit_RequestFileWritten_AndTheBanksResultCleared()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        ' 佐藤 一郎 (key KY000001, as 基本 gives keys) pays by 口座振替 from a half-width kana account; 鈴木 二郎 in cash.
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [PK_利用者] = 'KY000001', [支払方法] = N'口座自動引落', [口座振替_開始日] = '2020-01-01', [引落とし銀行番号] = '0001', [引落とし銀行名_カナ] = N'ﾐｽﾞﾎ', [引落とし銀行支店番号] = '001', [引落とし銀行支店名_カナ] = N'ﾎﾝﾃﾝ', [預金科目] = N'1.普通預金', [口座番号] = '1234567', [預金者名_カナ] = N'ｻﾄｳ ｲﾁﾛｳ' Where [PK_利用者] = 'U1'" & vbLf &
+                                 "Update [M_利用者_個人] Set [支払方法] = N'現金集金' Where [PK_利用者] = 'U2'" & vbLf &
+                                 "Update [M_利用者情報_被保険者証] Set [FK_利用者] = 'KY000001' Where [FK_利用者] = 'U1'" & vbLf &
+                                 "Update [T_施設利用管理_部屋予約] Set [FK_利用者] = 'KY000001' Where [FK_利用者] = 'U1'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        Dim 依頼 = Path.Combine(Path.GetTempPath(), "SAKURA.txt"), 結果 = Path.Combine(Path.GetTempPath(), "KEKKA.txt")
+        File.Delete(依頼)
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_売掛入金管理, 0)
+        Application.DoEvents()
+        Dim f = DirectCast(Run.クライアントForm, fV4_請求_売掛入金管理)
+        boxes.Clear()
+        Using AnswerYes(boxes)
+            Click(f.btn請求額の取込み)
+            Click(f.btn口座振替依頼) ' the 自社 does no auto-debit yet
+            Application.DoEvents()
+        End Using
+        Assert.Equal({"自社で、自動引落しを行っていません"}, boxes)
+        Assert.False(File.Exists(依頼))
+        ' 各種登録情報 → 自社's 口座振替情報: the 汎用 collection agent, debiting on the 27th.
+        fc.AdoObj_Seq.ExecCmd("Update [M_登録情報_自社] Set [自動引落しを行う] = '1', [集金代行会社] = N'汎用の集金代行会社', [集金代行会社_汎用_コード区分] = '0', [集金代行会社_汎用_新規コード] = '0', [委託者コード] = '1234567890', [委託者名上] = N'ｻｸﾗｴﾝ', [取引銀行番号] = '0001', [取引銀行名] = N'ﾐｽﾞﾎ', [取引支店番号] = '001', [取引支店名] = N'ﾎﾝﾃﾝ', [預金科目] = N'1.普通預金', [口座番号] = '7654321', [振替日] = 27, [引落しファイル名] = 'SAKURA.txt'")
+        mCashManager.Load自社情報()
+        boxes.Clear()
+        Using AnswerYes(boxes, saveAs:=依頼)
+            Click(f.btn口座振替依頼)
+            Application.DoEvents()
+        End Using
+        Assert.Equal("1 名分の振替依頼テキストデータを出力しました", boxes.Last)
+        ' Header (the 自社, debited on the 27th of this month), 佐藤 一郎's record (19,500 yen, the key in the customer number), trailer, end: 120 bytes each.
+        Dim sjis = Text.Encoding.GetEncoding("shift_jis"), lines = File.ReadAllLines(依頼, sjis)
+        Assert.Equal({120, 120, 120, 120}, lines.Select(Function(l) sjis.GetByteCount(l)))
+        Assert.StartsWith("19101234567890ｻｸﾗｴﾝ", lines(0))
+        Assert.Equal(月初.ToString("MM") & "27", lines(0).Substring(54, 4))
+        Dim r = lines(1)
+        Assert.Equal({"2", "0001", "001", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "0000019500", "00000000000000000001", "0"}, {r(0), r.Substring(1, 4), r.Substring(20, 3), r.Substring(43, 7), r.Substring(50, 30).TrimEnd, r.Substring(80, 10), r.Substring(91, 20), r.Substring(111, 1)})
+        Assert.StartsWith("8000001000000019500", lines(2))
+        Assert.Equal("振替中", f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎").表示テキスト情報(4).表示テキスト)
+        ' The bank's result (CR LF lines): the record debited (code 0), the trailer's debited count and amount filled in.
+        File.WriteAllText(結果, String.Join(vbCrLf, {lines(0), lines(1), "8000001000000019500000001000000019500" & lines(2).Substring(37), lines(3), ""}), sjis)
+        boxes.Clear()
+        Using AnswerYes(boxes, saveAs:=結果)
+            Click(f.btn振替結果の消込み)
+            Application.DoEvents()
+        End Using
+        Assert.Equal("1 名分の振替結果を消し込みました", boxes.Last)
+        Dim 売掛 = cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり().OrderBy(Function(x) x.FK_利用者).ToList
+        Assert.Equal({"KY000001 振替依頼情報消し込み済み 振替済み 19500", "U2 利用者請求書から作成済み 不明 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x._p状態.ToString & " " & x._p自動引落し_振替結果.ToString & " " & x.合計_回収済み金額))
+        Assert.Equal("消込済", f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎").表示テキスト情報(4).表示テキスト)
+    End Sub
 End Class
