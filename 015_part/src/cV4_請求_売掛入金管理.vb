@@ -136,7 +136,7 @@ Public Class cV4_請求_売掛入金管理
     End Sub
 
     ''' <summary>The month's 口座自動引落 receivables not yet cleared, checked, written where the file dialog says (the
-    ''' 自社's file name offered, debited on its 振替日 of the month after), then 振替依頼情報出力済み.</summary>
+    ''' 自社's file name offered, debited on its 振替日 of the month after or the one after that), then 振替依頼情報出力済み.</summary>
     Private Sub btn口座振替依頼_Click(sender As Object, e As EventArgs)
         Dim jj As cデータ_登録_自社情報 = mCashManager.mJisyaJoho
         If Not cV4_データ_売掛入金.Check自社_自動引落し情報(jj) Then Return
@@ -153,7 +153,7 @@ Public Class cV4_請求_売掛入金管理
             MsgBox("口座自動引落の請求がありません。")
             Return
         End If
-        Dim 月 As Date = fc.d日付関係.西暦YM_Int2Date月初(対象年月).AddMonths(1)
+        Dim 月 As Date = fc.d日付関係.西暦YM_Int2Date月初(対象年月).AddMonths(1 + fc.ToInt(jj.振替月_区分, False)) ' 0.翌月 / 1.翌々月
         Dim 振替年月日 As New Date(月.Year, 月.Month, Math.Min(jj.振替日, Date.DaysInMonth(月.Year, 月.Month)))
         Using dlg As New SaveFileDialog With {.FileName = If("" = jj.引落しファイル名 & "", c集金代行業者_0基本._CreateInstance(jj, 対象年月, 振替年月日, True)._pデフォルト_口座振替出力用Textのファイル名, jj.引落しファイル名)}
             If DialogResult.OK <> dlg.ShowDialog() OrElse Not cV4_データ_売掛入金.Write口座振替用テキストデータ(依頼, 振替年月日, dlg.FileName) Then Return
