@@ -28,7 +28,8 @@ Public Class c印刷プレビュー
             MsgBox("印刷するデータがありません。")
             Exit Sub
         End If
-        Using d As New PrintPreviewDialog With {.Document = mDoc, .Text = mTitle, .WindowState = FormWindowState.Maximized}
+        ' Maximized needs a window manager: where none applies it, the window still takes the screen's working area.
+        Using d As New PrintPreviewDialog With {.Document = mDoc, .Text = mTitle, .StartPosition = FormStartPosition.Manual, .Bounds = Screen.PrimaryScreen.WorkingArea, .WindowState = FormWindowState.Maximized}
             d.ShowDialog(Run.メインフレームForm)
         End Using
     End Sub
@@ -46,41 +47,44 @@ Public Class c印刷プレビュー
         If Not mDoc.PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point
         g.TranslateTransform(n * 10 / 25.4F, n * 10 / 25.4F)
         g.ScaleTransform(n / 254.0F, n / 254.0F)
-        For Each c As c印刷_Cell In mPages(mPage)
-            DrawCell(g, c)
+        ' The page's fills, frames and shapes first, its texts after: no cell's fill hides an earlier cell's text.
+        For Each iText As Boolean In {False, True}
+            For Each c As c印刷_Cell In mPages(mPage)
+                DrawCell(g, c, iText)
+            Next
         Next
         mPage += 1
         e.HasMorePages = mPage < mPages.Count
     End Sub
 
     ''' <summary>
-    ''' One cell: a line, a circle, an image, or a box (its back colour, its frame unless NoFrame) with its text
-    ''' (prefix, Text1…Text3 a line each, suffix) placed by TextAlignH and TextAlignV.
+    ''' One cell: a line, a circle, an image, or a box (its back colour, its frame unless NoFrame); with iText its text
+    ''' instead (prefix, Text1…Text3 a line each, suffix) placed by TextAlignH and TextAlignV.
     ''' </summary>
-    Public Shared Sub DrawCell(ByVal g As Graphics, ByVal c As c印刷_Cell)
+    Public Shared Sub DrawCell(ByVal g As Graphics, ByVal c As c印刷_Cell, ByVal iText As Boolean)
         If c.noShow Then Exit Sub
         Dim r As New Rectangle(c.left, c.top, c.width, c.height)
-        Using pen As New Pen(Color.Black, Math.Max(2, c.FrameBold * 2))
-            If c.AttrLineDot Then pen.DashStyle = Drawing2D.DashStyle.Dot
-            If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot Then
-                g.DrawLine(pen, c.left, c.top, c.left + c.width, c.top + c.height)
-                Exit Sub
-            End If
-            If c.AttrCircle Then
-                g.DrawEllipse(pen, r)
-                Exit Sub
-            End If
-            If c.AttrHardCopy Then
-                If c.img_savedIndex >= 0 AndAlso c.img_savedIndex < m印刷処理.ImagePrintingList.Count AndAlso m印刷処理.ImagePrintingList(c.img_savedIndex) IsNot Nothing Then
-                    g.DrawImage(m印刷処理.ImagePrintingList(c.img_savedIndex), r)
+        If Not iText Then
+            Using pen As New Pen(Color.Black, Math.Max(2, c.FrameBold * 2))
+                If c.AttrLineDot Then pen.DashStyle = Drawing2D.DashStyle.Dot
+                If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot Then
+                    g.DrawLine(pen, c.left, c.top, c.left + c.width, c.top + c.height)
+                ElseIf c.AttrCircle Then
+                    g.DrawEllipse(pen, r)
+                ElseIf c.AttrHardCopy Then
+                    If c.img_savedIndex >= 0 AndAlso c.img_savedIndex < m印刷処理.ImagePrintingList.Count AndAlso m印刷処理.ImagePrintingList(c.img_savedIndex) IsNot Nothing Then
+                        g.DrawImage(m印刷処理.ImagePrintingList(c.img_savedIndex), r)
+                    End If
+                Else
+                    If Not c.FrameOnly AndAlso c.BackColor.ToArgb <> Color.White.ToArgb Then
+                        Using b As New SolidBrush(c.BackColor) : g.FillRectangle(b, r) : End Using
+                    End If
+                    If Not c.NoFrame Then g.DrawRectangle(pen, r)
                 End If
-                Exit Sub
-            End If
-            If Not c.FrameOnly AndAlso c.BackColor.ToArgb <> Color.White.ToArgb Then
-                Using b As New SolidBrush(c.BackColor) : g.FillRectangle(b, r) : End Using
-            End If
-            If Not c.NoFrame Then g.DrawRectangle(pen, r)
-        End Using
+            End Using
+            Exit Sub
+        End If
+        If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot OrElse c.AttrCircle OrElse c.AttrHardCopy Then Exit Sub
         ' A blank line takes a zero-width space: Mono lays a line of white space alone out far too tall under the
         ' scaled page (the weekly plan's padding line pushed a service's name out of its box).
         Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
@@ -91,9 +95,22 @@ Public Class c印刷プレビュー
         f.LineAlignment = If(c.NoTextalignV, StringAlignment.Near, CType(c.TextAlignV, StringAlignment))
         ' The font's points become 0.1 mm: one point is 0.3528 mm. A cell made without the list (New c印刷_Cell) has no
         ' font set: it takes the defaults the list's constructor gives (ＭＳ ゴシック, 8).
-        Using fnt As New Font(If(c.FontName, "ＭＳ ゴシック"), If(0 < c.Fontsize, c.Fontsize, 8) * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
-              b As New SolidBrush(c.FontColor)
+        Dim size As Single = If(0 < c.Fontsize, c.Fontsize, 8)
+        Dim sized = Function(pt As Single) New Font(If(c.FontName, "ＭＳ ゴシック"), pt * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World)
+        Dim fnt As Font = sized(size)
+        ' A cell with no room for a wrapped line keeps each line of its text on one: a line wider than the cell shrinks,
+        ' half a point at a time, down to the cell's MinFontSize (its smallest size), instead of wrapping and being cut.
+        If 0 < c.width AndAlso c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.GetHeight(g) Then
+            f.FormatFlags = StringFormatFlags.NoWrap
+            Do While size > Math.Max(1, c.MinFontSize) AndAlso c.width < g.MeasureString(text, fnt, PointF.Empty, f).Width
+                size -= 0.5F
+                fnt.Dispose()
+                fnt = sized(size)
+            Loop
+        End If
+        Using b As New SolidBrush(c.FontColor)
             g.DrawString(text, fnt, b, New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height), f)
         End Using
+        fnt.Dispose()
     End Sub
 End Class

@@ -332,4 +332,22 @@ Public Class BillJobTests
         Assert.Equal({"佐藤 一郎", "鈴木 二郎"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("居住者名"))))
         Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({金額 & Environment.NewLine & 日数 & "個", 金額}, {CStr(r("K1")), CStr(r("当月請求合計"))}))
     End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoiceList_NumbersWiderThanTheirColumn_DrawnWithinTheirCell()
+        CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷)
+        ' The insurer and insured numbers are wider than their column (10 mm) at 9 pt: the preview draws them smaller, on one
+        ' line within their cell, not wrapped to 「131003」 with the rest cut off.
+        Dim c = m印刷処理.PrintDataListOfList.Single.First(Function(x) x.Text1 = "131003・0000000001")
+        Using page As New Bitmap(c.width + 20, c.height + 20), g As Graphics = Graphics.FromImage(page)
+            g.Clear(Color.White)
+            g.TranslateTransform(10 - c.left, 10 - c.top)
+            c印刷プレビュー.DrawCell(g, c, True)
+            Dim ink = (From x In Enumerable.Range(0, page.Width) From y In Enumerable.Range(0, page.Height) Where page.GetPixel(x, y).GetBrightness < 0.5 Select New Point(x, y)).ToList
+            Dim xs = ink.Select(Function(p) p.X), ys = ink.Select(Function(p) p.Y)
+            Assert.InRange(xs.Min, 11, 9 + c.width)
+            Assert.InRange(xs.Max - xs.Min, c.width \ 2, c.width)
+            Assert.InRange(ys.Max - ys.Min, 1, c.height \ 2)
+        End Using
+    End Sub
 End Class
