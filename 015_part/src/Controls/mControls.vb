@@ -28,7 +28,14 @@ Friend Module mControls
         If d.文字表示X座標 > 0 Then
             TextRenderer.DrawText(g, d.文字列, f, New Point(r.Left + d.文字表示X座標, r.Top + d.文字表示Topマージン), d.文字色)
         Else
-            TextRenderer.DrawText(g, d.文字列, f, New Rectangle(r.Left, r.Top + d.文字表示Topマージン, r.Width, r.Height - d.文字表示Topマージン), d.文字色, AlignFlags(d.文字表示位置))
+            Dim box As New Rectangle(r.Left, r.Top + d.文字表示Topマージン, r.Width, r.Height - d.文字表示Topマージン), flags As TextFormatFlags = AlignFlags(d.文字表示位置)
+            ' Mono lays a bottom-aligned text out a line's padding below its box (the lower part of a caption was cut):
+            ' it goes at the top of a box of its measured height at the bottom.
+            If flags.HasFlag(TextFormatFlags.Bottom) Then
+                box = Rectangle.FromLTRB(box.Left, box.Bottom - TextRenderer.MeasureText(g, d.文字列, f, box.Size, flags).Height, box.Right, box.Bottom)
+                flags = flags And Not TextFormatFlags.Bottom
+            End If
+            TextRenderer.DrawText(g, d.文字列, f, box, d.文字色, flags)
         End If
     End Sub
 
