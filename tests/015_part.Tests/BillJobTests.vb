@@ -387,4 +387,22 @@ Public Class BillJobTests
         Assert.Equal({"KY000001 振替依頼情報消し込み済み 振替済み 19500", "U2 利用者請求書から作成済み 不明 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x._p状態.ToString & " " & x._p自動引落し_振替結果.ToString & " " & x.合計_回収済み金額))
         Assert.Equal("消込済", f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎").表示テキスト情報(4).表示テキスト)
     End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoiceList_NumbersWiderThanTheirColumn_DrawnWithinTheirCell()
+        CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷)
+        ' The insurer and insured numbers are wider than their column (10 mm) at 9 pt: the preview draws them smaller, on one
+        ' line within their cell, not wrapped to 「131003」 with the rest cut off.
+        Dim c = m印刷処理.PrintDataListOfList.Single.First(Function(x) x.Text1 = "131003・0000000001")
+        Using page As New Bitmap(c.width + 20, c.height + 20), g As Graphics = Graphics.FromImage(page)
+            g.Clear(Color.White)
+            g.TranslateTransform(10 - c.left, 10 - c.top)
+            c印刷プレビュー.DrawCell(g, c, True)
+            Dim ink = (From x In Enumerable.Range(0, page.Width) From y In Enumerable.Range(0, page.Height) Where page.GetPixel(x, y).GetBrightness < 0.5 Select New Point(x, y)).ToList
+            Dim xs = ink.Select(Function(p) p.X), ys = ink.Select(Function(p) p.Y)
+            Assert.InRange(xs.Min, 11, 9 + c.width)
+            Assert.InRange(xs.Max - xs.Min, c.width \ 2, c.width)
+            Assert.InRange(ys.Max - ys.Min, 1, c.height \ 2)
+        End Using
+    End Sub
 End Class
