@@ -4,7 +4,7 @@ Imports FCLib
 ''' A resident's meal forms (予定管理 食事_入浴 pages 0 and 1, fV4_予定管理_食事管理情報): page 0 the meal
 ''' prescriptions (食事箋, 食事管理ID 1), page 1 the meal notes (連絡票, 2). The resident's forms of the page are
 ''' listed (period, newest first); the one chosen is shown through the form's bound controls, 新規 starts one,
-''' 保存 and 削除 write it (cデータ_食事管理情報).
+''' 保存 and 削除 write it (cデータ_食事管理情報), 印刷 prints the one shown once saved.
 ''' </summary>
 Public Class c予定管理_食事管理情報
     Inherits c画面_基本_利用者リストあり
@@ -120,6 +120,18 @@ Public Class c予定管理_食事管理情報
         クライアントForm_Myプログラム開始()
         If key <> "" AndAlso mData.更新キー <> key Then 表示(key)
     End Sub
+
+    ''' <summary>Print needs a saved form, as delete does.</summary>
+    Public Overrides Sub SetForm削除ボタン(isEnabled As Boolean)
+        MyBase.SetForm削除ボタン(isEnabled)
+        SetForm印刷ボタン(isEnabled)
+    End Sub
+
+    ''' <summary>The form shown, as its 食事箋 or 連絡票, to the preview.</summary>
+    Public Overrides Function InvokePrintData() As Boolean
+        mData.Print個別_食事箋または連絡票(m食事管理ID = "1")
+        Return True
+    End Function
 
     Public Overrides Function InvokeDeleteData() As Boolean
         If Not MyBase.InvokeDeleteData() Then Return False

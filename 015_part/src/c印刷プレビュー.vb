@@ -44,6 +44,7 @@ Public Class c印刷プレビュー
         ' keeps its default unit, where Mono places and clips text right: they become 1/100 inch.
         Dim n As Single = If(mDoc.PrintController.IsPreview, 100, 72)
         If Not mDoc.PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point
+        g.ResetTransform() ' Mono's printer hands each page the same graphics, last page's transform kept
         g.TranslateTransform(n * 10 / 25.4F, n * 10 / 25.4F)
         g.ScaleTransform(n / 254.0F, n / 254.0F)
         For Each c As c印刷_Cell In mPages(mPage)

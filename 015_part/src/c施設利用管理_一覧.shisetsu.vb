@@ -8,7 +8,7 @@ Partial Public Class c施設利用管理_一覧
 
     ''' <summary>
     ''' The list of page Run.PageNo (the order of the five list buttons every list form carries): its form, its
-    ''' search controls and buttons, and its rows.
+    ''' search controls and buttons, and its rows; 待機者優先一覧's 印刷 prints its rows.
     ''' </summary>
     Public Sub New()
         施設利用管理一覧画面ID = CType(Run.PageNo, en施設利用管理一覧画面)
@@ -26,6 +26,7 @@ Partial Public Class c施設利用管理_一覧
                 Next
                 AddHandler f.cmb点数_最低.TextChanged, AddressOf クライアントForm_検索条件Changed
                 AddHandler f.cmb点数_最高.TextChanged, AddressOf クライアントForm_検索条件Changed
+                AddHandler f.btn印刷.Click, AddressOf Click_印刷ボタン
                 クライアントForm = f
             Case Else
                 Dim f As New f施設管理_申込み状況_一覧
@@ -45,6 +46,12 @@ Partial Public Class c施設利用管理_一覧
         AddHandler 画面_よみSelect._MySelectYomi, Sub(i) Reload画面上のリスト(True)
         Make初期データリスト(Nothing)
     End Sub
+
+    ''' <summary>待機者優先一覧's 印刷: the applicants listed, to the preview.</summary>
+    Public Overrides Function InvokePrintData() As Boolean
+        print待機者優先一覧_valtatra_特養()
+        Return True
+    End Function
 
     Private Function 部品(Of T As Control)(ByVal name As String) As T
         Return DirectCast(クライアントForm.Controls.Find(name, True)(0), T)

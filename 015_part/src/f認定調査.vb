@@ -3,10 +3,13 @@ Imports System.Reflection
 ''' <summary>
 ''' The resident's certification surveys (the first commit holds their data class, cデータ_認定調査, with its printing
 ''' and judging, and no form): a control for each item of the data class (its public fields, each a column of
-''' T_利用者情報_認定調査票), tagged with it; the numbers and the resident the data class sets itself are left out.
+''' T_利用者情報_認定調査票), tagged with it; the numbers and the resident the data class sets itself are left out; the
+''' tagged print button.
 ''' </summary>
 Public Class f認定調査
     Inherits f利用者_行一覧
+
+    Friend btn印刷 As New Button With {.Tag = "印刷", .Text = "印刷", .Location = New Point(678, 590), .Size = New Size(76, 28)}
 
     Public Sub New()
         For Each fi As FieldInfo In GetType(cデータ_認定調査).GetFields(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
@@ -21,6 +24,7 @@ Public Class f認定調査
                 Add項目(New TextBox With {.Tag = fi.Name & ",int", .Name = "txt" & fi.Name, .ImeMode = ImeMode.Disable})
             End If
         Next
+        Controls.Add(btn印刷)
         Text = "認定調査"
     End Sub
 

@@ -166,4 +166,62 @@ Public Class PrintJobTests
         Assert.Contains("佐藤 一郎", p.Text)
         Assert.Contains("医療機関入院", p.Text)
     End Sub
+
+    ''' <summary>食事_入浴 page 0: a 食事箋 entered and saved, then printed with the sheet's 印刷 (off until it is saved).</summary>
+    <Fact>
+    Public Sub MealPrescription_Saved_PrintedWithItsValues()
+        Start()
+        Dim f = Open(Of fV4_予定管理_食事管理情報)(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_食事_入浴)
+        Click(f.btn新規)
+        Assert.False(f.btn印刷.Enabled)
+        f.RadioButton17.Checked = True
+        f.TextBox1.Text = "刻み食で提供"
+        Click(f.btn保存)
+        Assert.True(f.btn印刷.Enabled)
+        Click(f.btn印刷)
+        Dim p = Printed()
+        Assert.Contains("食事箋", p.Text)
+        Assert.Contains("佐藤", p.Text)
+        Assert.Contains("全粥", p.Text)
+        Assert.Contains("刻み食で提供", p.Text)
+    End Sub
+
+    ''' <summary>利用者情報 → 認定調査: a survey entered and saved, printed with the sheet's 印刷 (概況, 基本調査, 特記事項).</summary>
+    <Fact>
+    Public Sub CareLevelSurvey_Saved_PrintedWithItsValues()
+        Start()
+        Dim f = Open(Of f認定調査)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_認定調査)
+        Click(f.btn新規)
+        CType(f.項目("作成年月日"), MyDate)._My日付 = #2024/05/01#
+        f.項目("P11_実施場所").Text = "自宅訪問"
+        f.項目("K1_1_特記").Text = "右手に麻痺"
+        Click(f.btn保存)
+        f.lst行.SelectedIndex = 0
+        Click(f.btn印刷)
+        Dim p = Printed()
+        Assert.Contains("自宅訪問", p.Text)
+        Assert.Contains("右手に麻痺", p.Text)
+    End Sub
+
+    ''' <summary>施設利用管理 → 一覧 → 待機者優先一覧: 印刷 with nobody listed says so; the applicants shown (those with
+    ''' entries missing too, as asked), printed with their scores.</summary>
+    <Fact>
+    Public Sub WaitingPriorityList_PrintsTheApplicantsListed()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[有効フラグ]) Values ('KY0002',N'鈴木',N'和子',N'女','1')" & vbLf &
+              "Insert Into [T_施設利用管理_利用申込み] ([FK_利用者],[申込み番号],[申込み日],[希望サービス],[申込み状態],[点数データ_評価基準点数],[点数データ_愛媛県新居浜市準拠_介護度]) Values " &
+              "('KY0001',1,'2026-01-05',N'5',N'面談待ち',42,N'要介護３'), ('KY0002',1,'2026-02-05',N'5',N'判定会待ち',57,N'要介護４')")
+        Dim f = Open(Of f施設管理_待機者優先_一覧)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_一覧, 4)
+        Click(f.btn印刷)
+        Assert.Contains("印刷するデータがありません。", mBoxes)
+        f.chk未入力有りの待機者は表示する.Checked = True
+        Assert.Equal(2, f.My一覧SelectList1.List.Count)
+        Click(f.btn印刷)
+        Dim p = Printed()
+        Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
+        Assert.Contains("鈴木 和子", p.Text)
+        Assert.Contains("57点", p.Text)
+        Assert.Contains("要介護４", p.Text)
+        Assert.Contains("佐藤 一郎", p.Text)
+        Assert.Contains("42点", p.Text)
+    End Sub
 End Class
