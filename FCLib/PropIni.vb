@@ -528,7 +528,8 @@ Partial Public Class PropIni
     End Function
     Public Shared Property 売掛入金管理_年額レポート_開始年月1日 As Date
         Get
-            Return DateJp.CDate(GetStr("オプション", "売掛入金管理_年額レポート_開始年月1日"))
+            Dim s As String = GetStr("オプション", "売掛入金管理_年額レポート_開始年月1日")
+            Return If("" = s, Nothing, DateJp.CDate(s)) ' nothing saved: a null date
         End Get
         Set(value As Date)
             SetStr("オプション", "売掛入金管理_年額レポート_開始年月1日", value.ToString("yyyy\/MM\/dd"))

@@ -5,7 +5,8 @@ Imports FCLib
 ''' screen whose rows carry their 売掛入金管理_データ as the first commit's printing reads them. 請求額の取込み makes or
 ''' updates each resident's receivable from the month's invoices (c印刷_利用者請求書: the insured part and the rest);
 ''' 入金 records a payment of the chosen resident under the resident's payment method. Each save recalculates the
-''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり).
+''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり). 一覧印刷 and 年額レポート open their print dialogs
+''' and preview the pages built from every receivable.
 ''' </summary>
 Public Class cV4_請求_売掛入金管理
     Inherits c一覧表示_基本クラス
@@ -25,6 +26,8 @@ Public Class cV4_請求_売掛入金管理
             AddHandler .cmb対象年月.SelectedIndexChanged, Sub() Reload一覧()
             AddHandler .btn請求額の取込み.Click, AddressOf btn請求額の取込み_Click
             AddHandler .btn入金.Click, AddressOf btn入金_Click
+            AddHandler .btn一覧印刷.Click, AddressOf btn一覧印刷_Click
+            AddHandler .btn年額レポート.Click, AddressOf btn年額レポート_Click
         End With
     End Sub
 
@@ -128,6 +131,73 @@ Public Class cV4_請求_売掛入金管理
         cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
         Reload一覧()
     End Sub
+
+#Region "一覧印刷・年額レポート"
+    Private m印刷タイプ As String
+
+    ''' <summary>The payment methods the print dialogs offer: all, or one by its name (as the prints compare it).</summary>
+    Private Shared Function 支払い方法_リスト() As List(Of cComboData)
+        Dim l As New List(Of cComboData) From {New cComboData("全て", "")}
+        For Each s As String In [Enum].GetNames(GetType(cV4_データ_売掛入金.en支払い方法))
+            l.Add(New cComboData(s, s))
+        Next
+        Return l
+    End Function
+
+    Private Sub btn一覧印刷_Click(sender As Object, e As EventArgs)
+        cDlg印刷_売掛入金管理一覧.支払い方法_リスト = 支払い方法_リスト()
+        ' The months offered are built around the last end month chosen: till one is, the sheet's month.
+        If cDlg印刷_売掛入金管理一覧.選択済み対象年月_1日_終了 = Nothing Then cDlg印刷_売掛入金管理一覧.選択済み対象年月_1日_終了 = fc.d日付関係.西暦YM_Int2Date月初(対象年月)
+        m印刷タイプ = "売掛入金管理一覧表"
+        Run.Show利用者一覧リスト付き_ダイアログ(New cDlg印刷_売掛入金管理一覧, True, False)
+    End Sub
+
+    Private Sub btn年額レポート_Click(sender As Object, e As EventArgs)
+        cDlg印刷_売掛入金管理_年額レポート.支払い方法_リスト = 支払い方法_リスト()
+        m印刷タイプ = "売掛入金管理年額レポート"
+        Run.Show利用者一覧リスト付き_ダイアログ(New cDlg印刷_売掛入金管理_年額レポート, True, False)
+    End Sub
+
+    ''' <summary>
+    ''' Every resident's row as the prints read it: the resident and the chosen month's receivable (a new one under the
+    ''' resident's payment method where none is), of the payment method given ("" all).
+    ''' </summary>
+    Private Function 全利用者_一覧リスト(i支払い方法 As String) As List(Of c一覧表示_データクラス)
+        Dim l As New List(Of c一覧表示_データクラス)
+        For Each cr As cCashRiyosya In mCashManager.mRiyosya
+            If cr Is Nothing Then Continue For
+            Dim d As cV4_データ_売掛入金 = m全データ.FirstOrDefault(Function(x) x.FK_利用者 = cr.PK_Key AndAlso x.対象年月 = 対象年月)
+            If d Is Nothing Then
+                d = New cV4_データ_売掛入金
+                d.Set初期設定(cr, "", "", 対象年月, Nothing)
+            End If
+            If "" <> i支払い方法 AndAlso d._p支払い方法.ToString <> i支払い方法 Then Continue For
+            Dim ld As New c一覧表示_データクラス With {.売掛入金管理_データ = d}
+            データセット_キャッシュ利用者(cr, ld)
+            l.Add(ld)
+        Next
+        Return l
+    End Function
+
+    ''' <summary>After a print dialog's プレビュー: its pages built from every receivable and shown in the preview (landscape).</summary>
+    Public Overrides Sub 利用者一覧リスト付き_ダイアログ_Closed()
+        If Run.利用者一覧リスト付き_ダイアログ_戻り値 <> en.吹き出し_戻り値._Still処理中 Then Return
+        Using New cWaitカーソル(クライアントForm, True)
+            If m印刷タイプ = "売掛入金管理一覧表" Then
+                cV4_データ_売掛入金.PrintMain売掛入金管理一覧_印刷処理(m全データ, 全利用者_一覧リスト(""), cDlg印刷_売掛入金管理一覧.選択済み利用者Key,
+                    fc.d日付関係.西暦YM_Int(cDlg印刷_売掛入金管理一覧.選択済み対象年月_1日_開始), fc.d日付関係.西暦YM_Int(cDlg印刷_売掛入金管理一覧.選択済み対象年月_1日_終了),
+                    cDlg印刷_売掛入金管理一覧.選択済み支払い方法, PropIni.PrintOption売掛入金管理印刷_一覧表を連続印刷, Not PropIni.PrintOption売掛入金管理印刷_一覧表で0円は印刷する)
+            Else
+                Dim タイプ As Integer = Array.IndexOf({"事業所全体", "全利用者", "指定利用者"}, cDlg印刷_売掛入金管理_年額レポート.選択済みオプション_事業所全体_全利用者_指定利用者)
+                cV4_データ_売掛入金.PrintMain売掛入金管理年額レポート_印刷処理(タイプ, m全データ, 全利用者_一覧リスト(cDlg印刷_売掛入金管理_年額レポート.選択済み支払い方法),
+                    cDlg印刷_売掛入金管理_年額レポート.選択済み対象年月1日, cDlg印刷_売掛入金管理_年額レポート.選択済み利用者Key)
+            End If
+        End Using
+        With New c印刷プレビュー(en.印刷_方向.横, m印刷タイプ)
+            .Show(0, m印刷処理.PrintDataListOfList.Count - 1)
+        End With
+    End Sub
+#End Region
 End Class
 
 ''' <summary>The receivables sheet: the month, the list, the invoices' import, a payment's amount and day.</summary>
@@ -140,9 +210,11 @@ Public Class fV4_請求_売掛入金管理
     Friend txt入金額 As New TextBox With {.Location = New Point(8, 570), .Width = 120}
     Friend dt入金日 As New DateTimePicker With {.Location = New Point(140, 570), .Width = 150}
     Friend btn入金 As New Button With {.Text = "入金", .Location = New Point(300, 569), .Width = 100}
+    Friend btn一覧印刷 As New Button With {.Text = "一覧印刷", .Location = New Point(640, 7), .Width = 110}
+    Friend btn年額レポート As New Button With {.Text = "年額レポート", .Location = New Point(760, 7), .Width = 110}
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
-        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金})
+        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金, btn一覧印刷, btn年額レポート})
     End Sub
 End Class

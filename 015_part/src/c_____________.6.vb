@@ -11,6 +11,12 @@ Partial Public Class cV4_データ_売掛入金
 
 #Region "年額レポート印刷"
 
+    ''' <summary>The yearly report (the office's total, every resident or one) of the twelve months from i開始年月, as pages to preview.</summary>
+    Public Shared Sub PrintMain売掛入金管理年額レポート_印刷処理(i印刷タイプ As en年額レポート_印刷タイプ, iリスト As List(Of cV4_データ_売掛入金), i全利用者_一覧リスト As List(Of c一覧表示_データクラス), i開始年月 As DateTime, iFK_利用者 As String)
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+        print年額レポート(i印刷タイプ, iリスト, i全利用者_一覧リスト, i開始年月, iFK_利用者)
+    End Sub
+
     Private Shared Sub print年額レポート( _
                             ByVal i年次レポート_印刷タイプ As cV4_データ_売掛入金.en年額レポート_印刷タイプ _
                             , ByVal i全利用者_売掛入金データリスト As List(Of cV4_データ_売掛入金) _

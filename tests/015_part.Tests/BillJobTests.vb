@@ -12,6 +12,7 @@ Public Class BillJobTests
 
     ''' <summary>The caches keep this office when a later test's database has none: they are read again from an empty one.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        fc.Is体験版ボタン押下による体験版モード = False
         StartTests.NewDb("FirstCareV7_特養", "")
         mCashManager.ReloadCashData(True)
         mCashManager.Load自社情報() : mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
@@ -286,22 +287,29 @@ Public Class BillJobTests
         Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 210000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
     End Sub
 
-    <Fact>
-    Public Sub Receivables_FromTheInvoices_APaymentEntered()
+    ' 請求 → 売掛入金管理 on last month's results of both residents, who pay in cash (現金集金): 請求額の取込み; the sheet.
+    Private Shared Function ReceivablesOfLastMonth() As fV4_請求_売掛入金管理
         Dim 先月 = 月初.AddMonths(-1)
         Start(予約開始:=先月)
-        ' Both residents pay in cash (現金集金).
         fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'現金集金'")
         mCashManager.ReloadCashData(True)
         Dim boxes As New List(Of String)
         BulkExpand(先月, boxes)
-        boxes.Clear()
         Using AnswerYes(boxes)
             Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_売掛入金管理, 0)
             Application.DoEvents()
             Dim f = DirectCast(Run.クライアントForm, fV4_請求_売掛入金管理)
             Click(f.btn請求額の取込み)
             Application.DoEvents()
+            Return f
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Receivables_FromTheInvoices_APaymentEntered()
+        Dim f = ReceivablesOfLastMonth()
+        Dim boxes As New List(Of String)
+        Using AnswerYes(boxes)
             Assert.Equal("表示件数：2件", f.lbl表示件数.Text)
             ' 佐藤 一郎 pays the month's 19,500 yen.
             f.My一覧SelectList1.SelectedItem = f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎")
@@ -314,6 +322,49 @@ Public Class BillJobTests
         ' The receivables of the month: charged, collected, outstanding (a cash receivable with no collection entered
         ' and not marked uncollected counts nothing outstanding yet).
         Assert.Equal({"U1 19500 19500 0", "U2 21000 0 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x.合計_当月請求金額 & " " & x.合計_回収済み金額 & " " & x.当月時点_未収分累計))
+    End Sub
+
+    ' The sheet's print button given, then its dialog (prepared by the test) through プレビュー: the preview's title and the printed cells' texts.
+    Private Shared Function PrintFromReceivables(button As Func(Of fV4_請求_売掛入金管理, Button), prepare As Action(Of Form)) As (Boxes As List(Of String), Texts As List(Of String))
+        Dim f = ReceivablesOfLastMonth()
+        Dim boxes As New List(Of String)
+        Using AnswerYes(boxes)
+            Click(button(f))
+            Application.DoEvents()
+            Dim d = Run.クライアントForm
+            prepare(d)
+            Click(d.Controls.OfType(Of Button).Single(Function(b) b.Text = "プレビュー"))
+            Application.DoEvents()
+        End Using
+        Return (boxes, m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1 & "").ToList)
+    End Function
+
+    <Fact>
+    Public Sub ReceivablesList_OfLastMonth_PrintsBothResidentsAmounts()
+        ' The dialog opens on the sheet's month, all residents and payment methods.
+        Dim p = PrintFromReceivables(Function(f) f.btn一覧印刷, Sub(d) Assert.Equal(月初.AddMonths(-1), CDate(CType(DirectCast(d, dlg売掛入金管理_一覧印刷設定).cmb対象年月_終了.SelectedItem, cComboData).内部キー)))
+        Assert.Equal({"売掛入金管理一覧表"}, p.Boxes)
+        ' The month's cash payers: each resident's outstanding, carried over, insured part, other charges,
+        ' adjustment and total billed, then their subtotal and the grand total.
+        For Each row In {({"佐藤 一郎", "\19,500"}), ({"鈴木 二郎", "\21,000"}), ({"小計 現金集金", "\40,500"}), ({"総合計", "\40,500"})}
+            Assert.Equal({row(0), "\0", "\0", row(1), "\0", "\0", row(1)}, p.Texts.Skip(p.Texts.IndexOf(row(0))).Take(7).Select(Function(t) t.Trim))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ReceivablesYearlyReport_OfOneResident_ShowsTheMonthsAmount()
+        Dim 先月 = 月初.AddMonths(-1)
+        fc.Is体験版ボタン押下による体験版モード = True ' the trial's button: the start months offered run past the licence's
+        Dim p = PrintFromReceivables(Function(f) f.btn年額レポート,
+                                     Sub(d)
+                                         Dim cmb = DirectCast(d, dlg売掛入金管理_年額レポート).cmb対象年度
+                                         cmb.SelectedItem = cmb.Items.Cast(Of cComboData).Single(Function(c) CDate(c.内部キー) = 先月)
+                                         Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+                                     End Sub)
+        Assert.Equal({"売掛入金管理年額レポート"}, p.Boxes)
+        ' 佐藤 一郎's page alone: the twelve months from last month, whose row holds nothing carried over and the 19,500 billed.
+        Assert.Equal({"佐藤 一郎 様"}, p.Texts.Where(Function(t) t.EndsWith(" 様")))
+        Assert.Equal({先月.Month & "月", "0", "19,500"}, p.Texts.Skip(p.Texts.IndexOf(先月.Month & "月")).Take(3).Select(Function(t) t.Trim))
     End Sub
 
     <Fact>
