@@ -26,6 +26,7 @@ Public Class cV4_請求_売掛入金管理
             AddHandler .cmb対象年月.SelectedIndexChanged, Sub() Reload一覧()
             AddHandler .btn請求額の取込み.Click, AddressOf btn請求額の取込み_Click
             AddHandler .btn入金.Click, AddressOf btn入金_Click
+            AddHandler .My一覧SelectList1._MyListClick, Sub(i As Integer, ByRef obj As c一覧ComboData) クライアントForm.My一覧SelectList1.SelectedItem = obj ' the row 入金 takes
             AddHandler .btn一覧印刷.Click, AddressOf btn一覧印刷_Click
             AddHandler .btn年額レポート.Click, AddressOf btn年額レポート_Click
         End With

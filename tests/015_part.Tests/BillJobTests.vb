@@ -312,7 +312,8 @@ Public Class BillJobTests
         Using AnswerYes(boxes)
             Assert.Equal("表示件数：2件", f.lbl表示件数.Text)
             ' 佐藤 一郎 pays the month's 19,500 yen.
-            f.My一覧SelectList1.SelectedItem = f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎")
+            Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList ' the rows a user sees
+            Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
             f.txt入金額.Text = "19,500"
             f.dt入金日.Value = 月初.AddDays(4)
             Click(f.btn入金)
