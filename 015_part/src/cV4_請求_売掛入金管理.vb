@@ -180,7 +180,7 @@ Public Class cV4_請求_売掛入金管理
         Return l
     End Function
 
-    ''' <summary>After a print dialog's プレビュー: its pages built from every receivable and shown in the preview (landscape).</summary>
+    ''' <summary>After a print dialog's プレビュー: its pages built from every receivable and shown in the preview.</summary>
     Public Overrides Sub 利用者一覧リスト付き_ダイアログ_Closed()
         If Run.利用者一覧リスト付き_ダイアログ_戻り値 <> en.吹き出し_戻り値._Still処理中 Then Return
         Using New cWaitカーソル(クライアントForm, True)
@@ -194,7 +194,7 @@ Public Class cV4_請求_売掛入金管理
                     cDlg印刷_売掛入金管理_年額レポート.選択済み対象年月1日, cDlg印刷_売掛入金管理_年額レポート.選択済み利用者Key)
             End If
         End Using
-        With New c印刷プレビュー(en.印刷_方向.横, m印刷タイプ)
+        With New c印刷プレビュー(If(m印刷タイプ = "売掛入金管理一覧表", en.印刷_方向.横, en.印刷_方向.縦), m印刷タイプ) ' the yearly report's page is 1790 wide and fills an A4's height
             .Show(0, m印刷処理.PrintDataListOfList.Count - 1)
         End With
     End Sub
