@@ -15,6 +15,7 @@ Public Class BillJobTests
         StartTests.NewDb("FirstCareV7_特養", "")
         mCashManager.ReloadCashData(True)
         mCashManager.Load自社情報() : mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+        c印刷_利用者請求書.請求日 = Nothing : c印刷_利用者請求書.領収日 = Nothing ' the invoice dates chosen: kept by the print for the session
     End Sub
 
     ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of multi-bed rooms 101 and 102 (as the booking dialog makes them) from this month's 1st (or 予約開始).
@@ -331,5 +332,57 @@ Public Class BillJobTests
         Dim 金額 = "\" & Format(日数 * 1000, "##,##0")
         Assert.Equal({"佐藤 一郎", "鈴木 二郎"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("居住者名"))))
         Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({金額 & Environment.NewLine & 日数 & "個", 金額}, {CStr(r("K1")), CStr(r("当月請求合計"))}))
+    End Sub
+
+    <Fact>
+    Public Sub ResidentsInvoice_WithItsDatesDebitWordingAndIssuer_PrintedAndShownAgain()
+        Dim 先月 = 月初.AddMonths(-1)
+        Start(予約開始:=先月)
+        ' Both residents pay by automatic debit (口座自動引落).
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'口座自動引落'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        Dim 請求日 = 月初.AddDays(2), 領収日 = 月初.AddDays(9), 引落日 = 月初.AddDays(26)
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f画面_利用者請求)
+            f.date請求日.TextBox1.Text = 請求日.ToString("yyyyMMdd")
+            f.date領収日.TextBox1.Text = 領収日.ToString("yyyyMMdd")
+            f.chk引き落とし日印字.Checked = True
+            f.txt引き落とし日文言１.Text = "ご指定の口座から"
+            f.date引落日.TextBox1.Text = 引落日.ToString("yyyyMMdd")
+            f.txt引き落とし日文言２.Text = "に引き落とします。"
+            f.txt名称.Text = "さくら苑 事務局"
+            f.hist市区町村._Myデータ取得または設定 = "千代田区"
+            f.txt住所1.Text = "丸の内1-1"
+            f.My電話番号._My電話番号 = "03-1234-5678"
+            f.chk領収書.Checked = True
+            Click(f.btn請求計算)
+            Application.DoEvents()
+            Click(f.btn印刷)
+            Application.DoEvents()
+        End Using
+        ' Each resident's invoice, then receipt (two pages each): the issuer block in every header; the last page of each
+        ' invoice dated and carrying the debit date in its wording, of each receipt its date.
+        Dim pages = m印刷処理.PrintDataListOfList.Select(Function(p) p.Select(Function(c) c.Text1 & "").ToList).ToList
+        Dim 和暦 = Function(d As Date) fc.d日付関係.__和暦YMD_MyDate内部用(d, "")
+        Dim 末尾 = Function(種類 As String, 合計 As String) pages.Where(Function(p) p.Contains("介護保険サービス利用料等　" & 種類) AndAlso p.Contains(合計)).ToList
+        Assert.All(pages, Sub(p) Assert.Equal({"さくら苑 事務局", " ℡：03-1234-5678", " 千代田区丸の内1-1"}, p.Skip(p.IndexOf("さくら苑 事務局")).Take(3)))
+        Assert.Equal(2, 末尾("請求書", "請求額").Count)
+        Assert.All(末尾("請求書", "請求額"), Sub(p) Assert.Equal({和暦(請求日), "ご指定の口座から", 和暦(引落日), "に引き落とします。"}, p.Skip(p.IndexOf(和暦(請求日))).Take(4)))
+        Assert.Equal(2, 末尾("領収書", "領収額").Count)
+        Assert.All(末尾("領収書", "領収額"), Sub(p) Assert.Contains(p, Function(t) t.StartsWith("領収日　") AndAlso t.EndsWith(String.Format(" 年 {0:MM} 月 {0:dd} 日", 領収日))))
+        ' Reopened after the stored settings are read again (as at the next start): the sheet shows what was entered.
+        mCashManager.Load自社情報()
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+        Application.DoEvents()
+        With DirectCast(Run.クライアントForm, f画面_利用者請求)
+            Assert.Equal({請求日, 領収日, 引落日}, {.date請求日._My日付, .date領収日._My日付, .date引落日._My日付})
+            Assert.True(.chk引き落とし日印字.Checked)
+            Assert.Equal({"ご指定の口座から", "に引き落とします。", "さくら苑 事務局", "千代田区", "丸の内1-1", "03-1234-5678"},
+                         {.txt引き落とし日文言１.Text, .txt引き落とし日文言２.Text, .txt名称.Text, .hist市区町村._Myデータ取得または設定, .txt住所1.Text, .My電話番号._My電話番号})
+        End With
     End Sub
 End Class
