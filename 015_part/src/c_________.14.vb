@@ -17,10 +17,10 @@ Partial Public Class c印刷_利用者請求書
 
 		Dim 事業名 As String = ""
 		Dim サービス提供_事業所名称 As String = ""
-		Dim 事業所番号 As String = "", 郵便番号 As String = "", 住所1 As String = "", 住所2 As String = "", 住所3 As String = "", 電話番号 As String = "", FAX番号 As String = ""
+		Dim 事業所番号 As String = "", 郵便番号 As String = "", 住所1 As String = "", 住所2 As String = "", 住所3 As String = "", 住所4 As String = "", 電話番号 As String = "", FAX番号 As String = ""
 
 		' This call fills the ByRef locals that follow.
-		mCashManager.Get自社情報().Get請求書用_名称や住所など(事業名, サービス提供_事業所名称, 事業所番号, 郵便番号, 住所1, 住所2, 住所3, 電話番号, FAX番号)
+		mCashManager.Get自社情報().Get請求書用_名称や住所など(事業所番号, サービス提供_事業所名称, 郵便番号, 住所1, 住所2, 住所3, 住所4, 電話番号, FAX番号)
 
 		' Without window envelopes, the header starts at the top and no postal block is printed.
 		If PropIni_.印刷オプション_利用者請求_窓付き封筒対応 = False Then
@@ -191,7 +191,7 @@ Partial Public Class c印刷_利用者請求書
 
 			pd = pd.CellCopy(pd, pdList, en.印刷セル_コピー方向.下, 1)
 
-			ary = m印刷処理.MakeSentence(住所1 & 住所2 & 住所3, 32, vbCrLf, False)
+			ary = m印刷処理.MakeSentence(住所1 & 住所2 & 住所3 & 住所4, 32, vbCrLf, False)
 
 			' As with the phone, the address falls back only when the own-company name is empty.
 			If "" = サービス提供_事業所名称 Then

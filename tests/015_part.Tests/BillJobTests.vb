@@ -480,6 +480,7 @@ Public Class BillJobTests
             f.date引落日.TextBox1.Text = 引落日.ToString("yyyyMMdd")
             f.txt引き落とし日文言２.Text = "に引き落とします。"
             f.txt名称.Text = "さくら苑 事務局"
+            f.hist都道府県._Myデータ取得または設定 = "東京都"
             f.hist市区町村._Myデータ取得または設定 = "千代田区"
             f.txt住所1.Text = "丸の内1-1"
             f.My電話番号._My電話番号 = "03-1234-5678"
@@ -494,7 +495,7 @@ Public Class BillJobTests
         Dim pages = m印刷処理.PrintDataListOfList.Select(Function(p) p.Select(Function(c) c.Text1 & "").ToList).ToList
         Dim 和暦 = Function(d As Date) fc.d日付関係.__和暦YMD_MyDate内部用(d, "")
         Dim 末尾 = Function(種類 As String, 合計 As String) pages.Where(Function(p) p.Contains("介護保険サービス利用料等　" & 種類) AndAlso p.Contains(合計)).ToList
-        Assert.All(pages, Sub(p) Assert.Equal({"さくら苑 事務局", " ℡：03-1234-5678", " 千代田区丸の内1-1"}, p.Skip(p.IndexOf("さくら苑 事務局")).Take(3)))
+        Assert.All(pages, Sub(p) Assert.Equal({"さくら苑 事務局", " ℡：03-1234-5678", " 東京都千代田区丸の内1-1"}, p.Skip(p.IndexOf("さくら苑 事務局")).Take(3)))
         Assert.Equal(2, 末尾("請求書", "請求額").Count)
         Assert.All(末尾("請求書", "請求額"), Sub(p) Assert.Equal({和暦(請求日), "ご指定の口座から", 和暦(引落日), "に引き落とします。"}, p.Skip(p.IndexOf(和暦(請求日))).Take(4)))
         Assert.Equal(2, 末尾("領収書", "領収額").Count)
