@@ -12,7 +12,9 @@ Partial Public Class c利用者_一覧
         AddHandler クライアントForm.My一覧SelectList1._MyListClick, Sub(i As Integer, ByRef obj As c一覧ComboData) m利用者リスト.s_利用者リスト_行を選択(obj.内部キー)
         AddHandler クライアントForm.btn統計情報.Click, Sub() Call New d統計情報印刷().ShowDialog()
         AddHandler クライアントForm.btn利用者一覧.Click, Sub() Call New cNew印刷_利用者一覧().s_一覧印刷()
-        AddHandler クライアントForm.btn宛名ラベル印刷.Click, Sub() Call New d宛名ラベル印刷().ShowDialog()
+        AddHandler クライアントForm.btn利用者台帳.Click, Sub() print利用者台帳()
+        AddHandler クライアントForm.btn被保険者証一覧印刷.Click, Sub() print被保険者証一覧()
+        AddHandler クライアントForm.btn宛名ラベル印刷.Click, Sub() print宛名ラベル()
         AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New Dlg印刷_利用者情報_注意事項().ShowDialog()
     End Sub
 

@@ -2,7 +2,7 @@
 Public Class d被保険者証一覧印刷
     Inherits Form
     Friend RadioButton1 As New RadioButton With {.Text = "氏名順", .Location = New Point(10, 18), .AutoSize = True, .Checked = True}
-    Friend RadioButton2 As New RadioButton With {.Text = "保険者番号・被保険者番号順", .Location = New Point(100, 18), .AutoSize = True}
+    Friend RadioButton2 As New RadioButton With {.Text = "保険者番号・被保険者番号順", .Location = New Point(130, 18), .AutoSize = True}
     Friend radioすべて As New RadioButton With {.Text = "すべて", .Location = New Point(10, 18), .AutoSize = True, .Checked = True}
     Friend radio開始年月 As New RadioButton With {.Text = "有効期間の開始年月", .Location = New Point(10, 40), .AutoSize = True}
     Friend radio終了年月 As New RadioButton With {.Text = "有効期間の終了年月", .Location = New Point(10, 62), .AutoSize = True}
@@ -12,8 +12,8 @@ Public Class d被保険者証一覧印刷
     Friend chk死亡した利用者を印刷しない As New CheckBox With {.Text = "死亡した利用者を印刷しない", .Location = New Point(20, 202), .AutoSize = True}
     Friend MyDate1 As New MyDate With {.Location = New Point(100, 228)}
     Friend ComboBox1 As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(100, 256), .Width = 60}
-    Friend OK_Button As New Button With {.Text = "印刷", .Location = New Point(150, 290), .Size = New Size(90, 28)}
-    Friend Cancel_Button As New Button With {.Text = "キャンセル", .Location = New Point(250, 290), .Size = New Size(90, 28)}
+    Friend OK_Button As New Button With {.Name = "OK_Button", .Text = "印刷", .Location = New Point(150, 290), .Size = New Size(90, 28)}
+    Friend Cancel_Button As New Button With {.Name = "Cancel_Button", .Text = "キャンセル", .Location = New Point(250, 290), .Size = New Size(90, 28)}
 
     Public Sub New()
         ClientSize = New Size(360, 330) : Text = "被保険者証一覧印刷"

@@ -13,6 +13,7 @@ Public Class PrintJobTests
     Private mBoxes As New List(Of String)
     Private mAnswered As New HashSet(Of Form)
     Private mPress As String ' the name of a dialog's button that the test asks for
+    Private mFill As Action(Of Form) ' what the test enters on that dialog before pressing it
     Private closer As New Timer With {.Interval = 200}
     Private Shared ReadOnly PdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     Private mPdfsBefore As String()
@@ -59,6 +60,7 @@ Public Class PrintJobTests
                                                           End Sub)
                                         ElseIf chosen IsNot Nothing Then ' after this tick too: its own dialogs need the timer
                                             f.BeginInvoke(Sub()
+                                                              mFill?.Invoke(f)
                                                               chosen.PerformClick()
                                                               f.Close()
                                                           End Sub)
@@ -165,5 +167,71 @@ Public Class PrintJobTests
         Dim p = Printed()
         Assert.Contains("佐藤 一郎", p.Text)
         Assert.Contains("医療機関入院", p.Text)
+    End Sub
+
+    Private Const Resident As String = "Update [M_利用者_個人] Set [姓_ﾌﾘｶﾞﾅ] = N'ｻﾄｳ', [住所_郵便番号] = '100-0001', [住所_都道府県] = N'東京都', [住所_市区町村] = N'千代田区', [住所_その他] = N'千代田1-1', [電話番号] = '03-1111-2222', [連絡先1_氏名] = N'佐藤 花子', [連絡先1_関係] = N'長女' Where [PK_利用者] = 'KY0001'"
+
+    ''' <summary>
+    ''' 利用者情報 一覧's 宛名ラベル印刷: its OK with no resident ticked says so and prints nothing; with this month's residents
+    ''' ticked by its own 全員にチェックを入れる, the resident's label (the billing addressee is the resident).
+    ''' </summary>
+    <Fact>
+    Public Sub AddressLabels_OfThisMonthsResidents_AfterOkWithNoneTicked()
+        Start(Resident & vbLf & "Insert Into [M_登録情報_部屋] ([コード],[棟コード],[棟名],[部屋名称],[人数]) Values ('1010','0',N'本館',N'101号室',1)" & vbLf &
+              "Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[開始日],[終了日],[FK_利用者],[予約確定フラグ],[利用形態]) Values ('1010','" & Date.Today.AddDays(-40).ToString("yyyy-MM-dd") & "','" & Date.Today.AddDays(40).ToString("yyyy-MM-dd") & "',N'KY0001','1',N'入所')")
+        Dim f = Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧)
+        mPress = "OK_Button"
+        Click(f.btn宛名ラベル印刷)
+        Assert.Contains("印刷対象利用者が選択されていません。", mBoxes)
+        Assert.Empty(Directory.GetFiles(PdfDir, "*.pdf").Except(mPdfsBefore))
+        mFill = Sub(d) Click(DirectCast(d, d宛名ラベル印刷).btnSelect)
+        Click(f.btn宛名ラベル印刷)
+        Dim p = Printed()
+        Assert.Contains("〒100-0001", p.Text)
+        Assert.Contains("千代田区千代田", p.Text)
+        Assert.Contains("佐藤 一郎 様", p.Text)
+    End Sub
+
+    ''' <summary>利用者台帳 with the resident picked in the side list: that resident's page, the register's title and its 基本 data.</summary>
+    <Fact>
+    Public Sub Register_OfTheResidentPicked_WithItsCertificateAndContact()
+        Start(Resident & vbLf & "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0002',N'鈴木',N'二郎','1')" & vbLf &
+              "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('KY0001','131003','0000000007',N'要介護３','2020-01-01','2099-12-31')")
+        Click(Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧).btn利用者台帳)
+        Dim d = DirectCast(Run.クライアントForm, d利用者台帳印刷)
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY0001")
+        Click(d.OK_Button)
+        Dim p = Printed()
+        Assert.Contains("利用者台帳", p.Text)
+        Assert.Contains("佐藤 一郎", p.Text)
+        Assert.Contains("03-1111-2222", p.Text)
+        Assert.Contains("0000000007", p.Text)
+        Assert.Contains("要介護３", p.Text)
+        Assert.Contains("佐藤 花子（長女）", p.Text)
+        Assert.DoesNotContain("鈴木", p.Text)
+    End Sub
+
+    ''' <summary>被保険者証一覧印刷 in insured number order, the invalid residents left out: a row per card, 田中's old card first.</summary>
+    <Fact>
+    Public Sub CertificateList_InInsuredNumberOrder_WithoutTheInvalid()
+        Dim card = "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values "
+        Start(Resident & vbLf & "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY0002',N'鈴木',N'二郎',N'ｽｽﾞｷ','0'), ('KY0003',N'田中',N'三郎',N'ﾀﾅｶ','1')" & vbLf &
+              card & "('KY0001','131003','0000000002',N'要介護３','2024-04-01','2099-12-31')" & vbLf & card & "('KY0002','131003','0000000001',N'要介護１','2024-04-01','2099-12-31')" & vbLf &
+              card & "('KY0003','131003','0000000003',N'要介護２','2024-04-01','2099-12-31')" & vbLf & card & "('KY0003','131003','0000000000',N'要介護２','2022-04-01','2024-03-31')")
+        mPress = "OK_Button"
+        mFill = Sub(d)
+                    DirectCast(d, d被保険者証一覧印刷).RadioButton2.Checked = True
+                    DirectCast(d, d被保険者証一覧印刷).chk無効利用者を印刷しない.Checked = True
+                End Sub
+        Click(Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧).btn被保険者証一覧印刷)
+        Dim p = Printed()
+        Assert.Contains("被保険者証一覧", p.Text)
+        Assert.DoesNotContain("鈴木", p.Text)
+        Dim rows = p.Text.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("131003")).ToArray
+        Assert.Equal(3, rows.Length)
+        Assert.True(rows(0).Contains("田中 三郎") AndAlso rows(0).Contains("0000000000"), rows(0))
+        Assert.True(rows(1).Contains("佐藤 一郎") AndAlso rows(1).Contains("0000000002") AndAlso rows(1).Contains("要介護３"), rows(1))
+        Assert.Contains("0000000003", rows(2))
     End Sub
 End Class
