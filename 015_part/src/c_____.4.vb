@@ -14,6 +14,8 @@ Public Class c印刷ダイアログ_利用者台帳
     Sub New()
         クライアントForm = New d利用者台帳印刷
         With クライアントForm
+            ' Mono: in its default font the caption 次へ(プレビュー) wraps and shows nothing; in MS UI Gothic it fits.
+            .OK_Button.Font = New Font("MS UI Gothic", 9)
         End With
 
         ' The current client form is kept in SaveクライアントForm before this dialog takes its place.
