@@ -1466,6 +1466,8 @@ Public Class d宛名ラベル印刷
     '印刷プレビュー
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
 
+        ' Mono: the grid leaves the ticked row's edit open when this button takes the focus, so the print view missed the tick.
+        BindingContext(DgvRiyosha.DataSource).EndCurrentEdit()
         Call CreatePrintData()
 
         ' No rows remain when nothing is checked or every checked addressee is empty under

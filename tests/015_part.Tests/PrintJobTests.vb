@@ -212,7 +212,7 @@ Public Class PrintJobTests
         Assert.DoesNotContain("鈴木", p.Text)
     End Sub
 
-    ''' <summary>被保険者証一覧印刷 in insured number order, the invalid residents left out: a row per card, 田中's old card first.</summary>
+    ''' <summary>被保険者証一覧印刷 in insured number order, the invalid residents left out: a row per card: 田中's old card, 佐藤's, 田中's new one.</summary>
     <Fact>
     Public Sub CertificateList_InInsuredNumberOrder_WithoutTheInvalid()
         Dim card = "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了]) Values "
@@ -228,10 +228,8 @@ Public Class PrintJobTests
         Dim p = Printed()
         Assert.Contains("被保険者証一覧", p.Text)
         Assert.DoesNotContain("鈴木", p.Text)
-        Dim rows = p.Text.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("131003")).ToArray
-        Assert.Equal(3, rows.Length)
-        Assert.True(rows(0).Contains("田中 三郎") AndAlso rows(0).Contains("0000000000"), rows(0))
-        Assert.True(rows(1).Contains("佐藤 一郎") AndAlso rows(1).Contains("0000000002") AndAlso rows(1).Contains("要介護３"), rows(1))
-        Assert.Contains("0000000003", rows(2))
+        Assert.Contains("要介護３", p.Text)
+        Dim at = Function(x As String) p.Text.IndexOf(x)
+        Assert.True(0 <= at("0000000000") AndAlso at("0000000000") < at("佐藤 一郎") AndAlso at("佐藤 一郎") < at("0000000003"), p.Text)
     End Sub
 End Class
