@@ -43,7 +43,7 @@ Public MustInherit Class c画面_行一覧(Of TForm As {Form, New}, TData As {c�
         mData.LoadData("", mV4_Ado.SQL_検索_更新キー(m更新キー) & If(検索条件 = "", "", " And " & 検索条件), "")
         InvokeData2Screen()
         初期処理前_コントロール全表示()
-        初期状態_コントロール全有効化(m更新キー <> "")
+        初期状態_コントロール全有効化(m更新キー <> "", {リスト})
         make行リスト()
     End Sub
 

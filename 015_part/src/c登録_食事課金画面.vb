@@ -62,9 +62,9 @@ Public Class c登録_食事課金画面
         IsUpdate = True
     End Sub
 
-    ''' <summary>保存 writes the screen's row, then the other rows 一括設定 changed.</summary>
+    ''' <summary>保存 writes the screen's row (with none open, no row picked and no 新規, the inputs are off), then the other rows 一括設定 changed.</summary>
     Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
-        InvokeSaveData = MyBase.InvokeSaveData(isNew)
+        InvokeSaveData = Not クライアントForm.cmb食事区分.Enabled OrElse MyBase.InvokeSaveData(isNew)
         If Not InvokeSaveData OrElse m一括設定 Is Nothing Then Return InvokeSaveData
         For Each r In m一括設定.Where(Function(x) x.更新キー <> mData.更新キー)
             r.SaveData(False)
@@ -75,6 +75,8 @@ Public Class c登録_食事課金画面
     Public Overrides Sub クライアントForm_Myプログラム開始()
         m一括設定 = Nothing
         MyBase.クライアントForm_Myプログラム開始()
+        クライアントForm.btn一括設定.Enabled = リスト.Items.Count > 0 ' with no row picked too, as the page strip
+        クライアントForm.My登録情報_その他情報PageButton1.Enabled = True
     End Sub
 
     Protected Overrides ReadOnly Property リスト As ListBox

@@ -330,4 +330,33 @@ Public Class RegJobTests
         Assert.Equal({"創立記念日 " & DateJp.CDate(Year(Now) & "/5/3").ToShortDateString}, f.lst祝祭日一覧.List.Select(Function(x) x.表示テキスト情報(1).表示テキスト & " " & DateJp.CDate(x.内部キー).ToShortDateString))
         Assert.Equal(0, f.lst祝祭日一覧._My行頭Index) ' its first row shows it
     End Sub
+
+    <Fact>
+    Public Sub MealCharge_OpenedWithRows_ListTakesAClick_BulkSettingSavesTheRowsAlone()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'常食'), (2,0,N'糖尿食'), (3,1,N'米飯'), (4,2,N'普通')" & vbLf &
+              "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K03',N'夕食',N'ゆうしょく','1',600)" & vbLf &
+              "Insert Into [M_登録情報_食事課金] ([FK食種_食事区分],[FK食種_主食形態],[FK食種_副食形態],[朝食_課金コード],[昼食_課金コード],[夕食_課金コード]) Values (1,3,4,'K01','',''), (2,3,4,'K01','','')")
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        ' No row chosen yet: the list takes a click, 一括設定 opens, the page strip leads on; the row's inputs wait for one.
+        Assert.True(f.lst食事課金.Enabled AndAlso f.btn一括設定.Enabled AndAlso f.My登録情報_その他情報PageButton1.Enabled)
+        Assert.False(f.cmb食事区分.Enabled)
+        closer.Enabled = False
+        Using bulk As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler bulk.Tick, Sub()
+                                      For Each d In Application.OpenForms.OfType(Of dlg登録_食事課金_一括設定).ToList
+                                          d.cbxService_夕食.SelectedItem = d.cbxService_夕食.Items.Cast(Of KeyValuePair(Of String, String)).First(Function(x) x.Key = "K03")
+                                          d.btnOK.PerformClick()
+                                      Next
+                                  End Sub
+            Click(f.btn一括設定)
+        End Using
+        closer.Enabled = True
+        Click(f.btn保存) ' the two rows, and no blank one of the empty inputs
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Assert.Equal({"常食・米飯・普通 K01//K03", "糖尿食・米飯・普通 K01//K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食事課金", ""))
+        f.lst食事課金.SelectedIndex = 1 ' the click
+        Assert.Equal({"糖尿食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
+        Assert.True(f.cmb食事区分.Enabled)
+    End Sub
 End Class
