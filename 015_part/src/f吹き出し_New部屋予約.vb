@@ -47,16 +47,12 @@ Public Class f吹き出し_New部屋予約
     Public ReadOnly lbl期間_開始日 As New My3Dパネル With {.Left = 430, .Top = 230, .Width = 120, .Height = 22}
     Public ReadOnly lbl期間_終了日 As New My3Dパネル With {.Left = 430, .Top = 256, .Width = 120, .Height = 22}
     Public ReadOnly lblDuration As New Label With {.Left = 430, .Top = 284, .Width = 120}
-    Public ReadOnly MyDate1 As New MyDate With {.Left = 430, .Top = 310}
+    Public ReadOnly MyDate1 As New MyDate With {.Left = 430, .Top = 310, .Width = 130}
 
-    Public ReadOnly RadioButton1 As New RadioButton With {.Left = 10, .Top = 392, .AutoSize = True}
-    Public ReadOnly RadioButton3 As New RadioButton With {.Left = 120, .Top = 392, .AutoSize = True}
-    Public ReadOnly RadioButton4 As New RadioButton With {.Left = 230, .Top = 392, .AutoSize = True}
-    Public ReadOnly CheckBox1 As New CheckBox With {.Left = 10, .Top = 416, .AutoSize = True}
-    Public ReadOnly CheckBox2 As New CheckBox With {.Left = 120, .Top = 416, .AutoSize = True}
-    Public ReadOnly CheckBox3 As New CheckBox With {.Left = 230, .Top = 416, .AutoSize = True}
-    Public ReadOnly CheckBox4 As New CheckBox With {.Left = 340, .Top = 416, .AutoSize = True}
-    Public ReadOnly CheckBox16 As New CheckBox With {.Left = 450, .Top = 416, .AutoSize = True}
+    ' The meal choices the code reads (RadioButton4 is its 外食, which opens the five boxes) have no caption or tag in any
+    ' file, and a box without a tag stores nothing (the meals are the attached services' list): they stay off the bubble.
+    Public ReadOnly RadioButton1, RadioButton3, RadioButton4 As New RadioButton
+    Public ReadOnly CheckBox1, CheckBox2, CheckBox3, CheckBox4, CheckBox16 As New CheckBox
     Public ReadOnly chk老健_重度療養管理加算 As New CheckBox With {.Text = "重度療養管理加算", .Left = 10, .Top = 170, .AutoSize = True}
 
     Public ReadOnly chk21短期_医療連携強化加算 As New CheckBox With {.Text = "医療連携強化加算", .Left = 0, .Top = 0, .AutoSize = True}
@@ -79,8 +75,7 @@ Public Class f吹き出し_New部屋予約
         base背景.Controls.AddRange({lblサービス種類タイトル, btnOK, btnCancel, btn削除, Label3, hist予約担当者, Label4, date予約有効期限, chk予約確定,
             chk氏名を直接入力, txt予約者氏名, cmb性別, zBase保険者情報, hist居宅介護支援事業所名, histケアマネ氏名, pnl利用形態, cmb居住の種類, Label13,
             cmb多床室摘要理由, dateカレンダー_開始日, dateカレンダー_終了日, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
-            lbl期間_開始日, lbl期間_終了日, lblDuration, MyDate1, RadioButton1, RadioButton3, RadioButton4, CheckBox1, CheckBox2, CheckBox3, CheckBox4,
-            CheckBox16, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
+            lbl期間_開始日, lbl期間_終了日, lblDuration, MyDate1, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
         Controls.AddRange({picタイトル, base背景})
     End Sub
 End Class

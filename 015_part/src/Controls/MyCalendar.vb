@@ -151,11 +151,12 @@ Partial Public Class MyCalendar
     Private Sub Relayout()
         If mTitle Is Nothing Then Return
         Dim w As Integer = Math.Max(ClientSize.Width \ 7, 1), h As Integer = Math.Max(ClientSize.Height \ 8, 1)
+        ' With the close button the title row's five buttons are narrower than a day, so that the title holds 「2026年12月」.
+        Dim n As Integer = If(mNav(4).Visible, w * 3 \ 4, w), r As Integer = 7 * w - If(mNav(4).Visible, 3, 2) * n
         For i As Integer = 0 To 4
-            mNav(i).SetBounds(If(i < 2, i * w, If(i < 4, (i + 2) * w, 6 * w)), 0, w, h)
+            mNav(i).SetBounds(If(i < 2, i * n, r + (i - 2) * n), 0, n, h)
         Next
-        mNav(2).Left = If(mNav(4).Visible, 4 * w, 5 * w) : mNav(3).Left = mNav(2).Left + w
-        mTitle.SetBounds(2 * w, 0, 2 * w + If(mNav(4).Visible, 0, w), h)
+        mTitle.SetBounds(2 * n, 0, r - 2 * n, h)
         mTitle.Text = m年月.ToString("yyyy年M月")
         For i As Integer = 0 To 41
             mDays(i).SetBounds((i Mod 7) * w, (i \ 7 + 2) * h, w, h)
