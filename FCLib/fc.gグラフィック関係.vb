@@ -43,10 +43,11 @@ Partial Public Module xData
         End Sub
 
         ''' <summary>
-        ''' Text written top to bottom, centred in the box (x, y, width, height), for the side buttons.
+        ''' Text written top to bottom, centred in the box (x, y, width, height), for the side buttons: a character a line
+        ''' (Mono's libgdiplus draws a centred StringFormatFlags.DirectionVertical text nowhere).
         ''' </summary>
         Public Shared Sub draw文字列_たて_サイドボタン専用(ByVal g As Graphics, ByVal x As Integer, ByVal y As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, ByVal iText As String, ByVal iColor As Color, ByVal iFont As Font)
-            draw文字列_枠内(g, New RectangleF(x, y, iWidth, iHeight), iText, iColor, iFont, New StringFormat(StringFormatFlags.DirectionVertical))
+            draw文字列_枠内(g, New RectangleF(x, y, iWidth, iHeight), String.Join(vbLf, iText.ToCharArray), iColor, iFont, New StringFormat)
         End Sub
 
         Private Shared Sub draw文字列_枠内(ByVal g As Graphics, ByVal r As RectangleF, ByVal iText As String, ByVal iColor As Color, ByVal iFont As Font, ByVal sf As StringFormat)

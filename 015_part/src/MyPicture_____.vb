@@ -65,9 +65,10 @@ Public Class MyPictureタブボタン
                 Dim y_start As Integer = height - 13
                 Dim w_Length As Integer = width - font_size - font_size + 3
 
-                ' Four 1-pixel rows form the underline. With height 40 and width 100, rows 26 to
-                ' 29 run from x = 6 to x = 91. Alpha outside 0–255 throws.
-                For y_top As Integer = height - 11 - 4 + 1 To height - 11
+                ' Four 1-pixel rows form the underline, under the centred caption. With height 40 and width
+                ' 100, rows 26 to 29 run from x = 6 to x = 91; the strip's 19 px buttons take rows 15 to 18.
+                ' Alpha outside 0–255 throws.
+                For y_top As Integer = height \ 2 + 6 To height \ 2 + 9
                     fc.gグラフィック関係.draw直線(g, font_size, y_top, w_Length, y_top, Color.FromArgb(_Myタブボタン_ライン色_透明度, _Myタブボタン_ライン色.R, _Myタブボタン_ライン色.G, _Myタブボタン_ライン色.B), 1)
                 Next
             End If

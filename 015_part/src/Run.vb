@@ -1181,9 +1181,9 @@ L_担当者リスト非選択:
             'MDI
             .IsMdiContainer = True
             .Icon = fc_.iアイコン関係.Getアイコン()
-            ' The fixed frame size of 1018 × 706 holds the 1014 × 664 client rectangle at top 38,
-            ' and FixedSingle stops the user resizing it.
-            .Size = New Size(1018, 706)
+            ' The fixed frame size of 1018 × 706 holds the 1014 × 664 client rectangle at top 38, and
+            ' right of it the 20 px side button (RunNew_サイドボタン); FixedSingle stops the user resizing it.
+            .Size = New Size(1018 + 20, 706)
 
             メインフレームForm.Region = Nothing
 

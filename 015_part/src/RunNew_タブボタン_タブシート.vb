@@ -104,14 +104,15 @@ Module RunNew_タブボタン_タブシート
                 s.Isタブ表示 = True : s.Isタブ有効 = True
                 mBrivaria_タブ表示権限設定.Brivaria_タブ表示権限設定(s.MinorNo, s.Isタブ表示) ' R4 and 改善管理 only where the ini allows them
                 If Not s.Isタブ表示 Then Continue For
-                s.タブシート = New MyPictureボタン With {._My文字列 = s.Text, .Bounds = New Rectangle(x, 19, 84, 19), ._MyIs選択状態 = (s.MinorNo = minor),
+                Dim w As Integer = Math.Max(84, TextRenderer.MeasureText(s.Text, base.Font).Width) ' a caption on one line
+                s.タブシート = New MyPictureボタン With {._My文字列 = s.Text, .Bounds = New Rectangle(x, 19, w, 19), ._MyIs選択状態 = (s.MinorNo = minor),
                                                      ._Myイメージ_通常 = t.タブシート_ブランク_Image_通常, ._Myイメージ_フォーカス = t.タブシート_ブランク_Image_フォーカス,
                                                      ._Myイメージ_クリック = t.タブシート_ブランク_Image_クリック, ._Myイメージ_選択 = t.タブシート_ブランク_Image_クリック}
                 Dim sheet = s
                 AddHandler s.タブシート._MyClick, Sub(o, e) Run.DispatchPage(major, sheet.MinorNo, sheet.PageNo)
                 mタブシート.Add(s.タブシート)
                 base.Controls.Add(s.タブシート)
-                x += 84
+                x += w
             Next
         Next
     End Sub
