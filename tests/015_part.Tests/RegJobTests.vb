@@ -337,6 +337,8 @@ Public Class RegJobTests
               "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K03',N'夕食',N'ゆうしょく','1',600)" & vbLf &
               "Insert Into [M_登録情報_食事課金] ([FK食種_食事区分],[FK食種_主食形態],[FK食種_副食形態],[朝食_課金コード],[昼食_課金コード],[夕食_課金コード]) Values (1,3,4,'K01','',''), (2,3,4,'K01','','')")
         Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        f.Parent.Show() ' shown as to a user (the frame the tests start keeps its client area hidden), and started as Run starts it
+        Run.クライアントClass.クライアントForm_Myプログラム開始()
         ' No row chosen yet: the list takes a click, 一括設定 opens, the page strip leads on; the row's inputs wait for one.
         Assert.True(f.lst食事課金.Enabled AndAlso f.btn一括設定.Enabled AndAlso f.My登録情報_その他情報PageButton1.Enabled)
         Assert.False(f.cmb食事区分.Enabled)
