@@ -13,7 +13,7 @@ Partial Public Class c利用者_一覧
         AddHandler クライアントForm.btn統計情報.Click, Sub() Call New d統計情報印刷().ShowDialog()
         AddHandler クライアントForm.btn利用者一覧.Click, Sub() Call New cNew印刷_利用者一覧().s_一覧印刷()
         AddHandler クライアントForm.btn宛名ラベル印刷.Click, Sub() Call New d宛名ラベル印刷().ShowDialog()
-        AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New Dlg印刷_利用者情報_注意事項().ShowDialog()
+        AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New c印刷_利用者情報_注意事項(クライアントForm, Selected利用者Key).DoPrint()
     End Sub
 
     Public Overrides Sub クライアントForm_Myプログラム開始()

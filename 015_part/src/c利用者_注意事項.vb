@@ -1,13 +1,13 @@
 ''' <summary>
 ''' The resident's precautions: the rows of T_利用者情報_注意事項 (cデータ_利用者_注意事項), the latest first; the print
-''' button opens their print dialog (Dlg印刷_利用者情報_注意事項).
+''' button prints them through their print dialog (c印刷_利用者情報_注意事項).
 ''' </summary>
 Public Class c利用者_注意事項
     Inherits c画面_利用者_行一覧(Of f利用者_注意事項, cデータ_利用者_注意事項)
 
     Public Sub New()
         MyBase.New("T_利用者情報_注意事項")
-        AddHandler クライアントForm.btn印刷.Click, Sub() Call New Dlg印刷_利用者情報_注意事項().ShowDialog()
+        AddHandler クライアントForm.btn印刷.Click, Sub() Call New c印刷_利用者情報_注意事項(クライアントForm, Selected利用者Key).DoPrint()
     End Sub
 
     Protected Overrides ReadOnly Property 並び順 As String

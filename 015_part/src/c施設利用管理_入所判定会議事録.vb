@@ -4,7 +4,7 @@ Imports FCLib
 ''' 入所判定 会議録 (page 2): the judgment meetings' minutes on the first commit's f施設管理_入所判定_議事録.
 ''' cmb判定会実施日時 lists the meetings (newest first); the one picked is shown in the tagged controls with the
 ''' results of that day's judgments (My判定会_結論_グループ, read-only); the tagged buttons add, save and delete.
-''' The three page buttons open the judgment's pages.
+''' The three page buttons open the judgment's pages; 印刷 prints the minutes (c印刷_施設利用管理_判定会議事録).
 ''' </summary>
 Public Class c施設利用管理_入所判定会議事録
     Inherits c画面_基本
@@ -100,6 +100,14 @@ Public Class c施設利用管理_入所判定会議事録
             Next
         End With
     End Sub
+
+    ''' <summary>印刷: the ten approval names chosen in dlg判定会議事録印刷, then the meeting shown and its day's judgments.</summary>
+    Public Overrides Function InvokePrintData() As Boolean
+        If New dlg判定会議事録印刷().ShowDialog(クライアントForm) <> DialogResult.OK Then Return False
+        mData.Screen2Data()
+        Call New c印刷_施設利用管理_判定会議事録(mData, クライアントForm.My判定会_結論_グループ1.Items).DoPrint()
+        Return True
+    End Function
 
     Public Overrides Sub bc保存成功()
         クライアントForm_Myプログラム開始()

@@ -166,4 +166,34 @@ Public Class PrintJobTests
         Assert.Contains("佐藤 一郎", p.Text)
         Assert.Contains("医療機関入院", p.Text)
     End Sub
+
+    ''' <summary>利用者情報 一覧's 注意事項一覧: its dialog (the resident selected) answered with 印刷; the resident's notes, newest first.</summary>
+    <Fact>
+    Public Sub Notes_OfTheSelectedResident_PrintedNewestFirst_FromTheList()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0002',N'鈴木',N'次郎','1')" & vbLf &
+              "Insert Into [T_利用者情報_注意事項] ([FK_利用者],[Seq番号],[年月日],[分類],[内容]) Values ('KY0001',1,'2026-04-01',N'食事',N'刻み食にする'), ('KY0001',2,'2026-05-02',N'服薬',N'朝食後に降圧剤'), ('KY0002',1,'2026-04-03',N'入浴',N'シャワー浴のみ')")
+        Click(Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧).btn注意事項印刷)
+        Dim p = Printed()
+        For Each s In {"注意事項一覧", "佐藤 一郎", "作成者", "1ページ", "2026/05/02", "服薬"}
+            Assert.Contains(s, p.Text)
+        Next
+        Assert.InRange(p.Text.IndexOf("朝食後に降圧剤"), 0, p.Text.IndexOf("刻み食にする"))
+        Assert.DoesNotContain("シャワー浴のみ", p.Text)
+    End Sub
+
+    ''' <summary>入所判定 会議録's 印刷: dlg判定会議事録印刷 (a name of six characters warned of) answered, the meeting shown printed.</summary>
+    <Fact>
+    Public Sub Minutes_OfTheMeetingShown_PrintedWithTheApprovalNames()
+        Start("Insert Into [T_施設利用管理_判定会議事録] ([判定会実施日],[判定会実施_開始時間],[判定会実施_終了時間],[判定会実施_場所],[判定会実施_出席者],[判定会実施_議事要約]) Values ('2026-04-10','2099-01-01 13:00','2099-01-01 14:30',N'第一会議室',N'施設長、看護師',N'待機者二名を審議した')" & vbLf &
+              "Insert Into [T_施設利用管理_利用申込み] ([FK_利用者],[利用者_氏名],[利用者_フリガナ],[判定会実施日],[判定会実施_判定結果],[判定会実施_結論]) Values ('KY0001',N'佐藤 一郎',N'サトウ','2026-04-10',N'入所可',N'早期入所が望ましい')" & vbLf &
+              "Update [M_初期値情報] Set [議事録印刷時_判定会メンバー1] = N'山田花子施設長', [議事録印刷時_判定会メンバー10] = N'森三郎'")
+        mPress = "OK_Button" ' its warning opens from the button
+        Click(Open(Of f施設管理_入所判定_議事録)(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_入所判定管理, 2).btn印刷)
+        Dim p = Printed()
+        Assert.Contains(mBoxes, Function(b) b.Contains("承認欄に６文字以上が指定されています。 - 山田花子施設長"))
+        For Each s In {"入所判定会議事録", "13:00～14:30", "第一会議室", "施設長、看護師", "待機者二名を審議した", "佐藤 一郎", "入所可", "早期入所が望ましい", "判定会承認欄1", "判定会承認欄10", "森三郎"}
+            Assert.Contains(s, p.Text)
+        Next
+        Assert.Matches("山田花子施\s", p.Text) ' the first five characters
+    End Sub
 End Class

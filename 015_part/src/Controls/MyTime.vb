@@ -16,7 +16,9 @@ Partial Public Class MyTime
             Return TextBox1.Text
         End Get
         Set(value As String)
-            TextBox1.Text = value
+            ' A whole date and time (a datetime column as cItemData shows it) shows its time.
+            Dim d As Date
+            TextBox1.Text = If(Len(value) > 5 AndAlso Date.TryParse(value, d), d.ToString("HH:mm"), value)
         End Set
     End Property
 
