@@ -134,6 +134,7 @@ Public Class dlg判定会議事録印刷
             For i = 0 To labels.Length - 1
                 ' This replaces the designer label text with 判定会承認欄1 to 判定会承認欄10.
                 labels(i).Text = "判定会承認欄" & (i + 1)
+                labels(i).Height = labels(i).PreferredHeight ' Mono draws no text in a label lower than its font's line
             Next
 
         End With
