@@ -21,7 +21,7 @@ Public MustInherit Class Abstract印刷
 
     ''' <summary>
     ''' A row of a plain list print: framed cells side by side from the left (top 0), one text in each, i幅 wide, cut
-    ''' into lines of their width (10 pt), all as high as the longest.
+    ''' into lines of their width (9 pt), all as high as the longest.
     ''' </summary>
     Protected Shared Function 行(ByVal i幅() As Integer, ByVal ParamArray iText() As String) As List(Of c印刷_Cell)
         Dim row As New List(Of c印刷_Cell), x As Integer = 0
