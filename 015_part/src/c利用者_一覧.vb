@@ -15,7 +15,7 @@ Partial Public Class c利用者_一覧
         AddHandler クライアントForm.btn利用者台帳.Click, Sub() print利用者台帳()
         AddHandler クライアントForm.btn被保険者証一覧印刷.Click, Sub() print被保険者証一覧()
         AddHandler クライアントForm.btn宛名ラベル印刷.Click, Sub() print宛名ラベル()
-        AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New Dlg印刷_利用者情報_注意事項().ShowDialog()
+        AddHandler クライアントForm.btn注意事項印刷.Click, Sub() Call New c印刷_利用者情報_注意事項(クライアントForm, Selected利用者Key).DoPrint()
     End Sub
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
