@@ -46,11 +46,11 @@ Public Class c印刷_利用者情報_注意事項 : Inherits Abstract印刷_ダ�
         m注意事項 = cデータ_基本.MakeList(Of cデータ_利用者_注意事項)("T_利用者情報_注意事項", "", "[年月日] Desc, [Seq番号] Desc")
         With mDlg
             .rdoUserSel.Enabled = mFK_利用者 <> ""
-            .lbl利用者.Height = .lbl利用者.PreferredHeight ' Mono draws no text in a label lower than its font's line
             If mFK_利用者 <> "" Then
                 .lbl利用者.Text = Ger表示利用者氏名(mFK_利用者)
                 .rdoUserSel.Checked = True
             End If
+            .lbl利用者.Height = .lbl利用者.PreferredHeight ' Mono draws no text in a label lower than its text's line: measured after the text is set
             .cmb分類.Items.AddRange(m注意事項.Select(Function(d) If(d.分類, "")).Prepend("").Distinct.ToArray)
             .cmb分類.SelectedIndex = 0
             .combo作成者._InitCombo()
