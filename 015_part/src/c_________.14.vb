@@ -15,7 +15,6 @@ Partial Public Class c印刷_利用者請求書
 
 		Dim topMargin As Integer = 100
 
-		Dim 事業名 As String = ""
 		Dim サービス提供_事業所名称 As String = ""
 		Dim 事業所番号 As String = "", 郵便番号 As String = "", 住所1 As String = "", 住所2 As String = "", 住所3 As String = "", 住所4 As String = "", 電話番号 As String = "", FAX番号 As String = ""
 
