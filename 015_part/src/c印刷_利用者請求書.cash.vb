@@ -8,8 +8,9 @@ Partial Public Class c印刷_利用者請求書
     ''' <summary>
     ''' The invoice calculation of the month: for each resident of the job, loads the actual results,
     ''' runs calc請求計算 and, when the resident has billable rows of a service type with an invoice
-    ''' office (i事業所), turns its 別表 rows into invoice lines (header, each detail row, each type's
-    ''' total row; a type's only row is both) and adds the type's totals to the dcサービス種類別_ dictionaries. A cancel on frm stops
+    ''' office (i事業所), turns its billed 別表 rows into invoice lines (header, each detail row, each type's
+    ''' total row; a type's only row is both), adds the type's totals to the dcサービス種類別_ dictionaries and
+    ''' sets 医療費控除額 where the month holds a 医療系 service. A cancel on frm stops
     ''' the run with Is処理中断 set.
     ''' </summary>
     Private Shared Sub Calc請求計算_V4(ByVal i対象年月_Int As Integer, ByVal i請求_利用者List() As cデータ_請求手順_利用者別, ByVal i事業所 As Dictionary(Of String, String),
@@ -46,7 +47,11 @@ Partial Public Class c印刷_利用者請求書
                 .請求_お支払い方法 = rd.利用者請求書_お支払い方法}
             s.行ごとの請求データ_リスト.Add(New cデータ_請求_利用者請求書.c請求_1行分_データ With {.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_介護保険サービス})
             Dim 種類済み As New List(Of String)
+            Dim 医療系あり As Boolean = False, 医療費控除対象額 As Integer = 0
             For Each r As cV4_請求_基本 In rd.利用者請求書用_実績別表リスト
+                ' A row the month did not bill (no count, no units, nothing to pay) is no line of the invoice.
+                If 0 = r.公費含む回数(en.保険分と公費分.保険給付分) AndAlso 0 = r.公費含むサービス単位数_金額(en.保険分と公費分.保険給付分) AndAlso 0 = r.利用者負担額_保険対象分 + r.利用者負担額_全額自費分 Then Continue For
+                If is医療系サービス種類(r.strサービス種類) Then 医療系あり = True ' also another office's
                 If Not i事業所.ContainsKey(r.strサービス種類) OrElse "" = i事業所(r.strサービス種類) Then Continue For
                 Dim line As New cデータ_請求_利用者請求書.c請求_1行分_データ With {.TMS_介護保険_別表_合計行 = r, .単位 = r.サービス単位数, .回数 = r.公費含む回数(en.保険分と公費分.保険給付分),
                     .請求単位数 = r.公費含むサービス単位数_金額(en.保険分と公費分.保険給付分), .単位数単価 = r.単位数単価 / 100D, .保険請求額 = r.保険給付額,
@@ -77,6 +82,7 @@ Partial Public Class c印刷_利用者請求書
                 s.合計_利用者負担額_全額自費分 += r.利用者負担額_全額自費分
                 s.公費請求額 += 公費
                 s.公費本人負担額 += 本人
+                If is医療費控除対象_サービス種類(種類) Then 医療費控除対象額 += line.利用者負担額
                 If Not dcサービス種類別_利用者負担額合計.ContainsKey(種類) Then Continue For
                 dcサービス種類別_利用者負担額合計(種類) += line.利用者負担額
                 dcサービス種類別_公費請求額合計(種類) += 公費
@@ -84,6 +90,8 @@ Partial Public Class c印刷_利用者請求書
                 If r.Is30日超スケジュール Then dcサービス種類別_30日超スケジュールのみ利用者負担額合計(種類) += line.利用者負担額
                 If Not 種類済み.Contains(種類) Then 種類済み.Add(種類) : dcサービス種類別_人数(種類) += 1
             Next
+            ' The types 医療費控除 covers count only with a 医療系 service in the month, as the receipt's note says.
+            If 医療系あり Then s.医療費控除額 = 医療費控除対象額
             ' What the resident pays in full (over a limit, 30 days over, 償還) is its own row, as the layouts print it.
             If 0 < s.合計_利用者負担額_全額自費分 Then s.行ごとの請求データ_リスト.Add(New cデータ_請求_利用者請求書.c請求_1行分_データ With {.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_支給限度基準超過分,
                 .サービス名称 = "支給限度基準超過分等（全額自己負担）", .利用者負担額 = s.合計_利用者負担額_全額自費分})

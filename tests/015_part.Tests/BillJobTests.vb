@@ -240,6 +240,60 @@ Public Class BillJobTests
     End Sub
 
     <Fact>
+    Public Sub ResidentsInvoice_OfLastMonth_ListsOnlyTheMonthsServicesOnOnePage()
+        ' The month's results hold the shipped add-ons of 51 with no day: the invoice lists the base service and its type's total only.
+        CalculateLastMonthAndPress(Function(f) f.btn印刷)
+        Dim 行 = c印刷_利用者請求書.請求書データ_リスト.Single(Function(x) x.氏名 = "佐藤 一郎").施設専用フォーマット明細行リスト
+        Assert.Equal({"", "福祉施設Ⅱ３ 30", "介護老人福祉施設合計 0"}, 行.Select(Function(l) Trim(l.サービス名称 & " " & If(l.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.見出し_介護保険サービス, "", CStr(l.回数)))))
+        ' One page a resident, as the lines fit.
+        Assert.Equal(2, m印刷処理.PrintDataListOfList.Count)
+    End Sub
+
+    ' Last month's results, U1's holding besides 福祉施設 a 医療系 row (短期老健's 送迎加算 on the days of U1's base service, from
+    ' another provider, as the month sheet stores a row); 請求計算, then 印刷 of invoices and receipts with the two 医療費控除
+    ' boxes ticked or not. Each page's texts.
+    Private Shared Function ReceiptsWithAMedicalService(ticked As Boolean) As List(Of List(Of String))
+        Dim 先月 = 月初.AddMonths(-1)
+        Start("Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J2','1350000002',N'みどり苑',N'5.その他')", 先月)
+        Dim boxes As New List(Of String)
+        BulkExpand(先月, boxes)
+        fc.AdoObj_Seq.ExecCmd(String.Format("Insert Into [T_予定管理_提供票_月間] ([FK_メイン],[FK_利用者],[対象年月],[FK_事業所],[サービス種類],[サービスコード],[サービスコード名称],[スケジュール日付_リスト]) " &
+                                            "Select [FK_メイン],[FK_利用者],[対象年月],'J2','22','5022',N'送迎加算',[スケジュール日付_リスト] From [T_予定管理_提供票_月間] Where [FK_利用者] = 'U1' And [対象年月] = {0:yyyyMM} And [サービス種類] = '51' And [サービスコード] = '3013'", 先月))
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_利用者請求, 0)
+            Application.DoEvents()
+            Dim f = DirectCast(Run.クライアントForm, f画面_利用者請求)
+            f.chk領収書.Checked = True
+            f.chk医療費控除の金額を印刷する.Checked = ticked
+            f.chk医療系の介護保険サービスを併せて利用する場合のみ医療費控除の対象となります_文言.Checked = ticked
+            Click(f.btn請求計算)
+            Application.DoEvents()
+            Click(f.btn印刷)
+            Application.DoEvents()
+        End Using
+        Return m印刷処理.PrintDataListOfList.Select(Function(p) p.Select(Function(c) c.Text1 & c.Text2).ToList).ToList
+    End Function
+
+    <Fact>
+    Public Sub ResidentsReceipt_MonthWithAMedicalService_ShowsTheDeductibleAmount()
+        Dim pages = ReceiptsWithAMedicalService(True)
+        ' U1's 医療系 row lets 福祉施設's share (10% of 30 x 650 units) count; the 送迎加算 is another provider's, on no invoice here.
+        Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 0"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.医療費控除額).OrderBy(Function(x) x))
+        Dim 領収書 = Function(氏名 As String) pages.Single(Function(p) p.Contains("介護保険サービス利用料等　領収書") AndAlso p.Any(Function(t) t.Contains(氏名)))
+        Assert.Equal({"うち医療費控除の対象となる金額", "", "19,500 円 "}, 領収書("佐藤 一郎").SkipWhile(Function(t) Not t.StartsWith("うち医療費控除")).Take(3))
+        Assert.Contains("※医療系の介護保険サービスを併せて利用する　場合のみ医療費控除の対象となります。", 領収書("佐藤 一郎"))
+        Assert.DoesNotContain(領収書("鈴木 二郎"), Function(t) t.Contains("医療費控除"))
+    End Sub
+
+    <Fact>
+    Public Sub ResidentsReceipt_MedicalDeductionBoxesUnticked_LeavesTheAmountOff()
+        Dim pages = ReceiptsWithAMedicalService(False)
+        Dim 領収書 = pages.Single(Function(p) p.Contains("介護保険サービス利用料等　領収書") AndAlso p.Any(Function(t) t.Contains("佐藤 一郎")))
+        Assert.DoesNotContain("19,500 円 ", 領収書.SkipWhile(Function(t) Not t.StartsWith("うち医療費控除")))
+        Assert.DoesNotContain(領収書, Function(t) t.StartsWith("※医療系"))
+    End Sub
+
+    <Fact>
     Public Sub ResidentsInvoiceList_OfLastMonth_ListsBothResidentsInThePreview()
         Assert.Equal({"請求計算が終了しました。 (2 名)", "利用者請求一覧表"}, CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷))
         ' One page: each resident's name, numbers, insured share (10% of 30 days x 650 and x 700 units), other charges and
@@ -490,7 +544,7 @@ Public Class BillJobTests
             Click(f.btn印刷)
             Application.DoEvents()
         End Using
-        ' Each resident's invoice, then receipt (two pages each): the issuer block in every header; the last page of each
+        ' Each resident's invoice, then receipt (a page each): the issuer block in every header; the last page of each
         ' invoice dated and carrying the debit date in its wording, of each receipt its date.
         Dim pages = m印刷処理.PrintDataListOfList.Select(Function(p) p.Select(Function(c) c.Text1 & "").ToList).ToList
         Dim 和暦 = Function(d As Date) fc.d日付関係.__和暦YMD_MyDate内部用(d, "")
