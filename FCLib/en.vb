@@ -40,7 +40,6 @@ Partial Public Class en
         en印刷セル_コピー方向_右 = 横
         右詰め = 横
         右_間なし = 横
-        右0 = 横
         右1 = 横
         小計の次 = 横
         right = 横
@@ -67,6 +66,7 @@ Partial Public Class en
         下方向 = 縦
         後方縦 = 縦
         同位置 = そのまま
+        右0 = そのまま ' the survey's 右0 copies overlay their cell's box (cp____________.vb)
         mSame = そのまま
         コピー元 = そのまま
         カレント = そのまま
@@ -484,14 +484,15 @@ Partial Public Class en
         中央寄せ = 中央
     End Enum
 
+    ' c印刷_Cell's constructor frames a cell given なし_枠なし (its default) and no other: the callers' names follow that.
     Public Enum 印刷_枠指定
         なし_枠なし = 0
         あり_枠あり = 1
         下のみ = 2
-        無し = なし_枠なし
-        印刷_枠指定_なし = なし_枠なし
-        全枠 = あり_枠あり
-        印刷_枠指定_あり = あり_枠あり
+        無し = あり_枠あり
+        印刷_枠指定_なし = あり_枠あり
+        全枠 = なし_枠なし
+        印刷_枠指定_あり = なし_枠なし
     End Enum
 
     Public Enum View表示形式

@@ -66,10 +66,16 @@ Public Class c印刷プレビュー
         If c.noShow Then Exit Sub
         Dim r As New Rectangle(c.left, c.top, c.width, c.height)
         If Not iText Then
-            Using pen As New Pen(Color.Black, Math.Max(2, c.FrameBold * 2))
+            ' FrameBold: 0.05 mm, at least 0.2 mm (the straight line's standard 4 is 0.2 mm, a bold header's 8 is 0.4 mm).
+            Using pen As New Pen(Color.Black, Math.Max(2, c.FrameBold / 2.0F))
                 If c.AttrLineDot Then pen.DashStyle = Drawing2D.DashStyle.Dot
                 If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot Then
-                    g.DrawLine(pen, c.left, c.top, c.left + c.width, c.top + c.height)
+                    ' A negative height slashes the box below its top (年額レポート's 合計 row), bottom-left to top-right.
+                    If c.height < 0 Then
+                        g.DrawLine(pen, c.left, c.top - c.height, c.left + c.width, c.top)
+                    Else
+                        g.DrawLine(pen, c.left, c.top, c.left + c.width, c.top + c.height)
+                    End If
                 ElseIf c.AttrCircle Then
                     g.DrawEllipse(pen, r)
                 ElseIf c.AttrHardCopy Then
@@ -99,18 +105,25 @@ Public Class c印刷プレビュー
         Dim size As Single = If(0 < c.Fontsize, c.Fontsize, 8)
         Dim sized = Function(pt As Single) New Font(If(c.FontName, "ＭＳ ゴシック"), pt * 3.528F, If(c.FontBold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World)
         Dim fnt As Font = sized(size)
-        ' A cell with no room for a wrapped line keeps each line of its text on one: a line wider than the cell shrinks,
-        ' half a point at a time, down to the cell's MinFontSize (its smallest size), instead of wrapping and being cut.
-        If 0 < c.width AndAlso c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.GetHeight(g) Then
-            f.FormatFlags = StringFormatFlags.NoWrap
-            Do While size > Math.Max(1, c.MinFontSize) AndAlso c.width < g.MeasureString(text, fnt, PointF.Empty, f).Width
+        Dim box As New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height)
+        ' A cell with no room for a wrapped line keeps each line of its text on one, at its size, past the cell's edges
+        ' where it is wider; only a cell given a MinFontSize (the cell's text options) shrinks such a line, half a point
+        ' at a time, down to that size. A cell 0 or 1 wide is an anchor: its text begins there, or ends there if right-aligned.
+        If c.width <= 1 OrElse c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.GetHeight(g) Then
+            f.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
+            Do While c.MinFontSize > 0 AndAlso size > c.MinFontSize AndAlso c.width < g.MeasureString(text, fnt, PointF.Empty, f).Width
                 size -= 0.5F
                 fnt.Dispose()
                 fnt = sized(size)
             Loop
         End If
+        If c.width <= 1 Then
+            Dim w As Single = g.MeasureString(text, fnt, PointF.Empty, f).Width
+            box = New RectangleF(If(f.Alignment = StringAlignment.Far, box.Right - w, box.Left), box.Top, w, box.Height)
+            f.Alignment = StringAlignment.Near
+        End If
         Using b As New SolidBrush(c.FontColor)
-            g.DrawString(text, fnt, b, New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height), f)
+            g.DrawString(text, fnt, b, box, f)
         End Using
         fnt.Dispose()
     End Sub

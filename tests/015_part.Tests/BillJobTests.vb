@@ -367,6 +367,19 @@ Public Class BillJobTests
         ' 佐藤 一郎's page alone: the twelve months from last month, whose row holds nothing carried over and the 19,500 billed.
         Assert.Equal({"佐藤 一郎 様"}, p.Texts.Where(Function(t) t.EndsWith(" 様")))
         Assert.Equal({先月.Month & "月", "0", "19,500"}, p.Texts.Skip(p.Texts.IndexOf(先月.Month & "月")).Take(3).Select(Function(t) t.Trim))
+        ' The title and note unframed (印刷_枠指定_なし), the table framed (印刷_枠指定_あり).
+        Dim page = m印刷処理.PrintDataListOfList.Single
+        Assert.Equal({True, True, False}, {"売掛入金管理年額レポート", "※ （）内は前月繰越分も含む", "売り上げ"}.Select(Function(t) page.First(Function(c) c.Text1 = t).NoFrame))
+        ' 合計's slash (a line of negative height) stays in its own box, rising from bottom-left to top-right.
+        Dim slash = page.First(Function(c) c.AttrLine AndAlso c.height < 0)
+        Using bmp As New Bitmap(slash.width + 20, 20 - slash.height), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            g.TranslateTransform(10 - slash.left, 10 - slash.top)
+            c印刷プレビュー.DrawCell(g, slash, False)
+            Dim ink = (From x In Enumerable.Range(0, bmp.Width) From y In Enumerable.Range(0, bmp.Height) Where bmp.GetPixel(x, y).GetBrightness < 0.5 Select New Point(x, y)).ToList
+            Assert.InRange(ink.Min(Function(i) i.Y), 7, 13)
+            Assert.InRange(ink.OrderBy(Function(i) i.X).First.Y, 7 - slash.height, 13 - slash.height)
+        End Using
     End Sub
 
     <Fact>
@@ -442,20 +455,20 @@ Public Class BillJobTests
     End Sub
 
     <Fact>
-    Public Sub ResidentsInvoiceList_NumbersWiderThanTheirColumn_DrawnWithinTheirCell()
+    Public Sub ResidentsInvoiceList_NumbersWiderThanTheirColumn_KeepTheirSize()
         CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷)
-        ' The insurer and insured numbers are wider than their column (10 mm) at 9 pt: the preview draws them smaller, on one
-        ' line within their cell, not wrapped to 「131003」 with the rest cut off.
+        ' The insurer and insured numbers are wider than their column (10 mm) at 9 pt, and the cell sets no MinFontSize: the
+        ' preview draws them at their size on one line, reaching left past the cell's edge (right-aligned), not shrunk to a speck.
         Dim c = m印刷処理.PrintDataListOfList.Single.First(Function(x) x.Text1 = "131003・0000000001")
-        Using page As New Bitmap(c.width + 20, c.height + 20), g As Graphics = Graphics.FromImage(page)
+        Using page As New Bitmap(c.width * 5, c.height + 20), g As Graphics = Graphics.FromImage(page)
             g.Clear(Color.White)
-            g.TranslateTransform(10 - c.left, 10 - c.top)
+            g.TranslateTransform(page.Width - 10 - c.width - c.left, 10 - c.top)
             c印刷プレビュー.DrawCell(g, c, True)
             Dim ink = (From x In Enumerable.Range(0, page.Width) From y In Enumerable.Range(0, page.Height) Where page.GetPixel(x, y).GetBrightness < 0.5 Select New Point(x, y)).ToList
             Dim xs = ink.Select(Function(p) p.X), ys = ink.Select(Function(p) p.Y)
-            Assert.InRange(xs.Min, 11, 9 + c.width)
-            Assert.InRange(xs.Max - xs.Min, c.width \ 2, c.width)
-            Assert.InRange(ys.Max - ys.Min, 1, c.height \ 2)
+            Assert.InRange(xs.Max, page.Width - 10 - c.width \ 2, page.Width - 10)
+            Assert.InRange(xs.Max - xs.Min, c.width * 2, c.width * 4)
+            Assert.InRange(ys.Max - ys.Min, 15, c.height)
         End Using
     End Sub
 

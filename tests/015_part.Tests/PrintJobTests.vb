@@ -203,6 +203,8 @@ Public Class PrintJobTests
         Dim p = Printed()
         Assert.Contains("自宅訪問", p.Text)
         Assert.Contains("右手に麻痺", p.Text)
+        ' Page 1's table Ⅲ: each count (月 回) overlays its service's box (右0), so the right-hand services' texts stand inside the page.
+        Assert.All(m印刷処理.PrintDataListOfList(0).Where(Function(c) c.Text1 <> ""), Sub(c) Assert.InRange(c.left + c.width, 0, m印刷処理.PrintableSize.Width))
     End Sub
 
     ''' <summary>施設利用管理 → 一覧 → 待機者優先一覧: 印刷 with nobody listed says so; the applicants shown (those with
