@@ -109,7 +109,8 @@ Public Class c印刷プレビュー
         ' A cell with no room for a wrapped line keeps each line of its text on one, at its size, past the cell's edges
         ' where it is wider; only a cell given a MinFontSize (the cell's text options) shrinks such a line, half a point
         ' at a time, down to that size. A cell 0 or 1 wide is an anchor: its text begins there, or ends there if right-aligned.
-        If c.width <= 1 OrElse c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.GetHeight(g) Then
+        ' A line's height from the font itself: Mono's printer graphics (points) give GetHeight(g) too small.
+        If c.width <= 1 OrElse c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.Size * fnt.FontFamily.GetLineSpacing(fnt.Style) / fnt.FontFamily.GetEmHeight(fnt.Style) Then
             f.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
             Do While c.MinFontSize > 0 AndAlso size > c.MinFontSize AndAlso c.width < g.MeasureString(text, fnt, PointF.Empty, f).Width
                 size -= 0.5F
