@@ -47,7 +47,7 @@ Partial Public Class cデータ_施設計画書_計画書1
             Dim lines(row.Length - 1)() As String
             Dim n As Integer = 1
             For i As Integer = 0 To row.Length - 1
-                lines(i) = MakeSentence(FCLib.fc.s文字関係.DecodeChar(row(i) & "", True), Math.Max(1, i幅(i) \ 20 - 1), vbCrLf).Skip(1).ToArray
+                lines(i) = FCLib.fc.s文字関係.MakeSentence(FCLib.fc.s文字関係.DecodeChar(row(i) & "", True), Math.Max(2, i幅(i) \ 16 - 1), vbCrLf).Skip(1).ToArray ' 9 pt: a half-width place is about 16 wide
                 n = Math.Max(n, lines(i).Length)
             Next
             If top + n * 行高 > bottom Then page = f_NewPage(ioList, i表, iTitle, top)
