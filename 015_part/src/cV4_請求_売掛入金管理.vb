@@ -133,7 +133,7 @@ Public Class cV4_請求_売掛入金管理
             Case cV4_データ_売掛入金.en支払い方法.現金集金 : d.現金集金_回収済み金額 = 金額
             Case Else : d.その他_回収済み金額 = 金額
         End Select
-        d.Set支払い方法_回収日(クライアントForm.dt入金日.Value.Date)
+        d.Set支払い方法_回収日(クライアントForm.dt入金日._My日付)
         d.Is更新あり = True
         cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(m全データ, "")
         Reload一覧()
@@ -258,9 +258,11 @@ Public Class fV4_請求_売掛入金管理
     Friend btn請求額の取込み As New Button With {.Text = "請求額の取込み", .Location = New Point(160, 7), .Width = 130}
     Friend lbl表示件数 As New Label With {.Location = New Point(300, 12), .AutoSize = True}
     Friend My一覧SelectList1 As New My一覧SelectList With {.Location = New Point(8, 40), .Size = New Size(990, 520)}
-    Friend txt入金額 As New TextBox With {.Location = New Point(8, 570), .Width = 120}
-    Friend dt入金日 As New DateTimePicker With {.Location = New Point(140, 570), .Width = 150}
-    Friend btn入金 As New Button With {.Text = "入金", .Location = New Point(300, 569), .Width = 100}
+    Friend lbl入金額 As New Label With {.Text = "入金額", .Location = New Point(8, 574), .AutoSize = True}
+    Friend txt入金額 As New TextBox With {.Location = New Point(56, 570), .Width = 100}
+    Friend lbl入金日 As New Label With {.Text = "入金日", .Location = New Point(168, 574), .AutoSize = True}
+    Friend dt入金日 As New MyDate With {.Location = New Point(216, 570), .Width = 140, ._My日付 = fc.d日付関係.当日(True)}
+    Friend btn入金 As New Button With {.Text = "入金", .Location = New Point(366, 569), .Width = 100}
     Friend btn口座振替依頼 As New Button With {.Text = "口座振替依頼", .Location = New Point(600, 569), .Width = 130, .Height = 25}
     Friend btn振替結果の消込み As New Button With {.Text = "振替結果の消込み", .Location = New Point(740, 569), .Width = 150, .Height = 25}
     Friend btn一覧印刷 As New Button With {.Text = "一覧印刷", .Location = New Point(640, 7), .Width = 110}
@@ -268,6 +270,6 @@ Public Class fV4_請求_売掛入金管理
 
     Public Sub New()
         FormBorderStyle = FormBorderStyle.None
-        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, txt入金額, dt入金日, btn入金, btn口座振替依頼, btn振替結果の消込み, btn一覧印刷, btn年額レポート})
+        Controls.AddRange(New Control() {cmb対象年月, btn請求額の取込み, lbl表示件数, My一覧SelectList1, lbl入金額, txt入金額, lbl入金日, dt入金日, btn入金, btn口座振替依頼, btn振替結果の消込み, btn一覧印刷, btn年額レポート})
     End Sub
 End Class

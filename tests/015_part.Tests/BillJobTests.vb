@@ -316,7 +316,7 @@ Public Class BillJobTests
             Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList ' the rows a user sees
             Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
             f.txt入金額.Text = "19,500"
-            f.dt入金日.Value = 月初.AddDays(4)
+            f.dt入金日._My日付 = 月初.AddDays(4)
             Click(f.btn入金)
             Application.DoEvents()
         End Using
