@@ -974,7 +974,6 @@ Module Run
         show共通一覧リスト_Sub(frmXXリスト, isVisible)
     End Sub
     Private Sub show共通一覧リスト_Sub(iXXリスト As Form, isVisible As Boolean)
-        RunNew_サイドボタン.選択タブボタン.Visible = Not (iXXリスト Is Nothing)
         ' XXリストForm_リスト and XXリストForm_Show_リスト are parallel. Index i of one must belong to index i
         ' of the other, so both are added together.
         For i As Integer = 0 To XXリストForm_リスト.Count - 1
@@ -995,6 +994,9 @@ Module Run
                 show(False)
             End If
         Next
+        ' The side button shows a closed list again: it stands while the screen's list is closed (on a screen narrower
+        ' than the frame and the list, the list beside it covers the frame's right edge).
+        RunNew_サイドボタン.選択タブボタン.Visible = iXXリスト IsNot Nothing AndAlso Not IsRiyosyaVisible
     End Sub
     Public Sub クライアントClass_Invokeカテゴリ別共通リスト_Refresh()
 
@@ -1052,6 +1054,7 @@ L_職員リスト以外:
                     End If
                 End If
         End Select
+        RunNew_サイドボタン.選択タブボタン.Visible = Not XXリストForm_リスト.Exists(Function(f) f.Visible)
     End Sub
     Public Sub クライアントClass_Invokeカテゴリ別共通リスト_非選択状態()
         ' The user list is always unselected first, whatever sheet is current.
@@ -1086,6 +1089,7 @@ L_職員リスト以外:
         If クライアントClass Is Nothing = False Then
             クライアントClass.カテゴリ別共通リスト_Notify非表示()
             mIsRiyosyaVisible = False
+            RunNew_サイドボタン.選択タブボタン.Visible = True
         End If
     End Sub
 

@@ -2,7 +2,7 @@ Imports FCLib
 
 ''' <summary>
 ''' The side button at the main frame's right edge: it shows again the list window of the screen (利用者リスト,
-''' 職員リスト…) after the list was closed. Run shows it only while the screen has a list.
+''' 職員リスト…) after the list was closed. Run shows it only while the screen has a list and that list is closed.
 ''' </summary>
 Module RunNew_サイドボタン
     Public 選択タブボタン As MyPictureサイドボタン
