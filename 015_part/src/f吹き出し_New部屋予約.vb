@@ -26,8 +26,10 @@ Public Class f吹き出し_New部屋予約
     Public ReadOnly zBase保険者情報 As New Panel With {.Left = 220, .Top = 86, .Width = 330, .Height = 24}
     Public ReadOnly txt保険者番号 As New TextBox With {.Left = 0, .Top = 0, .Width = 120, .ReadOnly = True}
     Public ReadOnly txt被保険者番号 As New TextBox With {.Left = 130, .Top = 0, .Width = 150, .ReadOnly = True}
-    Public ReadOnly hist居宅介護支援事業所名 As New MyHistoryCombo With {.Left = 130, .Top = 114, .Width = 200, .Height = 22}
-    Public ReadOnly histケアマネ氏名 As New MyHistoryCombo With {.Left = 340, .Top = 114, .Width = 200, .Height = 22}
+    Public ReadOnly lbl居宅介護支援事業所名 As New Label With {.Text = "居宅介護支援事業所名", .Left = 10, .Top = 118, .AutoSize = True}
+    Public ReadOnly hist居宅介護支援事業所名 As New MyHistoryCombo With {.Left = 130, .Top = 114, .Width = 150, .Height = 22}
+    Public ReadOnly lblケアマネ氏名 As New Label With {.Text = "ケアマネ氏名", .Left = 290, .Top = 118, .AutoSize = True}
+    Public ReadOnly histケアマネ氏名 As New MyHistoryCombo With {.Left = 370, .Top = 114, .Width = 170, .Height = 22}
 
     Public ReadOnly pnl利用形態 As New Panel With {.Left = 10, .Top = 142, .Width = 200, .Height = 24}
     Public ReadOnly radioショート用 As New RadioButton With {.Text = "ショート用", .Left = 0, .Top = 2, .AutoSize = True}
@@ -40,14 +42,16 @@ Public Class f吹き出し_New部屋予約
 
     Public ReadOnly dateカレンダー_開始日 As New MyCalendar With {.Left = 10, .Top = 200, .Width = 200, .Height = 160}
     Public ReadOnly dateカレンダー_終了日 As New MyCalendar With {.Left = 220, .Top = 200, .Width = 200, .Height = 160}
-    Public ReadOnly time開始時刻 As New MyTime With {.Left = 10, .Top = 364}
+    Public ReadOnly lbl開始時刻 As New Label With {.Text = "開始時刻", .Left = 10, .Top = 368, .AutoSize = True}
+    Public ReadOnly time開始時刻 As New MyTime With {.Left = 70, .Top = 364}
     Public ReadOnly lbl終了時刻 As New Label With {.Text = "終了時刻", .Left = 220, .Top = 368, .AutoSize = True}
     Public ReadOnly time終了時刻 As New MyTime With {.Left = 280, .Top = 364}
     Public ReadOnly btn退所日の設定 As New Button With {.Left = 430, .Top = 200, .Width = 120}
     Public ReadOnly lbl期間_開始日 As New My3Dパネル With {.Left = 430, .Top = 230, .Width = 120, .Height = 22}
     Public ReadOnly lbl期間_終了日 As New My3Dパネル With {.Left = 430, .Top = 256, .Width = 120, .Height = 22}
     Public ReadOnly lblDuration As New Label With {.Left = 430, .Top = 284, .Width = 120}
-    Public ReadOnly MyDate1 As New MyDate With {.Left = 430, .Top = 310, .Width = 130}
+    Public ReadOnly lbl短期集中リハビリ_開始日 As New Label With {.Text = "短期集中リハビリ" & vbCrLf & "開始日", .Left = 430, .Top = 306, .Width = 120, .Height = 30}
+    Public ReadOnly MyDate1 As New MyDate With {.Left = 430, .Top = 338, .Width = 120}
 
     ' The meal choices the code reads (RadioButton4 is its 外食, which opens the five boxes) have no caption or tag in any
     ' file, and a box without a tag stores nothing (the meals are the attached services' list): they stay off the bubble.
@@ -73,9 +77,9 @@ Public Class f吹き出し_New部屋予約
         pnl加減算.Controls.AddRange({chk21短期_医療連携強化加算, cmb短期21_利用者の状態, chk療養食加算, cmb療養食加算回数, cmb排せつ支援開始月, cmb入所者の状態})
         zBase保険者情報.Controls.AddRange({txt保険者番号, txt被保険者番号})
         base背景.Controls.AddRange({lblサービス種類タイトル, btnOK, btnCancel, btn削除, Label3, hist予約担当者, Label4, date予約有効期限, chk予約確定,
-            chk氏名を直接入力, txt予約者氏名, cmb性別, zBase保険者情報, hist居宅介護支援事業所名, histケアマネ氏名, pnl利用形態, cmb居住の種類, Label13,
-            cmb多床室摘要理由, dateカレンダー_開始日, dateカレンダー_終了日, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
-            lbl期間_開始日, lbl期間_終了日, lblDuration, MyDate1, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
+            chk氏名を直接入力, txt予約者氏名, cmb性別, zBase保険者情報, lbl居宅介護支援事業所名, hist居宅介護支援事業所名, lblケアマネ氏名, histケアマネ氏名, pnl利用形態, cmb居住の種類, Label13,
+            cmb多床室摘要理由, dateカレンダー_開始日, dateカレンダー_終了日, lbl開始時刻, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
+            lbl期間_開始日, lbl期間_終了日, lblDuration, lbl短期集中リハビリ_開始日, MyDate1, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
         Controls.AddRange({picタイトル, base背景})
     End Sub
 End Class
