@@ -6,28 +6,47 @@ Partial Public Class f利用者_基本画面
     ''' A control's Tag names its column the same way as in parts 1 to 3.
     ''' </summary>
     Private Sub InitializeComponentPart4()
-        Me.Label56.Name = "Label56"
+        ' The bank transfer group (口座振替), as 各種登録情報 → 自社's 口座振替情報 builds its own: the bank's and the branch's
+        ' number, name and kana name in history combos, the account and its holder in text boxes, each bound to the
+        ' resident's column. Rows start right of 口座振替機能を利用しない and 銀行マスター参照, which lie over the group's left.
+        Me.Label56.Name = "Label56" : Me.Label56.Text = "振替期間"
         Me.MyDate5.Tag = "口座振替_開始日,datetime"
         Me.MyDate6.Tag = "口座振替_終了日,datetime"
+        For Each h As Object() In New Object()() {
+                New Object() {Me.MyHistoryCombo1, "引落とし銀行番号", 4, False, False},
+                New Object() {Me.MyHistoryCombo2, "引落とし銀行名", 15, True, False},
+                New Object() {Me.MyHistoryCombo6, "引落とし銀行名_カナ", 15, True, True},
+                New Object() {Me.MyHistoryCombo3, "引落とし銀行支店番号", 3, False, False},
+                New Object() {Me.MyHistoryCombo4, "引落とし銀行支店名", 15, True, False},
+                New Object() {Me.MyHistoryCombo9, "引落とし銀行支店名_カナ", 15, True, True}}
+            Dim hc As MyHistoryCombo = h(0)
+            hc._Myヒストリ項目名 = h(1) : hc.Tag = h(1) & ",varchar," & h(2) : hc._MyMax漢字文字数 = h(2)
+            hc._Myかな漢字モード_半角カタカナ固定 = h(4) : hc._Myかな漢字モード = h(3)
+            hc.ImeMode = If(h(3), ImeMode.On, ImeMode.Disable)
+        Next
+        Me.TextBox15.Tag = "口座番号,varchar,7" : Me.TextBox15.ImeMode = ImeMode.Disable
+        Me.TextBox16.Tag = "預金者名,varchar,30" : Me.TextBox16.ImeMode = ImeMode.On
+        Me.TextBox20.Tag = "預金者名_カナ,varchar,30" : Me.TextBox20.ImeMode = ImeMode.KatakanaHalf
         Dim x As Integer = 0
         For Each p As Object() In New Object()() {
-                New Object() {Me.Label55, "Label55", Me.MyHistoryCombo1, "MyHistoryCombo1", 5, 8},
-                New Object() {Me.Label57, "Label57", Me.MyHistoryCombo2, "MyHistoryCombo2", 185, 8},
-                New Object() {Me.Label58, "Label58", Me.MyHistoryCombo3, "MyHistoryCombo3", 365, 8},
-                New Object() {Me.Label59, "Label59", Me.TextBox15, "TextBox15", 545, 8},
-                New Object() {Me.Label38, "Label38", Me.MyHistoryCombo4, "MyHistoryCombo4", 5, 36},
-                New Object() {Me.Label39, "Label39", Me.MyHistoryCombo6, "MyHistoryCombo6", 185, 36},
-                New Object() {Me.Label40, "Label40", Me.MyHistoryCombo9, "MyHistoryCombo9", 365, 36},
-                New Object() {Me.Label41, "Label41", Me.TextBox16, "TextBox16", 545, 36},
-                New Object() {Me.Label65, "Label65", Me.TextBox20, "TextBox20", 245, 66},
-                New Object() {Me.Label60, "Label60", Me.MyDate5, "MyDate5", 245, 97}}
-            Dim lbl As Control = p(0), c As Control = p(2)
-            lbl.Name = p(1) : lbl.AutoSize = True : lbl.Location = New Point(p(4), p(5) + 4)
-            c.Name = p(3) : c.Location = New Point(p(4) + 70, p(5)) : c.Size = New Size(100, 20) : c.TabIndex = 200 + x
+                New Object() {Me.Label65, "Label65", "預金者名", Me.TextBox16, "TextBox16", 240, 300, 0, 150},
+                New Object() {Me.Label41, "Label41", "預金者名ｶﾅ", Me.TextBox20, "TextBox20", 465, 540, 0, 173},
+                New Object() {Me.Label55, "Label55", "銀行コード", Me.MyHistoryCombo1, "MyHistoryCombo1", 60, 120, 22, 59},
+                New Object() {Me.Label57, "Label57", "銀行名", Me.MyHistoryCombo2, "MyHistoryCombo2", 195, 245, 22, 173},
+                New Object() {Me.Label58, "Label58", "銀行名ｶﾅ", Me.MyHistoryCombo6, "MyHistoryCombo6", 430, 495, 22, 173},
+                New Object() {Me.Label38, "Label38", "支店コード", Me.MyHistoryCombo3, "MyHistoryCombo3", 60, 120, 43, 44},
+                New Object() {Me.Label39, "Label39", "支店名", Me.MyHistoryCombo4, "MyHistoryCombo4", 195, 245, 43, 173},
+                New Object() {Me.Label40, "Label40", "支店名ｶﾅ", Me.MyHistoryCombo9, "MyHistoryCombo9", 430, 495, 43, 173},
+                New Object() {Me.Label60, "Label60", "口座番号", Me.TextBox15, "TextBox15", 230, 290, 65, 58}}
+            Dim lbl As Control = p(0), c As Control = p(3)
+            lbl.Name = p(1) : lbl.Text = p(2) : lbl.AutoSize = True : lbl.Location = New Point(p(5), p(7) + 4)
+            c.Name = p(4) : c.Location = New Point(p(6), p(7)) : c.Size = New Size(p(8), 20) : c.TabIndex = 200 + x
             x += 1
         Next
+        Me.Label59.Name = "Label59" : Me.Label59.Text = "預金科目" : Me.Label59.AutoSize = True : Me.Label59.Location = New Point(34, 69)
+        Me.MyDate5.Name = "MyDate5" : Me.MyDate5.Location = New Point(105, 97) : Me.MyDate5.Size = New Size(100, 20) : Me.MyDate5.TabIndex = 200 + x
         Me.MyDate6.Name = "MyDate6"
-        Me.MyDate6.Location = New Point(420, 97)
+        Me.MyDate6.Location = New Point(240, 97)
         Me.MyDate6.Size = New Size(100, 20)
 
         Dim y As Integer = 20

@@ -51,7 +51,7 @@ Public Class BillJobTests
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                                    Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
-                                   Dim b = buttons.Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
+                                   Dim b = buttons.Where(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse x.Name = "OK_Button" OrElse x.Text = "Yes").OrderBy(Function(x) x.DialogResult <> DialogResult.Yes).FirstOrDefault
                                    If noTo IsNot Nothing AndAlso texts.Last.Contains(noTo) Then b = buttons.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No OrElse x.Text.Replace("&", "") = "No" OrElse x.Text.Contains("いいえ"))
                                    Dim fileName = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
                                    If saveAs IsNot Nothing AndAlso fileName IsNot Nothing Then fileName.Text = saveAs : b = DirectCast(f.AcceptButton, Button)
@@ -389,13 +389,31 @@ Public Class BillJobTests
     Public Sub AutoDebit_RequestFileWritten_AndTheBanksResultCleared()
         Dim 先月 = 月初.AddMonths(-1)
         Start(予約開始:=先月)
-        ' 佐藤 一郎 (key KY000001, as 基本 gives keys) pays by 口座振替 from a half-width kana account; 鈴木 二郎 in cash.
-        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [PK_利用者] = 'KY000001', [支払方法] = N'口座自動引落', [口座振替_開始日] = '2020-01-01', [引落とし銀行番号] = '0001', [引落とし銀行名_カナ] = N'ﾐｽﾞﾎ', [引落とし銀行支店番号] = '001', [引落とし銀行支店名_カナ] = N'ﾎﾝﾃﾝ', [預金科目] = N'1.普通預金', [口座番号] = '1234567', [預金者名_カナ] = N'ｻﾄｳ ｲﾁﾛｳ' Where [PK_利用者] = 'U1'" & vbLf &
+        ' 佐藤 一郎 (key KY000001, as 基本 gives keys); 鈴木 二郎 pays in cash.
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [PK_利用者] = 'KY000001' Where [PK_利用者] = 'U1'" & vbLf &
                                  "Update [M_利用者_個人] Set [支払方法] = N'現金集金' Where [PK_利用者] = 'U2'" & vbLf &
                                  "Update [M_利用者情報_被保険者証] Set [FK_利用者] = 'KY000001' Where [FK_利用者] = 'U1'" & vbLf &
                                  "Update [T_施設利用管理_部屋予約] Set [FK_利用者] = 'KY000001' Where [FK_利用者] = 'U1'")
         mCashManager.ReloadCashData(True)
         Dim boxes As New List(Of String)
+        ' 利用者情報 → 基本's 支払い関係: he pays by 口座自動引落 from a half-width kana account (its bank number first mistyped), saved.
+        Dim 基本 = Function() As f利用者_基本画面
+                     m利用者リスト.s_利用者リスト_行を選択("KY000001")
+                     Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+                     Return DirectCast(Run.クライアントForm, f利用者_基本画面)
+                 End Function
+        Dim 口座 = Sub(銀行番号 As String)
+                     Dim k = 基本()
+                     k.radioお支払い方法_口座自動引落.Checked = True : k.cmb預金科目.SelectedIndex = 0 : k.MyDate5._My日付 = #1/1/2020#
+                     k.MyHistoryCombo1._Myデータ取得または設定 = 銀行番号 : k.MyHistoryCombo6._Myデータ取得または設定 = "ﾐｽﾞﾎｷﾞﾝｺｳ"
+                     k.MyHistoryCombo3._Myデータ取得または設定 = "001" : k.MyHistoryCombo9._Myデータ取得または設定 = "ﾎﾝﾃﾝ"
+                     k.TextBox15.Text = "1234567" : k.TextBox20.Text = "ｻﾄｳ ｲﾁﾛｳ"
+                     Using AnswerYes(boxes)
+                         Click(k.Button2)
+                         Application.DoEvents()
+                     End Using
+                 End Sub
+        口座("001")
         BulkExpand(先月, boxes)
         Dim 依頼 = Path.Combine(Path.GetTempPath(), "SAKURA.txt"), 結果 = Path.Combine(Path.GetTempPath(), "KEKKA.txt")
         File.Delete(依頼)
@@ -418,6 +436,21 @@ Public Class BillJobTests
             Click(f.btn口座振替依頼)
             Application.DoEvents()
         End Using
+        Assert.Equal({"佐藤 一郎 さんの自動引落し情報に誤りがあります。" & vbCr & "金融機関コードが不正です<4桁の数字でない>"}, boxes)
+        Assert.False(File.Exists(依頼))
+        ' The bank number mended on 基本: shown again there, with the rest of the account, when he is opened again.
+        口座("0001")
+        With 基本()
+            Assert.Equal({"0001", "ﾐｽﾞﾎｷﾞﾝｺｳ", "001", "ﾎﾝﾃﾝ", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "1.普通預金"}, {.MyHistoryCombo1._Myデータ取得または設定, .MyHistoryCombo6._Myデータ取得または設定, .MyHistoryCombo3._Myデータ取得または設定, .MyHistoryCombo9._Myデータ取得または設定, .TextBox15.Text, .TextBox20.Text, .cmb預金科目.Text})
+        End With
+        Run.DispatchPage(en.タブボタン_番号.請求, en.タブシート_番号.請求_売掛入金管理, 0)
+        Application.DoEvents()
+        f = DirectCast(Run.クライアントForm, fV4_請求_売掛入金管理)
+        boxes.Clear()
+        Using AnswerYes(boxes, saveAs:=依頼)
+            Click(f.btn口座振替依頼)
+            Application.DoEvents()
+        End Using
         Assert.Equal("1 名分の振替依頼テキストデータを出力しました", boxes.Last)
         ' Header (the 自社, debited on the 27th of this month), 佐藤 一郎's record (19,500 yen, the key in the customer number), trailer, end: 120 bytes each.
         Dim sjis = Text.Encoding.GetEncoding("shift_jis"), lines = File.ReadAllLines(依頼, sjis)
@@ -425,7 +458,7 @@ Public Class BillJobTests
         Assert.StartsWith("19101234567890ｻｸﾗｴﾝ", lines(0))
         Assert.Equal(月初.ToString("MM") & "27", lines(0).Substring(54, 4))
         Dim r = lines(1)
-        Assert.Equal({"2", "0001", "001", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "0000019500", "00000000000000000001", "0"}, {r(0), r.Substring(1, 4), r.Substring(20, 3), r.Substring(43, 7), r.Substring(50, 30).TrimEnd, r.Substring(80, 10), r.Substring(91, 20), r.Substring(111, 1)})
+        Assert.Equal({"2", "0001", "ﾐｽﾞﾎｷﾞﾝｺｳ", "001", "ﾎﾝﾃﾝ", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "0000019500", "00000000000000000001", "0"}, {r(0), r.Substring(1, 4), r.Substring(5, 15).TrimEnd, r.Substring(20, 3), r.Substring(23, 15).TrimEnd, r.Substring(43, 7), r.Substring(50, 30).TrimEnd, r.Substring(80, 10), r.Substring(91, 20), r.Substring(111, 1)})
         Assert.StartsWith("8000001000000019500", lines(2))
         Assert.Equal("振替中", f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎").表示テキスト情報(4).表示テキスト)
         ' The bank's result (CR LF lines): the record debited (code 0), the trailer's debited count and amount filled in.
