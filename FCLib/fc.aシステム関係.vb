@@ -94,10 +94,15 @@ Partial Public Module xData
         End Function
 
         ''' <summary>
-        ''' The kind of the drive named "A:" or "C:\".
+        ''' The kind of the drive named "A:" or "C:\"; NoRootDirectory for a drive that is not there
+        ''' (Mono's DriveInfo throws for it).
         ''' </summary>
         Public Shared Function GetDriveType(ByVal iDrive As String) As en.DriveType
-            Return CType(New IO.DriveInfo(iDrive).DriveType, en.DriveType)
+            Try
+                Return CType(New IO.DriveInfo(iDrive).DriveType, en.DriveType)
+            Catch ex As ArgumentException
+                Return CType(IO.DriveType.NoRootDirectory, en.DriveType)
+            End Try
         End Function
     End Class
 End Module

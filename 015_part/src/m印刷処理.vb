@@ -91,7 +91,10 @@ Module m印刷処理
         Dim frm As Form = Run.メインフレームForm
         If frm Is Nothing OrElse frm.Width <= 0 OrElse frm.Height <= 0 Then Exit Sub
         Dim bmp As New Bitmap(frm.Width, frm.Height)
-        frm.DrawToBitmap(bmp, New Rectangle(0, 0, frm.Width, frm.Height))
+        ' From the screen: Mono's DrawToBitmap draws the frame's own background alone, none of its child windows.
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.CopyFromScreen(frm.Location, Point.Empty, frm.Size)
+        End Using
         fc._印刷ビットマップ_データ = bmp
         If Not isPrint Then Exit Sub
         PrintDataListOfList = New List(Of List(Of c印刷_Cell))

@@ -78,6 +78,33 @@ Public Class DataAccessJobTests
     End Sub
 
     <Fact>
+    Public Sub FaxForm_FromTheMaintenanceTop_WithTheScreensCopy()
+        Start("")
+        ' 維持管理 entered from a sheet keeps a copy of the screen; 「…ハードコピーを添付しますか？」 answered Yes.
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0) ' the first leaves the TOP screen
+        Run.DispatchPage(en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_TOP, 0)
+        Dim pages As List(Of List(Of c印刷_Cell)) = Nothing
+        OnModal = Function(d)
+                      Dim yes = d.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
+                      If TypeOf d Is PrintPreviewDialog Then
+                          pages = m印刷処理.PrintDataListOfList : d.Close()
+                      ElseIf yes IsNot Nothing Then
+                          mBoxes.Add(CStr(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(d)).Trim) : yes.PerformClick()
+                      End If
+                      Return TypeOf d Is PrintPreviewDialog OrElse yes IsNot Nothing
+                  End Function
+        Click(CType(Run.クライアントForm, f維持管理_TOP画面).btnFAX連絡票印刷)
+        Assert.Equal({"FAX連絡票に、画面のハードコピーを添付しますか？"}, mBoxes)
+        Assert.Equal(2, pages.Count)
+        Assert.Contains(pages(0), Function(c) c.Text1 = "ドライブ情報")
+        ' The second page is the screen as it stood: more than its background's one colour.
+        Dim copy = CType(m印刷処理.ImagePrintingList(pages(1).Single(Function(c) c.AttrHardCopy).img_savedIndex), Bitmap)
+        Assert.True(Enumerable.Range(0, 1600).Select(Function(i) copy.GetPixel(copy.Width * (i Mod 40) \ 40, copy.Height * (i \ 40) \ 40)).Distinct.Count > 1)
+        Assert.False(Run.メインフレームForm.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub FaxSheet_Deleted()
         Start("")
         Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_連絡票, 0)
