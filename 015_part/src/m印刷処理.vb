@@ -18,10 +18,13 @@ Module m印刷処理
         Public 見出し() As String = {}
         Public 本文() As String = {}
         Private m行数 As Integer = -1
-        ''' <summary>The longer of 見出し and 本文, unless a print sets the count itself.</summary>
+        ''' <summary>
+        ''' The last line's index (the lines stand from 1) of the longer of 見出し and 本文, unless a print
+        ''' sets the count itself.
+        ''' </summary>
         Public Property 行数 As Integer
             Get
-                Return If(m行数 < 0, Math.Max(If(見出し, {}).Length, If(本文, {}).Length), m行数)
+                Return If(m行数 < 0, Math.Max(If(見出し, {}).Length, If(本文, {}).Length) - 1, m行数)
             End Get
             Set(value As Integer)
                 m行数 = value

@@ -109,6 +109,28 @@ Public Class DailyJobTests
     End Sub
 
     <Fact>
+    Public Sub Report_TwoRowsSaved_ArePrintedThroughItsDialog()
+        Start()
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Dlg印刷_日常業務_報告連絡管理)(Sub(d) d.btnOK.PerformClick(), boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Dim f = CType(Run.クライアントForm, f日常業務_報告連絡)
+            f.btn行追加.PerformClick() : f.btn行追加.PerformClick()
+            Dim rows = f.Panel追加行.Controls.OfType(Of My記録系_行_基本).ToArray
+            rows(0).画面_分類.ComboBox1.Text = "申し送り" : rows(0).画面_内容.TextBox1.Text = "夜間は良眠"
+            rows(1).画面_分類.ComboBox1.Text = "申し送り" : rows(1).画面_内容.TextBox1.Text = "夕方に発熱" & vbCrLf & "三十七度八分、様子を見る"
+            f.btn保存.PerformClick()
+            f.btn印刷.PerformClick()
+        End Using
+        Assert.Equal({"保存しますか？", "PrintPreviewDialog"}, boxes.ToArray)
+        Dim texts = m印刷処理.PrintDataListOfList.Single.Select(Function(c) c.Text1).ToList
+        Assert.Equal(2, texts.Where(Function(t) t = "申し送り").Count)
+        Assert.Contains("夜間は良眠", texts)
+        Assert.Contains("夕方に発熱", texts)
+        Assert.Contains("三十七度八分、様子を見る", texts)
+    End Sub
+
+    <Fact>
     Public Sub CareRecord_ExcretionEnteredInTheDialog_IsSavedAndListed()
         Dim row = EnterCareRecord(Of dケア記録_排泄)(Function(f) f.btn排泄, Sub(d)
                                                                        d.time記録日時.Text = "06:10"
