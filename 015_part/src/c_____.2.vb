@@ -1330,12 +1330,12 @@ Public MustInherit Class c画面_基本
                     ElseIf cmd = "クリア" Then
                         fl = InvokeClearData
                         Return fl
-                    ElseIf cmd = "保存" AndAlso Not (Run.MinorNo = en.タブシート_番号.各種登録情報_その他情報 AndAlso (Run.PageNo = 5 OrElse Run.PageNo = 6)) _
+                    ElseIf cmd = "保存" AndAlso Not (Run.MinorNo = en.タブシート_番号.各種登録情報_その他情報 AndAlso Run.PageNo = 5) _
                             AndAlso Run.MinorNo <> en.タブシート_番号.施設日常業務_ケア情報 _
                             AndAlso Not (IsDataOK(Getデータ_基本() Is Nothing OrElse Getデータ_基本.更新キー = "") AndAlso bc保存時に二重登録の可否確認()) Then
-                        ' The sheet's own check (a record without 更新キー is new; the sheets that Click_保存ボタン's check
-                        ' leaves out save on their own buttons) has shown what is wrong, or the user declined to register a
-                        ' double: nothing is written.
+                        ' The sheet's own check (a record without 更新キー is new; 食種 and ケア情報, which check and save in
+                        ' their own code, are left out: 食種's IsDataOK is empty) has shown what is wrong, or the user declined
+                        ' to register a double: nothing is written.
                         Return False
                     Else
                         ' Only "登録" saves as new. "保存" and "変更" save as an update of the

@@ -292,6 +292,22 @@ Public Class RegJobTests
         Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
     End Sub
 
+    ''' <summary>食事課金: a new row of a 食種 that is already a row, saved with 保存: the sheet's own check refuses it, nothing is stored.</summary>
+    <Fact>
+    Public Sub MealCharge_NewRowOfAMealTypeAlreadyARow_RefusedAndNotStored()
+        Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'普通食'), (3,1,N'米飯'), (4,2,N'常菜')" & vbLf &
+              "Insert Into [M_登録情報_食事課金] ([FK食種_食事区分],[FK食種_主食形態],[FK食種_副食形態],[朝食_課金コード],[昼食_課金コード],[夕食_課金コード]) Values (1,3,4,'','','')")
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Click(f.btn新規)
+        For Each c In {f.cmb食事区分, f.cmb主食形態, f.cmb副食形態}
+            c.SelectedIndex = 0
+        Next
+        Click(f.btn保存)
+        Assert.Equal({"保存しますか？", "食種は、すでに登録されています。"}, mBoxes.Select(Function(b) b.Trim))
+        Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食事課金", ""))
+        Assert.Equal({"普通食・米飯・常菜 //"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
+    End Sub
+
     <Fact>
     Public Sub StayCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
         Start()
