@@ -7,7 +7,7 @@ Public Class c利用者_注意事項
 
     Public Sub New()
         MyBase.New("T_利用者情報_注意事項")
-        AddHandler クライアントForm.btn印刷.Click, Sub() Call New c印刷_利用者情報_注意事項(クライアントForm, Selected利用者Key).DoPrint()
+        AddHandler クライアントForm.btn印刷.Click, Sub() Call New c印刷_利用者情報_注意事項(クライアントForm, Selected利用者Key, True).DoPrint()
     End Sub
 
     Protected Overrides ReadOnly Property 並び順 As String

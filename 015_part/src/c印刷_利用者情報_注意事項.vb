@@ -8,15 +8,17 @@ Imports FCLib
 ''' </summary>
 Public Class c印刷_利用者情報_注意事項 : Inherits Abstract印刷_ダイアログ
     Private Shared ReadOnly 幅() As Integer = {400, 400, 1100}
-    Private ReadOnly mFK_利用者 As String
+    Private ReadOnly mFK_利用者 As String, mIs利用者指定 As Boolean
     Private mDlg As Dlg印刷_利用者情報_注意事項
     Private m注意事項() As cデータ_利用者_注意事項 = {}
     Private m利用者 As String, m分類 As String, mFrom, mTo, m印刷日 As Date, m作成者 As String
 
     ''' <param name="argFK_利用者">The resident selected ("" for none: only 全利用者一括印刷 then).</param>
-    Sub New(ParentFom As Form, ByVal argFK_利用者 As String)
+    ''' <param name="is利用者指定">The dialog opens on 利用者指定印刷 (the 注意事項 sheet's resident), else on its own 全利用者一括印刷.</param>
+    Sub New(ParentFom As Form, ByVal argFK_利用者 As String, Optional ByVal is利用者指定 As Boolean = False)
         MyBase.New(ParentFom)
         mFK_利用者 = argFK_利用者
+        mIs利用者指定 = is利用者指定
     End Sub
 
     Protected Overrides Sub Create印刷Dialog()
@@ -41,14 +43,14 @@ Public Class c印刷_利用者情報_注意事項 : Inherits Abstract印刷_ダ�
         End Get
     End Property
 
-    ''' <summary>The selected resident, the 分類 stored (blank: all), the login user as 作成者, today as the print date.</summary>
+    ''' <summary>The selected resident (ticked from the 注意事項 sheet), the 分類 stored (blank: all), the login user as 作成者, today as the print date.</summary>
     Protected Overrides Sub InvokeLoad時Controlセット()
         m注意事項 = cデータ_基本.MakeList(Of cデータ_利用者_注意事項)("T_利用者情報_注意事項", "", "[年月日] Desc, [Seq番号] Desc")
         With mDlg
             .rdoUserSel.Enabled = mFK_利用者 <> ""
             If mFK_利用者 <> "" Then
                 .lbl利用者.Text = Ger表示利用者氏名(mFK_利用者)
-                .rdoUserSel.Checked = True
+                .rdoUserSel.Checked = mIs利用者指定
             End If
             .lbl利用者.Height = .lbl利用者.PreferredHeight ' Mono draws no text in a label lower than its text's line: measured after the text is set
             .cmb分類.Items.AddRange(m注意事項.Select(Function(d) If(d.分類, "")).Prepend("").Distinct.ToArray)

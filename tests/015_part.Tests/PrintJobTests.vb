@@ -290,17 +290,28 @@ Public Class PrintJobTests
         Dim at = Function(x As String) p.Text.IndexOf(x)
         Assert.True(0 <= at("0000000000") AndAlso at("0000000000") < at("佐藤 一郎") AndAlso at("佐藤 一郎") < at("0000000003"), p.Text)
     End Sub
-    ''' <summary>利用者情報 一覧's 注意事項一覧: its dialog (the resident selected) answered with 印刷; the resident's notes, newest first.</summary>
+    Private Const NotesSeed = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0002',N'鈴木',N'次郎','1')" & vbLf &
+        "Insert Into [T_利用者情報_注意事項] ([FK_利用者],[Seq番号],[年月日],[分類],[内容]) Values ('KY0001',1,'2026-04-01',N'食事',N'刻み食にする'), ('KY0001',2,'2026-05-02',N'服薬',N'朝食後に降圧剤'), ('KY0002',1,'2026-04-03',N'入浴',N'シャワー浴のみ')"
+
+    ''' <summary>利用者情報 一覧's 注意事項一覧: its dialog, on its 全利用者一括印刷 though a resident is selected, answered with 印刷; each resident's notes, newest first.</summary>
     <Fact>
-    Public Sub Notes_OfTheSelectedResident_PrintedNewestFirst_FromTheList()
-        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0002',N'鈴木',N'次郎','1')" & vbLf &
-              "Insert Into [T_利用者情報_注意事項] ([FK_利用者],[Seq番号],[年月日],[分類],[内容]) Values ('KY0001',1,'2026-04-01',N'食事',N'刻み食にする'), ('KY0001',2,'2026-05-02',N'服薬',N'朝食後に降圧剤'), ('KY0002',1,'2026-04-03',N'入浴',N'シャワー浴のみ')")
+    Public Sub Notes_OfAllResidents_PrintedNewestFirst_FromTheList()
+        Start(NotesSeed)
         Click(Open(Of f利用者_一覧)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_一覧).btn注意事項印刷)
         Dim p = Printed()
-        For Each s In {"注意事項一覧", "佐藤 一郎", "作成者", "1ページ", "2026/05/02", "服薬"}
+        For Each s In {"注意事項一覧", "佐藤 一郎", "作成者", "1ページ", "2026/05/02", "服薬", "鈴木 次郎", "シャワー浴のみ"}
             Assert.Contains(s, p.Text)
         Next
         Assert.InRange(p.Text.IndexOf("朝食後に降圧剤"), 0, p.Text.IndexOf("刻み食にする"))
+    End Sub
+
+    ''' <summary>利用者情報 → 注意事項's 印刷: its dialog opens on the sheet's resident (利用者指定印刷), answered with 印刷; his notes alone.</summary>
+    <Fact>
+    Public Sub Notes_OfTheSheetsResident_Printed_FromTheNotesSheet()
+        Start(NotesSeed)
+        Click(Open(Of f利用者_注意事項)(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_注意事項).btn印刷)
+        Dim p = Printed()
+        Assert.Contains("朝食後に降圧剤", p.Text)
         Assert.DoesNotContain("シャワー浴のみ", p.Text)
     End Sub
 
