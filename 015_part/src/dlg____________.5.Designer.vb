@@ -135,13 +135,14 @@ Partial Class dlg登録_食事課金_一括設定
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.TableLayoutPanel1)
+        ' Mono: the caption, set before the border style, counts in the window's size (ControlBox False with no Text has none)
+        Me.Text = "一括設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "dlg登録_食事課金_一括設定"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "一括設定"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
