@@ -62,7 +62,7 @@ Partial Class dlg登録_食事課金_一括設定
         Me.btnOK.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.btnOK.Location = New System.Drawing.Point(176, 131)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(81, 21)
+        Me.btnOK.Size = New System.Drawing.Size(81, 25)
         Me.btnOK.TabIndex = 26
         Me.btnOK.Text = "OK"
         '
@@ -72,7 +72,7 @@ Partial Class dlg登録_食事課金_一括設定
         Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCancel.Location = New System.Drawing.Point(291, 131)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(83, 21)
+        Me.btnCancel.Size = New System.Drawing.Size(83, 25)
         Me.btnCancel.TabIndex = 25
         Me.btnCancel.Text = "キャンセル"
         '
