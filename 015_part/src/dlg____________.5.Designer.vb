@@ -62,7 +62,7 @@ Partial Class dlg登録_食事課金_一括設定
         Me.btnOK.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.btnOK.Location = New System.Drawing.Point(176, 131)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(81, 21)
+        Me.btnOK.Size = New System.Drawing.Size(81, 25)
         Me.btnOK.TabIndex = 26
         Me.btnOK.Text = "OK"
         '
@@ -72,7 +72,7 @@ Partial Class dlg登録_食事課金_一括設定
         Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCancel.Location = New System.Drawing.Point(291, 131)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(83, 21)
+        Me.btnCancel.Size = New System.Drawing.Size(83, 25)
         Me.btnCancel.TabIndex = 25
         Me.btnCancel.Text = "キャンセル"
         '
@@ -135,13 +135,14 @@ Partial Class dlg登録_食事課金_一括設定
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.TableLayoutPanel1)
+        ' Mono: the caption, set before the border style, counts in the window's size (ControlBox False with no Text has none)
+        Me.Text = "一括設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "dlg登録_食事課金_一括設定"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "一括設定"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
