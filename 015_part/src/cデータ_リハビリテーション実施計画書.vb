@@ -8,6 +8,8 @@ Public Class cデータ_リハビリテーション実施計画書
     Public FK_利用者 As String
     Public 作成番号 As Integer
     Public 作成年月日 As Date
+    Public 要介護度 As String
+    Public 本人の希望 As String
     ''' <summary>Set when the plan was made by copying another (not stored).</summary>
     Public Is複写 As Boolean
 

@@ -3371,7 +3371,9 @@ CREATE TABLE [dbo].[T_サービス計画_リハビリ実施計画書] (
     [登録seq番号] nvarchar(max) NULL,
     [FK_利用者] nvarchar(50) NULL,
     [作成番号] nvarchar(max) NULL,
-    [作成年月日] datetime NULL
+    [作成年月日] datetime NULL,
+    [要介護度] nvarchar(max) NULL,
+    [本人の希望] nvarchar(max) NULL
 )
 GO
 
@@ -3394,7 +3396,21 @@ CREATE TABLE [dbo].[T_サービス計画_主治医意見書] (
     [身体状態_関節拘縮_程度] nvarchar(max) NULL,
     [身体状態_関節痛み_程度] nvarchar(max) NULL,
     [身体状態_筋力低下_程度] nvarchar(max) NULL,
-    [身体状態_褥瘡_程度] nvarchar(max) NULL
+    [身体状態_褥瘡_程度] nvarchar(max) NULL,
+    [住所_郵便番号] nvarchar(max) NULL,
+    [住所_都道府県] nvarchar(max) NULL,
+    [住所_市区町村] nvarchar(max) NULL,
+    [住所_その他] nvarchar(max) NULL,
+    [住所_その他2] nvarchar(max) NULL,
+    [電話番号] nvarchar(max) NULL,
+    [主治医_病院名] nvarchar(max) NULL,
+    [主治医_氏名] nvarchar(max) NULL,
+    [主治医_郵便番号] nvarchar(max) NULL,
+    [主治医_都道府県] nvarchar(max) NULL,
+    [主治医_市区町村] nvarchar(max) NULL,
+    [主治医_住所] nvarchar(max) NULL,
+    [主治医_TEL] nvarchar(max) NULL,
+    [主治医_FAX] nvarchar(max) NULL
 )
 GO
 
