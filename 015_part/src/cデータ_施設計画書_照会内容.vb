@@ -3,7 +3,7 @@
 ''' FK_利用者 and 基本seq番号; a new sheet is numbered on save.
 ''' </summary>
 Partial Public Class cデータ_施設計画書_照会内容
-    Inherits cデータ_基本
+    Inherits Abstractデータ_サービス計画_施設サービス計画_4_5_6
 
     Public FK_利用者 As String
     Public 計画書番号 As Integer
@@ -37,12 +37,24 @@ Partial Public Class cデータ_施設計画書_照会内容
         Return Me.GetType
     End Function
 
-    ''' <summary>計画書番号 becomes that of the listed plan with this sheet's FK_計画_基準.</summary>
-    Public Sub Get関連計画書1_計画書番号(ByVal i計画書1リスト As IEnumerable(Of cデータ_施設計画書_計画書1))
-        For Each k1 As cデータ_施設計画書_計画書1 In i計画書1リスト
-            If k1.FK_計画_基準 = FK_計画_基準 Then 計画書番号 = k1.計画書番号
-        Next
-    End Sub
+    Public Overrides ReadOnly Property FK計画Keyフィールド As Integer
+        Get
+            Return FK_計画_基準
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property my計画書番号 As Integer
+        Get
+            Return 計画書番号
+        End Get
+    End Property
+
+    ''' <summary>The print dialog's entry, as the sheet lists it: plan and meeting number, the meeting's date and times.</summary>
+    Public Overrides Function InvokeComboDataBy計画書毎() As cComboData
+        Return New cComboData(Get短期入所用で作成() & Format(計画書番号, "0#") & "-" & Format(Math.Max(0, 計画書4回数), "0#") & " " &
+            If(mAdo.isNullDate(計画書4開催日), "　　  年  月  日", fc.d日付関係.和暦YMD(計画書4開催日, False)) & " " &
+            Format(DateJp.CDate(計画書4開始時間), "HH:mm") & "～" & Format(DateJp.CDate(計画書4終了時間), "HH:mm"), 更新キー)
+    End Function
 
     Public Overrides Sub LoadData_直後の処理()
         詳細行データ = MakeList(Of cデータ_照会内容_詳細)(mAdo.TBL_KEIKAKUSYO_5_SYOSAI,

@@ -264,4 +264,104 @@ Public Class PlanJobTests
         Dim w = cデータ_計画書_計画書3.計画書_週間リスト.Single
         Assert.Equal({"7", "火", "10:00", "11:00", "99.入浴"}, {CStr(w.FK_計画_基準), w.対象_曜日, fc.d日付関係.時間HM(w.サービス開始日時, False), fc.d日付関係.時間HM(w.サービス終了日時, False), w.対象_サービス種類})
     End Sub
+    ' A second resident, picked between, as a user looks at another one and back.
+    Private Const Resident2 As String = "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0002',N'鈴木',N'二郎')"
+
+    Private Shared Sub Pick(key As String)
+        mFirstCare_共通情報.Selected利用者Key = key
+        Run.クライアントClass.カテゴリ別共通リスト_Click(key)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the sheet's 印刷 (its print dialog taken with OK) and gives the texts of the pages the preview shows.</summary>
+    Private Shared Function Printed(b As Control) As String()
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       If TypeOf d Is PrintPreviewDialog Then seen.Add("preview") : d.Close() : Return True
+                       Dim p = TryCast(d, AbstractDlg印刷_サービス計画_施設サービス計画)
+                       If p Is Nothing OrElse seen.Contains("dialog") Then Return False
+                       seen.Add("dialog") : p.btnOK.PerformClick()
+                       Return True
+                   End Function
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+        Click(b)
+        Assert.Contains("preview", seen)
+        Return m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToArray
+    End Function
+
+    ' リハビリ計画: 新規 (its dialog's OK), 本人の希望 typed, 保存: stored, shown again once another resident and this one are picked,
+    ' printed with the resident's name. The sheet checks no input.
+    <Fact>
+    Public Sub RehabPlan_NewPlanSaved_ShownAgainAfterAnotherResident_AndPrinted()
+        Start(Resident2)
+        Dim f = Open(Of fリハビリテーション実施計画書)(0, minor:=en.タブシート_番号.施設サービス計画書_リハビリ計画)
+        f.Parent.Show() ' shown as to a user (the frame the tests start keeps its client area hidden)
+        Click(f.btn新規)
+        f.TabControl1.SelectedTab = f.TabPage1
+        f.TransTextbox70.Text = "庭を歩きたい"
+        Assert.True(f.btn保存.Enabled)
+        Click(f.btn保存)
+        Assert.Equal("庭を歩きたい", cデータ_基本.MakeList(Of cデータ_リハビリテーション実施計画書)(cリハビリテーション実施計画書.DB_TBL_NAME, "").Single.本人の希望)
+        Pick("KY0002")
+        Assert.Equal("", f.TransTextbox70.Text)
+        Pick("KY0001")
+        Assert.Equal("庭を歩きたい", f.TransTextbox70.Text)
+        Dim texts = Printed(f.btn印刷)
+        Assert.Contains("利用者名　佐藤 一郎　様", texts)
+        Assert.Contains("庭を歩きたい", texts)
+    End Sub
+
+    ' 療養指導 (主治医意見書): 新規 on 基本情報, 主治医_氏名 typed, 保存: stored, shown again once another resident and this one are
+    ' picked, printed with the resident's name. The sheet checks no input.
+    <Fact>
+    Public Sub DoctorOpinion_NewOpinionSaved_ShownAgainAfterAnotherResident_AndPrinted()
+        Start(Resident2)
+        Dim f = Open(Of f主治医意見書)(8, minor:=en.タブシート_番号.施設サービス計画書_療養指導)
+        f.Parent.Show()
+        Click(f.btn新規)
+        f.txt医師名.Text = "山本 太郎"
+        Assert.True(f.btn保存.Enabled)
+        Click(f.btn保存)
+        Assert.Equal("山本 太郎", cデータ_基本.MakeList(Of cデータ_主治医意見書)(c主治医意見書.DB_TBL_NAME, "").Single.主治医_氏名)
+        Pick("KY0002")
+        Assert.Equal("", f.txt医師名.Text)
+        Pick("KY0001")
+        Assert.Equal("山本 太郎", f.txt医師名.Text)
+        Dim texts = Printed(f.btn印刷)
+        Assert.Contains("利用者名　佐藤 一郎　様", texts)
+        Assert.Contains("山本 太郎", texts)
+    End Sub
+
+    ' 照会内容: 新規 is refused while the resident has no plan (1); with one, 新規 (the plan taken in its dialog), an inquiry typed
+    ' in a row added, 保存: stored, shown again once another resident and this one are picked, printed with the name.
+    <Fact>
+    Public Sub Inquiry_NewSheetOfThePlanSaved_ShownAgainAfterAnotherResident_AndPrinted()
+        Start(Plan7 & vbLf & Resident2 & vbLf & "Update [T_サービス計画_施設サービス計画_計画書1] Set [利用者_氏名] = N'佐藤 一郎'") ' as the plan's sheet stores it
+        Dim boxes As New List(Of String)
+        OnDialog = Function(d)
+                       boxes.Add(If(CStr(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(d)), d.Text))
+                       Return False
+                   End Function
+        Dim f = Open(Of f施設計画書_照会内容)(4)
+        f.Parent.Show()
+        Pick("KY0002")
+        Click(f.btn新規)
+        Assert.Equal("計画書(1)が一件も作成されていません。", boxes.Last)
+        Pick("KY0001")
+        Click(f.btn新規)
+        Click(f.My照会内容パネル1.Controls.OfType(Of Button).First(Function(b) b.Text = "行追加"))
+        Dim row = f.My照会内容パネル1.画面_Pnl追加行.Controls(0).Controls.OfType(Of TextBox).First(Function(t) CStr(t.Tag) = "照会内容,varchar")
+        row.Text = "食事の形態"
+        Assert.True(f.btn保存.Enabled)
+        Click(f.btn保存)
+        Assert.Equal("食事の形態", cデータ_基本.MakeList(Of cデータ_照会内容_詳細)(mAdo.TBL_KEIKAKUSYO_5_SYOSAI, "").Single.照会内容)
+        Pick("KY0002")
+        Assert.Equal(0, f.cmb照会作成日.Items.Count)
+        Pick("KY0001")
+        Assert.Equal(1, f.cmb照会作成日.Items.Count)
+        Assert.Equal("食事の形態", f.My照会内容パネル1.画面_Pnl追加行.Controls(0).Controls.OfType(Of TextBox).First(Function(t) CStr(t.Tag) = "照会内容,varchar").Text)
+        Dim texts = Printed(f.btn印刷)
+        Assert.Contains("利用者名　佐藤 一郎　様", texts)
+        Assert.Contains("食事の形態", texts)
+    End Sub
 End Class
