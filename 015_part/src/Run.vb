@@ -163,6 +163,9 @@ Module Run
         ' The form is shown before its bounds are set, then sent behind the tab buttons and
         ' Panel1. The bounds are the fixed client rectangle (0, 38, 1014, 664).
         clientFrm.Show()
+        ' Mono: the sheet's child windows may stand in another order than its Controls, the background (PictureBox1, added
+        ' last) over the controls; each brought to the front from the back re-applies the designer's order.
+        For Each c As Control In clientFrm.Controls.Cast(Of Control).Reverse.ToList : c.BringToFront() : Next
         clientFrm.Top = mクライアントForm_Top
         clientFrm.Left = mクライアントForm_Left
         clientFrm.Width = mクライアントForm_Width
