@@ -24,15 +24,22 @@ Public MustInherit Class Abstract印刷_ダイアログ
     End Function
 
     Public Overrides Sub DoPrint() Implements I印刷_計画書系_基本.DoPrint
-        Create印刷Dialog()
-        Using dlg As AbstractDlg印刷_ダイアログ = Dlg印刷
-            dlg.btnOK.DialogResult = DialogResult.None
-            AddHandler dlg.Load, AddressOf Dlg印刷_Load
-            AddHandler dlg.btnOK.Click, AddressOf Dlg印刷_btnOK_Click
-            If dlg.ShowDialog(mParentForm) <> DialogResult.OK Then Exit Sub
-            MyBase.DoPrint()
-        End Using
+        If Show印刷Dialog() Then MyBase.DoPrint()
+        Dlg印刷.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Makes the dialog and shows it: True when it closed with OK. A print class that overrides DoPrint calls
+    ''' it first and reads the dialog's choices after it.
+    ''' </summary>
+    Protected Function Show印刷Dialog() As Boolean
+        Create印刷Dialog()
+        Dim dlg As AbstractDlg印刷_ダイアログ = Dlg印刷
+        dlg.btnOK.DialogResult = DialogResult.None
+        AddHandler dlg.Load, AddressOf Dlg印刷_Load
+        AddHandler dlg.btnOK.Click, AddressOf Dlg印刷_btnOK_Click
+        Return dlg.ShowDialog(mParentForm) = DialogResult.OK
+    End Function
 
     Private Sub Dlg印刷_Load(ByVal sender As Object, ByVal e As EventArgs)
         InvokeLoad時Controlセット()

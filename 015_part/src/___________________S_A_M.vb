@@ -72,6 +72,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_S_A_M : Inherit
     Private Sub Printer_Loaded印刷ダイアログ(sender As Object, e As EventArgs)
         With dlg印刷_S_A_M
             .lbl利用者.Text = Ger表示利用者氏名(mFK_利用者)
+            .lbl利用者.Height = .lbl利用者.PreferredHeight ' Mono draws no text in a label lower than its text's line: measured after the text is set
             ' From lists the last entry first and To lists the first entry first, so index 0 in
             ' both spans the whole list.
             MakeCombo(.cmb実施日From, , , False)
@@ -206,6 +207,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_S_A_M : Inherit
     End Sub
 
     Public Overrides Sub DoPrint()
+        If Not Show印刷Dialog() Then Exit Sub
         Dim MyPreview As New c印刷プレビューActiveReports( _
                            AR_en.印刷_方向.縦, 印刷ドキュメント名, fcReport印刷.Get印刷設定(), False, False)
         Dim maxIndex_DB, minIndex_DB As Integer

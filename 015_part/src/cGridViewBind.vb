@@ -4,7 +4,7 @@ Public Class cGridViewBind(Of T)
     Private m画面_基本 As c画面_基本
     Private mGridView As DataGridView
     Private mViewList() As T
-    Private mDataBinding As New BindingSource
+    Private mDataBinding As New BindingSource With {.DataSource = GetType(T)} ' typed while empty: Mono binds the columns to the type the list has when it is set
 
     Public Sub New(ByRef i画面_基本 As c画面_基本, ByRef iGridView As DataGridView)
         m画面_基本 = i画面_基本

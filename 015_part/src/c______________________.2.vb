@@ -21,6 +21,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_計画書
     Private Sub Printer_Loaded印刷ダイアログ(ByVal sender As Object, ByVal e As EventArgs)
         With dlg印刷_計画書
             .lbl利用者.Text = Ger表示利用者氏名(mFK_利用者)
+            .lbl利用者.Height = .lbl利用者.PreferredHeight ' Mono draws no text in a label lower than its text's line: measured after the text is set
             'コントロール制御
             Call AddHandler_Sub()
         End With
@@ -53,6 +54,7 @@ Public Class c印刷_サービス計画_栄養サービス計画_計画書
 
 
     Public Overrides Sub DoPrint()
+        If Not Show印刷Dialog() Then Exit Sub
         Dim preview As New FcReports.c印刷プレビューActiveReports(FcReports.AR_en.印刷_方向.A4_縦,
                                 印刷ドキュメント名, fcReport印刷.Get印刷設定(), False, False)
 

@@ -213,6 +213,109 @@ Public Class PlanJobTests
         Assert.Empty(f.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Where(Function(r) r.サービスコード = "H1"))
     End Sub
 
+    ' Whether a real click at the middle of c reaches it: the window under the point in the X server's stacking, as the
+    ' mouse finds it, is c's or one of its parts'.
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (d As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11.so.6" (d As IntPtr) As IntPtr
+    Private Declare Function XTranslateCoordinates Lib "libX11.so.6" (d As IntPtr, src As IntPtr, dst As IntPtr, x As Integer, y As Integer, ByRef dx As Integer, ByRef dy As Integer, ByRef child As IntPtr) As Boolean
+    Private Shared Function Reached(c As Control) As Boolean
+        Static d As IntPtr = XOpenDisplay(IntPtr.Zero)
+        Dim p = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Dim root = XDefaultRootWindow(d), w = root, child As IntPtr, dx, dy As Integer
+        Do
+            XTranslateCoordinates(d, root, w, p.X, p.Y, dx, dy, child)
+            If child = IntPtr.Zero Then Return c Is Control.FromChildHandle(w) OrElse c.Contains(Control.FromChildHandle(w))
+            w = child
+        Loop
+    End Function
+
+    ' 計画書(2) and モニタリング総括 stand over their background picture (PictureBox1, added last in their designers): a
+    ' click on a button or an input reaches it.
+    <Fact>
+    Public Sub Plan2AndMonitoringSummary_TheirButtonsAndInputs_TakeRealClicks()
+        Start(Plan7)
+        Dim f2 = Open(Of f施設計画書_計画書2)(1)
+        For Each c As Control In {f2.btn保存, f2.btn印刷, f2.btn行追加, f2.cmb計画作成日}
+            Assert.True(Reached(c), c.Name)
+        Next
+        Dispose()
+        Start(Plan7)
+        Dim fm = Open(Of f施設計画書_モニタリング_総括)(9)
+        For Each c As Control In {fm.btn新規, fm.btn保存, fm.btn印刷, fm.Date作成日}
+            Assert.True(Reached(c), c.Name)
+        Next
+    End Sub
+
+    ' 栄養計画's スクリーニング・アセスメント・モニタリング, for a resident with a Latin name: the inputs and buttons take real
+    ' clicks; a record entered is saved and listed with its 実施日, also after another resident was shown; 印刷 opens its
+    ' dialog with the name, OK previews the record, キャンセル prints nothing.
+    <Fact>
+    Public Sub NutritionSAM_RecordSaved_ListedAfterAnotherResident_AndPreviewedThroughItsDialog()
+        Start("Update [M_利用者_個人] Set [姓] = 'Sato', [名] = 'Ichiro'" & vbLf & "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名]) Values ('KY0002',N'川上',N'次郎')")
+        Dim f = Open(Of fサービス計画_栄養計画管理_S_A_M_GridViewInput)(0, minor:=en.タブシート_番号.施設サービス計画書_栄養計画)
+        For Each c As Control In {f.btn新規, f.btn保存, f.btn印刷, f.date実施日, f.txt要介護度_病名_特記事項等}
+            Assert.True(Reached(c), c.Name)
+        Next
+        Click(f.btn新規)
+        f.txt要介護度_病名_特記事項等.Text = "糖尿病"
+        Click(f.btn保存)
+        Dim day = fc.d日付関係.和暦YMD(Date.Today, False)
+        For Each k In {"KY0002", "KY0001"}
+            mFirstCare_共通情報.Selected利用者Key = k
+            Run.クライアントClass.カテゴリ別共通リスト_Click(k)
+        Next
+        Assert.Equal(day, f.dgView.Rows.Cast(Of DataGridViewRow).Single.Cells(0).FormattedValue)
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       Dim p = TryCast(d, Dlg印刷_サービス計画_栄養サービス計画_S_A_M)
+                       If p IsNot Nothing Then
+                           seen.Add(p.lbl利用者.Text & If(p.lbl利用者.Height < p.lbl利用者.PreferredHeight, " (cut)", ""))
+                           If seen.Count = 1 Then p.btnOK.PerformClick() Else p.Close()
+                       ElseIf TypeOf d Is FcReports.dプレビュー_ActiveReports Then
+                           seen.AddRange(CType(d, FcReports.dプレビュー_ActiveReports).Document.Pages.SelectMany(Function(g) g.AllItems).Select(Function(i) i.Text))
+                           d.Close()
+                       Else
+                           Return False
+                       End If
+                       Return True
+                   End Function
+        Click(f.btn印刷)
+        Dim printed = seen.Count
+        Click(f.btn印刷)
+        Assert.Equal("Sato Ichiro", seen(0))
+        Assert.Contains("Sato Ichiro", seen.Skip(1))
+        Assert.Contains(fc.d日付関係.和暦YMD(Date.Today, True), seen)
+        Assert.Equal({"Sato Ichiro"}, seen.Skip(printed))
+    End Sub
+
+    ' 栄養計画's 栄養ケア計画: a plan saved and printed opens its dialog with the resident's name; OK previews the plan with
+    ' the name and the program keeps running.
+    <Fact>
+    Public Sub NutritionCarePlan_Printed_ThroughItsDialog_PreviewsThePlan()
+        Start("")
+        Dim f = Open(Of fサービス計画_栄養計画管理_計画書)(2, minor:=en.タブシート_番号.施設サービス計画書_栄養計画)
+        Click(f.btn新規)
+        Click(f.btn保存)
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       Dim p = TryCast(d, Dlg印刷_サービス計画_栄養サービス計画_計画書)
+                       If p IsNot Nothing Then
+                           seen.Add(p.lbl利用者.Text)
+                           p.btnOK.PerformClick()
+                       ElseIf TypeOf d Is FcReports.dプレビュー_ActiveReports Then
+                           seen.AddRange(CType(d, FcReports.dプレビュー_ActiveReports).Document.Pages.SelectMany(Function(g) g.AllItems).Select(Function(i) i.Text))
+                           d.Close()
+                       Else
+                           Return False
+                       End If
+                       Return True
+                   End Function
+        Click(f.btn印刷)
+        Assert.Equal("佐藤 一郎", seen(0))
+        Assert.Contains("佐藤 一郎", seen.Skip(1))
+        Assert.False(Run.メインフレームForm.IsDisposed)
+    End Sub
+
     <Fact>
     Public Sub Plan1_PrintedOnANewDatabase_ShowsItsPagesInThePreview()
         Start(Plan7)
