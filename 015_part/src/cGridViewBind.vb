@@ -60,6 +60,7 @@ Public Class cGridViewBind(Of T)
             mDataBinding.Add(R)
         Next
         mGridView.DataSource = mDataBinding
+        mGridView.AutoResizeColumns() ' Mono: the grid's AllCells sizing is not applied to the rows bound after it is shown
         AutoSelection(m画面_基本.Getデータ_基本.更新キー)
         mIsSelectionChanged_OFF = False
 
