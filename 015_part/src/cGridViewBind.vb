@@ -4,7 +4,7 @@ Public Class cGridViewBind(Of T)
     Private m画面_基本 As c画面_基本
     Private mGridView As DataGridView
     Private mViewList() As T
-    Private mDataBinding As New BindingSource
+    Private mDataBinding As New BindingSource With {.DataSource = GetType(T)} ' typed while empty: Mono binds the columns to the type the list has when it is set
 
     Public Sub New(ByRef i画面_基本 As c画面_基本, ByRef iGridView As DataGridView)
         m画面_基本 = i画面_基本
@@ -60,6 +60,7 @@ Public Class cGridViewBind(Of T)
             mDataBinding.Add(R)
         Next
         mGridView.DataSource = mDataBinding
+        mGridView.AutoResizeColumns() ' Mono: the grid's AllCells sizing is not applied to the rows bound after it is shown
         AutoSelection(m画面_基本.Getデータ_基本.更新キー)
         mIsSelectionChanged_OFF = False
 
