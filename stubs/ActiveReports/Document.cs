@@ -32,8 +32,32 @@ namespace GrapeCity.ActiveReports.Document
         public string Text { get; set; }
         public TextAlignment Alignment { get; set; }
         public Color BackColor { get; set; } = Color.Transparent;
+        /// <summary>For a text control: its font's size in points.</summary>
+        public float FontSize { get; set; } = 9f;
         /// <summary>For a subreport: what its report printed there.</summary>
         public List<PageItem> Items { get; set; }
+
+        /// <summary>A full-width character's width in ems (a half-width one is half an em wide).</summary>
+        public static float Ems(char ch) => ch < 0x100 || (ch >= 0xFF61 && ch <= 0xFF9F) ? 0.5f : 1f;
+
+        /// <summary>A text's lines: its own lines, each wrapped where the next character passes width (inches; 0 = no
+        /// wrapping) at em inches a full-width character.</summary>
+        public static List<string> Lines(string text, float width, float em)
+        {
+            var lines = new List<string>();
+            foreach (var line in text.Replace("\r\n", "\n").Split('\n'))
+            {
+                int start = 0; float w = 0;
+                for (int k = 0; k < line.Length; k++)
+                {
+                    float cw = Ems(line[k]) * em;
+                    if (width > em && k > start && w + cw > width + 0.001f) { lines.Add(line.Substring(start, k - start)); start = k; w = 0; }
+                    w += cw;
+                }
+                lines.Add(line.Substring(start));
+            }
+            return lines;
+        }
     }
 
     public class Page
@@ -78,20 +102,23 @@ namespace GrapeCity.ActiveReports.Document
             return true;
         }
 
-        /// <summary>Draws a page's texts at their places (on their background; centred or right-aligned in their width when
-        /// so aligned); dpi is the graphics units per inch.</summary>
+        /// <summary>Draws a page's texts at their places in their font's size, wrapped in their width as PageItem.Lines wraps
+        /// them, a line one em high (on their background; centred or right-aligned when so aligned); dpi is the graphics
+        /// units per inch.</summary>
         public static void Draw(Page page, Graphics g, float dpi)
         {
-            using (var font = new Font("ＭＳ ゴシック", 9f))
-                foreach (var i in page.AllItems.Where(i => !string.IsNullOrEmpty(i.Text)))
+            foreach (var i in page.AllItems.Where(i => !string.IsNullOrEmpty(i.Text)))
+                using (var font = new Font("ＭＳ ゴシック", i.FontSize / 72f * dpi, GraphicsUnit.World))   // in the page's units, so the printer draws it no larger
                 {
-                    var box = new RectangleF(i.X * dpi, i.Y * dpi, i.Width * dpi, i.Height * dpi);
-                    if (i.BackColor.A > 0) using (var b = new SolidBrush(i.BackColor)) g.FillRectangle(b, box);
-                    if (i.Alignment == TextAlignment.Center || i.Alignment == TextAlignment.Right)
-                        using (var f = new StringFormat { Alignment = i.Alignment == TextAlignment.Center ? StringAlignment.Center : StringAlignment.Far })
-                            g.DrawString(i.Text, font, Brushes.Black, box, f);
-                    else
-                        g.DrawString(i.Text, font, Brushes.Black, box.X, box.Y);
+                    if (i.BackColor.A > 0) using (var b = new SolidBrush(i.BackColor)) g.FillRectangle(b, i.X * dpi, i.Y * dpi, i.Width * dpi, i.Height * dpi);
+                    float em = i.FontSize / 72f, y = i.Y;
+                    foreach (var line in PageItem.Lines(i.Text, i.Width, em))
+                    {
+                        float room = i.Width - line.Sum(PageItem.Ems) * em;
+                        float x = i.X + (i.Alignment == TextAlignment.Center ? room / 2 : i.Alignment == TextAlignment.Right ? room : 0);
+                        g.DrawString(line, font, Brushes.Black, x * dpi, y * dpi, StringFormat.GenericTypographic);
+                        y += em;
+                    }
                 }
         }
     }

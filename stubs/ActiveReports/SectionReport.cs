@@ -66,7 +66,7 @@ namespace GrapeCity.ActiveReports
             readonly List<TextBox> summed;
             readonly List<KeyValuePair<PageItem, TextBox>> pageCounts = new List<KeyValuePair<PageItem, TextBox>>();
             Page page;
-            float y, bottom;
+            float y, bottom, underlay;
             bool bodyOnPage;
             int openGroups;
 
@@ -214,13 +214,16 @@ namespace GrapeCity.ActiveReports
                 s.OnBeforePrint();
                 float top = y, height = s.Height;
                 var items = subItems ?? page.Items;
-                var grown = new List<KeyValuePair<float, float>>();   // a subreport's designed bottom, and how much it grew
+                // A control that grows (a text box's text, a subreport's report) pushes down the controls below it: each
+                // control is pushed as far as the control above it that was pushed and grew the most.
+                var grown = new List<KeyValuePair<float, float>>();   // a control's designed bottom, how far it pushes those below
                 foreach (var c in s.Controls.Cast<ARControl>().OrderBy(c => c.Top))
                 {
                     if (!c.Visible) continue;
-                    float dy = grown.Where(g => g.Key <= c.Top).Sum(g => g.Value);   // pushed down by subreports above it
-                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Width = c.Width, Height = c.Height, Text = c.PrintedText };
-                    if (c is TextControl tc) { item.Alignment = tc.Alignment; item.BackColor = tc.BackColor; }
+                    float dy = grown.Where(g => g.Key <= c.Top + 0.001f).Select(g => g.Value).DefaultIfEmpty(0).Max();
+                    float h = c is TextControl g0 ? g0.GrownHeight() : c.Height;
+                    var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Width = c.Width, Height = h, Text = c.PrintedText };
+                    if (c is TextControl tc) { item.Alignment = tc.Alignment; item.BackColor = tc.BackColor; item.FontSize = tc.Font.SizeInPoints; }
                     items.Add(item);
                     if (c is TextBox t && t.SummaryType == SummaryType.PageCount && t.SummaryRunning == SummaryRunning.None)
                         pageCounts.Add(new KeyValuePair<PageItem, TextBox>(item, t));
@@ -228,13 +231,16 @@ namespace GrapeCity.ActiveReports
                     {
                         item.Items = new List<PageItem>();
                         sr.Report.ParentReport = r;
-                        float h = new Runner(sr.Report, item.Items, item.X, item.Y).Go();
+                        h = Math.Max(c.Height, new Runner(sr.Report, item.Items, item.X, item.Y).Go());
                         sr.Report.ParentReport = null;
-                        grown.Add(new KeyValuePair<float, float>(c.Top + c.Height, Math.Max(0, h - c.Height)));
                     }
+                    grown.Add(new KeyValuePair<float, float>(c.Top + c.Height, dy + h - c.Height));
                 }
-                height += grown.Sum(g => g.Value);
+                height += grown.Select(g => g.Value).DefaultIfEmpty(0).Max();
                 y = top + height;
+                // A group header that underlays the next section has that section print beside it, from its own top.
+                if (s is GroupHeader gh && gh.UnderlayNext) { underlay = y; y = top; }
+                else if (!fixedSection) { y = Math.Max(y, underlay); underlay = 0; }
                 s.OnAfterPrint();
                 if (subItems == null && !fixedSection && (s.NewPage == NewPage.After || s.NewPage == NewPage.BeforeAfter)) EndPage();
             }
@@ -250,7 +256,7 @@ namespace GrapeCity.ActiveReports
                 r.PageNumber = r.Document.Pages.Count;
                 foreach (var t in summed.Where(t => t.SummaryType == SummaryType.PageTotal)) { t.Summed.Clear(); t.Distinct.Clear(); }
                 r.PageStart?.Invoke(r, EventArgs.Empty);
-                y = ps.Margins.Top;
+                y = ps.Margins.Top; underlay = 0;
                 bottom = page.Height - ps.Margins.Bottom - (First<PageFooter>()?.Height ?? 0);
                 bodyOnPage = false;
                 Print(First<PageHeader>());

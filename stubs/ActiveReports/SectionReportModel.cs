@@ -32,7 +32,10 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         public object Tag { get; set; }
         public bool AnchorBottom { get; set; }
         public Section Parent { get; internal set; }
-        public string Style { get; set; } = "";
+        string style = "";
+        /// <summary>The control's CSS-like style; a text control takes its text-align and font-size from it.</summary>
+        public string Style { get => style; set { style = value ?? ""; OnStyle(); } }
+        internal virtual void OnStyle() { }
         public Border Border { get; set; } = new Border();
         /// <summary>The text this control prints, as the report's code or data left it.</summary>
         public virtual string PrintedText => null;
@@ -62,6 +65,26 @@ namespace GrapeCity.ActiveReports.SectionReportModel
         public string HyperLink { get; set; }
         public override string PrintedText => Text;
         internal override void Bind(object value) => Text = value == null || value is DBNull ? "" : value.ToString();
+        internal override void OnStyle()
+        {
+            foreach (var rule in Style.Split(';'))
+            {
+                var kv = rule.Split(':');
+                if (kv.Length != 2) continue;
+                string key = kv[0].Trim(), value = kv[1].Trim();
+                if (key == "text-align" && Enum.TryParse(value, true, out TextAlignment a)) Alignment = a;
+                if (key == "font-size" && float.TryParse(value.Replace("pt", ""), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out float size))
+                    Font = new Font(Font.FontFamily, size);
+            }
+        }
+        /// <summary>The height its text needs at its font, as PageItem.Lines wraps it, a line one em high; with CanGrow off
+        /// (or for a label), its own height.</summary>
+        internal float GrownHeight()
+        {
+            if (!(this is TextBox) || !CanGrow || string.IsNullOrEmpty(Text)) return Height;   // a label keeps its height
+            float em = Font.SizeInPoints / 72f;
+            return Math.Max(Height, Document.PageItem.Lines(Text, MultiLine && WrapMode != WrapMode.NoWrap ? Width : 0, em).Count * em);
+        }
     }
 
     public class Label : TextControl { }
