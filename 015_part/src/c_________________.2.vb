@@ -76,6 +76,7 @@ Public Class c印刷_施設計画書_モニタリング総括
     End Sub
 
     Public Overrides Sub DoPrint()
+        If Not Show印刷Dialog() Then Exit Sub
         '印刷プレビュー準備
         Dim frm As New FcReports.c印刷プレビューActiveReports(AR_en.印刷_方向.Portrait, Me.印刷ドキュメント名, fcReport印刷.Get印刷設定, False, False)
 

@@ -230,7 +230,7 @@ Public Class PlanJobTests
     End Function
 
     ' 計画書(2) and モニタリング総括 stand over their background picture (PictureBox1, added last in their designers): a
-    ' click on a button or an input reaches it.
+    ' click on a button or an input reaches it. モニタリング総括's 印刷 goes through its dialog.
     <Fact>
     Public Sub Plan2AndMonitoringSummary_TheirButtonsAndInputs_TakeRealClicks()
         Start(Plan7)
@@ -244,6 +244,28 @@ Public Class PlanJobTests
         For Each c As Control In {fm.btn新規, fm.btn保存, fm.btn印刷, fm.Date作成日}
             Assert.True(Reached(c), c.Name)
         Next
+        ' Its 印刷 opens its dialog with the resident's name; OK previews the record, キャンセル prints nothing.
+        Click(fm.btn新規)
+        Dim seen As New List(Of String)
+        OnDialog = Function(d)
+                       Dim p = TryCast(d, Dlg印刷_施設計画書_モニタリング総括)
+                       If p IsNot Nothing Then
+                           seen.Add(p.lbl利用者.Text)
+                           If seen.Count = 1 Then p.btnOK.PerformClick() Else p.Close()
+                       ElseIf TypeOf d Is FcReports.dプレビュー_ActiveReports Then
+                           seen.AddRange(CType(d, FcReports.dプレビュー_ActiveReports).Document.Pages.SelectMany(Function(g) g.AllItems).Select(Function(i) i.Text))
+                           d.Close()
+                       Else
+                           Return False
+                       End If
+                       Return True
+                   End Function
+        Click(fm.btn印刷)
+        Dim printed = seen.Count
+        Click(fm.btn印刷)
+        Assert.Equal("佐藤 一郎", seen(0))
+        Assert.Contains("佐藤 一郎 様", seen.Skip(1))
+        Assert.Equal({"佐藤 一郎"}, seen.Skip(printed))
     End Sub
 
     ' 栄養計画's スクリーニング・アセスメント・モニタリング, for a resident with a Latin name: the inputs and buttons take real
