@@ -216,11 +216,13 @@ namespace GrapeCity.ActiveReports
                 var items = subItems ?? page.Items;
                 // A control that grows (a text box's text, a subreport's report) pushes down the controls below it: each
                 // control is pushed as far as the control above it that was pushed and grew the most.
-                var grown = new List<KeyValuePair<float, float>>();   // a control's designed bottom, how far it pushes those below
+                // (a control beginning at the grower's own top stands beside it, not below: the sheets built without a designer
+                // put every control at 0, 0)
+                var grown = new List<Tuple<float, float, float>>();   // a control's designed top and bottom, how far it pushes those below
                 foreach (var c in s.Controls.Cast<ARControl>().OrderBy(c => c.Top))
                 {
                     if (!c.Visible) continue;
-                    float dy = grown.Where(g => g.Key <= c.Top + 0.001f).Select(g => g.Value).DefaultIfEmpty(0).Max();
+                    float dy = grown.Where(g => g.Item1 < c.Top && g.Item2 <= c.Top + 0.001f).Select(g => g.Item3).DefaultIfEmpty(0).Max();
                     float h = c is TextControl g0 ? g0.GrownHeight() : c.Height;
                     var item = new PageItem { Section = s.Name, Name = c.Name, X = x0 + MarginLeft + c.Left, Y = top + c.Top + dy, Width = c.Width, Height = h, Text = c.PrintedText };
                     if (c is TextControl tc) { item.Alignment = tc.Alignment; item.BackColor = tc.BackColor; item.FontSize = tc.Font.SizeInPoints; }
@@ -234,9 +236,9 @@ namespace GrapeCity.ActiveReports
                         h = Math.Max(c.Height, new Runner(sr.Report, item.Items, item.X, item.Y).Go());
                         sr.Report.ParentReport = null;
                     }
-                    grown.Add(new KeyValuePair<float, float>(c.Top + c.Height, dy + h - c.Height));
+                    grown.Add(Tuple.Create(c.Top, c.Top + c.Height, dy + h - c.Height));
                 }
-                height += grown.Select(g => g.Value).DefaultIfEmpty(0).Max();
+                height += grown.Select(g => g.Item3).DefaultIfEmpty(0).Max();
                 y = top + height;
                 // A group header that underlays the next section has that section print beside it, from its own top.
                 if (s is GroupHeader gh && gh.UnderlayNext) { underlay = y; y = top; }
