@@ -117,7 +117,7 @@ Module mFAX連絡票
             .height = 30
         End With
 
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Fontsize = 12
             .FontBold = False
@@ -148,14 +148,14 @@ Module mFAX連絡票
             .left = LineHeight + 250
             .height = 90
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "ＦＡＸ"
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .left = LineHeight + 750
             .width = 150
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Fontsize = 16
             .FontBold = True
@@ -166,7 +166,7 @@ Module mFAX連絡票
             .NoFrame = False
             .width = 400
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Fontsize = 8
             .FontBold = False
@@ -209,13 +209,13 @@ Module mFAX連絡票
         ' tmp keeps the row's label cell, so the next label is copied from it rather than from the
         ' value cell whose width was changed.
         Dim tmp As c印刷_Cell = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "(" & _jigyosyoNo & ") " & _jigyosyoMei
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "サービス計画事業所名"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
@@ -225,7 +225,7 @@ Module mFAX連絡票
         ' Code 43 overwrites the same three strings, so the code 0 office name must already be
         ' printed before this call.
         Call mCashManager.Get自社情報_JigyosyoNo(43, _subJigyosyoMei, _jigyosyoNo, _jigyosyoMei, False, False, "", "")
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             If _jigyosyoNo <> "" Then
                 ' From here jigyosyo is the code 43 office, so the address, TEL and FAX below
@@ -236,14 +236,14 @@ Module mFAX連絡票
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "住　所"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
             .width = 120
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             ' The postal prefix is written only when a postal code is present.
             If jigyosyo.住所_郵便番号 <> "" Then .Text1 = "〒" & jigyosyo.住所_郵便番号 & " "
@@ -251,31 +251,31 @@ Module mFAX連絡票
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "ＴＥＬ"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = jigyosyo.TEL
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = 550
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "ＦＡＸ"
             .width = 120
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = jigyosyo.FAX
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "担当者名"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
@@ -283,7 +283,7 @@ Module mFAX連絡票
         End With
         tmp = Cell
 
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         Dim 作成者Key As String
         作成者Key = PropRes.LoginUserId
         With Cell
@@ -308,66 +308,66 @@ Module mFAX連絡票
             If Not .EOF Then 利用者数 = mAdo.Null2Int(.GetInt("Cnt"))
         End With
 
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .Text1 = "利用者数：" & 利用者数 & "名"
             .FrameBold = 1
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "Ｏ　Ｓ種別"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
             .width = 190
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = fc.aシステム関係.GetOS_VersionInfo()
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "ＣＰＵ種別"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
             .width = 190
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = fc.aシステム関係.GetCPU種別()
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "画面解像度"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
             .width = 190
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             ' Size of the primary screen only, in pixels.
             .Text1 = " " & My.Computer.Screen.Bounds.Width & "×" & My.Computer.Screen.Bounds.Height
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = 450
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "搭載メモリ容量"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
             .width = 450
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "約 " & fc.aシステム関係.Get物理メモリサイズ_MB単位() & " MB "
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "ドライブ情報"
             .TextAlignH = en.印刷セル_テキスト印刷位置.中央
@@ -375,7 +375,7 @@ Module mFAX連絡票
         End With
         tmp = Cell
 
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
 
         xxx = 1
         i = 0
@@ -412,37 +412,37 @@ Module mFAX連絡票
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "パソコン区分"
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "デスクトップ・ノート"
             .FrameBold = 6
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "プリンター名"
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = fc.aシステム関係.Get通常使うプリンター名()
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "外部バックアップの手段**"
             .width = 440
             .height = 120
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = "無し ・ USBメモリ ・ MO ・ CD-R(W) ・ DVD"
             .Text2 = "その他（　　　　　　　　）"
@@ -450,7 +450,7 @@ Module mFAX連絡票
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "インス　"
             .Text2 = "トール先"
@@ -458,7 +458,7 @@ Module mFAX連絡票
             .height = 170
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .width = MAXLen - .left
         End With
@@ -471,14 +471,14 @@ Module mFAX連絡票
             .Text3 = " (DB) " & PropDB.MSEE_インストールフォルダ
             .top = .top + 0
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "Ｖｅｒ"
             .width = 120
             .height = 130
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .width = MAXLen - .left
         End With
@@ -496,7 +496,7 @@ Module mFAX連絡票
             .Text3 = " PC名：" & fc.nネットワーク関係.コンピュータ名() & " Server名：" & Server & " Client:" & m認証.Calc認証番号からクライアント数_計算("", "")
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .NoFrame = True
@@ -507,7 +507,7 @@ Module mFAX連絡票
             .width = 0
             .height = 30
         End With
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Fontsize = 8
             .Text1 = "※ お手数ですが、太枠内はお客さまがご記入ください。"
@@ -527,7 +527,7 @@ Module mFAX連絡票
             .Text1 = "連絡区分**"
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = " 要望　・　質問　・　トラブル"
             .FrameBold = 6
@@ -535,23 +535,23 @@ Module mFAX連絡票
             ' Right-column cells end at MAXLen_A, the form's right edge.
             .width = MAXLen_A - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "標　　　　題"
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .FrameBold = 6
             .width = MAXLen_A - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .Text1 = "機能名**"
             .height = 140
         End With
         tmp = Cell
-        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.下, 1)
+        Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
         With Cell
             .Text1 = ""
             Dim args() As String
@@ -579,7 +579,7 @@ Module mFAX連絡票
             .TextAlignH = en.印刷セル_テキスト印刷位置.左
             .width = MAXLen_A - .left
         End With
-        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.右, 1)
+        Cell = Cell.CellCopy(tmp, pgAllData, en.印刷セル_コピー方向.下, 1)
         With Cell
             .FrameBold = 6
             .width = MAXLen_A - .left
