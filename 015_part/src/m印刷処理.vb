@@ -92,11 +92,12 @@ Module m印刷処理
     ''' </summary>
     Public Sub 画面ハードコピー(ByVal isPrint As Boolean)
         Dim frm As Form = Run.メインフレームForm
-        If frm Is Nothing OrElse frm.Width <= 0 OrElse frm.Height <= 0 Then Exit Sub
-        Dim bmp As New Bitmap(frm.Width, frm.Height)
+        If frm Is Nothing OrElse frm.ClientSize.Width <= 0 OrElse frm.ClientSize.Height <= 0 Then Exit Sub
+        Dim bmp As New Bitmap(frm.ClientSize.Width, frm.ClientSize.Height)
         ' From the screen: Mono's DrawToBitmap draws the frame's own background alone, none of its child windows.
+        ' The client area only: the frame's outer size from its location takes in the screen below and right of it.
         Using g As Graphics = Graphics.FromImage(bmp)
-            g.CopyFromScreen(frm.Location, Point.Empty, frm.Size)
+            g.CopyFromScreen(frm.PointToScreen(Point.Empty), Point.Empty, frm.ClientSize)
         End Using
         fc._印刷ビットマップ_データ = bmp
         If Not isPrint Then Exit Sub
