@@ -46,8 +46,8 @@ Public Class c印刷_日常業務_報告連絡管理
 
     Protected Overrides ReadOnly Property Its印刷方向 As FCLib.en.印刷_方向
         Get
-            ' The report list is always printed landscape.
-            Return FCLib.en.印刷_方向.横
+            ' The report list is always printed portrait (its page is 1810 wide and runs down to 2750).
+            Return FCLib.en.印刷_方向.縦
         End Get
     End Property
 
