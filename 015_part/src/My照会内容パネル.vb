@@ -8,9 +8,15 @@ Public Class My照会内容パネル
     Private ReadOnly Panel追加行 As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
     Private WithEvents btn行追加 As New Button With {.Text = "行追加", .Dock = DockStyle.Top}
     Private WithEvents btn行削除 As New Button With {.Text = "行削除", .Dock = DockStyle.Top}
+    ''' <summary>The rows' heading: each column's upper and lower box, as My照会内容行 places them.</summary>
+    Private ReadOnly pnl見出し As New Panel With {.Dock = DockStyle.Top, .Height = 36}
 
     Public Sub New()
-        Controls.AddRange({Panel追加行, btn行削除, btn行追加})
+        For Each col As String In {"照会先", "照会年月日", "照会内容", "回答者氏名", "回答年月日", "回答内容"}
+            Dim i As Integer = pnl見出し.Controls.Count
+            pnl見出し.Controls.Add(New Label With {.Text = col, .Location = New Point(If(i Mod 3 = 2, 420, (i Mod 3) * 210), 2 + (i \ 3) * 17), .AutoSize = True})
+        Next
+        Controls.AddRange({Panel追加行, pnl見出し, btn行削除, btn行追加})
     End Sub
 
     Public Overrides ReadOnly Property 画面_Pnl追加行 As Panel
