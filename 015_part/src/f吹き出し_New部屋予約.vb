@@ -22,19 +22,23 @@ Public Class f吹き出し_New部屋予約
 
     Public ReadOnly chk氏名を直接入力 As New CheckBox With {.Text = "氏名を直接入力", .Left = 10, .Top = 62, .AutoSize = True}
     Public ReadOnly txt予約者氏名 As New TextBox With {.Left = 130, .Top = 60, .Width = 150}
+    Public ReadOnly lbl性別 As New Label With {.Text = "性別", .Left = 10, .Top = 90, .AutoSize = True}
     Public ReadOnly cmb性別 As New ComboBox With {.Left = 130, .Top = 86, .Width = 80, .DropDownStyle = ComboBoxStyle.DropDownList}
     Public ReadOnly zBase保険者情報 As New Panel With {.Left = 220, .Top = 86, .Width = 330, .Height = 24}
-    Public ReadOnly txt保険者番号 As New TextBox With {.Left = 0, .Top = 0, .Width = 120, .ReadOnly = True}
-    Public ReadOnly txt被保険者番号 As New TextBox With {.Left = 130, .Top = 0, .Width = 150, .ReadOnly = True}
+    Public ReadOnly lbl保険者番号 As New Label With {.Text = "保険者番号", .Left = 0, .Top = 4, .AutoSize = True}
+    Public ReadOnly txt保険者番号 As New TextBox With {.Left = 60, .Top = 0, .Width = 66, .ReadOnly = True}
+    Public ReadOnly lbl被保険者番号 As New Label With {.Text = "被保険者番号", .Left = 134, .Top = 4, .AutoSize = True}
+    Public ReadOnly txt被保険者番号 As New TextBox With {.Left = 206, .Top = 0, .Width = 110, .ReadOnly = True}
     Public ReadOnly lbl居宅介護支援事業所名 As New Label With {.Text = "居宅介護支援事業所名", .Left = 10, .Top = 118, .AutoSize = True}
     Public ReadOnly hist居宅介護支援事業所名 As New MyHistoryCombo With {.Left = 130, .Top = 114, .Width = 150, .Height = 22}
     Public ReadOnly lblケアマネ氏名 As New Label With {.Text = "ケアマネ氏名", .Left = 290, .Top = 118, .AutoSize = True}
     Public ReadOnly histケアマネ氏名 As New MyHistoryCombo With {.Left = 370, .Top = 114, .Width = 170, .Height = 22}
 
-    Public ReadOnly pnl利用形態 As New Panel With {.Left = 10, .Top = 142, .Width = 200, .Height = 24}
+    Public ReadOnly pnl利用形態 As New Panel With {.Left = 10, .Top = 142, .Width = 156, .Height = 24}
     Public ReadOnly radioショート用 As New RadioButton With {.Text = "ショート用", .Left = 0, .Top = 2, .AutoSize = True}
     Public ReadOnly radio老健用 As New RadioButton With {.Text = "老健用", .Left = 100, .Top = 2, .AutoSize = True}
-    Public ReadOnly cmb居住の種類 As New ComboBox With {.Left = 220, .Top = 142, .Width = 120, .DropDownStyle = ComboBoxStyle.DropDownList}
+    Public ReadOnly lbl居住の種類 As New Label With {.Text = "居住の種類", .Left = 166, .Top = 146, .AutoSize = True}
+    Public ReadOnly cmb居住の種類 As New ComboBox With {.Left = 226, .Top = 142, .Width = 116, .DropDownStyle = ComboBoxStyle.DropDownList}
     Public ReadOnly Label13 As New Label With {.Text = "多床室摘要理由", .Left = 350, .Top = 146, .AutoSize = True}
     Public ReadOnly cmb多床室摘要理由 As New ComboBox With {.Left = 440, .Top = 142, .Width = 110, .DropDownStyle = ComboBoxStyle.DropDownList}
     ''' <summary>重度療養管理加算's 摘要: in pnl加減算, named so that the panel's loops fill it with the 摘要 and leave its value to the bubble.</summary>
@@ -75,9 +79,9 @@ Public Class f吹き出し_New部屋予約
         ClientSize = New Size(560, 784)
         pnl利用形態.Controls.AddRange({radioショート用, radio老健用})
         pnl加減算.Controls.AddRange({chk21短期_医療連携強化加算, cmb短期21_利用者の状態, chk療養食加算, cmb療養食加算回数, cmb排せつ支援開始月, cmb入所者の状態})
-        zBase保険者情報.Controls.AddRange({txt保険者番号, txt被保険者番号})
+        zBase保険者情報.Controls.AddRange({lbl保険者番号, txt保険者番号, lbl被保険者番号, txt被保険者番号})
         base背景.Controls.AddRange({lblサービス種類タイトル, btnOK, btnCancel, btn削除, Label3, hist予約担当者, Label4, date予約有効期限, chk予約確定,
-            chk氏名を直接入力, txt予約者氏名, cmb性別, zBase保険者情報, lbl居宅介護支援事業所名, hist居宅介護支援事業所名, lblケアマネ氏名, histケアマネ氏名, pnl利用形態, cmb居住の種類, Label13,
+            chk氏名を直接入力, txt予約者氏名, lbl性別, cmb性別, zBase保険者情報, lbl居宅介護支援事業所名, hist居宅介護支援事業所名, lblケアマネ氏名, histケアマネ氏名, pnl利用形態, lbl居住の種類, cmb居住の種類, Label13,
             cmb多床室摘要理由, dateカレンダー_開始日, dateカレンダー_終了日, lbl開始時刻, time開始時刻, lbl終了時刻, time終了時刻, btn退所日の設定,
             lbl期間_開始日, lbl期間_終了日, lblDuration, lbl短期集中リハビリ_開始日, MyDate1, chk老健_重度療養管理加算, pnl加減算, date初期加算_開始日, My付帯サービス一覧リスト1, My部屋吹き出し_居住サービス一覧リスト1})
         Controls.AddRange({picタイトル, base背景})
