@@ -2184,6 +2184,19 @@ NEXT_REC:
   End Function
 
   ''' <summary>
+  ''' The invoice's addressee for 請求書住所区分 i, chosen as 宛名ラベル印刷 chooses it: 1 to 3 contact 1 to 3, any other
+  ''' the resident himself. Postal code, address to 住所 (住所1), 住所2, name, relation.
+  ''' </summary>
+  Public Function Get請求書送付先(ByVal i As Integer) As String()
+    Select Case i
+      Case 1 : Return {Renraku1_YubinNo, Renraku1_JusyoKen & Renraku1_JusyoSiku & Renraku1_JusyoSonota1, Renraku1_JusyoSonota2, Renraku1_Simei, Renraku1_Kankei}
+      Case 2 : Return {Renraku2_YubinNo, Renraku2_JusyoKen & Renraku2_JusyoSiku & Renraku2_JusyoSonota1, Renraku2_JusyoSonota2, Renraku2_Simei, Renraku2_Kankei}
+      Case 3 : Return {Renraku3_YubinNo, Renraku3_JusyoKen & Renraku3_JusyoSiku & Renraku3_JusyoSonota1, Renraku3_JusyoSonota2, Renraku3_Simei, Renraku3_Kankei}
+      Case Else : Return {yubinNo, JusyoKen & JusyoSiku & JusyoSonota1, JusyoSonota2, simei, "本人"}
+    End Select
+  End Function
+
+  ''' <summary>
   ''' Finds the admission period containing the given date. With is入退所履歴のみ参照する and no period found,
   ''' all outputs stay empty; otherwise the resident's own fields are the fallback.
   ''' </summary>

@@ -16,6 +16,9 @@ Partial Public Class c利用者_基本画面
         AddHandler クライアントForm.btn新規登録_TM.Click, AddressOf btn新規登録_TM_Click
         ' The items a loaded 預金科目 is written as (cデータ_利用者_基本.LoadData_Ado), as the office's own screen lists them.
         クライアントForm.cmb預金科目.Items.AddRange({New cComboData("1.普通預金", "1.普通預金"), New cComboData("2.当座預金", "2.当座預金")})
+        ' 送付先指定 (請求書住所区分, nvarchar(8)) stores the number 宛名ラベル印刷 and the invoice read; its labels show that addressee.
+        クライアントForm.cmb請求書送付先.Items.AddRange({New cComboData("0.利用者宅住所", "0"), New cComboData("1.連絡先1", "1"), New cComboData("2.連絡先2", "2"), New cComboData("3.連絡先3", "3")})
+        AddHandler クライアントForm.cmb請求書送付先.SelectedIndexChanged, Sub() Show送付先()
         With クライアントForm
             .cmb入退所情報_入所前の状況.Items.AddRange(mComSub.Get_入所前の状況())
             .cmb入退所情報_退所後の状況.Items.AddRange(mComSub.Get_退所後の状況())
@@ -63,14 +66,14 @@ Partial Public Class c利用者_基本画面
 
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
-        Show入退所情報()
+        Show入退所情報() : Show送付先()
     End Sub
 
     ''' <summary>An empty sheet has no stays.</summary>
     Public Overrides Function InvokeClearData() As Boolean
         mData._入退所情報リスト.Clear() : mData._入退所情報_削除済みデータリスト.Clear()
         InvokeClearData = MyBase.InvokeClearData()
-        Show入退所情報()
+        Show入退所情報() : Show送付先()
     End Function
 
     ''' <summary>A copy is another resident: the stays shown are not its own (saved, they would move to it).</summary>
@@ -105,6 +108,13 @@ Partial Public Class c利用者_基本画面
             .lbl入所日付.Text = fc.d日付関係.和暦YMD(o入所日) : .lbl退所日付.Text = fc.d日付関係.和暦YMD(o退所日)
             .lbl入所前の状況.Text = o入所前の状況 : .lbl退所後の状況.Text = o退所後の状況
         End With
+    End Sub
+
+    ''' <summary>送付先指定's labels: the chosen addressee's postal code, and address and name, as saved (nothing for a resident not yet saved).</summary>
+    Private Sub Show送付先()
+        Dim a As String() = mCashManager.Get利用者情報(If(mData.更新キー = "", "", mData.PK_利用者)).Get請求書送付先(クライアントForm.cmb請求書送付先.SelectedIndex)
+        クライアントForm.lbl送付先指定_郵便番号.Text = If(a(0) = "", "", "〒" & a(0))
+        クライアントForm.lbl送付先指定_住所と氏名情報.Text = If(a(1) & a(3) = "", "", (a(1) & a(2) & "　" & a(3)).Trim("　"c) & If(a(4) = "", "", "　（" & a(4) & "）"))
     End Sub
 
     Private Sub lst入退所情報_Click(i As Integer, ByRef obj As cComboData)
