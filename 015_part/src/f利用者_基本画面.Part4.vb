@@ -53,7 +53,7 @@ Partial Public Class f利用者_基本画面
         For Each r As RadioButton In {Me.radioお支払い方法_集金, Me.radioお支払い方法_口座自動引落, Me.radioお支払い方法_指定口座振込, Me.radioお支払い方法_その他}
             r.Text = {"集金", "口座自動引落", "指定口座振込", "その他"}((y - 20) \ 56)
             r.Name = "radioお支払い方法_" & r.Text
-            r.Tag = "支払方法,varchar,20," & r.Text
+            r.Tag = "支払方法,varchar,20," & {"現金集金", "口座自動引落", "指定口座振込", "その他"}((y - 20) \ 56) ' 集金 stores 現金集金 (cデータ_利用者_基本.支払い方法_現金集金)
             r.AutoSize = True
             r.Location = New Point(15, y)
             y += 56
