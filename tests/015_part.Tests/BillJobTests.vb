@@ -20,7 +20,7 @@ Public Class BillJobTests
     End Sub
 
     ' Opens the program on a 特養 database: one office, residents U1 (要介護３) and U2 (要介護４) with confirmed bookings of multi-bed rooms 101 and 102 (as the booking dialog makes them) from this month's 1st (or 予約開始).
-    Private Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing, Optional 予約の居住サービス As String = "")
+    Friend Shared Sub Start(Optional more As String = "", Optional 予約開始 As Date = Nothing, Optional 予約の居住サービス As String = "")
         StartTests.NewDb("FirstCareV7_特養", more & vbLf & String.Format(
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名]) Values ('S1',N'山田',N'花子')" & vbLf &
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分]) Values ('J1','1370000001',N'さくら苑',N'5.その他')" & vbLf &
@@ -44,7 +44,7 @@ Public Class BillJobTests
 
     ' Answers every message box and dialog with its Yes (or OK, or 実行 of OK_Button) button (No to a text holding noTo), as a user who goes ahead, and notes their texts;
     ' a save dialog is given the file saveAs (typed into its file-name box) and saves.
-    Private Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing, Optional saveAs As String = Nothing) As Timer
+    Friend Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing, Optional saveAs As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
@@ -62,7 +62,7 @@ Public Class BillJobTests
     End Function
 
     ' A button's click as the user's, also while the frame another test class left is hidden (PerformClick needs it shown).
-    Private Shared Sub Click(b As Control)
+    Friend Shared Sub Click(b As Control)
         b.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
@@ -119,7 +119,7 @@ Public Class BillJobTests
     End Sub
 
     ' 施設実績管理 → 一覧表示 of the month (chosen in its own month list): 実績の一括月展開 with everyone checked; notes the dialog's count.
-    Private Shared Function BulkExpand(月 As Date, boxes As List(Of String)) As String
+    Friend Shared Function BulkExpand(月 As Date, boxes As List(Of String)) As String
         Dim 件数 As String = Nothing
         Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_一覧表示, 0)
         Application.DoEvents()
