@@ -97,7 +97,8 @@ Public Class c印刷プレビュー
         Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
         If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
         text = c.prefix & text & c.Suffix
-        Dim f As New StringFormat
+        ' A text keeps its trailing spaces: they keep a right-aligned amount off its frame (年額レポート, the invoice's 円).
+        Dim f As New StringFormat(StringFormatFlags.MeasureTrailingSpaces)
         f.Alignment = CType(c.TextAlignH, StringAlignment)
         f.LineAlignment = If(c.NoTextalignV, StringAlignment.Near, CType(c.TextAlignV, StringAlignment))
         ' The font's points become 0.1 mm: one point is 0.3528 mm. A cell made without the list (New c印刷_Cell) has no
@@ -108,10 +109,11 @@ Public Class c印刷プレビュー
         Dim box As New RectangleF(c.left + c.AdjTextLeft, c.top + c.AdjTextTop, c.width, c.height)
         ' A cell with no room for a wrapped line keeps each line of its text on one, at its size, past the cell's edges
         ' where it is wider; only a cell given a MinFontSize (the cell's text options) shrinks such a line, half a point
-        ' at a time, down to that size. A cell 0 or 1 wide is an anchor: its text begins there, or ends there if right-aligned.
+        ' at a time, down to that size. A cell 0 or 1 wide is an anchor: its text begins there, or ends there if right-aligned;
+        ' a cell 0 high is one its text stands on, whatever its vertical alignment (報告連絡's header above its underlines).
         ' A line's height from the font itself: Mono's printer graphics (points) give GetHeight(g) too small.
         If c.width <= 1 OrElse c.height < (text.Split(CChar(vbLf)).Length + 1) * fnt.Size * fnt.FontFamily.GetLineSpacing(fnt.Style) / fnt.FontFamily.GetEmHeight(fnt.Style) Then
-            f.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
+            f.FormatFlags = f.FormatFlags Or StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
             Do While c.MinFontSize > 0 AndAlso size > c.MinFontSize AndAlso c.width < g.MeasureString(text, fnt, PointF.Empty, f).Width
                 size -= 0.5F
                 fnt.Dispose()
@@ -122,6 +124,11 @@ Public Class c印刷プレビュー
             Dim w As Single = g.MeasureString(text, fnt, PointF.Empty, f).Width
             box = New RectangleF(If(f.Alignment = StringAlignment.Far, box.Right - w, box.Left), box.Top, w, box.Height)
             f.Alignment = StringAlignment.Near
+        End If
+        If c.height = 0 Then
+            Dim h As Single = g.MeasureString(text, fnt, PointF.Empty, f).Height
+            box = New RectangleF(box.Left, box.Top - h, box.Width, h)
+            f.LineAlignment = StringAlignment.Near
         End If
         Using b As New SolidBrush(c.FontColor)
             g.DrawString(text, fnt, b, box, f)

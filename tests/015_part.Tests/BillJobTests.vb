@@ -302,6 +302,11 @@ Public Class BillJobTests
         For Each row In {({"佐藤 一郎", "131003・0000000001", "19,500円", "0円", "0円", "19,500円"}), ({"鈴木 二郎", "131003・0000000002", "21,000円", "0円", "0円", "21,000円"}), ({"総合計", "40,500円", "0円", "0円", "40,500円"})}
             Assert.Equal(row, 印字.Skip(印字.IndexOf(row(0))).Take(row.Length))
         Next
+        ' The title, a cell 0 high, stands on its top: above the grey band that begins there, not struck through by it.
+        Dim page = m印刷処理.PrintDataListOfList.Single, title = page.First(Function(c) c.Text1 = "利用者請求一覧表")
+        Dim band = page.First(Function(c) c.BackColor.ToArgb <> Color.White.ToArgb AndAlso c.top = title.top)
+        Assert.Equal(0, title.height)
+        Assert.InRange(Ink(New Rectangle(title.left, title.top - 100, title.width, 200), title).Max(Function(i) i.Y), title.top - 60, band.top - 1)
     End Sub
 
     <Fact>
@@ -424,6 +429,10 @@ Public Class BillJobTests
         ' The title and note unframed (印刷_枠指定_なし), the table framed (印刷_枠指定_あり).
         Dim page = m印刷処理.PrintDataListOfList.Single
         Assert.Equal({True, True, False}, {"売掛入金管理年額レポート", "※ （）内は前月繰越分も含む", "売り上げ"}.Select(Function(t) page.First(Function(c) c.Text1 = t).NoFrame))
+        ' The first month's 【合計】 amount keeps its trailing spaces: it ends clear of its frame (the line to 回収区分).
+        Dim amount = page.First(Function(c) c.NoFrame AndAlso c.TextAlignH = en.印刷セル_テキスト印刷位置.右 AndAlso Trim(c.Text1) = "19,500")
+        Dim frame = page.First(Function(c) Not c.NoFrame AndAlso Not c.AttrLine AndAlso c.top <= amount.top AndAlso amount.top < c.top + c.height AndAlso amount.left < c.left + c.width AndAlso c.left + c.width < amount.left + amount.width)
+        Assert.InRange(Ink(New Rectangle(amount.left, amount.top, amount.width + 20, amount.height), amount).Max(Function(i) i.X), amount.left, frame.left + frame.width - 3)
         ' 合計's slash (a line of negative height) stays in its own box, rising from bottom-left to top-right.
         Dim slash = page.First(Function(c) c.AttrLine AndAlso c.height < 0)
         Using bmp As New Bitmap(slash.width + 20, 20 - slash.height), g As Graphics = Graphics.FromImage(bmp)
@@ -435,6 +444,16 @@ Public Class BillJobTests
             Assert.InRange(ink.OrderBy(Function(i) i.X).First.Y, 7 - slash.height, 13 - slash.height)
         End Using
     End Sub
+
+    ' The ink (page points: 0.1 mm a pixel) of the cells' texts drawn by the preview within an area of the page.
+    Private Shared Function Ink(area As Rectangle, ParamArray cells As c印刷_Cell()) As List(Of Point)
+        Using bmp As New Bitmap(area.Width, area.Height), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            g.TranslateTransform(-area.Left, -area.Top)
+            For Each c In cells : c印刷プレビュー.DrawCell(g, c, True) : Next
+            Return (From x In Enumerable.Range(0, bmp.Width) From y In Enumerable.Range(0, bmp.Height) Where bmp.GetPixel(x, y).GetBrightness < 0.5 Select New Point(area.Left + x, area.Top + y)).ToList
+        End Using
+    End Function
 
     <Fact>
     Public Sub ResidenceUse_ByResident_ShowsTheMonth()
