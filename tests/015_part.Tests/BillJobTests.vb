@@ -445,12 +445,12 @@ Public Class BillJobTests
         End Using
     End Sub
 
-    ' The ink (page points: 0.1 mm a pixel) of the cells' texts drawn by the preview within an area of the page.
-    Private Shared Function Ink(area As Rectangle, ParamArray cells As c印刷_Cell()) As List(Of Point)
+    ' The ink (in page coordinates, a pixel 0.1 mm) of a cell's text as the preview draws it, within an area of the page.
+    Private Shared Function Ink(area As Rectangle, cell As c印刷_Cell) As List(Of Point)
         Using bmp As New Bitmap(area.Width, area.Height), g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.White)
             g.TranslateTransform(-area.Left, -area.Top)
-            For Each c In cells : c印刷プレビュー.DrawCell(g, c, True) : Next
+            c印刷プレビュー.DrawCell(g, cell, True)
             Return (From x In Enumerable.Range(0, bmp.Width) From y In Enumerable.Range(0, bmp.Height) Where bmp.GetPixel(x, y).GetBrightness < 0.5 Select New Point(area.Left + x, area.Top + y)).ToList
         End Using
     End Function
