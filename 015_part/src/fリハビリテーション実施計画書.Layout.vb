@@ -15,15 +15,12 @@ Partial Class fリハビリテーション実施計画書
     Private Sub InitializeComponent()
         Dim ctls As List(Of Control) = 宣言コントロール作成(Me)
         ' The inputs c/cデータ_リハビリテーション実施計画書 read and write, tagged for the base's binding, each after a label
-        ' of its column (placed with it); the buttons show their names without btn.
+        ' of its column (placed with it).
         For Each t In {(CType(MyDate1, Control), "作成年月日,datetime"), (cmb要介護度, "要介護度,varchar,10"), (TransTextbox70, "本人の希望,varchar")}
             t.Item1.Tag = t.Item2
             ctls.Insert(ctls.IndexOf(t.Item1), New Label With {.Name = t.Item2.Split(","c)(0), .AutoSize = True})
         Next
         宣言順に配置(Me, ctls, {}, {})
-        For Each b As Control In ctls.Where(Function(x) x.Name.StartsWith("btn"))
-            b.Text = b.Name.Substring(3)
-        Next
         Dim byName As Func(Of String, Control) = Function(n) ctls.Find(Function(x) x.Name = n)
         For Each c As Control In ctls
             Dim m As Match = Regex.Match(c.Name, "^(Pnlcolum|PnlLines|PnlSentFrame)(\d)_")

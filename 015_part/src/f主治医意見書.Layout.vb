@@ -12,8 +12,11 @@ Partial Class f主治医意見書
         ' 身長 and 体重 are typed into the masked boxes, each after a label of its name; the text boxes carry them (c主治医意見書).
         txt身長.Visible = False
         txt体重.Visible = False
+        ' A click into a masked box focuses it: Mono's MaskedTextBox takes no focus from a click while the form's active
+        ' control is one hidden by the section switch (a TextBox focuses itself), and what is typed is lost.
         For Each m As Control In {mtb身長, mtb体重}
             ctls.Insert(ctls.IndexOf(m), New Label With {.Name = m.Name.Substring(3), .AutoSize = True})
+            AddHandler m.MouseDown, Sub(s, e) CType(s, Control).Focus()
         Next
         ' The resident's and the doctor's particulars the sheet copies in (複写, 主治医, 歯科医), under the resident's columns'
         ' names, each after a label of its column.
@@ -37,7 +40,7 @@ Partial Class f主治医意見書
         Next
         宣言順に配置(Me, ctls, {Pnl_基本情報, Pnl1, Panel2, Panel3, Panel4, Panel5}, {gb切り替えボタン, My療養管理_医師向け_計画書PageButton1})
         For Each c As Control In ctls
-            If c.Name.StartsWith("btn") Then c.Text = c.Name.Substring(3)
+            If c.Name Like "btn#" Then c.Text = c.Name.Substring(3) ' the section buttons: their section's number
             If TypeOf c Is RadioButton AndAlso c.Tag IsNot Nothing Then c.Text = CStr(c.Tag).Split(","c)(3)
         Next
     End Sub

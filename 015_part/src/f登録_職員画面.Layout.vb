@@ -61,10 +61,10 @@ Partial Class f登録_職員画面
         Me.AutoScroll = True
     End Sub
 
-    ''' <summary>A field's caption: its name without the type prefix, or, for a name like TextBox2, its column.</summary>
+    ''' <summary>A field's caption: what its name says (名前の見出し), or, for a name like TextBox2, its column; none for a bare kind and number.</summary>
     Private Shared Function 見出し(c As Control) As String
-        If c.Name.Any(Function(ch) AscW(ch) > 127) Then Return c.Name.TrimStart("abcdefghijklmnopqrstuvwxyz".ToCharArray)
-        Return If(CStr(c.Tag) <> "", CStr(c.Tag).Split(","c)(0), c.Name)
+        Dim s As String = 名前の見出し(c.Name)
+        Return If(s = "" AndAlso CStr(c.Tag) <> "", CStr(c.Tag).Split(","c)(0), s)
     End Function
 
     Private Shared Function 入力欄(c As Control) As Boolean
@@ -76,6 +76,7 @@ Partial Class f登録_職員画面
     End Function
 
     Private Function 見出しラベル(p As Control, c As Control) As Label
+        If 見出し(c) = "" Then Return Nothing
         Dim l As New Label With {.Text = 見出し(c), .AutoSize = True}
         p.Controls.Add(l)
         l.Size = l.GetPreferredSize(Size.Empty)
@@ -93,7 +94,7 @@ Partial Class f登録_職員画面
             If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then 並べる(c, If(c.Location.IsEmpty, 450, c.Width))
             If TypeOf c Is TabControl Then
                 For Each pg As TabPage In CType(c, TabControl).TabPages
-                    If pg.Text = "" Then pg.Text = pg.Name
+                    If pg.Text = "" Then pg.Text = 見出し(pg)
                     並べる(pg, w - 12)
                     For Each s As Control In pg.Controls.Cast(Of Control).Where(AddressOf 見える)
                         c.Size = New Size(Math.Max(c.Width, s.Right + 14), Math.Max(c.Height, s.Bottom + 40))
@@ -104,6 +105,7 @@ Partial Class f登録_職員画面
         Dim placed As List(Of Control) = cs.Where(Function(c) Not c.Location.IsEmpty OrElse c.Dock <> DockStyle.None).ToList()
         For Each c As Control In placed.Where(AddressOf 入力欄).ToList()
             Dim l As Label = 見出しラベル(p, c)
+            If l Is Nothing Then Continue For
             l.Location = New Point(c.Left - l.Width - 3, c.Top + 3)
             If l.Left < 0 OrElse placed.Any(Function(s) s IsNot c AndAlso 見える(s) AndAlso s.Bounds.IntersectsWith(l.Bounds)) Then p.Controls.Remove(l) : l.Dispose()
         Next

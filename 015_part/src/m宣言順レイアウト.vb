@@ -28,8 +28,9 @@ Friend Module m宣言順レイアウト
     ''' any section: the first one); tab pages into the form's tab control; the tab control and the
     ''' controls of 表 into the form. The sections (980 x 440, scrolling) lie on one another under the
     ''' form's controls; the form is the borderless 1014 x 664 MDI client; the user panel takes the size
-    ''' every screen gives it, a control with none (MyButton) a button's. Buttons, labels and boxes show
-    ''' their field's name; the 新規/保存/削除/印刷 buttons get the Tag the screen's controller finds them by.
+    ''' every screen gives it, a control with none (MyButton) a button's. Buttons, labels, boxes and tab
+    ''' pages show what their field's name says (名前の見出し); the 新規/保存/削除/印刷 buttons get the Tag the
+    ''' screen's controller finds them by. The sheet opens on the first tab page that holds a bound input.
     ''' </summary>
     Friend Sub 宣言順に配置(f As Form, ctls As List(Of Control), sections As Control(), 表 As Control())
         Dim tabs As TabControl = ctls.OfType(Of TabControl).FirstOrDefault
@@ -41,7 +42,7 @@ Friend Module m宣言順レイアウト
             s.SetBounds(18, 0, 980, 440) : CType(s, ScrollableControl).AutoScroll = True
         Next
         For Each c As Control In ctls.Skip(i).Concat(ctls.Take(i))
-            If TypeOf c Is ButtonBase OrElse TypeOf c Is MyButton OrElse TypeOf c Is Label OrElse TypeOf c Is GroupBox OrElse TypeOf c Is TabPage Then c.Text = c.Name
+            If TypeOf c Is ButtonBase OrElse TypeOf c Is MyButton OrElse TypeOf c Is Label OrElse TypeOf c Is GroupBox OrElse TypeOf c Is TabPage Then c.Text = 名前の見出し(c.Name)
             If TypeOf c Is Button AndAlso {"btn新規", "btn保存", "btn削除", "btn印刷"}.Contains(c.Name) Then c.Tag = c.Name.Substring(3)
             If c.Width < 8 Then c.Size = New Size(75, 23)
             If TypeOf c Is My利用者パネル Then c.Size = New Size(712, 56)
@@ -58,7 +59,10 @@ Friend Module m宣言順レイアウト
                 If isBox Then box = c
             End If
         Next
-        If tabs IsNot Nothing Then tabs.Height = Math.Max(300, 658 - tabs.Top)
+        If tabs IsNot Nothing Then
+            tabs.Height = Math.Max(300, 658 - tabs.Top)
+            tabs.SelectedTab = If(tabs.TabPages.Cast(Of TabPage).FirstOrDefault(Function(pg) ctls.Any(Function(x) x.Tag IsNot Nothing AndAlso pg.Contains(x))), tabs.SelectedTab)
+        End If
         Dim top As Integer = f.Controls.Cast(Of Control).Select(Function(x) x.Bottom + 3).DefaultIfEmpty(0).Max
         For Each s As Control In sections
             s.Top = top : f.Controls.Add(s)
@@ -66,19 +70,30 @@ Friend Module m宣言順レイアウト
     End Sub
 
     ''' <summary>
+    ''' A caption for a control: what its name says after its kind's prefix (btn, lbl, chk, rb, TabPage,
+    ''' Label …), none where the name is only its kind and a number (Label34, GroupBox3, TabPage2).
+    ''' </summary>
+    Friend Function 名前の見出し(name As String) As String
+        Dim s As String = name.TrimStart("ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz".ToCharArray)
+        Return If(s.All(AddressOf Char.IsDigit), "", s)
+    End Function
+
+    ''' <summary>
     ''' Adds c to p right of p's last control, or in a new row under them past the row width (1000 on
-    ''' the form, 940 in a container), or (左上) at p's top left, for a control the screen's code moves
-    ''' down; a box grows to hold it, and starts a new row when it grows too wide.
+    ''' the form, 940 in a container), with the label of its column that stands before it (its caption
+    ''' stays on its row), or (左上) at p's top left, for a control the screen's code moves down; a box
+    ''' grows to hold it, and starts a new row when it grows too wide.
     ''' </summary>
     Friend Sub 置く(p As Control, c As Control, Optional 左上 As Boolean = False)
-        Dim x As Integer = 6, top As Integer = If(TypeOf p Is GroupBox, 16, 6), y As Integer = top, bottom As Integer = top
+        Dim x As Integer = 6, top As Integer = If(TypeOf p Is GroupBox, 16, 6), y As Integer = top, bottom As Integer = top, last As Control = Nothing
         For Each s As Control In p.Controls
-            x = s.Right + 6 : y = s.Top : bottom = Math.Max(bottom, s.Bottom + 3)
+            x = s.Right + 6 : y = s.Top : bottom = Math.Max(bottom, s.Bottom + 3) : last = s
         Next
         If 左上 Then
             x = 6 : y = top
         ElseIf x + c.Width > If(TypeOf p Is Form, 1000, 940) Then
             x = 6 : y = bottom
+            If TypeOf last Is Label AndAlso last.Left > 6 AndAlso last.Name = CStr(c.Tag)?.Split(","c)(0) Then last.Location = New Point(x, y) : x = last.Right + 6
         End If
         c.Location = New Point(x, y)
         p.Controls.Add(c)
