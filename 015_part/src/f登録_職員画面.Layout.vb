@@ -93,6 +93,7 @@ Partial Class f登録_職員画面
         For Each c As Control In cs
             If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then 並べる(c, If(c.Location.IsEmpty, 450, c.Width))
             If TypeOf c Is TabControl Then
+                CType(c, TabControl).ItemSize = New Size(0, 18) ' as m宣言順レイアウト's tab row: its first page may have no caption
                 For Each pg As TabPage In CType(c, TabControl).TabPages
                     If pg.Text = "" Then pg.Text = 見出し(pg)
                     並べる(pg, w - 12)

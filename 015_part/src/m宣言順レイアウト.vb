@@ -61,6 +61,7 @@ Friend Module m宣言順レイアウト
         Next
         If tabs IsNot Nothing Then
             tabs.Height = Math.Max(300, 658 - tabs.Top)
+            tabs.ItemSize = New Size(0, 18) ' Mono makes the tab row as high as the first page's caption: none, a few pixels
             tabs.SelectedTab = If(tabs.TabPages.Cast(Of TabPage).FirstOrDefault(Function(pg) ctls.Any(Function(x) x.Tag IsNot Nothing AndAlso pg.Contains(x))), tabs.SelectedTab)
         End If
         Dim top As Integer = f.Controls.Cast(Of Control).Select(Function(x) x.Bottom + 3).DefaultIfEmpty(0).Max
