@@ -214,12 +214,12 @@ Partial Class fケア記録_印刷設定
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.gb印刷設定)
+        Me.Text = "ケア記録　印刷設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "fケア記録_印刷設定"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "ケア記録　印刷設定"
         Me.gb印刷設定.ResumeLayout(False)
         Me.gb印刷設定.PerformLayout()
         Me.GroupBox6.ResumeLayout(False)

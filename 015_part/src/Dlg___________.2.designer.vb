@@ -78,6 +78,7 @@ Partial Class Dlg施設計画書_担当者挿入
         Me.Controls.Add(Me.btnキャンセル)
         Me.Controls.Add(Me.btn挿入)
         Me.Controls.Add(Me.GroupBox1)
+        Me.Text = "担当者挿入"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -85,7 +86,6 @@ Partial Class Dlg施設計画書_担当者挿入
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "担当者挿入"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -148,12 +148,12 @@ Partial Class d在所者集計表
         Me.Controls.Add(Me.GroupCsv)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Text = fc_.Get入所Or入居() & "者集計表印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d在所者集計表"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = fc_.Get入所Or入居() & "者集計表印刷"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.GroupCsv.ResumeLayout(False)
         Me.GroupCsv.PerformLayout()

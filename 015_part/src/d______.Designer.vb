@@ -1003,6 +1003,7 @@ Partial Class d改善報告登録
         Me.Controls.Add(Me.btnコメント)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label7)
+        Me.Text = "報告書登録・閲覧"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -1010,7 +1011,6 @@ Partial Class d改善報告登録
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "報告書登録・閲覧"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.TabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)

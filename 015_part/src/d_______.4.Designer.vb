@@ -585,13 +585,13 @@ Partial Class dケア記録_排泄
         Me.Controls.Add(Me.gb記録日時)
         Me.Controls.Add(Me.gb排泄情報)
         Me.Controls.Add(Me.pnlボタン)
+        Me.Text = "排泄記録"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "dケア記録_排泄"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "排泄記録"
         Me.gb排泄情報.ResumeLayout(False)
         Me.gb排泄情報.PerformLayout()
         Me.gb記録日時.ResumeLayout(False)

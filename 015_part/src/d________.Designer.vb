@@ -381,13 +381,13 @@ Partial Class d認証
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.pnlクラウドコード)
         Me.Controls.Add(Me.My3Dパネル1)
+        Me.Text = "認証番号設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d認証"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "認証番号設定"
         Me.TableLayoutPanel1.ResumeLayout(False)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlクラウドコード.ResumeLayout(False)

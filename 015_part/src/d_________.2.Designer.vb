@@ -705,13 +705,13 @@ Partial Class dケア記録_バイタル
         Me.Controls.Add(Me.gb記録日時)
         Me.Controls.Add(Me.gbバイタル情報)
         Me.Controls.Add(Me.pnlボタン)
+        Me.Text = "バイタル記録"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "dケア記録_バイタル"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "バイタル記録"
         Me.gbバイタル情報.ResumeLayout(False)
         Me.gbバイタル情報.PerformLayout()
         Me.gb記録日時.ResumeLayout(False)

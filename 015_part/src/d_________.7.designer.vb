@@ -74,13 +74,13 @@ Partial Class d請求計算_進行状況
         Me.Controls.Add(Me.pbar進行状況)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Cancel_Button)
+        Me.Text = "請求計算中です..."
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d請求計算_進行状況"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "請求計算中です..."
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)

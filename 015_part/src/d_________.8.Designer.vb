@@ -78,13 +78,13 @@ Partial Class d実績の一括月展開中
         Me.Controls.Add(Me.btnキャンセル)
         Me.Controls.Add(Me.pbar進行状況)
         Me.Controls.Add(Me.Panel1)
+        Me.Text = "実績の月展開実行中..."
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d実績の一括月展開中"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "実績の月展開実行中..."
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)

@@ -427,13 +427,13 @@ Partial Class d施設計画書_モニタリング_評価_登録
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.grb日時評価者)
         Me.Controls.Add(Me.GroupBox1)
+        Me.Text = "モニタリング(評価)"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d施設計画書_モニタリング_評価_登録"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "モニタリング(評価)"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.pnl継続.ResumeLayout(False)

@@ -162,13 +162,13 @@ Partial Class d施設計画書_モニタリング_評価_対象選択
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.cmb計画作成日)
+        Me.Text = "モニタリング対象選択"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d施設計画書_モニタリング_評価_対象選択"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "モニタリング対象選択"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -567,6 +567,7 @@ Partial Class fレポート_検索条件指定
         Me.Controls.Add(Me.lbl検索_職種)
         Me.Controls.Add(Me.pnl分類)
         Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Text = "レポート一覧 検索条件指定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -574,7 +575,6 @@ Partial Class fレポート_検索条件指定
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "レポート一覧 検索条件指定"
         Me.grp経過記録.ResumeLayout(False)
         Me.grp経過記録.PerformLayout()
         Me.pnl分類.ResumeLayout(False)

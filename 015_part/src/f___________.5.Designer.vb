@@ -383,6 +383,7 @@ Partial Class fケア記録_検索条件指定
         Me.Controls.Add(Me.lbl検索_職種)
         Me.Controls.Add(Me.pnl分類)
         Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Text = "ケア記録 検索条件指定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -390,7 +391,6 @@ Partial Class fケア記録_検索条件指定
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "ケア記録 検索条件指定"
         Me.grp経過記録.ResumeLayout(False)
         Me.grp経過記録.PerformLayout()
         Me.grp期間.ResumeLayout(False)
