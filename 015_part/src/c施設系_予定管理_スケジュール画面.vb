@@ -45,8 +45,8 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             mView表示形式 = en.View表示形式._99_施設系1枚印刷用
             objLbl居住種類の理由 = New Label With {.Visible = False}
             objCmb居住種類の理由 = New ComboBox With {.Visible = False}
-            objBtnターミナルケア加算算定 = New Button With {.Text = "加算情報の登録", .AutoSize = True, .Left = 920, .Top = 6}
-            objBtn特別療養費 = New Button With {.Text = "特別療養費", .AutoSize = True, .Left = 920, .Top = 34}
+            objBtnターミナルケア加算算定 = New Button With {.Text = "加算情報の登録", .AutoSize = True, .Left = 914, .Top = 6}
+            objBtn特別療養費 = New Button With {.Text = "特別療養費", .AutoSize = True, .Left = 914, .Top = 34}
             ' The guide lines get their place and size in layout青い線 (a resident picked); till then they take no room.
             pic月間ビュー_青い横線_上段 = New PictureBox With {.Size = Size.Empty}
             pic月間ビュー_青い横線_下段 = New PictureBox With {.Visible = False}
