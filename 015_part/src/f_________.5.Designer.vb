@@ -223,12 +223,11 @@ Partial Class f日常業務_報告連絡
         '
         'lbl年月_曜日
         '
-        Me.lbl年月_曜日.AutoSize = True
         Me.lbl年月_曜日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月_曜日.ForeColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.lbl年月_曜日.Location = New System.Drawing.Point(222, 69)
         Me.lbl年月_曜日.Name = "lbl年月_曜日"
-        Me.lbl年月_曜日.Size = New System.Drawing.Size(52, 13)
+        Me.lbl年月_曜日.Size = New System.Drawing.Size(52, 17)
         Me.lbl年月_曜日.TabIndex = 316
         Me.lbl年月_曜日.Text = "土曜日"
         '
