@@ -96,6 +96,11 @@ Public Class DailyJobTests
             Dim f = CType(Run.クライアントForm, f日常業務_報告連絡)
             f.btn行追加.PerformClick()
             Dim row = CType(f.Panel追加行.Controls(0), My記録系_行_基本)
+            f.Parent.Show()
+            Dim time = CType(row, My日常業務_報告連絡_行).時刻
+            PlanJobTests.ClickAndType(time.TextBox1, "0930") ' typed over the blank mask "  :  " a new row shows
+            row.画面_内容.Focus()
+            Assert.Equal("09:30", time.Text)
             row.画面_分類.ComboBox1.Text = "申し送り"
             row.画面_内容.TextBox1.Text = "夜間は良眠"
             f.btn保存.PerformClick()
@@ -106,6 +111,7 @@ Public Class DailyJobTests
         Dim shown = CType(CType(Run.クライアントForm, f日常業務_報告連絡).Panel追加行.Controls(0), My記録系_行_基本)
         Assert.Equal("夜間は良眠", shown.画面_内容.TextBox1.Text)
         Assert.Equal("申し送り", shown.画面_分類.ComboBox1.Text)
+        Assert.Equal("09:30", CType(shown, My日常業務_報告連絡_行).時刻.Text)
     End Sub
 
     <Fact>

@@ -10,7 +10,7 @@ Partial Public Class PlanJobTests
     Private Declare Function XFlush Lib "libX11.so.6" (d As IntPtr) As Integer
 
     ' A real click at the middle of c, then the ASCII text typed, as the X server delivers them to the program.
-    Private Shared Sub ClickAndType(c As Control, text As String)
+    Friend Shared Sub ClickAndType(c As Control, text As String)
         Static d As IntPtr = XOpenDisplay(IntPtr.Zero)
         Dim p = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
         XTestFakeMotionEvent(d, -1, p.X, p.Y, 0)

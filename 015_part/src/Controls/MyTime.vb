@@ -27,10 +27,15 @@ Partial Public Class MyTime
         RaiseEvent _MyChange(Me, e)
     End Sub
 
-    ''' <summary>Digits alone (930, 0930) become 09:30; a time that does not exist is cleared.</summary>
+    ''' <summary>A blank time shown as its mask ("  :  ", 報告連絡's rows) gives way to what is typed.</summary>
+    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
+        If TextBox1.Text = "  :  " AndAlso Not Char.IsControl(e.KeyChar) Then TextBox1.Text = ""
+    End Sub
+
+    ''' <summary>Digits alone (930, 0930) become 09:30; a time that does not exist is cleared; a blank one stays.</summary>
     Private Sub TextBox1_Validating(sender As Object, e As ComponentModel.CancelEventArgs) Handles TextBox1.Validating
         Dim s As String = StrConv(Trim(TextBox1.Text), VbStrConv.Narrow)
-        If s = "" Then Return
+        If s = "" OrElse s = ":" Then Return
         If IsNumeric(s) AndAlso s.Length <= 4 Then s = s.PadLeft(4, "0"c).Insert(2, ":")
         Dim t As Date
         TextBox1.Text = If(Date.TryParseExact(s, {"H:m", "HH:mm"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t), t.ToString("HH:mm"), "")
