@@ -2,6 +2,7 @@
 ''' One row of a record-type list (経過記録-like screens). The flags are "1" or "0" as stored.
 ''' </summary>
 Public Class c記録系_基本
+    Implements IComparable
     Public 更新キー As String = ""
     Public FK_利用者 As String = ""
     Public 姓名 As String = ""
@@ -40,4 +41,12 @@ Public Class c記録系_基本
     Public 送信枚数 As String = ""
     Public TEL As String = ""
     Public FAX As String = ""
+
+    ''' <summary>Rows sort by number (行番号) while m記録系_番号ソートフラグ is set (番号順), else by date and time (時刻昇順 / 降順).</summary>
+    Public Function CompareTo(o As Object) As Integer Implements IComparable.CompareTo
+        Dim other As c記録系_基本 = CType(o, c記録系_基本)
+        If m記録系_番号ソートフラグ Then Return 行番号.CompareTo(other.行番号)
+        Dim c As Integer = 年月日.Date.CompareTo(other.年月日.Date)
+        Return If(c <> 0, c, 時刻.TimeOfDay.CompareTo(other.時刻.TimeOfDay))
+    End Function
 End Class

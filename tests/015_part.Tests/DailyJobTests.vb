@@ -114,6 +114,26 @@ Public Class DailyJobTests
         Assert.Equal("09:30", CType(shown, My日常業務_報告連絡_行).時刻.Text)
     End Sub
 
+    ' 時刻昇順 / 時刻降順 order the day's rows by their time (the rows' class had no order: the program ended on the click).
+    <Fact>
+    Public Sub Report_TimeOrderRadios_SortTheRowsByTime()
+        Start()
+        Using closer = OnModal(Of Form)(Nothing, New List(Of String))
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 0)
+            Dim f = CType(Run.クライアントForm, f日常業務_報告連絡)
+            f.btn行追加.PerformClick() : f.btn行追加.PerformClick()
+            Dim rows = f.Panel追加行.Controls.OfType(Of My日常業務_報告連絡_行).ToArray
+            rows(0).時刻.Text = "10:00" : rows(0).画面_内容.TextBox1.Text = "a"
+            rows(1).時刻.Text = "09:30" : rows(1).画面_内容.TextBox1.Text = "b"
+            f.btn保存.PerformClick()
+            Dim shown As Func(Of String()) = Function() f.Panel追加行.Controls.OfType(Of My日常業務_報告連絡_行).Where(Function(r) r.Visible).Select(Function(r) r.時刻.Text).ToArray
+            f.rb昇順.PerformClick()
+            Assert.Equal({"09:30", "10:00"}, shown())
+            f.rb降順.PerformClick()
+            Assert.Equal({"10:00", "09:30"}, shown())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Report_TwoRowsSaved_ArePrintedThroughItsDialog()
         Start()
