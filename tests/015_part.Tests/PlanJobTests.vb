@@ -128,6 +128,7 @@ Public Class PlanJobTests
         Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
         Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
         Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
+        Assert.Contains("食事形態の変更", Printed(f.btn印刷)) ' its 印刷, tagged as the other plan sheets' (it had no caption and did nothing)
     End Sub
 
     <Fact>
