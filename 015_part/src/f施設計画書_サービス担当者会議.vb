@@ -40,18 +40,11 @@ Public Class f施設計画書_サービス担当者会議
         cmb開催回数.Tag = "回数,int"
         ClientSize = New Size(1000, 700)
         AutoScroll = True
-        Dim y As Integer = 0
-        For Each c As Control In New Control() {My利用者パネル1, My施設_計画書PageButton1, btn印刷, cmb会議作成日, cmb出席者1, cmb出席者2, cmb出席者3, cmb出席者4, cmb出席者5, cmb出席者6, cmb出席者7, cmb出席者8, cmb出席者9, cmb場所, cmb開催回数, lbl計画書1作成日, txt出席者,
-                                         btn新規, btn保存, btn削除, date開催日, time開始時間, time終了時間, txt所属, txt氏名, txt検討した項目, txt検討内容, txt残された課題, txt結論}
-            ' The resident panel and the page buttons as wide as the other plan sheets' designers make them; each input after its
-            ' caption (its column where it has one), a multi-line box four lines high.
-            Dim n As Integer = Array.IndexOf({cmb出席者1, cmb出席者2, cmb出席者3, cmb出席者4, cmb出席者5, cmb出席者6, cmb出席者7, cmb出席者8, cmb出席者9}, c) + 1
-            Dim caption As String = If(c Is cmb会議作成日, "会議作成日", If(c Is lbl計画書1作成日, "計画書1作成日", If(n > 0, "出席者" & n, If(CStr(c.Tag) <> "" AndAlso Not TypeOf c Is Button, CStr(c.Tag).Split(","c)(0), ""))))
-            If caption <> "" Then Controls.Add(New Label With {.Text = caption, .Location = New Point(8, y + If(TypeOf c Is Label, 0, 3)), .AutoSize = True})
-            c.SetBounds(If(caption = "", 8, 108), y, If(c Is My利用者パネル1, 712, If(c Is My施設_計画書PageButton1, 700, If(TypeOf c Is Button, 76, 400))),
-                        If(c Is My利用者パネル1, 56, If(c Is My施設_計画書PageButton1, 42, If(TypeOf c Is TextBox AndAlso CType(c, TextBox).Multiline, 60, If(TypeOf c Is Button, 26, 20)))))
-            y += c.Height + 2
-            Controls.Add(c)
-        Next
+        ' Each input after its caption: its column where it has one.
+        Dim 出席者 As Control() = {cmb出席者1, cmb出席者2, cmb出席者3, cmb出席者4, cmb出席者5, cmb出席者6, cmb出席者7, cmb出席者8, cmb出席者9}
+        上から配置(Me, {My利用者パネル1, My施設_計画書PageButton1, btn印刷, cmb会議作成日, cmb出席者1, cmb出席者2, cmb出席者3, cmb出席者4, cmb出席者5, cmb出席者6, cmb出席者7, cmb出席者8, cmb出席者9, cmb場所, cmb開催回数, lbl計画書1作成日, txt出席者,
+                     btn新規, btn保存, btn削除, date開催日, time開始時間, time終了時間, txt所属, txt氏名, txt検討した項目, txt検討内容, txt残された課題, txt結論},
+              Function(c) If(c Is cmb会議作成日, "会議作成日", If(c Is lbl計画書1作成日, "計画書1作成日", If(Array.IndexOf(出席者, c) >= 0, "出席者" & (Array.IndexOf(出席者, c) + 1),
+                                                                                  If(CStr(c.Tag) <> "" AndAlso Not TypeOf c Is Button, CStr(c.Tag).Split(","c)(0), "")))))
     End Sub
 End Class

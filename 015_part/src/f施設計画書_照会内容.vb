@@ -18,16 +18,9 @@ Public Class f施設計画書_照会内容
 
     Public Sub New()
         ClientSize = New Size(1000, 700)
-        Dim y As Integer = 0
-        For Each c As Control In New Control() {My利用者パネル1, My施設_計画書PageButton1, btn印刷, cmb照会作成日, lbl計画書1作成日, ComboBox1, My照会内容パネル1}
-            ' The resident panel and the page buttons as wide as the other plan sheets' designers make them; each choice list and the date after its caption.
-            Dim caption As String = If(c Is cmb照会作成日, "照会作成日", If(c Is lbl計画書1作成日, "計画書1作成日", If(c Is ComboBox1, "会議作成日", "")))
-            If caption <> "" Then Controls.Add(New Label With {.Text = caption, .Location = New Point(8, y + If(TypeOf c Is Label, 0, 3)), .AutoSize = True})
-            c.SetBounds(If(caption = "", 8, 108), y, If(c Is My照会内容パネル1, 980, If(c Is btn印刷, 76, If(c Is My利用者パネル1, 712, If(c Is My施設_計画書PageButton1, 700, 400)))),
-                        If(c Is My照会内容パネル1, 440, If(c Is My利用者パネル1, 56, If(c Is My施設_計画書PageButton1, 42, If(c Is btn印刷, 26, 20)))))
-            y += c.Height + 2
-            Controls.Add(c)
-        Next
+        ' Each choice list and the date after its caption.
+        上から配置(Me, {My利用者パネル1, My施設_計画書PageButton1, btn印刷, cmb照会作成日, lbl計画書1作成日, ComboBox1, My照会内容パネル1},
+              Function(c) If(c Is cmb照会作成日, "照会作成日", If(c Is lbl計画書1作成日, "計画書1作成日", If(c Is ComboBox1, "会議作成日", ""))))
         Dim x As Integer = btn印刷.Right + 6
         For Each b As Button In {btn新規, btn保存, btn削除}
             b.SetBounds(x, btn印刷.Top, 76, 26)

@@ -102,4 +102,22 @@ Friend Module m宣言順レイアウト
         p.Size = New Size(Math.Max(p.Width, c.Right + 6), Math.Max(p.Height, c.Bottom + 6))
         If p.Left > 6 AndAlso p.Right > If(TypeOf p.Parent Is Form, 1000, 940) Then p.Location = New Point(6, p.Parent.Controls.Cast(Of Control).Where(Function(s) s IsNot p).Max(Function(s) s.Bottom + 3))
     End Sub
+
+    ''' <summary>
+    ''' The plain plan sheets (照会内容, 担当者会議): their controls from the top down, each after its caption (見出し; none
+    ''' for ""). The resident panel and the page buttons as wide as the other plan sheets' designers make them, 照会内容's
+    ''' rows 980 x 440, a button 76 x 26, a multi-line box four lines high, any other 400 x 20.
+    ''' </summary>
+    Friend Sub 上から配置(f As Form, ctls As Control(), 見出し As Func(Of Control, String))
+        Dim y As Integer = 0
+        For Each c As Control In ctls
+            Dim caption As String = 見出し(c)
+            If caption <> "" Then f.Controls.Add(New Label With {.Text = caption, .Location = New Point(8, y + If(TypeOf c Is Label, 0, 3)), .AutoSize = True})
+            Dim s As Size = If(TypeOf c Is My利用者パネル, New Size(712, 56), If(TypeOf c Is My施設_計画書PageButton, New Size(700, 42), If(TypeOf c Is My照会内容パネル, New Size(980, 440),
+                            If(TypeOf c Is Button, New Size(76, 26), New Size(400, If(TypeOf c Is TextBox AndAlso CType(c, TextBox).Multiline, 60, 20))))))
+            c.SetBounds(If(caption = "", 8, 108), y, s.Width, s.Height)
+            y += c.Height + 2
+            f.Controls.Add(c)
+        Next
+    End Sub
 End Module
