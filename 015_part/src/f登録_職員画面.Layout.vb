@@ -76,8 +76,9 @@ Partial Class f登録_職員画面
     End Function
 
     Private Function 見出しラベル(p As Control, c As Control) As Label
-        If 見出し(c) = "" Then Return Nothing
-        Dim l As New Label With {.Text = 見出し(c), .AutoSize = True}
+        Dim t As String = 見出し(c)
+        If t = "" Then Return Nothing
+        Dim l As New Label With {.Text = t, .AutoSize = True}
         p.Controls.Add(l)
         l.Size = l.GetPreferredSize(Size.Empty)
         Return l
