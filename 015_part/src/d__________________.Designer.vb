@@ -406,7 +406,7 @@ Partial Class d施設計画書_モニタリング_評価_登録
         Me.lbl計画書番号日付.ForeColor = System.Drawing.Color.Black
         Me.lbl計画書番号日付.Location = New System.Drawing.Point(117, 33)
         Me.lbl計画書番号日付.Name = "lbl計画書番号日付"
-        Me.lbl計画書番号日付.Size = New System.Drawing.Size(135, 12)
+        Me.lbl計画書番号日付.Size = New System.Drawing.Size(135, 18)
         Me.lbl計画書番号日付.TabIndex = 7
         Me.lbl計画書番号日付.Text = "01 平成26年01月24日"
         '
