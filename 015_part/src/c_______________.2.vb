@@ -165,7 +165,7 @@ Public Class c施設計画書_サービス担当者会議
         m印刷処理クラス = New c印刷_サービス計画_施設サービス計画_4_5_6( _
                             "担当者会議の作成日", Me.クライアントForm, _
                             mFirstCare_共通情報.Selected利用者Key, 関連計画書1データリスト, Me.mSelIndex, _
-                            en.印刷_方向.方向_縦, mData, mData.FK_計画_基準, mViewList)
+                            en.印刷_方向.横, mData, mData.FK_計画_基準, mViewList)
     End Sub
 
     Protected Overrides ReadOnly Property 印刷処理クラス() As I印刷_計画書系_基本

@@ -129,6 +129,9 @@ Public Class PlanJobTests
         Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
         Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
         Assert.Contains("食事形態の変更", Printed(f.btn印刷)) ' its 印刷, tagged as the other plan sheets' (it had no caption and did nothing)
+        ' 第5表 is laid out 2770 wide, A4 landscape's printable width: every box on its page (its frameless text strips start a unit inside theirs).
+        Dim size = m印刷処理.PrintableSize
+        Assert.All(m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Where(Function(c) Not c.NoFrame), Sub(c) Assert.True(c.left >= 0 AndAlso c.left + c.width <= size.Width AndAlso c.top + c.height <= size.Height, $"{c.Text1} {c.left},{c.top} {c.width}x{c.height} on {size}"))
     End Sub
 
     <Fact>
