@@ -30,12 +30,31 @@ Public Class c印刷プレビュー
         End If
         ' Maximized needs a window manager: where none applies it, the window still takes the screen's working area.
         Using d As New PrintPreviewDialog With {.Document = mDoc, .Text = mTitle, .StartPosition = FormStartPosition.Manual, .Bounds = Screen.PrimaryScreen.WorkingArea, .WindowState = FormWindowState.Maximized}
+            ' Mono's preview tool bar leaves its print button unhandled ("do print here"): it prints the pages, as .NET's does.
+            For Each bar As ToolBar In d.Controls.OfType(Of ToolBar)()
+                AddHandler bar.ButtonClick, Sub(s, e)
+                                                If e.Button IsNot bar.Buttons(0) Then Exit Sub
+                                                Dim shown As PrintController = mDoc.PrintController
+                                                mDoc.PrintController = New StandardPrintController
+                                                mDoc.Print()
+                                                mDoc.PrintController = shown
+                                            End Sub
+            Next
             d.ShowDialog(Run.メインフレームForm)
         End Using
     End Sub
 
     Private Sub mDoc_BeginPrint(sender As Object, e As PrintEventArgs) Handles mDoc.BeginPrint
         mPage = 0
+    End Sub
+
+    ' Mono's preview draws each page on portrait paper whatever Landscape says: a landscape page is previewed on the
+    ' paper turned (printed, its page stays landscape).
+    Private Sub mDoc_QueryPageSettings(sender As Object, e As QueryPageSettingsEventArgs) Handles mDoc.QueryPageSettings
+        If mDoc.PrintController.IsPreview AndAlso e.PageSettings.Landscape Then
+            e.PageSettings.PaperSize = New PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+            e.PageSettings.Landscape = False
+        End If
     End Sub
 
     Private Sub mDoc_PrintPage(sender As Object, e As PrintPageEventArgs) Handles mDoc.PrintPage

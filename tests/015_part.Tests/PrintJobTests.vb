@@ -50,8 +50,8 @@ Public Class PrintJobTests
                                             preview.Document.PrintController = shown
                                             preview.Document.Print()
                                             mPreview = New Bitmap(shown.GetPreviewPageInfo()(0).Image)
-                                            preview.Document.PrintController = New Printing.StandardPrintController ' Mono's preview leaves its own
-                                            preview.Document.Print()
+                                            Dim tools = preview.Controls.OfType(Of ToolBar).First ' its print button (Mono's tool bar)
+                                            GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tools, {New ToolBarButtonClickEventArgs(tools.Buttons(0))})
                                             f.Close()
                                         ElseIf bar IsNot Nothing Then ' after this tick: its print dialog needs the timer
                                             f.BeginInvoke(Sub()
@@ -131,6 +131,7 @@ Public Class PrintJobTests
         Assert.Contains("佐藤", p.Text)
         Assert.Contains("自宅に帰りたい", p.Text)
         Assert.Contains("歩行の練習を続ける", p.Text)
+        Assert.True(mPreview.Width > mPreview.Height, $"preview {mPreview.Size}") ' on landscape paper, as printed
         ' The preview (its page in 1/100 inch, the cells' 0.1 mm from a 10 mm margin) shows the text at the start of the
         ' 意向 cell: dark pixels there, not counting a frame's line across it.
         Dim c = m印刷処理.PrintDataListOfList(0).First(Function(x) x.Text1 = "自宅に帰りたい")
