@@ -444,6 +444,7 @@ argTargetList As List(Of Iデータ_ケア記録))
                     ' Height allows one spare line. Text ending on line index 2 (three lines)
                     ' gets 4 × FontHeight; empty text gets 2 × FontHeight.
                     .rtxt内容.Height = (.rtxt内容.GetLineFromCharIndex(.rtxt内容.TextLength) + 2) * .Font.Height
+                    .rtxt内容.Height = Math.Max(.rtxt内容.Height, .lbl記録日時.PreferredHeight) ' a snack's date takes two lines, which Mono lays out taller than two of the font's Height
 
                     ' A taller image stretches the row to fit it. Otherwise the image, hidden
                     ' or not, is shrunk to the text height so every column shares one height.

@@ -17,15 +17,17 @@ Public Class ケア記録行表示Ctl
         End Get
     End Property
 
-    Public lbl記録日時 As New Label With {.Location = New Point(0, 1), .Width = 80}
-    Public lbl分類 As New Label With {.Location = New Point(80, 1), .Width = 80}
-    Public lbl職種 As New Label With {.Location = New Point(160, 1), .Width = 60}
-    Public lbl報告者 As New Label With {.Location = New Point(220, 1), .Width = 70}
+    ' The columns stand under fケア記録's heading boxes: 記録日時 and 分類, 内容 where the list places it (290),
+    ' then 職種 and 報告者 under 報告者.
+    Public lbl記録日時 As New Label With {.Location = New Point(0, 1), .Width = 157}
+    Public lbl分類 As New Label With {.Location = New Point(157, 1), .Width = 133}
+    Public lbl職種 As New Label With {.Location = New Point(754, 1), .Width = 60}
+    Public lbl報告者 As New Label With {.Location = New Point(814, 1), .Width = 70}
     Public rtxt内容 As New RichTextBox With {.Location = New Point(290, 1), .Width = 464, .ReadOnly = True, .BorderStyle = BorderStyle.None, .ScrollBars = RichTextBoxScrollBars.None}
     Public MyImage1 As New MyImage With {.Location = New Point(290, 1), .Visible = False}
 
     Public Sub New()
-        Me.Width = 760
+        Me.Width = 884
         Me.Height = 22
         Me.BackColor = Color.White
         For Each c As Control In New Control() {lbl記録日時, lbl分類, lbl職種, lbl報告者, rtxt内容, MyImage1}
