@@ -77,13 +77,13 @@ Partial Class dFTPによる月額利用型アクティベーション
         Me.ClientSize = New System.Drawing.Size(435, 114)
         Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
+        Me.Text = "月額利用型アクティベーション確認中..."
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "dFTPによる月額利用型アクティベーション"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "月額利用型アクティベーション確認中..."
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)

@@ -101,6 +101,7 @@ Partial Class d統計情報印刷
         Me.Controls.Add(Me.BtnZaisho)
         Me.Controls.Add(Me.BtnNenrei)
         Me.Controls.Add(Me.BtnShichoson)
+        Me.Text = "統計情報印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -108,7 +109,6 @@ Partial Class d統計情報印刷
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "統計情報印刷"
         Me.ResumeLayout(False)
 
     End Sub

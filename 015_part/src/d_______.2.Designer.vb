@@ -907,13 +907,13 @@ Partial Class d宛名ラベル印刷
         Me.Controls.Add(Me.GrpRiyosha)
         Me.Controls.Add(Me.GrpAtena)
         Me.Controls.Add(Me.Label1)
+        Me.Text = "宛名ラベル印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d宛名ラベル印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "宛名ラベル印刷"
         Me.GrpAtena.ResumeLayout(False)
         Me.GrpAtena.PerformLayout()
         Me.GrpRiyosha.ResumeLayout(False)

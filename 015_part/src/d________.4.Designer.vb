@@ -93,13 +93,13 @@ Partial Class d年次報告資料印刷
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.BtnRiyoJokyo)
+        Me.Text = "年次報告集計資料作成"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d年次報告資料印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "年次報告集計資料作成"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -205,13 +205,13 @@ Partial Class d年次報告集計処理
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.GrpKikan)
         Me.Controls.Add(Me.GrpShori)
+        Me.Text = "年次報告集計資料作成"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d年次報告集計処理"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "年次報告集計資料作成"
         Me.GrpShori.ResumeLayout(False)
         Me.GrpShori.PerformLayout()
         Me.GrpKikan.ResumeLayout(False)

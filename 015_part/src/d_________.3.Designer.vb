@@ -499,13 +499,13 @@ Partial Class dケア記録_リハビリ
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.grp記録日時)
         Me.Controls.Add(Me.GroupBox1)
+        Me.Text = "リハビリテーション記録"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = false
         Me.MinimizeBox = false
         Me.Name = "dケア記録_リハビリ"
         Me.ShowInTaskbar = false
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "リハビリテーション記録"
         Me.grp記録日時.ResumeLayout(false)
         Me.grp記録日時.PerformLayout
         Me.GroupBox1.ResumeLayout(false)

@@ -145,13 +145,13 @@ Partial Class d請求データ一覧出力
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.CmbKijunbi)
         Me.Controls.Add(Me.Label1)
+        Me.Text = "請求一覧データ出力"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d請求データ一覧出力"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "請求一覧データ出力"
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.TableLayoutPanel1.ResumeLayout(False)

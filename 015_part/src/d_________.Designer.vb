@@ -189,13 +189,13 @@ Partial Class d入退所者一覧表印刷
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.MdtPrintDate)
         Me.Controls.Add(Me.Label2)
+        Me.Text = "入退所者一覧表印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d入退所者一覧表印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "入退所者一覧表印刷"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)

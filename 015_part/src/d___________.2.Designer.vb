@@ -567,6 +567,7 @@ Partial Class d改善報告_フォロー項目設定
         Me.Controls.Add(Me.btn新規作成)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn保存)
+        Me.Text = "内容項目設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -574,7 +575,6 @@ Partial Class d改善報告_フォロー項目設定
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "内容項目設定"
         Me.Panel2.ResumeLayout(False)
         Me.Panel2.PerformLayout()
         CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()

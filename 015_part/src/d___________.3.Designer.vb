@@ -174,13 +174,13 @@ Partial Class d市町村別利用状況表印刷
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.MdtKijunbi)
         Me.Controls.Add(Me.Label2)
+        Me.Text = "市町村別利用状況表印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d市町村別利用状況表印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "市町村別利用状況表印刷"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -189,10 +189,10 @@ Partial Class d改善報告_フォロー登録
         Me.Controls.Add(Me.lbl項目_タイトル)
         Me.Controls.Add(Me.lbl記入者_タイトル)
         Me.Controls.Add(Me.ComboBox1)
+        Me.Text = "フォロー入力"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "d改善報告_フォロー登録"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "フォロー入力"
         Me.TableLayoutPanel1.ResumeLayout(False)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

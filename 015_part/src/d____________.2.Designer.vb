@@ -403,13 +403,13 @@ Partial Class d年齢階層別利用状況表印刷
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.MdtKijunbi)
         Me.Controls.Add(Me.Label2)
+        Me.Text = "年齢階層別利用状況表印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d年齢階層別利用状況表印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "年齢階層別利用状況表印刷"
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

@@ -319,13 +319,13 @@ Partial Class d在所期間別利用状況表印刷
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.MdtKijunbi)
         Me.Controls.Add(Me.Label2)
+        Me.Text = "在所期間別利用状況表印刷"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "d在所期間別利用状況表印刷"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "在所期間別利用状況表印刷"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()

@@ -139,6 +139,7 @@ Partial Class dlg初期値情報_選択肢_設定
         Me.Controls.Add(Me.btnキャンセル)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.pnl画面)
+        Me.Text = "設定"
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.ImeMode = System.Windows.Forms.ImeMode.[On]
         Me.MaximizeBox = False
@@ -146,7 +147,6 @@ Partial Class dlg初期値情報_選択肢_設定
         Me.Name = "dlg初期値情報_選択肢_設定"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "設定"
         Me.pnl画面.ResumeLayout(False)
         Me.pnl画面.PerformLayout()
         CType(Me.lbBunrui, System.ComponentModel.ISupportInitialize).EndInit()
