@@ -61,16 +61,20 @@ Public Class My日常業務_報告連絡_行
         AddHandler rb利用者.Click, AddressOf コントロールTextChanged
     End Sub
 
+    ''' <summary>The row is 496 wide, as Panel追加行 and 経過記録's row are: the sheet's panel is 517 wide, less a vertical
+    ''' scroll bar. The controls keep their order and go on to a second line where the first is full.</summary>
     Public Sub New()
-        Dim x As Integer = 2
+        Dim x As Integer = 2, y As Integer = 2
         For Each c As Control In New Control() {lbl行番号, 年月日, 時刻, 利用者氏名, 報告者, cmb分類, rb分類, rb利用者}
-            c.SetBounds(x, 2, If(TypeOf c Is RadioButton OrElse c Is lbl行番号 OrElse c Is 時刻, 60, 110), 20)
-            x += c.Width + 2
+            Dim w As Integer = If(c Is 年月日, 130, If(TypeOf c Is RadioButton, 72, If(c Is lbl行番号 OrElse c Is 時刻, 60, 110)))
+            If x + w > 492 Then x = 2 : y += 22
+            c.SetBounds(x, y, w, 20)
+            x += w + 2
             Controls.Add(c)
         Next
-        報告連絡内容.SetBounds(2, 26, x, 72)
+        報告連絡内容.SetBounds(2, y + 24, 492, 72)
         Controls.Add(報告連絡内容)
-        Width = x + 4
+        Size = New Size(496, y + 104)
         AddHandler_Sub()
         InitControls()
     End Sub
