@@ -20,7 +20,7 @@ Public Class f施設計画書_サービス担当者会議
     Friend WithEvents cmb場所 As New MyHistoryCombo
     Friend WithEvents cmb開催回数 As New ComboBox
     Friend WithEvents lbl計画書1作成日 As New Label
-    Friend WithEvents txt出席者 As New TextBox With {.Tag = "出席者,varchar"}
+    Friend WithEvents txt出席者 As New TextBox With {.Tag = "出席者,varchar", .Multiline = True} ' a line for each of the nine combos
     ' The buttons and the fields of the meeting (cデータ_施設計画書_サービス担当者会議) bound by their tags.
     Friend WithEvents btn新規 As New Button With {.Text = "新規", .Tag = "新規"}
     Friend WithEvents btn保存 As New Button With {.Text = "保存", .Tag = "保存"}
