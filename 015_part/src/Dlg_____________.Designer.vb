@@ -223,7 +223,7 @@ Partial Class Dlg印刷_利用者情報_注意事項
         Me.lbl利用者.ForeColor = System.Drawing.Color.Blue
         Me.lbl利用者.Location = New System.Drawing.Point(0, 3)
         Me.lbl利用者.Name = "lbl利用者"
-        Me.lbl利用者.Size = New System.Drawing.Size(175, 12)
+        Me.lbl利用者.Size = New System.Drawing.Size(175, 14)
         Me.lbl利用者.TabIndex = 0
         Me.lbl利用者.Text = "（利用者を選択してください）"
         '

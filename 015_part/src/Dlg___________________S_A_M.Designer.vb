@@ -73,7 +73,7 @@ Partial Class Dlg印刷_サービス計画_栄養サービス計画_S_A_M
         Me.lbl利用者.ForeColor = System.Drawing.Color.Blue
         Me.lbl利用者.Location = New System.Drawing.Point(2, 3)
         Me.lbl利用者.Name = "lbl利用者"
-        Me.lbl利用者.Size = New System.Drawing.Size(149, 12)
+        Me.lbl利用者.Size = New System.Drawing.Size(149, 14)
         Me.lbl利用者.TabIndex = 0
         Me.lbl利用者.Text = "（利用者を選択してください）"
         '

@@ -247,7 +247,7 @@ Partial Class d宛名ラベル印刷
         '
         Me.LblKensu.Location = New System.Drawing.Point(414, 299)
         Me.LblKensu.Name = "LblKensu"
-        Me.LblKensu.Size = New System.Drawing.Size(212, 12)
+        Me.LblKensu.Size = New System.Drawing.Size(212, 14)
         Me.LblKensu.TabIndex = 4
         Me.LblKensu.Text = "選択済み999件　未選択999件　/全999件"
         Me.LblKensu.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -419,7 +419,7 @@ Partial Class dバイタル_利用者
         '
         Me.lbl記録日時.Location = New System.Drawing.Point(292, 9)
         Me.lbl記録日時.Name = "lbl記録日時"
-        Me.lbl記録日時.Size = New System.Drawing.Size(192, 12)
+        Me.lbl記録日時.Size = New System.Drawing.Size(192, 14)
         Me.lbl記録日時.TabIndex = 0
         Me.lbl記録日時.Text = "平成21年 7月10日（金）"
         Me.lbl記録日時.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -677,7 +677,7 @@ Partial Class dケア記録_バイタル
         '
         Me.lbl記録日時.Location = New System.Drawing.Point(292, 11)
         Me.lbl記録日時.Name = "lbl記録日時"
-        Me.lbl記録日時.Size = New System.Drawing.Size(192, 12)
+        Me.lbl記録日時.Size = New System.Drawing.Size(192, 14)
         Me.lbl記録日時.TabIndex = 0
         Me.lbl記録日時.Text = "平成21年 7月10日（金）"
         Me.lbl記録日時.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -406,7 +406,7 @@ Partial Class dバイタル_一覧設定
         '
         Me.lbl記録年月日.Location = New System.Drawing.Point(292, 9)
         Me.lbl記録年月日.Name = "lbl記録年月日"
-        Me.lbl記録年月日.Size = New System.Drawing.Size(192, 12)
+        Me.lbl記録年月日.Size = New System.Drawing.Size(192, 14)
         Me.lbl記録年月日.TabIndex = 0
         Me.lbl記録年月日.Text = "平成21年 7月10日（金）"
         Me.lbl記録年月日.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -96,7 +96,7 @@ Partial Class d改善報告_フォロー項目設定
         Me.lbl登録グループ件数.ForeColor = System.Drawing.Color.Gray
         Me.lbl登録グループ件数.Location = New System.Drawing.Point(828, 214)
         Me.lbl登録グループ件数.Name = "lbl登録グループ件数"
-        Me.lbl登録グループ件数.Size = New System.Drawing.Size(56, 12)
+        Me.lbl登録グループ件数.Size = New System.Drawing.Size(56, 14)
         Me.lbl登録グループ件数.TabIndex = 375
         Me.lbl登録グループ件数.Text = "4件"
         Me.lbl登録グループ件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

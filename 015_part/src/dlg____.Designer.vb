@@ -272,7 +272,7 @@ Partial Class dlg特定治療
         Me.lbl合計_摘要行数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl合計_摘要行数.Location = New System.Drawing.Point(431, 2)
         Me.lbl合計_摘要行数.Name = "lbl合計_摘要行数"
-        Me.lbl合計_摘要行数.Size = New System.Drawing.Size(75, 12)
+        Me.lbl合計_摘要行数.Size = New System.Drawing.Size(75, 13)
         Me.lbl合計_摘要行数.TabIndex = 92
         Me.lbl合計_摘要行数.Text = "0"
         Me.lbl合計_摘要行数.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -293,7 +293,7 @@ Partial Class dlg特定治療
         Me.lbl合計_単位数回数_公費分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl合計_単位数回数_公費分.Location = New System.Drawing.Point(291, 5)
         Me.lbl合計_単位数回数_公費分.Name = "lbl合計_単位数回数_公費分"
-        Me.lbl合計_単位数回数_公費分.Size = New System.Drawing.Size(88, 12)
+        Me.lbl合計_単位数回数_公費分.Size = New System.Drawing.Size(88, 13)
         Me.lbl合計_単位数回数_公費分.TabIndex = 90
         Me.lbl合計_単位数回数_公費分.Text = "0"
         Me.lbl合計_単位数回数_公費分.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -304,7 +304,7 @@ Partial Class dlg特定治療
         Me.lbl合計_単位数回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl合計_単位数回数.Location = New System.Drawing.Point(197, 5)
         Me.lbl合計_単位数回数.Name = "lbl合計_単位数回数"
-        Me.lbl合計_単位数回数.Size = New System.Drawing.Size(88, 12)
+        Me.lbl合計_単位数回数.Size = New System.Drawing.Size(88, 13)
         Me.lbl合計_単位数回数.TabIndex = 89
         Me.lbl合計_単位数回数.Text = "500"
         Me.lbl合計_単位数回数.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -326,7 +326,7 @@ Partial Class dlg特定治療
         Me.Label6.ForeColor = System.Drawing.Color.Gray
         Me.Label6.Location = New System.Drawing.Point(69, 9)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(425, 12)
+        Me.Label6.Size = New System.Drawing.Size(425, 13)
         Me.Label6.TabIndex = 109
         Me.Label6.Text = "12.生活保護　平成24年09月01日～平成24年09月30日　本人負担額：15,000円"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -367,7 +367,7 @@ Partial Class dlg特定治療
         Me.lbl摘要情報.ForeColor = System.Drawing.Color.SteelBlue
         Me.lbl摘要情報.Location = New System.Drawing.Point(158, 187)
         Me.lbl摘要情報.Name = "lbl摘要情報"
-        Me.lbl摘要情報.Size = New System.Drawing.Size(319, 12)
+        Me.lbl摘要情報.Size = New System.Drawing.Size(319, 14)
         Me.lbl摘要情報.TabIndex = 125
         Me.lbl摘要情報.Text = "(所定疾患施設療養費・緊急時治療管理でXX行)"
         Me.lbl摘要情報.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -464,7 +464,7 @@ Partial Class dlg特定治療
         Me.lbl利用者負担額.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl利用者負担額.Location = New System.Drawing.Point(431, 27)
         Me.lbl利用者負担額.Name = "lbl利用者負担額"
-        Me.lbl利用者負担額.Size = New System.Drawing.Size(63, 12)
+        Me.lbl利用者負担額.Size = New System.Drawing.Size(63, 13)
         Me.lbl利用者負担額.TabIndex = 113
         Me.lbl利用者負担額.Text = "99,999円"
         Me.lbl利用者負担額.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -130,7 +130,7 @@ Partial Class dlg特別療養費の設定
         Me.Label6.ForeColor = System.Drawing.Color.Gray
         Me.Label6.Location = New System.Drawing.Point(395, 4)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(425, 12)
+        Me.Label6.Size = New System.Drawing.Size(425, 13)
         Me.Label6.TabIndex = 100
         Me.Label6.Text = "12.生活保護　平成24年09月01日～平成24年09月30日　本人負担額：15,000円"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -164,7 +164,7 @@ Partial Class dlg特別療養費の設定
         Me.lbl合計_単位数回数_公費分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl合計_単位数回数_公費分.Location = New System.Drawing.Point(662, 6)
         Me.lbl合計_単位数回数_公費分.Name = "lbl合計_単位数回数_公費分"
-        Me.lbl合計_単位数回数_公費分.Size = New System.Drawing.Size(120, 12)
+        Me.lbl合計_単位数回数_公費分.Size = New System.Drawing.Size(120, 13)
         Me.lbl合計_単位数回数_公費分.TabIndex = 90
         Me.lbl合計_単位数回数_公費分.Text = "0"
         Me.lbl合計_単位数回数_公費分.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -175,7 +175,7 @@ Partial Class dlg特別療養費の設定
         Me.lbl合計_単位数回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl合計_単位数回数.Location = New System.Drawing.Point(511, 6)
         Me.lbl合計_単位数回数.Name = "lbl合計_単位数回数"
-        Me.lbl合計_単位数回数.Size = New System.Drawing.Size(145, 12)
+        Me.lbl合計_単位数回数.Size = New System.Drawing.Size(145, 13)
         Me.lbl合計_単位数回数.TabIndex = 89
         Me.lbl合計_単位数回数.Text = "500"
         Me.lbl合計_単位数回数.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -546,7 +546,7 @@ Partial Class dlg特別療養費の設定
         Me.lbl利用者負担額.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl利用者負担額.Location = New System.Drawing.Point(757, 22)
         Me.lbl利用者負担額.Name = "lbl利用者負担額"
-        Me.lbl利用者負担額.Size = New System.Drawing.Size(63, 12)
+        Me.lbl利用者負担額.Size = New System.Drawing.Size(63, 13)
         Me.lbl利用者負担額.TabIndex = 105
         Me.lbl利用者負担額.Text = "99,999円"
         Me.lbl利用者負担額.TextAlign = System.Drawing.ContentAlignment.MiddleRight

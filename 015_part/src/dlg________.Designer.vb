@@ -247,7 +247,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種10.Location = New System.Drawing.Point(444, 91)
         Me.lbl判定会メンバー職種10.Name = "lbl判定会メンバー職種10"
-        Me.lbl判定会メンバー職種10.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種10.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種10.TabIndex = 615
         Me.lbl判定会メンバー職種10.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -256,7 +256,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種9.Location = New System.Drawing.Point(344, 91)
         Me.lbl判定会メンバー職種9.Name = "lbl判定会メンバー職種9"
-        Me.lbl判定会メンバー職種9.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種9.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種9.TabIndex = 614
         Me.lbl判定会メンバー職種9.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -265,7 +265,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種8.Location = New System.Drawing.Point(239, 91)
         Me.lbl判定会メンバー職種8.Name = "lbl判定会メンバー職種8"
-        Me.lbl判定会メンバー職種8.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種8.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種8.TabIndex = 611
         Me.lbl判定会メンバー職種8.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -274,7 +274,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種7.Location = New System.Drawing.Point(135, 91)
         Me.lbl判定会メンバー職種7.Name = "lbl判定会メンバー職種7"
-        Me.lbl判定会メンバー職種7.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種7.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種7.TabIndex = 610
         Me.lbl判定会メンバー職種7.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -283,7 +283,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種6.Location = New System.Drawing.Point(29, 91)
         Me.lbl判定会メンバー職種6.Name = "lbl判定会メンバー職種6"
-        Me.lbl判定会メンバー職種6.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種6.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種6.TabIndex = 609
         Me.lbl判定会メンバー職種6.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -292,7 +292,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種5.Location = New System.Drawing.Point(444, 29)
         Me.lbl判定会メンバー職種5.Name = "lbl判定会メンバー職種5"
-        Me.lbl判定会メンバー職種5.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種5.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種5.TabIndex = 608
         Me.lbl判定会メンバー職種5.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -301,7 +301,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種4.Location = New System.Drawing.Point(344, 29)
         Me.lbl判定会メンバー職種4.Name = "lbl判定会メンバー職種4"
-        Me.lbl判定会メンバー職種4.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種4.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種4.TabIndex = 607
         Me.lbl判定会メンバー職種4.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -310,7 +310,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種3.Location = New System.Drawing.Point(239, 29)
         Me.lbl判定会メンバー職種3.Name = "lbl判定会メンバー職種3"
-        Me.lbl判定会メンバー職種3.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種3.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種3.TabIndex = 606
         Me.lbl判定会メンバー職種3.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -319,7 +319,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種2.Location = New System.Drawing.Point(135, 29)
         Me.lbl判定会メンバー職種2.Name = "lbl判定会メンバー職種2"
-        Me.lbl判定会メンバー職種2.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種2.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種2.TabIndex = 605
         Me.lbl判定会メンバー職種2.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -328,7 +328,7 @@ Partial Class dlg判定会議事録印刷
         '
         Me.lbl判定会メンバー職種1.Location = New System.Drawing.Point(29, 29)
         Me.lbl判定会メンバー職種1.Name = "lbl判定会メンバー職種1"
-        Me.lbl判定会メンバー職種1.Size = New System.Drawing.Size(89, 12)
+        Me.lbl判定会メンバー職種1.Size = New System.Drawing.Size(89, 14)
         Me.lbl判定会メンバー職種1.TabIndex = 604
         Me.lbl判定会メンバー職種1.Text = "介護支援専門員"
         Me.lbl判定会メンバー職種1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -124,7 +124,7 @@ Partial Class dlgサービス提供証明書印刷
         Me.lbl件数.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl件数.Location = New System.Drawing.Point(12, 383)
         Me.lbl件数.Name = "lbl件数"
-        Me.lbl件数.Size = New System.Drawing.Size(400, 12)
+        Me.lbl件数.Size = New System.Drawing.Size(400, 14)
         Me.lbl件数.TabIndex = 406
         Me.lbl件数.Text = "1/1 件"
         Me.lbl件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

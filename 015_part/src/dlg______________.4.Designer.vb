@@ -648,7 +648,7 @@ Partial Class dlg所定疾患と緊急時_施設療養費
         Me.lbl摘要情報.ForeColor = System.Drawing.Color.SteelBlue
         Me.lbl摘要情報.Location = New System.Drawing.Point(344, 224)
         Me.lbl摘要情報.Name = "lbl摘要情報"
-        Me.lbl摘要情報.Size = New System.Drawing.Size(151, 12)
+        Me.lbl摘要情報.Size = New System.Drawing.Size(151, 14)
         Me.lbl摘要情報.TabIndex = 124
         Me.lbl摘要情報.Text = "(特定治療でXX行)"
         Me.lbl摘要情報.TextAlign = System.Drawing.ContentAlignment.MiddleRight

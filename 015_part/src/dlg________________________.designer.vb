@@ -1070,7 +1070,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl評価基準点数.ForeColor = System.Drawing.Color.White
         Me.lbl評価基準点数.Location = New System.Drawing.Point(74, 8)
         Me.lbl評価基準点数.Name = "lbl評価基準点数"
-        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 19)
+        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 20)
         Me.lbl評価基準点数.TabIndex = 511
         Me.lbl評価基準点数.Text = "55"
         Me.lbl評価基準点数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1080,7 +1080,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護度.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護度.Location = New System.Drawing.Point(569, 100)
         Me.lbl点数_介護度.Name = "lbl点数_介護度"
-        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護度.TabIndex = 544
         Me.lbl点数_介護度.Text = "XX点"
         Me.lbl点数_介護度.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1090,7 +1090,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_不適応行動.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_不適応行動.Location = New System.Drawing.Point(569, 124)
         Me.lbl点数_不適応行動.Name = "lbl点数_不適応行動"
-        Me.lbl点数_不適応行動.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_不適応行動.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_不適応行動.TabIndex = 545
         Me.lbl点数_不適応行動.Text = "XX点"
         Me.lbl点数_不適応行動.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1100,7 +1100,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_利用率.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_利用率.Location = New System.Drawing.Point(569, 148)
         Me.lbl点数_利用率.Name = "lbl点数_利用率"
-        Me.lbl点数_利用率.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_利用率.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_利用率.TabIndex = 546
         Me.lbl点数_利用率.Text = "XX点"
         Me.lbl点数_利用率.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1110,7 +1110,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護者の年齢.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の年齢.Location = New System.Drawing.Point(569, 179)
         Me.lbl点数_介護者の年齢.Name = "lbl点数_介護者の年齢"
-        Me.lbl点数_介護者の年齢.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の年齢.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の年齢.TabIndex = 547
         Me.lbl点数_介護者の年齢.Text = "XX点"
         Me.lbl点数_介護者の年齢.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1120,7 +1120,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護負担.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護負担.Location = New System.Drawing.Point(569, 203)
         Me.lbl点数_介護負担.Name = "lbl点数_介護負担"
-        Me.lbl点数_介護負担.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護負担.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護負担.TabIndex = 548
         Me.lbl点数_介護負担.Text = "XX点"
         Me.lbl点数_介護負担.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1130,7 +1130,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護者の障害_疾病.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の障害_疾病.Location = New System.Drawing.Point(569, 227)
         Me.lbl点数_介護者の障害_疾病.Name = "lbl点数_介護者の障害_疾病"
-        Me.lbl点数_介護者の障害_疾病.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の障害_疾病.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の障害_疾病.TabIndex = 549
         Me.lbl点数_介護者の障害_疾病.Text = "XX点"
         Me.lbl点数_介護者の障害_疾病.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1140,7 +1140,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護者の就労.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の就労.Location = New System.Drawing.Point(569, 251)
         Me.lbl点数_介護者の就労.Name = "lbl点数_介護者の就労"
-        Me.lbl点数_介護者の就労.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の就労.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の就労.TabIndex = 550
         Me.lbl点数_介護者の就労.Text = "XX点"
         Me.lbl点数_介護者の就労.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1150,7 +1150,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_育児_家族の病気.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_育児_家族の病気.Location = New System.Drawing.Point(569, 275)
         Me.lbl点数_育児_家族の病気.Name = "lbl点数_育児_家族の病気"
-        Me.lbl点数_育児_家族の病気.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_育児_家族の病気.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_育児_家族の病気.TabIndex = 551
         Me.lbl点数_育児_家族の病気.Text = "XX点"
         Me.lbl点数_育児_家族の病気.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1160,7 +1160,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_介護者の意欲.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の意欲.Location = New System.Drawing.Point(569, 299)
         Me.lbl点数_介護者の意欲.Name = "lbl点数_介護者の意欲"
-        Me.lbl点数_介護者の意欲.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の意欲.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の意欲.TabIndex = 552
         Me.lbl点数_介護者の意欲.Text = "XX点"
         Me.lbl点数_介護者の意欲.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1170,7 +1170,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_同居家族の補助.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_同居家族の補助.Location = New System.Drawing.Point(569, 323)
         Me.lbl点数_同居家族の補助.Name = "lbl点数_同居家族の補助"
-        Me.lbl点数_同居家族の補助.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_同居家族の補助.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_同居家族の補助.TabIndex = 553
         Me.lbl点数_同居家族の補助.Text = "XX点"
         Me.lbl点数_同居家族の補助.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1180,7 +1180,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_別居家族の補助.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_別居家族の補助.Location = New System.Drawing.Point(569, 347)
         Me.lbl点数_別居家族の補助.Name = "lbl点数_別居家族の補助"
-        Me.lbl点数_別居家族の補助.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_別居家族の補助.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_別居家族の補助.TabIndex = 554
         Me.lbl点数_別居家族の補助.Text = "XX点"
         Me.lbl点数_別居家族の補助.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1190,7 +1190,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         Me.lbl点数_近隣者の協力.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_近隣者の協力.Location = New System.Drawing.Point(569, 371)
         Me.lbl点数_近隣者の協力.Name = "lbl点数_近隣者の協力"
-        Me.lbl点数_近隣者の協力.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_近隣者の協力.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_近隣者の協力.TabIndex = 555
         Me.lbl点数_近隣者の協力.Text = "XX点"
         Me.lbl点数_近隣者の協力.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -211,7 +211,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_生活の場所.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_生活の場所.Location = New System.Drawing.Point(724, 263)
         Me.lbl点数_生活の場所.Name = "lbl点数_生活の場所"
-        Me.lbl点数_生活の場所.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_生活の場所.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_生活の場所.TabIndex = 599
         Me.lbl点数_生活の場所.Text = "XX点"
         Me.lbl点数_生活の場所.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -221,7 +221,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_家族等の介護能力.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_家族等の介護能力.Location = New System.Drawing.Point(724, 208)
         Me.lbl点数_家族等の介護能力.Name = "lbl点数_家族等の介護能力"
-        Me.lbl点数_家族等の介護能力.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_家族等の介護能力.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_家族等の介護能力.TabIndex = 598
         Me.lbl点数_家族等の介護能力.Text = "XX点"
         Me.lbl点数_家族等の介護能力.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -231,7 +231,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_問題行動の程度.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_問題行動の程度.Location = New System.Drawing.Point(724, 127)
         Me.lbl点数_問題行動の程度.Name = "lbl点数_問題行動の程度"
-        Me.lbl点数_問題行動の程度.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_問題行動の程度.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_問題行動の程度.TabIndex = 597
         Me.lbl点数_問題行動の程度.Text = "XX点"
         Me.lbl点数_問題行動の程度.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -241,7 +241,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_日常生活自立度.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_日常生活自立度.Location = New System.Drawing.Point(724, 72)
         Me.lbl点数_日常生活自立度.Name = "lbl点数_日常生活自立度"
-        Me.lbl点数_日常生活自立度.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_日常生活自立度.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_日常生活自立度.TabIndex = 594
         Me.lbl点数_日常生活自立度.Text = "XX点"
         Me.lbl点数_日常生活自立度.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -251,7 +251,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_介護者の有無.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の有無.Location = New System.Drawing.Point(724, 124)
         Me.lbl点数_介護者の有無.Name = "lbl点数_介護者の有無"
-        Me.lbl点数_介護者の有無.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の有無.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の有無.TabIndex = 590
         Me.lbl点数_介護者の有無.Text = "XX点"
         Me.lbl点数_介護者の有無.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -261,7 +261,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_介護度.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護度.Location = New System.Drawing.Point(724, 51)
         Me.lbl点数_介護度.Name = "lbl点数_介護度"
-        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護度.TabIndex = 588
         Me.lbl点数_介護度.Text = "XX点"
         Me.lbl点数_介護度.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -319,7 +319,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl評価基準点数.ForeColor = System.Drawing.Color.White
         Me.lbl評価基準点数.Location = New System.Drawing.Point(75, 8)
         Me.lbl評価基準点数.Name = "lbl評価基準点数"
-        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 19)
+        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 20)
         Me.lbl評価基準点数.TabIndex = 511
         Me.lbl評価基準点数.Text = "55"
         Me.lbl評価基準点数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1123,7 +1123,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         Me.lbl点数_介護者の状況.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護者の状況.Location = New System.Drawing.Point(724, 172)
         Me.lbl点数_介護者の状況.Name = "lbl点数_介護者の状況"
-        Me.lbl点数_介護者の状況.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護者の状況.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護者の状況.TabIndex = 614
         Me.lbl点数_介護者の状況.Text = "XX点"
         Me.lbl点数_介護者の状況.TextAlign = System.Drawing.ContentAlignment.MiddleRight

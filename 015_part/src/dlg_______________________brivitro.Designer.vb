@@ -358,7 +358,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl被保険者証有効期限.ForeColor = System.Drawing.Color.White
         Me.lbl被保険者証有効期限.Location = New System.Drawing.Point(9, 29)
         Me.lbl被保険者証有効期限.Name = "lbl被保険者証有効期限"
-        Me.lbl被保険者証有効期限.Size = New System.Drawing.Size(421, 12)
+        Me.lbl被保険者証有効期限.Size = New System.Drawing.Size(421, 14)
         Me.lbl被保険者証有効期限.TabIndex = 602
         Me.lbl被保険者証有効期限.Text = "被保険者証有効期限：平成22年11月1日 新規申請中"
         Me.lbl被保険者証有効期限.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -438,7 +438,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl評価基準点数.ForeColor = System.Drawing.Color.White
         Me.lbl評価基準点数.Location = New System.Drawing.Point(74, 15)
         Me.lbl評価基準点数.Name = "lbl評価基準点数"
-        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 19)
+        Me.lbl評価基準点数.Size = New System.Drawing.Size(44, 20)
         Me.lbl評価基準点数.TabIndex = 511
         Me.lbl評価基準点数.Text = "55"
         Me.lbl評価基準点数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -448,7 +448,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl点数_介護度.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_介護度.Location = New System.Drawing.Point(571, 132)
         Me.lbl点数_介護度.Name = "lbl点数_介護度"
-        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_介護度.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_介護度.TabIndex = 544
         Me.lbl点数_介護度.Text = "XX点"
         Me.lbl点数_介護度.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -458,7 +458,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl点数_家族の状況.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_家族の状況.Location = New System.Drawing.Point(571, 156)
         Me.lbl点数_家族の状況.Name = "lbl点数_家族の状況"
-        Me.lbl点数_家族の状況.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_家族の状況.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_家族の状況.TabIndex = 545
         Me.lbl点数_家族の状況.Text = "XX点"
         Me.lbl点数_家族の状況.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -630,7 +630,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl点数_自由項目.BackColor = System.Drawing.Color.Transparent
         Me.lbl点数_自由項目.Location = New System.Drawing.Point(228, 355)
         Me.lbl点数_自由項目.Name = "lbl点数_自由項目"
-        Me.lbl点数_自由項目.Size = New System.Drawing.Size(31, 12)
+        Me.lbl点数_自由項目.Size = New System.Drawing.Size(31, 14)
         Me.lbl点数_自由項目.TabIndex = 4
         Me.lbl点数_自由項目.Text = "点"
         Me.lbl点数_自由項目.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -652,7 +652,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         Me.lbl自由項目_総合点数.BackColor = System.Drawing.Color.Transparent
         Me.lbl自由項目_総合点数.Location = New System.Drawing.Point(571, 355)
         Me.lbl自由項目_総合点数.Name = "lbl自由項目_総合点数"
-        Me.lbl自由項目_総合点数.Size = New System.Drawing.Size(31, 12)
+        Me.lbl自由項目_総合点数.Size = New System.Drawing.Size(31, 14)
         Me.lbl自由項目_総合点数.TabIndex = 578
         Me.lbl自由項目_総合点数.Text = "XX点"
         Me.lbl自由項目_総合点数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -375,7 +375,7 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.lbl表示件数.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl表示件数.Location = New System.Drawing.Point(724, 5)
         Me.lbl表示件数.Name = "lbl表示件数"
-        Me.lbl表示件数.Size = New System.Drawing.Size(156, 12)
+        Me.lbl表示件数.Size = New System.Drawing.Size(156, 14)
         Me.lbl表示件数.TabIndex = 560
         Me.lbl表示件数.Text = "表示：xxx 件"
         Me.lbl表示件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

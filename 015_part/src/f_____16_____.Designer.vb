@@ -427,7 +427,7 @@ Partial Class f吹き出し_16_通所リハ
         Me.lbl事業所名称.ForeColor = System.Drawing.Color.Blue
         Me.lbl事業所名称.Location = New System.Drawing.Point(2, 3)
         Me.lbl事業所名称.Name = "lbl事業所名称"
-        Me.lbl事業所名称.Size = New System.Drawing.Size(235, 12)
+        Me.lbl事業所名称.Size = New System.Drawing.Size(235, 14)
         Me.lbl事業所名称.TabIndex = 0
         Me.lbl事業所名称.Text = "事業所一覧からお選び下さい"
         '

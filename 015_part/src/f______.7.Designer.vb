@@ -172,7 +172,7 @@ Partial Class fレポート一覧
         Me.lbl表示件数.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl表示件数.Location = New System.Drawing.Point(690, 623)
         Me.lbl表示件数.Name = "lbl表示件数"
-        Me.lbl表示件数.Size = New System.Drawing.Size(277, 15)
+        Me.lbl表示件数.Size = New System.Drawing.Size(277, 16)
         Me.lbl表示件数.TabIndex = 334
         Me.lbl表示件数.Text = "0001 ～ 9,999件 ／ 全9,999件(表示件数)"
         Me.lbl表示件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -50,7 +50,7 @@ Partial Class f事業所リスト
         '
         Me.lbl見出し.Location = New System.Drawing.Point(4, 32)
         Me.lbl見出し.Name = "lbl見出し"
-        Me.lbl見出し.Size = New System.Drawing.Size(53, 12)
+        Me.lbl見出し.Size = New System.Drawing.Size(53, 14)
         Me.lbl見出し.TabIndex = 3
         Me.lbl見出し.Text = "サービス"
         Me.lbl見出し.TextAlign = System.Drawing.ContentAlignment.MiddleRight

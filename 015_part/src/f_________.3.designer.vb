@@ -216,7 +216,7 @@ Partial Class f日常生活_食事摂取
         Me.lbl表示件数.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl表示件数.Location = New System.Drawing.Point(774, 6)
         Me.lbl表示件数.Name = "lbl表示件数"
-        Me.lbl表示件数.Size = New System.Drawing.Size(156, 12)
+        Me.lbl表示件数.Size = New System.Drawing.Size(156, 14)
         Me.lbl表示件数.TabIndex = 560
         Me.lbl表示件数.Text = "表示利用者数：xxx 名"
         Me.lbl表示件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -226,7 +226,7 @@ Partial Class f日常生活_食事摂取
         Me.lbl画面別_対象XX件数.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(169, Byte), Integer))
         Me.lbl画面別_対象XX件数.Location = New System.Drawing.Point(215, 8)
         Me.lbl画面別_対象XX件数.Name = "lbl画面別_対象XX件数"
-        Me.lbl画面別_対象XX件数.Size = New System.Drawing.Size(130, 12)
+        Me.lbl画面別_対象XX件数.Size = New System.Drawing.Size(130, 14)
         Me.lbl画面別_対象XX件数.TabIndex = 559
         Me.lbl画面別_対象XX件数.Text = "対象日件数：xxx 件"
         Me.lbl画面別_対象XX件数.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -235,7 +235,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label14.Location = New System.Drawing.Point(819, 8)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(55, 12)
+        Me.Label14.Size = New System.Drawing.Size(55, 14)
         Me.Label14.TabIndex = 510
         Me.Label14.Text = "計 999 件"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -244,7 +244,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label11.Location = New System.Drawing.Point(829, 10)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(55, 12)
+        Me.Label11.Size = New System.Drawing.Size(55, 14)
         Me.Label11.TabIndex = 509
         Me.Label11.Text = "計 999 件"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -253,7 +253,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label10.Location = New System.Drawing.Point(819, 5)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(55, 12)
+        Me.Label10.Size = New System.Drawing.Size(55, 14)
         Me.Label10.TabIndex = 508
         Me.Label10.Text = "計 999 件"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -262,7 +262,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label6.Location = New System.Drawing.Point(839, 13)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(55, 12)
+        Me.Label6.Size = New System.Drawing.Size(55, 14)
         Me.Label6.TabIndex = 507
         Me.Label6.Text = "計 999 件"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -271,7 +271,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label3.Location = New System.Drawing.Point(839, 5)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(55, 12)
+        Me.Label3.Size = New System.Drawing.Size(55, 14)
         Me.Label3.TabIndex = 506
         Me.Label3.Text = "計 999 件"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -280,7 +280,7 @@ Partial Class f日常生活_食事摂取
         '
         Me.Label1.Location = New System.Drawing.Point(829, 14)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(55, 12)
+        Me.Label1.Size = New System.Drawing.Size(55, 14)
         Me.Label1.TabIndex = 505
         Me.Label1.Text = "計 999 件"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -567,7 +567,7 @@ Partial Class f日常生活_食事摂取
         Me.lbl年月_日.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_日.Location = New System.Drawing.Point(137, 11)
         Me.lbl年月_日.Name = "lbl年月_日"
-        Me.lbl年月_日.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_日.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_日.TabIndex = 471
         Me.lbl年月_日.Text = "24"
         Me.lbl年月_日.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -603,7 +603,7 @@ Partial Class f日常生活_食事摂取
         Me.lbl年月_月.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_月.Location = New System.Drawing.Point(90, 11)
         Me.lbl年月_月.Name = "lbl年月_月"
-        Me.lbl年月_月.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_月.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_月.TabIndex = 468
         Me.lbl年月_月.Text = "11"
         Me.lbl年月_月.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -639,7 +639,7 @@ Partial Class f日常生活_食事摂取
         Me.lbl年月_年.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_年.Location = New System.Drawing.Point(41, 11)
         Me.lbl年月_年.Name = "lbl年月_年"
-        Me.lbl年月_年.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_年.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_年.TabIndex = 465
         Me.lbl年月_年.Text = "19"
         Me.lbl年月_年.TextAlign = System.Drawing.ContentAlignment.TopCenter

@@ -124,7 +124,7 @@ Partial Class f吹き出し_日常業務
         '
         Me.lbl年月日.Location = New System.Drawing.Point(10, 32)
         Me.lbl年月日.Name = "lbl年月日"
-        Me.lbl年月日.Size = New System.Drawing.Size(107, 12)
+        Me.lbl年月日.Size = New System.Drawing.Size(107, 14)
         Me.lbl年月日.TabIndex = 408
         Me.lbl年月日.Tag = ""
         Me.lbl年月日.Text = "平成20年 2月20日"
@@ -277,7 +277,7 @@ Partial Class f吹き出し_日常業務
         '
         Me.lbl時間.Location = New System.Drawing.Point(54, 53)
         Me.lbl時間.Name = "lbl時間"
-        Me.lbl時間.Size = New System.Drawing.Size(63, 12)
+        Me.lbl時間.Size = New System.Drawing.Size(63, 14)
         Me.lbl時間.TabIndex = 397
         Me.lbl時間.Tag = ""
         Me.lbl時間.Text = "15時35分"

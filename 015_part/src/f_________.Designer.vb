@@ -245,7 +245,7 @@ Partial Class f計画書_居宅_週間
         Me.lbl週間スケジュール_件数.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(229, Byte), Integer))
         Me.lbl週間スケジュール_件数.Location = New System.Drawing.Point(78, 3)
         Me.lbl週間スケジュール_件数.Name = "lbl週間スケジュール_件数"
-        Me.lbl週間スケジュール_件数.Size = New System.Drawing.Size(53, 12)
+        Me.lbl週間スケジュール_件数.Size = New System.Drawing.Size(53, 14)
         Me.lbl週間スケジュール_件数.TabIndex = 434
         Me.lbl週間スケジュール_件数.Text = "? 件"
         Me.lbl週間スケジュール_件数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -234,7 +234,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label17.ForeColor = System.Drawing.Color.Maroon
         Me.Label17.Location = New System.Drawing.Point(156, 56)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(23, 12)
+        Me.Label17.Size = New System.Drawing.Size(23, 14)
         Me.Label17.TabIndex = 486
         Me.Label17.Text = "999"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -255,7 +255,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label30.ForeColor = System.Drawing.Color.Maroon
         Me.Label30.Location = New System.Drawing.Point(191, 56)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(31, 12)
+        Me.Label30.Size = New System.Drawing.Size(31, 14)
         Me.Label30.TabIndex = 484
         Me.Label30.Text = "999.9"
         Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -326,7 +326,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label77.ForeColor = System.Drawing.Color.Maroon
         Me.Label77.Location = New System.Drawing.Point(191, 21)
         Me.Label77.Name = "Label77"
-        Me.Label77.Size = New System.Drawing.Size(31, 12)
+        Me.Label77.Size = New System.Drawing.Size(31, 14)
         Me.Label77.TabIndex = 448
         Me.Label77.Text = "999.9"
         Me.Label77.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -337,7 +337,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label7.ForeColor = System.Drawing.Color.Maroon
         Me.Label7.Location = New System.Drawing.Point(156, 5)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(23, 12)
+        Me.Label7.Size = New System.Drawing.Size(23, 14)
         Me.Label7.TabIndex = 480
         Me.Label7.Text = "999"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -368,7 +368,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label75.ForeColor = System.Drawing.Color.Maroon
         Me.Label75.Location = New System.Drawing.Point(156, 21)
         Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(23, 12)
+        Me.Label75.Size = New System.Drawing.Size(23, 14)
         Me.Label75.TabIndex = 462
         Me.Label75.Text = "999"
         Me.Label75.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -379,7 +379,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label9.ForeColor = System.Drawing.Color.Maroon
         Me.Label9.Location = New System.Drawing.Point(191, 4)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(31, 12)
+        Me.Label9.Size = New System.Drawing.Size(31, 14)
         Me.Label9.TabIndex = 478
         Me.Label9.Text = "999.9"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -420,7 +420,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label68.ForeColor = System.Drawing.Color.Maroon
         Me.Label68.Location = New System.Drawing.Point(156, 39)
         Me.Label68.Name = "Label68"
-        Me.Label68.Size = New System.Drawing.Size(23, 12)
+        Me.Label68.Size = New System.Drawing.Size(23, 14)
         Me.Label68.TabIndex = 474
         Me.Label68.Text = "999"
         Me.Label68.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -441,7 +441,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label70.ForeColor = System.Drawing.Color.Maroon
         Me.Label70.Location = New System.Drawing.Point(191, 39)
         Me.Label70.Name = "Label70"
-        Me.Label70.Size = New System.Drawing.Size(31, 12)
+        Me.Label70.Size = New System.Drawing.Size(31, 14)
         Me.Label70.TabIndex = 472
         Me.Label70.Text = "999.9"
         Me.Label70.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -526,7 +526,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label3.ForeColor = System.Drawing.Color.Maroon
         Me.Label3.Location = New System.Drawing.Point(72, 73)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(23, 12)
+        Me.Label3.Size = New System.Drawing.Size(23, 14)
         Me.Label3.TabIndex = 480
         Me.Label3.Text = "999"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -547,7 +547,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label12.ForeColor = System.Drawing.Color.Maroon
         Me.Label12.Location = New System.Drawing.Point(108, 73)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(31, 12)
+        Me.Label12.Size = New System.Drawing.Size(31, 14)
         Me.Label12.TabIndex = 478
         Me.Label12.Text = "999.9"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -588,7 +588,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label83.ForeColor = System.Drawing.Color.Maroon
         Me.Label83.Location = New System.Drawing.Point(72, 89)
         Me.Label83.Name = "Label83"
-        Me.Label83.Size = New System.Drawing.Size(23, 12)
+        Me.Label83.Size = New System.Drawing.Size(23, 14)
         Me.Label83.TabIndex = 474
         Me.Label83.Text = "999"
         Me.Label83.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -620,7 +620,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label86.ForeColor = System.Drawing.Color.Maroon
         Me.Label86.Location = New System.Drawing.Point(108, 89)
         Me.Label86.Name = "Label86"
-        Me.Label86.Size = New System.Drawing.Size(31, 12)
+        Me.Label86.Size = New System.Drawing.Size(31, 14)
         Me.Label86.TabIndex = 472
         Me.Label86.Text = "999.9"
         Me.Label86.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -661,7 +661,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label89.ForeColor = System.Drawing.Color.Maroon
         Me.Label89.Location = New System.Drawing.Point(72, 56)
         Me.Label89.Name = "Label89"
-        Me.Label89.Size = New System.Drawing.Size(23, 12)
+        Me.Label89.Size = New System.Drawing.Size(23, 14)
         Me.Label89.TabIndex = 468
         Me.Label89.Text = "999"
         Me.Label89.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -682,7 +682,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label91.ForeColor = System.Drawing.Color.Maroon
         Me.Label91.Location = New System.Drawing.Point(72, 39)
         Me.Label91.Name = "Label91"
-        Me.Label91.Size = New System.Drawing.Size(23, 12)
+        Me.Label91.Size = New System.Drawing.Size(23, 14)
         Me.Label91.TabIndex = 466
         Me.Label91.Text = "999"
         Me.Label91.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -703,7 +703,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label93.ForeColor = System.Drawing.Color.Maroon
         Me.Label93.Location = New System.Drawing.Point(72, 21)
         Me.Label93.Name = "Label93"
-        Me.Label93.Size = New System.Drawing.Size(23, 12)
+        Me.Label93.Size = New System.Drawing.Size(23, 14)
         Me.Label93.TabIndex = 464
         Me.Label93.Text = "999"
         Me.Label93.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -724,7 +724,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label95.ForeColor = System.Drawing.Color.Maroon
         Me.Label95.Location = New System.Drawing.Point(72, 3)
         Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(23, 12)
+        Me.Label95.Size = New System.Drawing.Size(23, 14)
         Me.Label95.TabIndex = 462
         Me.Label95.Text = "999"
         Me.Label95.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -745,7 +745,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label97.ForeColor = System.Drawing.Color.Maroon
         Me.Label97.Location = New System.Drawing.Point(108, 3)
         Me.Label97.Name = "Label97"
-        Me.Label97.Size = New System.Drawing.Size(31, 12)
+        Me.Label97.Size = New System.Drawing.Size(31, 14)
         Me.Label97.TabIndex = 448
         Me.Label97.Text = "999.9"
         Me.Label97.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -767,7 +767,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label99.ForeColor = System.Drawing.Color.Maroon
         Me.Label99.Location = New System.Drawing.Point(108, 38)
         Me.Label99.Name = "Label99"
-        Me.Label99.Size = New System.Drawing.Size(31, 12)
+        Me.Label99.Size = New System.Drawing.Size(31, 14)
         Me.Label99.TabIndex = 442
         Me.Label99.Text = "999.9"
         Me.Label99.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -789,7 +789,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label101.ForeColor = System.Drawing.Color.Maroon
         Me.Label101.Location = New System.Drawing.Point(108, 21)
         Me.Label101.Name = "Label101"
-        Me.Label101.Size = New System.Drawing.Size(31, 12)
+        Me.Label101.Size = New System.Drawing.Size(31, 14)
         Me.Label101.TabIndex = 436
         Me.Label101.Text = "999.9"
         Me.Label101.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -811,7 +811,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label103.ForeColor = System.Drawing.Color.Maroon
         Me.Label103.Location = New System.Drawing.Point(108, 56)
         Me.Label103.Name = "Label103"
-        Me.Label103.Size = New System.Drawing.Size(31, 12)
+        Me.Label103.Size = New System.Drawing.Size(31, 14)
         Me.Label103.TabIndex = 438
         Me.Label103.Text = "999.9"
         Me.Label103.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -990,7 +990,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label13.ForeColor = System.Drawing.Color.Maroon
         Me.Label13.Location = New System.Drawing.Point(72, 73)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(23, 12)
+        Me.Label13.Size = New System.Drawing.Size(23, 14)
         Me.Label13.TabIndex = 480
         Me.Label13.Text = "999"
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1011,7 +1011,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label15.ForeColor = System.Drawing.Color.Maroon
         Me.Label15.Location = New System.Drawing.Point(108, 73)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(31, 12)
+        Me.Label15.Size = New System.Drawing.Size(31, 14)
         Me.Label15.TabIndex = 478
         Me.Label15.Text = "999.9"
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1052,7 +1052,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label21.ForeColor = System.Drawing.Color.Maroon
         Me.Label21.Location = New System.Drawing.Point(72, 89)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(23, 12)
+        Me.Label21.Size = New System.Drawing.Size(23, 14)
         Me.Label21.TabIndex = 474
         Me.Label21.Text = "999"
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1084,7 +1084,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label24.ForeColor = System.Drawing.Color.Maroon
         Me.Label24.Location = New System.Drawing.Point(108, 89)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(31, 12)
+        Me.Label24.Size = New System.Drawing.Size(31, 14)
         Me.Label24.TabIndex = 472
         Me.Label24.Text = "999.9"
         Me.Label24.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1125,7 +1125,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label27.ForeColor = System.Drawing.Color.Maroon
         Me.Label27.Location = New System.Drawing.Point(72, 56)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(23, 12)
+        Me.Label27.Size = New System.Drawing.Size(23, 14)
         Me.Label27.TabIndex = 468
         Me.Label27.Text = "999"
         Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1146,7 +1146,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label31.ForeColor = System.Drawing.Color.Maroon
         Me.Label31.Location = New System.Drawing.Point(72, 39)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(23, 12)
+        Me.Label31.Size = New System.Drawing.Size(23, 14)
         Me.Label31.TabIndex = 466
         Me.Label31.Text = "999"
         Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1167,7 +1167,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label37.ForeColor = System.Drawing.Color.Maroon
         Me.Label37.Location = New System.Drawing.Point(72, 21)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(23, 12)
+        Me.Label37.Size = New System.Drawing.Size(23, 14)
         Me.Label37.TabIndex = 464
         Me.Label37.Text = "999"
         Me.Label37.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1188,7 +1188,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label39.ForeColor = System.Drawing.Color.Maroon
         Me.Label39.Location = New System.Drawing.Point(72, 3)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(23, 12)
+        Me.Label39.Size = New System.Drawing.Size(23, 14)
         Me.Label39.TabIndex = 462
         Me.Label39.Text = "999"
         Me.Label39.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1209,7 +1209,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label41.ForeColor = System.Drawing.Color.Maroon
         Me.Label41.Location = New System.Drawing.Point(108, 3)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(31, 12)
+        Me.Label41.Size = New System.Drawing.Size(31, 14)
         Me.Label41.TabIndex = 448
         Me.Label41.Text = "999.9"
         Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1231,7 +1231,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label43.ForeColor = System.Drawing.Color.Maroon
         Me.Label43.Location = New System.Drawing.Point(108, 38)
         Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(31, 12)
+        Me.Label43.Size = New System.Drawing.Size(31, 14)
         Me.Label43.TabIndex = 442
         Me.Label43.Text = "999.9"
         Me.Label43.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1253,7 +1253,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label45.ForeColor = System.Drawing.Color.Maroon
         Me.Label45.Location = New System.Drawing.Point(108, 21)
         Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(31, 12)
+        Me.Label45.Size = New System.Drawing.Size(31, 14)
         Me.Label45.TabIndex = 436
         Me.Label45.Text = "999.9"
         Me.Label45.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1275,7 +1275,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.Label47.ForeColor = System.Drawing.Color.Maroon
         Me.Label47.Location = New System.Drawing.Point(108, 56)
         Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(31, 12)
+        Me.Label47.Size = New System.Drawing.Size(31, 14)
         Me.Label47.TabIndex = 438
         Me.Label47.Text = "999.9"
         Me.Label47.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1390,7 +1390,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.lbl要介護合計.BackColor = System.Drawing.Color.FromArgb(CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer))
         Me.lbl要介護合計.Location = New System.Drawing.Point(9, 3)
         Me.lbl要介護合計.Name = "lbl要介護合計"
-        Me.lbl要介護合計.Size = New System.Drawing.Size(47, 12)
+        Me.lbl要介護合計.Size = New System.Drawing.Size(47, 14)
         Me.lbl要介護合計.TabIndex = 432
         Me.lbl要介護合計.Text = "9,999 名"
         Me.lbl要介護合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1431,7 +1431,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.lbl総合計.BackColor = System.Drawing.Color.FromArgb(CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer))
         Me.lbl総合計.Location = New System.Drawing.Point(9, 3)
         Me.lbl総合計.Name = "lbl総合計"
-        Me.lbl総合計.Size = New System.Drawing.Size(47, 12)
+        Me.lbl総合計.Size = New System.Drawing.Size(47, 14)
         Me.lbl総合計.TabIndex = 432
         Me.lbl総合計.Text = "9,999 名"
         Me.lbl総合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1453,7 +1453,7 @@ Partial Class f施設サービス計画_TOP画面
         Me.lbl不明合計.BackColor = System.Drawing.Color.FromArgb(CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(215, Byte), Integer))
         Me.lbl不明合計.Location = New System.Drawing.Point(9, 3)
         Me.lbl不明合計.Name = "lbl不明合計"
-        Me.lbl不明合計.Size = New System.Drawing.Size(47, 12)
+        Me.lbl不明合計.Size = New System.Drawing.Size(47, 14)
         Me.lbl不明合計.TabIndex = 432
         Me.lbl不明合計.Text = "9,999 名"
         Me.lbl不明合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -230,7 +230,7 @@ Partial Class f施設利用管理_事業所日報
         Me.lbl年月_日.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_日.Location = New System.Drawing.Point(169, 62)
         Me.lbl年月_日.Name = "lbl年月_日"
-        Me.lbl年月_日.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_日.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_日.TabIndex = 321
         Me.lbl年月_日.Text = "24"
         Me.lbl年月_日.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -257,7 +257,7 @@ Partial Class f施設利用管理_事業所日報
         Me.lbl年月_月.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_月.Location = New System.Drawing.Point(122, 62)
         Me.lbl年月_月.Name = "lbl年月_月"
-        Me.lbl年月_月.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_月.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_月.TabIndex = 318
         Me.lbl年月_月.Text = "11"
         Me.lbl年月_月.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -284,7 +284,7 @@ Partial Class f施設利用管理_事業所日報
         Me.lbl年月_年.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_年.Location = New System.Drawing.Point(70, 62)
         Me.lbl年月_年.Name = "lbl年月_年"
-        Me.lbl年月_年.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_年.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_年.TabIndex = 313
         Me.lbl年月_年.Text = "19"
         Me.lbl年月_年.TextAlign = System.Drawing.ContentAlignment.TopCenter

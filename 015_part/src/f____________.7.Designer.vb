@@ -1028,7 +1028,7 @@ Partial Class f登録_保険外サービス画面
         Me.lbl_タイトル_課金単位.ForeColor = System.Drawing.Color.Black
         Me.lbl_タイトル_課金単位.Location = New System.Drawing.Point(337, 70)
         Me.lbl_タイトル_課金単位.Name = "lbl_タイトル_課金単位"
-        Me.lbl_タイトル_課金単位.Size = New System.Drawing.Size(111, 15)
+        Me.lbl_タイトル_課金単位.Size = New System.Drawing.Size(111, 17)
         Me.lbl_タイトル_課金単位.TabIndex = 594
         Me.lbl_タイトル_課金単位.Text = "【月単位】"
         '
@@ -1039,7 +1039,7 @@ Partial Class f登録_保険外サービス画面
         Me.lbl_タイトル_課金名称.ForeColor = System.Drawing.Color.Black
         Me.lbl_タイトル_課金名称.Location = New System.Drawing.Point(123, 70)
         Me.lbl_タイトル_課金名称.Name = "lbl_タイトル_課金名称"
-        Me.lbl_タイトル_課金名称.Size = New System.Drawing.Size(208, 15)
+        Me.lbl_タイトル_課金名称.Size = New System.Drawing.Size(208, 17)
         Me.lbl_タイトル_課金名称.TabIndex = 593
         Me.lbl_タイトル_課金名称.Text = "名称名称名称"
         '
@@ -1050,7 +1050,7 @@ Partial Class f登録_保険外サービス画面
         Me.lbl_タイトル_課金コード.ForeColor = System.Drawing.Color.Black
         Me.lbl_タイトル_課金コード.Location = New System.Drawing.Point(67, 70)
         Me.lbl_タイトル_課金コード.Name = "lbl_タイトル_課金コード"
-        Me.lbl_タイトル_課金コード.Size = New System.Drawing.Size(59, 15)
+        Me.lbl_タイトル_課金コード.Size = New System.Drawing.Size(59, 17)
         Me.lbl_タイトル_課金コード.TabIndex = 591
         Me.lbl_タイトル_課金コード.Text = "123456 名称名称名称【月単位】"
         '

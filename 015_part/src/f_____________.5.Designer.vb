@@ -146,7 +146,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_年.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_年.Location = New System.Drawing.Point(70, 64)
         Me.lbl年月_年.Name = "lbl年月_年"
-        Me.lbl年月_年.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_年.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_年.TabIndex = 294
         Me.lbl年月_年.Text = "19"
         Me.lbl年月_年.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -157,7 +157,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_時.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_時.Location = New System.Drawing.Point(270, 64)
         Me.lbl年月_時.Name = "lbl年月_時"
-        Me.lbl年月_時.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_時.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_時.TabIndex = 295
         Me.lbl年月_時.Text = "11"
         Me.lbl年月_時.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -201,7 +201,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_月.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_月.Location = New System.Drawing.Point(122, 64)
         Me.lbl年月_月.Name = "lbl年月_月"
-        Me.lbl年月_月.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_月.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_月.TabIndex = 301
         Me.lbl年月_月.Text = "11"
         Me.lbl年月_月.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -234,7 +234,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_日.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_日.Location = New System.Drawing.Point(169, 64)
         Me.lbl年月_日.Name = "lbl年月_日"
-        Me.lbl年月_日.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_日.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_日.TabIndex = 304
         Me.lbl年月_日.Text = "24"
         Me.lbl年月_日.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -267,7 +267,7 @@ Partial Class f日常業務_デイスケジュール
         Me.lbl年月_分.ForeColor = System.Drawing.Color.Gray
         Me.lbl年月_分.Location = New System.Drawing.Point(319, 65)
         Me.lbl年月_分.Name = "lbl年月_分"
-        Me.lbl年月_分.Size = New System.Drawing.Size(34, 21)
+        Me.lbl年月_分.Size = New System.Drawing.Size(34, 22)
         Me.lbl年月_分.TabIndex = 307
         Me.lbl年月_分.Text = "11"
         Me.lbl年月_分.TextAlign = System.Drawing.ContentAlignment.TopCenter

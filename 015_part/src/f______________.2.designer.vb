@@ -3935,7 +3935,7 @@ Partial Class f施設利用管理_利用申込み管理
         Me.lbl待機者優先順位_評価点数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl待機者優先順位_評価点数.Location = New System.Drawing.Point(55, 22)
         Me.lbl待機者優先順位_評価点数.Name = "lbl待機者優先順位_評価点数"
-        Me.lbl待機者優先順位_評価点数.Size = New System.Drawing.Size(90, 12)
+        Me.lbl待機者優先順位_評価点数.Size = New System.Drawing.Size(90, 13)
         Me.lbl待機者優先順位_評価点数.TabIndex = 451
         Me.lbl待機者優先順位_評価点数.Text = "0点"
         Me.lbl待機者優先順位_評価点数.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -686,7 +686,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label12.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label12.Location = New System.Drawing.Point(602, 27)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(66, 12)
+        Me.Label12.Size = New System.Drawing.Size(66, 13)
         Me.Label12.TabIndex = 368
         Me.Label12.Text = "【達成度】"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -767,7 +767,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label17.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label17.Location = New System.Drawing.Point(304, 27)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(52, 12)
+        Me.Label17.Size = New System.Drawing.Size(52, 13)
         Me.Label17.TabIndex = 361
         Me.Label17.Text = "【印刷】"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -779,7 +779,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label13.Location = New System.Drawing.Point(470, 27)
         Me.Label13.Margin = New System.Windows.Forms.Padding(0)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(132, 12)
+        Me.Label13.Size = New System.Drawing.Size(132, 13)
         Me.Label13.TabIndex = 356
         Me.Label13.Text = "本人満足度 家族満足度"
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -790,7 +790,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label9.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label9.Location = New System.Drawing.Point(910, 27)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(41, 12)
+        Me.Label9.Size = New System.Drawing.Size(41, 13)
         Me.Label9.TabIndex = 360
         Me.Label9.Text = "【継続】"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -801,7 +801,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label10.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label10.Location = New System.Drawing.Point(668, 27)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(246, 12)
+        Me.Label10.Size = New System.Drawing.Size(246, 13)
         Me.Label10.TabIndex = 359
         Me.Label10.Text = "【所見】"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -812,7 +812,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label14.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label14.Location = New System.Drawing.Point(356, 27)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(114, 12)
+        Me.Label14.Size = New System.Drawing.Size(114, 13)
         Me.Label14.TabIndex = 355
         Me.Label14.Text = "【評価日付/評価者】"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -823,7 +823,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label15.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label15.Location = New System.Drawing.Point(154, 27)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(150, 12)
+        Me.Label15.Size = New System.Drawing.Size(150, 13)
         Me.Label15.TabIndex = 354
         Me.Label15.Text = "【短期目標】"
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -834,7 +834,7 @@ Partial Class f施設計画書_モニタリング_総括
         Me.Label16.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label16.Location = New System.Drawing.Point(4, 27)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(150, 12)
+        Me.Label16.Size = New System.Drawing.Size(150, 13)
         Me.Label16.TabIndex = 353
         Me.Label16.Text = "【長期目標】"
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -97,7 +97,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label8.Location = New System.Drawing.Point(19, 171)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(144, 12)
+        Me.Label8.Size = New System.Drawing.Size(144, 13)
         Me.Label8.TabIndex = 338
         Me.Label8.Text = "【長期目標】"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -108,7 +108,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.Location = New System.Drawing.Point(169, 171)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(153, 12)
+        Me.Label1.Size = New System.Drawing.Size(153, 13)
         Me.Label1.TabIndex = 345
         Me.Label1.Text = "【短期目標】"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -119,7 +119,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label2.Location = New System.Drawing.Point(325, 171)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(116, 12)
+        Me.Label2.Size = New System.Drawing.Size(116, 13)
         Me.Label2.TabIndex = 346
         Me.Label2.Text = "【評価日付/評価者】"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -130,7 +130,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label3.Location = New System.Drawing.Point(438, 171)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(82, 12)
+        Me.Label3.Size = New System.Drawing.Size(82, 13)
         Me.Label3.TabIndex = 347
         Me.Label3.Text = "【本人満足度】"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -141,7 +141,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label4.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label4.Location = New System.Drawing.Point(519, 171)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(82, 12)
+        Me.Label4.Size = New System.Drawing.Size(82, 13)
         Me.Label4.TabIndex = 348
         Me.Label4.Text = "【家族満足度】"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -152,7 +152,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label5.Location = New System.Drawing.Point(600, 171)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(82, 12)
+        Me.Label5.Size = New System.Drawing.Size(82, 13)
         Me.Label5.TabIndex = 349
         Me.Label5.Text = "【達成度】"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -163,7 +163,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label6.Location = New System.Drawing.Point(679, 171)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(250, 12)
+        Me.Label6.Size = New System.Drawing.Size(250, 13)
         Me.Label6.TabIndex = 350
         Me.Label6.Text = "【所見】"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -174,7 +174,7 @@ Partial Class f施設計画書_モニタリング_評価
         Me.Label7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label7.Location = New System.Drawing.Point(928, 171)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(42, 12)
+        Me.Label7.Size = New System.Drawing.Size(42, 13)
         Me.Label7.TabIndex = 351
         Me.Label7.Text = "【継続】"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -229,7 +229,7 @@ Partial Class f施設計画書_モニタリング_評価
         '
         Me.Label9.Location = New System.Drawing.Point(728, 49)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(254, 25)
+        Me.Label9.Size = New System.Drawing.Size(254, 26)
         Me.Label9.TabIndex = 356
         Me.Label9.Tag = ""
         Me.Label9.Text = "※長期目標または短期目標をクリックすると　新規登録ができます"

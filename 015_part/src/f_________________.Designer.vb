@@ -474,7 +474,7 @@ Partial Class fサービス計画_栄養計画管理_計画書
         '
         Me.Label7.Location = New System.Drawing.Point(4, 83)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(114, 24)
+        Me.Label7.Size = New System.Drawing.Size(114, 26)
         Me.Label7.TabIndex = 5
         Me.Label7.Text = "③多職種による　" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　課題の解決など" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -483,7 +483,7 @@ Partial Class fサービス計画_栄養計画管理_計画書
         '
         Me.Label4.Location = New System.Drawing.Point(4, 1)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(114, 12)
+        Me.Label4.Size = New System.Drawing.Size(114, 13)
         Me.Label4.TabIndex = 3
         Me.Label4.Text = "①栄養補給・食事"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -516,7 +516,7 @@ Partial Class fサービス計画_栄養計画管理_計画書
         '
         Me.Label5.Location = New System.Drawing.Point(4, 42)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(114, 12)
+        Me.Label5.Size = New System.Drawing.Size(114, 13)
         Me.Label5.TabIndex = 4
         Me.Label5.Text = "②栄養食事相談"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopCenter
