@@ -41,18 +41,18 @@ Partial Class MyFiles
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(202, 2)
+        Me.Button1.Location = New System.Drawing.Point(202, 0)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(53, 19)
+        Me.Button1.Size = New System.Drawing.Size(53, 21)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "参照"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(257, 2)
+        Me.Button2.Location = New System.Drawing.Point(257, 0)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(21, 19)
+        Me.Button2.Size = New System.Drawing.Size(21, 21)
         Me.Button2.TabIndex = 2
         Me.Button2.Text = "×"
         Me.Button2.UseVisualStyleBackColor = True

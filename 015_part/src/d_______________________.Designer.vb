@@ -41,7 +41,7 @@ Partial Class dサービス計画_栄養ケア計画_食事時摂食嚥下状況
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OK_Button.Location = New System.Drawing.Point(164, 154)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(65, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(65, 22)
         Me.OK_Button.TabIndex = 1
         Me.OK_Button.Text = "OK"
         '

@@ -360,7 +360,7 @@ Partial Class dlgDBメンテナンス
         '
         Me.btnSelect文の組立て.Location = New System.Drawing.Point(20, 108)
         Me.btnSelect文の組立て.Name = "btnSelect文の組立て"
-        Me.btnSelect文の組立て.Size = New System.Drawing.Size(90, 20)
+        Me.btnSelect文の組立て.Size = New System.Drawing.Size(90, 22)
         Me.btnSelect文の組立て.TabIndex = 18
         Me.btnSelect文の組立て.Text = "Select文"
         Me.btnSelect文の組立て.UseVisualStyleBackColor = True
@@ -400,7 +400,7 @@ Partial Class dlgDBメンテナンス
         '
         Me.btnSelectCount文.Location = New System.Drawing.Point(20, 131)
         Me.btnSelectCount文.Name = "btnSelectCount文"
-        Me.btnSelectCount文.Size = New System.Drawing.Size(90, 20)
+        Me.btnSelectCount文.Size = New System.Drawing.Size(90, 22)
         Me.btnSelectCount文.TabIndex = 23
         Me.btnSelectCount文.Text = "Count(*)文"
         Me.btnSelectCount文.UseVisualStyleBackColor = True
@@ -409,7 +409,7 @@ Partial Class dlgDBメンテナンス
         '
         Me.btnSelectMax文.Location = New System.Drawing.Point(20, 154)
         Me.btnSelectMax文.Name = "btnSelectMax文"
-        Me.btnSelectMax文.Size = New System.Drawing.Size(90, 20)
+        Me.btnSelectMax文.Size = New System.Drawing.Size(90, 22)
         Me.btnSelectMax文.TabIndex = 24
         Me.btnSelectMax文.Text = "MAX()文"
         Me.btnSelectMax文.UseVisualStyleBackColor = True
@@ -418,7 +418,7 @@ Partial Class dlgDBメンテナンス
         '
         Me.btnSelectMin文.Location = New System.Drawing.Point(20, 177)
         Me.btnSelectMin文.Name = "btnSelectMin文"
-        Me.btnSelectMin文.Size = New System.Drawing.Size(90, 20)
+        Me.btnSelectMin文.Size = New System.Drawing.Size(90, 22)
         Me.btnSelectMin文.TabIndex = 25
         Me.btnSelectMin文.Text = "Min()文"
         Me.btnSelectMin文.UseVisualStyleBackColor = True
@@ -740,7 +740,7 @@ Partial Class dlgDBメンテナンス
         Me.btnDBカラムメンテナンス.ForeColor = System.Drawing.Color.Firebrick
         Me.btnDBカラムメンテナンス.Location = New System.Drawing.Point(776, 11)
         Me.btnDBカラムメンテナンス.Name = "btnDBカラムメンテナンス"
-        Me.btnDBカラムメンテナンス.Size = New System.Drawing.Size(116, 18)
+        Me.btnDBカラムメンテナンス.Size = New System.Drawing.Size(116, 20)
         Me.btnDBカラムメンテナンス.TabIndex = 29
         Me.btnDBカラムメンテナンス.Text = "DBカラム・メンテナンス"
         Me.btnDBカラムメンテナンス.UseVisualStyleBackColor = True

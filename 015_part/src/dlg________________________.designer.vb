@@ -1199,7 +1199,7 @@ Partial Class dlg待機者優先順位のための項目設定_千葉県市川�
         '
         Me.btn全Clear.Location = New System.Drawing.Point(26, 417)
         Me.btn全Clear.Name = "btn全Clear"
-        Me.btn全Clear.Size = New System.Drawing.Size(67, 21)
+        Me.btn全Clear.Size = New System.Drawing.Size(67, 22)
         Me.btn全Clear.TabIndex = 556
         Me.btn全Clear.Text = "全Clear"
         Me.btn全Clear.UseVisualStyleBackColor = True

@@ -467,7 +467,7 @@ Partial Class dlg待機者優先順位のための項目設定_神奈川県準�
         '
         Me.btn全Clear.Location = New System.Drawing.Point(18, 441)
         Me.btn全Clear.Name = "btn全Clear"
-        Me.btn全Clear.Size = New System.Drawing.Size(67, 21)
+        Me.btn全Clear.Size = New System.Drawing.Size(67, 22)
         Me.btn全Clear.TabIndex = 10
         Me.btn全Clear.Text = "全Clear"
         Me.btn全Clear.UseVisualStyleBackColor = True
