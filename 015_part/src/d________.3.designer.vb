@@ -121,8 +121,9 @@ Partial Class dバイタル_利用者
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OK_Button.Location = New System.Drawing.Point(63, 3)
+        Me.OK_Button.Margin = New System.Windows.Forms.Padding(3, 2, 3, 3)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(63, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(63, 22)
         Me.OK_Button.TabIndex = 1
         Me.OK_Button.Text = "OK"
         '

@@ -48,8 +48,9 @@ Partial Class dlg要介護度確認
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OK_Button.Location = New System.Drawing.Point(100, 3)
+        Me.OK_Button.Margin = New System.Windows.Forms.Padding(3, 2, 3, 3)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(101, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(101, 22)
         Me.OK_Button.TabIndex = 0
         Me.OK_Button.Text = "OK"
         '

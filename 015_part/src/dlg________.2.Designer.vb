@@ -53,8 +53,9 @@ Partial Class dlgプランの新規作成
         '
         Me.btnOK.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.btnOK.Location = New System.Drawing.Point(7, 3)
+        Me.btnOK.Margin = New System.Windows.Forms.Padding(3, 2, 3, 3)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(100, 21)
+        Me.btnOK.Size = New System.Drawing.Size(100, 22)
         Me.btnOK.TabIndex = 0
         Me.btnOK.Text = "OK"
         '

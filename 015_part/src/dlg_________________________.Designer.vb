@@ -150,8 +150,9 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OK_Button.Location = New System.Drawing.Point(3, 3)
+        Me.OK_Button.Margin = New System.Windows.Forms.Padding(3, 2, 3, 3)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 22)
         Me.OK_Button.TabIndex = 0
         Me.OK_Button.Text = "OK"
         '
