@@ -150,8 +150,9 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OK_Button.Location = New System.Drawing.Point(3, 3)
+        Me.OK_Button.Margin = New System.Windows.Forms.Padding(3, 2, 3, 3)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 22)
         Me.OK_Button.TabIndex = 0
         Me.OK_Button.Text = "OK"
         '
@@ -201,7 +202,7 @@ Partial Class dlg待機者優先順位のための項目設定_愛媛県新居�
         '
         Me.btn全Clear.Location = New System.Drawing.Point(32, 627)
         Me.btn全Clear.Name = "btn全Clear"
-        Me.btn全Clear.Size = New System.Drawing.Size(67, 21)
+        Me.btn全Clear.Size = New System.Drawing.Size(67, 22)
         Me.btn全Clear.TabIndex = 600
         Me.btn全Clear.Text = "全Clear"
         Me.btn全Clear.UseVisualStyleBackColor = True
