@@ -221,7 +221,7 @@ Partial Class d年齢階層別利用状況表印刷
         Me.LblKaiso5.Location = New System.Drawing.Point(6, 90)
         Me.LblKaiso5.Margin = New System.Windows.Forms.Padding(3)
         Me.LblKaiso5.Name = "LblKaiso5"
-        Me.LblKaiso5.Size = New System.Drawing.Size(115, 12)
+        Me.LblKaiso5.Size = New System.Drawing.Size(115, 14)
         Me.LblKaiso5.TabIndex = 13
         Me.LblKaiso5.Text = "階層5"
         '
@@ -230,7 +230,7 @@ Partial Class d年齢階層別利用状況表印刷
         Me.LblKaiso4.Location = New System.Drawing.Point(6, 72)
         Me.LblKaiso4.Margin = New System.Windows.Forms.Padding(3)
         Me.LblKaiso4.Name = "LblKaiso4"
-        Me.LblKaiso4.Size = New System.Drawing.Size(115, 12)
+        Me.LblKaiso4.Size = New System.Drawing.Size(115, 14)
         Me.LblKaiso4.TabIndex = 12
         Me.LblKaiso4.Text = "階層4"
         '
@@ -239,7 +239,7 @@ Partial Class d年齢階層別利用状況表印刷
         Me.LblKaiso3.Location = New System.Drawing.Point(6, 54)
         Me.LblKaiso3.Margin = New System.Windows.Forms.Padding(3)
         Me.LblKaiso3.Name = "LblKaiso3"
-        Me.LblKaiso3.Size = New System.Drawing.Size(115, 12)
+        Me.LblKaiso3.Size = New System.Drawing.Size(115, 14)
         Me.LblKaiso3.TabIndex = 11
         Me.LblKaiso3.Text = "階層3"
         '
@@ -248,7 +248,7 @@ Partial Class d年齢階層別利用状況表印刷
         Me.LblKaiso2.Location = New System.Drawing.Point(6, 36)
         Me.LblKaiso2.Margin = New System.Windows.Forms.Padding(3)
         Me.LblKaiso2.Name = "LblKaiso2"
-        Me.LblKaiso2.Size = New System.Drawing.Size(115, 12)
+        Me.LblKaiso2.Size = New System.Drawing.Size(115, 14)
         Me.LblKaiso2.TabIndex = 10
         Me.LblKaiso2.Text = "階層2"
         '
@@ -257,7 +257,7 @@ Partial Class d年齢階層別利用状況表印刷
         Me.LblKaiso1.Location = New System.Drawing.Point(6, 18)
         Me.LblKaiso1.Margin = New System.Windows.Forms.Padding(3)
         Me.LblKaiso1.Name = "LblKaiso1"
-        Me.LblKaiso1.Size = New System.Drawing.Size(115, 12)
+        Me.LblKaiso1.Size = New System.Drawing.Size(115, 14)
         Me.LblKaiso1.TabIndex = 6
         Me.LblKaiso1.Text = "階層1"
         '
