@@ -96,6 +96,8 @@ Public Class dプレビュー_ActiveReports
         bar.Items.Add("閉じる", Nothing, Sub() Close())
         Controls.Add(viewer)
         Controls.Add(bar)
+        ' Maximized needs a window manager: where none applies it, the window still takes the screen's working area.
+        StartPosition = FormStartPosition.Manual : Bounds = Screen.PrimaryScreen.WorkingArea
         WindowState = FormWindowState.Maximized
     End Sub
 
