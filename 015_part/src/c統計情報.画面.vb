@@ -22,10 +22,11 @@ Partial Public Class c統計情報
         MakeCombo基準年月(cmb, iYM)
     End Sub
 
-    ''' <summary>Blanks the sample numbers the designer leaves in the labels of the panel (texts that begin with a digit).</summary>
+    ''' <summary>Blanks the sample numbers the designer leaves in the labels of the panel (texts that begin with 0-9;
+    ''' a legend's full-width 「４ヶ月未満」 stays).</summary>
     Public Shared Sub Clear数値項目_デザイン値(ByVal iBase As Control)
         For Each c As Control In iBase.Controls
-            If TypeOf c Is Label AndAlso c.Text <> "" AndAlso Char.IsDigit(c.Text.Trim()(0)) Then c.Text = ""
+            If TypeOf c Is Label AndAlso c.Text <> "" AndAlso c.Text.Trim()(0) Like "[0-9]" Then c.Text = ""
             Clear数値項目_デザイン値(c)
         Next
     End Sub
