@@ -49,8 +49,10 @@ Partial Public Class MyNameList
         MySelectList1.BeginUpdate()
     End Sub
 
+    ''' <summary>Shows the changed list, and the footer again, whose total (全職員数, 全利用者数) the list's owner counted anew.</summary>
     Public Sub EndUpdate()
         MySelectList1.EndUpadte()
+        My3Dパネル2.Invalidate()
     End Sub
 
     Public Property ListIndex As Integer
