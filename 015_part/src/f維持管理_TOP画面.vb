@@ -12,10 +12,10 @@ Public Class f維持管理_TOP画面
     Friend btnFAX連絡票印刷 As New Button With {.Text = "FAX連絡票印刷", .Location = New Point(12, 24), .Size = New Size(320, 36)}
     Friend btnホームページ As New Button With {.Text = "ホームページ", .Location = New Point(12, 66), .Size = New Size(320, 36)}
     Friend btnリモートメンテナンス As New Button With {.Text = "リモートメンテナンス", .Location = New Point(12, 108), .Size = New Size(320, 36)}
-    Friend Label12 As New Label With {.Text = "起動時に最新バージョンを確認します。", .Location = New Point(12, 24), .Size = New Size(320, 30)}
-    Friend Label16 As New Label With {.Text = "（インターネットに接続している必要があります）", .Location = New Point(12, 90), .AutoSize = True}
-    Friend chk自動バージョンアップ確認する As New CheckBox With {.Text = "自動バージョンアップを確認する", .Location = New Point(12, 60), .AutoSize = True}
-    Friend btn老健版_特養版の自動バージョンアップ As New Button With {.Text = "最新バージョンの確認", .Location = New Point(12, 60), .Size = New Size(320, 36), .Visible = False}
+    Friend Label12 As New Label With {.Text = "起動時に最新バージョンを確認します。", .Location = New Point(12, 66), .Size = New Size(320, 30)} ' below the check box, or the button that 特養・老健・医療院 put in its place (FAX連絡票印刷's top, 36 high)
+    Friend Label16 As New Label With {.Text = "（インターネットに接続している必要があります）", .Location = New Point(12, 96), .AutoSize = True}
+    Friend chk自動バージョンアップ確認する As New CheckBox With {.Text = "自動バージョンアップを確認する", .Location = New Point(12, 24), .AutoSize = True}
+    Friend btn老健版_特養版の自動バージョンアップ As New Button With {.Text = "最新バージョンの確認", .Location = New Point(12, 24), .Size = New Size(320, 36), .Visible = False}
     Friend btn体験版データクリア As New Button With {.Text = "体験版データのクリア", .Location = New Point(12, 24), .Size = New Size(320, 36)}
     Friend btnVer一括移行 As New Button With {.Text = "Ver一括移行", .Location = New Point(12, 24), .Size = New Size(320, 36)}
     Friend btnVer売掛入金取込 As New Button With {.Text = "Ver売掛入金取込", .Location = New Point(12, 66), .Size = New Size(320, 36)}
