@@ -216,10 +216,13 @@ Public Class cR4_12_見直し判定
 
             ' At least one line, even when both boxes are empty.
             If MaxGyo < 1 Then MaxGyo = 1
+            ' One line more than the text takes, as the designer sizes these rows (one line, 24): a profession label
+            ' takes its row's height, and Mono draws no caption in a bordered label a line high.
+            MaxGyo += 1
 
             '最大行数を全体に教える
             For Each mTxt As TransTextbox In arr
-                ' Inputs of 3 and 5 lines give both boxes 5.
+                ' Inputs of 3 and 5 lines give both boxes 6 (5 and the spare line).
                 mTxt.グループ最大行数 = MaxGyo
             Next
 

@@ -3,7 +3,8 @@ Imports System.Drawing
 ''' <summary>A multi-line text box on a transparent panel that grows with its text:
 ''' its height is fontHeight × (the larger of 行数 (rows shown) and 入力行数 (rows the text takes), plus one), as the
 ''' first commit's designers size it (one row 24, three rows 48, five rows 72 at a font height of 12);
-''' in a group (グループ最大行数 set by the parent) the parent sizes it through ChangeHeight.</summary>
+''' in a group (グループ最大行数 set by the parent) the parent sizes it through ChangeHeight to グループ最大行数
+''' rows (事業所日報's 特記事項: six rows, 72).</summary>
 Partial Public Class TransTextbox
     Inherits UserControl
 
@@ -81,12 +82,13 @@ Partial Public Class TransTextbox
         End Set
     End Property
 
-    ''' <summary>Alone: the larger of 行数 and 入力行数; in a group: グループ最大行数 rows
-    ''' (with _hasMaxHeight: its own rows, no more than グループ最大行数).</summary>
+    ''' <summary>Alone: the larger of 行数 and 入力行数, and a spare line; in a group: グループ最大行数 rows
+    ''' (with _hasMaxHeight: its own rows, no more than グループ最大行数), no spare line: the parent's row
+    ''' is fontHeight × its rows (計画書(2)'s period boxes have the three lines below the goals).</summary>
     Public Sub ChangeHeight()
         Dim rows As Integer = Math.Max(m行数, 入力行数)
         If グループ最大行数 > 0 Then rows = If(_hasMaxHeight, Math.Min(rows, グループ最大行数), グループ最大行数)
-        Height = fontHeight * (Math.Max(rows, 1) + 1) + (Height - ClientSize.Height)
+        Height = fontHeight * (Math.Max(rows, 1) + If(グループ最大行数 > 0, 0, 1)) + (Height - ClientSize.Height)
     End Sub
 
     ''' <summary>Rows the text takes at the box's width, wrapped lines counted.</summary>
