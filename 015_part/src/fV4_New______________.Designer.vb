@@ -932,24 +932,24 @@ Partial Class fV4_New予定管理_食事管理情報_一覧
         Me.zBase利用者.Controls.Add(Me.lbl姓)
         Me.zBase利用者.Location = New System.Drawing.Point(38, 57)
         Me.zBase利用者.Name = "zBase利用者"
-        Me.zBase利用者.Size = New System.Drawing.Size(178, 29)
+        Me.zBase利用者.Size = New System.Drawing.Size(178, 31)
         Me.zBase利用者.TabIndex = 625
         '
         'lbl名_かな
         '
         Me.lbl名_かな.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.lbl名_かな.Location = New System.Drawing.Point(85, 1)
+        Me.lbl名_かな.Location = New System.Drawing.Point(85, 0)
         Me.lbl名_かな.Name = "lbl名_かな"
-        Me.lbl名_かな.Size = New System.Drawing.Size(80, 12)
+        Me.lbl名_かな.Size = New System.Drawing.Size(80, 14)
         Me.lbl名_かな.TabIndex = 614
         Me.lbl名_かな.Tag = ""
         '
         'lbl姓_かな
         '
         Me.lbl姓_かな.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.lbl姓_かな.Location = New System.Drawing.Point(3, 1)
+        Me.lbl姓_かな.Location = New System.Drawing.Point(3, 0)
         Me.lbl姓_かな.Name = "lbl姓_かな"
-        Me.lbl姓_かな.Size = New System.Drawing.Size(78, 12)
+        Me.lbl姓_かな.Size = New System.Drawing.Size(78, 14)
         Me.lbl姓_かな.TabIndex = 613
         Me.lbl姓_かな.Tag = ""
         '
@@ -957,9 +957,9 @@ Partial Class fV4_New予定管理_食事管理情報_一覧
         '
         Me.lbl名.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl名.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl名.Location = New System.Drawing.Point(84, 13)
+        Me.lbl名.Location = New System.Drawing.Point(84, 14)
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Size = New System.Drawing.Size(84, 16)
+        Me.lbl名.Size = New System.Drawing.Size(84, 17)
         Me.lbl名.TabIndex = 612
         Me.lbl名.Tag = ""
         '
@@ -967,9 +967,9 @@ Partial Class fV4_New予定管理_食事管理情報_一覧
         '
         Me.lbl姓.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl姓.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl姓.Location = New System.Drawing.Point(1, 13)
+        Me.lbl姓.Location = New System.Drawing.Point(1, 14)
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Size = New System.Drawing.Size(82, 16)
+        Me.lbl姓.Size = New System.Drawing.Size(82, 17)
         Me.lbl姓.TabIndex = 611
         Me.lbl姓.Tag = ""
         '

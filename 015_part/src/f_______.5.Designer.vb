@@ -655,7 +655,7 @@ Partial Class f登録_職員画面
         Me.lbl名.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl名.Location = New System.Drawing.Point(159, 71)
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Size = New System.Drawing.Size(84, 16)
+        Me.lbl名.Size = New System.Drawing.Size(84, 17)
         Me.lbl名.TabIndex = 143
         Me.lbl名.Tag = ""
         '
@@ -665,25 +665,25 @@ Partial Class f登録_職員画面
         Me.lbl姓.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl姓.Location = New System.Drawing.Point(76, 71)
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Size = New System.Drawing.Size(82, 16)
+        Me.lbl姓.Size = New System.Drawing.Size(82, 17)
         Me.lbl姓.TabIndex = 142
         Me.lbl姓.Tag = ""
         '
         'lbl名_かな
         '
         Me.lbl名_かな.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.lbl名_かな.Location = New System.Drawing.Point(159, 58)
+        Me.lbl名_かな.Location = New System.Drawing.Point(159, 57)
         Me.lbl名_かな.Name = "lbl名_かな"
-        Me.lbl名_かな.Size = New System.Drawing.Size(80, 12)
+        Me.lbl名_かな.Size = New System.Drawing.Size(80, 14)
         Me.lbl名_かな.TabIndex = 141
         Me.lbl名_かな.Tag = ""
         '
         'lbl姓_かな
         '
         Me.lbl姓_かな.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.lbl姓_かな.Location = New System.Drawing.Point(77, 58)
+        Me.lbl姓_かな.Location = New System.Drawing.Point(77, 57)
         Me.lbl姓_かな.Name = "lbl姓_かな"
-        Me.lbl姓_かな.Size = New System.Drawing.Size(78, 12)
+        Me.lbl姓_かな.Size = New System.Drawing.Size(78, 14)
         Me.lbl姓_かな.TabIndex = 140
         Me.lbl姓_かな.Tag = ""
         '

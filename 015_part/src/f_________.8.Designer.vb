@@ -539,7 +539,7 @@ Partial Class f登録_初期値情報画面
         '
         Me.Label6.Location = New System.Drawing.Point(33, 28)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(526, 40)
+        Me.Label6.Size = New System.Drawing.Size(526, 42)
         Me.Label6.TabIndex = 5
         Me.Label6.Text = "「レポート」は≪日常業務≫〈レポート〉画面に表示する記録のレポート期限に関連します。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "例）「夜勤終了時刻」を8：30と指定し、レポート期限を3日間とした場合、" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　　 4日目の夜勤終了時刻までをレポート表示期限とします。"
         '
@@ -623,7 +623,7 @@ Partial Class f登録_初期値情報画面
         Me.Label28.ForeColor = System.Drawing.Color.Blue
         Me.Label28.Location = New System.Drawing.Point(9, 100)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(798, 12)
+        Me.Label28.Size = New System.Drawing.Size(798, 14)
         Me.Label28.TabIndex = 612
         Me.Label28.Text = "※事業所情報で療養食加算を「算定しない」とした場合、いずれかが選択されていても自動的に療養食加算を算定することはありません。"
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -945,7 +945,7 @@ Partial Class f登録_初期値情報画面
         Me.Label29.ForeColor = System.Drawing.Color.Blue
         Me.Label29.Location = New System.Drawing.Point(9, 123)
         Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(519, 12)
+        Me.Label29.Size = New System.Drawing.Size(519, 14)
         Me.Label29.TabIndex = 613
         Me.Label29.Text = "※食事箋で算定有無を判断する場合、中止期間中（食止めなど）は療養食加算を算定しません。"
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -955,7 +955,7 @@ Partial Class f登録_初期値情報画面
         Me.Label30.ForeColor = System.Drawing.Color.Blue
         Me.Label30.Location = New System.Drawing.Point(9, 144)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(798, 12)
+        Me.Label30.Size = New System.Drawing.Size(798, 14)
         Me.Label30.TabIndex = 614
         Me.Label30.Text = "※食事記録と連動して療養食加算を算定する場合、全×の食事記録（欠食）は食事が提供されたものとして扱い、"
         Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
