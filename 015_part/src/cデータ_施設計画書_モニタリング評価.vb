@@ -17,7 +17,7 @@ Public Class cデータ_施設計画書_モニタリング評価
     Public 達成度 As String
     Public 継続 As String
     Public 所見 As String
-    Public PK_モニタリング評価 As String
+    Public PK_モニタリング評価 As Integer
     Public 記録区分 As String
     Public 評価者 As String
     Public 評価者名 As String
@@ -39,6 +39,12 @@ Public Class cデータ_施設計画書_モニタリング評価
 
     Public Overrides Function GetDataClassType() As Type
         Return Me.GetType
+    End Function
+
+    ''' <summary>A new evaluation is numbered: the summary's rows point at it (FK_モニタリング評価).</summary>
+    Public Overrides Function SaveData_Lock直後(adoObj As cAdo, isNew As Boolean) As Boolean
+        If isNew Then PK_モニタリング評価 = Get最大_計画基準番号_改(adoObj, SQL_TblName, "PK_モニタリング評価", True)
+        Return True
     End Function
 
     Public ReadOnly Property GetString記録者 As String

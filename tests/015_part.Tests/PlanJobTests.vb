@@ -169,6 +169,11 @@ Public Class PlanJobTests
         Assert.Equal(1, goal.get件数)
         Dim e = cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング評価)("T_サービス計画_施設サービス計画_モニタリング評価", "").Single
         Assert.Equal({"5", "S1", "杖で歩けている"}, {e.FK_計画書2, e.評価者, fc.s文字関係.DecodeChar(e.所見, True)})
+        ' モニタリング(総括)'s 新規 and 保存: the summary's row points at the evaluation (it had no number, and 新規 ended the program).
+        Dim fm = Open(Of f施設計画書_モニタリング_総括)(9)
+        Click(fm.btn新規)
+        Click(fm.btn保存)
+        Assert.Equal({1, 1}, {e.PK_モニタリング評価, cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング総括_02詳細)("T_サービス計画_施設サービス計画_モニタリング総括_02詳細", "").Single.FK_モニタリング評価})
     End Sub
 
     <Fact>

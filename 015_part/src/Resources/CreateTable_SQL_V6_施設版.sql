@@ -3479,7 +3479,7 @@ CREATE TABLE [dbo].[T_サービス計画_施設サービス計画_モニタリ�
     [達成度] nvarchar(max) NULL,
     [継続] nvarchar(max) NULL,
     [所見] nvarchar(max) NULL,
-    [PK_モニタリング評価] nvarchar(50) NULL,
+    [PK_モニタリング評価] int NULL,
     [記録区分] nvarchar(max) NULL,
     [評価者] nvarchar(50) NULL,
     [評価者名] nvarchar(max) NULL
