@@ -111,9 +111,10 @@ Public Class c印刷プレビュー
             Exit Sub
         End If
         If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot OrElse c.AttrCircle OrElse c.AttrHardCopy Then Exit Sub
-        ' A blank line takes a zero-width space: Mono lays a line of white space alone out far too tall under the
-        ' scaled page (the weekly plan's padding line pushed a service's name out of its box).
-        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
+        ' A blank line, a text's or one inside it, takes a zero-width space: Mono lays a line of white space alone out far
+        ' too tall under the scaled page (the weekly plan's padding line pushed a service's name out of its box; 計画書(2)'s
+        ' empty 課題 heading line pushed the 課題 below its row).
+        Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).SelectMany(Function(t) Split(Replace(t, vbCrLf, vbLf), vbLf)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
         If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
         text = c.prefix & text & c.Suffix
         ' A text keeps its trailing spaces: they keep a right-aligned amount off its frame (年額レポート, the invoice's 円).

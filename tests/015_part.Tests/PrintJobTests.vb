@@ -142,6 +142,33 @@ Public Class PrintJobTests
         Assert.True(dark > 20, $"{dark} dark pixels")
     End Sub
 
+    ' 計画書(2): a 課題 with no heading prints under the heading's empty line; each text cell of a row shows inside its
+    ' frame (Mono laid the empty line out some three lines high: the 課題 fell out of its row, on paper its last line too).
+    <Fact>
+    Public Sub Plan2_Printed_EachCellsTextInsideItsRow()
+        Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
+        Dim f = Open(Of f施設計画書_計画書2)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_施設, 1)
+        Dim rows = f.Pnl行.Controls.OfType(Of My施設計画書_計画書2_行).ToArray
+        rows(0).ttb居宅_計画書2_課題.Text = "歩きたい" & vbCrLf & "一人で"
+        rows(1).cmb課題見出し.ComboBox1.Text = "移動"
+        rows(1).ttb居宅_計画書2_課題.Text = "転ばない"
+        Click(f.btn保存)
+        Click(f.btn印刷)
+        Assert.Contains("一人で", Printed().Text)
+        ' In the preview: dark pixels inside the frame, none on the two pixel rows above its bottom line.
+        Dim px = Function(v As Integer) CInt((100 + v) / 2.54)
+        Dim page = m印刷処理.PrintDataListOfList(0)
+        Dim tops = page.Where(Function(c) (c.Text1 & "").Contains("歩きたい") OrElse (c.Text1 & "").StartsWith("移動")).Select(Function(c) c.top).ToArray
+        Assert.Equal(2, tops.Length)
+        Assert.All(page.Where(Function(c) tops.Contains(c.top) AndAlso (c.Text1 & "").Trim <> ""),
+                   Sub(c)
+                       Dim xs = Enumerable.Range(px(c.left) + 3, px(c.left + c.width) - px(c.left) - 6), bottom = px(c.top + c.height)
+                       Dim darkAt = Function(y As Integer) xs.Count(Function(x) mPreview.GetPixel(x, y).GetBrightness < 0.5)
+                       Assert.True(Enumerable.Range(px(c.top) + 3, bottom - px(c.top) - 6).Sum(darkAt) > 20, c.Text1)
+                       Assert.True(darkAt(bottom - 3) + darkAt(bottom - 2) = 0, c.Text1)
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub TransportList_ListsTheDaysAdmission_AndPrintsIt()
         Dim today = Date.Today.ToString("yyyy-MM-dd")
