@@ -12,9 +12,10 @@ Public Class rpt_s施設計画書_モニタリング総括_グループ
     Private 使用数 As Integer
 
     Public Sub New(rpt1 As SectionReport, rpt2 As SectionReport, rpt3 As SectionReport, rpt4 As SectionReport)
-        Dim 明細 As New Detail With {.Name = "Detail"}
+        Dim 明細 As New Detail With {.Name = "Detail", .Height = 0.02755906!}
         For i As Integer = 1 To 4
-            Dim sr As New SubReport With {.Name = "sr_" & i, .Width = 7.086614!}
+            ' 枠は帳票本体の sr_1～sr_12 と同じく 0.1mm の高さで 0.2mm ずつ下に置く（同じ高さに置くと重なって印刷される）
+            Dim sr As New SubReport With {.Name = "sr_" & i, .Width = 7.086614!, .Top = (i - 1) * 0.007874016!, .Height = 0.003937008!}
             枠.Add(sr)
             明細.Controls.Add(sr)
         Next

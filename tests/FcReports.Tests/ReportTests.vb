@@ -38,9 +38,15 @@ Public Class ReportTests
         dt.Rows.Add("総括", "0", "変化なし", "", "")
         dt.Rows.Add("その他", "1", "", "あり", "食事量が増えた")
         Dim その他 As New rpt_s施設計画書_モニタリング総括_総括その他 With {.DataSource = dt}
-        Dim グループ As New rpt_s施設計画書_モニタリング総括_グループ(Nothing, その他, Nothing, Nothing)
+        Dim 満足度 As New rpt_s施設計画書_モニタリング総括_総括満足度("＋＋＋・・", "＋＋・・・")
+        Dim グループ As New rpt_s施設計画書_モニタリング総括_グループ(満足度, その他, Nothing, Nothing)
 
         グループ.Run()
+
+        ' 帳票は上から順に並ぶ：満足度の行の下に総括の行（同じ高さに重なって印刷された。満足度の見出しは明細より 0.1mm 高い）
+        Dim 項目 = グループ.Document.Pages.Single().AllItems.ToList()
+        Dim 満足度行 = 項目.Single(Function(i) i.Name = "txt本人_タイトル")
+        Assert.InRange(項目.First(Function(i) i.Name = "txtタイトル").Y - (満足度行.Y + 満足度行.Height), -0.005!, 0.05!)
 
         Assert.True(グループ.isPut)
         Assert.Equal({"総括", "その他"}, 印刷文字(グループ, "txtタイトル"))
