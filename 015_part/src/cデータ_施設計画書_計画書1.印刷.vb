@@ -16,12 +16,13 @@ Partial Public Class cデータ_施設計画書_計画書1
         Return c
     End Function
 
-    ''' <summary>A new page with the sheet's number and title and the resident line; oTop is where the body starts.</summary>
+    ''' <summary>A new page with the sheet's number and title and the resident line; oTop is where the body starts.
+    ''' The plan title the print dialog chose (_タイトル: 施設サービス計画書, or its 入居/短期 text) names the plan in the title.</summary>
     Friend Function f_NewPage(ByVal ioList As List(Of List(Of c印刷_Cell)), ByVal i表 As String, ByVal iTitle As String, ByRef oTop As Integer) As List(Of c印刷_Cell)
         Dim w As Integer = m印刷処理.PrintableSize.Width
         Dim page As New List(Of c印刷_Cell)
         f_Cell(page, i表, 0, 30, 190, 60, 10, False, en.印刷セル_テキスト印刷位置.中央)
-        f_Cell(page, iTitle & _タイトル, 200, 30, w - 400, 60, 15, True, en.印刷セル_テキスト印刷位置.中央).FontBold = True
+        f_Cell(page, If(_タイトル = "", iTitle, Replace(iTitle, "施設サービス計画書", _タイトル)), 200, 30, w - 400, 60, 15, True, en.印刷セル_テキスト印刷位置.中央).FontBold = True
         f_Cell(page, "作成年月日　" & FCLib.fc.d日付関係.和暦YMD(S計画変更日, False), w - 600, 100, 600, 行高, 10, True)
         f_Cell(page, "利用者名　" & 利用者_氏名 & "　様", 0, 100, w - 600, 行高, 11, True).WithUnderLine = 1
         oTop = 100 + 行高 + 20

@@ -128,6 +128,7 @@ Public Class PrintJobTests
         Dim p = Printed()
         Assert.True(p.Width > p.Height, $"{p.Width} x {p.Height}")
         Assert.Contains("施設サービス計画書（１）", p.Text)
+        Assert.DoesNotContain("（１）施設", p.Text) ' the dialog's plan title names the plan once
         Assert.Contains("佐藤", p.Text)
         Assert.Contains("自宅に帰りたい", p.Text)
         Assert.Contains("歩行の練習を続ける", p.Text)
