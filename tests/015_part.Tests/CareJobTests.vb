@@ -469,7 +469,7 @@ Public Class CareJobTests
         Assert.Equal({"介護", "看護"}, cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing).Select(Function(g) g.グループ名))
     End Sub
 
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+    Friend Shared Function All(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
     End Function
 

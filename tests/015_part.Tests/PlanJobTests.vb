@@ -64,15 +64,7 @@ Public Class PlanJobTests
     Public Sub Top_OpenedFromItsTab_KeepsTheLegendNamesOfItsTwoCharts()
         Start("")
         Dim f = Open(Of f施設サービス計画_TOP画面)(0, minor:=en.タブシート_番号.施設サービス計画書_TOP)
-        Dim names As New List(Of String)
-        Dim walk As Action(Of Control) = Sub(p)
-                                             For Each c As Control In p.Controls
-                                                 If TypeOf c Is Label AndAlso c.Text Like "[４-７]ヶ月*" Then names.Add(c.Text)
-                                                 walk(c)
-                                             Next
-                                         End Sub
-        walk(f.zBase統計情報)
-        names.Sort()
+        Dim names = CareJobTests.All(f.zBase統計情報).OfType(Of Label).Select(Function(l) l.Text).Where(Function(t) t Like "[４-７]ヶ月*").OrderBy(Function(t) t, StringComparer.Ordinal)
         Assert.Equal({"４ヶ月未満", "４ヶ月未満", "５ヶ月未満", "５ヶ月未満", "６ヶ月未満", "６ヶ月未満", "７ヶ月以上", "７ヶ月以上", "７ヶ月未満", "７ヶ月未満"}, names)
     End Sub
 
