@@ -107,6 +107,7 @@ namespace IxreTia
                 {
                     // Entry names that are not ASCII are stored in Shift_JIS.
                     zip.AlternateEncoding = Encoding.GetEncoding("shift_jis");
+                    zip.AlternateEncodingUsage = ZipOption.AsNecessary;
 
                     // 圧縮方式はBest
                     zip.CompressionLevel = CompressionLevel.BestCompression;
