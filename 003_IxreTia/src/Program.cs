@@ -29,6 +29,11 @@ namespace IxreTia
         /// </summary>
         static string mOutputPath = string.Empty;
 
+        /// <summary>
+        /// エラーログが出力されたか
+        /// </summary>
+        static bool mHasError = false;
+
 
         /******************************************************************
          * メイン処理
@@ -519,7 +524,8 @@ namespace IxreTia
              * 終了
              ********************************************************/
             WriteLog(Environment.NewLine + "◆◆◆ すべての処理が完了しました◆◆◆", false);
-            // This is reached even when individual steps failed. Errors appear only in the log.
+            // This is reached even when individual steps failed. Errors appear in the log and in
+            // the exit code.
             End();
         } // Main
 
@@ -533,6 +539,7 @@ namespace IxreTia
         {
             // The log file goes to the output folder. While mOutputPath is empty, error messages
             // reach the console only.
+            if (isError) { mHasError = true; }
             LogLib.WriteLog(msg, mOutputPath, isError, "IxreTia.log");
         }
 
@@ -543,8 +550,8 @@ namespace IxreTia
         {
             // 2秒待機して終了
             Thread.Sleep(2000);
-            // The exit code is always 0, for success and for every failure.
-            Environment.Exit(0);
+            // The exit code is 1 if any error was logged, otherwise 0.
+            Environment.Exit(mHasError ? 1 : 0);
         }
     }
 }

@@ -8,6 +8,8 @@ using Xunit;
 
 public class ExportTests
 {
+    static int exitCode;
+
     /// <summary>Copies the program with its libraries and ini into a new folder and runs it there.</summary>
     static string Run(string ini, params string[] args)
     {
@@ -19,7 +21,7 @@ public class ExportTests
         File.WriteAllText(Path.Combine(dir, "FirstCare.ini"), ini, Encoding.Default);
         var psi = new ProcessStartInfo("mono", "\"" + Path.Combine(dir, "IxreTia.exe") + "\" " + string.Join(" ", args)) { UseShellExecute = false };
         psi.EnvironmentVariables["MONO_IOMAP"] = "all";
-        using (var p = Process.Start(psi)) p.WaitForExit(120000);
+        using (var p = Process.Start(psi)) { p.WaitForExit(120000); exitCode = p.ExitCode; }
         return dir;
     }
 
@@ -31,6 +33,7 @@ public class ExportTests
         string outDir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
         Run("", outDir, "S", "1");
         Assert.Contains("コマンドライン引数の数が不正です", Log(outDir));
+        Assert.Equal(1, exitCode);
         Assert.Empty(Directory.GetFiles(outDir, "*.csv", SearchOption.AllDirectories));
 
         string outDir2 = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
@@ -49,6 +52,7 @@ public class ExportTests
         string outDir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
 
         Run(ini, outDir, "S", "11", "shift_jis", "0", "0");
+        Assert.Equal(0, exitCode);
         var sjis = Encoding.GetEncoding("shift_jis");
         Assert.Contains("\"R1\",\"高橋\",\"一,郎\"", File.ReadAllText(Path.Combine(outDir, db, "riyousha.csv"), sjis));
         Assert.StartsWith("\"レコード削除情報\"", File.ReadAllText(Path.Combine(outDir, db, "shokuin.csv"), sjis));
