@@ -25,7 +25,11 @@ namespace IxreTia
     #region プロパティ
     public static string _Edition { get; set; }
     public static string _Ds { get; set; }
-    public static string _Db { get; set; }
+    /// <summary>
+    /// A new database drops the notebook IDs that the detail fetch collected from the one before.
+    /// </summary>
+    public static string _Db { get { return db; } set { db = value; okusuriIds = ""; } }
+    private static string db;
     public static string _Error { get; set; }
     public static string _DateTime_From { get; set; }
     public static string _DateTime_To { get; set; }
@@ -1315,6 +1319,8 @@ namespace IxreTia
 
       // 復号化対象列
       List<string> targetColumn = new List<string>() { "調剤薬局名称", "薬剤師氏名", "医療機関等名称" };
+
+      okusuriIds = "";
 
       for (int i = 0; i < ret.Rows.Count; i++)
       {
