@@ -67,42 +67,53 @@ namespace SeltaLor.Infrastructure
 			/// method holding this attribute.
 			/// </summary>
 			[MessageFormat("{0}してよろしいですか？")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string Confirm(string target) => GetText(target);
 
 			[MessageFormat("再試行しますか？")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string ConfirmRetry() => GetText();
 
 			[MessageFormat("{0}が完了しました。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string Completed(string target) => GetText(target);
 
 			[MessageFormat("{0}できませんでした。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string CouldNot(string target) => GetText(target);
 		}
 
 		public static class Validation
 		{
 			[MessageFormat("{0}が正しくありません。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string Invalid(string target) => GetText(target);
 
 			[MessageFormat("{0}が指定されていません。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string Required(string target) => GetText(target);
 
 			[MessageFormat("{0}がありません。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string NotExists(string target) => GetText(target);
 
 			[MessageFormat("{0}が1件もありません。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string NotAny(string target) => GetText(target);
 
 			[MessageFormat("変更されていません。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string NotModified() => GetText();
 
 			[MessageFormat("『{0}』はすでに選択されています。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string AlreadySelected(string target) => GetText(target);
 
 			/// <summary>
 			/// Argument order matters: action fills {0} and target fills {1}.
 			/// </summary>
 			[MessageFormat("{0}できない{1}です。")]
+			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
 			public static string Cannot(string action, string target) => GetText(action, target);
 		}
 	}
