@@ -24,10 +24,10 @@ namespace SeltaLor.Infrastructure
 		public UIBlocker(Control control, Action startAction, Action endAction)
 		{
 			this.control = control;
-			this.originalEnabled = control.IsEnabled;
+			this.originalEnabled = control.Dispatcher.Invoke(() => control.IsEnabled);
 			// The cursor in effect before the block is saved so that Dispose puts it back, which
 			// lets blockers nest.
-			this.originalCursor = Mouse.OverrideCursor;
+			this.originalCursor = control.Dispatcher.Invoke(() => Mouse.OverrideCursor);
 			this.endAction = endAction;
 
 			// Runs on the UI thread so callers on background threads can construct this.
