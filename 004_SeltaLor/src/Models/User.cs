@@ -81,6 +81,9 @@ namespace SeltaLor.Models
         public IAuthorized Login(string corpId, string loginId, string password)
         {
             var loginResult = Authenticate(corpId, loginId, password);
+            if (loginResult == null) {
+                throw new ValderiaException("ログインに失敗しました。");
+            }
             this.Offices = ConvertToSupportedOffices(loginResult.jigyosho_info_list);
 
             // When this throws, the credentials and token set by Authenticate stay in place, so
