@@ -24,9 +24,9 @@ namespace SeltaLor.Validation
                 return Messages.GetFormat(dummy => Messages.Validation.Invalid(dummy));
             }
 
-            // Formatted with no arguments, so literal braces must be written as {{ and }}; a
-            // placeholder such as {0} throws FormatException.
-            return string.Format(messageFormat);
+            // Returned as given; a placeholder such as {0} is filled in with the field name
+            // when the error message is formatted.
+            return messageFormat;
         }
     }
 }
