@@ -246,8 +246,9 @@ namespace SeltaLor.ViewModels
             // The completion message is shown only when CancelClaim returns without throwing.
             MessageBoxService.ShowInformation(SeltaLor.Infrastructure.Messages.Action.Completed("取消要求"));
 
-            // Passes tab index 0 to the refill command; it still takes effect only if changingTab
-            // was set beforehand, otherwise the list is not reloaded after the cancel request.
+            // Arms changingTab and passes tab index 0 to the refill command, so the list is
+            // reloaded after the cancel request.
+            this.StartChangingTab();
             this.RequireRefill(0);
         }
 
