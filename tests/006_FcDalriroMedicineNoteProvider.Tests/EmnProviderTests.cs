@@ -65,6 +65,26 @@ namespace FcDalriroMedicineNoteProvider.Tests
             }, false);
             Assert.Equal(StandIns.Email, keptEmail);
             Assert.EndsWith("（続き）", cancelled);
+
+            // A stored login whose password has gone stale: one sign-in through the dialog is enough.
+            StandIns.Sql("UPDATE [M_EPARKお薬手帳連携_ログイン情報] SET [メールアドレス] = @p0, [パスワード] = @p1, [施設コード] = @p2", StandIns.Email, "stale", StandIns.ClientCode);
+            string key = Resident("山田", "一郎");
+            Form first = null;
+            bool askedAgain = false;
+            var linked = Ui.Run(() =>
+            {
+                Ui.When("LoginForm", f =>
+                {
+                    if (first == null) { first = f; Ui.Login(f, StandIns.Password); return false; }
+                    if (f == first) return false;
+                    askedAgain = true;
+                    Ui.Click(f, "btnCancel");
+                    return true;
+                });
+                return EmnProvider.AddUser(key);
+            }, false);
+            Assert.False(askedAgain);
+            Assert.Equal(EmnResultCode.Success, linked.Result);
         }
 
         [Fact]

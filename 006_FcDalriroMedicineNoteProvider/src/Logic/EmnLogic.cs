@@ -88,6 +88,10 @@ namespace FcDalriroMedicineNoteProvider.Logic
                     {
                         // ログイン情報更新
                         loginDa.UpdateLoginData(loginUI.inputEmail, "", loginUI.inputClientCode);
+                        if (!string.IsNullOrEmpty(emnResult.Token))
+                        {
+                            break;
+                        }
                     }
                 }
                 else
