@@ -470,9 +470,15 @@ namespace VelraLio
             content.Add("firstKanaName", AdoObj_Seq.GetString("名_ﾌﾘｶﾞﾅ"));
             content.Add("lastKanaName", AdoObj_Seq.GetString("姓_ﾌﾘｶﾞﾅ"));
             // This keeps the first 10 characters and swaps slashes for hyphens, so "2001/02/03
-            // 0:00:00" is sent as "2001-02-03". A value shorter than 10 characters makes Remove
-            // throw here, before the try block.
-            content.Add("birthDate", AdoObj_Seq.GetString("生年月日").Remove(10).Replace("/", "-"));
+            // 0:00:00" is sent as "2001-02-03". A value shorter than 10 characters is reported
+            // through the error flag, and nothing is sent.
+            string birthDate = AdoObj_Seq.GetString("生年月日");
+            if(birthDate == null || birthDate.Length < 10)
+            {
+                owner.isChoosePatientErr.isChoosePatientErr = true;
+                return;
+            }
+            content.Add("birthDate", birthDate.Remove(10).Replace("/", "-"));
             content.Add("sex", sex);
             content.Add("zipCode", AdoObj_Seq.GetString("住所_郵便番号"));
             content.Add("phoneNumber", AdoObj_Seq.GetString("電話番号"));
