@@ -35,19 +35,22 @@ namespace VelraLio
             IntPtr threadId = WinAPI.GetCurrentThreadId();
             // The hook must be set before MessageBox.Show, which blocks until the box closes. It
             // watches only this thread, where the box is created.
+            WinAPI.HOOKPROC hookProc = new WinAPI.HOOKPROC(HookProc);
             m_hHook = WinAPI.SetWindowsHookEx(
                                     WinAPI.WH_CBT,
-                                    new WinAPI.HOOKPROC(HookProc),
+                                    hookProc,
                                     pHookProc,
                                     threadId);
 
             // show the MessageBox
-            return MessageBox.Show(
+            DialogResult dialogResult = MessageBox.Show(
                             m_ownerWindow,
                             messageBoxText,
                             caption,
                             button,
                             icon);
+            GC.KeepAlive(hookProc);
+            return dialogResult;
         }
 
         IntPtr HookProc(int nCode, IntPtr wParam, IntPtr lParam)
