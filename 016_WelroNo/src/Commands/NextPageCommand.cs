@@ -44,14 +44,6 @@ namespace WelroNo.Commands
 
             NavigationService navi = window.Navi;
 
-            // When the journal has a forward entry, that page is shown again without any of the
-            // step checks or saves below.
-            if (navi.CanGoForward)
-            {
-                navi.GoForward();
-                return;
-            }
-
             // Position of the page to show next. From the first page (position 0) index is 1. If
             // the current source is not in UriList, FindIndex gives -1 and index becomes 0.
             var index = (window.UriList.FindIndex(p => p == navi.CurrentSource)) + 1;
@@ -256,8 +248,16 @@ namespace WelroNo.Commands
                     }
                 }
                 // This is reached only after the step's checks and saves have passed. Every
-                // failure returns earlier, so the page does not change.
-                navi.Navigate(window.UriList[index]);
+                // failure returns earlier, so the page does not change. When the journal has a
+                // forward entry, that page is shown again.
+                if (navi.CanGoForward)
+                {
+                    navi.GoForward();
+                }
+                else
+                {
+                    navi.Navigate(window.UriList[index]);
+                }
             }
             else
             {
