@@ -227,7 +227,7 @@ namespace WelroNo.Data.Db.DataSources
             //SQL文
             sb.Append("INSERT INTO t_lantatec_corporations (id, created_at, modified_at, created_user_id, modified_user_id, corporation_name, corporation_name_kana, representative_last_name, representative_last_name_kana, representative_first_name, representative_first_name_kana, telephone_number, fax_number, zip_code, prefecture, city, address, building_name_and_room_number)");
             sb.Append(" VALUES (@id, @created_at, @modified_at, @created_user_id, @modified_user_id, @corporation_name, @corporation_name_kana, @representative_last_name, @representative_last_name_kana, @representative_first_name, @representative_first_name_kana, @telephone_number, @fax_number, @zip_code, @prefecture, @city, @address, @building_name_and_room_number)");
-            sb.Append(" ; SELECT id FROM t_lantatec_corporations WHERE id = SCOPE_IDENTITY()");
+            sb.Append(" ; SELECT id FROM t_lantatec_corporations WHERE id = @id");
 
             using (var cmd = new SqlCommand(sb.ToString(), this.SqlConnection))
             {
