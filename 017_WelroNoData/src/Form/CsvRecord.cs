@@ -406,11 +406,15 @@ namespace WelroNo.Data.Form
             // The start month must arrive as year/month text with the 年 and 月 markers, for example
             // "2020年4月". 年 becomes a slash and 月 is dropped, so that value becomes "2020/4" before
             // parsing.
+            if (string.IsNullOrEmpty(data))
+            {
+                return string.Empty;
+            }
             str = data.Replace("年", "/");
             str = str.Replace("月", "");
             // Parsing "2020/4" with no day gives the first of the month, so the stored value is
-            // 2020-04-01 written in the current culture's short date format. Empty or unparsable
-            // text throws FormatException, and a null value fails at the first Replace call, so
+            // 2020-04-01 written in the current culture's short date format. Empty or null text is
+            // stored as empty, and unparsable text throws FormatException, so
             // the exception comes out of the MesseStartDate setter.
             str = DateTime.Parse(str).ToShortDateString();
 
