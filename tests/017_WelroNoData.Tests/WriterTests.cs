@@ -49,6 +49,7 @@ public class WriterTests
         Assert.True(TextValidator.IsKokuhorenUserId("KJ12ab"));
         Assert.False(TextValidator.IsKokuhorenUserId("kj12"));
         Assert.True(TextValidator.IsFullKatakana("カタカナ"));
+        Assert.True(TextValidator.IsFullKatakana("ヴィラ"));
         Assert.False(TextValidator.IsFullKatakana("かたかな"));
         Assert.True(TextValidator.ExistsHalfKatakana("ｶﾀ"));
         Assert.True(TextValidator.IsAbbreviationCharacter("（株）テスト"));

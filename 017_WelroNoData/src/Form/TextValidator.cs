@@ -231,7 +231,7 @@ namespace WelroNo.Data.Form
 		{
 			if (string.IsNullOrEmpty(value)) return false;
 			// 全角カタカナ
-			if (Regex.IsMatch(value, @"^[ァ-ン]+$"))
+			if (Regex.IsMatch(value, @"^[ァ-ヶー]+$"))
 			{
 				return true;
 			}
@@ -261,7 +261,7 @@ namespace WelroNo.Data.Form
 		{
 			if (string.IsNullOrEmpty(value)) return false;
 			// ｢全角ひらがな｣｢全角カタカナ｣｢漢字｣「繰り返し記号（々）」の４種がすべて該当
-			if (Regex.IsMatch(value, "^[ぁ-んァ-ヶ一-鶴々]+$"))
+			if (Regex.IsMatch(value, "^[ぁ-んァ-ヶ一-\u9FFF々]+$"))
 			{
 				return true;
 			}
@@ -355,7 +355,7 @@ namespace WelroNo.Data.Form
 		{
 			if (string.IsNullOrEmpty(value)) return false;
 			// ｢全角ひらがな｣｢全角カタカナ｣｢漢字｣「繰り返し記号」「括弧」「半角英数字」「許可記号」のいずれかに該当
-			if (Regex.IsMatch(value, @"^[\(\)<>\[\]\{\}a-zA-Z0-9ぁ-んァ-ヶ々〇〻一-鶴ー－―‐ー‐-―‘-‟、。，．・：；？！゛゜´｀¨＾￣＿ヽヾゝゞ〃仝〆／＼～∥｜…‥°′″]+$"))
+			if (Regex.IsMatch(value, @"^[\(\)<>\[\]\{\}a-zA-Z0-9ぁ-んァ-ヶ々〇〻一-\u9FFFー－―‐ー‐-―‘-‟、。，．・：；？！゛゜´｀¨＾￣＿ヽヾゝゞ〃仝〆／＼～∥｜…‥°′″]+$"))
 			{
 				return true;
 			}
