@@ -2,7 +2,6 @@ Imports 一括登録ツール.Utility
 Imports 一括登録ツール.CommonExtension
 Imports 一括登録ツール.有料サービス._grid有料サービスExtension.grid有料サービスExtension
 Imports FCLib
-Imports BrameTra = FCLib
 
 Namespace 有料サービス
 
@@ -533,29 +532,29 @@ Namespace 有料サービス
                     ' 課金名称
                     fld.課金名称 = Convert.ToString(row.Cells(ColumnIndex.課金名称).Value)
                     ' 金額
-                    fld.金額 = BrameTra.fc.ToInt(row.Cells(ColumnIndex.新価格_税込み).Value.ToString, True)
+                    fld.金額 = fc.ToInt(row.Cells(ColumnIndex.新価格_税込み).Value.ToString, True)
                     ' This uses Value.ToString, so these cells must not hold Nothing.
-                    fld.金額_本体 = BrameTra.fc.ToInt(row.Cells(ColumnIndex.新価格_本体).Value.ToString, True)
+                    fld.金額_本体 = fc.ToInt(row.Cells(ColumnIndex.新価格_本体).Value.ToString, True)
 
                     If Not _サービス区分 = サービス区分.有料サービス Then
                         '保険外サービスの場合、月末日ごとの金額をセット
                         '28日
-                        fld.月単位_月末が28日のときの金額 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_28日).Value), True)
-                        fld.月単位_月末が28日のときの金額_本体 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_28日).Value), True)
+                        fld.月単位_月末が28日のときの金額 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_28日).Value), True)
+                        fld.月単位_月末が28日のときの金額_本体 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_28日).Value), True)
                         '29日
-                        fld.月単位_月末が29日のときの金額 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_29日).Value), True)
-                        fld.月単位_月末が29日のときの金額_本体 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_29日).Value), True)
+                        fld.月単位_月末が29日のときの金額 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_29日).Value), True)
+                        fld.月単位_月末が29日のときの金額_本体 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_29日).Value), True)
                         '30日
-                        fld.月単位_月末が30日のときの金額 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_30日).Value), True)
-                        fld.月単位_月末が30日のときの金額_本体 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_30日).Value), True)
+                        fld.月単位_月末が30日のときの金額 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_30日).Value), True)
+                        fld.月単位_月末が30日のときの金額_本体 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_30日).Value), True)
                         '31日
-                        fld.月単位_月末が31日のときの金額 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_31日).Value), True)
-                        fld.月単位_月末が31日のときの金額_本体 = BrameTra.fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_31日).Value), True)
+                        fld.月単位_月末が31日のときの金額 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_税込み_31日).Value), True)
+                        fld.月単位_月末が31日のときの金額_本体 = fc.ToInt(Convert.ToString(row.Cells(ColumnIndex.新価格_本体_31日).Value), True)
                     End If
 
                     'デフォルト金額
-                    fld.デフォルト金額 = BrameTra.fc.ToInt(row.Cells(ColumnIndex.新価格初期値_税込み).Value.ToString, True)
-                    fld.デフォルト金額_本体 = BrameTra.fc.ToInt(row.Cells(ColumnIndex.新価格初期値_本体).Value.ToString, True)
+                    fld.デフォルト金額 = fc.ToInt(row.Cells(ColumnIndex.新価格初期値_税込み).Value.ToString, True)
+                    fld.デフォルト金額_本体 = fc.ToInt(row.Cells(ColumnIndex.新価格初期値_本体).Value.ToString, True)
                     ' 税区分
                     If InStr(Convert.ToString(row.Cells(ColumnIndex.税区分).Value), 税区分index.軽減税率.ToString) > 0 Then
                         ' 軽減税率（持ち帰り含む）
