@@ -367,7 +367,7 @@ Public Class ElneroUploader
                 Dim fileBody As Byte() = File.ReadAllBytes(info.FilePath)
                 ' Bytes are written as lowercase hex with no separators. For example, 0x0A 0xFF
                 ' become "0aff".
-                Dim base64 As String = BitConverter.ToString(fileBody).Replace("-", "").ToLower()
+                Dim fileBodyHex As String = BitConverter.ToString(fileBody).Replace("-", "").ToLower()
 
                 writer.WriteField(info.ShinsaMonth.ToString("yyyyMM"))
                 ' Puts all provided months into one field as comma-separated yyyyMM values. An
@@ -376,7 +376,7 @@ Public Class ElneroUploader
                 writer.WriteField(info.JigyoshoNumber)
                 writer.WriteField(info.JigyoshoName)
                 writer.WriteField(Path.GetFileName(info.FilePath))
-                writer.WriteField(base64)
+                writer.WriteField(fileBodyHex)
                 writer.WriteLine()
             Next
         End Using
@@ -431,9 +431,8 @@ Public Class ElneroUploader
         Dim template As String = "Content-Disposition: form-data; name=""{0}""; filename=""{1}""" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & vbCrLf
 
         Dim content = String.Format(template, formName, $"{fileBaseName}.zip")
-        Dim headerBytes = Text.Encoding.UTF8.GetBytes(content)
 
-        Return headerBytes
+        Return Text.Encoding.UTF8.GetBytes(content)
     End Function
 
     Private Shared Sub WriteZipToStream(reqStream As Stream, boundaryBytes As Byte(), formName As String, fileBaseName As String, zipStream As MemoryStream)
