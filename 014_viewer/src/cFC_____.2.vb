@@ -93,14 +93,14 @@ Public Class cFC事業所データ
         '' =>[Oracle]対応
         Dim sqlstr As String
         ''''介護医療院が利用可能かどうか
-        Dim stisyuruiKaigoIryouIn As String = "種類54_小規模特養"
-        Dim stisyuruiKaigoIryouIn_meisyou As String = "種類54_小規模特養_名称"
-        Dim b地域密着特定施設 As Boolean = False
+        Dim s小規模特養 As String = "種類54_小規模特養"
+        Dim s小規模特養_名称 As String = "種類54_小規模特養_名称"
+        Dim b小規模特養 As Boolean = False
         Dim s地域密着 As String = "種類36_地域密着型特定施設"
-        Dim b短期生活介護 As Boolean = False
+        Dim b地域密着 As Boolean = False
         Dim s短期生活 As String = "種類27_短期特定施設"
-        Dim b短期生活予防 As Boolean = False
-        Dim b短期生活地域 As Boolean = False
+        Dim b短期生活 As Boolean = False
+        Dim b看多機 As Boolean = False
         Dim s短期生活地域 As String = "種類28_短期地域密着型特定施設"
         Dim s複合型サービス As String = "種類77_複合型サービス"
         Dim s看多機 As String = "種類76_定期巡回随時訪問介護看護"
@@ -115,17 +115,17 @@ Public Class cFC事業所データ
             If colName = "" Then
                 Exit For
             End If
-            If stisyuruiKaigoIryouIn = tableName Then
-                b地域密着特定施設 = True
+            If s小規模特養 = tableName Then
+                b小規模特養 = True
             End If
             If s地域密着 = tableName Then
-                b短期生活介護 = True
+                b地域密着 = True
             End If
             If s短期生活 = tableName Then
-                b短期生活予防 = True
+                b短期生活 = True
             End If
             If s看多機 = tableName Then
-                b短期生活地域 = True
+                b看多機 = True
             End If
         Next
 
@@ -215,21 +215,21 @@ Public Class cFC事業所データ
             End If
             ''''''''
 
-            If b地域密着特定施設 Then
+            If b小規模特養 Then
                 ' ReDim to an upper bound of Length grows the array by exactly one slot, which the
                 ' next line fills.
                 ReDim Preserve strColName(strColName.Length)
-                strColName(strColName.Length - 1) = stisyuruiKaigoIryouIn
+                strColName(strColName.Length - 1) = s小規模特養
             End If
-            If b短期生活介護 Then
+            If b地域密着 Then
                 ReDim Preserve strColName(strColName.Length)
                 strColName(strColName.Length - 1) = s地域密着
             End If
-            If b短期生活予防 Then
+            If b短期生活 Then
                 ReDim Preserve strColName(strColName.Length)
                 strColName(strColName.Length - 1) = s短期生活
             End If
-            If b短期生活地域 Then
+            If b看多機 Then
                 ' An upper bound of Length+2 adds three slots, filled at Length-3, Length-2 and
                 ' Length-1.
                 ReDim Preserve strColName(strColName.Length + 2)
@@ -312,19 +312,19 @@ Public Class cFC事業所データ
                 strMeisyouColName(strMeisyouColName.Length - 2) = "種類A8_通所型サービス独自定額_名称"
                 strMeisyouColName(strMeisyouColName.Length - 1) = "種類AF_介護予防ケアマネジメント_名称"
             End If
-            If b地域密着特定施設 Then
+            If b小規模特養 Then
                 ReDim Preserve strMeisyouColName(strMeisyouColName.Length)
-                strMeisyouColName(strMeisyouColName.Length - 1) = stisyuruiKaigoIryouIn_meisyou
+                strMeisyouColName(strMeisyouColName.Length - 1) = s小規模特養_名称
             End If
-            If b短期生活介護 Then
+            If b地域密着 Then
                 ReDim Preserve strColName(strColName.Length)
                 strColName(strColName.Length - 1) = "種類36_名称"
             End If
-            If b短期生活予防 Then
+            If b短期生活 Then
                 ReDim Preserve strColName(strColName.Length)
                 strColName(strColName.Length - 1) = "種類27_名称"
             End If
-            If b短期生活地域 Then
+            If b看多機 Then
                 ReDim Preserve strColName(strColName.Length + 2)
                 strColName(strColName.Length - 1 - 2) = "種類76_名称"
                 strColName(strColName.Length - 1 - 1) = "種類77_名称"
