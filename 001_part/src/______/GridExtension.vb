@@ -697,13 +697,13 @@ Namespace 有料サービス
             '　ログ更新情報
             Dim information As String = "<新規追加>"
 
-            Dim RverInfo = "各種登録情報_保険外サービス一括登録"
+            Dim 更新したプログラムのパス_デバッグ用 = "各種登録情報_保険外サービス一括登録"
 
-            ' The result reads as timestamp:computer:version:RverInfo$<新規追加>. The initial value
-            ' only ends up as the last part.
+            ' The result reads as timestamp:computer:version:更新したプログラムのパス_デバッグ用$<新規追加>.
+            ' The initial value only ends up as the last part.
             information = fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日(False)) & ":" & fc.nネットワーク関係.コンピュータ名() & ":" &
                 fc.aシステム関係.バージョン番号_簡易() & ":" &
-                RverInfo & "$" &
+                更新したプログラムのパス_デバッグ用 & "$" &
                 information
 
             Return information
