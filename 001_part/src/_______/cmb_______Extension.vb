@@ -11,7 +11,7 @@ Namespace 保険外サービス
 		''' <remarks></remarks>
 		<Extension()>
 		Public Function 課金単位の名称取得(ByVal cmb As ComboBox) As String
-			If cmb.Text Is Nothing OrElse String.IsNullOrEmpty(cmb.Text.ToString) Then
+			If cmb.Text Is Nothing OrElse String.IsNullOrEmpty(cmb.Text) Then
 				Return "全ての課金単位"
 			Else
 				' The text after the first "." is returned: "3.ABC" gives "ABC". Without a dot,
