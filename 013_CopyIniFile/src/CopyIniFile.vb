@@ -9,8 +9,8 @@ Class CopyIniFile
     Public origPath As String
 
     ''' <summary>
-    ''' An upper bound, not a count: the arrays hold NUM + 1 = 2 paths, matching iniFileName and the
-    ''' 0 To 1 loops.
+    ''' An upper bound, not a count: the arrays hold NUM + 1 = 2 paths, matching iniFileName; the loops
+    ''' run 0 To NUM.
     ''' </summary>
     Private Const NUM = 1
 
@@ -37,7 +37,7 @@ Class CopyIniFile
         ' path と変換後のpathが一致する場合（置き換えた場合、同じ場合）は終わり
         If path = convPath Then Return False
 
-        For i As Integer = 0 To 1 Step 1
+        For i As Integer = 0 To NUM Step 1
             distIniFile(i) = setIniFilePath(path, iniFileName(i))
             origIniFile(i) = setIniFilePath(convPath, iniFileName(i))
         Next
@@ -73,7 +73,7 @@ Class CopyIniFile
         Dim distIni As cIniFile
         Dim origIni As cIniFile
 
-        For i As Integer = 0 To 1 Step 1
+        For i As Integer = 0 To NUM Step 1
 
             ' Both stay Nothing unless setPath succeeded.
             If IsNothing(distIniFile(i)) OrElse IsNothing(origIniFile(i)) Then
