@@ -109,12 +109,12 @@ namespace IxreTia
             char[] chArr = args[2].ToCharArray();
 
             // 「1」、「0」以外の値があったら処理を行わない
-            IEnumerable<char> enumerable = from x in chArr where x != '0' && x != '1' select x;
+            IEnumerable<char> invalidChars = from x in chArr where x != '0' && x != '1' select x;
 
             // Each position in the string is one output file: position 0 is riyousha.csv, and so
             // on. Positions the string doesn't reach count as 0, and characters after position 28
             // select nothing.
-            if (enumerable.Count() > 0)
+            if (invalidChars.Count() > 0)
             {
                 WriteLog("第4パラメータに\"0\", \"1\" 以外の値が混在しています。(誤：" + string.Join("", chArr) + ")", true);
                 End();
@@ -397,7 +397,7 @@ namespace IxreTia
              ********************************************************/
             string dbName;
             string srcFullPath;
-            string copyedFolderPath;
+            string copiedFolderPath;
             // The folder list is taken before any zip is made. The zip files sit in tmpPath
             // itself, not in subfolders.
             foreach (string path in Directory.GetDirectories(tmpPath))
@@ -427,21 +427,21 @@ namespace IxreTia
                  ********************************************************/
 
                 // DB名ファイルの生成先のフルパス
-                copyedFolderPath = mOutputPath + "\\" + dbName + zipExt;
+                copiedFolderPath = mOutputPath + "\\" + dbName + zipExt;
 
                 // フォルダ or ファイルがあるかどうかはzipExtの値次第
                 bool isExists = false;
                 if (string.IsNullOrEmpty(zipExt))
                 {
                     // 存在し、上書きがfalseならスキップする
-                    if (Directory.Exists(copyedFolderPath))
+                    if (Directory.Exists(copiedFolderPath))
                     {
                         isExists = true;
                     }
                 }
                 else
                 {
-                    if (File.Exists(copyedFolderPath))
+                    if (File.Exists(copiedFolderPath))
                     {
                         isExists = true;
                     }
@@ -457,16 +457,16 @@ namespace IxreTia
                             if (string.IsNullOrEmpty(zipExt))
                             {
                                 // Deletes the previous folder and all of its contents.
-                                Directory.Delete(copyedFolderPath, true);
+                                Directory.Delete(copiedFolderPath, true);
                             }
                             else
                             {
-                                File.Delete(copyedFolderPath);
+                                File.Delete(copiedFolderPath);
                             }
                         }
                         catch(Exception ex)
                         {
-                            WriteLog("前回出力ファイル削除処理に失敗しました。(" + ex.Message + ")削除対象ファイル：" + Environment.NewLine + copyedFolderPath, true);
+                            WriteLog("前回出力ファイル削除処理に失敗しました。(" + ex.Message + ")削除対象ファイル：" + Environment.NewLine + copiedFolderPath, true);
                             // If the old copy cannot be removed, this DB is skipped, because the
                             // move would fail on the existing target.
                             continue;
@@ -474,7 +474,7 @@ namespace IxreTia
                     }
                     else
                     {
-                        WriteLog("上書きオプションがfalseなのでスキップしました。(" + copyedFolderPath + ")", true);
+                        WriteLog("上書きオプションがfalseなのでスキップしました。(" + copiedFolderPath + ")", true);
                         // The earlier output is kept, and the new data for this DB is discarded
                         // along with the temporary folder.
                         continue;
@@ -490,12 +490,12 @@ namespace IxreTia
                     if (string.IsNullOrEmpty(zipExt))
                     {
                         // 直接フォルダ
-                        Directory.Move(srcFullPath, copyedFolderPath);
+                        Directory.Move(srcFullPath, copiedFolderPath);
                     }
                     else
                     {
                         // zipファイル
-                        File.Move(srcFullPath + zipExt, copyedFolderPath);
+                        File.Move(srcFullPath + zipExt, copiedFolderPath);
                     }
                     
                 }
@@ -503,7 +503,7 @@ namespace IxreTia
                 {
                     // A failed move is only logged. The data is then removed with the temporary
                     // folder.
-                    WriteLog("ファイル移動処理に失敗しました。(" + ex.Message + ")" + Environment.NewLine + srcFullPath + zipExt + "　→　" + copyedFolderPath , true);
+                    WriteLog("ファイル移動処理に失敗しました。(" + ex.Message + ")" + Environment.NewLine + srcFullPath + zipExt + "　→　" + copiedFolderPath , true);
                 }
             }
 
