@@ -128,11 +128,11 @@ namespace SeltaLor.Infrastructure
         /// <summary>日時を gggyy年MM月dd日 HH時mm分ss秒 の形式で文字列化します。</summary>
         /// <param name="dateTime">対象の日付。</param>
         /// <returns>日付の文字列。</returns>
-        public static string ToJapaneseDateTimeString(this DateTime dateTime, string seaparator)
+        public static string ToJapaneseDateTimeString(this DateTime dateTime, string separator)
         {
             // The separator becomes part of the format string, so format letters or "/" and ":"
             // inside it are interpreted rather than copied literally.
-            return dateTime.ToString("gggyy年MM月dd日" + seaparator + "HH時mm分ss秒", japaneseCulture);
+            return dateTime.ToString("gggyy年MM月dd日" + separator + "HH時mm分ss秒", japaneseCulture);
         }
 
         /// <summary>DateTime を指定した書式に従って文字列化します。null の場合は null を返します。</summary>

@@ -213,7 +213,7 @@ namespace SeltaLor.ViewModels
             FileDownloadResult result;
             // UIBlocker blocks the main window only while the request runs; it is disposed before
             // the file is saved or opened, so any prompt shown while saving is not blocked.
-            using (UIBlocker blocer = new UIBlocker(ApplicationInfoService.MainWindow))
+            using (UIBlocker blocker = new UIBlocker(ApplicationInfoService.MainWindow))
             {
                 ProgressPost post = new ProgressPost();
                 result = post.DownloadClaim(param);
@@ -237,7 +237,7 @@ namespace SeltaLor.ViewModels
                 kokuhoseikyu_data_id = id,
             };
             
-            using (UIBlocker blocer = new UIBlocker(ApplicationInfoService.MainWindow))
+            using (UIBlocker blocker = new UIBlocker(ApplicationInfoService.MainWindow))
             {
                 ProgressPost post = new ProgressPost();
                 post.CancelClaim(param);
@@ -270,7 +270,7 @@ namespace SeltaLor.ViewModels
             };
 
             FileDownloadResult result;
-            using (UIBlocker blocer = new UIBlocker(ApplicationInfoService.MainWindow))
+            using (UIBlocker blocker = new UIBlocker(ApplicationInfoService.MainWindow))
             {
                 ProgressPost post = new ProgressPost();
                 result = post.DownloadError(param);
@@ -285,15 +285,15 @@ namespace SeltaLor.ViewModels
         /// </summary>
         protected void DownloadCsv(object parameter)
         {
-            var id = (DocumentSummary)parameter;
+            var summary = (DocumentSummary)parameter;
             var param = new ProgressDownloadCsvParameter(this.Session.User.AccessToken, this.Session.SelectedOffice.Id)
             {
-                document_kind = id.document_kind,
-                tsuchibunsho_number = id.tsuchibunsho_number,
+                document_kind = summary.document_kind,
+                tsuchibunsho_number = summary.tsuchibunsho_number,
             };
 
             FileDownloadResult result;
-            using (UIBlocker blocer = new UIBlocker(ApplicationInfoService.MainWindow))
+            using (UIBlocker blocker = new UIBlocker(ApplicationInfoService.MainWindow))
             {
                 ProgressPost post = new ProgressPost();
                 result = post.DownloadCsv(param);
@@ -304,11 +304,11 @@ namespace SeltaLor.ViewModels
 
         protected void DownloadPdf(object parameter)
         {
-            var id = (DocumentSummary)parameter;
+            var summary = (DocumentSummary)parameter;
             var param = new ProgressDownloadPdfParameter(this.Session.User.AccessToken, this.Session.SelectedOffice.Id)
             {
-                document_kind = id.document_kind,
-                tsuchibunsho_number = id.tsuchibunsho_number,
+                document_kind = summary.document_kind,
+                tsuchibunsho_number = summary.tsuchibunsho_number,
             };
 
             // Unlike the other downloads, this request runs without a UIBlocker, so the window

@@ -22,7 +22,7 @@ namespace SeltaLor.Views.Shared
         /// </summary>
         public MainPageBase()
         {
-            (UnityInjector.Container as IUnityContainer).BuildUp(this);
+            UnityInjector.Container.BuildUp(this);
 
             // The constructor subscribes to the static Session event and never unsubscribes, so
             // the Session keeps every page instance alive.
