@@ -26,7 +26,7 @@ namespace SeltaLorProvider.Tests
             var result = Login(corpId);
 
             Assert.False(string.IsNullOrEmpty(result.access_token));
-            Assert.True(result.GetTokenExiresAsDateTime() > DateTime.Now);
+            Assert.True(result.GetTokenExpiresAsDateTime() > DateTime.Now);
             Assert.Equal(new[] { "A", "B" }, result.jigyosho_info_list.Select(j => j.jigyosho_id));
             var ex = Assert.Throws<ValderiaResponseException>(() => Login(corpId, "wrong"));
             Assert.Equal(ValderiaResponseCode.LoginFailed, ex.ResponseCode);

@@ -38,7 +38,7 @@ namespace SeltaLorProvider.Json
                 // The column name must match a public property, or GetProperty returns null and
                 // GetValue throws.
                 if (Validator.TryValidateProperty(GetType().GetProperty(columnName).GetValue(this, null),
-                        context, results)) return (string) null;
+                        context, results)) return null;
                 else
                 {
                     // Only the first failure for the column is shown.
@@ -83,7 +83,7 @@ namespace SeltaLorProvider.Json
 
         public event PropertyChangedEventHandler PropertyChanged;
 
-        private RefundStatus backingStats;
+        private RefundStatus backingStatus;
         /// <summary>
         /// 状態を取得もしくは「状態」プロパティの値を設定します。
         /// </summary>
@@ -92,13 +92,13 @@ namespace SeltaLorProvider.Json
         {
             get
             {
-                return backingStats;
+                return backingStatus;
             }
             set
             {
                 // Assigning the same status raises no event, so bindings don't refresh needlessly.
-                if (value == backingStats) return;
-                backingStats = value;
+                if (value == backingStatus) return;
+                backingStatus = value;
                 NotifyPropertyChanged();
             }
         }

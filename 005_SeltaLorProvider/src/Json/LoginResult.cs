@@ -21,7 +21,7 @@ namespace SeltaLorProvider.Json
         /// <summary>
         /// A token_expires of 0 gives null rather than 1970.
         /// </summary>
-        public DateTime? GetTokenExiresAsDateTime()
+        public DateTime? GetTokenExpiresAsDateTime()
         {
             return UnixTimeUtility.ConvertMillisecondsToDateTime(token_expires);
         }

@@ -388,8 +388,7 @@ namespace SeltaLorProvider.Transmission
             {
                 if (ValderiaResponseException.LoginRequiredOnTokenExpired != null)
                 {
-                    TokenParameterBase tokenParameter = parameter;
-                    if (tokenParameter != null)
+                    if (parameter != null)
                     {
                         // The login callback is invoked only for an expired token with a
                         // token-bearing parameter. A null or empty token it returns counts as a
@@ -400,7 +399,7 @@ namespace SeltaLorProvider.Transmission
                             // The new token is written into the caller's parameter object, so the
                             // retried request, and any later use of that object, sends the renewed
                             // token.
-                            tokenParameter.access_token = newAccessToken;
+                            parameter.access_token = newAccessToken;
                             return true;
                         }
                     }
