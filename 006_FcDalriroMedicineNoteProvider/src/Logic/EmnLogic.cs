@@ -14,14 +14,14 @@ namespace FcDalriroMedicineNoteProvider.Logic
         /// <summary>
         /// トークンを取得する
         /// </summary>
-        public static async System.Threading.Tasks.Task<EmnResult> GetToken(string email, string password, string clinetCode)
+        public static async System.Threading.Tasks.Task<EmnResult> GetToken(string email, string password, string clientCode)
         {
             EmnResult emnResult = new EmnResult();
             var loginDa = new LoginDataAccess();
             try
             {
                 // トークン発行
-                TokenResponse tokenResponse = await EmnApiClient.GetTokenPostAsync(email, password, clinetCode);
+                TokenResponse tokenResponse = await EmnApiClient.GetTokenPostAsync(email, password, clientCode);
                 // An empty token counts as failure even when the call itself did not throw. The
                 // service's error text is passed on as-is.
                 if (string.IsNullOrEmpty(tokenResponse.AccessToken))
@@ -38,7 +38,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
                     emnResult.Token = tokenResponse.AccessToken;
 
                     // ログイン情報更新
-                    loginDa.UpdateLoginData(email, password, clinetCode);
+                    loginDa.UpdateLoginData(email, password, clientCode);
                 }
             }
             catch (Exception ex)
@@ -235,9 +235,9 @@ namespace FcDalriroMedicineNoteProvider.Logic
                                     // type and code, and the same four values key the stored
                                     // leaflet row. A null medicineReportId turns into an empty
                                     // string here.
-                                    var medicineSiroriTask = EmnApiClient.MedicineSioriGetAsync(token, medicineReportId.ToString(), medicine.RpNo.ToString(), medicineTypeStr, medicineCodeStr);
-                                    var medicineSiroriResponse = await medicineSiroriTask;
-                                    if (medicineSiroriResponse == null || medicineSiroriResponse.ErrorMessage != null)
+                                    var medicineSioriTask = EmnApiClient.MedicineSioriGetAsync(token, medicineReportId.ToString(), medicine.RpNo.ToString(), medicineTypeStr, medicineCodeStr);
+                                    var medicineSioriResponse = await medicineSioriTask;
+                                    if (medicineSioriResponse == null || medicineSioriResponse.ErrorMessage != null)
                                     {
                                         // The leaflet note is written only when no other note is
                                         // set. An earlier partial-failure message for reports
@@ -251,7 +251,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
                                     // くすりのしおり情報結果取得
                                     var medicineSioriDA = new MedicineSioriDataAccess();
-                                    if (!medicineSioriDA.SetMedicineSioriData(medicineSiroriResponse, medicineReportId, medicine.RpNo, medicine.MedicineType, medicine.MedicineCode))
+                                    if (!medicineSioriDA.SetMedicineSioriData(medicineSioriResponse, medicineReportId, medicine.RpNo, medicine.MedicineType, medicine.MedicineCode))
                                     {
                                         emnResult.Result = EmnResultCode.NG;
                                         emnResult.Message = "くすりのしおり情報へデータ格納が失敗しました。";
@@ -398,9 +398,9 @@ namespace FcDalriroMedicineNoteProvider.Logic
                                     // くすりのしおり情報取得
                                     string medicineTypeStr = medicine.MedicineType.ToString();
                                     string medicineCodeStr = medicine.MedicineCode;
-                                    var medicineSiroriTask = EmnApiClient.MedicineSioriGetAsync(token, medicineReportId.ToString(), medicine.RpNo.ToString(), medicineTypeStr, medicineCodeStr);
-                                    var medicineSiroriResponse = await medicineSiroriTask;
-                                    if (medicineSiroriResponse == null || medicineSiroriResponse.ErrorMessage != null)
+                                    var medicineSioriTask = EmnApiClient.MedicineSioriGetAsync(token, medicineReportId.ToString(), medicine.RpNo.ToString(), medicineTypeStr, medicineCodeStr);
+                                    var medicineSioriResponse = await medicineSioriTask;
+                                    if (medicineSioriResponse == null || medicineSioriResponse.ErrorMessage != null)
                                     {
                                         if (string.IsNullOrEmpty(emnResult.Message))
                                         {
@@ -411,7 +411,7 @@ namespace FcDalriroMedicineNoteProvider.Logic
 
                                     // くすりのしおり情報結果取得
                                     var medicineSioriDA = new MedicineSioriDataAccess();
-                                    if (!medicineSioriDA.SetMedicineSioriData(medicineSiroriResponse, medicineReportId, medicine.RpNo, medicine.MedicineType, medicine.MedicineCode))
+                                    if (!medicineSioriDA.SetMedicineSioriData(medicineSioriResponse, medicineReportId, medicine.RpNo, medicine.MedicineType, medicine.MedicineCode))
                                     {
                                         emnResult.Result = EmnResultCode.NG;
                                         emnResult.Message = "くすりのしおり情報へデータ格納が失敗しました。";
