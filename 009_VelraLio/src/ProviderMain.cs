@@ -113,7 +113,6 @@ namespace VelraLio
         /// <returns></returns>
         public async Task<FcToMcsResponse> mcsShare_GetTimeLine(FcToMcsRequest req)
         {        
-            string errMessage;
             try
             {
                 // パラメータセット
@@ -162,9 +161,8 @@ namespace VelraLio
                 await GetTimeLineMessage();
              
             }
-            catch(Exception e)
+            catch(Exception)
             {
-                errMessage = e.Message;
             }
             // Errors are swallowed here too. The response holds whatever the failed step recorded.
             return this.fcToMcsResponse;
@@ -295,7 +293,7 @@ namespace VelraLio
             var content = new Dictionary<string, string>();
             content.Add("loginAppId", this.fcUserInfo.loginAppId);
             content.Add("loginAppPass", this.fcUserInfo.loginAppPass);
-            FormUrlEncodedContent contentPrams =  new FormUrlEncodedContent(content);
+            FormUrlEncodedContent contentParams =  new FormUrlEncodedContent(content);
             dynamic responseObj;
             try
             {
@@ -306,7 +304,7 @@ namespace VelraLio
                 log.Debug("[DLL to MDL SetApiLoginAuth request end]");
                 // ApiURLにリクエストする
                 GetApiResponse getApiResponse = new GetApiResponse(fcToMcsResponse);
-                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.SetApiLoginAuth, contentPrams);
+                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.SetApiLoginAuth, contentParams);
 
                 // Only the result code "00000" counts as success. Any other code opens the login
                 // dialog and this method calls itself again. The loop ends only when a login
@@ -345,7 +343,7 @@ namespace VelraLio
             // requests.
             content.Add("sessionId", this.fcUserInfo.sessionId);
             content.Add("loginAppId", this.fcUserInfo.loginAppId);
-            FormUrlEncodedContent contentPrams =  new FormUrlEncodedContent(content);
+            FormUrlEncodedContent contentParams =  new FormUrlEncodedContent(content);
             dynamic responseObj;
             try
             {
@@ -355,7 +353,7 @@ namespace VelraLio
                 log.Debug("[DLL to MDLAPI GetClientGraph request end]");
                 // ApiURLにリクエストする
                 GetApiResponse getApiResponse = new GetApiResponse(fcToMcsResponse);
-                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetClientGraph, contentPrams);
+                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetClientGraph, contentParams);
 
                 if(responseObj.result.responseResultCodeField != "00000")
                 {
@@ -384,7 +382,7 @@ namespace VelraLio
             content.Add("sessionId", this.fcUserInfo.sessionId);
             // mcsUserUid must already be set, either by IsRiyosyaMcsAuth or by SetClientInfoAPI.
             content.Add("targetUserUid", this.riyosyaInfo.mcsUserUid);
-            FormUrlEncodedContent contentPrams =  new FormUrlEncodedContent(content);
+            FormUrlEncodedContent contentParams =  new FormUrlEncodedContent(content);
             dynamic responseObj;
             try
             {
@@ -394,7 +392,7 @@ namespace VelraLio
                 log.Debug("[DLL to MDLAPI GetProjectList request end]");
                 // ApiURLにリクエストする
                 GetApiResponse getApiResponse = new GetApiResponse(fcToMcsResponse);
-                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetProjectList, contentPrams);
+                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetProjectList, contentParams);
 
                 if(responseObj.result.responseResultCodeField != "00000")
                 {
@@ -424,13 +422,13 @@ namespace VelraLio
             content.Add("timeline_id", this.timeLineId.timeline_c1_idField);
             content.Add("startYMD", this.fcToMcsRequest.startYMD);
             content.Add("endYMD", this.fcToMcsRequest.endYMD);
-            FormUrlEncodedContent contentPrams =  new FormUrlEncodedContent(content);
+            FormUrlEncodedContent contentParams =  new FormUrlEncodedContent(content);
             dynamic responseObj;
             try
             {
                 // ApiURLにリクエストする
                 GetApiResponse getApiResponse = new GetApiResponse(fcToMcsResponse);
-                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetTimeLineMessage, contentPrams);
+                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.GetTimeLineMessage, contentParams);
 
                 if(responseObj.result.responseResultCodeField != "00000")
                 {
@@ -440,10 +438,8 @@ namespace VelraLio
                 // レスポンスをセットする
                 this.timeLineMessage = responseObj.message;
             }
-            catch(Exception e)
+            catch(Exception)
             {
-                string errMessage;
-                errMessage = e.Message;
                 throw;
             }
             
@@ -487,7 +483,7 @@ namespace VelraLio
             // The address parts are joined with no separator.
             content.Add("address", AdoObj_Seq.GetString("住所_市区町村")　+ AdoObj_Seq.GetString("住所_その他") + AdoObj_Seq.GetString("住所_その他2"));
 
-            FormUrlEncodedContent contentPrams =  new FormUrlEncodedContent(content);
+            FormUrlEncodedContent contentParams =  new FormUrlEncodedContent(content);
             dynamic responseObj;
             try
             {
@@ -510,7 +506,7 @@ namespace VelraLio
                 log.Debug("[DLL to MDLAPI setClientInfo request end]");
                 // ApiURLにリクエストする
                 GetApiResponse getApiResponse = new GetApiResponse(owner.fcToMcsResponse);
-                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.SetClientInfo, contentPrams);
+                responseObj = await getApiResponse.GetResponse(Properties.Settings.Default.SetClientInfo, contentParams);
 
                 if(responseObj.result.responseResultCodeField != "00000")
                 {

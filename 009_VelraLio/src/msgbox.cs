@@ -29,7 +29,7 @@ namespace VelraLio
             MessageBoxIcon icon)
         {
             // set the hook
-            IntPtr pHookProc = WinAPI.GetWindowLong(
+            IntPtr hInstance = WinAPI.GetWindowLong(
                                     m_ownerWindow.Handle,
                                     WinAPI.GWL_HINSTANCE);
             IntPtr threadId = WinAPI.GetCurrentThreadId();
@@ -39,7 +39,7 @@ namespace VelraLio
             m_hHook = WinAPI.SetWindowsHookEx(
                                     WinAPI.WH_CBT,
                                     hookProc,
-                                    pHookProc,
+                                    hInstance,
                                     threadId);
 
             // show the MessageBox
