@@ -177,13 +177,13 @@ namespace WelroNo.Commands
                                 var officelist = (OfficeDetailViewViewModelList)page2.OfficeListBox.ItemsSource;
                                 if (officelist.Count > 0)
                                 {
-                                    var indexx = officelist
+                                    var invalidIndex = officelist
                                         .Select((item, i) => new { Value = item, Index = i })
                                         .Where(item => item.Value.Equals(invalidModel))
                                         .Select(item => item.Index)
                                         .First();
 
-                                    page2.OfficeListBox.SelectedIndex = indexx;
+                                    page2.OfficeListBox.SelectedIndex = invalidIndex;
                                 }
 
                                 var msg = $"入力欄に赤い部分があります。入力内容をご確認ください。";

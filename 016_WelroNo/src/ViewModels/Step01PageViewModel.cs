@@ -127,12 +127,12 @@ namespace WelroNo.ViewModels
             //法人情報を最初に設定する
             Corporation corporation = null;
             string strConn = AppSetting.GetDbConnectionStringByIniFile();
-            List<Corporation> corpotation = new List<Corporation>();
+            List<Corporation> corporations = new List<Corporation>();
             // A failed query is logged and leaves the list empty, so the application-property
             // fallback is used.
             try
             {
-                corpotation = DbClient.SelectCorporations(strConn);
+                corporations = DbClient.SelectCorporations(strConn);
             }
             catch (Exception ex)
             {
@@ -141,9 +141,9 @@ namespace WelroNo.ViewModels
             }
             // Only the first stored corporation is used. When none is stored, the value saved in
             // the application properties is used instead.
-            if (corpotation.Count > 0)
+            if (corporations.Count > 0)
             {
-                corporation = corpotation[0];
+                corporation = corporations[0];
             }
             else
             {
