@@ -112,7 +112,7 @@ namespace WelroNo.Storage
         /// <returns></returns>
         public static bool CheckS3Connection()
         {
-            bool isSuccessed = false;
+            bool isSucceeded = false;
             HttpWebRequest httpWebRequest = (HttpWebRequest)WebRequest.Create(S3_SERVICE_URL);
             try
             {
@@ -122,7 +122,7 @@ namespace WelroNo.Storage
                     // otherwise, so reaching this point means the endpoint replied.
                     if ((int)webResponse.StatusCode >= 200)
                     {
-                        isSuccessed = true;
+                        isSucceeded = true;
                     }
                 }
             }
@@ -134,10 +134,10 @@ namespace WelroNo.Storage
                 // timeout) or a 5xx leaves the result false.
                 if (webResponse != null && (int)webResponse.StatusCode < 500)
                 {
-                    isSuccessed = true;
+                    isSucceeded = true;
                 }
             }
-            return isSuccessed;
+            return isSucceeded;
         }
     }
 }
