@@ -292,7 +292,7 @@ namespace WelroNo.Commands
             {
                 // 登録済の事業所情報を参照して、クラウドコードと登録済事業所番号を取得する
                 var config = DbClient.GetAppConfig(connectionString);
-                var corporationList = DbClient.SelectCorporations(connectionString);
+                DbClient.SelectCorporations(connectionString);
 
                 if (!string.IsNullOrEmpty(config.OfficeCode) && !string.IsNullOrEmpty(config.OfficeCode))
                 {

@@ -274,7 +274,7 @@ namespace WelroNo.ViewModels
                 try
                 {
                     // Insertの方
-                    bool ret = DbClient.InsertCorporation(strConn, corporation);
+                    DbClient.InsertCorporation(strConn, corporation);
                 }
                 catch (Exception ex)
                 {
@@ -287,7 +287,7 @@ namespace WelroNo.ViewModels
                 try
                 {
                     // Updateの方
-                    bool ret = DbClient.UpdateCorporation(strConn, corporation);
+                    DbClient.UpdateCorporation(strConn, corporation);
                 }
                 catch (Exception ex)
                 {
