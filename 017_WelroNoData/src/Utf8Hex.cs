@@ -26,16 +26,16 @@ namespace WelroNo.Data
                 // and the result "41", so the output is always twice the UTF-8 byte count.
                 byte[] bytes = Encoding.UTF8.GetBytes(value);
                 
-                StringBuilder begin_ = new StringBuilder(bytes.Length * 2);
+                StringBuilder builder = new StringBuilder(bytes.Length * 2);
                 foreach (byte b in bytes)
                 {
                     // Convert.ToString drops leading zeros, so bytes below 16 get a padding zero
                     // to keep every byte at two digits; 0x0A would otherwise be "a" instead of
                     // "0a".
-                    if (b < 16) begin_.Append('0');
-                    begin_.Append(System.Convert.ToString(b, 16));
+                    if (b < 16) builder.Append('0');
+                    builder.Append(System.Convert.ToString(b, 16));
                 }
-                result = begin_.ToString();
+                result = builder.ToString();
 
             }
             catch

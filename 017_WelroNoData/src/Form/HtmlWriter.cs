@@ -94,7 +94,7 @@ namespace WelroNo.Data.Form
 
                     sw.WriteLine("<h2 class=\"page-break\">法人情報</h2>");
                     // 法人
-                    WriteHtmlTabelForCorporation(sw, Corporation);
+                    WriteHtmlTableForCorporation(sw, Corporation);
 
                     // 事業所
                     foreach (var office in officeList)
@@ -104,7 +104,7 @@ namespace WelroNo.Data.Form
                         sw.WriteLine(String.Format("<h2 class=\"page-break\">事業所情報 - {0}</h2>", office.Title));
                         // One heading and one table are written per office in list order; an empty
                         // list yields only the corporation section.
-                        WriteHtmlTabelForOffice(sw, office, startYearMonth);
+                        WriteHtmlTableForOffice(sw, office, startYearMonth);
                     }
 
                     sw.WriteLine("</body>");
@@ -125,23 +125,23 @@ namespace WelroNo.Data.Form
         /// </summary>
         /// <param name="sw">書き込み対象</param>
         /// <param name="corp">法人情報</param>
-        private void WriteHtmlTabelForCorporation(StreamWriter sw, Corporation corp)
+        private void WriteHtmlTableForCorporation(StreamWriter sw, Corporation corp)
         {
             sw.WriteLine("<table>");
 
-            WriteHtmlTabelRecord(sw, "法人名", corp.CorporationName);
-            WriteHtmlTabelRecord(sw, "法人名フリガナ", corp.CorporationNameKana);
-            WriteHtmlTabelRecord(sw, "法人代表者姓", corp.RepresentativeLastName);
-            WriteHtmlTabelRecord(sw, "法人代表者名", corp.RepresentativeFirstName);
-            WriteHtmlTabelRecord(sw, "法人代表者姓カナ", corp.RepresentativeLastNameKana);
-            WriteHtmlTabelRecord(sw, "法人代表者名カナ", corp.RepresentativeFirstNameKana);
-            WriteHtmlTabelRecord(sw, "法人電話番号", corp.TelephoneNumber);
-            WriteHtmlTabelRecord(sw, "法人FAX番号", corp.FaxNumber);
-            WriteHtmlTabelRecord(sw, "法人郵便番号", corp.ZipCode);
-            WriteHtmlTabelRecord(sw, "法人都道府県", corp.Prefecture);
-            WriteHtmlTabelRecord(sw, "法人市区町村", corp.City);
-            WriteHtmlTabelRecord(sw, "法人市区町村以下", corp.Address);
-            WriteHtmlTabelRecord(sw, "法人建物・部屋番号", corp.BuildingNameAndRoomNumber);
+            WriteHtmlTableRecord(sw, "法人名", corp.CorporationName);
+            WriteHtmlTableRecord(sw, "法人名フリガナ", corp.CorporationNameKana);
+            WriteHtmlTableRecord(sw, "法人代表者姓", corp.RepresentativeLastName);
+            WriteHtmlTableRecord(sw, "法人代表者名", corp.RepresentativeFirstName);
+            WriteHtmlTableRecord(sw, "法人代表者姓カナ", corp.RepresentativeLastNameKana);
+            WriteHtmlTableRecord(sw, "法人代表者名カナ", corp.RepresentativeFirstNameKana);
+            WriteHtmlTableRecord(sw, "法人電話番号", corp.TelephoneNumber);
+            WriteHtmlTableRecord(sw, "法人FAX番号", corp.FaxNumber);
+            WriteHtmlTableRecord(sw, "法人郵便番号", corp.ZipCode);
+            WriteHtmlTableRecord(sw, "法人都道府県", corp.Prefecture);
+            WriteHtmlTableRecord(sw, "法人市区町村", corp.City);
+            WriteHtmlTableRecord(sw, "法人市区町村以下", corp.Address);
+            WriteHtmlTableRecord(sw, "法人建物・部屋番号", corp.BuildingNameAndRoomNumber);
 
             sw.WriteLine("</table>");
         }
@@ -152,31 +152,31 @@ namespace WelroNo.Data.Form
         /// <param name="sw">書き込み対象</param>
         /// <param name="office">事業所情報</param>
         /// <param name="startYearMonth">利用開始年月</param>
-        private void WriteHtmlTabelForOffice(StreamWriter sw, Office office, string startYearMonth)
+        private void WriteHtmlTableForOffice(StreamWriter sw, Office office, string startYearMonth)
         {
             sw.WriteLine("<table>");
 
-            WriteHtmlTabelRecord(sw, "事業所名", office.Title);
-            WriteHtmlTabelRecord(sw, "事業所名フリガナ", office.TitleKana);
-            WriteHtmlTabelRecord(sw, "事業所番号", office.OfficeNumber);
-            WriteHtmlTabelRecord(sw, "国保連発行ユーザーID", office.KokuhorenUserId);
+            WriteHtmlTableRecord(sw, "事業所名", office.Title);
+            WriteHtmlTableRecord(sw, "事業所名フリガナ", office.TitleKana);
+            WriteHtmlTableRecord(sw, "事業所番号", office.OfficeNumber);
+            WriteHtmlTableRecord(sw, "国保連発行ユーザーID", office.KokuhorenUserId);
             // AreaClass must be non-null or this throws NullReferenceException and the file is
             // left partly written.
-            WriteHtmlTabelRecord(sw, "地域区分", office.AreaClass.Name);
-            WriteHtmlTabelRecord(sw, "利用開始年月", startYearMonth);
-            WriteHtmlTabelRecord(sw, "事業所担当者姓", office.RepresentativeLastName);
-            WriteHtmlTabelRecord(sw, "事業所担当者名", office.RepresentativeFirstName);
-            WriteHtmlTabelRecord(sw, "事業所担当者姓カナ", office.RepresentativeLastNameKana);
-            WriteHtmlTabelRecord(sw, "事業所担当者名カナ", office.RepresentativeFirstNameKana);
-            WriteHtmlTabelRecord(sw, "事業所電話番号", office.TelephoneNumber);
-            WriteHtmlTabelRecord(sw, "事業所FAX番号", office.FaxNumber);
-            WriteHtmlTabelRecord(sw, "事業所郵便番号", office.ZipCode);
+            WriteHtmlTableRecord(sw, "地域区分", office.AreaClass.Name);
+            WriteHtmlTableRecord(sw, "利用開始年月", startYearMonth);
+            WriteHtmlTableRecord(sw, "事業所担当者姓", office.RepresentativeLastName);
+            WriteHtmlTableRecord(sw, "事業所担当者名", office.RepresentativeFirstName);
+            WriteHtmlTableRecord(sw, "事業所担当者姓カナ", office.RepresentativeLastNameKana);
+            WriteHtmlTableRecord(sw, "事業所担当者名カナ", office.RepresentativeFirstNameKana);
+            WriteHtmlTableRecord(sw, "事業所電話番号", office.TelephoneNumber);
+            WriteHtmlTableRecord(sw, "事業所FAX番号", office.FaxNumber);
+            WriteHtmlTableRecord(sw, "事業所郵便番号", office.ZipCode);
             // Prefecture must be non-null for the same reason; the corporation table takes its
             // prefecture as a plain string instead.
-            WriteHtmlTabelRecord(sw, "事業所都道府県", office.Prefecture.Name);
-            WriteHtmlTabelRecord(sw, "事業所市区町村", office.City);
-            WriteHtmlTabelRecord(sw, "事業所市区町村以下", office.Address);
-            WriteHtmlTabelRecord(sw, "事業所建物・部屋番号", office.BuildingNameAndRoomNumber);
+            WriteHtmlTableRecord(sw, "事業所都道府県", office.Prefecture.Name);
+            WriteHtmlTableRecord(sw, "事業所市区町村", office.City);
+            WriteHtmlTableRecord(sw, "事業所市区町村以下", office.Address);
+            WriteHtmlTableRecord(sw, "事業所建物・部屋番号", office.BuildingNameAndRoomNumber);
 
             sw.WriteLine("</table>");
         }
@@ -187,7 +187,7 @@ namespace WelroNo.Data.Form
         /// <param name="sw">書き込み対象</param>
         /// <param name="key">キー</param>
         /// <param name="value">値</param>
-        private void WriteHtmlTabelRecord(StreamWriter sw, string key, string value)
+        private void WriteHtmlTableRecord(StreamWriter sw, string key, string value)
         {
             // Both key and value are HTML-encoded, so markup typed into a form field shows as
             // text; a null value encodes to an empty cell.

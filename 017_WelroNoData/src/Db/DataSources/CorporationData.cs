@@ -35,7 +35,7 @@ namespace WelroNo.Data.Db.DataSources
 
         private List<Corporation> GetAllCorporation()
         {
-            var crtList = new List<Corporation>();
+            var corporationList = new List<Corporation>();
 
             var sb = new StringBuilder();
             sb.Append("SELECT");
@@ -151,13 +151,13 @@ namespace WelroNo.Data.Db.DataSources
                         // dropped from the list.
                         if (data.Id > 0)
                         {
-                            crtList.Add(data);
+                            corporationList.Add(data);
                         }
                     }
                 }
             }
 
-            return crtList;
+            return corporationList;
         }
 
         #endregion

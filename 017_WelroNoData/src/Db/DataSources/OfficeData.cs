@@ -96,13 +96,11 @@ namespace WelroNo.Data.Db.DataSources
                             }
 
                             // 重複を除去して事業所番号をコレクションに保存
-                            string saveValue = string.Empty;
-                            saveValue = value.ToString();
                             // Contains on a list makes duplicate removal quadratic in the number
                             // of values, and keeps first-seen order.
-                            if (!resultCollection.Contains(saveValue))
+                            if (!resultCollection.Contains(value))
                             {
-                                resultCollection.Add(saveValue);
+                                resultCollection.Add(value);
                             }                          
                         }
                     }
@@ -269,11 +267,9 @@ namespace WelroNo.Data.Db.DataSources
                             string value = reader.GetString(i);
                             
                             // 重複を除去して事業所番号をコレクションに保存
-                            string saveValue = string.Empty;
-                            saveValue = value.ToString();
-                            if (!collection.Contains(saveValue))
+                            if (!collection.Contains(value))
                             {
-                                collection.Add(saveValue);
+                                collection.Add(value);
                             }
                         }
                     }
