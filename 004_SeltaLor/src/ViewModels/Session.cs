@@ -112,7 +112,7 @@ namespace SeltaLor.ViewModels
             {
                 // Replacing the list clears the selection, so it can never point at an office
                 // outside the new list.
-                if (SetAndRaisePropertyChangedAndValidateAnnotaions(ref offices, value))
+                if (SetAndRaisePropertyChangedAndValidateAnnotations(ref offices, value))
                     SelectedOffice = null;
             }
         }
@@ -130,7 +130,7 @@ namespace SeltaLor.ViewModels
                 // not just when the instance does.
                 var beforeId = (selectedOffice != null) ? selectedOffice.Id : null;
 
-                if (SetAndRaisePropertyChangedAndValidateAnnotaions(ref selectedOffice, value))
+                if (SetAndRaisePropertyChangedAndValidateAnnotations(ref selectedOffice, value))
                 {
                     // Runs after the field is set, so each office's flag compares against the new
                     // selection.
@@ -149,7 +149,7 @@ namespace SeltaLor.ViewModels
             get { return progressTargetMonths; }
             set
             {
-                SetAndRaisePropertyChangedAndValidateAnnotaions(ref progressTargetMonths, value);
+                SetAndRaisePropertyChangedAndValidateAnnotations(ref progressTargetMonths, value);
             }
         }
         private ReadOnlyCollection<DateTime> progressTargetMonths;

@@ -50,7 +50,7 @@ namespace SeltaLor.ViewModels
         }
 
         /// <summary>値が変わった場合だけ設定して変更を通知し、プロパティのデータ注釈で検証します。</summary>
-        protected bool SetAndRaisePropertyChangedAndValidateAnnotaions<T>(ref T field, T value, [CallerMemberName] string propertyName = null)
+        protected bool SetAndRaisePropertyChangedAndValidateAnnotations<T>(ref T field, T value, [CallerMemberName] string propertyName = null)
         {
             if (!SetAndRaisePropertyChanged(ref field, value, propertyName))
                 return false;
