@@ -41,6 +41,6 @@ namespace FcDalriroMedicineNoteProvider.Model {
 		/// <summary>
 		/// 処方の注意事項
 		/// </summary>
-		public string PrescriptionAttensions { get; set; }
+		public string PrescriptionAttentions { get; set; }
 	}
 }
