@@ -177,13 +177,13 @@ namespace WelroNo.Commands
                                 var officelist = (OfficeDetailViewViewModelList)page2.OfficeListBox.ItemsSource;
                                 if (officelist.Count > 0)
                                 {
-                                    var indexx = officelist
+                                    var invalidIndex = officelist
                                         .Select((item, i) => new { Value = item, Index = i })
                                         .Where(item => item.Value.Equals(invalidModel))
                                         .Select(item => item.Index)
                                         .First();
 
-                                    page2.OfficeListBox.SelectedIndex = indexx;
+                                    page2.OfficeListBox.SelectedIndex = invalidIndex;
                                 }
 
                                 var msg = $"入力欄に赤い部分があります。入力内容をご確認ください。";
@@ -292,7 +292,7 @@ namespace WelroNo.Commands
             {
                 // 登録済の事業所情報を参照して、クラウドコードと登録済事業所番号を取得する
                 var config = DbClient.GetAppConfig(connectionString);
-                var corporationList = DbClient.SelectCorporations(connectionString);
+                DbClient.SelectCorporations(connectionString);
 
                 if (!string.IsNullOrEmpty(config.OfficeCode) && !string.IsNullOrEmpty(config.OfficeCode))
                 {

@@ -127,12 +127,12 @@ namespace WelroNo.ViewModels
             //法人情報を最初に設定する
             Corporation corporation = null;
             string strConn = AppSetting.GetDbConnectionStringByIniFile();
-            List<Corporation> corpotation = new List<Corporation>();
+            List<Corporation> corporations = new List<Corporation>();
             // A failed query is logged and leaves the list empty, so the application-property
             // fallback is used.
             try
             {
-                corpotation = DbClient.SelectCorporations(strConn);
+                corporations = DbClient.SelectCorporations(strConn);
             }
             catch (Exception ex)
             {
@@ -141,9 +141,9 @@ namespace WelroNo.ViewModels
             }
             // Only the first stored corporation is used. When none is stored, the value saved in
             // the application properties is used instead.
-            if (corpotation.Count > 0)
+            if (corporations.Count > 0)
             {
-                corporation = corpotation[0];
+                corporation = corporations[0];
             }
             else
             {
@@ -274,7 +274,7 @@ namespace WelroNo.ViewModels
                 try
                 {
                     // Insertの方
-                    bool ret = DbClient.InsertCorporation(strConn, corporation);
+                    DbClient.InsertCorporation(strConn, corporation);
                 }
                 catch (Exception ex)
                 {
@@ -287,7 +287,7 @@ namespace WelroNo.ViewModels
                 try
                 {
                     // Updateの方
-                    bool ret = DbClient.UpdateCorporation(strConn, corporation);
+                    DbClient.UpdateCorporation(strConn, corporation);
                 }
                 catch (Exception ex)
                 {
