@@ -10,8 +10,7 @@ Partial Public Class cデータ_認定調査
     Public Enum 判定結果
         非該当 = 0
         要支援１ = 1
-        ey = 2
-        要支援２ = ey
+        要支援２ = 2
         要介護２ = 3
         要介護３ = 4
         要介護４ = 5
