@@ -87,19 +87,14 @@ Public Class cデータ_NewType_登録_部屋情報
     ' 2011.06.13
     Public Enum en部屋情報_居住区分
         未定義 = 0
-        lr = 1
-        ls = 2
-        lt = 3
-        lu = 4
-        lw = 5
+        ' The new-room dialog (dlg利用者追加) gives a 個室 or 多床室 code "J", a 認知症専門棟 one "N", a unit one "U",
+        ' and _p居住区分 reads those codes back as 1 to 5.
+        従来型個室 = 1
+        多床室 = 2
+        認知症専門棟個室 = 3
+        認知症専門棟多床室 = 4
+        ユニット型個室 = 5
         lx = 6
-        ' Full names where the code ties them: the new-room dialog (dlg利用者追加) gives a 個室 or 多床室 code "J",
-        ' a 認知症専門棟 one "N", a unit one "U", and _p居住区分 reads those codes back as below.
-        従来型個室 = lr
-        多床室 = ls
-        認知症専門棟個室 = lt
-        認知症専門棟多床室 = lu
-        ユニット型個室 = lw
         ' Names the code uses that no line ties to a code: members of their own (the room dialog stores and reads them back).
         ユニット型準個室 = 7
         ユニット型準従来個室 = 8
@@ -142,20 +137,20 @@ Public Class cデータ_NewType_登録_部屋情報
 
 
             ' The 1st code character is upper-cased first, so "u" and "n" behave like "U" and
-            ' "N"; e.g. "N" with two beds gives lu, any other letter with one bed gives lr.
+            ' "N"; e.g. "N" with two beds gives 認知症専門棟多床室, any other letter with one bed gives 従来型個室.
             If "U" = bse Then
-                Return en部屋情報_居住区分.lw
+                Return en部屋情報_居住区分.ユニット型個室
             ElseIf "N" = bse Then
                 If boMultiUse Then
-                    Return en部屋情報_居住区分.lu
+                    Return en部屋情報_居住区分.認知症専門棟多床室
                 Else
-                    Return en部屋情報_居住区分.lt
+                    Return en部屋情報_居住区分.認知症専門棟個室
                 End If
             Else
                 If boMultiUse Then
-                    Return en部屋情報_居住区分.ls
+                    Return en部屋情報_居住区分.多床室
                 Else
-                    Return en部屋情報_居住区分.lr
+                    Return en部屋情報_居住区分.従来型個室
                 End If
             End If
         End Get
