@@ -15,9 +15,9 @@ Public Class cデータ_サービス計画_栄養ケア計画_計画書_短期�
         ''' <summary>
         ''' The 分類 field stores these members as text, and 行データ_リスト(分類) matches on that text.
         ''' </summary>
-        gz = 1
-        栄養補給__食事 = gz
-        課題解決のための目標 = gz
+        栄養補給__食事 = 1
+        ' Under Mono GetName gives this second name for 1, so 分類 stores "1.課題解決のための目標": keep both, in this order.
+        課題解決のための目標 = 栄養補給__食事
         栄養食事相談 = 2
         多職種による課題の解決など = 3
     End Enum
