@@ -4,13 +4,13 @@ Option Strict On
 Public Class My施設利用管理_事業所日報_外出外泊パネル
 
     ''' <summary>
-    ''' Column order matches the column indexes used in 表示処理, so gp is 1 and Screen2Data finds the
+    ''' Column order matches the column indexes used in 表示処理, so 外出先_分類 is 1 and Screen2Data finds the
     ''' combo there.
     ''' </summary>
     Private Enum 列番号
         氏名 = 0
-        gp
-        gq
+        外出先_分類
+        外出先_詳細
         出発
         戻り予定
         部屋
@@ -103,18 +103,18 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
             Me.TblDetailパネル.Controls.Add(tb氏名, 0, 行番号)
 
             '2列目
-            Dim tbGP As New MyHistoryCombo
-            tbGP._Myヒストリ項目名 = mMyヒストリ項目名
-            tbGP._Myデータ取得または設定 = myList(行番号).外出先_分類
-            tbGP.Width = 75
-            tbGP._Myかな漢字モード = True
-            tbGP.BackColor = Color.White
-            Me.TblDetailパネル.Controls.Add(tbGP, 1, 行番号)
+            Dim tb外出先_分類 As New MyHistoryCombo
+            tb外出先_分類._Myヒストリ項目名 = mMyヒストリ項目名
+            tb外出先_分類._Myデータ取得または設定 = myList(行番号).外出先_分類
+            tb外出先_分類.Width = 75
+            tb外出先_分類._Myかな漢字モード = True
+            tb外出先_分類.BackColor = Color.White
+            Me.TblDetailパネル.Controls.Add(tb外出先_分類, 1, 行番号)
 
             '3列目
-            Dim tbGQ As New Label
-            tbGQ.Text = myList(行番号).外出先_詳細
-            Me.TblDetailパネル.Controls.Add(tbGQ, 2, 行番号)
+            Dim tb外出先_詳細 As New Label
+            tb外出先_詳細.Text = myList(行番号).外出先_詳細
+            Me.TblDetailパネル.Controls.Add(tb外出先_詳細, 2, 行番号)
 
             '4,5列目
             Dim tb開始 As New Label
@@ -160,18 +160,18 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
             Me.TblDetailパネル.Controls.Add(tbメモまたはPCA, 6, 行番号)
 
             ' Relays combo edits so the parent learns of unsaved changes.
-            AddHandler tbGP._MyTextChanged, AddressOf _MyTextChanged
+            AddHandler tb外出先_分類._MyTextChanged, AddressOf _MyTextChanged
 
             tb氏名.Margin = labelMargin
-            tbGP.Margin = labelMargin
-            tbGQ.Margin = labelMargin
+            tb外出先_分類.Margin = labelMargin
+            tb外出先_詳細.Margin = labelMargin
             tb開始.Margin = 時間Margin
             tb終了.Margin = 時間Margin
             tb部屋.Margin = labelMargin
             tbメモまたはPCA.Margin = labelMargin
 
             tb氏名.AutoSize = True
-            tbGQ.AutoSize = True
+            tb外出先_詳細.AutoSize = True
             tb開始.AutoSize = True
             tb終了.AutoSize = True
             tb部屋.AutoSize = True
@@ -206,7 +206,7 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
             Dim mh As MyHistoryCombo
             ' Row index must still match myList, which holds while the table is only rebuilt by
             ' データ_ロード.
-            mh = DirectCast(Me.TblDetailパネル.GetControlFromPosition(CInt(列番号.gp), 行番号), MyHistoryCombo)
+            mh = DirectCast(Me.TblDetailパネル.GetControlFromPosition(CInt(列番号.外出先_分類), 行番号), MyHistoryCombo)
             myList(行番号).外出先_分類 = mh._Myデータ取得または設定
             mh._Myデータ保存("")
 
