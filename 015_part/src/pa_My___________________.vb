@@ -80,15 +80,15 @@ Public Class My施設利用管理_事業所日報_入退所パネル
             mLblName.Text = myList(i).本人_氏名
             TblDetailパネル.Controls.Add(mLblName, 0, i)
 
-            Dim mLblFz As New Label
-            mLblFz.Text = myList(i).居場所_分類
-            TblDetailパネル.Controls.Add(mLblFz, 1, i)
+            Dim mLbl居場所_分類 As New Label
+            mLbl居場所_分類.Text = myList(i).居場所_分類
+            TblDetailパネル.Controls.Add(mLbl居場所_分類, 1, i)
 
-            Dim mTxt時刻 As New TransTextbox
-            mTxt時刻.Width = 105
-            mTxt時刻.行数 = 2
-            mTxt時刻.Text = myList(i).居場所_詳細
-            TblDetailパネル.Controls.Add(mTxt時刻, 2, i)
+            Dim mTxt居場所_詳細 As New TransTextbox
+            mTxt居場所_詳細.Width = 105
+            mTxt居場所_詳細.行数 = 2
+            mTxt居場所_詳細.Text = myList(i).居場所_詳細
+            TblDetailパネル.Controls.Add(mTxt居場所_詳細, 2, i)
 
             Dim myTime時間 As New MyTime
             myTime時間.Text = myList(i).時間
@@ -113,19 +113,19 @@ Public Class My施設利用管理_事業所日報_入退所パネル
             myTxt備考.Text = myList(i).備考
             TblDetailパネル.Controls.Add(myTxt備考, 6, i)
 
-            AddHandler mTxt時刻.TextChanged, AddressOf _MyTextChanged
+            AddHandler mTxt居場所_詳細.TextChanged, AddressOf _MyTextChanged
             AddHandler myTime時間._MyChange, AddressOf _MyTextChanged
             AddHandler myCbo方法.TextChanged, AddressOf _MyTextChanged
             AddHandler myTxt備考.TextChanged, AddressOf _MyTextChanged
 
             mLblName.Margin = mPadding
-            mLblFz.Margin = mPadding
+            mLbl居場所_分類.Margin = mPadding
             myTime時間.Margin = mPadding_Time
             myCbo方法.Margin = mPadding
             mLblRoom.Margin = mPadding
 
             mLblName.AutoSize = True
-            mLblFz.AutoSize = True
+            mLbl居場所_分類.AutoSize = True
             myTime時間.AutoSize = True
             mLblRoom.AutoSize = True
 
@@ -156,8 +156,8 @@ Public Class My施設利用管理_事業所日報_入退所パネル
     ''' </summary>
     Private Enum 列番号
         氏名 = 0
-        gn
-        go
+        居場所_分類
+        居場所_詳細
         時間
         方法
         部屋
@@ -171,7 +171,7 @@ Public Class My施設利用管理_事業所日報_入退所パネル
     Public Function Screen2Data() As Boolean
 
         For i = 0 To myList.Count - 1
-            myList(i).居場所_詳細 = TblDetailパネル.GetControlFromPosition(列番号.go, i).Text
+            myList(i).居場所_詳細 = TblDetailパネル.GetControlFromPosition(列番号.居場所_詳細, i).Text
             myList(i).時間 = TblDetailパネル.GetControlFromPosition(列番号.時間, i).Text
             ' Throws if column 4 of the row holds anything other than a MyHistoryCombo.
             Dim myCbo方法 As MyHistoryCombo = TblDetailパネル.GetControlFromPosition(列番号.方法, i)
