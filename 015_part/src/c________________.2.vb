@@ -9,14 +9,10 @@ Public Class cデータ_施設利用管理_事業所日報
     Public PK_事業所日報 As Integer
     Public 年月日 As Date
     Public 祝日名 As String
-    Public fb As String　'　○利用者動　入所者　入所　居場所人数　－　カッコ内人数　～　カッコ内人数　（）　計　～　人
-    Public fd As String　'                   　SS　　　計　
-    Public fe As String　'　　　　　　　　　　退所　入所　計
-    Public ff As String　'                                SS　　　　　　　　計
-    Public 日勤帯_天気 As String
-    Public 夜勤帯_天気 As String
-    Public 日勤帯_湿度 As String
-    Public 夜勤帯_湿度 As String
+    Public 日勤帯_天気 As String　'　○利用者動　入所者　入所　居場所人数　－　カッコ内人数　～　カッコ内人数　（）　計　～　人
+    Public 日勤帯_湿度 As String　'                   　SS　　　計　
+    Public 夜勤帯_天気 As String　'　　　　　　　　　　退所　入所　計
+    Public 夜勤帯_湿度 As String　'                                SS　　　　　　　　計
     Public 全体_特記事項 As String
     Public 出勤者_早出 As String
     Public 出勤者_日勤 As String

@@ -30,11 +30,11 @@ Public Class rpt施設利用管理_事業所日報
                 ' Built the same way as the header's 対象日 text below; change both together.
                 Me.Lbl年月日.Text = d日付関係.和暦YMD(.年月日, False) & " " & d日付関係.曜日_カッコつき1文字(.年月日)
 
-                Me.Lbl日勤帯天気.Text = .fb
-                Me.Lbl夜勤帯天気.Text = .fe
+                Me.Lbl日勤帯天気.Text = .日勤帯_天気
+                Me.Lbl夜勤帯天気.Text = .夜勤帯_天気
                 ' The suffix is always added, so an empty value prints just " %".
-                Me.Lbl日勤帯湿度.Text = .fd & " %"
-                Me.Lbl夜勤帯湿度.Text = .ff & " %"
+                Me.Lbl日勤帯湿度.Text = .日勤帯_湿度 & " %"
+                Me.Lbl夜勤帯湿度.Text = .夜勤帯_湿度 & " %"
             End With 'c施設利用管理_事業所日報
 
             ' Stays True until the first block that has rows is printed. Only that first table,
