@@ -292,7 +292,7 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
         For index As Integer = 0 To m日別リスト.日別一覧.Count - 1
             Dim m利用者数 As Integer = 0
             Dim m対象利用者リスト As New List(Of cデータ_居住利用)
-            For Each 利用者 As cデータ_月別日付毎一覧.利用者別リスト In m日別リスト.日別一覧(index).yv
+            For Each 利用者 As cデータ_月別日付毎一覧.利用者別リスト In m日別リスト.日別一覧(index).利用者一覧
                 Select Case w画面モードによる絞り込み条件
 
                     Case cデータ_登録_有料サービス.enサービス種類による絞込み.入所とショートステイ, cデータ_登録_有料サービス.enサービス種類による絞込み.全てが対象

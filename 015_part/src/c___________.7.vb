@@ -58,7 +58,7 @@ Public Class cデータ_月別日付毎一覧
         ''' </summary>
         Private m利用者一覧 As New List(Of 利用者別リスト)
 
-        Public ReadOnly Property yv() As List(Of 利用者別リスト)
+        Public ReadOnly Property 利用者一覧() As List(Of 利用者別リスト)
             Get
                 Return m利用者一覧
             End Get
