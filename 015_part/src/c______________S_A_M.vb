@@ -226,7 +226,7 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
   ''' <summary>
   ''' Choices for the swallowing-state dialog. The stored text is the chosen lines.
   ''' </summary>
-  Dim gy As String() = New String() {"1.安定した正しい姿勢が自分でとれない",
+  Dim 項目_食事時の摂食嚥下状況 As String() = New String() {"1.安定した正しい姿勢が自分でとれない",
                          "2.食事に集中することができない",
                          "3.食事中に傾眠や意識混濁がある",
                          "4.歯（義歯）のない状態で食事をしている",
@@ -310,7 +310,7 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
 
   Public Overrides Sub InvokeData2Screen()
     InvokeData2Screen身長_体重()
-    mData.食事時の摂食嚥下状況 = mData._食事時の摂食嚥下状況_変換(gy)
+    mData.食事時の摂食嚥下状況 = mData._食事時の摂食嚥下状況_変換(項目_食事時の摂食嚥下状況)
     With クライアントForm
     End With
     MyBase.InvokeData2Screen()
@@ -320,14 +320,14 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
   Public Overrides Function InvokeScreen2Data() As Boolean
     If MyBase.InvokeScreen2Data() = False Then Return False
     InvokeScreen2Data身長_体重()
-    mData._食事時の摂食嚥下状況_変換(gy) = クライアントForm.lbl食事時の摂食嚥下状況.Text
+    mData._食事時の摂食嚥下状況_変換(項目_食事時の摂食嚥下状況) = クライアントForm.lbl食事時の摂食嚥下状況.Text
     Return True
   End Function
 
   Public Overrides Function InvokeClearData() As Boolean
     If MyBase.InvokeClearData() = False Then Return False
     InvokeData2Screen身長_体重()
-    クライアントForm.lbl食事時の摂食嚥下状況.Text = mData._食事時の摂食嚥下状況_変換(gy)
+    クライアントForm.lbl食事時の摂食嚥下状況.Text = mData._食事時の摂食嚥下状況_変換(項目_食事時の摂食嚥下状況)
     Return True
   End Function
 
@@ -668,7 +668,7 @@ Public Class cサービス計画_栄養ケア計画_S_A_M : Inherits c画面_基
     Dim i As Integer
     初期値 = クライアントForm.lbl食事時の摂食嚥下状況.Text
     初期値s = 初期値.Split(New String() {vbCrLf}, StringSplitOptions.None)
-    dg = New dサービス計画_栄養ケア計画_食事時摂食嚥下状況(gy, 初期値s)
+    dg = New dサービス計画_栄養ケア計画_食事時摂食嚥下状況(項目_食事時の摂食嚥下状況, 初期値s)
     item = New System.Text.StringBuilder
     If dg.ShowDialog = Windows.Forms.DialogResult.OK Then
       登録内容 = dg.食事時摂食嚥下状況
