@@ -184,7 +184,7 @@ Public MustInherit Class cV4_吹き出し_画面_共通 : Inherits c画面_基�
         cVal.ToCheckBox_あり(画面_中山間地域利用者, s.Is中山間地域_利用者加算)
         cVal.ToCheckBox_あり(画面_短期_30日超スケジュール, s.Is30日超スケジュール)
         If 画面_事業所提供地域 IsNot Nothing Then 画面_事業所提供地域.Visible = s.Is中山間地域_事業所加算
-        If 画面_短期_居住の種類 IsNot Nothing Then ' the room kinds of the first commit's 25 bubble; the row's own chosen
+        If 画面_短期_居住の種類 IsNot Nothing Then ' the room kinds of the 25 bubble's designer; the row's own chosen
             画面_短期_居住の種類.Items.AddRange({"1.従来型個室", "2.多床室", "3.ユニット型個室", "4.ユニット型準個室"}.Select(Function(k) New cComboData(k, k)).ToArray)
             cVal.ToComboBox_選択値(画面_短期_居住の種類, s.Get加減算M_短期系_居住の種類)
         End If

@@ -1,7 +1,7 @@
 Imports FCLib
 
 ''' <summary>
-''' 食事摂取 page 1 (利用者別設定, the first commit's fV4_日常生活_食事摂取_利用者): the meal, snack and fluid entries
+''' 食事摂取 page 1 (利用者別設定, on the form fV4_日常生活_食事摂取_利用者): the meal, snack and fluid entries
 ''' (T_日常業務_食事摂取記録, cデータ_食事摂取) of the resident chosen in the resident list, for the month of cmb基準年月,
 ''' in lst食事一覧 (those of the kinds checked; none checked: all). The entry clicked shows its day, kind, amounts and メモ;
 ''' 保存 (the screen's confirmation) writes what was changed, 削除 takes the entry off, and the month is shown again;

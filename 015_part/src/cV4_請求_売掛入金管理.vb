@@ -2,7 +2,7 @@ Imports FCLib
 
 ''' <summary>
 ''' 請求 → 売掛入金管理: the month's receivables (T_請求管理_売掛入金管理, cV4_データ_売掛入金) resident by resident, a list
-''' screen whose rows carry their 売掛入金管理_データ as the first commit's printing reads them. 請求額の取込み makes or
+''' screen whose rows carry their 売掛入金管理_データ as the program's printing reads them. 請求額の取込み makes or
 ''' updates each resident's receivable from the month's invoices (c印刷_利用者請求書: the insured part and the rest);
 ''' 入金 records a payment of the chosen resident under the resident's payment method. Each save recalculates the
 ''' carry-overs (Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり). 口座振替依頼 writes the month's 口座自動引落

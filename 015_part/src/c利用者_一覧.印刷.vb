@@ -1,7 +1,7 @@
 Imports FCLib
 
 ''' <summary>
-''' The sheet's prints whose first-commit dialog gathers the choices: 宛名ラベル印刷 (d宛名ラベル印刷, read through its
+''' The sheet's prints whose own dialog gathers the choices: 宛名ラベル印刷 (d宛名ラベル印刷, read through its
 ''' GetResult after OK), 利用者台帳 (c印刷ダイアログ_利用者台帳 with the resident list, as 実績一覧印刷 opens its dialog; its
 ''' preview button closes it with 戻る) and 被保険者証一覧印刷 (c印刷ダイアログ_被保険者証一覧, shown modal: it starts itself
 ''' and its buttons only close it, the preview button with 戻る); each printout is shown in the preview.

@@ -1,7 +1,7 @@
 Imports FCLib
 
 ''' <summary>
-''' 入所期間管理 (施設利用管理 → 空床管理) on the first commit's form f施設利用管理_空床管理: the month of the calendar's day in
+''' 入所期間管理 (施設利用管理 → 空床管理) on the form f施設利用管理_空床管理: the month of the calendar's day in
 ''' its view, a row for each bed of each room with the bookings (T_施設利用管理_部屋予約) on it, narrowed by the reading
 ''' buttons, 入所抽出条件 and the 空床期間 from that day. A double-click on an empty bed-day opens the room-booking
 ''' bubble (cV4_吹き出し_New予約_部屋) for a new booking of that bed from that day, of the resident picked in the

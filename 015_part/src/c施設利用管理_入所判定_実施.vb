@@ -1,5 +1,5 @@
 ''' <summary>
-''' 入所判定 実施 (page 1): the meeting's result (date, times, summary, 判定結果, conclusion) on the first commit's
+''' 入所判定 実施 (page 1): the meeting's result (date, times, summary, 判定結果, conclusion) on the form
 ''' f施設管理_入所判定_実施, the opinions by post shown read-only.
 ''' </summary>
 Public Class c施設利用管理_入所判定_実施

@@ -1,7 +1,7 @@
 Imports FCLib
 
 ''' <summary>
-''' 入所判定 会議録 (page 2): the judgment meetings' minutes on the first commit's f施設管理_入所判定_議事録.
+''' 入所判定 会議録 (page 2): the judgment meetings' minutes on the form f施設管理_入所判定_議事録.
 ''' cmb判定会実施日時 lists the meetings (newest first); the one picked is shown in the tagged controls with the
 ''' results of that day's judgments (My判定会_結論_グループ, read-only); the tagged buttons add, save and delete.
 ''' The three page buttons open the judgment's pages; 印刷 prints the minutes (c印刷_施設利用管理_判定会議事録).

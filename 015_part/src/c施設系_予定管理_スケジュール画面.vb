@@ -68,7 +68,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
     Public Overrides Sub クライアントForm_Myプログラム開始()
         mIsプログラム開始_終了 = False
-        ' The screen starts on the resident the list highlights, as the first-commit screens do.
+        ' The screen starts on the resident the list highlights, as the other screens do.
         If "" = mSelected利用者Key Then mSelected利用者Key = mFirstCare_共通情報.Selected利用者Key
         enabledControls("" <> mSelected利用者Key)
         If "" <> mSelected利用者Key Then disp利用者_プラン情報()

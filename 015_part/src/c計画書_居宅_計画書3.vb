@@ -6,7 +6,7 @@ Imports FCLib
 ''' pattern and the weekly items) is loaded by its FK_計画_基準 (cデータ_計画書_計画書3 makes it on first
 ''' load), saved and printed with the plan's print dialog. Its weekly services show in the week view
 ''' (My週間ビュー1) and its list; a service-type button dragged onto the view (or clicked) opens the plan
-''' bubble, whose close merges the rows into cデータ_計画書_計画書3.計画書_週間リスト, as the first commit's R4
+''' bubble, whose close merges the rows into cデータ_計画書_計画書3.計画書_週間リスト, as the program's R4
 ''' weekly sheet (cR4_9_週間サービス計画) joins its own. A subclass names the tables and the page
 ''' button; c計画書_施設_計画書3 is the facility one, the only one the program opens.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The resident's precautions (the first commit holds their print dialog and the writers of T_利用者情報_注意事項, and no
+''' The resident's precautions (they have a print dialog and the writers of T_利用者情報_注意事項, and no designer's
 ''' form): the columns they use, and the print button.
 ''' </summary>
 Public Class f利用者_注意事項

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The plain form of a resident's sheet that keeps several rows of one table and whose first commit holds no form:
+''' The plain form of a resident's sheet that keeps several rows of one table and that has no designer's form:
 ''' the list of the resident's rows, the chosen row's controls (each tagged with its column, as the registration
 ''' screens' controls are, and labelled with it) and the tagged buttons that add, save and delete.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The resident's insurance certificates (the first commit holds their data class and the dialogs that write and read
-''' M_利用者情報_被保険者証, and no form): the columns they use.
+''' The resident's insurance certificates (they have a data class and the dialogs that write and read
+''' M_利用者情報_被保険者証, and no designer's form): the columns they use.
 ''' </summary>
 Public Class f利用者_被保画面
     Inherits f利用者_行一覧

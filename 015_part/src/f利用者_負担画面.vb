@@ -1,6 +1,6 @@
 ''' <summary>
-''' The resident's burden rows (the first commit holds their data class, cデータ_利用者_負担, and the dialogs that write
-''' T_利用者情報_負担額, and no form): the columns they use.
+''' The resident's burden rows (they have a data class, cデータ_利用者_負担, and the dialogs that write
+''' T_利用者情報_負担額, and no designer's form): the columns they use.
 ''' </summary>
 Public Class f利用者_負担画面
     Inherits f利用者_行一覧

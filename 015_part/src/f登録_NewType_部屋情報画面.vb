@@ -1,5 +1,5 @@
 ''' <summary>
-''' The room registration screen (the first commit holds its data class, cデータ_NewType_登録_部屋情報, and no form): the
+''' The room registration screen (its data class is cデータ_NewType_登録_部屋情報; it has no designer's form): the
 ''' list of rooms, and the chosen room's fields, each control tagged with its column as the registration screens'
 ''' controls are. c登録_NewType_部屋情報画面 fills it and saves through its tagged buttons.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The 居住 page of the services outside the insurance (the first commit holds its data class, cデータ_登録_有料サービス,
-''' and no form): the list of charges of M_登録情報_居住サービス, and the chosen one's fields, each control tagged with its
+''' The 居住 page of the services outside the insurance (its data class is cデータ_登録_有料サービス; it has
+''' no designer's form): the list of charges of M_登録情報_居住サービス, and the chosen one's fields, each control tagged with its
 ''' column. c登録_保険外サービス画面_居住 fills it and saves through its tagged buttons.
 ''' </summary>
 Public Class f登録_保険外サービス画面_居住

@@ -10,7 +10,7 @@ Public Class f登録_祝祭日画面
     Friend panel日付 As New My3Dパネル With {.Location = New Point(12, 560), .Size = New Size(220, 24)}
     Friend TextBox1 As New TextBox With {.Tag = "コメント,varchar,40", .Location = New Point(240, 562), .Size = New Size(300, 20)}
     Friend TextBox2 As New TextBox With {.Location = New Point(548, 562), .Size = New Size(200, 20), .ReadOnly = True}
-    ' The sheet's pages (その他情報), as the first commit's page forms of this sheet hold them.
+    ' The sheet's pages (その他情報), as the designer's page forms of this sheet hold them.
     Friend My登録情報_その他情報PageButton1 As New My登録情報_その他情報PageButton With {.Location = New Point(12, 592), .Size = New Size(548, 36)}
     Friend date01月, date02月, date03月, date04月, date05月, date06月, date07月, date08月, date09月, date10月, date11月, date12月 As MyCalendar
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The meal charge screen (the first commit holds its data class, cデータ_登録_食事課金, and the monthly expansion that reads
-''' it, and no form): the list of meal types with their charges, and the chosen one's meal type (食事区分, 主食形態,
+''' The meal charge screen (its data class is cデータ_登録_食事課金, which the monthly expansion reads; it has
+''' no designer's form): the list of meal types with their charges, and the chosen one's meal type (食事区分, 主食形態,
 ''' 副食形態 of 食種) and the charge codes of breakfast, lunch and supper, each control tagged with its column.
 ''' c登録_食事課金画面 fills it and saves through its tagged buttons.
 ''' </summary>
@@ -19,7 +19,7 @@ Public Class f登録_食事課金画面
     Friend btn新規 As New Button With {.Tag = "新規", .Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)}
     Friend btn保存 As New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)}
     Friend btn削除 As New Button With {.Tag = "削除", .Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}
-    ' The sheet's pages (その他情報), as the first commit's page forms of this sheet hold them.
+    ' The sheet's pages (その他情報), as the designer's page forms of this sheet hold them.
     Friend My登録情報_その他情報PageButton1 As New My登録情報_その他情報PageButton With {.Location = New Point(440, 540), .Size = New Size(548, 36)}
 
     Public Sub New()

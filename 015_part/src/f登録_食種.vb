@@ -16,7 +16,7 @@ Public Class f登録_食種
     Friend btn新規 As New Button With {.Text = "新規", .Location = New Point(760, 590), .Size = New Size(76, 28)}
     Friend btn保存 As New Button With {.Text = "保存", .Location = New Point(842, 590), .Size = New Size(76, 28)}
     Friend btn削除 As New Button With {.Text = "削除", .Location = New Point(924, 590), .Size = New Size(76, 28)}
-    ' The sheet's pages (その他情報), as the first commit's page forms of this sheet hold them.
+    ' The sheet's pages (その他情報), as the designer's page forms of this sheet hold them.
     Friend My登録情報_その他情報PageButton1 As New My登録情報_その他情報PageButton With {.Location = New Point(12, 592), .Size = New Size(548, 36)}
 
     Public Sub New()

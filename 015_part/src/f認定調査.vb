@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The resident's certification surveys (the first commit holds their data class, cデータ_認定調査, with its printing
-''' and judging, and no form): a control for each item of the data class (its public fields, each a column of
+''' The resident's certification surveys (their data class is cデータ_認定調査, with its printing
+''' and judging; they have no designer's form): a control for each item of the data class (its public fields, each a column of
 ''' T_利用者情報_認定調査票), tagged with it; the numbers and the resident the data class sets itself are left out; the
 ''' tagged print button.
 ''' </summary>

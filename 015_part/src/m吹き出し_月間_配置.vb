@@ -1,6 +1,6 @@
 ''' <summary>
-''' The month bubbles the first commit holds no designer for (f吹き出し_22_短期老健, _24_, _2A_, _2B_, _99_保険外) are laid out
-''' as its f吹き出し_25_予防短期老健 is: the title bar on top, the calendar on the left, captions and inputs in rows to its
+''' The month bubbles that have no designer (f吹き出し_22_短期老健, _24_, _2A_, _2B_, _99_保険外) are laid out
+''' as the designer's f吹き出し_25_予防短期老健 is: the title bar on top, the calendar on the left, captions and inputs in rows to its
 ''' right, the message, the units and the buttons (削除, OK, キャンセル) below.
 ''' </summary>
 Friend Module m吹き出し_月間_配置

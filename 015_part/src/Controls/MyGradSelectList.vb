@@ -142,7 +142,7 @@ Partial Public Class MyGradSelectList
         Refresh()
     End Sub
 
-    ''' <summary>Shows List as it is now (the first commit's callers end a change of List with EndUpadte or Refresh).</summary>
+    ''' <summary>Shows List as it is now (the callers end a change of List with EndUpadte or Refresh).</summary>
     Public Overrides Sub Refresh()
         mScroll.Maximum = Math.Max(List.Count - 1, 0)
         mScroll.LargeChange = Math.Max(mRows.Count, 1)

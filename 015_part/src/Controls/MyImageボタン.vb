@@ -80,7 +80,7 @@ Partial Public Class MyImageボタン
         PaintText(e.Graphics, st)
     End Sub
 
-    ''' <summary>The caption over the image, in the state st. The first commit holds no button images (their resources
+    ''' <summary>The caption over the image, in the state st. The button images are not to be had (their resources
     ''' are blank placeholders): a button with no caption of its own and only such an image shows the name its designer
     ''' gave it (My維持管理 → 維持管理, My利用者ボタン → 利用者).</summary>
     Protected Overridable Sub PaintText(g As Graphics, st As en.ボタン_表示状態)

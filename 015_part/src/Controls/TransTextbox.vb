@@ -2,7 +2,7 @@ Imports System.Drawing
 
 ''' <summary>A multi-line text box on a transparent panel that grows with its text:
 ''' its height is fontHeight × (the larger of 行数 (rows shown) and 入力行数 (rows the text takes), plus one), as the
-''' first commit's designers size it (one row 24, three rows 48, five rows 72 at a font height of 12);
+''' designers size it (one row 24, three rows 48, five rows 72 at a font height of 12);
 ''' in a group (グループ最大行数 set by the parent) the parent sizes it through ChangeHeight to グループ最大行数
 ''' rows (事業所日報's 特記事項: six rows, 72).</summary>
 Partial Public Class TransTextbox
