@@ -195,7 +195,7 @@ Partial Public Module xData
 
 #Region "西暦"
         ''' <summary>
-        ''' e.g. "2024-04-01 09:05:00": the form of the レコード*情報 stamps that the first commit writes (CONVERT
+        ''' e.g. "2024-04-01 09:05:00": the form of the レコード*情報 stamps that the program writes (CONVERT
         ''' style 121, 001's hyphened dates) and that 010's upload and the caches compare them with.
         ''' </summary>
         Public Shared Function 西暦YMDHMS(ByVal iDate As Date) As String

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 ''' <summary>
-''' Jobs that rest on FCLib's data access as the first commit's SQL reads it: flags saved by a sheet, a delete through
+''' Jobs that rest on FCLib's data access as the program's SQL reads it: flags saved by a sheet, a delete through
 ''' cSqlString's three-argument Add, and a save the program makes inside another save that holds the lock.
 ''' </summary>
 Public Class DataAccessJobTests
