@@ -310,7 +310,7 @@ Partial Public Class cAdo
 
     Private Sub setValue(ByVal iColName As String, ByVal iValue As Object)
         iColName = col(iColName)
-        ' A flag goes into a text column as the given SQL reads it ([…フラグ] = '1', Is Not Null): True as '1', False as NULL.
+        ' A flag goes into a text column as the program's SQL reads it ([…フラグ] = '1', Is Not Null): True as '1', False as NULL.
         If TypeOf iValue Is Boolean AndAlso mRs.Columns(iColName).DataType Is GetType(String) Then iValue = If(CBool(iValue), "1", Nothing)
         mRs.Rows(mPos)(iColName) = If(iValue, DBNull.Value)
         If Not mSetCols.Contains(iColName) Then mSetCols.Add(iColName)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Search conditions for the V4 tables, values quoted as the given SQL does ("[col] = 'value'"),
+''' Search conditions for the V4 tables, values quoted as the program's SQL does ("[col] = 'value'"),
 ''' and table names. is除外 turns "=" into "&lt;&gt;".
 ''' </summary>
 Public Module mV4_Ado

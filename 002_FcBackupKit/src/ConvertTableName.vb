@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The table names that version iVer gave to tables of earlier versions. The list of renamed tables
-''' is not in the source tree, so no old name is known: f_Find_FromOld answers "" (no new name).
+''' is held nowhere in the program, so no old name is known: f_Find_FromOld answers "" (no new name).
 ''' </summary>
 Public Class ConvertTableName
     Public Sub New(ByVal iVer As Integer)
