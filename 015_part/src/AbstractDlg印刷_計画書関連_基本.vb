@@ -11,7 +11,7 @@ Public Class AbstractDlg印刷_計画書関連_基本
         lbl利用者 = New Label With {.Location = New Point(15, 10), .AutoSize = True}
         gb個人情報保護用印刷 = New GroupBox With {.Text = "個人情報保護用印刷", .Location = New Point(15, 36), .Size = New Size(240, 44)}
         Controls.AddRange({lbl利用者, gb個人情報保護用印刷})
-        ' The buttons under them, for a dialog whose designer places none (モニタリング総括): they stood over the name at 0, 0.
+        ' The buttons under them, for a dialog whose designer places none (モニタリング総括): else they stand over the name at 0, 0.
         GroupBox6.Location = New Point(-5, 120) : btnOK.Location = New Point(222, 132) : btnCancel.Location = New Point(318, 132)
     End Sub
 End Class

@@ -54,7 +54,7 @@ Partial Public Class cデータ_施設計画書_計画書1
             If top + n * 行高 > bottom Then page = f_NewPage(ioList, i表, iTitle, top)
             left = 0
             For i As Integer = 0 To row.Length - 1
-                f_Cell(page, String.Join(vbCrLf, lines(i)), left, top, i幅(i), n * 行高 + 10, 9).AdjTextLeft = 10 ' 1 mm off the frame, as the list prints' cells: its first letter stood on the frame's line
+                f_Cell(page, String.Join(vbCrLf, lines(i)), left, top, i幅(i), n * 行高 + 10, 9).AdjTextLeft = 10 ' 1 mm off the frame, as the list prints' cells: else its first letter stands on the frame's line
                 left += i幅(i)
             Next
             top += n * 行高 + 10

@@ -112,8 +112,8 @@ Public Class c印刷プレビュー
         End If
         If c.AttrLine OrElse c.AttrGraphLine OrElse c.AttrLineDot OrElse c.AttrCircle OrElse c.AttrHardCopy Then Exit Sub
         ' A blank line, a text's or one inside it, takes a zero-width space: Mono lays a line of white space alone out far
-        ' too tall under the scaled page (the weekly plan's padding line pushed a service's name out of its box; 計画書(2)'s
-        ' empty 課題 heading line pushed the 課題 below its row).
+        ' too tall under the scaled page (the weekly plan's padding line would push a service's name out of its box; 計画書(2)'s
+        ' empty 課題 heading line would push the 課題 below its row).
         Dim text As String = String.Join(vbCrLf, {c.Text1, c.Text2, c.Text3}.Where(Function(t) Not String.IsNullOrEmpty(t)).SelectMany(Function(t) Split(Replace(t, vbCrLf, vbLf), vbLf)).Select(Function(t) If(t.Trim() = "", t & ChrW(&H200B), t)))
         If text = "" AndAlso c.prefix = "" AndAlso c.Suffix = "" Then Exit Sub
         text = c.prefix & text & c.Suffix

@@ -28,9 +28,9 @@ Friend Module mControls
         If d.文字表示X座標 > 0 Then
             TextRenderer.DrawText(g, d.文字列, f, New Point(r.Left + d.文字表示X座標, r.Top + d.文字表示Topマージン), d.文字色)
         Else
-            ' The caption's box ends a pixel above the bottom frame line (a bottom-aligned caption stood on it).
+            ' The caption's box ends a pixel above the bottom frame line (else a bottom-aligned caption stands on it).
             Dim box As New Rectangle(r.Left, r.Top + d.文字表示Topマージン, r.Width, r.Height - 2 - d.文字表示Topマージン), flags As TextFormatFlags = AlignFlags(d.文字表示位置)
-            ' Mono lays a bottom-aligned text out a line's padding below its box (the lower part of a caption was cut):
+            ' Mono lays a bottom-aligned text out a line's padding below its box (which cuts the lower part of a caption):
             ' it goes at the top of a box of its measured height at the bottom.
             If flags.HasFlag(TextFormatFlags.Bottom) Then
                 box = Rectangle.FromLTRB(box.Left, box.Bottom - TextRenderer.MeasureText(g, d.文字列, f, box.Size, flags).Height, box.Right, box.Bottom)
