@@ -114,7 +114,7 @@ Public Class DailyJobTests
         Assert.Equal("09:30", CType(shown, My日常業務_報告連絡_行).時刻.Text)
     End Sub
 
-    ' 時刻昇順 / 時刻降順 order the day's rows by their time (the rows' class had no order: the program ended on the click).
+    ' 時刻昇順 / 時刻降順 order the day's rows by their time (the rows' class needs an order: without one the program ends on the click).
     <Fact>
     Public Sub Report_TimeOrderRadios_SortTheRowsByTime()
         Start()

@@ -52,7 +52,7 @@ Public Class DialogJobTests
         Dim 和暦 As New Globalization.JapaneseCalendar
         Assert.Equal({"令和", 和暦.GetYear(Date.Today).ToString("00"), Date.Today.ToString("MM"), Date.Today.ToString("dd"), Date.Today.ToString("dddd", New Globalization.CultureInfo("ja-JP"))},
                      {f.lbl元号.Text, f.lbl年月_年.Text, f.lbl年月_月.Text, f.lbl年月_日.Text, f.lbl年月_曜日.Text})
-        ' Mono draws no text in a label lower than its text's line; the day stood over the 「日」 beside it.
+        ' Mono draws no text in a label lower than its text's line, and the day must not stand over the 「日」 beside it.
         Assert.All({f.lbl年月_年, f.lbl年月_月, f.lbl年月_日}, Sub(l) Assert.True(l.Height >= l.PreferredHeight, l.Name & " " & l.Height & " < " & l.PreferredHeight))
         Dim 日 = f.Controls.OfType(Of Label).Single(Function(l) l.Text = "日")
         Assert.True(f.lbl年月_日.Right <= 日.Left, f.lbl年月_日.Bounds.ToString & " over " & 日.Bounds.ToString)

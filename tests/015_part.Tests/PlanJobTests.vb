@@ -136,7 +136,7 @@ Public Class PlanJobTests
         Assert.Equal("看護師 田中", f.cmb出席者2.ComboBox1.Text)
         Dim m = cデータ_基本.MakeList(Of cデータ_施設計画書_サービス担当者会議)(mAdo.TBL_KEIKAKUSYO_4, "").Single
         Assert.Equal({7, 1, 1}, {m.FK_計画_基準, m.計画書番号, m.回数})
-        Assert.Contains("食事形態の変更", Printed(f.btn印刷)) ' its 印刷, tagged as the other plan sheets' (it had no caption and did nothing)
+        Assert.Contains("食事形態の変更", Printed(f.btn印刷)) ' its 印刷, tagged as the other plan sheets' (untagged, it has no caption and does nothing)
         ' 第5表 is laid out 2770 wide, A4 landscape's printable width: every box on its page (its frameless text strips start a unit inside theirs).
         Dim size = m印刷処理.PrintableSize
         Assert.All(m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Where(Function(c) Not c.NoFrame), Sub(c) Assert.True(c.left >= 0 AndAlso c.left + c.width <= size.Width AndAlso c.top + c.height <= size.Height, $"{c.Text1} {c.left},{c.top} {c.width}x{c.height} on {size}"))
@@ -161,7 +161,7 @@ Public Class PlanJobTests
         Assert.Equal(1, goal.get件数)
         Dim e = cデータ_基本.MakeList(Of cデータ_施設計画書_モニタリング評価)("T_サービス計画_施設サービス計画_モニタリング評価", "").Single
         Assert.Equal({"5", "S1", "杖で歩けている"}, {e.FK_計画書2, e.評価者, fc.s文字関係.DecodeChar(e.所見, True)})
-        ' モニタリング(総括)'s 新規 and 保存: the summary's row points at the evaluation (it had no number, and 新規 ended the program).
+        ' モニタリング(総括)'s 新規 and 保存: the summary's row points at the evaluation (the row needs that number, and 新規 must not end the program).
         Dim fm = Open(Of f施設計画書_モニタリング_総括)(9)
         Click(fm.btn新規)
         Click(fm.btn保存)

@@ -25,7 +25,7 @@ Partial Public Class PlanJobTests
     End Sub
 
     ' 療養指導: 新規, the doctor's name typed on 基本情報, section 1 (its 保存しますか？ answered Yes), 身長 and 体重 clicked and typed,
-    ' 保存: both stored. (Mono's masked box took no focus from its click after the section switch, and the typing was lost.)
+    ' 保存: both stored. (Mono's masked box must take the focus from its click after the section switch, or the typing is lost.)
     <Fact>
     Public Sub DoctorOpinion_HeightAndWeight_TypedAfterNew_AreStored()
         Start("")

@@ -516,8 +516,8 @@ Public Class StayJobTests
         g = Open(Of f預り金_台帳画面)(en.タブシート_番号.施設管理_預り金管理, 0)
         Assert.Equal({"4/2 理美容代  3,000 -3,000"}, g.lst台帳.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", {5, 6, 7, 8, 9}.Select(Function(c) i.SubItems(c).Text))))
     End Sub
-    ' 実績管理's month of the booked resident made with 外泊情報を反映 (再作成) and 保存, and made again so (the second
-    ' 反映 threw): the month and its row are stored, and shown again on reopening.
+    ' 実績管理's month of the booked resident made with 外泊情報を反映 (再作成) and 保存, and made again so (a second
+    ' 反映 must not throw): the month and its row are stored, and shown again on reopening.
     <Fact>
     Public Sub MonthResults_FromTheRoomBooking_MadeTwice_SavedAndReadAgain()
         Start()
