@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' For the forms whose designer pieces declare their controls but lost their InitializeComponent:
+''' For the forms whose designer pieces declare their controls but have no InitializeComponent:
 ''' creates the declared controls and lays them out plainly, in the order they are declared.
 ''' </summary>
 Friend Module m宣言順レイアウト

@@ -144,7 +144,7 @@ Public Class PrintJobTests
     End Sub
 
     ' 計画書(2): a 課題 with no heading prints under the heading's empty line; each text cell of a row shows inside its
-    ' frame (Mono laid the empty line out some three lines high: the 課題 fell out of its row, on paper its last line too).
+    ' frame (Mono lays the empty line out some three lines high, so the 課題 could fall out of its row, on paper its last line too).
     <Fact>
     Public Sub Plan2_Printed_EachCellsTextInsideItsRow()
         Start("Insert Into [T_サービス計画_施設サービス計画_計画書1] ([更新キー],[FK_利用者],[FK_計画_基準],[計画書番号],[S計画変更日]) Values ('k1','KY0001',7,1,'2024-04-01')")
