@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' The members of c利用者_一日単位の情報 that only its second copy (_________.5.vb, left out of the build)
+''' The members of c利用者_一日単位の情報 that only its second copy (c利用者_プロパティ.c利用者_一日単位の情報.NotCompiled.vb, left out of the build)
 ''' holds, joined to the fuller copy in c_____________.8.vb, and the meal add-ons and room type its
 ''' summary line reads.
 ''' </summary>
