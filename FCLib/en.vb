@@ -66,7 +66,7 @@ Partial Public Class en
         下方向 = 縦
         後方縦 = 縦
         同位置 = そのまま
-        右0 = そのまま ' the survey's 右0 copies overlay their cell's box (cp____________.vb)
+        右0 = そのまま ' the survey's 右0 copies overlay their cell's box (cデータ_認定調査.vb)
         mSame = そのまま
         コピー元 = そのまま
         カレント = そのまま

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' The members of c利用者_一日単位の情報 that only its second copy (c利用者_プロパティ.c利用者_一日単位の情報.NotCompiled.vb, left out of the build)
-''' holds, joined to the fuller copy in c_____________.8.vb, and the meal add-ons and room type its
+''' holds, joined to the fuller copy in c利用者_プロパティ.c利用者_一日単位の情報.本体.vb, and the meal add-ons and room type its
 ''' summary line reads.
 ''' </summary>
 Partial Public Class c利用者_プロパティ
