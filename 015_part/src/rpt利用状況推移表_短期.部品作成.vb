@@ -1,5 +1,5 @@
 ' この帳票のデザイナのコード（InitializeComponent）はないため、宣言した部品から作る。
-' 出力条件を受け取るコンストラクタは、ビルドから外した重複部分（rpt__________.13.vb）にあったものと同じ。
+' 出力条件を受け取るコンストラクタは、ビルドから外した重複部分（rpt利用状況推移表_短期.New.NotCompiled.vb）にあったものと同じ。
 Partial Public Class rpt利用状況推移表_短期
     Public Sub New(ByVal 出力条件 As Hashtable)
         InitializeComponent()
