@@ -406,9 +406,9 @@ Namespace 有料サービス
                             ElseIf errText = "整数を入力してください。" Then
                                 descBuilder.Append(Environment.NewLine & $"「{dgv.Columns(cell.ColumnIndex).HeaderText}」には整数を入力してください。")
                             End If
-                            ' This records the row position where the tenth error cell was found.
-                            ' If that cell is in the 4th row, 4 is passed on instead of 10.
-                            If errCellCount = 10 Then errDescCount = errRowIndex
+                            ' This records the number of error entries up to and including the one
+                            ' where the tenth error cell was found, which is passed on as the limit.
+                            If errCellCount = 10 Then errDescCount = descList.Count + 1
                         End If
                     Next
                     descList.Add(descBuilder.ToString)
