@@ -82,6 +82,11 @@ Namespace 有料サービス
                 Exit Sub
             End If
 
+            ' 保存後に画面が閉じられた場合は、表示条件の変更画面を開かない。
+            If frm.IsDisposed OrElse frm.Opacity = 0 Then
+                Exit Sub
+            End If
+
             'パラメータに画面の課金単位を設定
             Dim p As New 課金単位_条件変更画面.Params
             ' Tag carries the unit code and Text the display name. A Nothing Tag becomes an empty

@@ -51,6 +51,11 @@ Module form有料サービスExtension
       Exit Sub
     End If
 
+    ' 保存後に画面が閉じられた場合は、表示条件の変更画面を開かない。
+    If frm.IsDisposed OrElse frm.Opacity = 0 Then
+      Exit Sub
+    End If
+
     ' 表示条件の変更画面を開く
     Dim param As New 課金単位_条件変更画面.Params
     param.課金単位 = Convert.ToString(frm.lbl課金単位.Tag)
@@ -281,6 +286,7 @@ Module form有料サービスExtension
     Dim intSuccessCount As Integer = 0
     Dim blnIsSuccess As Boolean = True      '複数の処理の成否を管理
     Dim blnIsCommit As Boolean = False
+    Dim blnIsAbnormal As Boolean = False    '予想外の例外が発生したかどうか
     Dim strAbnormalErrMessage As String = String.Empty    '予想外の例外が発生した場合に格納するエラーメッセージ
     Dim lstSkipped As New List(Of String)     ' 排他エラー発生時にスキップされた更新内容を格納するリスト
     Dim lstFallback As New List(Of String)     ' エラーになった場合にスキップされた更新内容を格納するリスト
@@ -339,10 +345,13 @@ Module form有料サービスExtension
       ' 予想外の例外(DB切断など)
       strAbnormalErrMessage = ex.Message
       blnIsSuccess = False
+      blnIsAbnormal = True
 
     Finally
       ' 成功した更新を確定する
-      DBConnection.Commit()
+      If Not blnIsAbnormal Then
+        DBConnection.Commit()
+      End If
 
       DBConnection.CloseConnection()
 

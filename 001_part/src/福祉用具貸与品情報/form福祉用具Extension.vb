@@ -86,6 +86,8 @@ Public Module form福祉用具Extension
 
         ' 未保存のレコードがあった場合
         If Not 変更内容保存確認(frm) Then Return
+        ' 保存後に画面が閉じられた場合は、表示条件の変更画面を開かない。
+        If frm.IsDisposed OrElse frm.Opacity = 0 Then Return
 
         Dim p As 条件変更画面.Params
         p = New 条件変更画面.Params()
