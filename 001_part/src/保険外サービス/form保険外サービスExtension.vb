@@ -339,6 +339,8 @@ Public Module form保険外サービスExtension
 
             Next
 
+            DBConnection.Commit()
+
             ' This is only reached if the loop finishes, so an outer exception leaves blnSaved
             ' False and nothing is deleted or reported as saved.
             blnSaved = intSavedCount > 0
@@ -350,9 +352,6 @@ Public Module form保険外サービスExtension
 
         Finally
 
-            ' Commit runs whether or not the loop completed, so statements already executed are
-            ' kept.
-            DBConnection.Commit()
             DBConnection.CloseConnection()
 
         End Try

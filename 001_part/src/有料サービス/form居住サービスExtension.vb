@@ -386,6 +386,8 @@ Namespace 有料サービス
 
                 Next
 
+                DBConnection.Commit()
+
                 ' The success message and row removal below run only when at least one row was
                 ' written.
                 is保存成功 = successCount > 0
@@ -394,7 +396,6 @@ Namespace 有料サービス
                 errorMessage = ex.Message
                 is正常終了 = False
             Finally
-                DBConnection.Commit()
                 DBConnection.CloseConnection()
             End Try
 

@@ -384,6 +384,8 @@ Namespace 有料サービス
 
                 Next
 
+                DBConnection.Commit()
+
                 ' Gates the success message and row removal below on at least one written row.
                 is保存成功 = successCount > 0
 
@@ -391,7 +393,6 @@ Namespace 有料サービス
                 errorMessage = ex.Message
                 is正常終了 = False
             Finally
-                DBConnection.Commit()
                 DBConnection.CloseConnection()
             End Try
 
