@@ -217,9 +217,9 @@ Public Module _grid福祉用具Extension
                     End Select
 
                     ' This counts error cells, not rows. Once the tenth error cell is reached, the
-                    ' grid position of its row replaces 10 as the limit passed below.
+                    ' number of error rows listed up to and including its row replaces 10 as the limit passed below.
                     If 事前エラーセル数 = 10 Then
-                        事前エラーあり行数Index = rowIndex
+                        事前エラーあり行数Index = エラー詳細リスト.Count + 1
                     End If
                 End If
             Next
