@@ -29,8 +29,10 @@ Public Module DBConnection
     End Sub
 
     Public Sub CloseConnection()
+        ' Closing rolls back a transaction that was not committed, so it is forgotten as well.
         If con IsNot Nothing Then con.Close()
         con = Nothing
+        tran = Nothing
     End Sub
 
     Public Sub BeginTransaction()

@@ -99,6 +99,7 @@ Public Module form福祉用具Extension
         Dim c1 As 条件変更画面 = New 条件変更画面(p)
         c1.StartPosition = FormStartPosition.CenterParent
         c1.ShowDialog()
+        c1.Dispose()
 
         ' フォームの方でOKが押されたなら変更を適用
         If p.表示条件の変更を適用 Then
@@ -270,8 +271,8 @@ Public Module form福祉用具Extension
             c1.FormBorderStyle = FormBorderStyle.FixedSingle
             c1.StartPosition = FormStartPosition.CenterParent
             c1.ShowDialog()
-            c1.Dispose()
         End If
+        c1.Dispose()
     End Sub
 
     ''' <summary>
@@ -406,12 +407,12 @@ Public Module form福祉用具Extension
             ' The count message and row removal happen only when at least one row was saved.
             If 処理行数 > 0 Then b = True
 
+            DBConnection.Commit()
         Catch expt As Exception
             ' エラー時の処理
             CatchErr = expt.Message
             ret = False
         Finally
-            DBConnection.Commit()
             DBConnection.CloseConnection()
         End Try
 
