@@ -226,7 +226,7 @@ Public Class cダイアログ_バックアップと復旧
 
                             If adoUpd.EOF = True Then
                                 adoUpd.Append()
-                                For i = 0 To lstヘッダ保持コラム.Length - 1
+                                For i = 0 To lstデータ保持コラム.Count - 1
                                     adoUpd.SetString(lstヘッダ保持コラム(i), lstデータ保持コラム(i))
                                 Next
                                 adoUpd.SetInt("登録番号", 0)
@@ -344,7 +344,7 @@ Public Class cダイアログ_バックアップと復旧
                                 Else
                                     str = fc.コマンドライン(0)
                                 End If
-                                strコマンド &= " -u" & PropRes.LoginUserId & " -fc4649"
+                                strコマンド &= " " & str & " -u" & PropRes.LoginUserId & " -fc4649"
                                 fc.aシステム関係.プログラムの起動(strコマンド, False, AppWinStyle.NormalFocus)
                                 fc.aシステム関係.強制終了()
                             End If
