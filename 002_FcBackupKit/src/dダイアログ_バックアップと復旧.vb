@@ -62,6 +62,7 @@ Public Class dダイアログ_バックアップと復旧
             myPen.DashStyle = Drawing2D.DashStyle.Solid
             e.Graphics.DrawPath(myPen, myPath)
         End Using
+        myPath.Dispose()
     End Sub
     Private Function make吹き出し輪郭_線(ByVal left As Integer, ByVal top As Integer, ByVal width As Integer, ByVal height As Integer) As System.Drawing.Drawing2D.GraphicsPath
         'Drawing2D.GraphicsPathオブジェクトの作成  
