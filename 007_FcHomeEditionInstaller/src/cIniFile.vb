@@ -88,7 +88,7 @@ Public Class cIniFile
                 If Not wkSec.sectionName = "" AndAlso j > 1 Then
                     ' = 記号の前にスペースがあれば除く
                     For k = 1 To j
-                        If Not Mid(wkLine, k, 1) = "" Then Exit For
+                        If Not Mid(wkLine, k, 1) = " " Then Exit For
                     Next
                     If Not k = j Then
                         wkItem = New itemData

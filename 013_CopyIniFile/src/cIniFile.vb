@@ -21,7 +21,7 @@ Public Class cIniFile
     Class itemData
         ''' <summary>
         ''' vbCr marks a blank line, and "" marks a comment or other line whose whole text is in
-        ''' opComment. Otherwise this is the text before the first "=", not trimmed.
+        ''' opComment. Otherwise this is the text before the first "=", without its leading blanks.
         ''' </summary>
         Public keyword As String
         Public operand As String
@@ -131,7 +131,7 @@ Public Class cIniFile
                 If sec.sectionName <> "" AndAlso pos > 1 Then
 
                     For kwEnd = 1 To pos
-                        If Mid(posStr, kwEnd, 1) <> "" Then Exit For
+                        If Mid(posStr, kwEnd, 1) <> " " Then Exit For
                     Next
                     If kwEnd <> pos Then
                         item = New itemData
