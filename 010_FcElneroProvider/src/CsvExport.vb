@@ -120,21 +120,23 @@ Friend Class CsvExport
             tempDir = Path.Combine(Path.GetTempPath, $"{DateTime.Now:yyyyMMddHHmmss}{Guid.NewGuid}")
             Directory.CreateDirectory(tempDir)
         End If
-        ' When csvSaveDir is given, the CSV stays there after zipping.
-        csvPath = ExportTableToFile(If(csvSaveDir, tempDir), tableName, parameter)
-
-        '圧縮したファイルを返す
         Dim zipStream = New MemoryStream
-        Using zip = CreateZipFile()
-            zip.AddFile(csvPath, "")
-            ' Save leaves the stream position where writing ended. Unlike CompressToZipStream, the
-            ' caller must rewind before reading.
-            zip.Save(zipStream)
-        End Using
+        Try
+            ' When csvSaveDir is given, the CSV stays there after zipping.
+            csvPath = ExportTableToFile(If(csvSaveDir, tempDir), tableName, parameter)
 
-        If Not tempDir Is Nothing Then
-            Directory.Delete(tempDir, recursive:=True)
-        End If
+            '圧縮したファイルを返す
+            Using zip = CreateZipFile()
+                zip.AddFile(csvPath, "")
+                ' Save leaves the stream position where writing ended. Unlike CompressToZipStream, the
+                ' caller must rewind before reading.
+                zip.Save(zipStream)
+            End Using
+        Finally
+            If Not tempDir Is Nothing Then
+                Directory.Delete(tempDir, recursive:=True)
+            End If
+        End Try
 
         Return zipStream
     End Function
@@ -152,12 +154,14 @@ Friend Class CsvExport
         ' sharing a CSV path.
         Directory.CreateDirectory(tempDir)
 
-        '書き込み
-        Dim csvPath = ExportTableToFile(tempDir, tableName, parameter)
-        CompressToZipFile(csvPath, zipPath)
-
-        '一時ディレクトリ破棄
-        Directory.Delete(tempDir, recursive:=True)
+        Try
+            '書き込み
+            Dim csvPath = ExportTableToFile(tempDir, tableName, parameter)
+            CompressToZipFile(csvPath, zipPath)
+        Finally
+            '一時ディレクトリ破棄
+            Directory.Delete(tempDir, recursive:=True)
+        End Try
     End Sub
 
     ''' <summary>
@@ -173,12 +177,14 @@ Friend Class CsvExport
         Dim tempDir = Path.Combine(Path.GetTempPath, $"{DateTime.Now:yyyyMMddHHmmss}{Guid.NewGuid}")
         Directory.CreateDirectory(tempDir)
 
-        '書き込み
-        Dim csvPath = ExportTableToFile(tempDir, tableName1, tableName2, parameter)
-        CompressToZipFile(csvPath, zipPath)
-
-        '一時ディレクトリ破棄
-        Directory.Delete(tempDir, recursive:=True)
+        Try
+            '書き込み
+            Dim csvPath = ExportTableToFile(tempDir, tableName1, tableName2, parameter)
+            CompressToZipFile(csvPath, zipPath)
+        Finally
+            '一時ディレクトリ破棄
+            Directory.Delete(tempDir, recursive:=True)
+        End Try
     End Sub
 
     ''' <summary>
