@@ -44,7 +44,7 @@ Module FcSettings
         ' A zero return with last error 0, or 2 (file not found), is treated like a missing key,
         ' so the default is used. Any other error throws with the system message.
         If ret = 0 Then
-            Dim lastError As Integer = GetLastError()
+            Dim lastError As Integer = Marshal.GetLastWin32Error()
             Select Case lastError
                 Case 0
                 Case 2
