@@ -24,7 +24,9 @@ Public Class RenkeiRiyosha
     Public Shared Async Function CsuSearchAsync(cloud_code As String, sei As String, mei As String, sei_kana As String, mei_kana As String, seinen_gappi As String, seibetsu As String, zip As String) As Task(Of RenkeiModels.CsuSearch_Response)
         Dim shimei As New RenkeiModels.UserNameModel
 
+        shimei.sei = sei
         shimei.sei_kana = sei_kana
+        shimei.mei = mei
         shimei.mei_kana = mei_kana
 
         Dim req As New RenkeiModels.CsuSearch_Request
