@@ -44,7 +44,7 @@ Partial Public Class fc郵便番号辞書
                 '枝番がないのに下４ケタ入れた場合は 帰さない
                 Return ""
             End If
-            If w枝番 <> "-" OrElse Not fc.s文字関係.Is数値(worg枝番) Then
+            If "" <> w枝番 AndAlso (w枝番 <> "-" OrElse Not fc.s文字関係.Is数値(worg枝番)) Then
                 'ハイフンがない場合は帰さない
                 Return ""
             End If
