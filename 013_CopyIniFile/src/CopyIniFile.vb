@@ -72,6 +72,7 @@ Class CopyIniFile
     Public Function copyInitFile() As Boolean
         Dim distIni As cIniFile
         Dim origIni As cIniFile
+        Dim isSuccess As Boolean = True
 
         For i As Integer = 0 To NUM Step 1
 
@@ -87,6 +88,7 @@ Class CopyIniFile
                     File.Create(distIniFile(i)).Close()
                 Catch e As Exception
                     Console.WriteLine(e.Message)
+                    isSuccess = False
                     Continue For
                 End Try
 
@@ -121,8 +123,8 @@ Class CopyIniFile
             Next
         Next
 
-        ' True on every path; failures show only as console output.
-        Return True
+        ' False only when a target file cannot be created; other failures show only as console output.
+        Return isSuccess
 
     End Function
 
