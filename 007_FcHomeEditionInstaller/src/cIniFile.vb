@@ -134,7 +134,7 @@ Public Class cIniFile
                             End If
                             wk += Mid(wkLine, j, 1)
                         Next
-                        ' A header with no ']' is dropped.
+                        ' A header with no ']' is kept as a comment line.
                         If j > wkLine.Length Then wk = "" 'Error Handling 
                         If Not wk = "" Then
                             ' A section is stored only once it holds a line. A header with nothing
@@ -150,7 +150,11 @@ Public Class cIniFile
                             ' the header line.
                             wkSec.sectionComment = Mid(wkLine, j)
                         Else
-                            'Error Handling 
+                            wkItem = New itemData
+                            wkItem.keyword = ""
+                            wkItem.operand = ""
+                            wkItem.opComment = wkLine
+                            wkSec.itemList.Add(wkItem)
                         End If
                     Else
                         wkItem = New itemData

@@ -53,6 +53,7 @@ Public Class cIniFile
     ' ファイルタイムを見て、変更されていたらリロード
     ' -------------------------------------------------------
     Public Sub Reload()
+        If String.IsNullOrEmpty(FullPath) Then Exit Sub
         ' Files whose path contains message.ini or color.ini, in any case, are never reloaded.
         If InStr(FullPath.ToLower, "Message.Ini".ToLower) > 0 OrElse
         InStr(FullPath.ToLower, "Color.Ini".ToLower) > 0 Then Exit Sub
@@ -75,8 +76,9 @@ Public Class cIniFile
         Dim wStr As String
         Dim i As Integer
 
-        ' Cleared first, so a missing or unreadable file leaves an empty model rather than old
-        ' data.
+        ' Cleared first, so a first load of a missing or unreadable file leaves an empty model;
+        ' a failed re-read puts the previous data back.
+        Dim oldList As List(Of secData) = SectionList
         SectionList = New List(Of secData)
 
         ' 特に対象ファイルが指定されなかった場合
@@ -100,6 +102,7 @@ Public Class cIniFile
             fileTime = File.GetLastWriteTime(FullPath)
         Catch ex As Exception
             errorMeesage = "Ini File Open Error - " & ex.Message
+            If oldList IsNot Nothing Then SectionList = oldList
             Return
         End Try
 
@@ -194,6 +197,11 @@ Public Class cIniFile
                             sec.sectionName = wStr
                             sec.sectionComment = Mid(posStr, kwEnd)
                         Else
+                            itemWk = New itemData
+                            itemWk.keyword = ""
+                            itemWk.operand = ""
+                            itemWk.opComment = posStr
+                            sec.itemList.Add(itemWk)
                         End If
                     Else
 
