@@ -136,6 +136,7 @@ Public Class cFC利用者情報データ
     Public Function Get利用者情報(ByVal HihoNo As String, ByVal HokensyaNo As String, ByVal Str_Nengetsu As String, ByVal End_Nengetsu As String) As c利用者情報
 
         Dim ret As c利用者情報 = New c利用者情報()  '返戻するデータ
+        Dim bFound As Boolean = False
 
 
         ''''保険者番号が6文字ではないデータを検索
@@ -154,9 +155,12 @@ Public Class cFC利用者情報データ
             End If
 
             ''''対象利用者情報の取得(保険者番号下6桁と被保険者番号
-            If HihoNo = c利用者情報.被保険者番号 And Right(HokensyaNo, 6) = c利用者情報.保険者番号 Then
+            ' A certificate without an end date (NULL, read as year 1) stays valid.
+            If Not bFound And HihoNo = c利用者情報.被保険者番号 And Right(HokensyaNo, 6) = c利用者情報.保険者番号 _
+                And String.CompareOrdinal(Left(c利用者情報.有効期間_開始, 7), End_Nengetsu) <= 0 _
+                And (c利用者情報.有効期間_終了 = Format(New Date, "yyyy/MM/dd") OrElse String.CompareOrdinal(Left(c利用者情報.有効期間_終了, 7), Str_Nengetsu) >= 0) Then
                 ret = c利用者情報
-                Exit For
+                bFound = True
             End If
 
         Next
