@@ -516,7 +516,7 @@ Public Class c伝送データ_02_明細情報
 
             If 0 < meisai.区分支給限度基準を超える単位数 Then
                 '  明細　１行を前提とするので、摘要行は限度基準を超える単位数に加算していない.
-                tmp_Num = meisai.区分支給限度基準を超える単位数 / meisai.割引考慮後のサービス単位数
+                tmp_Num = CInt(Math.Round(meisai.区分支給限度基準を超える単位数 / meisai.割引考慮後のサービス単位数, MidpointRounding.AwayFromZero))
             End If
             項番10_日数または回数 -= tmp_Num
             項番14_サービス単位数 = (項番10_日数または回数 * 項番09_単位数)
