@@ -118,19 +118,19 @@ Partial Public Class cV4_請求_利用者情報
         '保険証情報の種類別支給限度単位数を上書き
         Dim i種類別限度単位数セット As New Dictionary(Of String, Integer)
         If "" <> 保険証情報.種類別制限給付サービス種類1 Then
-            If i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類1) Then
+            If Not i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類1) Then
                 i種類別限度単位数セット.Add(保険証情報.種類別制限給付サービス種類1, 0)
             End If
             i種類別限度単位数セット(保険証情報.種類別制限給付サービス種類1) = 保険証情報.種類別制限給付単位数1
         End If
         If "" <> 保険証情報.種類別制限給付サービス種類2 Then
-            If i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類2) Then
+            If Not i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類2) Then
                 i種類別限度単位数セット.Add(保険証情報.種類別制限給付サービス種類2, 0)
             End If
             i種類別限度単位数セット(保険証情報.種類別制限給付サービス種類2) = 保険証情報.種類別制限給付単位数2
         End If
         If "" <> 保険証情報.種類別制限給付サービス種類3 Then
-            If i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類3) Then
+            If Not i種類別限度単位数セット.ContainsKey(保険証情報.種類別制限給付サービス種類3) Then
                 i種類別限度単位数セット.Add(保険証情報.種類別制限給付サービス種類3, 0)
             End If
             i種類別限度単位数セット(保険証情報.種類別制限給付サービス種類3) = 保険証情報.種類別制限給付単位数3
@@ -493,9 +493,8 @@ Partial Public Class cV4_請求_利用者情報
     ''' <param name="i提供票リスト"></param>
     ''' <returns></returns>
     Public Function New_Remake特地加算行_国保連用(ByRef i提供票リスト As List(Of cV4_請求_基本)) As List(Of cV4_請求_基本)
-        ' The array has slots 0 to 99 and is indexed by numeric service type, so there is one
-        ' regional-addition row per type.
-        Dim i暫定表 = New cV4_請求_基本(99) {}
+        ' The list holds one regional-addition row per service type and office.
+        Dim i暫定表 = New List(Of cV4_請求_基本)
         Dim i_サービス種類 As Integer
 
         '必ずサービスコード順に並んでいる
@@ -518,11 +517,12 @@ Partial Public Class cV4_請求_利用者情報
             If i提供票.Is特地加算事業所 = False Then Continue For
 
 
-            ' The first eligible row of each type is the template. Later rows of the same
-            ' type, even from another office, add nothing.
-            If i暫定表(i_サービス種類) Is Nothing Then
-                i暫定表(i_サービス種類) = cV4_請求_基本.Clone完全(i提供票)
-                Dim i国保連用 = i暫定表(i_サービス種類)
+            ' The first eligible row of each type and office is the template. Later rows of
+            ' the same type and office add nothing.
+            Dim i登録済み = i暫定表.Find(Function(x) fc.ToInt(x.サービス種類, False) = i_サービス種類 AndAlso x.FK_事業所 = i提供票.FK_事業所)
+            If i登録済み Is Nothing Then
+                i暫定表.Add(cV4_請求_基本.Clone完全(i提供票))
+                Dim i国保連用 = i暫定表(i暫定表.Count - 1)
                 i国保連用.サービスコード = "8000"
                 i国保連用.Is合計行 = False
                 Dim i名称 = ""
