@@ -1203,7 +1203,7 @@ Partial Class サービス事業所用
         Me.RadioButton186.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton186.TabIndex = 2
         Me.RadioButton186.TabStop = True
-        Me.RadioButton186.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton186.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton186.Text = "3.介護職員"
         Me.RadioButton186.UseVisualStyleBackColor = True
         '
@@ -1215,7 +1215,7 @@ Partial Class サービス事業所用
         Me.RadioButton187.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton187.TabIndex = 1
         Me.RadioButton187.TabStop = True
-        Me.RadioButton187.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton187.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton187.Text = "2.看護職員"
         Me.RadioButton187.UseVisualStyleBackColor = True
         '

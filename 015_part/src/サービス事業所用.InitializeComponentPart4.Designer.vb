@@ -299,7 +299,7 @@ Partial Class サービス事業所用
         Me.RadioButton238.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton238.TabIndex = 2
         Me.RadioButton238.TabStop = True
-        Me.RadioButton238.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton238.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton238.Text = "3.介護職員"
         Me.RadioButton238.UseVisualStyleBackColor = True
         '
@@ -311,7 +311,7 @@ Partial Class サービス事業所用
         Me.RadioButton239.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton239.TabIndex = 1
         Me.RadioButton239.TabStop = True
-        Me.RadioButton239.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton239.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton239.Text = "2.看護職員"
         Me.RadioButton239.UseVisualStyleBackColor = True
         '
