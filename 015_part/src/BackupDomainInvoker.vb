@@ -59,7 +59,7 @@ Public Class BackupDomainInvoker
         ' Only an OK result runs the post-download step and returns True; in both cases the dialog
         ' is disposed on leaving the Using block.
         Using d As New dFTP自動バージョンアップ実行
-            If DialogResult.OK = d.DialogResult Then
+            If DialogResult.OK = d.ShowDialog() Then
                 RunTOP画面.Do最新のEXEダウンロード後の処理()
                 Return True
             End If
