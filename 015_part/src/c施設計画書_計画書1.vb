@@ -452,7 +452,7 @@ Public Class c施設計画書_計画書1
             .lbl施設所在地.Text = ""
         End With
 
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
 
     Public Overrides Sub InvokeData2Screen()
@@ -572,14 +572,13 @@ Public Class c施設計画書_計画書1
                     cAdo施設計画書.MoveNext()
                 Next
             End If
-            l施設計画書 = True
 
         Catch ex As Exception
             l施設計画書 = False
 
         Finally
-            ' A run with no exception commits the lock. An exception cancels it, so no partial
-            ' delete is kept.
+            ' A successful plan delete commits the lock. A failed delete or an exception cancels it,
+            ' so no partial delete is kept.
             If l施設計画書 = True Then
                 mLock.UnLockDB(cAdo施設計画書, "", Date.MinValue)
             Else
