@@ -167,6 +167,7 @@ Public Class cデータ_R4_1_インテーク
         データ_スケジュール_Data = New List(Of Myビュー_R4_一日の過ごし方.Myビュー_スケジュール_Data)(MakeList(Of Myビュー_R4_一日の過ごし方.Myビュー_スケジュール_Data)("T_施設利用管理_R4_1_インテーク_一日の過ごし方", String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前), "", ""))
         データ添付ファイルリスト = New List(Of cデータ_R4_添付ファイル)(MakeList(Of cデータ_R4_添付ファイル)("T_施設利用管理_R4_1_インテーク_添付ファイル", String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前), "[ソート番号]", ""))
         データ同居家族リスト = New List(Of cデータ_R4_1インテーク_同居家族)(MakeList(Of cデータ_R4_1インテーク_同居家族)("T_施設利用管理_R4_1_インテーク_同居家族", String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前), "[ソート番号]", ""))
+        Return True
     End Function
 
     Public Event _MySaveData_Lock直後(ByVal adoObj As FCLib.cAdo, ByRef isCancel As Boolean)
@@ -317,7 +318,7 @@ Public Class cデータ_R4_1_インテーク
         Next
         ' Each child list is synced against the rows the SQL selects for this ID, so the select
         ' decides which rows may be deleted.
-        SaveData複数行(adoObj, データ緊急連絡先リスト, "T_施設利用管理_R4_1_インテーク_緊急連絡先", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_緊急連絡先", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), "")
+        SaveData複数行(adoObj, データ緊急連絡先リスト, "T_施設利用管理_R4_1_インテーク_緊急連絡先", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_緊急連絡先", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前))
 
         For Each buf In データ既往歴リスト
             buf.FK_利用者 = FK_利用者
@@ -328,7 +329,7 @@ Public Class cデータ_R4_1_インテーク
         Next
         ' 区分 must be part of this select. Without it, saving past illnesses would delete
         ' current-illness rows, and the reverse.
-        SaveData複数行(adoObj, データ既往歴リスト, "T_施設利用管理_R4_1_インテーク_病歴", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '{3}'", "T_施設利用管理_R4_1_インテーク_病歴", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前, "既往"), "")
+        SaveData複数行(adoObj, データ既往歴リスト, "T_施設利用管理_R4_1_インテーク_病歴", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '{3}'", "T_施設利用管理_R4_1_インテーク_病歴", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前, "既往"), String.Format("[FK_作成ID] = '{0}' And [区分] = '{1}'", PK_作成ID_入所前, "既往"))
 
         For Each buf In データ現病名リスト
             buf.FK_利用者 = FK_利用者
@@ -337,7 +338,7 @@ Public Class cデータ_R4_1_インテーク
             myHac._Myヒストリ項目名 = "病名" : myHac._Myデータ保存(buf.病名)
             myHac._Myヒストリ項目名 = "医療機関" : myHac._Myデータ保存(buf.医療機関)
         Next
-        SaveData複数行(adoObj, データ現病名リスト, "T_施設利用管理_R4_1_インテーク_病歴", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '{3}'", "T_施設利用管理_R4_1_インテーク_病歴", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前, "現病"), "")
+        SaveData複数行(adoObj, データ現病名リスト, "T_施設利用管理_R4_1_インテーク_病歴", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}' And [区分] = '{3}'", "T_施設利用管理_R4_1_インテーク_病歴", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前, "現病"), String.Format("[FK_作成ID] = '{0}' And [区分] = '{1}'", PK_作成ID_入所前, "現病"))
 
         For Each buf In データ介護サービスリスト
             buf.FK_利用者 = FK_利用者
@@ -346,13 +347,13 @@ Public Class cデータ_R4_1_インテーク
             myHac._Myヒストリ項目名 = "サービス種別" : myHac._Myデータ保存(buf.サービス種別)
             myHac._Myヒストリ項目名 = "サービス事業者" : myHac._Myデータ保存(buf.サービス事業者)
         Next
-        SaveData複数行(adoObj, データ介護サービスリスト, "T_施設利用管理_R4_1_インテーク_介護サービス", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_介護サービス", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), "")
+        SaveData複数行(adoObj, データ介護サービスリスト, "T_施設利用管理_R4_1_インテーク_介護サービス", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_介護サービス", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前))
 
         For Each buf In データ_スケジュール_Data
             buf.FK_利用者 = FK_利用者
             buf.FK_作成ID = PK_作成ID_入所前
         Next
-        SaveData複数行(adoObj, データ_スケジュール_Data, "T_施設利用管理_R4_1_インテーク_一日の過ごし方", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_一日の過ごし方", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), "")
+        SaveData複数行(adoObj, データ_スケジュール_Data, "T_施設利用管理_R4_1_インテーク_一日の過ごし方", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_一日の過ごし方", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前))
 
         For Each buf In データ添付ファイルリスト
             buf.FK_利用者 = FK_利用者
@@ -360,7 +361,7 @@ Public Class cデータ_R4_1_インテーク
 
             myHac._Myヒストリ項目名 = "R4_書類名" : myHac._Myデータ保存(buf.書類名)
         Next
-        SaveData複数行(adoObj, データ添付ファイルリスト, "T_施設利用管理_R4_1_インテーク_添付ファイル", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_添付ファイル", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), "")
+        SaveData複数行(adoObj, データ添付ファイルリスト, "T_施設利用管理_R4_1_インテーク_添付ファイル", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_添付ファイル", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前))
 
         For Each buf In データ同居家族リスト
             buf.FK_利用者 = FK_利用者
@@ -368,7 +369,7 @@ Public Class cデータ_R4_1_インテーク
 
             myHac._Myヒストリ項目名 = "続柄" : myHac._Myデータ保存(buf.続柄)
         Next
-        SaveData複数行(adoObj, データ同居家族リスト, "T_施設利用管理_R4_1_インテーク_同居家族", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_同居家族", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), "")
+        SaveData複数行(adoObj, データ同居家族リスト, "T_施設利用管理_R4_1_インテーク_同居家族", String.Format("Select * From [{0}] {1} [FK_作成ID] = '{2}'", "T_施設利用管理_R4_1_インテーク_同居家族", FCLib.mAdo.AdoMakeSqlWhere("", False), PK_作成ID_入所前), String.Format("[FK_作成ID] = '{0}'", PK_作成ID_入所前))
 
         ' A handler can set isCancel to make the save return False. It runs only after all child
         ' rows have been written.
@@ -382,8 +383,8 @@ Public Class cデータ_R4_1_インテーク
     ''' <summary>
     ''' Syncs a table with dataList by 更新キー. Stored rows selected by iSqlStr whose key is not in the
     ''' list are deleted. Rows with a matching key are updated, and the remaining list items are
-    ''' inserted. An empty dataList deletes every selected row. T must derive from cデータ_基本, or the
-    ''' casts fail at run time.
+    ''' inserted under new keys. An empty dataList deletes every selected row. T must derive from
+    ''' cデータ_基本, or the casts fail at run time.
     ''' </summary>
     Public Shared Function SaveData複数行(Of T As New)(ByVal adoObj As FCLib.cAdo, ByVal dataList As List(Of T), ByVal iTblName As String, ByVal iSqlStr As String, ByVal iFindStr As String) As Boolean
         Dim tmpdataList As New List(Of T)
@@ -416,9 +417,11 @@ Public Class cデータ_R4_1_インテーク
         Next
         If delSqlStr.IsEmpty = False Then
             adoObj.GetRs_Update(iTblName, delSqlStr.Text("更新キー", False, False))
-            adoObj.Delete()
-            adoObj.Update()
-            adoObj.MoveNext()
+            Do Until adoObj.EOF
+                adoObj.Delete()
+                adoObj.Update()
+                adoObj.MoveNext()
+            Loop
         End If
 
         ' newAry starts with every item and loses each one that matches a stored row. What is left
@@ -441,6 +444,8 @@ Public Class cデータ_R4_1_インテーク
         Loop
 
         For Each buf In newAry
+            ' A row saved as new gets its own key; a copied row still holds its source row's.
+            buf.更新キー = ""
             buf.SaveData_Ado(adoObj, True)
         Next
         Return True
