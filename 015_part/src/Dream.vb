@@ -14,14 +14,17 @@ Public Class c集金代行業者_浜銀ファイナンス株式会社
         Return "委託者下4桁 or 8桁+""-""+エディション2桁+利用者Key8桁"
     End Function
     ''' <summary>
-    ''' The 20-character pattern is built from the full contractor code, and Like treats ? as
+    ''' The 20-character pattern is built from the contractor code as used in the customer
+    ''' number (the last 4 header characters when shorter than 8), and Like treats ? as
     ''' any character and # as a digit. With code 1234 it is 1234-??KY######00000; with an
     ''' 8-character code the cut to 20 leaves AB12CD34-??KY######0.
     ''' </summary>
     Public Overrides Function f_顧客番号Check_集金代行業者別(iデータ_顧客番号20桁 As String) As Boolean
         Dim str顧客番号チェック As String
 
-        str顧客番号チェック = String.Format("{0}-??KY######00000", mデータ_Cash_自社情報.委託者コード)
+        Dim str委託者コード As String = mデータ_Cash_自社情報.委託者コード
+        If 8 > Len(str委託者コード) Then str委託者コード = f_Right(_pF04H_委託者コード, 4, "0")
+        str顧客番号チェック = String.Format("{0}-??KY######00000", str委託者コード)
         str顧客番号チェック = Mid(str顧客番号チェック, 1, 20)
         ' The input is trimmed before matching, so surrounding blanks do not cause a
         ' rejection.
