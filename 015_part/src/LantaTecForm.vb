@@ -30,7 +30,7 @@ Public Class LantaTecForm
 			Me.richTextBox1.SelectionIndent = 8
 			Me.richTextBox1.Select(Me.richTextBox1.SelectionStart, 0)
 		Catch ex As Exception
-
+			MessageBox.Show("ご案内の読み込みに失敗しました")
 		End Try
 
 		If Not String.IsNullOrEmpty(PropDB.FC_クラウドコード1) _
