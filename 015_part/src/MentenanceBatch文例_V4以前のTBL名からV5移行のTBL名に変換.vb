@@ -24,8 +24,8 @@ Public Class MentenanceBatch文例_V4以前のTBL名からV5移行のTBL名に�
                 Continue For
             End If
 
-            db.SetString("テーブル名", newTableName)
-            db.Update()
+            adc.SetString("テーブル名", newTableName)
+            adc.Update()
         Next
 
         FCLib.mLock.UnLockDB(db)
