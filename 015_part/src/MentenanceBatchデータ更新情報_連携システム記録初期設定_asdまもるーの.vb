@@ -140,10 +140,12 @@ Public Class MentenanceBatchデータ更新情報_連携システム記録初期
         sb.Append(" end;")
         ' The whole text goes to the database in one ExecCmd call on the locked connection, so all
         ' 84 inserts travel in a single command.
-        cAdo.ExecCmd(sb.ToString, False, False, False)
-
-        ' Releases the lock taken at the top, using the same cAdo the batch ran on.
-        FCLib.mLock.UnLockDB(cAdo, [String].Empty, Nothing)
+        Try
+            cAdo.ExecCmd(sb.ToString, False, False, False)
+        Finally
+            ' Releases the lock taken at the top, using the same cAdo the batch ran on.
+            FCLib.mLock.UnLockDB(cAdo, [String].Empty, Nothing)
+        End Try
     End Sub
 
     ''' <summary>
