@@ -46,9 +46,11 @@ Public Class MentenanceBatchデータ更新情報_連携システム記録初期
         sql.Append(" insert into M_連携_独自項目(連携先ID, 連携ファイルID, 独自項目_ID, 独自項目_名称, 独自項目_型, 独自項目_単位, 表示フラグ, レコード作成情報, レコード更新情報) values ('gcomm', 'blog', '17', '作業時間', 'string', null, '1', CONVERT(varchar, getdate(), 121), CONVERT(varchar, getdate(), 121));")
         sql.Append(" insert into M_連携_独自項目(連携先ID, 連携ファイルID, 独自項目_ID, 独自項目_名称, 独自項目_型, 独自項目_単位, 表示フラグ, レコード作成情報, レコード更新情報) values ('gcomm', 'blog', '18', '備考', 'string', null, '1', CONVERT(varchar, getdate(), 121), CONVERT(varchar, getdate(), 121));")
         sql.Append(" end;")
-        db.ExecCmd(sql.ToString, False)
-
-        FCLib.mLock.UnLockDB(db)
+        Try
+            db.ExecCmd(sql.ToString, False)
+        Finally
+            FCLib.mLock.UnLockDB(db)
+        End Try
     End Sub
 
 End Class
