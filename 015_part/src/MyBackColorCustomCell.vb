@@ -372,8 +372,10 @@ Public Class MyBackColorCustomCell
                     drawRec.Y = CInt(cellBoundsInfo.Y)
                     drawRec.Width = CInt(cellBoundsInfo.Width)
                     drawRec.Height = CInt(cellBoundsInfo.Height)
-                    graphics.FillRectangle( _
-                        New SolidBrush(stLine(idxDraw).BackColor), drawRec)
+                    Using backBrush As New SolidBrush(stLine(idxDraw).BackColor)
+                        graphics.FillRectangle( _
+                            backBrush, drawRec)
+                    End Using
                 End If
 
                 Dim MyCellStyle As DataGridViewCellStyle = cellStyle.Clone()
@@ -402,6 +404,7 @@ Public Class MyBackColorCustomCell
                     stLine(idxDraw).GetValue, _
                     MyCellStyle.Font, _
                     System.Drawing.Brushes.Black, drawStr)
+                MyCellStyle.Font.Dispose()
             Next
 
             cntr_cr = cntr_cr + lines(idx_Line).Length()
@@ -425,7 +428,8 @@ Public Class MyBackColorCustomCell
         Dim IntervalFont As New Font(cellStyle.Font.FontFamily.Name, _
                                      cellStyle.Font.Size, If(IsBold = True, FontStyle.Bold, FontStyle.Regular))
         '文字長さを取得
-        Dim str_ln As Single = (System.Windows.Forms.TextRenderer.MeasureText(Value, cellStyle.Font, cellBounds.Size, System.Windows.Forms.TextFormatFlags.Right)).Width
+        Dim str_ln As Single = (System.Windows.Forms.TextRenderer.MeasureText(Value, IntervalFont, cellBounds.Size, System.Windows.Forms.TextFormatFlags.Right)).Width
+        IntervalFont.Dispose()
         OffSet = ConstSpace
         'カラーセル指定であればフォントは太字にする
         Dim MyWidth As Single
@@ -461,16 +465,8 @@ Public Class MyBackColorCustomCell
         ' edge in the same place.
         DecimalPart = CSng(VerSpace - System.Math.Floor(VerSpace))
 
-        If cellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft OrElse _
-            cellStyle.Alignment = DataGridViewContentAlignment.TopLeft OrElse _
-             cellStyle.Alignment = DataGridViewContentAlignment.BottomLeft Then
-            ' Only Left alignments get a position. Any other alignment returns an empty rectangle,
-            ' leaving Y and height at 0.
-            Return New RectangleF(0, CSng(cellBounds.Y + System.Math.Floor(VerSpace)), 0, SpaceOverFlow + DecimalPart)
-        Else
-            Return Nothing
-
-        End If
+        ' Every alignment gets the same Y and height; X and width are set by the caller.
+        Return New RectangleF(0, CSng(cellBounds.Y + System.Math.Floor(VerSpace)), 0, SpaceOverFlow + DecimalPart)
 
     End Function
 
