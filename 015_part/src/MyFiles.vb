@@ -74,31 +74,34 @@ Public Class MyFiles
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim MyOfd As New OpenFileDialog
+        Using MyOfd As New OpenFileDialog
 
-        With MyOfd
-            .Title = "ファイルを選択してください。"
+            With MyOfd
+                .Title = "ファイルを選択してください。"
 
-            .CheckFileExists = True ' ファイル名の存在チェック有り.
-            .FileName = ""
-            .InitialDirectory = ""
+                .CheckFileExists = True ' ファイル名の存在チェック有り.
+                .FileName = ""
+                .InitialDirectory = ""
 
-            If .ShowDialog = DialogResult.OK Then
-                ' 選択された時の処理.
-                File.Copy(.FileName, fc.aシステム関係.実行時のEXEパス & "\" & .SafeFileName, True)
-                _FileName = fc.aシステム関係.実行時のEXEパス & "\" & .SafeFileName
+                If .ShowDialog = DialogResult.OK Then
+                    ' 選択された時の処理.
+                    If Not String.Equals(Path.GetFullPath(.FileName), Path.GetFullPath(fc.aシステム関係.実行時のEXEパス & "\" & .SafeFileName), StringComparison.OrdinalIgnoreCase) Then
+                        File.Copy(.FileName, fc.aシステム関係.実行時のEXEパス & "\" & .SafeFileName, True)
+                    End If
+                    _FileName = fc.aシステム関係.実行時のEXEパス & "\" & .SafeFileName
 
-                Dim _S As System.IO.FileStream = New System.IO.FileStream(Me._FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                ' An empty file gives ReDim(-1), a zero-length array, which _Screen2Data saves as
-                ' "".
-                ReDim Me._MyBynary(CType(_S.Length - 1, Long))
-                _S.Read(Me._MyBynary, 0, Me._MyBynary.Length)
-                _S.Close()
+                    Dim _S As System.IO.FileStream = New System.IO.FileStream(Me._FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    ' An empty file gives ReDim(-1), a zero-length array, which _Screen2Data saves as
+                    ' "".
+                    ReDim Me._MyBynary(CType(_S.Length - 1, Long))
+                    _S.Read(Me._MyBynary, 0, Me._MyBynary.Length)
+                    _S.Close()
 
-                LinkLabel1.Text = .SafeFileName
-                RaiseEvent _MyChanged(sender, e)
-            End If
-        End With
+                    LinkLabel1.Text = .SafeFileName
+                    RaiseEvent _MyChanged(sender, e)
+                End If
+            End With
+        End Using
     End Sub
     '-----------------------------------------------/
     '  データ操作処理
