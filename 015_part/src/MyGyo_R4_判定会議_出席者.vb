@@ -29,7 +29,7 @@ Public Class MyGyo_R4_判定会議_出席者
         Me.ComboBox2.Items.Clear()
 
         ' The empty-key "なし" entry is always first, ahead of the active staff entries.
-        Me.ComboBox2.Items.Add(New FCLib.cComboData("", "なし"))
+        Me.ComboBox2.Items.Add(New FCLib.cComboData("なし", ""))
         For Each s As cデータ_ログイン In mCashManager.mSyokuinJoho
             If s IsNot Nothing AndAlso s.IsYuko Then Me.ComboBox2.Items.Add(New FCLib.cComboData(s.Sei & " " & s.Mei, s.SyokuinCode))
         Next
