@@ -66,7 +66,12 @@ Public Class MyPanel_R4_病歴
         Me.AutoSize = True
         ' Existing rows are dropped and rebuilt only from DataList. _ParenetPanel and
         ' _ParenetGroupBox must be set before this call.
+        Dim oldCtls(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(oldCtls, 0)
         Me.Controls.Clear()
+        For Each oldCtl As Control In oldCtls
+            oldCtl.Dispose()
+        Next
         Me.Top = mParenetPanel.Top + mParenetPanel.Height
         Me.Left = mParenetPanel.Left
         mParenetGroupBox.Controls.Add(Me)
