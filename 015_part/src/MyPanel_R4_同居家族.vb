@@ -66,6 +66,16 @@ Public Class MyPanel_R4_同居家族
         _MyCtls = New List(Of MyGyo_R4_同居家族)
         Dim top As Integer
         Me.AutoSize = True
+        For j As Integer = Me.Controls.Count - 1 To 0 Step -1
+            Dim old As Control = Me.Controls(j)
+            If TypeOf old Is MyGyo_R4_同居家族 Then
+                Dim old_gyo As MyGyo_R4_同居家族 = DirectCast(old, MyGyo_R4_同居家族)
+                RemoveHandler old_gyo.TextChanged, AddressOf CtlsTextChanged
+                RemoveHandler old_gyo.SizeChanged, AddressOf CtlsSizeChanged
+                RemoveHandler old_gyo._MyDelete, AddressOf CtlsSizeChanged
+            End If
+            old.Dispose()
+        Next
         Me.Controls.Clear()
 
 
