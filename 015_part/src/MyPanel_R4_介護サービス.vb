@@ -80,7 +80,7 @@ Public Class MyPanel_R4_介護サービス
         Next
         ' For example, with a panel top of 20, a panel height of 30 and rows totalling 62, the
         ' group box becomes 122.
-        _ParenetGroupBox.Height = _ParenetPanel.Top + _ParenetPanel.Height + Me.Height + 10
+        _ParenetGroupBox.Height = _ParenetPanel.Top + _ParenetPanel.Height + t + 10
 
         ' Listeners are notified once, after all rows are built, not once per row.
         RaiseEvent TextChanged(Me, System.EventArgs.Empty)

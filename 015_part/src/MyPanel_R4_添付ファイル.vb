@@ -63,7 +63,12 @@ Partial Public Class MyPanel_R4_添付ファイル
 	Public Sub _Data2Screen(DataList As List(Of cデータ_R4_添付ファイル), Optional IsDisabled As Boolean = False)
 		_MyCtls = New List(Of MyGyo_R4_添付ファイル)
         AutoSize = True
+        Dim oldCtls(Controls.Count - 1) As Control
+        Controls.CopyTo(oldCtls, 0)
         Controls.Clear()
+        For Each oldCtl As Control In oldCtls
+            oldCtl.Dispose()
+        Next
 
         Top = mParenetPanel.Top + mParenetPanel.Height
         Left = mParenetPanel.Left
@@ -97,7 +102,7 @@ Partial Public Class MyPanel_R4_添付ファイル
 
 		Next
         ' Example: parent Top 20, Height 30, three 29-high rows gives 20+30+87+10 = 147.
-        mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + Me.Height + 10
+        mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + TotalHeight + 10
 
         RaiseEvent TextChanged(Me, EventArgs.Empty)
         RaiseEvent SizeChanged(Me, EventArgs.Empty)

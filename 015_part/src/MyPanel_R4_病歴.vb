@@ -102,7 +102,7 @@ Public Class MyPanel_R4_病歴
 
         ' The group box grows to fit this panel below _ParenetPanel plus 10px, e.g. Top 20, Height
         ' 30 and two 31px rows give 122.
-        mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + Me.Height + 10
+        mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + y + 10
 
         RaiseEvent TextChanged(Me, System.EventArgs.Empty)
         RaiseEvent SizeChanged(Me, System.EventArgs.Empty)

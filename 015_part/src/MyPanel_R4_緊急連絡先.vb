@@ -106,9 +106,9 @@ Public Class MyPanel_R4_緊急連絡先
 
         Next
 
-        ' Group box height is the parent panel's bottom, plus this panel, plus a 10 px margin.
-        ' With panel Top 20, Height 30 and this panel 100, the height is 160.
-        Me.mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + Me.Height + 10
+        ' Group box height is the parent panel's bottom, plus its rows' heights, plus a 10 px margin.
+        ' With panel Top 20, Height 30 and rows totalling 100, the height is 160.
+        Me.mParenetGroupBox.Height = mParenetPanel.Top + mParenetPanel.Height + 上詰め + 10
         RaiseEvent TextChanged(Me, EventArgs.Empty)
         RaiseEvent SizeChanged(Me, EventArgs.Empty)
     End Sub
