@@ -48,7 +48,14 @@ Public Class MyPanel_R4_介護サービス
     Public Sub _Data2Screen(ByVal DataList As List(Of cデータ_R4_介護サービス))
         _MyCtls = New List(Of MyGyo_R4_介護サービス)
         Me.AutoSize = True
+        Dim oldCtls(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(oldCtls, 0)
         Me.Controls.Clear()
+        For Each oldCtl As Control In oldCtls
+            If TypeOf oldCtl Is MyGyo_R4_介護サービス Then
+                oldCtl.Dispose()
+            End If
+        Next
         Me.Top = _ParenetPanel.Top + _ParenetPanel.Height
         Me.Left = _ParenetPanel.Left
         Me._ParenetGroupBox.Controls.Add(Me)
