@@ -33,7 +33,12 @@ Public Class MyPanel_R4_判定会議_出席者
         _MyCtls = New List(Of MyGyo_R4_判定会議_出席者)
 
         Me.AutoSize = True
+        Dim oldCtls(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(oldCtls, 0)
         Me.Controls.Clear()
+        For Each oldCtl As Control In oldCtls
+            If TypeOf oldCtl Is MyGyo_R4_判定会議_出席者 Then oldCtl.Dispose()
+        Next
         Dim index As Integer
         Dim topIdx As Integer = 0
         index = 0
