@@ -46,6 +46,7 @@ Public Class MyR4_ICF_LevelSelect
         ' Runs whatever the dialog result, so closing or cancelling still stores the dialog's
         ' _Selectレベル here.
         Me._レベル = dlg_R4Level._Selectレベル
+        dlg_R4Level.Dispose()
 
         SetPicture()
 
