@@ -51,6 +51,7 @@ Public Class MyViNurse病棟
         Else
             '' データを未選択とする
             Me.ClearItem()
+            Me.IsUpdate = False
             Me.SetButtonsEnabled(True, False, False)
 
             Me.ClearGridSelection()
