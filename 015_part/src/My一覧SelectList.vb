@@ -47,11 +47,13 @@ Public Class My一覧SelectList
             Items = New List(Of c一覧ComboData)
         Else
             If Index < Items.Count Then
+                Dim tInnerMatch As Boolean = (Index < MyGradSelectList1.List.Count) AndAlso (MyGradSelectList1.List(Index) Is Items(Index))
                 Items(Index) = value
-                ' The inner list keeps its own entries from EndUpdate, so both lists are written.
+                ' The inner list keeps its own entries from EndUpdate, so the inner row is written
+                ' too when it still holds the same entry.
                 ' ListDel removes from Items only, so the inner list keeps the row until the next
                 ' EndUpdate.
-                MyGradSelectList1.List(Index) = value
+                If tInnerMatch Then MyGradSelectList1.List(Index) = value
             End If
         End If
     End Sub
@@ -237,9 +239,9 @@ Public Class My一覧SelectList
         ' handler, so the Checked and Text writes below do not run the change handlers or raise
         ' events back to the host.
         Dim Index As Integer = fc.ToInt(Mid(sender.Name, Len("MyButton") + 1), False) - 1
-        If (Items IsNot Nothing) AndAlso (Items.Count > 0) AndAlso (Me.mCheckBox_List IsNot Nothing) Then
+        If (Items IsNot Nothing) AndAlso (Index + MyGradSelectList1._My行頭Index < Items.Count) AndAlso (Me.mCheckBox_List IsNot Nothing) Then
             ' The absolute item is the visible row plus _My行頭Index. With _My行頭Index 10 and row 2
-            ' it reads Items(12). Rows past the end of Items are not guarded here.
+            ' it reads Items(12). Rows past the end of Items are skipped.
             Me.mCheckBox_List(Index).Checked = Items(Index + MyGradSelectList1._My行頭Index).IsChecked
 
             '非表示設定なら
@@ -273,15 +275,15 @@ Public Class My一覧SelectList
             End If
         End If
 
-        If (Items IsNot Nothing) AndAlso (Items.Count > 0) AndAlso (Me.mButton_List IsNot Nothing) Then
+        If (Items IsNot Nothing) AndAlso (Index + MyGradSelectList1._My行頭Index < Items.Count) AndAlso (Me.mButton_List IsNot Nothing) Then
             mButton_List(Index).Text = Items(Index + MyGradSelectList1._My行頭Index).CaptionButton
         End If
 
-        If (Items IsNot Nothing) AndAlso (Items.Count > 0) AndAlso (Me.mText1_List IsNot Nothing) Then
+        If (Items IsNot Nothing) AndAlso (Index + MyGradSelectList1._My行頭Index < Items.Count) AndAlso (Me.mText1_List IsNot Nothing) Then
             mText1_List(Index).Text = Items(Index + MyGradSelectList1._My行頭Index).Text1Value
         End If
 
-        If (Items IsNot Nothing) AndAlso (Items.Count > 0) AndAlso (Me.mText2_List IsNot Nothing) Then
+        If (Items IsNot Nothing) AndAlso (Index + MyGradSelectList1._My行頭Index < Items.Count) AndAlso (Me.mText2_List IsNot Nothing) Then
             mText2_List(Index).Text = Items(Index + MyGradSelectList1._My行頭Index).Text2Value
         End If
         ' This is raised after the overlays are synced, so the host sees the row's current check
