@@ -31,7 +31,7 @@ Public Class My詳細行_R4_3_専門職コメント
     ''' resizes.
     ''' </summary>
     Public Shadows Event SizeChanged(sender As Object, e As EventArgs)
-    Private Sub My詳細行_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub My詳細行_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
@@ -75,7 +75,7 @@ Public Class My詳細行_R4_3_専門職コメント
 
             w選択したコンボ.Items.Clear()
             ' Index 0 is "なし" with an empty key, meaning no staff member.
-            w選択したコンボ.Items.Add(New cComboData("", "なし"))
+            w選択したコンボ.Items.Add(New cComboData("なし", ""))
 
             Dim flag As Boolean = False
             '[担当者ID]
