@@ -340,8 +340,8 @@ Public Class Myビュー_R4_一日の過ごし方
     Private Sub picスケジュール1_MouseMove(sender As Object, e As MouseEventArgs) Handles picスケジュール1.MouseMove
         Dim n As Integer = Fix(e.Y / Me.m行の高さ)
         Dim newIndex As Integer = Me.VScrollBar1.Value + n
-        If (Me.Items.Count <= n) Then
-            '登録数を超えている
+        If (Me.Items.Count = 0) Then
+            '登録がない
             Me.ToolTip1.Hide(Me.picスケジュール1)
             Exit Sub
         End If
