@@ -5,7 +5,7 @@ Public Class My詳細行_R4_暫定ケアプラン_内容
     Inherits My詳細行_基本
 
     Public Event SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-    Private Sub My詳細行_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub My詳細行_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
