@@ -135,7 +135,7 @@ Public Class My判定会_結論
         MyBase.BackColor = mColor
     End Sub
 
-    Private Sub _MeClick(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
+    Private Sub _MeClick(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Click
         ' Selecting here does not deselect other panels.
         Me._Selected = True
     End Sub
