@@ -284,7 +284,7 @@ Public Class My判定会_意見
 
     End Sub
 
-    Private Sub _MeClick(sender As Object, e As EventArgs) Handles Me.Click
+    Private Sub _MeClick(sender As Object, e As EventArgs) Handles MyBase.Click
         Me._Selected = True
     End Sub
 
