@@ -30,7 +30,7 @@ Public Class My介護支援経過_行
 
     Public Overrides ReadOnly Property 画面_分類 As MyHistoryCombo
         Get
-            Return New MyHistoryCombo
+            Return Me.cmb分類
         End Get
     End Property
 
@@ -44,9 +44,9 @@ Public Class My介護支援経過_行
         MyBase._ClearControls()
         Me.時刻.Text = ""
         Me.cmb場所.ComboBox1.Text = ""
-        ' chk情報公開 is not in this list, so clearing keeps the share flag. Unchecking chk写真 raises
+        ' chk情報公開 is in this list, so clearing also resets the share flag. Unchecking chk写真 raises
         ' CheckedChanged, which hides the photo and shrinks the row.
-        Dim chks = {Me.強調印字オプション, Me.印刷オプション, Me.chk入所, Me.chk短期, Me.chk通所, Me.chk写真}
+        Dim chks = {Me.強調印字オプション, Me.印刷オプション, Me.chk入所, Me.chk短期, Me.chk通所, Me.chk写真, Me.chk情報公開}
         For Each chk In chks
             chk.Checked = False
         Next
