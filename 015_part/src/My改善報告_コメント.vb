@@ -162,12 +162,15 @@ Public Class My改善報告_コメント
 
     End Sub
     Private Sub SetImage表示(PicBox As PictureBox, Str表示 As String)
+        Dim old As Image = PicBox.Image
         PicBox.Image = New Bitmap(PicBox.Width, PicBox.Height)
+        If old IsNot Nothing Then old.Dispose()
         Dim g As Graphics = Graphics.FromImage(PicBox.Image)
-        Dim ft = New Font("ＭＳ ゴシック", 10.0F)
+        Using ft = New Font("ＭＳ ゴシック", 10.0F)
         ' The text is placed at x = Width/4 and y = Width/2, so a 100x100 box draws it at (25,
         ' 50).
         g.DrawString(Str表示, ft, Brushes.Black, CInt(PicBox.Width / 4), CInt(PicBox.Width / 2))
+        End Using
         g.Dispose()
     End Sub
 
