@@ -15,7 +15,12 @@ Public Class My判定会_意見_グループ
             ' removed, any other child of Panel1 stays.
             For i = Panel1.Controls.Count - 1 To 0 Step -1
                 If TypeOf Panel1.Controls.Item(i) Is My判定会_意見 = False Then Continue For
+                Dim wOld As My判定会_意見 = DirectCast(Panel1.Controls.Item(i), My判定会_意見)
+                RemoveHandler wOld._MyTextFocused, AddressOf My記録用コントロール_TextFocused
+                RemoveHandler wOld._MyValueChanged, AddressOf My記録用コントロール_ValueChanged
+                RemoveHandler wOld._MyTransTextSizeChanged, AddressOf My記録用コントロール_TextSizeChanged
                 Panel1.Controls.RemoveAt(i)
+                wOld.Dispose()
             Next
             ' Nothing leaves the panel empty and the count labels unchanged.
             If value Is Nothing Then Exit Property
