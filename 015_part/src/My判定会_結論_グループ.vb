@@ -34,7 +34,12 @@ Public Class My判定会_結論_グループ
                 ' Walk backwards so RemoveAt does not shift entries not yet visited. Only outcome
                 ' entries are removed, including the one placed by the designer.
                 If TypeOf (Me.Panel1.Controls.Item(i)) Is My判定会_結論 Then
+                    Dim old As My判定会_結論 = DirectCast(Me.Panel1.Controls.Item(i), My判定会_結論)
                     Me.Panel1.Controls.RemoveAt(i)
+                    RemoveHandler old._MyTextFocused, AddressOf My判定会_結論_TextFocused
+                    RemoveHandler old._MyValueChanged, AddressOf My判定会_結論_ValueChanged
+                    RemoveHandler old._MyTransTextSizeChanged, AddressOf My判定会_結論_TextSizeChanged
+                    old.Dispose()
                 End If
             Next
 
