@@ -408,7 +408,7 @@ Public Class Myビュー_施設_日課計画表
         ' offset.
         Dim i行 As Integer = CInt(Fix(e.Y / m行の高さ))
         Dim iデータPos As Integer = VScrollBar1.Value + i行
-        If Me.Items.Count <= i行 Then
+        If Me.Items.Count = 0 Then
             ToolTip1.Hide(Me.picスケジュール1)
             Exit Sub
         End If
