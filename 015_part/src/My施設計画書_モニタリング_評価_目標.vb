@@ -77,7 +77,12 @@ Partial Public Class My施設計画書_モニタリング_評価_目標
 
     End Sub
     Public Sub disp行()
+        Dim oldRows(画面_Pnl追加行.Controls.Count - 1) As Control
+        画面_Pnl追加行.Controls.CopyTo(oldRows, 0)
         画面_Pnl追加行.Controls.Clear()
+        For Each old In oldRows
+            If Not list評価.Contains(TryCast(old, My施設計画書_モニタリング_評価_行)) Then old.Dispose()
+        Next
         If get件数 > 0 Then
             ' The order follows the radio button's current state, so disp行 must run again after
             ' the button changes.
