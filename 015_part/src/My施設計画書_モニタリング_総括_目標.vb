@@ -63,6 +63,7 @@ Public Class My施設計画書_モニタリング_総括_目標
             list評価.Sort(New compareモニタリング評価(rb降順.Checked))
             For Each 行 As My施設計画書_モニタリング_総括_行 In list評価
                 行.Data2Screen()
+                RemoveHandler 行.chk印刷対象.CheckedChanged, AddressOf pEventCheckBoxCheckedChanged
                 AddHandler 行.chk印刷対象.CheckedChanged, AddressOf pEventCheckBoxCheckedChanged
                 画面_Pnl追加行.Controls.Add(行)
             Next
