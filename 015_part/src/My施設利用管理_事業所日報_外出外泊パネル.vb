@@ -185,7 +185,12 @@ Public Class My施設利用管理_事業所日報_外出外泊パネル
 
     Private Sub コントロールを初期化する()
 
+        Dim 旧コントロール(Me.TblDetailパネル.Controls.Count - 1) As Control
+        Me.TblDetailパネル.Controls.CopyTo(旧コントロール, 0)
         Me.TblDetailパネル.Controls.Clear()
+        For Each 旧 As Control In 旧コントロール
+            旧.Dispose()
+        Next
 
         Me.TblDetailパネル.RowStyles.Clear()
         Dim rs As New RowStyle()
