@@ -71,7 +71,14 @@ Public Class MyPanel_R4_緊急連絡先
     Public Sub _Data2Screen(ByVal DataList As List(Of cデータ_R4_緊急連絡先))
         _MyCtls = New List(Of MyGyo_R4_緊急連絡先)
         Me.AutoSize = True
+        Dim 旧Ctls As New List(Of Control)
+        For Each oc As Control In Controls
+            旧Ctls.Add(oc)
+        Next
         Controls.Clear()
+        For Each oc As Control In 旧Ctls
+            oc.Dispose()
+        Next
         Me.Top = mParenetPanel.Top + mParenetPanel.Height
         Me.Left = mParenetPanel.Left
         mParenetGroupBox.Controls.Add(Me)
