@@ -8,6 +8,8 @@ Partial Public Class c利用者_プロパティ
     ''' Starts at 0, so the first call always loads. It is set only after every cache is filled.
     ''' </summary>
     Private Shared mデータ読込みチェック用_対象年月YYYYMM_Int As Integer
+    Private Shared mデータ読込みチェック用_利用者_SQL As String = ""
+    Private Shared mデータ読込みチェック用_予定または実績 As FCLib.en.プランまたは実績
 
     Private Shared m全部屋予約キャッシュ_リスト As List(Of cデータ_予約情報)
     Private Shared m過去4月分_部屋予約キャッシュ_リスト As List(Of cデータ_予約情報)
@@ -52,11 +54,12 @@ Partial Public Class c利用者_プロパティ
             ad_利用者_SQL = " And " & SQL_検索_FK_利用者(iFK_利用者, False)
         End If
 
-        ' The reuse check compares only the month. The resident filter and is予定または実績 are not part
-        ' of the key, so a cache loaded for one resident is reused as-is for another in the same
-        ' month.
+        ' The reuse check compares the month, the resident filter and is予定または実績, so a cache
+        ' is reused only when it was loaded with the same key.
         If (False = is常に初期データ読込みを行う) _
-        AndAlso (i対象年月YYYYMM_Int = mデータ読込みチェック用_対象年月YYYYMM_Int) Then
+        AndAlso (i対象年月YYYYMM_Int = mデータ読込みチェック用_対象年月YYYYMM_Int) _
+        AndAlso (ad_利用者_SQL = mデータ読込みチェック用_利用者_SQL) _
+        AndAlso (is予定または実績 = mデータ読込みチェック用_予定または実績) Then
             s_set対象利用者に限定した_XXリストの初期化(iFK_利用者, i対象年月YYYYMM_Int)
             Exit Sub
         End If
@@ -258,6 +261,8 @@ Partial Public Class c利用者_プロパティ
 
         ' Stored last so that a load that throws part way leaves the old month here, and the next
         ' call reloads instead of trusting half-filled caches.
+        mデータ読込みチェック用_利用者_SQL = ad_利用者_SQL
+        mデータ読込みチェック用_予定または実績 = is予定または実績
         mデータ読込みチェック用_対象年月YYYYMM_Int = i対象年月YYYYMM_Int
     End Sub
 
