@@ -458,7 +458,7 @@ Public Class cR4_9_週間サービス計画
                             mIsDragInView = True
 
                             '初回のみ。
-                            If w_isデフォルトサイズ Then
+                            If Not w_isデフォルトサイズ Then
                                 'サイズ変更時、マウス位置を、ドラッグ中サービス種類データの中心にする
                                 mDragSyuruiStartXY.X = wBtn.Width / 2
 
