@@ -193,6 +193,7 @@ Module Run
         ' cleared only at the end of this method.
         If クライアントClassの多重呼出し禁止 Then Exit Sub
         クライアントClassの多重呼出し禁止 = True
+        Try
 
         'トップフォームのタブからDispatchした場合
         If RunTOP画面.IsVisible_TOP画面 Then
@@ -597,7 +598,9 @@ Module Run
             メインフレームForm.Focus()
         End If
 
-        クライアントClassの多重呼出し禁止 = False
+        Finally
+            クライアントClassの多重呼出し禁止 = False
+        End Try
 
     End Sub
 
@@ -865,6 +868,16 @@ Module Run
                     SaveクライアントForm.Enabled = True
                 End If
                 メインフレームForm.Enabled = True
+                If SaveクライアントForm Is Nothing = False AndAlso クライアントForm Is Nothing = False AndAlso クライアントForm IsNot SaveクライアントForm Then
+                    クライアントForm.Close()
+                End If
+                ' A dialog whose FormClosed calls Closed利用者一覧リスト付き_ダイアログ has put them back already.
+                If SaveクライアントClass Is Nothing = False Then
+                    クライアントClass = SaveクライアントClass
+                    SaveクライアントClass = Nothing
+                    If SaveクライアントForm Is Nothing = False Then クライアントForm = SaveクライアントForm
+                    SaveクライアントForm = Nothing
+                End If
             End If
         End Try
     End Sub
