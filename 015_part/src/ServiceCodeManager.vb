@@ -267,11 +267,11 @@ Partial Module ServiceCodeManager
                 ElseIf InStr(要素, "超") > 0 Then
                     o人欠_超過 = "定員超過"
                 End If
-                ' For former-measure entries the level digit sits at a fixed position, character
-                ' 18 of the entry, which is the 7th character of the name. Only the banded digit １
+                ' For former-measure entries the level digit is the character just before the first
+                ' ・ of the name, or its last character. Only the banded digit １
                 ' to ３ can come back here, not the original care level.
                 If InStr(要素, "旧") > 0 Then
-                    o要介護度 = "要介護" & Mid(要素, 18, 1)
+                    o要介護度 = "要介護" & Mid(iサービス名称, If(0 < InStr(iサービス名称, "・"), InStr(iサービス名称, "・") - 1, Len(iサービス名称)), 1)
                     o旧措置 = "1：旧措置入所者"
                 Else
                     If 0 < InStr(要素, "・") Then
