@@ -128,13 +128,13 @@ Partial Public Class dlgTMS利用者検索
         xSql.Append("         )")
         ' Half-width and full-width spaces are removed on both sides, so "ヤマ ダ" matches a stored
         ' "ヤマダ".
-        xSql.Append("     AND replace(replace([姓_ﾌﾘｶﾞﾅ], ' ', ''), '　', '') = " & Me.MakeParmValue(Me.txt姓_かな.Text).Replace(" ", "").Replace("　", ""))
+        If Not String.IsNullOrWhiteSpace(Me.txt姓_かな.Text) Then xSql.Append("     AND replace(replace([姓_ﾌﾘｶﾞﾅ], ' ', ''), '　', '') = " & Me.MakeParmValue(Me.txt姓_かな.Text).Replace(" ", "").Replace("　", ""))
         xSql.Append("     AND (")
         xSql.Append("           [名] = " & Me.MakeParmValue(Me.txt名.Text))
         xSql.Append("               OR")
         xSql.Append("           [名_16進文字列] = " & Me.MakeParmValue(fc.s文字関係.EncodeChar(fc.To16進数文字列FromByteArray(System.Text.Encoding.UTF8.GetBytes(Me.txt名.Text)), True)))
         xSql.Append("         )")
-        xSql.Append("     AND replace(replace([名_ﾌﾘｶﾞﾅ], ' ', ''), '　', '') = " & Me.MakeParmValue(Me.txt名_かな.Text).Replace(" ", "").Replace("　", ""))
+        If Not String.IsNullOrWhiteSpace(Me.txt名_かな.Text) Then xSql.Append("     AND replace(replace([名_ﾌﾘｶﾞﾅ], ' ', ''), '　', '') = " & Me.MakeParmValue(Me.txt名_かな.Text).Replace(" ", "").Replace("　", ""))
         ' Optional fields narrow the match only when entered. Fewer inputs make the duplicate
         ' check broader.
         If Not String.IsNullOrEmpty(x生年月日) Then
