@@ -85,8 +85,8 @@ Partial Public Class cV4_データ_売掛入金
             AndAlso i文字数 = Len(value) Then Return True Else Return False
         End If
 
-        If iチェック内容 = c集金代行業者_0基本.en項目チェック.数字の0のみOK AndAlso i文字数 = Len(value) Then
-            If fc.s文字関係.RepeatString(Len(value), "0") = value _
+        If iチェック内容 = c集金代行業者_0基本.en項目チェック.数字の0のみOK Then
+            If fc.s文字関係.RepeatString(Len(value), "0") = value AndAlso i文字数 = Len(value) _
             Then Return True Else Return False
         End If
 
