@@ -131,8 +131,8 @@ Partial Public Class cV4_施設実績管理_一覧
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .NoFrame = True
-                ' mPage counts from 0 here, so the first page prints as 1.
-                .Text1 = CStr(mPage + 1) + "ページ"
+                ' mPage counts from 1 here, so the first page prints as 1.
+                .Text1 = CStr(mPage) + "ページ"
                 .TextAlignH = 印刷セル_テキスト印刷位置.右
                 .left = printWidth
                 .width = 0
