@@ -292,6 +292,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         o = cV4_請求_月単位情報.Find(mCmb対象年月リスト, sSelected対象年月内部キー)
         If "" = sSelected対象年月内部キー OrElse "" = o.状態 Then
             If mAdo.isNullDate(Me.propSelected_対象年月_年月日) Then
+                AddHandler_cmb対象年月()
                 Exit Sub
             End If
             o = cV4_請求_月単位情報.Find(mCmb対象年月リスト, Me.propSelected_対象年月_年月日, Nothing)
