@@ -207,7 +207,10 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
         If m利用者List.Length <> 0 Then
             PrintFooter月別表示利用者毎(CntOfPage, PrintDataList, PrintWidth, m利用者List.Length, _
                                    mSelected付帯サービスコードList, mSelected付帯サービス件数List)
-            m印刷処理.PrintDataListOfList.Add(PrintDataList)
+            ' When the count is a multiple of 30, the last page is already in the list.
+            If m利用者Count <> 1 Then
+                m印刷処理.PrintDataListOfList.Add(PrintDataList)
+            End If
         End If
 
     End Sub
