@@ -83,7 +83,7 @@ Public Class cデータ_改善報告
 			If Me.区分1_事故 <> "" Then
 				L &= "事故・"
 			Else
-				L &= Space(CLng(4))
+				L &= Space(CLng(6))
 			End If
 			If Me.区分2_ヒヤリハット <> "" Then
 				L &= "ヒヤリ"
