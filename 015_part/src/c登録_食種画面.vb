@@ -391,6 +391,22 @@ Public Class c登録_食種画面
                     End If
                     hendlerControl区分(True)
                     Exit Sub
+                ElseIf is保存成功 AndAlso oldRowIndex < 0 Then
+                    ' A saved new entry reloads the list, and the clicked row is found again by its key.
+                    Dim clickedKey As String = If(e.RowIndex < 0, "", クライアントForm.view食種("更新キー", e.RowIndex).Value.ToString)
+                    Me.select食種一覧(CType(クライアントForm.cbx区分.SelectedItem, DictionaryEntry).Key.ToString)
+                    Dim newIndex As Integer = -1
+                    For Each r As DataGridViewRow In クライアントForm.view食種.Rows
+                        If Not r.IsNewRow AndAlso r.Cells("更新キー").Value.ToString = clickedKey Then newIndex = r.Index
+                    Next
+                    hendlerControl区分(True)
+                    If newIndex < 0 Then
+                        New食種(False)
+                    Else
+                        クライアントForm.view食種.CurrentCell = クライアントForm.view食種("名称", newIndex)
+                        クライアントForm_view食種一覧Click(sender, New DataGridViewCellEventArgs(e.ColumnIndex, newIndex))
+                    End If
+                    Exit Sub
                 ElseIf is保存成功 AndAlso mData.更新キー <> "" AndAlso oldRowIndex >= 0 Then
                     With クライアントForm
                         .view食種.Item("名称", oldRowIndex).Value = mData.名称
@@ -553,15 +569,15 @@ Public Class c登録_食種画面
 
         Dim fcAdo As cAdo = Nothing
         If mData.更新キー = "" Then
-            ' New key is the current maximum plus one. For example, a maximum of 12 gives 13. If
-            ' GetMaxPK hits EOF it falls through and returns 0, so the first key is 1.
-            mData.PK_食種 = GetMaxPK() + 1
             isNew = True
         End If
         Try
             fcAdo = mLock.LockDB(en.LOCK_TYPE.Elnero)
 
             If isNew Then
+                ' New key is the current maximum plus one. For example, a maximum of 12 gives 13. If
+                ' GetMaxPK hits EOF it falls through and returns 0, so the first key is 1.
+                mData.PK_食種 = GetMaxPK() + 1
                 fcAdo.GetRs_Update(cデータ_登録_食種.TBL_NAME, SQL_検索_更新キー("", False))
             Else
                 fcAdo.GetRs_Update(cデータ_登録_食種.TBL_NAME, $"[更新キー] = '{mData.更新キー}'")
