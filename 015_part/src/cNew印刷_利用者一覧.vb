@@ -42,6 +42,7 @@ Public Class cNew印刷_利用者一覧
                 End With
             End Using
         End If
+        frm.Dispose()
     End Sub
     Private Sub ev印刷_利用者一覧_ヘッダ処理(ByVal sender As Object, ByVal ep As System.EventArgs)
         Dim e As My印刷用紙.印刷EventArgs = ep
