@@ -389,7 +389,7 @@ Public Class c施設計画書_照会内容
 
     Private Sub クライアントForm_会議作成日リストSelected(sender As Object, e As EventArgs)
         With クライアントForm
-            If .ComboBox1.SelectedIndex <> 0 Then
+            If .ComboBox1.SelectedIndex > 0 Then
                 ' Item 0 is the blank entry, so combo index n maps to mKaigiList(n - 1). This
                 ' keeps the combo and mKaigiList in the same order.
                 mSelectedKaigiData = Me.mKaigiList(CInt(.ComboBox1.SelectedIndex - 1))
