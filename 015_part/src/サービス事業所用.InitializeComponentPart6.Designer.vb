@@ -22,7 +22,7 @@ Partial Class サービス事業所用
         Me.RadioButton129.Size = New System.Drawing.Size(91, 16)
         Me.RadioButton129.TabIndex = 7
         Me.RadioButton129.TabStop = True
-        Me.RadioButton129.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,c.僻地計画届出なし医師60%未満"
+        Me.RadioButton129.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,6.作業療法士"
         Me.RadioButton129.Text = "6.作業療法士"
         Me.RadioButton129.UseVisualStyleBackColor = True
         '
@@ -34,7 +34,7 @@ Partial Class サービス事業所用
         Me.RadioButton130.Size = New System.Drawing.Size(91, 16)
         Me.RadioButton130.TabIndex = 6
         Me.RadioButton130.TabStop = True
-        Me.RadioButton130.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,b.僻地計画届出あり医師60%未満"
+        Me.RadioButton130.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,5.理学療法士"
         Me.RadioButton130.Text = "5.理学療法士"
         Me.RadioButton130.UseVisualStyleBackColor = True
         '
@@ -102,7 +102,7 @@ Partial Class サービス事業所用
         Me.RadioButton135.Name = "RadioButton135"
         Me.RadioButton135.Size = New System.Drawing.Size(67, 16)
         Me.RadioButton135.TabIndex = 1
-        Me.RadioButton135.Tag = "詳細_短期医療_夜間勤務条件,varchar,25,2.加算型Ⅰ"
+        Me.RadioButton135.Tag = "詳細_短期医療_夜間勤務条件,varchar,25,2.減算型"
         Me.RadioButton135.Text = "2.減算型"
         Me.RadioButton135.UseVisualStyleBackColor = True
         '
@@ -167,7 +167,7 @@ Partial Class サービス事業所用
         Me.RadioButton90.Size = New System.Drawing.Size(173, 16)
         Me.RadioButton90.TabIndex = 4
         Me.RadioButton90.TabStop = True
-        Me.RadioButton90.Tag = "詳細_短期医療_施設区分,varchar,30,6.ユニット型病院療養型"
+        Me.RadioButton90.Tag = "詳細_短期医療_施設区分,varchar,30,2.ユニット型介護老人保健施設"
         Me.RadioButton90.Text = "2.ユニット型介護老人保健施設"
         Me.RadioButton90.UseVisualStyleBackColor = True
         '
@@ -179,7 +179,7 @@ Partial Class サービス事業所用
         Me.RadioButton104.Size = New System.Drawing.Size(127, 16)
         Me.RadioButton104.TabIndex = 0
         Me.RadioButton104.TabStop = True
-        Me.RadioButton104.Tag = "詳細_短期医療_施設区分,varchar,30,1.病院療養型"
+        Me.RadioButton104.Tag = "詳細_短期医療_施設区分,varchar,30,1.介護老人保健施設"
         Me.RadioButton104.Text = "1.介護老人保健施設"
         Me.RadioButton104.UseVisualStyleBackColor = True
         '
@@ -481,7 +481,7 @@ Partial Class サービス事業所用
         Me.RadioButton111.Size = New System.Drawing.Size(91, 16)
         Me.RadioButton111.TabIndex = 7
         Me.RadioButton111.TabStop = True
-        Me.RadioButton111.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,c.僻地計画届出なし医師60%未満"
+        Me.RadioButton111.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,6.作業療法士"
         Me.RadioButton111.Text = "6.作業療法士"
         Me.RadioButton111.UseVisualStyleBackColor = True
         '
@@ -493,7 +493,7 @@ Partial Class サービス事業所用
         Me.RadioButton113.Size = New System.Drawing.Size(91, 16)
         Me.RadioButton113.TabIndex = 6
         Me.RadioButton113.TabStop = True
-        Me.RadioButton113.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,b.僻地計画届出あり医師60%未満"
+        Me.RadioButton113.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,5.理学療法士"
         Me.RadioButton113.Text = "5.理学療法士"
         Me.RadioButton113.UseVisualStyleBackColor = True
         '
@@ -561,7 +561,7 @@ Partial Class サービス事業所用
         Me.RadioButton138.Name = "RadioButton138"
         Me.RadioButton138.Size = New System.Drawing.Size(67, 16)
         Me.RadioButton138.TabIndex = 1
-        Me.RadioButton138.Tag = "詳細_短期医療_夜間勤務条件,varchar,25,2.加算型Ⅰ"
+        Me.RadioButton138.Tag = "詳細_短期医療_夜間勤務条件,varchar,25,2.減算型"
         Me.RadioButton138.Text = "2.減算型"
         Me.RadioButton138.UseVisualStyleBackColor = True
         '
