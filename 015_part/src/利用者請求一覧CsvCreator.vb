@@ -301,9 +301,9 @@ Public Class 利用者請求一覧CsvCreator
                     ' "4<Tab>..." columns.
                     iカラム名 = CStr(IIf(0 = 日誌.特定入所者_第n段階, 4, 日誌.特定入所者_第n段階)) & vbTab & Replace(日誌行.合成後の保険外サービスコード_CSV一覧出力用, "-", "")
                 End If
-                ' Every "_1" in the name is removed, not only a trailing one, before the name is
-                ' compared and stored.
-                iカラム名 = Replace(iカラム名, "_1", "")
+                ' A trailing "_1" on each code part is removed before the name is compared and
+                ' stored.
+                iカラム名 = System.Text.RegularExpressions.Regex.Replace(iカラム名, "(?<=[^.\t])_1(?=\.|$)", "")
                 ' A new column is added only when no equivalent key is already present, so each
                 ' distinct key per stage gets one column.
                 If 0 <= isMatch合成後のコード_返却はIndex(iカラムlist, iカラム名) Then
@@ -315,7 +315,7 @@ Public Class 利用者請求一覧CsvCreator
         If "" <> PropIni.IsDebug利用者請求書一覧CSV列出力方法 Then
             Dim 介護 As New cSqlString()
             For Each sRow_項目 In iカラムlist.List
-                If " " & vbTab = Mid(sRow_項目, 1, 2) Then
+                If " " & vbTab = Mid(sRow_項目, 1, 2) AndAlso " " & vbTab & "//" <> Mid(sRow_項目, 1, 4) Then
                     If fc.s文字関係.Is数値(Mid(sRow_項目, 3), True, True) Then
                     Else
                         介護.Add(sRow_項目, "'", ",", "")
