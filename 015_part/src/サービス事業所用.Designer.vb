@@ -1041,7 +1041,7 @@ Partial Class サービス事業所用
         Me.RadioButton321.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton321.TabIndex = 2
         Me.RadioButton321.TabStop = True
-        Me.RadioButton321.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton321.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton321.Text = "3.介護職員"
         Me.RadioButton321.UseVisualStyleBackColor = True
         '
@@ -1053,7 +1053,7 @@ Partial Class サービス事業所用
         Me.RadioButton322.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton322.TabIndex = 1
         Me.RadioButton322.TabStop = True
-        Me.RadioButton322.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton322.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton322.Text = "2.看護職員"
         Me.RadioButton322.UseVisualStyleBackColor = True
         '
