@@ -9,7 +9,7 @@ Partial Class サービス事業所用
         Me.RadioButton318.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton318.TabIndex = 2
         Me.RadioButton318.TabStop = True
-        Me.RadioButton318.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton318.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton318.Text = "3.介護職員"
         Me.RadioButton318.UseVisualStyleBackColor = True
         '
@@ -21,7 +21,7 @@ Partial Class サービス事業所用
         Me.RadioButton319.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton319.TabIndex = 1
         Me.RadioButton319.TabStop = True
-        Me.RadioButton319.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton319.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton319.Text = "2.看護職員"
         Me.RadioButton319.UseVisualStyleBackColor = True
         '
@@ -251,7 +251,7 @@ Partial Class サービス事業所用
         Me.RadioButton307.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton307.TabIndex = 2
         Me.RadioButton307.TabStop = True
-        Me.RadioButton307.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton307.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton307.Text = "3.介護職員"
         Me.RadioButton307.UseVisualStyleBackColor = True
         '
@@ -263,7 +263,7 @@ Partial Class サービス事業所用
         Me.RadioButton308.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton308.TabIndex = 1
         Me.RadioButton308.TabStop = True
-        Me.RadioButton308.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton308.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton308.Text = "2.看護職員"
         Me.RadioButton308.UseVisualStyleBackColor = True
         '
@@ -653,7 +653,7 @@ Partial Class サービス事業所用
         Me.RadioButton291.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton291.TabIndex = 2
         Me.RadioButton291.TabStop = True
-        Me.RadioButton291.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton291.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton291.Text = "3.介護職員"
         Me.RadioButton291.UseVisualStyleBackColor = True
         '
@@ -665,7 +665,7 @@ Partial Class サービス事業所用
         Me.RadioButton292.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton292.TabIndex = 1
         Me.RadioButton292.TabStop = True
-        Me.RadioButton292.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton292.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton292.Text = "2.看護職員"
         Me.RadioButton292.UseVisualStyleBackColor = True
         '
