@@ -282,7 +282,7 @@ Partial Class サービス事業所用
         Me.RadioButton161.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton161.TabIndex = 2
         Me.RadioButton161.TabStop = True
-        Me.RadioButton161.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton161.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton161.Text = "3.介護職員"
         Me.RadioButton161.UseVisualStyleBackColor = True
         '
@@ -294,7 +294,7 @@ Partial Class サービス事業所用
         Me.RadioButton162.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton162.TabIndex = 1
         Me.RadioButton162.TabStop = True
-        Me.RadioButton162.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton162.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton162.Text = "2.看護職員"
         Me.RadioButton162.UseVisualStyleBackColor = True
         '
@@ -712,7 +712,7 @@ Partial Class サービス事業所用
         Me.RadioButton157.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton157.TabIndex = 2
         Me.RadioButton157.TabStop = True
-        Me.RadioButton157.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.看護職員"
+        Me.RadioButton157.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,3.介護職員"
         Me.RadioButton157.Text = "3.介護職員"
         Me.RadioButton157.UseVisualStyleBackColor = True
         '
@@ -724,7 +724,7 @@ Partial Class サービス事業所用
         Me.RadioButton158.Size = New System.Drawing.Size(79, 16)
         Me.RadioButton158.TabIndex = 1
         Me.RadioButton158.TabStop = True
-        Me.RadioButton158.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.医師"
+        Me.RadioButton158.Tag = "詳細_H15_短期医療_職員欠員,varchar,50,2.看護職員"
         Me.RadioButton158.Text = "2.看護職員"
         Me.RadioButton158.UseVisualStyleBackColor = True
         '
@@ -1071,7 +1071,7 @@ Partial Class サービス事業所用
         Me.RadioButton108.Size = New System.Drawing.Size(173, 16)
         Me.RadioButton108.TabIndex = 4
         Me.RadioButton108.TabStop = True
-        Me.RadioButton108.Tag = "詳細_短期医療_施設区分,varchar,30,6.ユニット型病院療養型"
+        Me.RadioButton108.Tag = "詳細_短期医療_施設区分,varchar,30,2.ユニット型介護老人保健施設"
         Me.RadioButton108.Text = "2.ユニット型介護老人保健施設"
         Me.RadioButton108.UseVisualStyleBackColor = True
         '
@@ -1083,7 +1083,7 @@ Partial Class サービス事業所用
         Me.RadioButton109.Size = New System.Drawing.Size(127, 16)
         Me.RadioButton109.TabIndex = 0
         Me.RadioButton109.TabStop = True
-        Me.RadioButton109.Tag = "詳細_短期医療_施設区分,varchar,30,1.病院療養型"
+        Me.RadioButton109.Tag = "詳細_短期医療_施設区分,varchar,30,1.介護老人保健施設"
         Me.RadioButton109.Text = "1.介護老人保健施設"
         Me.RadioButton109.UseVisualStyleBackColor = True
         '
