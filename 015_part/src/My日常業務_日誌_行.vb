@@ -120,7 +120,7 @@ Public Class My日常業務_日誌_行
 
     End Property
 
-    Private Sub My日常業務_日誌_行_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub My日常業務_日誌_行_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 End Class
