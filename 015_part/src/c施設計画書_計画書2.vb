@@ -137,14 +137,14 @@ Public Class c施設計画書_計画書2
     End Function
 
     Public Overrides Function InvokeClearData() As Boolean
-        クライアントForm.Pnl行.Controls.Clear()
+        Call Clear行Ctl()
         Return MyBase.InvokeClearData
     End Function
 
     Private m行追加位置 As Integer = 0
     Public Overrides Sub InvokeData2Screen()
         m行追加位置 = 0
-        クライアントForm.Pnl行.Controls.Clear()
+        Call Clear行Ctl()
         ' The row list is read through the type rather than through mData. With no saved rows,
         ' four blank rows are shown, each with its own new GUID update key.
         If cデータ_施設計画書_計画書2.行データ_リスト.Count = 0 Then
@@ -164,6 +164,15 @@ Public Class c施設計画書_計画書2
         End If
         Call Set行位置()
         MyBase.InvokeData2Screen()
+    End Sub
+
+    Private Sub Clear行Ctl()
+        Dim ctls(クライアントForm.Pnl行.Controls.Count - 1) As Control
+        クライアントForm.Pnl行.Controls.CopyTo(ctls, 0)
+        クライアントForm.Pnl行.Controls.Clear()
+        For Each ctl As Control In ctls
+            ctl.Dispose()
+        Next
     End Sub
 
     Private Sub AddHandle行Ctl(ByRef gc As My施設計画書_計画書2_行)
