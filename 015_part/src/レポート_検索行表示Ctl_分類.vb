@@ -34,8 +34,10 @@ Public Class レポート_検索行表示Ctl_分類
 
         Me.lbl名称.Text = 名称表示
         Me.名称 = 名称内部
-        ' Runs after the visibility steps, so it can check a hidden choice, e.g. 非表示 with flg3 = 0
-        ' and the default -1.
+        ' Runs after the visibility steps. With flg3 = 0 and the default -1, すべて is checked instead of 非表示.
+        If flg3 <> 1 AndAlso チェック位置 = -1 Then
+            チェック位置 = 0
+        End If
         Me.CheckedRadioBtn = チェック位置
         Me.Name = コントロール名
     End Sub
