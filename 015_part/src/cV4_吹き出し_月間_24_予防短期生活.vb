@@ -39,8 +39,7 @@ Public Class cV4_吹き出し_月間_24_予防短期生活
         Run.SaveクライアントForm = Run.クライアントForm
         Run.クライアントForm = クライアントForm
 
-        ' Only these editions create the reason combo. InvokeScreen2Data and AddHandler_Sub
-        ' read mCmb摘要理由 directly, so this screen expects one of these editions.
+        ' Only these editions create the reason combo. In others mCmb摘要理由 stays Nothing.
         If fc.Is老健版 OrElse fc.Is特養版 Then
             mCmb摘要理由 = MakeCombo摘要理由(クライアントForm.cmb居住の種類, iスケジュールデータ.摘要)
         End If
@@ -521,7 +520,7 @@ Public Class cV4_吹き出し_月間_24_予防短期生活
             .btnOK.Enabled = False
             機能訓練加算 = .chk機能訓練体制加算.Checked
 
-            If mCmb摘要理由.SelectedItem IsNot Nothing Then
+            If mCmb摘要理由 IsNot Nothing AndAlso mCmb摘要理由.SelectedItem IsNot Nothing Then
                 摘要理由 = CType(mCmb摘要理由.SelectedItem, cComboData).内部キー '空白項目入りで16.11.03
             End If
         End With
@@ -650,7 +649,7 @@ Public Class cV4_吹き出し_月間_24_予防短期生活
     End Sub
 
     Private Sub AddHandler_Sub()
-        AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        If mCmb摘要理由 IsNot Nothing Then AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
 
         AddHandler クライアントForm.chk個別機能訓練加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
 

@@ -419,7 +419,7 @@ Public Class cV4_吹き出し_月間_2B_予防短期医療院
         With クライアントForm
             ' OK stays disabled until the calculation below has run.
             .btnOK.Enabled = False
-            If mCmb摘要理由.SelectedItem IsNot Nothing Then
+            If mCmb摘要理由 IsNot Nothing AndAlso mCmb摘要理由.SelectedItem IsNot Nothing Then
                 id = DirectCast(mCmb摘要理由.SelectedItem, cComboData).内部キー
             End If
         End With
@@ -497,7 +497,7 @@ Public Class cV4_吹き出し_月間_2B_予防短期医療院
     End Sub
 
     Private Sub AddHandler_Sub()
-        AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        If mCmb摘要理由 IsNot Nothing Then AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.chk30日超過スケジュール.CheckedChanged, AddressOf クライアントForm_Value_Changed
     End Sub
     Overrides Sub クライアントForm_XX_時間_TextChanged(sender As Object, e As EventArgs)
