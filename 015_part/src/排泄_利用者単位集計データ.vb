@@ -133,15 +133,15 @@ Public Class 排泄_利用者単位集計データ
             If Not FCLib.mAdo.isNullDate(最新データ.記録日時) Then
                 If DateAndTime.DateDiff(DateInterval.Hour, 最新データ.記録日時, DateAndTime.Now) >= 24 * 3 Then
                     '３日以上
-                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が3日以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排尿_記録なし))
+                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が3日以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排便_記録なし))
 
                 ElseIf DateAndTime.DateDiff(DateInterval.Hour, 最新データ.記録日時, DateAndTime.Now) >= 24 * 1 Then
                     '１日以上
-                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が1日以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排尿_記録なし))
+                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が1日以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排便_記録なし))
 
                 ElseIf DateAndTime.DateDiff(DateInterval.Hour, 最新データ.記録日時, DateAndTime.Now) >= 12 * 1 Then
                     '１２時間以上
-                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が12時間以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排尿_記録なし))
+                    _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(最新データ.記録日時) & " から 現在 まで排便が12時間以上ありません。", 最新データ, 最新データ.FK_利用者, c排泄警告Class.排泄警告種類.排便_記録なし))
 
                 End If
             End If
@@ -157,7 +157,7 @@ Public Class 排泄_利用者単位集計データ
             If pre.排泄間隔 <= 60 Then
                 '1時間以内
                 _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(pre.開始データ.記録日時) & " と " & _
-                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排尿間隔が1時間以内です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_広))
+                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排尿間隔が1時間以内です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_狭))
 
             ElseIf pre.排泄間隔 >= 60 * 12 Then
                 '12時間以上
@@ -187,24 +187,24 @@ Public Class 排泄_利用者単位集計データ
             If pre.排泄間隔 <= 60 Then
                 '1時間以内
                 _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(pre.開始データ.記録日時) & " と " & _
-                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が1時間以内です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_広))
+                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が1時間以内です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排便_間隔_狭))
 
             ElseIf pre.排泄間隔 >= 60 * 12 Then
                 '12時間以上
                 If pre.排泄間隔 >= 60 * 24 * 3 Then
                     '3日以上
                     _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(pre.開始データ.記録日時) & " と " & _
-                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が3日以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_広))
+                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が3日以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排便_間隔_広))
 
                 ElseIf pre.排泄間隔 >= 60 * 24 Then
                     '1日以上
                     _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(pre.開始データ.記録日時) & " と " & _
-                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が1日以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_広))
+                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が1日以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排便_間隔_広))
 
                 Else
                     '12時間以上
                     _排泄警告リスト.Add(New c排泄警告Class(FCLib.fc.d日付関係.和暦YMDHM(pre.開始データ.記録日時) & " と " & _
-                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が12時間以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排尿_間隔_広))
+                                                       FCLib.fc.d日付関係.和暦YMDHM(pre.終了データ.記録日時) & " の排便間隔が12時間以上です。", pre.終了データ, FK_利用者, c排泄警告Class.排泄警告種類.排便_間隔_広))
 
                 End If
 
