@@ -44,7 +44,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         Dim ターミナルケア_開始日 As DateTime = Nothing
 
         Dim 医療連携加算_算定方法_Org As cV4_請求_利用者情報.en医療連携加算_算定方法 = cV4_請求_利用者情報.en医療連携加算_算定方法.算定しない
-        Dim dlg = New dlg加算情報の登録()
+        Using dlg = New dlg加算情報の登録()
         With dlg
             .対象年月 = fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初)
             .FK_利用者 = mSelected利用者Key
@@ -876,7 +876,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                             Else
                                 For d As Integer = 1 To 31
                                     If fc.d日付関係.日付D_Int(aaa) <> d Then '指定日のものがあればクリアしない
-                                        月末付近の日.Set日付(FCLib.en.プランまたは実績.実績, d, 0, key_加算)
+                                        月末付近の日.Set日付(予定または実績モード, d, 0, key_加算)
                                     End If
                                 Next
                             End If
@@ -977,6 +977,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 Next
             End If
         End With
+        End Using
 
         ' Recalculation runs after every confirmed dialog, even when nothing was written.
         calc請求計算()
