@@ -250,7 +250,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 								dlg入所系_摘要と訪問日の設定.選択済み_摘要理由 = DB月単位情報_局所.介護医療院_摘要理由
 							End If
 						End If
-						Dim dlg As New dlg入所系_摘要と訪問日の設定
+						Using dlg As New dlg入所系_摘要と訪問日の設定
 						If dlg.ShowDialog(クライアントForm) = DialogResult.OK Then
 							' Data is written back only on OK, so Cancel leaves the row and the
 							' month record unchanged.
@@ -281,6 +281,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 							End If
 							Me.IsUpdate = True
 						End If
+						End Using
 						' Only the first row with a matching 更新キー is edited.
 						Exit For
 					End If
