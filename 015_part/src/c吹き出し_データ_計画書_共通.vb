@@ -421,10 +421,21 @@ Public Class c吹き出し_画面_計画書_クライアント
                         If "" <> 保険外サービス名称 Then
                             スケジュール.対象_サービス種類 = "99." & 保険外サービス名称
                         End If
-                    Else
+                    ElseIf PropIni.IsDebug_週間プランから週間計画 Then
                         スケジュール.対象_サービス事業所名 = 保険外サービス名称
                     End If
                 Next
+                ' The template gets the same values, even after its own weekday has been removed.
+                With mData.mOrg週間スケジュール
+                    .対象_11_介護内容区分 = 介護内容区分
+                    .サービス開始日時 = サービス開始日時
+                    .サービス終了日時 = サービス終了日時
+                    If (サービス種類 = 99) Then
+                        If "" <> 保険外サービス名称 Then .対象_サービス種類 = "99." & 保険外サービス名称
+                    ElseIf PropIni.IsDebug_週間プランから週間計画 Then
+                        .対象_サービス事業所名 = 保険外サービス名称
+                    End If
+                End With
                 ' ここからは 曜日選択属性だけ変える.
                 Dim ibtn As Integer
                 ' Weekday entries are added or removed here so that they match the selected
