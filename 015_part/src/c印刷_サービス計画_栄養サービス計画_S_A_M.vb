@@ -79,8 +79,8 @@ Public Class c印刷_サービス計画_栄養サービス計画_S_A_M : Inherit
             MakeCombo(.cmb実施日To, , , True)
 
             .MyCombo職員情報1._InitCombo(Nothing)
-            .cmb実施日From.SelectedIndex = 0
-            .cmb実施日To.SelectedIndex = 0
+            If .cmb実施日From.Items.Count > 0 Then .cmb実施日From.SelectedIndex = 0
+            If .cmb実施日To.Items.Count > 0 Then .cmb実施日To.SelectedIndex = 0
             .MyDate1._My日付 = Now
             .MyCombo職員情報1._Selected職員Key = PropRes.LoginUserId
 
