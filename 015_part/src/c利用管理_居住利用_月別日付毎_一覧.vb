@@ -233,7 +233,7 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
                 winSch = wSch.Find利用者(w利用者.PK_Key, d日付関係.西暦YM_Int2Date日指定(d日付関係.西暦YM_Int(w基準年月), index))
 
                 If winSch Is Nothing Then
-                    Exit For
+                    Continue For
                 End If
                 Dim w家賃 As Integer = 0
                 ' A resident with no rent record for the month is left out of that day entirely,
