@@ -501,10 +501,14 @@ Partial Public Class c画面_国保連or包括
                                 MedNo = "7"
                             End If
 
-                            Call c伝送データ_フォーマット.Save_File(True, _
+                            If c伝送データ_フォーマット.Save_File(True, _
                                                       saveName & w伝送データ_フォーマット.ファイル名, _
                                                       MedNo, _
-                                                      w伝送データ_フォーマット)
+                                                      w伝送データ_フォーマット) = False Then
+                                'キャンセル
+                                isCanceled = True
+                                Exit For
+                            End If
 
                             ' 様式第十一 items take the "K" prefix and maxSeqNo. All other items take
                             ' "H" and maxSeqNo_給付管理.
@@ -571,7 +575,10 @@ Partial Public Class c画面_国保連or包括
                                 Try
                                     ' The "a" command adds 編集後名 to the archive. A throw sets
                                     ' isCanceled, and the checks below then leave both loops.
-                                    Win32API.Unlha(0, "a " & strDst & " " & 編集後名, strMsg, 1024)
+                                    If Win32API.Unlha(0, "a """ & strDst & """ """ & 編集後名 & """", strMsg, 1024) <> 0 Then
+                                        MsgBox("エラー詳細：Unlha32.dll 圧縮失敗")
+                                        isCanceled = True
+                                    End If
                                 Catch ex As Exception
                                     MsgBox("国保連 伝送ソフトがインストールされているか確認してください。-" & vbCr & _
                                            "エラー詳細：Unlha32.dll 呼び出し失敗")
@@ -761,21 +768,19 @@ Partial Public Class c画面_国保連or包括
                     Dim tmu = New ElneroUploader
                     Dim result = tmu.UploadValderiaFiles(fileInfoList)
 
-                    ' A failed upload is only reported, and the method still goes on to return
-                    ' True.
+                    ' A failed upload is reported and returns False.
                     If result.IsSuccess() Then
                         MsgBox(result.GetMessage, vbOKOnly Or MsgBoxStyle.Information)
                     Else
                         MsgBox(result.GetMessage, vbOKOnly Or MsgBoxStyle.Critical)
+                        Return False
                     End If
 
                 ElseIf .radioCD_R用データ作成.Checked Then
-                    ' Answering No returns False and skips the refresh below, even though the
-                    ' files and records are complete.
-                    If MsgBox("ファイルのコピーが終わりました。CD-R出力用フォルダを開きますか？", vbYesNo) = MsgBoxResult.No Then
-                        Return False
+                    ' Answering No only skips opening the folder; the refresh below still runs.
+                    If MsgBox("ファイルのコピーが終わりました。CD-R出力用フォルダを開きますか？", vbYesNo) = MsgBoxResult.Yes Then
+                        aシステム関係.URLまたはMailで開く(mCD_R用の年月Folder)
                     End If
-                    aシステム関係.URLまたはMailで開く(mCD_R用の年月Folder)
                 Else
                     '「操作ガイド」にしたがって
                     MsgBox("ファイルのコピーが終わりました。", MsgBoxStyle.OkOnly)
