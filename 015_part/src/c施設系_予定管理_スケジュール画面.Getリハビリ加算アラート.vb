@@ -9,7 +9,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
         Dim 記録実施 As Boolean = False
         Dim 記録中止 As Boolean = False
-        ' A record counts as 記録実施 for any kind that belongs to the service code, including its 中止
+        ' A record counts as 記録実施 for a kind that belongs to the service code, excluding its 中止
         ' kinds. 記録中止 counts only the 中止 kinds. LIFE加算 and 外泊時算定 have no 中止 kind, so 記録中止 stays
         ' False for them. A Nothing list or an unlisted service code leaves both False, which
         ' gives "記録（未作成）".
@@ -17,13 +17,13 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             記録実施 = リハビリ加算List.Any(Function(kv As KeyValuePair(Of cデータ_ケア記録用_リハビリ.加算種別, cデータ_ケア記録用_リハビリ)) As Boolean
                                         Select Case サービスコード
                                             Case cV4_月間スケジュール22_短期老健.Code個別リハビリ加算
-                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.個別リハビリ加算_実施 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.個別リハビリ加算_中止_体長不良 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.個別リハビリ加算_中止_発熱 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.個別リハビリ加算_中止_その他
+                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.個別リハビリ加算_実施
 
                                             Case cV4_月間スケジュール22_短期老健.Code口腔リハビリ加算
-                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.口腔リハビリ加算_実施 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.口腔リハビリ加算_中止
+                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.口腔リハビリ加算_実施
 
                                             Case cV4_月間スケジュール22_短期老健.Code認知症短期集中リハビリテーション実施加算
-                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.認知症短期集中リハビリテーション実施加算_実施 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.認知症短期集中リハビリテーション実施加算_中止
+                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.認知症短期集中リハビリテーション実施加算_実施
 
                                             Case cV4_月間スケジュール22_短期老健.CodeLIFE加算
                                                 Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.LIFE加算
@@ -32,7 +32,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                                                 Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.外泊時算定
 
                                             Case cV4_月間スケジュール22_短期老健.Code生活行為向上リハビリテーション加算
-                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.生活行為向上リハビリテーション加算_実施 OrElse kv.Key = cデータ_ケア記録用_リハビリ.加算種別.生活行為向上リハビリテーション加算_中止
+                                                Return kv.Key = cデータ_ケア記録用_リハビリ.加算種別.生活行為向上リハビリテーション加算_実施
 
                                         End Select
                                         Return False
