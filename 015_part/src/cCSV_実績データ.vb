@@ -422,6 +422,12 @@ NEXT_RECORD:
         End Function
     End Class
 
+    Private Shared Function CsvField(value As String) As String
+        If value Is Nothing Then Return ""
+        If value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return value
+        Return """" & value.Replace("""", """""") & """"
+    End Function
+
     Public Sub CSVデータ_書出し(fullFilePath As String)
         Try
             ' Answering No discards the collected rows, so writing again needs another
@@ -449,17 +455,17 @@ NEXT_RECORD:
                     End If
 
                     index += 1
-                    ' The service code column is the service type converted to an integer with the
-                    ' service code appended. The column order must stay in step with the header
-                    ' above.
+                    ' The service code column is the service type (converted to an integer when it
+                    ' is numeric) with the service code appended. The column order must stay in step
+                    ' with the header above.
                     DataObj(index) = fc.d日付関係.西暦YMD(.サービス開始日時) & "," & CSV開始日時 & "," _
                     & fc.d日付関係.西暦YMD(.サービス終了日時) & "," & CSV終了日時 & "," _
-                        & fc.ToInt(.対象_サービス種類, False) & .対象_サービスコード & "," & .要介護度 & "," & .保険者番号 & "," _
-                            & .被保険者番号 & "," & .氏名 & "," _
-                        & .フリガナ & "," & fc.d日付関係.和暦YMD(.生年月日, False) & "," & .年齢 & "," _
-                            & .性別 & "," & .郵便番号 & "," & .住所 & "," _
-                        & .TEL & "," & .事業所番号 & "," & .名称 & "," _
-                            & .対象_17_商品コード & "," & .対象_17_貸与品の種類 & "," & .対象_17_貸与品の価格
+                        & If(IsNumeric(.対象_サービス種類), CStr(fc.ToInt(.対象_サービス種類, False)), Mid(.対象_サービス種類, 1, 2)) & .対象_サービスコード & "," & .要介護度 & "," & .保険者番号 & "," _
+                            & .被保険者番号 & "," & CsvField(.氏名) & "," _
+                        & CsvField(.フリガナ) & "," & fc.d日付関係.和暦YMD(.生年月日, False) & "," & .年齢 & "," _
+                            & .性別 & "," & .郵便番号 & "," & CsvField(.住所) & "," _
+                        & CsvField(.TEL) & "," & .事業所番号 & "," & CsvField(.名称) & "," _
+                            & CsvField(.対象_17_商品コード) & "," & CsvField(.対象_17_貸与品の種類) & "," & .対象_17_貸与品の価格
                 End With
             Next
 
