@@ -756,7 +756,7 @@ Public Class cCashRiyosya
   ''' isIncludeMuko, whose KanaSei passes IsKanaYomi for yomi. Arrays are 1-based and index 0 is
   ''' unused.
   ''' </summary>
-  Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByVal sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
+  Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByRef sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
     Dim index As Integer
     Dim sOK As Boolean
     Dim i As Integer
@@ -1193,7 +1193,7 @@ NEXT_REC:
     If 0 < i And bNoRecf前レコード Then
       '最後のレコード
       c当日Hokensyo = riyosyaList(i).GetHokensyoInf(DateJp.CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日)), False, "")
-      If "" = c当日Hokensyo.更新キー Then
+      If "" <> c当日Hokensyo.更新キー Then
         riyosyaList(i).TajigyosyoColor = c当日Hokensyo.TajigyosyoColor
       End If
 
@@ -2325,7 +2325,7 @@ NEXT_REC:
       ' that is preventive with a 包括 center number, or that has a designated support office, is
       ' returned; otherwise an empty cCashHokensyo comes back.
       Dim cHokensyo As cCashHokensyo = Get利用者情報(Me.PK_Key).GetHokensyoInf(
-                                          siteiBi:=fc.d日付関係.月初(targetDate).AddDays(i),
+                                          siteiBi:=fc.d日付関係.月初(targetDate).AddDays(i - 1),
                                           isDay:=True)
 
       If cHokensyo.IsYobo AndAlso String.Empty <> cHokensyo.HokatuJigyosyoNo Then
