@@ -64,6 +64,7 @@ Public Class cFTP
       Debug.Print("FTP UploadFile error - " & statusText)
       If fc._IsDebug() Then Stop
       MsgBox("ファイルのアップロードでエラーが発生しました。- " & statusText)
+      Return False
     End Try
 
     Return True
