@@ -36,10 +36,11 @@ Public Class cGridViewBind(Of T)
     Private Sub AutoSelection(ByVal i更新キー As String)
         mIsSelectionChanged_OFF = True
         m直前選択行 = Nothing
+        mGridView.ClearSelection()
         For ROWIDX As Integer = 0 To mGridView.Rows.Count - 1
             With mGridView.Rows(ROWIDX)
-                ' Each bound item must be a cデータ_基本, or the cast throws. Rows before the match are
-                ' deselected and later rows are left unchanged. With no match, m直前選択行 stays
+                ' Each bound item must be a cデータ_基本, or the cast throws. All rows are deselected
+                ' before the loop, so only the matching row ends up selected. With no match, m直前選択行 stays
                 ' Nothing.
                 If CType(.DataBoundItem, cデータ_基本).更新キー = i更新キー Then
                     .Selected = True
