@@ -663,11 +663,12 @@ Public Class cItemData
                         adoObj.SetBoolean(.DB_項目名, CBool(.FI_項目.GetValue(dataInstance)))
                     Else
                         Dim fldLen As Integer = .DB_長さ
-                        ' Only Disable and KatakanaHalf keep the full length here. Every other IME
+                        ' Only Disable, Off and KatakanaHalf keep the full length here. Every other IME
                         ' mode halves it, with the same rounding as in Add. Example: length 100
                         ' cuts a 60-character value to 50.
                         If TypeOf .画面_コントロール Is TextBox AndAlso
                             (CType(.画面_コントロール, TextBox).ImeMode <> ImeMode.Disable _
+                            AndAlso CType(.画面_コントロール, TextBox).ImeMode <> ImeMode.Off _
                             AndAlso CType(.画面_コントロール, TextBox).ImeMode <> ImeMode.KatakanaHalf) Then
                             fldLen = CInt(.DB_長さ / 2)
                         End If
