@@ -369,6 +369,7 @@ Public Class cNew予定管理_食事管理情報_一覧
         set日付情報()
     End Sub
     Private Sub クライアントForm_検索コントロールChange(sender As Object, e As EventArgs)
+        If mIsIgnoreEvent Then Exit Sub
         With クライアントForm
             Dim b検索条件Change As Boolean = False
             If mPageNo = en画面モード.月別表示_日付毎 OrElse mPageNo = en画面モード.月別表示_利用者毎 Then
@@ -893,6 +894,7 @@ Public Class cNew予定管理_食事管理情報_一覧
                 ' The combos are rebuilt only when the records are reloaded. The free-text notes
                 ' are then added with a "(その他)" or "(他)" prefix for display, while the note itself
                 ' is the key used for matching.
+                mIsIgnoreEvent = True
                 makeCombo()
                 If 0 < sql特別食食種その他.List.Length Then
                     With クライアントForm.cmb食種区分.Items
@@ -915,6 +917,11 @@ Public Class cNew予定管理_食事管理情報_一覧
                         Next
                     End With
                 End If
+                m検索条件_食種区分 = select検索条件(クライアントForm.cmb食種区分, m検索条件_食種区分)
+                m検索条件_主食区分 = select検索条件(クライアントForm.cmb主食区分, m検索条件_主食区分)
+                m検索条件_副食形態 = select検索条件(クライアントForm.cmb副食形態, m検索条件_副食形態)
+                m検索条件_建物区分 = select検索条件(クライアントForm.cmb建物区分, m検索条件_建物区分)
+                mIsIgnoreEvent = False
             End If
 
             ' The per-day mode covers one day. The other modes widen the range to the whole month
@@ -1139,27 +1146,24 @@ Public Class cNew予定管理_食事管理情報_一覧
                         If "" <> m検索条件_施設入所区分_通所 OrElse "" <> m検索条件_施設入所区分_ショート OrElse "" <> m検索条件_施設入所区分_入所 Then
                             Dim i利用サービスの指定がある As Boolean = False
                             If "" <> m検索条件_施設入所区分_通所 Then
-                                If m検索条件_施設入所区分_通所 = 利用者食事管理情報リスト(0).利用サービス Then
+                                If Has利用サービス(利用者食事管理情報リスト, D指定日, m検索条件_施設入所区分_通所) Then
                                     i利用サービスの指定がある = True
                                 End If
                             End If
                             If "" <> m検索条件_施設入所区分_ショート Then
-                                If m検索条件_施設入所区分_ショート = 利用者食事管理情報リスト(0).利用サービス Then
+                                If Has利用サービス(利用者食事管理情報リスト, D指定日, m検索条件_施設入所区分_ショート) Then
                                     i利用サービスの指定がある = True
                                 End If
                             End If
                             If "" <> m検索条件_施設入所区分_入所 Then
-                                If m検索条件_施設入所区分_入所 = 利用者食事管理情報リスト(0).利用サービス Then
+                                If Has利用サービス(利用者食事管理情報リスト, D指定日, m検索条件_施設入所区分_入所) Then
                                     i利用サービスの指定がある = True
                                 End If
                             End If
                             If Not i利用サービスの指定がある Then
-                                ' The service test uses only the resident's first record, so it
-                                ' gives the same answer every day. When it fails on day 1, the
-                                ' loop ends before anything is counted, and the resident is left
-                                ' out of the month entirely.
-                                ib一覧表に追加しない = True
-                                Exit For
+                                ' A day on which no meal has a chosen service is skipped, so it
+                                ' neither counts meals nor lists the resident.
+                                Continue For
                             End If
                         End If
 
@@ -1297,6 +1301,24 @@ Public Class cNew予定管理_食事管理情報_一覧
     End Sub
 
     Private m全利用者分_食事管理情報データリスト As List(Of List(Of cデータ_食事管理情報))
+
+    Private Function select検索条件(ByVal cmb As ComboBox, ByVal sKey As String) As String
+        For i As Integer = 0 To cmb.Items.Count - 1
+            If CType(cmb.Items(i), cComboData).内部キー = sKey Then
+                cmb.SelectedIndex = i
+                Exit For
+            End If
+        Next
+        Return CType(cmb.SelectedItem, cComboData).内部キー
+    End Function
+
+    Private Function Has利用サービス(ByVal l As List(Of cデータ_食事管理情報), ByVal D As DateTime, ByVal sサービス As String) As Boolean
+        For Each s食事 As String In {"朝", "昼", "夕"}
+            Dim dt As cデータ_食事管理情報 = cデータ_食事管理情報.Get日付_範囲内(l, D, s食事)
+            If dt IsNot Nothing AndAlso dt.利用サービス = sサービス Then Return True
+        Next
+        Return False
+    End Function
 
     ''' <summary>
     ''' Adds one meal record to exactly one of the five ByRef counters, or to none. A Nothing record
