@@ -735,8 +735,8 @@ NextJigyosyo:
 
         Dim adoObj As New cAdo(False)
 
-        ' Any ICF assessment row whose PK_作成ID_入所後 equals this record's ID blocks the delete.
-        adoObj.GetRs_SelectAll("T_施設利用管理_R4_6_ICFアセスメント", String.Format("[PK_作成ID_入所後] = '{0}'", Replace(mData.PK_作成ID_入所前, "'", "''")), "")
+        ' Any ICF assessment row made for this record's ID (its FK_作成ID_入所前) blocks the delete.
+        adoObj.GetRs_SelectAll("T_施設利用管理_R4_6_ICFアセスメント", String.Format("[FK_作成ID_入所前] = '{0}'", Replace(mData.PK_作成ID_入所前, "'", "''")), "")
         If adoObj.EOF = False Then
 
             MsgBox("このIDの入所後のアセスメント、総合計画書が作成されているため、削除できません。")

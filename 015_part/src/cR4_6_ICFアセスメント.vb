@@ -526,8 +526,8 @@ Public Class cR4_6_ICFアセスメント : Inherits c島村_画面_基本_パタ
 
         Dim wKD As New cデータ_R4_2_適正アセスメント
 
-        ' Loads the suitability record whose PK_作成ID_入所前 equals this record's PK_作成ID_入所後.
-        wKD.LoadData("T_施設利用管理_R4_2_適正アセスメント", $"[PK_作成ID_入所前] = '{Replace(Me.mData.PK_作成ID_入所後, "'", "''")}'", "")
+        ' Loads the suitability record whose PK_作成ID_入所前 equals this record's FK_作成ID_入所前.
+        wKD.LoadData("T_施設利用管理_R4_2_適正アセスメント", $"[PK_作成ID_入所前] = '{Replace(Me.mData.FK_作成ID_入所前, "'", "''")}'", "")
         '-- 適正アセスメントのものを複写
         With Me.mData
             ' The same field list as the copy from the previous record.
