@@ -40,7 +40,7 @@ Public Class cV4_Ado
             PropRes.SQL_ServerName = serverIP
             PropRes.SQL_Instance = IniFc.GetString("MSEE", "instance")
 
-            PropRes.SQL_DbName = dbName
+            PropRes.SQL_DbName = IniFc.GetString("MSEE", "db")
 
         End If
 
