@@ -150,12 +150,13 @@ Partial Public Class cV4_請求_基本
         Me.国保連請求用_事業所FAX番号 = i国保連請求用_事業所FAX番号
         fc._Assert(iサービス種類 <> "", "請求：サービス種類(未設定)")
         Me.事業所_割引率 = i事業所_割引率
+        Me.Is特地加算事業所 = iIs特地加算事業所
 
         Me.対象_XX_サービス提供体制強化 = iサービス提供体制強化加算
         Me.対象_XX_中山間地域事業所 = IIf(iIs中山間地域事業所, "2.該当", "1.非該当")
         ' Is中山間地域_利用者加算 and the related properties compare fc.ToInt of these strings with 2, so
         ' the leading codes here must stay in step with those checks.
-        Me.対象_XX_中山間地域利用者 = IIf(iIs中山間地域利用者, "2.該当", "1.該当")
+        Me.対象_XX_中山間地域利用者 = IIf(iIs中山間地域利用者, "2.該当", "1.非該当")
         Me.対象_XX_若年性認知症利用者受入加算 = IIf(iIs若年性認知症受入加算, "2.あり", "1.なし")
         Me.対象_XX_減算指定 = i減算指定
         Me.サービス種類 = iサービス種類
