@@ -400,7 +400,7 @@ Partial Public Class cV4_請求_基本
             ElseIf "2B" = iサービス種類 Then
                 Return "C02B"
             ElseIf "55" = iサービス種類 Then
-                Return "C052"
+                Return "C055"
             Else
                 Return ""
             End If
