@@ -369,7 +369,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
                 If "" = objCashUriage.HokatuJigyosyoNo Then
                     MsgBox("予防の【" + mData.利用者名 + "】さんのショートステイの予約には" + vbCr _
                        & vbCr & "利用者情報・被保険者証画面で地域包括支援センターを設定してください。")
-
+                    Return False
                 End If
             End If
         End If
