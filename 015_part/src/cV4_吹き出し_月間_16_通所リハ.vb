@@ -669,8 +669,8 @@ Step_001:
                     If 480 < min Then
                         If .chk日常生活上の世話.Checked = False Then
                             .chk日常生活上の世話.Checked = True
-                            changed = True
                         End If
+                        changed = True
                     End If
                 End If
                 If .chk日常生活上の世話.Checked AndAlso changed = False Then .chk日常生活上の世話.Checked = False
