@@ -145,7 +145,7 @@ Partial Public Class cV4_データ_売掛入金
                     End If
                 Next
                 If Not b利用者_Exist_in_全利用者 Then
-                    Exit For
+                    Continue For
                 End If
                 iリスト_売掛データ.Add(it)
 
