@@ -340,7 +340,7 @@ Partial Public Class cV4_請求_利用者情報
     ' 複製生成メソッド --------------------------------------------------------------------------------------------------
     Private Shared ReadOnly Property myPublicFieldList() As Reflection.FieldInfo()
         Get
-            If UBound(mPublicFieldList) < 0 Then
+            If mPublicFieldList Is Nothing OrElse UBound(mPublicFieldList) < 0 Then
                 ' The list is built once from a throwaway instance and kept in the shared field,
                 ' so reflection runs only on the first fill. GetFields() without flags returns
                 ' public fields only, so private state is not copied and stays at the new
