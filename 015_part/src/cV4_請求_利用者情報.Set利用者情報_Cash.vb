@@ -169,7 +169,7 @@ Partial Public Class cV4_請求_利用者情報
                         cJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(cHksyo.HokatuJigyosyoNo)
 
                         str包括支援センター = cJigyosyo.GetKobetuMeisyo(46)
-                        If "" <> str請求先の現契約_事業書No Then
+                        If "" <> cHksyo.HokatuJigyosyoNo Then
                             i包括支援センター単位 = cV4_請求_基本.Get単位数単価(46, cJigyosyo.地域区分)
                             str包括支援センター_事業区分 = cJigyosyo.事業区分
                         End If
