@@ -187,7 +187,7 @@ Partial Public Class cV4_請求_利用者情報
                 End If
             End With
         Next
-        Return False
+        Return f変更あり
     End Function
 
     Public Function f_Is月途中で証変または予介の区変あり() As Boolean
@@ -268,7 +268,7 @@ Partial Public Class cV4_請求_利用者情報
                     Continue For
                 End If
                 For d As Integer = 1 To 31
-                    sサービス種類(d) = ""
+                    If sサービス種類(d) Is Nothing Then sサービス種類(d) = ""
                     If km.Get日付(iプランまたは実績, d) > 0 Then
                         sサービス種類(d) = .strサービス種類
                         Me.短期系日数_当月の利用日数 += 1
