@@ -559,7 +559,7 @@ Partial Public Class cV4_データ_売掛入金
             End If
 
             '----------------
-            Ret = Me.合計_当月のみ未回収分
+            Ret = 当月時点_未収分累計
             Return Ret
         End Get
     End Property
