@@ -152,7 +152,6 @@ Public Class cV4_月間スケジュール16_通所リハ
                     Exit Sub
                 End If
             Else
-                If "" = strサービスコード Then Set請求_基本_エラーコード(en.請求_基本_エラーコード.エラー_サービスコード)
             End If
 
             Dim d対象年月 As Date = FCLib.fc.d日付関係.西暦YM_Int2Date月初(i対象年月)
