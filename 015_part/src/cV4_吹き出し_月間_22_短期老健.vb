@@ -488,15 +488,15 @@ Public Class cV4_吹き出し_月間_22_短期老健
             .chk緊急短期入所受入加算.Checked = Me.加算_Is緊急短期入所受入加算
 
             ' Day-trip values start with 4, 6 or 8 when a duration is chosen and with 1 otherwise,
-            ' so 4 or more means a day-trip stay. That choice selects which severe-care code is
-            ' read below.
+            ' so 4 or more means a day-trip stay. Either way the severe-care code read below is the
+            ' one that クライアントForm_Setオプション日付 stores.
             Dim bln日帰り As Boolean = 4 <= fc.ToInt(wkスケジュール.Get加減算M_短期系_日帰りショート())
 
             Dim s対象コード As String = ""
 
             If bln日帰り Then
 
-                s対象コード = cV4_月間スケジュール22_短期老健.Code日帰り重度療養管理加算
+                s対象コード = cV4_月間スケジュール22_短期老健.Code重度療養管理加算
             Else
                 s対象コード = cV4_月間スケジュール22_短期老健.Code重度療養管理加算
             End If
@@ -579,7 +579,7 @@ Public Class cV4_吹き出し_月間_22_短期老健
                 is認知症ケア加算 = .chk認知症ケア加算.Checked
                 is個別リハ加算 = .chk個別リハビリテーション実施加算.Checked
 
-                If Me.mCmb摘要理由.SelectedItem IsNot Nothing Then str摘要 = (CType(mCmb摘要理由.SelectedItem, FCLib.cComboData).内部キー)
+                If Me.mCmb摘要理由 IsNot Nothing AndAlso Me.mCmb摘要理由.SelectedItem IsNot Nothing Then str摘要 = (CType(mCmb摘要理由.SelectedItem, FCLib.cComboData).内部キー)
 
                 is緊急短期入所受入加算 = .chk緊急短期入所受入加算.Checked
                 is重度療養管理 = .chk重度療養管理加算.Checked
@@ -827,7 +827,7 @@ Public Class cV4_吹き出し_月間_22_短期老健
 
     Private Sub AddHandler_Sub()
 
-        AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        If mCmb摘要理由 IsNot Nothing Then AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.chk個別リハビリテーション実施加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.chk認知症ケア加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.chk重度療養管理加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
