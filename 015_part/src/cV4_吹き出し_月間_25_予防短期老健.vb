@@ -514,7 +514,7 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
                 対象_Is個別リハビリ = .chk個別リハビリテーション実施加算.Checked
                 対象_Is体制維持 = .chk療養体制維持特別加算.Checked
                 ' With no selection the reason code stays empty.
-                If mCmb摘要理由.SelectedItem IsNot Nothing Then
+                If mCmb摘要理由 IsNot Nothing AndAlso mCmb摘要理由.SelectedItem IsNot Nothing Then
                     摘要理由 = CType(mCmb摘要理由.SelectedItem, cComboData).内部キー
                 End If
             End With
@@ -653,7 +653,9 @@ Public Class cV4_吹き出し_月間_25_予防短期老健
     Private Sub AddHandler_Sub()
         ' Attached once after initial display; attaching again would run each handler twice per
         ' change.
-        AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        If mCmb摘要理由 IsNot Nothing Then
+            AddHandler mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        End If
 
         AddHandler クライアントForm.chkリハビリテーション機能強化加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.chk個別リハビリテーション実施加算.CheckedChanged, AddressOf クライアントForm_Value_Changed
