@@ -533,7 +533,7 @@ Public Class cV4_吹き出し_月間_2A_短期医療院
 
         f施設療養.btnOK.Enabled = False
 
-        If mCmb摘要理由.SelectedItem IsNot Nothing Then
+        If mCmb摘要理由 IsNot Nothing AndAlso mCmb摘要理由.SelectedItem IsNot Nothing Then
             i摘要理由 = CType(mCmb摘要理由.SelectedItem, FCLib.cComboData).内部キー
         End If
 
@@ -723,7 +723,7 @@ Public Class cV4_吹き出し_月間_2A_短期医療院
     Private Sub AddHandler_Sub()
 
         ' Only the 摘要理由 combo and the over-30-day checkbox are wired to this handler here.
-        AddHandler Me.mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        If Me.mCmb摘要理由 IsNot Nothing Then AddHandler Me.mCmb摘要理由.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
         AddHandler Me.クライアントForm.chk30日超過スケジュール.CheckedChanged, AddressOf クライアントForm_Value_Changed
 
     End Sub
