@@ -253,7 +253,11 @@ Public Class cV4_月間スケジュール54_小規模特養
             If 2 = fc.ToInt(.詳細_小規模特養_看護体制) Then
                 ' This item can hold two codes joined by vbCr, so after the join below it becomes
                 ' two lines.
-                oコードリスト.Insert(3, m看護体制加算Ⅰ)
+                If 2 = fc.ToInt(.詳細_小規模特養_人員区分) Then
+                    oコードリスト.Insert(3, m看護体制加算Ⅱ)
+                Else
+                    oコードリスト.Insert(3, m看護体制加算Ⅰ)
+                End If
             End If
 
             If 2 = fc.ToInt(.詳細_小規模特養_在宅_入所相互利用体制) Then
@@ -406,7 +410,7 @@ Public Class cV4_月間スケジュール54_小規模特養
 
                 If is常勤医師配置加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code常勤医師配置加算)
                 If is精神科医療養指導加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code精神科医療養指導加算)
-                If is障害者生活支援体制加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code障害者生活支援体制加算Ⅰ)
+                If is障害者生活支援体制加算 Then Me.Set日付(iプランまたは実績, ii, 1, If(3 = fc.ToInt(iCash事業所情報.詳細_小規模特養_障害者生活支援体制), Me.Code障害者生活支援体制加算Ⅱ, Me.Code障害者生活支援体制加算Ⅰ))
                 If is退所前後訪問指導加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code退所前訪問相談援助加算)
                 If is退所時相談援助加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code退所時相談援助加算)
                 If is退所前連携加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code退所前連携加算)
@@ -438,6 +442,7 @@ Public Class cV4_月間スケジュール54_小規模特養
                 If is在宅復帰支援機能加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code在宅復帰支援機能加算)
                 If is在宅入所相互利用加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code在宅入所相互利用加算)
                 If is小規模拠点集合施設加算 Then Me.Set日付(iプランまたは実績, ii, 1, Me.Code小規模拠点集合施設加算)
+                If is日常生活継続支援加算 Then Me.Set日付(iプランまたは実績, ii, 1, getCode日常生活継続支援by居住種類(i居住の種類))
 
                 If 3 = fc.ToInt(i認知症専門ケア加算) Then
                     Me.Set日付(iプランまたは実績, ii, 1, Me.Code認知症専門ケア加算Ⅱ)
