@@ -671,6 +671,7 @@ Public Class cV4_吹き出し_月間_66_予防通所リハ
                 .chk運動器機能向上加算.Checked = ("2" = Mid(m運動器機能向上_デフォルト値, 1, 1))
                 .chk栄養改善加算.Checked = ("2" = Mid(m栄養改善加算_デフォルト値, 1, 1))
                 .chk口腔機能向上加算.Checked = ("2" = Mid(m口腔機能向上加算_デフォルト値, 1, 1))
+                .chk事業所評価加算.Checked = ("2" = Mid(m事業所評価加算_デフォルト値, 1, 1))
             End If
             ' Times stay unchanged when the provider has no default time.
             If (mAdo.isNullDate(m開始時間_デフォルト値) = False) Then
