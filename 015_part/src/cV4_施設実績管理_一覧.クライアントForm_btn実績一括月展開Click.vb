@@ -320,24 +320,28 @@ NEXT_PROCESS:
         m計算対象利用者リスト = New List(Of cデータ_請求手順_利用者別)(r計算対象利用者)
 
         ' Cancelling here returns before any calculation or temp-folder cleanup.
-        With New dlgサービス提供証明書印刷()
+        Using dlg As New dlgサービス提供証明書印刷()
+            With dlg
 
-            .請求対象_利用者リスト = m計算対象利用者リスト
-            .請求対象年月1日 = iDate
+                .請求対象_利用者リスト = m計算対象利用者リスト
+                .請求対象年月1日 = iDate
 
-            If .ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
-                Exit Sub
-            End If
-        End With
+                If .ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
+                    Exit Sub
+                End If
+            End With
+        End Using
 
         m請求計算Job = New cデータ_請求手順定義
         With m請求計算Job
             .対象年月 = fc.d日付関係.西暦YM_Int(iDate)
         End With
 
-        ' The Boolean result is not checked. isum below depends only on what the calculation
+        ' A False result ends the process here. isum below depends only on what the calculation
         ' added to m国保連データ_リスト, which is reset to empty at the start of exec請求JOB_計算処理.
-        exec請求JOB_計算処理()
+        If exec請求JOB_計算処理() = False Then
+            Exit Sub
+        End If
 
         Dim isum As Integer = 0
         For Each ikokuhoren In m国保連データ_リスト
