@@ -414,6 +414,7 @@ Public Class cV4_日常業務_苦情処理
         If mIsEventIgnore Then Exit Sub
         ' The key was written with 西暦YMD when the list was filled, and is read back as a date.
         m選択中_対象年月1日 = DateJp.CDate(CType(CType(sender, ComboBox).SelectedItem, cComboData).内部キー)
+        Me.showタイトル年月()
 
         クライアントForm_Myプログラム開始()
 
