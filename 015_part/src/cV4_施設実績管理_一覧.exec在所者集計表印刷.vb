@@ -583,9 +583,9 @@ Partial Public Class cV4_施設実績管理_一覧
                     End With
 
                     Dim xSB As New System.Text.StringBuilder
-                    ' Keeps the chosen name up to and including its last dot, then adds "csv". For
+                    ' Replaces the chosen name's extension with "csv", or adds it when there is none. For
                     ' example, a.b.txt becomes a.b.csv.
-                    Dim xCsvFileName As String = Mid(strファイル名, 1, InStrRev(strファイル名, ".")) & "csv"
+                    Dim xCsvFileName As String = System.IO.Path.ChangeExtension(strファイル名, "csv")
                     Dim sb As New System.Text.StringBuilder
                     Debug.Print("在所者集計データ*************(" & .m一覧表示_データリスト.Count & "名中" & List_CydaTec_PrintData.Count & "名)*****************************")
                     sb.Append("有効・無効,氏名,性別,年齢," & fc_.Get入所Or入居() & "日," & fc_.Get在所Or入居() & "日数,被保険者証開始日,被保険者証終了日,申請区分,要介護度,保険者番号,保険者名," & fc_.Get入所Or入居() & "前の状況,被保険者番号")
