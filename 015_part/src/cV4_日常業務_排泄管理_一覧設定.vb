@@ -143,6 +143,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
         With クライアントForm
             .My日付表示パネル1._My日付 = fc.d日付関係.当日
             .date対象年月日._My日付 = fc.d日付関係.当日
+            mOld_Date = .date対象年月日._My日付
 
 
             Dim ctl() As Control = Nothing
@@ -266,6 +267,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
                 クライアントForm.date対象年月日._My日付 = mOld_Date
             Else
                 mOldTime = Nothing
+                mOld_Date = クライアントForm.date対象年月日._My日付
 
                 With クライアントForm
                     .Myビュー_日常業務_排泄一覧1.対象日 = .date対象年月日._My日付
@@ -274,10 +276,10 @@ Public Class cV4_日常業務_排泄管理_一覧設定
                 '同じ日付を２回以上クリックされたり、
                 '戻されたりした時、見かけの変更がないときはここに入らない
                 クライアントForm.date対象年月日.Focus()
+                ' Schedules and the five-day records are reloaded for the new date.
+                mスケジュールList = mスケジュール情報.Get部屋情報と外泊情報リスト_全利用者分(クライアントForm.date対象年月日._My日付)
+                loadAndSort_月間実績スケジュール()
             End If
-            ' Schedules and the five-day records are reloaded for the new date.
-            mスケジュールList = mスケジュール情報.Get部屋情報と外泊情報リスト_全利用者分(クライアントForm.date対象年月日._My日付)
-            loadAndSort_月間実績スケジュール()
         End If
     End Sub
     Public Overrides Sub Reload画面上のリスト(Optional isRenew As Boolean = False)
@@ -417,7 +419,10 @@ Public Class cV4_日常業務_排泄管理_一覧設定
             End With
         Else
 
-            Dim 当日部屋 = m利用者スケジュール情報.Find利用者(id.利用者キャッシュデータ.PK_Key, クライアントForm.date対象年月日._My日付)
+            Dim 当日部屋 = mスケジュール情報.Find利用者(id.利用者キャッシュデータ.PK_Key, クライアントForm.date対象年月日._My日付)
+            If 当日部屋 Is Nothing Then
+                Return False
+            End If
 
             ' Outside the facility version, a resident with no bed type on that day is excluded.
             If "" <> 当日部屋.ベッドの種類 Then
