@@ -74,7 +74,9 @@ Partial Public Class cV4_実績管理_付帯サービス設定と表示
         If Not m利用者List.Length = 0 Then
             '合計部の書き出し
             PrintFooter利用者別表示(RefTop, pPrintDataList, PrintWidth, m利用者List.Length, mSelected付帯サービスコードList, mSelected付帯サービス件数List)
-            m印刷処理.PrintDataListOfList.Add(pPrintDataList)
+            If PageCount <> 1 Then
+                m印刷処理.PrintDataListOfList.Add(pPrintDataList)
+            End If
         End If
 
     End Sub
