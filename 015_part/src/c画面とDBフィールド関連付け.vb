@@ -182,6 +182,7 @@ Public Class c画面とDBフィールド関連付け
                     Else
                         Fields紐付.fi項目情報.SetValue(dataInstance, Fields紐付.デフォルト値)
                     End If
+                    Continue For
                 End If
 			ElseIf Fields紐付.fi項目情報.FieldType.Equals(GetType(String)) Then
                 If (Fields紐付.デフォルト値 Is Nothing) Then
@@ -201,7 +202,7 @@ Public Class c画面とDBフィールド関連付け
                     Continue For
                 End If
 			End If
-			' Reached when a default is given, or for field types not listed above.
+			' Reached when a non-Boolean field has a default, or for field types not listed above.
 			Fields紐付.fi項目情報.SetValue(dataInstance, Fields紐付.デフォルト値)
 		Next
 		Return True
