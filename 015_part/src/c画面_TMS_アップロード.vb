@@ -423,6 +423,8 @@ Public Class c画面_TMS_アップロード
 				IO.File.WriteAllLines(path, csv.ToArray(), Text.Encoding.Default)
 			Catch ex As Exception
 				e.Result = "失敗：ファイルを書込みできませんでした。" + vbCr + ex.Message
+				s_DB書込み_CSVアップロードデータ(e.Result.ToString(), m請求計算_対象年月YYYYMM_Int, If(csv Is Nothing, "", String.Join(vbCrLf, csv.ToArray())))
+				Exit Sub
 			End Try
 
 			csvDataSingle = String.Join(vbCrLf, csv.ToArray())
@@ -464,8 +466,8 @@ Public Class c画面_TMS_アップロード
 	End Sub
 
 	Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
-		' Shows the message DoWork left in e.Result.
-		dlgProgress.Label.Text = e.Result.ToString()
+		' Shows the message DoWork left in e.Result, or the error if DoWork threw.
+		dlgProgress.Label.Text = If(e.Error IsNot Nothing, "失敗：アップロードプログラムで例外が発生しました。" + vbCr + e.Error.Message, e.Result.ToString())
 		dlgProgress.btn閉じる.Enabled = True
 		dlgProgress.ProgressBar.MarqueeAnimationSpeed = 0 '（0==停止）
 
@@ -706,12 +708,13 @@ Public Class c画面_TMS_アップロード
 			MsgBox("アップロードしたデータはありません。")
 			Exit Sub
 		End If
-		Dim dlg As New dlgCSV_データ一覧
-		With dlg
-			.TMSデータ_CSVリスト = Me.m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)
-			.対象年月 = FCLib.fc.ToInt(Me.m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)(0).対象年月)
-			.ShowDialog()
-		End With
+		Using dlg As New dlgCSV_データ一覧
+			With dlg
+				.TMSデータ_CSVリスト = Me.m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)
+				.対象年月 = FCLib.fc.ToInt(Me.m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)(0).対象年月)
+				.ShowDialog()
+			End With
+		End Using
 	End Sub
 
 	Public Shared Sub s_SaveCSV_DataToFile(i対象年月YYYYMM_Int As Integer, iCsvデータ_リスト As List(Of String))
