@@ -809,6 +809,9 @@ argTargetList As List(Of Iデータ_ケア記録))
             RichTxtBox.HideSelection = True
 
             '一致するすべての文字の色を変更する
+            ' One bold font serves every match. It is not disposed here: Mono's box keeps the font
+            ' it is given and draws the text with it.
+            Dim boldFont As New Font(RichTxtBox.Font.FontFamily, RichTxtBox.Font.Size, FontStyle.Bold)
             For Each m As System.Text.RegularExpressions.Match In ms
                 RichTxtBox.Select(m.Index, m.Length)
                 ' The colour is applied as a background highlight, not a text colour, and each
@@ -816,7 +819,7 @@ argTargetList As List(Of Iデータ_ケア記録))
                 RichTxtBox.SelectionBackColor = foreColor
 
                 '.太字にする。
-                RichTxtBox.SelectionFont = New Font(RichTxtBox.Font.FontFamily, RichTxtBox.Font.Size, FontStyle.Bold)
+                RichTxtBox.SelectionFont = boldFont
             Next
             ' Clears the selection so no range stays selected and the caret returns to the
             ' start.
@@ -854,7 +857,9 @@ argTargetList As List(Of Iデータ_ケア記録))
 
         ' Only an OK result reloads the list. It also remembers the record's key, so the
         ' reload jumps to that record's page and highlights it.
-        If dlg.DialogResult = Windows.Forms.DialogResult.OK Then
+        Dim dlgResult As DialogResult = dlg.DialogResult
+        dlg.Dispose()
+        If dlgResult = Windows.Forms.DialogResult.OK Then
             m選択行_更新キー = mdata.更新キー
 
             クライアントForm_Myプログラム開始()
