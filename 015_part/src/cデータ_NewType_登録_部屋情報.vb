@@ -225,7 +225,9 @@ Public Class cデータ_NewType_登録_部屋情報
                 更新キー = System.Guid.NewGuid.ToString
             End If
         End If
-        MyBase.SaveData_Ado(adoObj, isNew)
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then
+            Return False
+        End If
 
         ' 初期化が必要な管理データの更新
         Call mCashManager.Update管理情報_部屋情報(adoObj)
