@@ -24,6 +24,7 @@ Public Class cデータ_R4_2_適正アセスメント
         データ_1_インテーク = New cデータ_R4_1_インテーク
         データ_1_インテーク.LoadData("T_施設利用管理_R4_1_インテーク", String.Format("[PK_作成ID_入所前] = '{0}'", Me.PK_作成ID_入所前))
         データ添付ファイルリスト = New List(Of cデータ_R4_添付ファイル)(cデータ_基本.MakeList(Of cデータ_R4_添付ファイル)("T_施設利用管理_R4_1_インテーク_添付ファイル", String.Format("[FK_作成ID] = '{0}'", Me.PK_作成ID_入所前), "[ソート番号]"))
+        Return True
 
     End Function
     Public Overrides Function SaveData_Ado(adoObj As FCLib.cAdo, Optional isNew As Boolean = False) As Boolean
@@ -125,10 +126,9 @@ Public Class cデータ_R4_2_適正アセスメント
     Public 身体状況_その他 As String
     Public データ_1_インテーク As cデータ_R4_1_インテーク
     ''' <summary>
-    ''' This list is Shared, so each LoadData on any instance replaces the attachment list that
-    ''' every instance sees.
+    ''' Attachment list of this instance, replaced by each LoadData on this instance.
     ''' </summary>
-    Public Shared データ添付ファイルリスト As New List(Of cデータ_R4_添付ファイル)
+    Public データ添付ファイルリスト As New List(Of cデータ_R4_添付ファイル)
 
 #Region "スタティック項目 "
     Private Shared mPublicFieldList() As System.Reflection.FieldInfo = {}
