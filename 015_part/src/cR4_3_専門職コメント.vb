@@ -94,7 +94,7 @@ Public Class cR4_3_専門職コメント
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
         With Me.クライアントForm
-            .My詳細行パネル_R4_3_専門職コメント1.行Data2Screen(cデータ_R4_3_専門職コメント.データ行リスト.ToArray, False)
+            .My詳細行パネル_R4_3_専門職コメント1.行Data2Screen(mData.データ行リスト.ToArray, False)
         End With
         ' Filling the rows raises TextChanged into Event_値変更, so the update flag is cleared afterwards.
         IsUpdate = False
@@ -105,12 +105,12 @@ Public Class cR4_3_専門職コメント
             Return False
         End If
         With Me.クライアントForm
-            ' The shared row list is rebuilt from the screen, sort numbers 1… in screen order.
-            cデータ_R4_3_専門職コメント.データ行リスト = New List(Of cデータ_R4_3_専門職コメント行)
+            ' The record's row list is rebuilt from the screen, sort numbers 1… in screen order.
+            mData.データ行リスト = New List(Of cデータ_R4_3_専門職コメント行)
             Dim cnt As Integer = 1
             For Each d As cデータ_R4_3_専門職コメント行 In .My詳細行パネル_R4_3_専門職コメント1.行Screen2Data()
                 d.ソート番号 = cnt
-                cデータ_R4_3_専門職コメント.データ行リスト.Add(d)
+                mData.データ行リスト.Add(d)
                 cnt += 1
             Next
         End With

@@ -227,9 +227,9 @@ Public Class cデータ_R4_1_インテーク
                     adoObj.Append()
                     adoObj.Save_1レコード(retrinData, cデータ_R4_3_専門職コメント.MyPublicFieldList)
 
-                    ' The shared comment-row objects are changed in place to the new ID, user and
-                    ' 更新キー. After this loop they no longer describe the source record's rows.
-                    For Each Row In cデータ_R4_3_専門職コメント.データ行リスト
+                    ' The comment-row objects loaded with the source record are changed in place to
+                    ' the new ID, user and 更新キー, then appended as the new record's rows.
+                    For Each Row In retrinData.データ行リスト
                         Row.FK_作成ID = PK_作成ID_入所前
                         Row.FK_利用者 = FK_利用者
                         Row.更新キー = Guid.NewGuid.ToString

@@ -9,10 +9,9 @@ Public Class cデータ_R4_3_専門職コメント
     Public 担当者ID As String
 
     ''' <summary>
-    ''' Shared by every instance, so LoadData on any record replaces the rows that all instances
-    ''' see.
+    ''' Held per instance, so LoadData on a record replaces only that record's rows.
     ''' </summary>
-    Public Shared データ行リスト As New List(Of cデータ_R4_3_専門職コメント行)
+    Public データ行リスト As New List(Of cデータ_R4_3_専門職コメント行)
 
 
 #Region "common definition"
