@@ -44,6 +44,7 @@ Public Class cデータ_R4_4_判定会議
 
 		データ出席者リスト = New List(Of cデータ_R4_4_判定会議_出席者)(cデータ_基本.MakeList(Of cデータ_R4_4_判定会議_出席者)("T_施設利用管理_R4_4_判定会議_出席者", String.Format("[FK_作成ID] = '{0}' And [区分] = '利用'", Me.PK_作成ID_入所前), "[ソート番号]"))
 
+		Return True
 	End Function
 
 	''' <summary>
