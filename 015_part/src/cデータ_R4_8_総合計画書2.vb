@@ -50,6 +50,7 @@ Public Class cデータ_R4_8_総合計画書2
         データ内容リスト = New List(Of cデータ_R4_8_総合計画書2_内容)(cデータ_基本.MakeList(Of cデータ_R4_8_総合計画書2_内容)("T_施設利用管理_R4_8_総合計画書2_内容",
             String.Format("[FK_作成ID] = '{0}'", Replace(Me.PK_作成ID_入所後, "'", "''")), "[ソート番号]", ""))
 
+        Return ret
 
     End Function
     Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
