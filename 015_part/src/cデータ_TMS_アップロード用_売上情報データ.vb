@@ -114,7 +114,7 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
             strLine &= " " & Format(回数, "000") & " × " & Format(請求単位数, "#,##0") & " × " & Format(単位数単価 / 100, "#0.00") & " = "
             strLine &= " 費用総額:" & Format(費用総額, "#,##0") & "円 利用者分総額:" & Format(利用者分総額, "#,##0") & "円"
             strLine &= " " & "保険分:" & Format(保険請求額, "#,##0") & "円 利用者負担内訳:保険" & Format(利用者負担額, "#,##0") & "+ 公本" & Format(公費本人負担額, "#,##0") & "+ ●超過●" & Format(限度額超過分金額, "#,##0") & ""
-            strLine &= " " & "軽減分総額:" & Format(公費負担額 + 社福軽減分 + 制度３軽減分, "#,##0") & "円"
+            strLine &= " " & "軽減分総額:" & Format(社福軽減分 + 制度１軽減分 + 制度３軽減分, "#,##0") & "円"
 
             Return strLine
 
@@ -626,8 +626,8 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
         ' inserted then becomes that resident's last record, so the next row goes after it. This
         ' keeps the list order, and the total row stays last.
         If 0 < o特定入所者サービス費_保険分_施設負担分.Count Then
-            ' The total clones the first row and sums every row in the list, across all residents.
-            ' It carries the first row's resident and is placed with that resident.
+            ' One total is made per resident. It clones that resident's first row and sums that
+            ' resident's rows, and it is placed with that resident.
             s_sumTMS_CSV_特定入所者サービス費_合計(o特定入所者サービス費_保険分_施設負担分)
 
             For ii = 0 To o特定入所者サービス費_保険分_施設負担分.Count - 1
@@ -757,9 +757,9 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
         For rowIndex = 1 To iBuf.Length - 1
 
 
-            ' Lines are split on every comma. Each data line needs at least as many columns as the
-            ' header.
-            Dim s1行データAry() As String = Split(iBuf(rowIndex), ",")
+            ' Lines are split on commas outside double quotes. Each data line needs at least as many
+            ' columns as the header.
+            Dim s1行データAry() As String = f_splitCSV行(iBuf(rowIndex))
             Dim oデータ As New cTMS_売上情報データ
             Dim bit As Boolean = False
             For Each fld In oデータ.GetType.GetFields
@@ -802,6 +802,24 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
     End Function
 
 
+    Private Shared Function f_splitCSV行(ByVal iLine As String) As String()
+        Dim sLine As String = If(iLine, "")
+        Dim oList As New List(Of String)
+        Dim inQuote As Boolean = False
+        Dim start As Integer = 0
+        For i = 0 To sLine.Length - 1
+            ' A quote opens a field only at its start and closes it only before a comma or the end,
+            ' so a quote inside a text (written unescaped) stays part of it.
+            If sLine(i) = """"c AndAlso If(inQuote, i = sLine.Length - 1 OrElse sLine(i + 1) = ","c, i = start) Then
+                inQuote = Not inQuote
+            ElseIf sLine(i) = ","c AndAlso Not inQuote Then
+                oList.Add(sLine.Substring(start, i - start))
+                start = i + 1
+            End If
+        Next
+        oList.Add(sLine.Substring(start))
+        Return oList.ToArray()
+    End Function
     Private Sub s_makeTMS_CSV_様式第七計画費_明細(ByVal ioアップロード用CSVデータ_リスト As List(Of cTMS_売上情報データ), _
                                                                ByVal iOrgTMS_データ As cTMS_売上情報データ, _
                                                                ByVal i1行分データ As cデータ_請求_利用者請求書.c請求_1行分_データ)
@@ -1094,7 +1112,7 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
 
     End Function
     ''' <summary>
-    ''' Fields that are not reset here keep the first row's values.
+    ''' One total per resident; fields that are not reset here keep that resident's first row's values.
     ''' </summary>
     Private Sub s_sumTMS_CSV_特定入所者サービス費_合計(ByVal io特定入所者サービス費_リスト As List(Of cTMS_売上情報データ))
 
@@ -1103,30 +1121,36 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
         End If
 
 
-        Dim oTMS合計 As cTMS_売上情報データ = cTMS_売上情報データ.Clone(io特定入所者サービス費_リスト(0))
+        Dim o合計_リスト As New List(Of cTMS_売上情報データ)
 
-        With oTMS合計
-            .費用総額 = 0
-            .利用者負担額 = 0
-            .保険請求額 = 0
-            .公費負担額 = 0
-            .公費本人負担額 = 0
-            .制度３軽減分 = 0
-            .利用者分総額 = 0
-
-            For Each o行 As cTMS_売上情報データ In io特定入所者サービス費_リスト
-                Dim o明細 As cTMS_売上情報データ = o行
+        For Each o行 As cTMS_売上情報データ In io特定入所者サービス費_リスト
+            Dim o明細 As cTMS_売上情報データ = o行
+            Dim oTMS合計 As cTMS_売上情報データ = o合計_リスト.Find(Function(x) x.FK_利用者 = o明細.FK_利用者)
+            If oTMS合計 Is Nothing Then
+                oTMS合計 = cTMS_売上情報データ.Clone(o明細)
+                With oTMS合計
+                    .費用総額 = 0
+                    .利用者負担額 = 0
+                    .保険請求額 = 0
+                    .公費負担額 = 0
+                    .公費本人負担額 = 0
+                    .制度３軽減分 = 0
+                    .利用者分総額 = 0
+                End With
+                o合計_リスト.Add(oTMS合計)
+            End If
+            With oTMS合計
                 .費用総額 += o明細.費用総額
                 .利用者負担額 += o明細.利用者負担額
                 .保険請求額 += o明細.保険請求額
                 .公費負担額 += o明細.公費負担額
                 .公費本人負担額 += o明細.公費本人負担額
                 .制度３軽減分 += o明細.制度３軽減分
-                .利用者分総額 += o明細.利用者負担額
-            Next
-        End With
+                .利用者分総額 += o明細.利用者分総額
+            End With
+        Next
 
-        io特定入所者サービス費_リスト.Add(oTMS合計)
+        io特定入所者サービス費_リスト.AddRange(o合計_リスト)
 
     End Sub
     Private Sub s_setTMS_CSV_ショートステイ30日超分(ByVal io売上情報データ_リスト As List(Of cTMS_売上情報データ), _
