@@ -908,10 +908,10 @@ Public MustInherit Class c画面_基本
 
         mClick保存ボタン_ステータス = FCLib.en.保存ボタン_ステータス.未定
         ' With unsaved edits, the save flow runs first. New goes on only when that flow ends
-        ' as 保存終了 or 破棄; an input error or a request to save again stops here.
+        ' as 保存終了; Cancel, an input error or a request to save again stops here.
         If Me.IsUpdate Then
             Click_保存ボタン(Nothing, Nothing)
-            If (mClick保存ボタン_ステータス = FCLib.en.保存ボタン_ステータス.保存終了 OrElse mClick保存ボタン_ステータス = FCLib.en.保存ボタン_ステータス.破棄) = False Then
+            If (mClick保存ボタン_ステータス = FCLib.en.保存ボタン_ステータス.保存終了) = False Then
                 Exit Sub
             End If
         End If
@@ -1433,11 +1433,12 @@ Public MustInherit Class c画面_基本
         Return True
     End Function
     Public Overridable Function InvokePrintData() As Boolean
+        Dim wIsUpdate As Boolean = Me.mIsUpdate
         Getデータ_基本.PrintData("", "")
-        ' After printing, the data is shown again and the dirty flag is cleared. All four
-        ' buttons are then disabled.
+        ' After printing, the data is shown again and the dirty flag is restored to its value
+        ' before printing. All four buttons are then disabled.
         Getデータ_基本.Data2Screen()
-        Me.mIsUpdate = False
+        Me.mIsUpdate = wIsUpdate
         SetForm新規ボタン(False)
         SetForm保存ボタン(False)
         SetForm削除ボタン(False)
