@@ -344,7 +344,7 @@ Public Class c請求_基本
                             i実回数 = 0
                         End If
                     End If
-                    If Not mAdo.isNullInt(i残り最大_回数) Then i回数 = Math.Min(iAdd回数, i残り最大_回数)
+                    If Not mAdo.isNullInt(i残り最大_回数) Then i回数 = Math.Min(i回数, i残り最大_回数)
                     ' Once the cap is used up, row 8 still records the occurrence and the walk
                     ' stops, so row 8 can exceed row 0.
                     If i回数 = 0 AndAlso i送迎加算区分 = FCLib.en.送迎加算_タイプ.なし Then
