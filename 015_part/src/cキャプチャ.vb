@@ -89,8 +89,11 @@ Public Class cキャプチャ
         DeleteDC(hDCDest)
         ReleaseDC(hDeskWnd, hDCSrc)
 
-        objBmp.Save("e:\キャプチャー.png")
-        objBmp.Dispose()
+        Try
+            objBmp.Save("e:\キャプチャー.png")
+        Finally
+            objBmp.Dispose()
+        End Try
 
         MsgBox("キャプチャが終了しました")
 
