@@ -494,14 +494,16 @@ Public Class cケア実績_TOP画面
 
                 Dim 前年同月_男性人数_要介護合計 As Integer = 前年同月_男性人数_経過介護 + 前年同月_男性人数_要介護1 + 前年同月_男性人数_要介護2 + 前年同月_男性人数_要介護3 + 前年同月_男性人数_要介護4 + 前年同月_男性人数_要介護5
                 Dim 前年同月_女性人数_要介護合計 As Integer = 前年同月_女性人数_経過介護 + 前年同月_女性人数_要介護1 + 前年同月_女性人数_要介護2 + 前年同月_女性人数_要介護3 + 前年同月_女性人数_要介護4 + 前年同月_女性人数_要介護5
-                ' The same rule applies per sex. These labels are set only when the earlier
-                ' month's count is above zero.
+                ' The same rule applies per sex. When the earlier month's count is zero these
+                ' labels show only the unit.
                 If 前年同月_男性人数_要介護合計 > 0 Then
                     If 男性人数_要介護合計 > 前年同月_男性人数_要介護合計 Then
                         .lbl男性割合_基準年月_合計.Text = "+" & c統計情報.EditPercent((男性人数_要介護合計 - 前年同月_男性人数_要介護合計) / 前年同月_男性人数_要介護合計 * 100, 1) & " %"
                     Else
                         .lbl男性割合_基準年月_合計.Text = "-" & c統計情報.EditPercent((前年同月_男性人数_要介護合計 - 男性人数_要介護合計) / 前年同月_男性人数_要介護合計 * 100, 1) & " %"
                     End If
+                Else
+                    .lbl男性割合_基準年月_合計.Text = " %"
                 End If
                 If 前年同月_女性人数_要介護合計 > 0 Then
                     If 女性人数_要介護合計 > 前年同月_女性人数_要介護合計 Then
@@ -509,6 +511,8 @@ Public Class cケア実績_TOP画面
                     Else
                         .lbl女性割合_基準年月_合計.Text = "-" & c統計情報.EditPercent((前年同月_女性人数_要介護合計 - 女性人数_要介護合計) / 前年同月_女性人数_要介護合計 * 100, 1) & " %"
                     End If
+                Else
+                    .lbl女性割合_基準年月_合計.Text = " %"
                 End If
             End If
         End With
@@ -609,12 +613,12 @@ Public Class cケア実績_TOP画面
                 End If
 
                 Dim cr As cCashRiyosya = mCashManager.Get利用者情報(ado.GetString("FK_利用者"))
-                m前の保険者情報 = cr.GetHokensyoInf(FCLib.DateJp.CDate(cy.内部キー), False, "")
+                Dim 保険者情報 As cCashHokensyo = cr.GetHokensyoInf(FCLib.DateJp.CDate(cy.内部キー), False, "")
 
                 ' In 居宅支援モード, users whose insurer info has IsTajigyosyo set are left out, and
                 ' their rows do not end the current user.
                 If FCLib.fc.Is居宅支援モード Then
-                    If m前の保険者情報.IsTajigyosyo = True Then
+                    If 保険者情報.IsTajigyosyo = True Then
                         ado.MoveNext()
                         Continue Do
                     End If
@@ -622,7 +626,7 @@ Public Class cケア実績_TOP画面
 
                 ' A row whose insurer info has an empty HihoNo is ignored entirely. It neither
                 ' counts nor ends the current user.
-                If "" = m前の保険者情報.HihoNo Then
+                If "" = 保険者情報.HihoNo Then
                     '適正な保険者では無い
                 Else
 
@@ -678,6 +682,7 @@ Public Class cケア実績_TOP画面
                         all全チェックUser = True
                     End If
                     前のUserNo = ado.GetString("FK_利用者")
+                    m前の保険者情報 = 保険者情報
                     ' Only rows with units above zero in 単位数_当月利用分 or 単位数_自費分 affect the flags. A
                     ' null value counts as zero through Null2Int.
                     If 0 < FCLib.mAdo.Null2Int(ado.GetInt("単位数_当月利用分")) OrElse 0 < FCLib.mAdo.Null2Int(ado.GetInt("単位数_自費分")) Then
@@ -856,7 +861,7 @@ Public Class cケア実績_TOP画面
         Dim 前年同月_hd As Integer = 0
         Dim 前年同月_勤務延べ時間数 As Double = 0
         If FCLib.fc.Isサービス提供モード AndAlso
-            (Run.MajorNo = en.タブボタン_番号.スケジュール実績) Then
+            (Run.MajorNo = en.タブボタン_番号.施設実績管理) Then
 
             c統計情報.Makeスケジュール実績作成状況リスト_提供モードの実績画面(前年同月, srv, hd, CareManagerList)
 
