@@ -487,8 +487,8 @@ Public Class c維持管理_TOP画面
 						Else
 							' A .TB_ file can be restored only on the SQL Server machine itself,
 							' and only when an install folder is recorded.
-							If sExt = sTB_Pre_ Then
-								If fc.nネットワーク関係.コンピュータ名() <> PropRes.SQL_ServerName Then
+							If UCase(sExt) = sTB_Pre_ Then
+								If UCase(fc.nネットワーク関係.コンピュータ名()) <> UCase(PropRes.SQL_ServerName) Then
 									MsgBox("復旧は、サーバー機 <" & PropRes.SQL_ServerName & "> で行ってください")
 									Return False
 								End If
