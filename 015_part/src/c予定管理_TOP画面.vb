@@ -241,6 +241,7 @@ SUPPLY2:
         For Each pic In mケアマネ行_コントロールリスト
             RemoveHandler pic.Paint, AddressOf クライアントForm_ケアマネ行_Paint
             クライアントForm.zBase棒グラフ.Controls.Remove(pic)
+            pic.Dispose()
         Next
         Me.mケアマネ行_コントロールリスト.Clear()
 
