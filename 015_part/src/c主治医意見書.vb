@@ -450,7 +450,7 @@ Public Class c主治医意見書
             .mtb身長.Clear()
             .mtb体重.Clear()
         End With
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
 
     Public Overrides Sub InvokeData2Screen()
