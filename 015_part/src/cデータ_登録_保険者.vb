@@ -65,6 +65,7 @@ Public Class cデータ_登録_保険者
 
   Public Overrides Function LoadData_Ado(ByVal adoObj As FCLib.cAdo) As Boolean
     Dim isSucc = MyBase.LoadData_Ado(adoObj)
+    Return isSucc
   End Function
 
   Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
@@ -320,6 +321,7 @@ Public Class c登録_保険者画面
       .txt保険者番号.Focus()
     End With
     Me.Notifyカテゴリ別共通リスト_非選択状態()
+    Return True
   End Function
 
   ''' <summary>
