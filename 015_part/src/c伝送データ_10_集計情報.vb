@@ -338,14 +338,14 @@ Public Class c伝送データ_10_集計情報
         Dim エラーMsg As String = "【集計情報】"
 
         If "" = 項番01_交換情報識別番号 Then
-            mエラー情報.Add(エラーMsg & エラーMsg & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF")) 'レコードの取り違え
+            mエラー情報.Add(エラーMsg & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF")) 'レコードの取り違え
         End If
 
         Dim k_項番07_サービス種類コード As String = 項番07_サービス種類コード
 
         ' The service type code must appear in the cached list of known codes.
         If Not mCashManager.mServiceSyuruiCode.Contains(k_項番07_サービス種類コード) Then
-            mエラー情報.Add(エラーMsg & エラーMsg & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF") & " 不正なサービス種類：" & k_項番07_サービス種類コード) '項番07
+            mエラー情報.Add(エラーMsg & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF") & " 不正なサービス種類：" & k_項番07_サービス種類コード) '項番07
 
         End If
 
