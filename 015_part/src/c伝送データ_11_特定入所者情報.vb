@@ -226,7 +226,7 @@ Public Class c伝送データ_11_特定入所者情報
         End If
 
         Dim iサービス種類 As Integer = fc.ToInt(Me.項番08_サービス種類コード, False)
-        If iサービス種類 <> 59 Then
+        If iサービス種類 <> 59 AndAlso 99 <> Me.項番07_レコード順次番号 Then
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF") & " 不正なサービス種類：" & iサービス種類)
         End If
         If 0 = Me.項番03_サービス提供年月 Then
@@ -245,18 +245,18 @@ Public Class c伝送データ_11_特定入所者情報
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BR") & " 番号：" & Me.項番06_被保険者番号)
         End If
 
-        If "" = Me.項番09_サービス項目コード Then
+        If "" = Me.項番09_サービス項目コード AndAlso 99 <> Me.項番07_レコード順次番号 Then
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("ZZ") & " サービス項目コードが未設定")
         End If
 
-        If 0 = Me.項番10_費用単価 Then
+        If 0 = Me.項番10_費用単価 AndAlso 99 <> Me.項番07_レコード順次番号 Then
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("ZZ") & " 費用単価が未設定")
         End If
         ' A limit above the unit cost is reported only when all three public amounts are 0.
         If Me.項番10_費用単価 < Me.項番11_負担限度額 AndAlso 0 = Me.項番18_公費1負担額 + Me.項番19_公費2負担額 + Me.項番20_公費3負担額 Then
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("ZZ") & " 負担限度額の矛盾： 費用単価=" & Me.項番10_費用単価 & " 負担限度額=" & Me.項番11_負担限度額)
         End If
-        If 0 = Me.項番12_日数 Then
+        If 0 = Me.項番12_日数 AndAlso 99 <> Me.項番07_レコード順次番号 Then
             mエラー情報.Add(h & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("ZZ") & " 日数が未設定")
         End If
         ' The cost must equal insurance plus user plus the three public amounts. For example, 費用額
