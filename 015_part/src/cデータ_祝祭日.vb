@@ -47,8 +47,8 @@ Public Class cデータ_祝祭日
                 adoObj.MoveNext()
             Loop
 
-            ReDim Preserve mHoliday(dataList.Count + 1)
-            ReDim Preserve mComment(mHoliday.Length + 1)
+            ReDim Preserve mHoliday(dataList.Count)
+            ReDim Preserve mComment(dataList.Count)
             ' Rows are copied from slot 1 to match the 1-based lookups.
             For jj = 1 To dataList.Count
                 mHoliday(jj) = dataList(jj - 1)
