@@ -55,9 +55,9 @@ Public Class cお知らせ_画面
 
 			Dim html As String
 
-			Dim reader = New IO.StreamReader(e.Result, System.Text.Encoding.UTF8)
-			html = reader.ReadToEnd
-			reader.Close() ' the feed's connection is free again for the next read
+			Using reader = New IO.StreamReader(e.Result, System.Text.Encoding.UTF8)
+				html = reader.ReadToEnd
+			End Using
 
 			writer.Write(html)
 			writer.Flush()
@@ -81,37 +81,37 @@ Public Class cお知らせ_画面
 
 			End If
 
-			Dim sr = New IO.StreamWriter(fc.aシステム関係.実行時のEXEパス & "\osirase.html", False, System.Text.Encoding.UTF8)
-			sr.WriteLine("<!DOCTYPE html>")
-			sr.WriteLine("<html>")
-			sr.WriteLine("<head>")
-			sr.WriteLine("<meta charset=""utf-8"">")
-			sr.WriteLine("<link rel=""stylesheet"" type=""text/css"" href=""osiraseStyle.css"">")
-			sr.WriteLine("</head>")
-			sr.WriteLine("<body>")
-			For Each s In result2
-				sr.WriteLine("<div class=""date-title"">")
-				sr.WriteLine($"<div class=""date"">{s.date_dt.ToShortDateString}</div>")
-				sr.WriteLine($"<div class=""title"">{WebUtility.HtmlEncode(s.title)}</div>")
-				sr.WriteLine("</div>")
+			Using sr = New IO.StreamWriter(fc.aシステム関係.実行時のEXEパス & "\osirase.html", False, System.Text.Encoding.UTF8)
+				sr.WriteLine("<!DOCTYPE html>")
+				sr.WriteLine("<html>")
+				sr.WriteLine("<head>")
+				sr.WriteLine("<meta charset=""utf-8"">")
+				sr.WriteLine("<link rel=""stylesheet"" type=""text/css"" href=""osiraseStyle.css"">")
+				sr.WriteLine("</head>")
+				sr.WriteLine("<body>")
+				For Each s In result2
+					sr.WriteLine("<div class=""date-title"">")
+					sr.WriteLine($"<div class=""date"">{s.date_dt.ToShortDateString}</div>")
+					sr.WriteLine($"<div class=""title"">{WebUtility.HtmlEncode(s.title)}</div>")
+					sr.WriteLine("</div>")
 
-				Dim content = s.content.Replace("target=""_blank""", "")
-				Dim t = content.IndexOf("<img")
-				While t <> -1
-					Dim z = content.Substring(t)
-					Dim z2 = z.IndexOf(">")
-					content = content.Remove(t, z2 + 1)
-					t = content.IndexOf("<img")
-				End While
+					Dim content = s.content.Replace("target=""_blank""", "")
+					Dim t = content.IndexOf("<img")
+					While t <> -1
+						Dim z = content.Substring(t)
+						Dim z2 = z.IndexOf(">")
+						content = content.Remove(t, z2 + 1)
+						t = content.IndexOf("<img")
+					End While
 
-				sr.WriteLine($"<div class=""content"">{content}</div>")
-				sr.WriteLine("<hr>")
-			Next
+					sr.WriteLine($"<div class=""content"">{content}</div>")
+					sr.WriteLine("<hr>")
+				Next
 
-			sr.WriteLine("</body>")
-			sr.WriteLine("</html>")
+				sr.WriteLine("</body>")
+				sr.WriteLine("</html>")
 
-			sr.Close()
+			End Using
 			クライアントForm.SuspendLayout()
 			クライアントForm.WebBrowser1.SuspendLayout()
 			クライアントForm.WebBrowser1.Visible = True
