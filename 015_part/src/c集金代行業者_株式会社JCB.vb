@@ -64,7 +64,7 @@ Public Class c集金代行業者_株式会社JCB
     Public Overrides Function f_IsDataOK_自社情報_委託者コード() As Boolean
         With Me.mデータ_Cash_自社情報
             ' Rejects an empty code or one containing non-digits.
-            If ("" = .委託者コード OrElse Not fc.s文字関係.Is全部数字(Me.mデータ_Cash_自社情報.委託者コード)) Then
+            If ("" = .委託者コード OrElse Not fc.s文字関係.Is全部数字(Me.mデータ_Cash_自社情報.委託者コード) OrElse 10 < Len(.委託者コード)) Then
                 MsgBox("委託者コードには1～10桁の数字を入力してください。")
                 Return False
             End If
