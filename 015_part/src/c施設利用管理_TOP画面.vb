@@ -211,7 +211,7 @@ Public Class c施設利用管理_TOP画面
                                 .pic背景_機能説明.Image = My.Resources.S2_New背景_施設系_施設利用管理_機能説明
                             End If
                         End If
-                    Else
+                    ElseIf fc.Is生活介護_ワイド版 Then
                         .pic背景_機能説明.Image = My.Resources.S2_生活介護ワイド版用_施設利用管理
                     End If
                     .pic背景_機能説明.BringToFront()
