@@ -147,7 +147,7 @@ Public Class cデータ_予約情報
   End Function
   Public ReadOnly Property aDebug() As String
     Get
-      Return FK_部屋コード & "(" & 名称 & ") " & 利用者名 & " " & 性別.ToString _
+      Return FK_部屋コード & "(" & 名称 & ") " & 利用者名 & " " & 性別 _
           & " 確定：" & 予約確定フラグ _
           & " " & 和暦YMD(開始日) & 開始時刻 & " ～ " & 和暦YMD(終了日) & 終了時刻 & " 予約担当者：" & 担当者名 _
           & " ベッドの種類:" & ベッドの種類 & " 利用形態：" & 利用形態
@@ -606,6 +606,7 @@ Public Class cデータ_予約情報
   Public Function f_Makeログ用_初期値項目内容() As String
     Dim Str As String
     Dim R As String = ""
+    s_init初期値項目リスト()
     For Each Str In 初期値項目リスト
       If "" = Str Then
         Continue For
