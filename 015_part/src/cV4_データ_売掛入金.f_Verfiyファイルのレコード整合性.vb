@@ -90,6 +90,7 @@ Partial Public Class cV4_データ_売掛入金
                 End If
             End If
         Next
+        If Not isエンド Then GoTo Label_不整合
         Return rtn.OK()
 
 ' Reached from any of the four order checks. The message lists which record kinds have been seen
@@ -145,7 +146,7 @@ Label_不整合:
 
         ' The mode flag just set is read by the trailer check, so it must be assigned before any
         ' record is checked. The order check runs first so that the per-record checks can rely on
-        ' the count of lines minus 3.
+        ' every data record coming before the one trailer.
         Dim rtn As c集金代行業者_エラーチェック情報
         rtn = f_Verfiyファイルのレコード整合性(i振替データList, isメッセージ表示)
         If rtn.isチェックOK Then
@@ -165,11 +166,11 @@ Label_不整合:
                     rtn = f_Verify自動引落し振替用Textファイル_1_Header部(i集金代行業者, i + 1, iRecord, isメッセージ表示)
                 Case "2"
                     rtn = f_Verify自動引落し振替用Textファイル_2_Data部(i集金代行業者, i + 1, iRecord, isメッセージ表示)
+                    i件数 += 1
                 Case "8"
-                    ' The data count is taken as all lines minus one header, one trailer and one
-                    ' end record. This holds because the integrity pass above lets each of those
-                    ' appear only once and keeps every data record between header and trailer.
-                    i件数 = i振替データList.Length - 3
+                    ' The data count is the number of data records seen before the trailer. This
+                    ' holds because the integrity pass above lets the trailer appear only once and
+                    ' keeps every data record between header and trailer.
                     rtn = f_Verify自動引落し振替用Textファイル_8_Trailer部(i集金代行業者, i + 1, iRecord, i件数, isメッセージ表示)
                 Case "9"
                     rtn = f_Verify自動引落し振替用Textファイル_9_End部(i + 1, iRecord, isメッセージ表示)
@@ -395,7 +396,7 @@ Label_不整合:
         rtn.s_チェック開始("【トレーラ・レコード】", iレコード, i行番号, 2, 2, dフィールドサイズ)
         If is項目チェックOK(rtn.f_Getフィールド値(False), dフィールドサイズ, c集金代行業者_0基本.en項目チェック.全て数字のみOK, i集金代行業者) Then
             i件数合計 = fc.ToInt(rtn.f_Getフィールド値(False), False)
-            ' iデータ_レコード数 comes from the caller as total lines minus 3.
+            ' iデータ_レコード数 comes from the caller as the data records counted before this trailer.
             If iデータ_レコード数 = i件数合計 Then
                 '件数OK
             Else
