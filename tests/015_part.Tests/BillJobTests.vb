@@ -560,6 +560,23 @@ Public Class BillJobTests
         Assert.Equal("消込済", f.My一覧SelectList1.Items.Single(Function(c) c.表示テキスト情報(0).表示テキスト = "佐藤 一郎").表示テキスト情報(4).表示テキスト)
     End Sub
 
+    ''' <summary>A bank's result file may end with the end-of-file mark (Ctrl-Z) after its end record: the file check passes it.</summary>
+    <Fact>
+    Public Sub BankResult_EndingWithTheEndOfFileMark_PassesTheFileCheck()
+        Start()
+        fc.AdoObj_Seq.ExecCmd("Update [M_登録情報_自社] Set [自動引落しを行う] = '1', [集金代行会社] = N'汎用の集金代行会社', [集金代行会社_汎用_コード区分] = '0', [集金代行会社_汎用_新規コード] = '0', [委託者コード] = '1234567890', [委託者名上] = N'ｻｸﾗｴﾝ', [取引銀行番号] = '0001', [取引銀行名] = N'ﾐｽﾞﾎ', [取引支店番号] = '001', [取引支店名] = N'ﾎﾝﾃﾝ', [預金科目] = N'1.普通預金', [口座番号] = '7654321', [振替日] = 27")
+        mCashManager.Load自社情報()
+        Dim 業者 = c集金代行業者_0基本._CreateInstance(mCashManager.mJisyaJoho, CInt(月初.ToString("yyyyMM")), Nothing, True)
+        ' Header, one record debited (19,500 yen, customer number of KY000001, result 0), trailer with the debited totals, end: 120 bytes each.
+        Dim lines = {"1910" & "1234567890" & "ｻｸﾗｴﾝ".PadRight(40) & 月初.ToString("MM") & "27" & "0001" & "ﾐｽﾞﾎ".PadRight(15) & "001" & "ﾎﾝﾃﾝ".PadRight(15) & "1" & "7654321" & Space(17),
+                     "2" & "0001" & "ﾐｽﾞﾎｷﾞﾝｺｳ".PadRight(15) & "001" & "ﾎﾝﾃﾝ".PadRight(15) & Space(4) & "1" & "1234567" & "ｻﾄｳ ｲﾁﾛｳ".PadRight(30) & "0000019500" & "0" & "00000000000000000001" & "0" & Space(8),
+                     "8" & "000001000000019500" & "000001000000019500" & "000000000000000000" & Space(65),
+                     "9" & Space(119),
+                     Chr(26)}
+        Dim rtn = cV4_データ_売掛入金.f_Verify自動引落し_振替結果消込用Textファイル(業者, lines, False)
+        Assert.True(rtn.isチェックOK, rtn.ToString)
+    End Sub
+
     <Fact>
     Public Sub ResidentsInvoiceList_NumbersWiderThanTheirColumn_KeepTheirSize()
         CalculateLastMonthAndPress(Function(f) f.btn請求一覧印刷)
