@@ -211,6 +211,44 @@ Public Class CareJobTests
         Next
     End Sub
 
+    ''' <summary>R4 ICFアセスメント: a new one's 適性より複写 takes the 適正アセスメント of the intake it is made for.</summary>
+    <Fact>
+    Public Sub R4_ICF_New_CopiesItsIntakesAssessment()
+        StartR4()
+        Dim intake = OpenR4(Of fR4_1_インテーク)(0)
+        Click(intake.btn新規)
+        Click(intake.btn保存)
+        Dim f = OpenR4(Of fR4_2_適正アセスメント)(1)
+        f.cmbアセスメント作成日.SelectedIndex = 0
+        f.MyDate2._My日付 = #2024-04-01#
+        f.txt1_医療.Text = "インスリン注射"
+        Click(f.btn保存)
+        Dim icf = OpenR4(Of fR4_6_ICFアセスメント)(5)
+        Click(icf.btn新規)
+        Click(icf.btn適性より複写)
+        Assert.Equal("インスリン注射", icf.txt1_医療.Text)
+    End Sub
+
+    ''' <summary>R4 インテーク: of two intakes, the one an ICF assessment was made for (the newer, the new-record dialog's first) is
+    ''' kept on 削除; the other one is deleted.</summary>
+    <Fact>
+    Public Sub R4_Intake_DeletedOnlyWithoutItsAssessment()
+        StartR4()
+        TwoIntakes()
+        Dim icf = OpenR4(Of fR4_6_ICFアセスメント)(5)
+        Click(icf.btn新規)
+        Click(icf.btn保存)
+        ' The list's last intake deleted twice: the older (ID000001), then the one left.
+        For i = 0 To 1
+            Dim f = OpenR4(Of fR4_1_インテーク)(0)
+            f.cmbアセスメント作成日.SelectedIndex = f.cmbアセスメント作成日.Items.Count - 1
+            Click(f.btn削除)
+        Next
+        Dim g = OpenR4(Of fR4_1_インテーク)(0)
+        Assert.Equal({"ID000002"}, g.cmbアセスメント作成日.Items.Cast(Of Object).Select(Function(o) o.ToString.Split("　"c)(1)))
+        Assert.Contains("このIDの入所後のアセスメント、総合計画書が作成されているため、削除できません。", mBoxes)
+    End Sub
+
     ''' <summary>Enters and saves both rows the assessments made, then a new one (the row of the series shown, the second); then the mistake, on the first.</summary>
     Private Function SaveTwoAndNew(Of T As Form)(page As Integer, list As Func(Of T, ComboBox), fill As Action(Of T, Integer), read As Func(Of T, String), Optional checks As Boolean = True) As List(Of String)
         Dim f = OpenR4(Of T)(page)
