@@ -89,6 +89,15 @@ Public Class CareJobTests
         Assert.Equal({"新規作成", "新規作成", "新規作成", "食種名は必須項目です。"}, mBoxes)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
     End Sub
+    ''' <summary>日常業務 苦情処理 (報告連絡's second page with [Debug] IsDebug_新報告連絡画面): the month picked in 表示開始月 is the title's.</summary>
+    <Fact>
+    Public Sub Complaints_MonthPicked_ShownInTheTitle()
+        Start(settings:="[Debug]" & vbCrLf & "IsDebug_新報告連絡画面=1" & vbCrLf)
+        Dim f = Open(Of fV4_日常生活_苦情処理)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 1)
+        f.cmb表示開始月.SelectedIndex = 0 ' April 2018, the list's first month
+        Assert.Equal({"平成", "4"}, {f.lbl年月_元号.Text, f.lbl年月_月.Text})
+    End Sub
+
     Private Const Resident As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
         "Update [M_登録情報_職員] Set [パスワード] = 'pw'" & vbLf &
         "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY0001',N'佐藤',N'一郎','1',N'男','1940-01-01')"
