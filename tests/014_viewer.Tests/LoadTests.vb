@@ -69,4 +69,24 @@ Public Class LoadTests
         Assert.Contains("1310000009 特養B", shown)
         Assert.Contains(shown, Function(x) x.StartsWith("0000000009 "))
     End Sub
+
+    ''' <summary>
+    ''' A resident with an ended certificate and the current one (no end date): the one valid in the months asked for is read.
+    ''' </summary>
+    <Fact>
+    Public Sub Get利用者情報_ReadsTheCertificateValidInTheMonths()
+        Dim db = SqlStandIn.NewDatabase("VIEWER", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [M_登録情報_保険者] ([保険者番号],[保険者名],[有効フラグ]) Values ('131016','千代田区','1')" & vbLf &
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('R1','高橋','一郎','1')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[認定の有効期間_開始],[認定の有効期間_終了]) Values ('R1','131016','0000000001','2021-04-01','2024-03-31')" & vbLf &
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[保険者番号],[被保険者番号],[認定の有効期間_開始]) Values ('R1','131016','0000000001','2024-04-01')")
+        Dim ini = Path.Combine(Path.GetTempPath(), db & ".ini")
+        File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1" & vbCrLf & "instance=SQLEXPRESS" & vbCrLf & "db=" & db & vbCrLf)
+        fc.IniFc = New cIniFile(ini)
+        PropRes.SQL_DbName = ""
+        fc._AdoObj_ReNew(False)
+
+        Dim r = New cFC利用者情報データ().Get利用者情報("0000000001", "00131016", "202404", "202503")
+        Assert.Equal("2024/04/01", r.有効期間_開始)
+    End Sub
 End Class
