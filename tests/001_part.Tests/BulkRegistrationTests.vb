@@ -165,6 +165,32 @@ Public Class BulkRegistrationTests
     End Sub
 
     ''' <summary>
+    ''' 表示条件の変更 with a ticked row saves it first; when that was the last row the screen closes, and the
+    ''' condition dialog is not opened after it.
+    ''' </summary>
+    <Fact>
+    Public Sub PaidService_ChangingTheConditionAfterTheLastRow_ClosesWithoutTheConditionDialog()
+        Dim db = NewDb("居宅", 居住サービス)
+        Dim dialogShown As Boolean = False
+        Ui.Run(Sub()
+                   Ui.When(Of 保険外サービス選択)(Sub(s) Click(s, "btn有料サービス_居宅版"))
+                   Ui.When(Of 課金単位_条件変更画面)(Sub(c)
+                                                  dialogShown = True
+                                                  c.Close()
+                                              End Sub)
+                   Ui.When(Of 保険外サービス_一括登録_有料サービス)(Sub(f)
+                                                           Dim g = Ctl(Of DataGridView)(f, "grid保険外サービス")
+                                                           g.Rows(0).Cells("税区分").Value = "課税"
+                                                           g.Rows(0).Cells("新価格_本体").Value = "1000"
+                                                           Click(f, "btn表示条件の変更")
+                                                       End Sub)
+                   Start("user")
+               End Sub)
+        Assert.False(dialogShown)
+        Assert.Equal("1100", Query(db, "select [金額] from [M_登録情報_居住サービス_201910]")(0))
+    End Sub
+
+    ''' <summary>
     ''' Welfare equipment: refused until the ministry's ceiling list from October 2019 is imported;
     ''' then a price above the ceiling is flagged, and saving skips a row another user changed.
     ''' </summary>
