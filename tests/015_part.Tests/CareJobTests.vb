@@ -89,6 +89,7 @@ Public Class CareJobTests
         Assert.Equal({"新規作成", "新規作成", "新規作成", "食種名は必須項目です。"}, mBoxes)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
     End Sub
+
     ''' <summary>日常業務 苦情処理 (報告連絡's second page with [Debug] IsDebug_新報告連絡画面): the month picked in 表示開始月 is the title's.</summary>
     <Fact>
     Public Sub Complaints_MonthPicked_ShownInTheTitle()
@@ -98,6 +99,23 @@ Public Class CareJobTests
         Assert.Equal({"平成", "4"}, {f.lbl年月_元号.Text, f.lbl年月_月.Text})
     End Sub
 
+    ''' <summary>食種: a new entry left unsaved, then a row of the list clicked: its save asked and answered Yes; the list shows the new entry too.</summary>
+    <Fact>
+    Public Sub FoodType_NewOneSavedOnClickingARow_Listed()
+        Start()
+        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        Click(f.btn新規)
+        f.txt食種名.Text = "常食"
+        f.rbt主食形態.Checked = True
+        Click(f.btn保存)
+        Click(f.btn新規)
+        f.txt食種名.Text = "きざみ食"
+        f.rbt副食形態.Checked = True
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.view食種, {New DataGridViewCellEventArgs(1, 0)})
+        Assert.Equal({"主食形態 常食", "副食形態 きざみ食"}, f.view食種.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("区分").Value & " " & r.Cells("名称").Value))
+        Assert.Equal("常食", f.txt食種名.Text)
+        Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
+    End Sub
     Private Const Resident As String = "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S1',N'山田',N'花子','1')" & vbLf &
         "Update [M_登録情報_職員] Set [パスワード] = 'pw'" & vbLf &
         "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ],[性別],[生年月日]) Values ('KY0001',N'佐藤',N'一郎','1',N'男','1940-01-01')"
