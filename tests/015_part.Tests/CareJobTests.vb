@@ -17,6 +17,8 @@ Public Class CareJobTests
     Private mAnswerNo As Boolean
     ' The file a user picks in a file dialog.
     Private mFile As String
+    ' The new-record dialog is answered with a copy of the record shown.
+    Private mCopy As Boolean
 
     Private Sub Start(Optional seed As String = "", Optional db As String = "FirstCareV7_特養", Optional settings As String = "")
         StartTests.NewDb(db, seed, settings)
@@ -43,6 +45,7 @@ Public Class CareJobTests
                                             End If
                                             Continue For
                                         End If
+                                        If mCopy AndAlso TypeOf f Is d島村_新規作成_基本Dlg Then CType(f, d島村_新規作成_基本Dlg).RadioButton2.Checked = True ' the user's choice: copy the record shown
                                         mBoxes.Add(If(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)), f.Text))
                                         Dim answer = If(If(mAnswerNo, f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "No"), Nothing), f.Controls.OfType(Of Button).First)
                                         answer.PerformClick()
@@ -166,6 +169,23 @@ Public Class CareJobTests
         For i = 1 To 2
             Click(intake.btn新規)
             Click(intake.btn保存)
+        Next
+    End Sub
+
+    ''' <summary>R4 インテーク: an intake with a family line, then a second one made as the copy the new-dialog offers; each keeps its line.</summary>
+    <Fact>
+    Public Sub R4_Intake_SavedAsACopy_BothKeepTheFamilyLine()
+        StartR4()
+        Dim f = OpenR4(Of fR4_1_インテーク)(0)
+        Click(f.btn新規)
+        Click(f.btn同居家族)
+        f.MyPanel_R4_同居家族1._MyCtls.Single.txt氏名.Text = "佐藤花子"
+        Click(f.btn保存)
+        mCopy = True
+        Click(f.btn新規)
+        Click(f.btn保存)
+        For Each id In {"000001", "000002"}
+            Assert.Equal(1, fc.AdoObj_Seq.GetRs_SelectCount("T_施設利用管理_R4_1_インテーク_同居家族", "[FK_作成ID] = '" & id & "' And [氏名] = N'佐藤花子'"))
         Next
     End Sub
 
