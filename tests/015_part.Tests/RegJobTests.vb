@@ -116,6 +116,20 @@ Public Class RegJobTests
     End Sub
 
     <Fact>
+    Public Sub OwnFacility_DebitFileName_KeepsItsFullLength()
+        Start("Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類51_老人福祉施設],[種類51_名称],[種類51_老人福祉施設_名称]) Values ('J1','1370000001',N'青空ホーム','1','1',N'青空ホーム',N'青空ホーム')")
+        fc.Is体験版ボタン押下による体験版モード = True ' as OwnFacility_TakesTheRegisteredOfficeOfItsServiceType
+        Dim f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Dim name = New String("A"c, 60) & ".txt" ' half-width, within its column's 100
+        f.TextBox8.Text = name
+        Click(mComSub.GetChildControlsList(f, True).OfType(Of Button).First(Function(b) "保存".Equals(b.Tag)))
+        Assert.Equal({"保存しますか？"}, mBoxes)
+        Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
+        f = Open(Of f登録_自社情報画面)(en.タブシート_番号.各種登録情報_自社)
+        Assert.Equal(name, f.TextBox8.Text)
+    End Sub
+
+    <Fact>
     Public Sub Insurer_SavedFromTheSheet_ListedAndShownAgain()
         Start()
         Dim f = Open(Of f登録_保険者画面)(en.タブシート_番号.各種登録情報_保険者)
