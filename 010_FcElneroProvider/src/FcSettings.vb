@@ -20,7 +20,6 @@ Module FcSettings
     ByVal lpFileName As String) As Integer
 
     ' API for error handling.
-    Private Declare Function GetLastError Lib "KERNEL32.DLL" () As Integer
     Private Declare Function FormatMessage Lib "KERNEL32.DLL" Alias "FormatMessageA" ( _
         ByVal dwFlags As Integer, _
         ByRef lpSource As IntPtr, _

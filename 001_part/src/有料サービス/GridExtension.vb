@@ -378,16 +378,12 @@ Namespace 有料サービス
         <System.Runtime.CompilerServices.Extension>
         Public Function エラー項目を洗い出しエラーメッセージを生成(ByVal dgv As DataGridView) As String
             'エラーが発生している行と列を探してエラーのリストを作る
-            Dim errRowIndex As Integer = 0
             ' This counts error cells across all rows, not per row.
             Dim errCellCount As Integer = 0
             Dim errDescCount As Integer = 0
             Dim descList As New List(Of String)
 
             For Each row As DataGridViewRow In dgv.Rows
-                ' This is the 1-based position of the row being visited, including rows without
-                ' errors.
-                errRowIndex += 1
                 'エラーが発生していれば
                 If Not String.IsNullOrEmpty(row.ErrorText) Then
                     '該当箇所を洗い出す

@@ -188,14 +188,11 @@ Public Module _grid福祉用具Extension
     ''' </summary>
     <Extension()>
     Public Function エラー項目を洗い出しエラーメッセージを生成(dgv As DataGridView) As String
-        ' rowIndex is the 1-based position among all rows, not among rows that have errors.
-        Dim rowIndex As Integer = 0
         Dim 事前エラーセル数 As Integer = 0
         Dim 事前エラーあり行数Index As Integer = 0
         Dim エラー詳細リスト As New List(Of String)
 
         For Each row As DataGridViewRow In dgv.Rows
-            rowIndex += 1
             If String.IsNullOrEmpty(row.ErrorText) Then Continue For
 
             Dim sb As New StringBuilder
