@@ -703,6 +703,7 @@ Public Class c請求_月単位情報
         i = 0
         For Each c月単位情報 As c請求_月単位情報 In inList
             With c月単位情報
+                out利用者_月単位情報(i) = c月単位情報
                 i += 1
                 If .XX_対象年月 = Me.XX_対象年月 Then
                     out利用者_月単位情報(i) = Me
@@ -711,6 +712,7 @@ Public Class c請求_月単位情報
             End With
         Next
 
+        ReDim Preserve out利用者_月単位情報(i - 1)
         Return out利用者_月単位情報
     End Function
 
