@@ -149,6 +149,8 @@ Public Class c請求_負担額減額
         For Each m1 In oFor
             If fc.ToInt(m1.制度, False) = fc.ToInt(oItem.制度, False) Then
                 If m1.m期間判定用_開始日 < oItem.有効期間_開始 Then
+                    oItem.m期間判定用_開始日 = oItem.有効期間_開始
+                    oItem.有効期間_開始 = m対象年月の初日
                     io減額認定リスト(oFor._pInt処理中Index) = oItem
                 End If
                 Exit Sub
