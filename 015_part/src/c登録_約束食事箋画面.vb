@@ -497,7 +497,7 @@ Public Class c登録_約束食事箋画面
             クライアントForm.cmbBtn主食.Parent.Enabled = True 'コンボが非表示状態なので、親のボタンのEnabledを制御
 
             ' Answering No keeps the current default values.
-            If MsgBox("完食時値にデフォルト値を設定しますか？" & vbCr & "主食初期値は「○」、他の項目は「×」をセットします。", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.No Then Exit Sub
+            If MsgBox("完食時値にデフォルト値を設定しますか？" & vbCr & "主食初期値は「○」、他の項目は「×」をセットします。", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
             '初期値は主食を○や、残りの食事すべてを×にする機能追加
             '主食 2だけある時
