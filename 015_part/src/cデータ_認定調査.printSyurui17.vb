@@ -236,8 +236,8 @@ Partial Public Class cデータ_認定調査
                     End Select
                 End With
 
-                ' A "・" separator follows only the first seven choices.
-                If j < 7 Then
+                ' A "・" separator follows each choice that has another choice after it.
+                If j < 9 AndAlso a67(i, j + 1) <> "" Then
                     orgCell = orgCell.CellCopy(orgCell, pdList, en.印刷セル_コピー方向.右)
                     With orgCell
                         .width = 40
@@ -288,7 +288,7 @@ Partial Public Class cデータ_認定調査
         End With
         If UBound(aStr) > 2 Then '改行ありの時
             For i = 2 To UBound(aStr)
-                orgCell = orgCell.CellCopy(pOrgCell, pdList, en.印刷セル_コピー方向.下)
+                orgCell = orgCell.CellCopy(orgCell, pdList, en.印刷セル_コピー方向.下)
                 With orgCell
                     .Text1 = aStr(i)
                 End With
