@@ -58,7 +58,7 @@ tArray(6) = New c樹形図(ad_蓋然性.L3_4_日常の意思決定.ToString _
                   , New Double() {2, 3, 4} _
                   , ad_蓋然性.L4_4_薬の内服.ToString)
 tArray(7) = New c樹形図(ad_蓋然性.L4_1_認知機能.ToString _
-                  , 中間評価項目5_社会生活への適応 _
+                  , 中間評価項目3_認知機能 _
                   , New Double() {90.7} _
                   , "99.4" _
                   , New Double() {0} _
