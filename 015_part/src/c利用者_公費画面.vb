@@ -106,7 +106,7 @@ Public Class c利用者_公費画面
 
         ' InvokeClearData greys the labels through dcLblサービス種類リスト, so the dictionary has to be
         ' built before this call.
-        MyBase.InvokeClearData()
+        Me.InvokeClearData()
 
         Me.クライアントForm.lst公費.ListIndex = -1
 
@@ -661,7 +661,7 @@ Public Class c利用者_公費画面
         With Me.クライアントForm
             ' After the base class sets the radio buttons, the checked one's handler runs again to
             ' refresh the scheme labels.
-            For Each rdo As RadioButton In New RadioButton() {.RadioButton1, .radio結核予防_廃止, .RadioButton3, _
+            For Each rdo As RadioButton In New RadioButton() {.RadioButton1, .RadioButton2, .radio結核予防_廃止, .RadioButton3, _
                         .RadioButton4, .RadioButton5, .RadioButton6, .RadioButton18, .RadioButton7, .RadioButton8, _
                         .RadioButton9, .RadioButton10, .RadioButton11, .RadioButton12, _
                         .RadioButton13, .RadioButton14, .RadioButton15, .RadioButton16, .RadioButton17}
