@@ -181,7 +181,7 @@ Partial Public Class c印刷_利用者請求書
         cell = cell0.CellCopy(pdList, en.印刷セル_コピー方向.下右)
         With cell
             .top += 30
-            .Text1 = "〒" & seikyusyoData.請求書送付先_郵便番号
+            .Text1 = "〒" & seikyusyoData.サービス提供_所在地_郵便番号
         End With
 
         cell = cell.CellCopy(pdList, en.印刷セル_コピー方向.下右)
