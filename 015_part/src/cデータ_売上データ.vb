@@ -372,9 +372,7 @@ Public Class cデータ_売上データ
                 .利用者カナ名 = seikyu.氏名_カナ
                 .性別 = ra.seibetu
                 .生年月日 = ra.birth
-                ' DateDiff with DateInterval.Year counts calendar-year boundaries crossed. It
-                ' ignores the birthday, so the age can be one year higher than the exact age.
-                .年齢 = DateDiff(DateInterval.Year, ra.birth, cデータ_請求_利用者請求書.請求対象年月)
+                .年齢 = fc.d日付関係.年齢(ra.birth, cデータ_請求_利用者請求書.請求対象年月)
                 .利用者負担段階 = ""
                 ' An insured number starting with H always gives 第1段階, whatever 特定入所者_第n段階 holds.
                 If 0 < seikyu.特定入所者_第n段階 Then
@@ -1326,7 +1324,7 @@ Public Class cデータ_売上データ
                 End If
 
                 .コード = M.項番09_サービス項目コード
-                Dim jigyo As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get認証適用後のサービス種類別自社FK_事業所List(Mid(.コード, 1, 2)))
+                Dim jigyo As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get認証適用後のサービス種類別自社FK_事業所List(.サービス種類))
                 .FK_事業所 = jigyo.PK_サービス事業者
                 .事業所番号 = jigyo.事業所番号
                 .名称 = f_get特定入所者サービス費_サービス名称(.コード)
