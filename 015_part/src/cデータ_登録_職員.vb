@@ -259,6 +259,7 @@ Public Class cデータ_登録_職員
         m更新チェック用_職員コード = ""
         If MyBase.LoadData_Ado(adoObj) = True Then
             m更新チェック用_職員コード = 職員コード
+            LoadData_Ado = True
             ' A loaded record with 種類11_訪問介護 set always comes up with 担当業務_訪問介護員 checked. This
             ' step only sets the flag and never clears it.
             If 種類11_訪問介護 Then
@@ -340,7 +341,9 @@ Public Class cデータ_登録_職員
         種類51_老人福祉施設 = If(職員区分51 = "" OrElse 職員区分51 = "なし", False, True)
         種類54_小規模特養 = If(職員区分54 = "" OrElse 職員区分54 = "なし", False, True)
         ' R6.3.25 ADD START
-        種類54_小規模特養 = If(職員区分54 = "" OrElse 職員区分54 = "なし", False, True)
+        種類38_短期痴呆共同 = If(職員区分38 = "" OrElse 職員区分38 = "なし", False, True)
+        種類27_短期特定施設 = If(職員区分27 = "" OrElse 職員区分27 = "なし", False, True)
+        種類28_短期地域密着型特定施設 = If(職員区分28 = "" OrElse 職員区分28 = "なし", False, True)
         ' R6.3.25 ADD E N D
 
         '介護医療院
