@@ -719,7 +719,7 @@ Public Class c登録_自社情報画面
                 Else
                     ' IsNumeric keeps a non-numeric code away from the 新認証 index, where the string
                     ' is converted to an integer.
-                    If IsNumeric(svs(i)) AndAlso 新認証(svs(i)) Then
+                    If IsNumeric(svs(i)) AndAlso 新認証(svs(i)) AndAlso Not serviceSyuruis(i) Is Nothing Then
                         serviceSyuruis(i).ForeColor = Color.Blue
                     Else
                         If Not serviceSyuruis(i) Is Nothing Then
@@ -915,8 +915,9 @@ Public Class c登録_自社情報画面
     End Sub
 
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
+        Dim rtn As Boolean = MyBase.InvokeClearData()
         Me.Notifyカテゴリ別共通リスト_非選択状態()
+        Return rtn
     End Function
     Public Sub InvokeLoadData(Optional ByVal findStr As String = "", _
             Optional ByVal key1 As String = "", _
@@ -933,7 +934,7 @@ Public Class c登録_自社情報画面
         If key4 <> "" Then mKey4 = key4
         If orderStr <> "" Then mOrderStr = orderStr
         With mData
-            .LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+            .LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
         End With
 
         ' This is called directly because loading may leave the checkbox value unchanged. In that
