@@ -175,23 +175,23 @@ Partial Public Class c利用者_プロパティ
                 If 0 < w外泊対応実績.Get日付(i予定または実績, i日付, wオプション) Then
                     i結果.Add(wオプション)
                 End If
-                w一日 = Me(i日付)
-                If w一日 IsNot Nothing Then
-                    With w一日
-                        ' Short-term intensive rehab counts only when the day's value is 2 or
-                        ' more.
-                        If 2 <= fc.ToInt(._p加減算_保リハ〇_短期集中リハ加算) Then
-                            i結果.Add(cV4_月間スケジュール52_保健施設.Code短期集中リハ加算)
-                        End If
-                        If ._p加減算_保リ〇_認知症短期集中リハ加算 Then
-                            i結果.Add(cV4_月間スケジュール52_保健施設.Code認知症短期集中リハ加算)
-                        End If
-                        If ._p加減算_老健リ〇_個別リハビリ加算 Then
-                            i結果.Add(cV4_月間スケジュール22_短期老健.Code個別リハビリ加算)
-                        End If
-                    End With
-                End If
             Next
+            w一日 = Me(i日付)
+            If w一日 IsNot Nothing Then
+                With w一日
+                    ' Short-term intensive rehab counts only when the day's value is 2 or
+                    ' more.
+                    If 2 <= fc.ToInt(._p加減算_保リハ〇_短期集中リハ加算) Then
+                        i結果.Add(cV4_月間スケジュール52_保健施設.Code短期集中リハ加算)
+                    End If
+                    If ._p加減算_保リ〇_認知症短期集中リハ加算 Then
+                        i結果.Add(cV4_月間スケジュール52_保健施設.Code認知症短期集中リハ加算)
+                    End If
+                    If ._p加減算_老健リ〇_個別リハビリ加算 Then
+                        i結果.Add(cV4_月間スケジュール22_短期老健.Code個別リハビリ加算)
+                    End If
+                End With
+            End If
         End If
         Return i結果
     End Function
@@ -279,7 +279,7 @@ Partial Public Class c利用者_プロパティ
                 If 22 = i提供票データ.intサービス種類 AndAlso 0 < i提供票データ.Get日付(i予定または実績, i日付) Then
                     If 0 < i提供票データ.Get日付(i予定または実績, i日付, cV4_月間スケジュール22_短期老健.Code重度療養管理加算) Then
                         i摘要 = i提供票データ.get__対象_短期系_重度療養管理加算の摘要(i予定または実績)
-                        If "" <> i摘要 Then Exit For
+                        If "" <> i摘要 Then Return i摘要
                     End If
                 End If
             Next
@@ -341,7 +341,7 @@ Partial Public Class c利用者_プロパティ
                 If 21 = i提供票データ.intサービス種類 AndAlso 0 < i提供票データ.Get日付(i予定または実績, i日付) Then
                     If 0 < i提供票データ.Get日付(i予定または実績, i日付, cV4_月間スケジュール21_短期生活.Code医療連携強化加算) Then
                         i摘要 = i提供票データ.get__対象_短期21_医療連携強化加算の摘要(i予定または実績)
-                        If "" <> i摘要 Then Exit For
+                        If "" <> i摘要 Then Return i摘要
                     End If
                 End If
             Next
