@@ -528,7 +528,8 @@ Public Class c印刷_実績集計印刷
     Private Function Calc割合(ByVal d対象数 As Integer, ByVal d全体数 As Integer) As Double
         ' VB's / always returns Double, so the Integer overload still divides exactly. For
         ' example, 1 of 16 gives 6.25, which AwayFromZero rounds to 6.3 (banker's rounding would
-        ' give 6.2). A zero total gives 0/0 = NaN rather than an exception.
+        ' give 6.2). A zero total gives 0.
+        If d全体数 = 0 Then Return 0
         Calc割合 = Round((d対象数 / d全体数) * 100, 1, MidpointRounding.AwayFromZero)
     End Function
 
@@ -537,6 +538,7 @@ Public Class c印刷_実績集計印刷
     ''' hours gives 37.5.
     ''' </summary>
     Private Function Calc割合(ByVal d対象時間 As Double, ByVal d全体数 As Double) As Double
+        If d全体数 = 0 Then Return 0
         Calc割合 = Round((d対象時間 / d全体数) * 100, 1, MidpointRounding.AwayFromZero)
     End Function
 
