@@ -51,26 +51,29 @@ Public Class c食事課金_実績展開Manager
 
         adoObj = fc.AdoObj_Upd
         adoObj = mLock.LockDB(en.LOCK_TYPE.居住者毎)
+        Try
+            ' True only for the first resident passed to s_Calc月展開用の請求計算, then cleared at the end of
+            ' each pass.
+            Dim b最初 As Boolean = True
+            Dim cプロパティ利用者 As c利用者_プロパティ
+            Dim 請求計算用情報 As cV4_請求_利用者情報
+            Dim 月初めから賞味単位情報都市 As cV4_請求_月単位情報
+            Dim X年月の単位数101 As List(Of cV4_単位数管理DB_データ)
+            For Each riyosyaFkKey In listRiyosyaFkKey
+                請求計算用情報 = Nothing
+                cプロパティ利用者 = Nothing
+                月初めから賞味単位情報都市 = Nothing
+                X年月の単位数101 = Nothing
+                d実績の一括月展開.s_Calc月展開用の請求計算(adoObj, riyosyaFkKey, fc.d日付関係.西暦YM_Int(targetNengetsu), 請求計算用情報, X年月の単位数101, cプロパティ利用者, 月初めから賞味単位情報都市, b最初, 0, True)
 
-        ' True only for the first resident passed to s_Calc月展開用の請求計算, then cleared at the end of
-        ' each pass.
-        Dim b最初 As Boolean = True
-        Dim cプロパティ利用者 As c利用者_プロパティ
-        Dim 請求計算用情報 As cV4_請求_利用者情報
-        Dim 月初めから賞味単位情報都市 As cV4_請求_月単位情報
-        Dim X年月の単位数101 As List(Of cV4_単位数管理DB_データ)
-        For Each riyosyaFkKey In listRiyosyaFkKey
-            請求計算用情報 = Nothing
-            cプロパティ利用者 = Nothing
-            月初めから賞味単位情報都市 = Nothing
-            X年月の単位数101 = Nothing
-            d実績の一括月展開.s_Calc月展開用の請求計算(adoObj, riyosyaFkKey, fc.d日付関係.西暦YM_Int(targetNengetsu), 請求計算用情報, X年月の単位数101, cプロパティ利用者, 月初めから賞味単位情報都市, b最初, 0, True)
-
-            deploy居住サービスTo実績(adoObj, cプロパティ利用者.f_Make居住サービス_食事毎_展開(dic食事課金))
-            b最初 = False
-        Next
-
-        mLock.UnLockDB(adoObj, "", Date.MinValue)
+                deploy居住サービスTo実績(adoObj, cプロパティ利用者.f_Make居住サービス_食事毎_展開(dic食事課金))
+                b最初 = False
+            Next
+            mLock.UnLockDB(adoObj, "", Date.MinValue)
+        Catch
+            mLock.CancelLockDB(adoObj)
+            Throw
+        End Try
     End Sub
     Private Sub deploy居住サービスTo実績(adoObj As cAdo, i居住サービスデータ_リスト As List(Of cデータ_居住利用))
         Dim b0件の事業所がある場合のみ対応 As Boolean = False
