@@ -22,6 +22,7 @@ Public Class cデータ_登録_祝祭日
     Public Overrides Function LoadData_Ado(ByVal adoObj As cAdo) As Boolean
 
         Dim ret As Boolean = MyBase.LoadData_Ado(adoObj)
+        Return ret
     End Function
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
         Return False
