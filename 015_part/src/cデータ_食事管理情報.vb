@@ -289,7 +289,7 @@ Public Class cデータ_食事管理情報
             期間_終了_食事 = 期間_終了_食事 & "食"
         End If
 
-        Exit Function
+        Return xRetB
 
 
     End Function
