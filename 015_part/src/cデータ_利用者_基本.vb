@@ -288,6 +288,7 @@ Public Class cデータ_利用者_基本
                     _入退所情報リスト.Add(dat)
                 End If
             End If
+            Return True
 
         End If
 
