@@ -34,7 +34,10 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
 
     Public Overrides Function PrintData(Optional defaultTblName As String = "", Optional defaultUniqueKey As String = "") As Boolean
         Dim dialog As New c印刷ダイアログ_利用申込一式
-        dialog.クライアントForm.ShowDialog()
+        c印刷ダイアログ_利用申込一式.Is印刷Ok = False
+        Using frm As d利用申込一式印刷 = dialog.クライアントForm
+            frm.ShowDialog()
+        End Using
         Dim result As Boolean
         ' The dialog reports its choices through Shared fields, so they are read here after
         ' ShowDialog returns rather than from the dialog instance.
@@ -54,6 +57,7 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
                 Call cデータ_苦情処理.Print問い合わせ_苦情受付票(Me)
             End If
             preview.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
+            result = True
         End If
         Return result
     End Function
@@ -139,6 +143,7 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
         End With
         '取り込み文章の表示-----------------------------------
         Dim moto As String = fc.s文字関係.AddTail(fc.aシステム関係.実行時のEXEパス, "\") & "\利用申込\"
+        sen = New String() {String.Empty}
         If fc.fファイル関係.Isフォルダが存在(moto) Then
             If fc.fファイル関係.Isファイルが存在(moto & "施設_送付文章_タイトル.txt") Then
                 ' Encoding.Default is the system ANSI code page, so the text files must be saved
@@ -146,7 +151,7 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
                 sen = System.IO.File.ReadAllLines(moto & "施設_送付文章_タイトル.txt", System.Text.Encoding.Default)
             End If
         Else
-            ' Printing continues after the message, using whatever text sen already holds.
+            ' Printing continues after the message, with an empty title.
             MsgBox("フォルダ「利用申込」が存在しません")
         End If
         ' Only the first element is kept and used as the centred title.
@@ -163,9 +168,9 @@ Public Class cデータ_施設利用管理_問合せ : Inherits cデータ_基�
             .AttrLine = False : .NoFrame = False
             .top += 100 : .height = 1600
         End With
+        sen = New String() {}
         If fc.fファイル関係.Isファイルが存在(moto & "施設_送付文章_内容.txt") Then
-            ' If this file is absent, sen keeps whatever it held before, and the loop prints that
-            ' instead.
+            ' If this file is absent, sen stays empty, and the loop prints no body lines.
             sen = System.IO.File.ReadAllLines(moto & "施設_送付文章_内容.txt", System.Text.Encoding.Default)
         End If
 
