@@ -584,7 +584,7 @@ Public Class cデータ_登録_自社情報
         jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(Me.自己_PK_事業所_2A)
         Me.自己_事業所番号_2A = jjV2.事業所番号
         Set事業所情報("2A", jjV2)
-        jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(Me.自己_PK_事業所_2A)
+        jjV2 = mCashManager.Get_サービス事業所情報_PK_Key(Me.自己_PK_事業所_2B)
         Me.自己_事業所番号_2B = jjV2.事業所番号
         Set事業所情報("2B", jjV2)
 
