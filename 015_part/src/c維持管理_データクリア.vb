@@ -91,7 +91,13 @@ Public Class c維持管理_データクリア
 
 		クライアントForm.lblMsg.Text = "削除中"
 		'データの削除
-		If DeleteData() = False Then Exit Sub
+		If DeleteData() = False Then
+			'ボタンのロックを解除
+			クライアントForm.PanelUser.Enabled = True
+			クライアントForm.btnキャンセル.Enabled = True
+			クライアントForm.btn初期化.Enabled = True
+			Exit Sub
+		End If
 
 
 		'データクリア後、再起動
