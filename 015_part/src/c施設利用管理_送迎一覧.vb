@@ -539,7 +539,9 @@ Public Class c施設利用管理_送迎一覧
                     Dim ra() As Region = g.MeasureCharacterRanges(s, e.CellStyle.Font, e.CellBounds, fmt)
                     Dim color As Color = If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
 
-                    g.DrawString(m.Groups(1).Value, e.CellStyle.Font, New SolidBrush(color), ra(0).GetBounds(g).Location)
+                    Using br As New SolidBrush(color)
+                        g.DrawString(m.Groups(1).Value, e.CellStyle.Font, br, ra(0).GetBounds(g).Location)
+                    End Using
                     g.DrawString(m.Groups(2).Value, e.CellStyle.Font, Brushes.Red, ra(1).GetBounds(g).Location)
 
                 End Using
