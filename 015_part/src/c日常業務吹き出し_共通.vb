@@ -146,7 +146,7 @@ Public MustInherit Class c日常業務吹き出し_共通
 						画面_lbl姓名.ForeColor = Color.FromArgb(192, 0, 0)
 					End If
 
-					If "" = .更新キー Then
+					If "" = .更新キー AndAlso 画面_削除_ボタン IsNot Nothing Then
 						画面_削除_ボタン.Enabled = False
 					End If
 				End With
