@@ -35,15 +35,17 @@ Public Class c印刷_データ_カレンダ
         End If
 
         ' Slot 0 is kept for the stay entry, so searching starts at 1. If all 16 slots of the day
-        ' are taken, n番号 ends at 17 and the record is dropped without notice. A stay is dropped
-        ' too, even though it only writes slot 0.
+        ' are taken, n番号 ends at 17 and the record is dropped without notice. A stay is still
+        ' written, since it only writes slot 0.
         For n番号 = 1 To 16
             If UserCalendarData(n日, n番号).serviceSyurui = 0 Then
                 Exit For
             End If
         Next
 
-        If n番号 > 16 Then
+        If n番号 > 16 And Not (service種類 = 38 Or service種類 = 39 _
+                    Or ((service種類 = 73 Or service種類 = 75) And isSyukuhaku = True) _
+                    Or (21 <= service種類 And service種類 <= 26)) Then
         Else
             If service種類 = 17 Or service種類 = 67 Then
                 UserCalendarData(n日, n番号).ServiceTaikei = "7"
