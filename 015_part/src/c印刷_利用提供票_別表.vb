@@ -254,10 +254,12 @@ next_createNewDb月単位情報:
                         .Text = "[ " & riyosya.simei & " ] さんを計算中です... (" & i現在数 & "/" & i件数 & ")"
                         .Refresh()
                     End With
-                    With pBar
-                        .Value = i現在数
-                        .Refresh()
-                    End With
+                    If Not pBar Is Nothing Then
+                        With pBar
+                            .Value = i現在数
+                            .Refresh()
+                        End With
+                    End If
                 End If
 
                 ' Actual prints load only the actual data. Plan prints load the month including
