@@ -387,8 +387,8 @@ Public Class c一覧表示_データクラス
                 myValue = DisガイドラインDate
                 otherValue = other.DisガイドラインDate
             Case en.一覧_ソート_Mode.アセスメント_日付_基本調査票
-                myValue = Dis担当者会議Date
-                otherValue = other.Dis担当者会議Date
+                myValue = Dis基本調査票Date
+                otherValue = other.Dis基本調査票Date
 
             Case en.一覧_ソート_Mode.提供サービス計画_日付
                 myValue = Dis提供サービス計画Date
