@@ -658,7 +658,7 @@ Public Class cデータ_計画書_計画書3
             With pd
                 .FontColor = boxback
                 Select Case w
-                    Case 2, 4, 14, 18 : .FontColor = Color.Black
+                    Case 2, 4, 8, 14, 18 : .FontColor = Color.Black
                 End Select
                 .AttrLine = True
                 .FrameBold = 1
@@ -705,10 +705,10 @@ Public Class cデータ_計画書_計画書3
                 ' example, 90 minutes gives 85.5, which rounds to 86.
                 .height = Math.Max(CInt(pdy時間 / 2), CInt(DateDiff("n", aw.サービス開始日時, aw.サービス終了日時) / 60 * pdy時間))
 
-                ' Boxes are cut off at 1580 so a late or long entry cannot run past the bottom of
-                ' the grid.
-                If .top + .height > 1580 Then
-                    .height = Math.Max(0, 1580 - .top)
+                ' Boxes are cut off at the bottom of the 24-hour grid so a late or long entry
+                ' cannot run past it.
+                If .top + .height > sY + pdy時間 * 24 Then
+                    .height = Math.Max(0, sY + pdy時間 * 24 - .top)
                 End If
                 .BackColor = System.Drawing.Color.FromArgb(232, 232, 232)
                 .FrameBold = 10
