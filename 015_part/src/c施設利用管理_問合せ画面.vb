@@ -178,8 +178,9 @@ Public Class c施設利用管理_問合せ画面
                 If 0 <= .lst問合せ.ListIndex Then
                     data = New cデータ_施設利用管理_問合せ
                     cデータ_基本.CopyTo(Me.mData, data)
-                    ' The list index is used directly as an index into mViewList.
-                    mViewList(.lst問合せ.ListIndex) = data
+                    ' The mViewList entry is found by 更新キー, since hidden rows may be skipped in the list.
+                    Dim idx As Integer = viewListIndex(data.更新キー)
+                    If 0 <= idx Then mViewList(idx) = data
                     .lst問合せ.List(.lst問合せ.ListIndex) = editLine(data)
                 End If
             End With
@@ -283,8 +284,9 @@ Public Class c施設利用管理_問合せ画面
                 If 0 <= .ListIndex Then
                     data = New cデータ_施設利用管理_問合せ
                     cデータ_基本.CopyTo(mData, data)
-                    mViewList(.ListIndex) = data
-                    .List(.ListIndex) = editLine(mViewList(.ListIndex))
+                    Dim idx As Integer = viewListIndex(data.更新キー)
+                    If 0 <= idx Then mViewList(idx) = data
+                    .List(.ListIndex) = editLine(data)
                 End If
 
             End With
@@ -705,6 +707,14 @@ _Pass:
 
 
         Return ret
+    End Function
+
+    Private Function viewListIndex(key As String) As Integer
+        If mViewList Is Nothing Then Return -1
+        For i As Integer = 0 To mViewList.Length - 1
+            If mViewList(i) IsNot Nothing AndAlso mViewList(i).更新キー = key Then Return i
+        Next
+        Return -1
     End Function
 
     Private Sub List2MySelectList()
