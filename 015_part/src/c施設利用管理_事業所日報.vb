@@ -486,7 +486,10 @@ Public Class c施設利用管理_事業所日報
                 iLen = 分割データ(i).Length
                 ' Lines under 3 characters cannot hold a prefix, and Substring(0, 3) would throw
                 ' on them.
-                If iLen < 3 Then Continue For
+                If iLen < 3 Then
+                    iPos += iLen + 1
+                    Continue For
+                End If
                 .Txt更新履歴.Select(iPos, iLen)
                 If 分割データ(i).Substring(0, 3) = "発行：" Then
                     .Txt更新履歴.SelectionColor = Color.Red
