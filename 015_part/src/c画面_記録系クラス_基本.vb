@@ -727,7 +727,7 @@ BreakPoint:
 
         'データ上での行位置を探求する。
         For Idx_selected = 0 To 行データリスト.Count - 1
-            If m画面_詳細_選択行.行番号 = 行データリスト(Idx_selected).行番号 Then
+            If m画面_詳細_選択行._更新キー = 行データリスト(Idx_selected).更新キー Then
                 Exit For
             End If
         Next
@@ -776,7 +776,7 @@ BreakPoint:
 
         'データ上での行位置を探求する。
         For Idx_selected = 0 To 行データリスト.Count
-            If m画面_詳細_選択行.行番号 = 行データリスト(Idx_selected).行番号 Then
+            If m画面_詳細_選択行._更新キー = 行データリスト(Idx_selected).更新キー Then
                 Exit For
             End If
         Next
@@ -992,6 +992,7 @@ BreakPoint:
 
         If Me.行データ検索後リスト.Count = Me.表示開始行数 Then
             Me.表示開始行数 = Me.表示開始行数 - Me.表示行数
+            Me.表示開始桁 -= 1
         End If
         Call 行Screen2Data()
 
