@@ -154,6 +154,9 @@ Public Class c印刷_利用者請求_一覧表
                 ' Each group's last page is closed here, so the next group starts on a new page.
                 ' Page numbers keep running across groups.
                 page_cnt = page_cnt + 1
+            ElseIf Is支払方法_対応 AndAlso i = i請求計算結果_利用者リスト.Count - 1 AndAlso m印刷処理.PrintDataListOfList.Count > 0 Then
+                ' The last group had no rows, so the grand total goes onto the last page already printed.
+                print_利用者請求一覧表_Footer(m印刷処理.PrintDataListOfList(m印刷処理.PrintDataListOfList.Count - 1), top各ページ頭位置, Print_top, "総合計", kingaku_保険3, kingaku_自費3, kingaku_付帯3, kingaku_請求3)
             End If
             If Is支払方法_対応 = False Then Exit For
         Next
