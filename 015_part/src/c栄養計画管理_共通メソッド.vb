@@ -8,7 +8,7 @@ Public Class c栄養計画管理_共通メソッド
         Dim bai As Double
         bai = 10 ^ 桁数 'かけ数
         ' Fix truncates toward zero: 20.57 at 1 digit gives 20.5, and -1.25 gives -1.2.
-        Calc切り捨て = Fix(Value * bai) / bai
+        Calc切り捨て = CDbl(Fix(CDec(Value) * CDec(bai)) / CDec(bai))
     End Function
 
     Public Shared Function Conv整数小数(ByVal 整数 As String, ByVal 小数 As String) As Double
