@@ -290,6 +290,7 @@ Public Class c予定管理_食事登録状況一覧
         ElseIf id.被保険者証データ.IsYobo Then
             文字色 = 文字色_介護予防
         End If
+        Dim 文字色_利用者 As Color = 文字色
 
         Dim 表示位置 As Integer = 2
         Dim 表示文字 As String
@@ -334,7 +335,7 @@ Public Class c予定管理_食事登録状況一覧
 
             '利用者名
             表示位置 = 285
-            Create表示項目(cd, fc.s文字関係.Mid_半角文字数指定(id.Dis利用者名, 15, False), 表示位置, 文字色, False, False, 9)
+            Create表示項目(cd, fc.s文字関係.Mid_半角文字数指定(id.Dis利用者名, 15, False), 表示位置, 文字色_利用者, False, False, 9)
 
             '約束食事箋
             表示位置 = 384
@@ -684,7 +685,7 @@ Public Class c予定管理_食事登録状況一覧
     '-------------------------------------------------------------------------
     '----------------------------------------
     Private Sub evBtn食事一覧CSV出力Click(sender As Object, e As EventArgs)
-        Dim dlg As New dlg食事一覧CSV出力
+        Using dlg As New dlg食事一覧CSV出力
 
         With dlg
             .m対象年月日 = クライアントForm.date基準年月日._My日付
@@ -1085,24 +1086,24 @@ Public Class c予定管理_食事登録状況一覧
                     RowData.利用者氏名 & """,""" & _
                     RowData.利用サービス & """,""" & _
                     RowData.区分 & """,""" & _
-                    RowData.理由 & """,""" & _
+                    CSV項目(RowData.理由) & """,""" & _
                     RowData.約束食事箋番号 & """,""" & _
                     RowData.約束食事箋名称 & """,""" & _
                     CStr(IIf(RowData.約束食事箋療養食有無, "療養食", "")) & """,""" & _
                     RowData.摂食方法 & """,""" & _
                     RowData.主食区分 & """,""" & _
                     RowData.主食区分_主食量 & """,""" & _
-                    RowData.主食区分_備考 & """,""" & _
+                    CSV項目(RowData.主食区分_備考) & """,""" & _
                     RowData.主食区分_パン食時 & """,""" & _
-                    RowData.主食区分_パン食時_備考 & """,""" & _
+                    CSV項目(RowData.主食区分_パン食時_備考) & """,""" & _
                     RowData.副食形態 & """,""" & _
-                    RowData.副食形態_備考 & """,""" & _
+                    CSV項目(RowData.副食形態_備考) & """,""" & _
                     RowData.使用道具 & """,""" & _
                     RowData.フロア & """,""" & _
                     RowData.食事区分 & """,""" & _
-                    RowData.病名 & """,""" & _
-                    RowData.備考 & """,""" & _
-                    RowData.注意事項 & """"
+                    CSV項目(RowData.病名) & """,""" & _
+                    CSV項目(RowData.備考) & """,""" & _
+                    CSV項目(RowData.注意事項) & """"
                 sb.Append(行データ & vbCrLf)
             Next
             Try
@@ -1117,7 +1118,13 @@ Public Class c予定管理_食事登録状況一覧
                 MsgBox("CSVファイルの出力に失敗しました。 - " & ex.Message)
             End Try
         End With
+        End Using
     End Sub
+
+    Private Function CSV項目(ByVal s As String) As String
+        If s Is Nothing Then Return ""
+        Return s.Replace("""", """""")
+    End Function
 
     ''' <summary>
     ''' Orders list rows by resident kana, then by period start. Nothing sorts before any row. Both
