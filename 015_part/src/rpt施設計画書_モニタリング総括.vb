@@ -172,6 +172,7 @@ Partial Public Class rpt施設計画書_モニタリング総括
     Private Sub putReport(ByVal report As SectionReport)
         If Me.subReportCounter >= maxSubreportCount Then
             MsgBox("×")
+            Exit Sub
         End If
         Me.mlistOfSubReport(Me.subReportCounter).Report = report
         Me.subReportCounter += 1
