@@ -70,13 +70,15 @@ Public Class cデータ_日常業務_報告と連絡
 
         defaultTblName = "T_日常業務_報告連絡"
 
+        If isNew Then
         With fc.AdoObj_Seq
             ' Seq番号 is that date's maximum plus one. If rows 1 to 3 exist the new value is 4, and
-            ' if none exist Null2Int gives 0, so the value is 1. This runs on every save, updates
-            ' included.
+            ' if none exist Null2Int gives 0, so the value is 1. This runs only for new rows;
+            ' updates keep their existing number.
             .GetRs(String.Format("Select Max([{0}]) As Cnt From [{1}] {2} [{3}] ='{4}'", NameOf(Seq番号), defaultTblName, mAdo.AdoMakeSqlWhere(), NameOf(年月日), fc.d日付関係.西暦YMD(年月日)))
             Seq番号 = mAdo.Null2Int(.GetInt("Cnt")) + 1
         End With
+        End If
 
         SaveData = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
 
