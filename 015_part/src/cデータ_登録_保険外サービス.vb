@@ -172,7 +172,7 @@ Public Class cデータ_登録_保険外サービス
         If "" = 介護保険サービス種類との関連 Then 介護保険サービス種類との関連 = "2.あり"
         '''   料金計算単位は相互反映しない ↓で対応
         If "2" = Mid(介護保険サービス種類との関連, 1, 1) Then 料金計算単位 = "1.１回毎"
-
+        Return isLoaded
     End Function
 
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
