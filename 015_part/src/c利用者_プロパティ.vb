@@ -409,6 +409,7 @@ Partial Public Class c利用者_プロパティ
                 ' Service type codes without a table reach this branch. MsgBox is modal, so the
                 ' call waits until the user dismisses the message.
                 MsgBox("加算未対応 c利用者_プロパティ.f_compare加減算オプション() 種類番号：" & iサービス種類.ToString)
+                Return 0
             End If
 
 
