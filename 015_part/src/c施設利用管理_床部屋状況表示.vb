@@ -27,7 +27,7 @@ Public Class c施設利用管理_床部屋状況表示
 
         Dim f全予約データリスト As cデータ_予約情報
         ' All reservations are read once, ordered by start date, start time and end date
-        ' descending. Later refreshes reuse this list and do not read the table again.
+        ' descending. Later refreshes reuse this list; it is read again when the dialog closes and the screen reloads.
         For Each ado In New SelectAll("T_施設利用管理_部屋予約", "", "[開始日], [開始時刻], [終了日] DESC", Nothing)
             f全予約データリスト = New cデータ_予約情報()
             f全予約データリスト.LoadData_Ado(ado)
@@ -137,6 +137,12 @@ Public Class c施設利用管理_床部屋状況表示
     Public Overrides Sub 利用者一覧リスト付き_ダイアログ_Closed()
         ' The screen reloads after the dialog closes unless it closed with 閉じる14.
         If Run.利用者一覧リスト付き_ダイアログ_戻り値 <> en.吹き出し_戻り値.閉じる14 Then
+            Me.m全予約データリスト.Clear()
+            For Each ado In New SelectAll("T_施設利用管理_部屋予約", "", "[開始日], [開始時刻], [終了日] DESC", Nothing)
+                Dim f全予約データ As New cデータ_予約情報()
+                f全予約データ.LoadData_Ado(ado)
+                Me.m全予約データリスト.Add(f全予約データ)
+            Next
             Me.クライアントForm_Myプログラム開始()
         End If
     End Sub
@@ -299,8 +305,8 @@ Public Class c施設利用管理_床部屋状況表示
             Next
         Next
 
-        ' A bed leaves the free list only when a reservation for it starts between the target date
-        ' and the window end, both inclusive.
+        ' A bed leaves the free list when a reservation for it is running on the target date or
+        ' starts between the target date and the window end, both inclusive.
         For Each itm外泊 As cデータ_予約情報 In Me.m全予約データリスト
             If (itm外泊.開始日 <= i対象日) AndAlso (i対象日 <= itm外泊.終了日) Then
                 GoTo 介護施設判定
@@ -310,7 +316,7 @@ Public Class c施設利用管理_床部屋状況表示
                 GoTo ショート判定
             End If
 介護施設判定:
-            If (i対象日 <= itm外泊.開始日) AndAlso
+            If (i対象日 <= itm外泊.終了日) AndAlso
                     (itm外泊.開始日 <= i介護施設_NextDate) Then
                 Dim コード As String
                 For Each コード In l部屋コードリスト
