@@ -90,7 +90,7 @@ Public Class cデータ_ケア記録用_入浴記録
         End Get
     End Property
     Public Sub Showデータtoケア記録行Ctl(Ctl As ケア記録行表示Ctl, m検索_職種 As String) Implements Iデータ_ケア記録.Showデータtoケア記録行Ctl
-        Ctl.ShowDataToScreen(Me, Me.GetString職種(""))
+        Ctl.ShowDataToScreen(Me, Me.GetString職種(m検索_職種))
     End Sub
 
     Public Function CreateDlgケア記録(ByVal IsNew As Boolean, ByVal 設定画面ID As en.設定画面ID) As Form Implements Iデータ_ケア記録.CreateDlgケア記録, Iデータ_レポート.CreateDlgケア記録
