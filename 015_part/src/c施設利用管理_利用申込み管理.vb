@@ -817,14 +817,13 @@ Public Class c施設利用管理_利用申込み管理
 
             Dim rec保険者 As cCashHokensyo
             rec保険者 = rec利用者.GetHokensyoInf(Nothing)
+            If rec保険者 Is Nothing OrElse "" = rec保険者.HihoNo Then
+                rec保険者 = rec利用者.GetHokensyoInf(New Date(2099, 12, 31))
+            End If
             If rec保険者 Is Nothing Then
             Else
                 If "" = rec保険者.HihoNo Then
                 Else
-                    If rec保険者 Is Nothing OrElse "" = rec保険者.HihoNo Then
-                        rec保険者 = rec利用者.GetHokensyoInf(New Date(2099, 12, 31))
-                    End If
-
                     If Not rec保険者 Is Nothing AndAlso "" <> rec保険者.HihoNo Then
                         dlg待機者優先順位のための項目設定_千葉県市川市準拠.被保険者証_有効期限 = fc.d日付関係.和暦YMD(rec保険者.syuryoBi, False)
                         dlg待機者優先順位のための項目設定_千葉県市川市準拠.要介護度 = rec保険者.Yokaigodo
@@ -883,14 +882,13 @@ Public Class c施設利用管理_利用申込み管理
 
             Dim rec保険者 As cCashHokensyo
             rec保険者 = rec利用者.GetHokensyoInf(Nothing)
+            If rec保険者 Is Nothing OrElse "" = rec保険者.HihoNo Then
+                rec保険者 = rec利用者.GetHokensyoInf(New Date(2099, 12, 31))
+            End If
             If rec保険者 Is Nothing Then
             Else
                 If "" = rec保険者.HihoNo Then
                 Else
-                    If rec保険者 Is Nothing OrElse "" = rec保険者.HihoNo Then
-                        rec保険者 = rec利用者.GetHokensyoInf(New Date(2099, 12, 31))
-                    End If
-
                     If Not rec保険者 Is Nothing AndAlso "" <> rec保険者.HihoNo Then
                         dlg待機者優先順位のための項目設定_愛媛県新居浜市準拠.被保険者証_有効期限 = fc.d日付関係.和暦YMD(rec保険者.syuryoBi, False)
                         dlg待機者優先順位のための項目設定_愛媛県新居浜市準拠.要介護度 = rec保険者.Yokaigodo
