@@ -383,9 +383,9 @@ Public Class c施設計画書_サービス担当者会議
 
         If Me.Is更新権限あり() Then
             MyBase.Click_新規ボタン(sender, e)
+            ' IsUpdate is set only when the permission check passed.
+            Me.IsUpdate = True
         End If
-        ' IsUpdate is set whatever the permission check returned.
-        Me.IsUpdate = True
     End Sub
 
     Public Overrides Sub Click_削除ボタン(ByVal sender As Object, ByVal e As System.EventArgs)
