@@ -166,14 +166,24 @@ Public Class c施設計画書_モニタリング_評価
         If sel.Pnl行.Controls.Count > 0 Then
             sel.Pnl行.ScrollControlIntoView(sel.Pnl行.Controls(0))
         End If
+        Dim old行 As Control() = New Control(sel.Pnl行.Controls.Count - 1) {}
+        sel.Pnl行.Controls.CopyTo(old行, 0)
         sel.Pnl行.Controls.Clear()
+        For Each oldCtl As Control In old行
+            oldCtl.Dispose()
+        Next
         sel = Nothing
         Return MyBase.InvokeClearData()
     End Function
     Public Overrides Sub InvokeData2Screen()
         件数 = 0
         m行追加位置 = 0
+        Dim old行 As Control() = New Control(Me.クライアントForm.Pnl行.Controls.Count - 1) {}
+        Me.クライアントForm.Pnl行.Controls.CopyTo(old行, 0)
         Me.クライアントForm.Pnl行.Controls.Clear()
+        For Each oldCtl As Control In old行
+            oldCtl.Dispose()
+        Next
         Dim dt As New List(Of cデータ_施設計画書_モニタリング評価)
         Dim dt2 As New List(Of cデータ_施設計画書_計画書2_行)
         Dim safe利用者 As String = Replace(mData.FK_利用者, "'", "''")
