@@ -151,6 +151,7 @@ Public Class cデータ_施設利用管理_事業所日報
     Public Overloads Function LoadDataBy対象年月日(対象年月日 As Date) As Boolean
         Me.施設利用管理_事業所日報_入退所リスト.LoadDataBy対象年月日(対象年月日)
         Me.施設利用管理_事業所日報_外出外泊リスト.LoadDataBy対象年月日(対象年月日)
+        Return True
     End Function
 
     Public Function Get_Oneデータ_String(adoObj As FCLib.cAdo, テーブル名 As String, 取得したい項目名 As String, 更新キー As String) As String
@@ -205,12 +206,13 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
         End Set
     End Property
     ''' <summary>
-    ''' The getter returns the first item's FK, or 0 when the list is empty. The setter writes the
-    ''' value to every item.
+    ''' The getter returns the first item's FK, or the last value set (0 if none) when the list is
+    ''' empty. The setter writes the value to every item.
     ''' </summary>
+    Private mFK_施設利用管理_事業所日報 As Integer = 0
     Public Property FK_施設利用管理_事業所日報 As Integer
         Get
-            Dim val As Integer = 0
+            Dim val As Integer = mFK_施設利用管理_事業所日報
             For Each lst As cデータ_施設利用管理_事業所日報_入退所 In myList
                 val = lst.FK_事業所日報
                 Exit For
@@ -218,6 +220,7 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
             Return val
         End Get
         Set(value As Integer)
+            mFK_施設利用管理_事業所日報 = value
             For Each lst As cデータ_施設利用管理_事業所日報_入退所 In myList
                 lst.FK_事業所日報 = value
             Next
@@ -289,6 +292,15 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
                 If Not b_is退所 Then
                     Dim lst入退所 As New cデータ_施設利用管理_事業所日報_入退所
                     lst入退所.LoadData_予約状況(lst, 対象年月日)
+                    ' A booking that also ends on the target date is still an admission here.
+                    If lst.終了日.ToShortDateString = 対象年月日.ToShortDateString Then
+                        lst入退所.居場所_分類 = mCashManager.Get利用者情報(lst.FK_利用者).入所前の状況
+                        If lst._pIs利用はショートステイ Then
+                            lst入退所.入退所区分 = cデータ_施設利用管理_事業所日報_入退所.en_入退所区分.入所_SS
+                        Else
+                            lst入退所.入退所区分 = cデータ_施設利用管理_事業所日報_入退所.en_入退所区分.入所
+                        End If
+                    End If
                     Me.myList.Add(lst入退所)
                 End If
             End If

@@ -21,12 +21,14 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊リスト
     End Property
 
     ''' <summary>
-    ''' The getter reads the report key from the first entry only and returns 0 when the list is
-    ''' empty. The setter stamps the key on every entry, so set it before saving.
+    ''' The getter reads the report key from the first entry only and returns the last value set (0
+    ''' if none) when the list is empty. The setter stamps the key on every entry, so set it before
+    ''' saving.
     ''' </summary>
+    Private mFK_施設利用管理_事業所日報 As Integer = 0
     Public Property FK_施設利用管理_事業所日報 As Integer
         Get
-            Dim R As Integer = 0
+            Dim R As Integer = mFK_施設利用管理_事業所日報
             For Each data As cデータ_施設利用管理_事業所日報_外出外泊 In myList
                 R = data.FK_事業所日報
                 Exit For
@@ -34,6 +36,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊リスト
             Return R
         End Get
         Set(value As Integer)
+            mFK_施設利用管理_事業所日報 = value
             For Each data As cデータ_施設利用管理_事業所日報_外出外泊 In myList
                 data.FK_事業所日報 = value
             Next
@@ -169,7 +172,7 @@ Public Class cデータ_施設利用管理_事業所日報_外出外泊リスト
     End Function
 
     ''' <summary>
-    ''' Deletes every saved row whose report key equals the first entry's key.
+    ''' Deletes every saved row whose report key is this list's FK_施設利用管理_事業所日報.
     ''' </summary>
     Public Function DeleteData_Ado(ByVal adoObj As cAdo) As Boolean
         adoObj.GetRs_Update("T_施設利用管理_事業所日報_外出外泊", String.Format("{0} = {1}", "[FK_事業所日報]", Me.FK_施設利用管理_事業所日報))
