@@ -632,13 +632,15 @@ Public Class cデータ_施設利用管理_利用申込み
 
 	Public Overrides Function LoadData_Ado(adoObj As cAdo) As Boolean
 
-		If MyBase.LoadData_Ado(adoObj) Then
+		Dim ans As Boolean = MyBase.LoadData_Ado(adoObj)
+		If ans Then
 			' The stored total is replaced by the computed one only under this flag and only after
 			' the base load succeeds.
 			If PropIni_.Isdorribex_特養 Then
 				点数データ_評価基準点数 = _p点数データ_評価基準点数
 			End If
 		End If
+		Return ans
 
 	End Function
 
