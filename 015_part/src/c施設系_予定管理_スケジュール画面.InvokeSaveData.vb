@@ -372,7 +372,7 @@ L_is脱包存在した:
                             Dim traceTA退所前後訪問相談援助加算_訪問日1 As DateTime = DB月単位情報_New.退所前後訪問相談援助加算_訪問日1
                             Dim traceTA退所前後訪問相談援助加算_訪問日2 As DateTime = DB月単位情報_New.退所前後訪問相談援助加算_訪問日2
                             Dim traceTA退所前後訪問相談援助加算_訪問日3 As DateTime = DB月単位情報_New.退所前後訪問相談援助加算_訪問日3
-                            Dim traceTAターミナルケア加算_死亡日 As DateTime = Nothing
+                            Dim traceTAターミナルケア加算_死亡日 As DateTime = DB月単位情報_New.ターミナルケア加算_死亡日
 
                             DB月単位情報_New.Clone(m_プラン)   '見事継承( AplV2からの退居訪問に関する情報は何も無い)
                             'AplV2(00.00.999.0 => 00.00.999.1)
@@ -411,7 +411,7 @@ L_is脱包存在した:
                                     .退所前後訪問相談援助加算_訪問日1 = traceTA退所前後訪問相談援助加算_訪問日1
                                     .退所前後訪問相談援助加算_訪問日2 = traceTA退所前後訪問相談援助加算_訪問日2
                                     .退所前後訪問相談援助加算_訪問日3 = traceTA退所前後訪問相談援助加算_訪問日3
-                                    ' An existing actual record gets its death date reset, whereas
+                                    ' An existing actual record keeps its stored death date, whereas
                                     ' a newly made one keeps the plan's death date from Clone.
                                     .ターミナルケア加算_死亡日 = traceTAターミナルケア加算_死亡日
                                 End With
