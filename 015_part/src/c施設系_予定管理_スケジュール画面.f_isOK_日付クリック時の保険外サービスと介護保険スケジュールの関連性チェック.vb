@@ -563,6 +563,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
             ' Cancel leaves both monthly records untouched.
             If .ShowDialog(クライアントForm) = DialogResult.Cancel Then
+                .Dispose()
                 Exit Sub
             End If
         End With
@@ -573,6 +574,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         Else
             Me.m請求計算情報.DB月単位情報_実績.区分支給限度基準額 = myForm.区分支給限度額
         End If
+        myForm.Dispose()
         Me.refresh画面表示()
 
     End Sub
