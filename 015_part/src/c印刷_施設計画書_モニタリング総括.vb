@@ -118,7 +118,7 @@ Public Class c印刷_施設計画書_モニタリング総括
             If page_height < (yLoc + interval_11pt) Then
                 sts = Me.getAndPutData(sts)
                 sts.dt総括.Rows.Add(sts.dt総括.NewRow)
-                yLoc = base_height
+                yLoc = base_height + interval_11pt
                 firstProcess = True
 
                 ' When fewer than three wrapped lines move to the new page, the gap is padded so
@@ -175,7 +175,7 @@ Public Class c印刷_施設計画書_モニタリング総括
                 If page_height < (yLoc + interval_11pt) Then
                     sts = Me.getAndPutData(sts)
                     sts.dt総括.Rows.Add(sts.dt総括.NewRow)
-                    yLoc = base_height
+                    yLoc = base_height + interval_11pt
                     firstProcess = True
 
                     ' Same three-line padding as for 総括.
