@@ -38,6 +38,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             PropMsg.Show("1811", MsgBoxStyle.OkOnly _
                      , String.Format("更新したPC[ {0} ], 更新時間：{1}", updateUserPC, fc.d日付関係.和暦YMDHM(updateTime)) _
                      )
+            isCancel = True
             Return
         End If
 
@@ -581,7 +582,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                             Then
 
                         '見つかった!!
-                        Dim f_dlg As New dlg制限給付値の設定
+                        Using f_dlg As New dlg制限給付値の設定
                         With f_dlg
                             .Dlg制限給付値_当月単位数 = rcV4管理DB.単位数_当月利用分
                             .Dlg制限給付値_自費分単位数 = rcV4管理DB.単位数_自費分
@@ -608,6 +609,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                             rcV4管理DB.単位数_自費分 = .Dlg制限給付値_自費分単位数
                             rcV4管理DB.単位数_支給限度内単位数 = .Dlg制限給付値_制限給付単位数
                         End With
+                        End Using
                         Dim txt As String = ""
                         Dim row事業所別 As c表示用_事業所別単位数 = c表示用_事業所別単位数.Find(Me.m事業所別_表示用単位数リスト, rcV4管理DB.FK_事業所, rcV4管理DB.strサービス種類)
                         If (row事業所別 IsNot Nothing) Then
