@@ -131,6 +131,7 @@ Public Class cデータ_施設計画書_モニタリング総括_01メイン
                 String.Format("[FK_計画_基準] ={0} And [FK_モニタリング総括_メイン] = {1} And [FK_利用者] = '{2}'",
                 Me.FK_計画_基準, Me.PK_モニタリング総括_メイン, Replace(Me.FK_利用者, "'", "''")))
         End If
+        If ret = False Then Return False
 
         Call mCashManager.Update管理情報_利用者基本(adoObj, Me.FK_利用者)
         Return True
