@@ -248,6 +248,7 @@ Public Class c施設計画書_モニタリング_評価_登録
         クライアントForm_対象選択.dgv.Enabled = dt.Rows.Count > 0
     End Sub
     Private Sub Event_CellClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         mData_計画1 = list計画書1(クライアントForm_対象選択.cmb計画作成日.SelectedIndex)
         ' dt rows are added in the same order as selected計画書2Array, so the grid row index selects
         ' the matching goal.
