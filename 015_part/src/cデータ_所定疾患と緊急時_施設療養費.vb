@@ -289,9 +289,9 @@ Public Class cデータ_所定疾患と緊急時_施設療養費
             If "0" <> f_Get提供日のサービス種類(所定疾患療養費_算定開始日) AndAlso
                "" <> f_Get提供日のサービス種類(所定疾患療養費_算定開始日) Then
 
-                ' This loop starts one day after the start day. The start day itself is checked
-                ' only by the "0"/"" test above, not by the standard or short-stay code test.
-                For lp = 所定疾患療養費_算定開始日 + 1 To Math.Min(i月間日数, 所定疾患療養費_算定開始日 + 所定疾患療養費_算定日数 - 1)
+                ' This loop starts at the start day, so the start day is also checked against the
+                ' standard and short-stay codes.
+                For lp = 所定疾患療養費_算定開始日 To Math.Min(i月間日数, 所定疾患療養費_算定開始日 + 所定疾患療養費_算定日数 - 1)
                     If 特別療養費と特定治療.Is療養費_標準サービス種類コード(f_Get提供日のサービス種類(lp)) OrElse
                        特別療養費と特定治療.Is療養費_短期合計サービス種類コード(f_Get提供日のサービス種類(lp)) Then
                         ' OKだよ
@@ -719,7 +719,7 @@ Public Class cデータ_所定疾患と緊急時_施設療養費
                     If 0 < fc.ToInt(cCashJigyosyo.f_Get施設区分_自社サービス種類別(s施設区分, cCashJigyosyo.en部屋タイプ.従来型とユニット型に限定しない), False) Then
                         If i提供票データ.Is入所系 Then
                             oCode緊急時治療管理 = cV4_月間スケジュール52_保健施設.Code緊急時治療管理２
-                        Else
+                        ElseIf i提供票データ.Is短期系 Then
                             oCode緊急時治療管理 = cV4_月間スケジュール22_短期老健.Code緊急時治療管理２
                         End If
                     End If
