@@ -455,6 +455,10 @@ Partial Public Class cデータ_サービス計画_栄養ケア計画_S_A_M
 
         Get
 
+            If Me.食事時の摂食嚥下状況 Is Nothing Then
+                Return ""
+            End If
+
             With Me.食事時の摂食嚥下状況.Split(","c)
                 Dim sb As New System.Text.StringBuilder
                 For i As Integer = 0 To .Length - 1
