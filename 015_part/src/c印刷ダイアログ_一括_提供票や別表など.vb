@@ -550,9 +550,9 @@ Public Class c印刷_利用者管理表
             ElseIf Not x Is Nothing AndAlso y Is Nothing Then
                 Return 1
             Else
-                ' The order is read from c印刷_被保険者証一覧.Isソート順_氏名, not from this class's own
-                ' Isソート順_氏名, so setting the field on this class does not change this comparer.
-                If c印刷_被保険者証一覧.Isソート順_氏名 Then
+                ' The order is read from c印刷_利用者管理表.Isソート順_氏名, the shared field of this
+                ' report.
+                If c印刷_利用者管理表.Isソート順_氏名 Then
                     Dim x_Kana As String = x.KanaSei & " " & x.KanaMei
                     Dim y_Kana As String = y.KanaSei & " " & y.KanaMei
                     If x_Kana = y_Kana Then Return 0
