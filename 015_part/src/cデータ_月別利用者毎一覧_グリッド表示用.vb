@@ -155,7 +155,6 @@ Public Class cデータ_月別利用者毎一覧_グリッド表示用
 		If Is老健版 OrElse Is特養版 OrElse Is介護医療院版 Then
         Else
             newRow(ConstClmName_家賃_住宅版) = lst.居住利用_家賃
-            m_合計金額_Row(ConstClmName_家賃_住宅版) = ToAllInt(m_合計金額_Row(ConstClmName_家賃_住宅版).ToString()) + lst.居住利用_家賃
         End If
 
         newRow(ConstClmName_氏名カナ) = lst.氏名カナ
@@ -258,6 +257,7 @@ Public Class cデータ_月別利用者毎一覧_グリッド表示用
             ' Text is prefixed with "\" and uses thousands separators, e.g. 85000 becomes
             ' "\85,000".
             newRow表示用(ConstClmName_家賃_住宅版) = "\" & Format(ToAllInt(newRow(ConstClmName_家賃_住宅版).ToString()), "##,##0")
+            m_合計金額_Row(ConstClmName_家賃_住宅版) = ToAllInt(m_合計金額_Row(ConstClmName_家賃_住宅版).ToString()) + lst.居住利用_家賃
         End If
 
         For Each cs As cデータ_登録_有料サービス In m_カラムリスト
