@@ -208,9 +208,13 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 
 
         Dim サービス種類 As String = Me.mSyuruiFocusNo
+        Dim 要介護度 As String = Me.m請求計算情報.保険証情報.月末の要介護度
+        If InStr(要介護度, "支援") > 0 Then
+            サービス種類 = c請求_基本.Get居宅To予防_サービス種類(サービス種類)
+
+        End If
         ' Start and end are both set to today's date and time.
         Dim wSchedulre_ As c表示用スケジュール_共通 = c表示用スケジュール_共通.Create仮作成_表示用スケジュール(サービス種類, Me.mSelected利用者Key, "", FCLib.DateJp.CDate(fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日(False))), FCLib.DateJp.CDate(fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日(False))), "")
-        Dim 要介護度 As String = Me.m請求計算情報.保険証情報.月末の要介護度
 
         Dim wSchedule As c表示用スケジュール_共通 = wSchedulre_
 
@@ -233,11 +237,6 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 .サービス開始日時 = Nothing
                 .サービス終了日時 = Nothing
             End If
-            If InStr(要介護度, "支援") > 0 Then
-                サービス種類 = c請求_基本.Get居宅To予防_サービス種類(サービス種類)
-
-            End If
-
             .Isボタン_状態 = en.ボタン_状態.下端固定_左端固定
         End With
 
@@ -413,6 +412,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         a入所日ある_緊急時 = (CInt(Fix(CInt(aサービス種類別_入所日リスト(0)) / 100) Mod 10) = 1)
 
         frm = New dlg特別療養費など選択
+        Try
         With frm
             If 0 < Me.m請求計算情報.DB所定疾患と緊急時_施設療養費_リスト.Count Then
                 .Label1.Text = "(登録済み)"
@@ -462,6 +462,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             Dim f所定疾患か緊急時時 As dlg所定疾患と緊急時_施設療養費
 
             f所定疾患か緊急時時 = New dlg所定疾患と緊急時_施設療養費
+            Try
             With f所定疾患か緊急時時
                 .対象年月 = fc.d日付関係.西暦YM_Int(Me.m請求計算情報.請求年月_月初)
                 .公費リスト = Me.m請求計算情報.公費リスト
@@ -548,10 +549,14 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 End If
 
             End With
+            Finally
+                f所定疾患か緊急時時.Dispose()
+            End Try
         ElseIf frm.RadioButton2.Checked Then
             Dim f特定治療 As dlg特定治療
 
             f特定治療 = New dlg特定治療
+            Try
             With f特定治療
                 .FK_利用者 = Me.m請求計算情報.FK_利用者
                 .対象年月 = fc.d日付関係.西暦YM_Int(Me.m請求計算情報.請求年月_月初)
@@ -573,10 +578,14 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 ' replaces the stored list as a whole.
                 Me.m請求計算情報.DB特定治療_リスト = f特定治療.特定治療_リスト
             End With
+            Finally
+                f特定治療.Dispose()
+            End Try
         ElseIf frm.RadioButton3.Checked Then
             Dim f特別療養費の設定 As dlg特別療養費の設定
 
             f特別療養費の設定 = New dlg特別療養費の設定
+            Try
             With f特別療養費の設定
                 .FK_利用者 = Me.m請求計算情報.FK_利用者
                 .対象年月 = fc.d日付関係.西暦YM_Int(Me.m請求計算情報.請求年月_月初)
@@ -595,7 +604,13 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 End If
                 Me.m請求計算情報.DB特別療養費_リスト = f特別療養費の設定.特別療養費_リスト
             End With
+            Finally
+                f特別療養費の設定.Dispose()
+            End Try
         End If
+        Finally
+            frm.Dispose()
+        End Try
 
         ' The order matters: billing is recalculated before the refresh flag is set and the view
         ' redrawn, so the view shows the new totals.
