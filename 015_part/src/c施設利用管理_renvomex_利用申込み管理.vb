@@ -532,7 +532,7 @@ Public Class c施設利用管理_renvomex_利用申込み管理
 
         With Me.クライアントForm
             Dim tmpIsDisableEvent As Boolean = Me.mIsDisableEvent 'focus中
-            tmpIsDisableEvent = True 'combo操作
+            Me.mIsDisableEvent = True 'combo操作
 
             .cmb受付日時.Items.Clear()
             Dim scItem As cComboData
