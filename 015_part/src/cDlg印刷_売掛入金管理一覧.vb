@@ -147,7 +147,7 @@ Public Class cDlg印刷_売掛入金管理一覧
         Next
       End If
     End If
-    クライアントForm.OK_Button.Enabled = (s年月1日 <= e年月1日)
+    クライアントForm.OK_Button.Enabled = (s年月1日 <= e年月1日) AndAlso (Not クライアントForm.radio利用者指定印刷.Checked OrElse 選択済み利用者Key <> "")
   End Sub
   Private m選択してください As String
 
