@@ -304,7 +304,7 @@ Public Class c改善報告_メイン
     End Sub
 
     Public Overrides Sub Click_印刷ボタン(sender As Object, e As EventArgs)
-        mViewList(SelectedIndex).Print改善報告()
+        mViewList.FindAll(AddressOf Is条件一致)(SelectedIndex).Print改善報告()
     End Sub
 
 End Class
