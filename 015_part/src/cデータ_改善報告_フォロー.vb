@@ -27,32 +27,31 @@ Public Class cデータ_改善報告_フォロー
     Public レコード更新情報 As DateTime
 
     ''' <summary>
-    ''' The sort key is the sort number joined with the update time as text, so the comparison is
-    ''' textual. A side whose setting is not found keeps an empty key and sorts before any found
-    ''' one.
+    ''' The sort number is compared as a number, then the update time. A side whose setting is not
+    ''' found has no sort number and sorts before any found one.
     ''' </summary>
     Public Function CompareTo(ByVal o As Object) As Integer Implements IComparable.CompareTo
         If Not (TypeOf o Is cデータ_改善報告_フォロー) Then Throw New ArgumentException("o must be of type 'MyType'")
 
         Dim item As cデータ_改善報告_フォロー = CType(o, cデータ_改善報告_フォロー)
 
-        Dim n As String = ""
-        Dim i As String = ""
+        Dim n As Integer? = Nothing
+        Dim i As Integer? = Nothing
 
         If m改善報告.Get改善報告_フォロー設定(FK_フォロー設定Key) IsNot Nothing Then
-            n = m改善報告.Get改善報告_フォロー設定(FK_フォロー設定Key).ソート番号 & レコード更新情報
+            n = m改善報告.Get改善報告_フォロー設定(FK_フォロー設定Key).ソート番号
         End If
         If m改善報告.Get改善報告_フォロー設定(item.FK_フォロー設定Key) IsNot Nothing Then
-            i = m改善報告.Get改善報告_フォロー設定(item.FK_フォロー設定Key).ソート番号 & item.レコード更新情報
+            i = m改善報告.Get改善報告_フォロー設定(item.FK_フォロー設定Key).ソート番号
         End If
-        If n = i Then
+        If n.HasValue <> i.HasValue Then
+            Return If(n.HasValue, 1, -1)
+        ElseIf Not n.HasValue Then
             Return 0
-        ElseIf n < i Then
-            Return -1
-        ElseIf n > i Then
-            Return 1
+        ElseIf n.Value <> i.Value Then
+            Return n.Value.CompareTo(i.Value)
         Else
-            Return 0
+            Return レコード更新情報.CompareTo(item.レコード更新情報)
         End If
     End Function
     ''' <summary>
