@@ -63,6 +63,7 @@ Public Class dログイン
                 fc.Is小規模特養版 = False
                 fc_.Is生活介護版_起動時パラメータ_GH版 = False
                 fc_.Is生活介護版_起動時パラメータ_特定施設版 = False
+                fc_.Is生活介護版_起動時パラメータ_地域密着型特定施設版 = False
                 fc.Is介護医療院版 = False
                 If 0 < InStr(データベース名, "老健") Then
                     fc.Is老健版 = True
@@ -357,7 +358,9 @@ Public Class dログイン
                 Dim data = createAdmin()
                 Me.cmbユーザ名.Items.Add(New cComboData(data.Sei, data.SyokuinCode))
                 Me.cmbユーザ名.SelectedIndex = 0
-                Me.PasswordTextBox.Text = data.Password
+                If _IsDebug() Then
+                    Me.PasswordTextBox.Text = data.Password
+                End If
             Else
                 Me.cmbユーザ名.Items.Add(New cComboData(PropIni.IniLoginUserSimei, PropIni.IniLoginUserName))
                 Me.cmbユーザ名.SelectedIndex = 0
@@ -557,6 +560,7 @@ Loop_End:
             Next
             collection = Nothing
         Catch ex As Exception
+            MsgBox("ユーザーの一覧を取得できませんでした。" & vbCr & "詳細：" & ex.Message)
         End Try
     End Sub
 
