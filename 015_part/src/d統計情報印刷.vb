@@ -122,8 +122,8 @@ Public Class d統計情報印刷
 
     ''' <summary>
     ''' Holds, for the current and the previous year, each group's count (人数), sum (合計), highest
-    ''' (最高) and lowest (最低) of the month values, which are age or stay length. 最低 uses 0 to mean
-    ''' "not set yet". The stay-length table fills 最高 and 最低 only for 全体.
+    ''' (最高) and lowest (最低) of the month values, which are age or stay length. In the age table 最低
+    ''' uses 0 to mean "not set yet". The stay-length table fills 最高 and 最低 only for 全体.
     ''' </summary>
     Public Class C統計情報データ
         Public 当年合計_男性 As Long
@@ -1827,7 +1827,7 @@ Public Class d統計情報印刷
             集計用データ.当年人数_全体 += 1
             集計用データ.当年合計_全体 += 年齢
             If 集計用データ.当年最高_全体 < 年齢 Then 集計用データ.当年最高_全体 = 年齢
-            If 集計用データ.当年最低_全体.Equals(0L) = True OrElse 集計用データ.当年最低_全体 > 年齢 Then 集計用データ.当年最低_全体 = 年齢
+            If 集計用データ.当年人数_全体.Equals(1) = True OrElse 集計用データ.当年最低_全体 > 年齢 Then 集計用データ.当年最低_全体 = 年齢
 
             If drec入退所管理.性別.Equals("男性") = True Then
                 r("男性人数") = CInt(r("男性人数")) + 1
@@ -1906,7 +1906,7 @@ Public Class d統計情報印刷
             集計用データ.前年人数_全体 += 1
             集計用データ.前年合計_全体 += 年齢
             If 集計用データ.前年最高_全体 < 年齢 Then 集計用データ.前年最高_全体 = 年齢
-            If 集計用データ.前年最低_全体.Equals(0L) = True OrElse 集計用データ.前年最低_全体 > 年齢 Then 集計用データ.前年最低_全体 = 年齢
+            If 集計用データ.前年人数_全体.Equals(1) = True OrElse 集計用データ.前年最低_全体 > 年齢 Then 集計用データ.前年最低_全体 = 年齢
 
             If drec入退所管理.性別.Equals("男性") = True Then
                 集計用データ.前年人数_男性 += 1
