@@ -884,7 +884,7 @@ Partial Class d改善報告登録
         Me.GroupBox1.Controls.Add(Me.chk苦情)
         Me.GroupBox1.Location = New System.Drawing.Point(50, 27)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(144, 32)
+        Me.GroupBox1.Size = New System.Drawing.Size(324, 32)
         Me.GroupBox1.TabIndex = 409
         Me.GroupBox1.TabStop = False
         '
