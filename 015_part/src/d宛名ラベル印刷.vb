@@ -673,6 +673,7 @@ Public Class d宛名ラベル印刷
 
         vwRiyosha = New DataView(tblRiyosha)
         DgvRiyosha.DataSource = vwRiyosha
+        Call SetTodofuken()
 
         '全員にチェックを入れる
         btnSelect.Text = "全員にチェックを入れる"
@@ -1522,6 +1523,7 @@ Public Class d宛名ラベル印刷
         End If
 
         Call GetData()
+        Call SetKensu()
 
     End Sub
 
@@ -1543,6 +1545,7 @@ Public Class d宛名ラベル印刷
         End If
 
         Call GetData()
+        Call SetKensu()
 
     End Sub
 
