@@ -11,6 +11,7 @@ Public Class dケア記録_入浴
     Private Is新規 As Boolean
     Private m通知期限日 As Date
     Private m設定画面ID As en.設定画面ID
+    Private m保存成功 As Boolean
 
     Public Shared 利用者_スケジュール As cデータ_利用者_スケジュール情報
     Public 連絡メール_グループ_リスト As List(Of cデータ_連絡メール_グループ.cリスト_連絡メール_グループ)
@@ -215,6 +216,7 @@ SKIP_CHECK_Overlap_報告者:
                 FCLib.mLock.CancelLockDB(Ado)
             End If
         End Try
+        m保存成功 = ok
     End Sub
 
     Private Sub btn保存_Click(sender As Object, e As EventArgs) Handles btn保存.Click
@@ -222,6 +224,7 @@ SKIP_CHECK_Overlap_報告者:
         If Me.Is必須項目未入力 Then Return
 
         SaveData()
+        If Not m保存成功 Then Return
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
 
@@ -234,12 +237,17 @@ SKIP_CHECK_Overlap_報告者:
         ' Cancelling the period dialog leaves the record and the stored period untouched.
         Dim frm As New dレポート期間設定(m通知期限日)
         frm.ShowDialog()
-        If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then
+            frm.Dispose()
+            Exit Sub
+        End If
 
         m通知期限日 = frm.通知期限
         Me.mdata.期間_選択項目 = frm.通知_選択項目
+        frm.Dispose()
 
         SaveData()
+        If Not m保存成功 Then Return
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -252,6 +260,7 @@ SKIP_CHECK_Overlap_報告者:
                 Case MsgBoxResult.Yes
                     If Is必須項目未入力() Then Exit Sub
                     SaveData()
+                    If Not m保存成功 Then Exit Sub
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
                 Case MsgBoxResult.No
@@ -477,6 +486,7 @@ SKIP_CHECK_Overlap_報告者:
                 FCLib.mLock.CancelLockDB(Ado)
             End If
         End Try
+        If Not ok Then Exit Sub
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -552,6 +562,7 @@ SKIP_CHECK_Overlap_報告者:
         If Is必須項目未入力() Then
         Else
             SaveData()
+            If Not m保存成功 Then Exit Sub
 
             ' Passes the saved date and time on through shared fields of dケア記録_課金記録.
             dケア記録_課金記録.Is続けて課金を登録 = True
