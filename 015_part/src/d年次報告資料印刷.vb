@@ -1006,7 +1006,8 @@ Public Class d年次報告資料印刷
                     End If
 
                     If kフラグ申請中含む = False AndAlso
-                        fc.ToInt(row介護保険.申請区分, False) < enMst請求書区分.更新申請 Then
+                        fc.ToInt(row介護保険.申請区分, False) >= enMst請求書区分.切替申請 AndAlso
+                        fc.ToInt(row介護保険.申請区分, False) <= enMst請求書区分.訂正申請 Then
                         '2019/06/13
                         Continue For
                     End If
@@ -1958,7 +1959,7 @@ Public Class d年次報告資料印刷
                             dr("介護度_合計" & index12.ToString) = NJGetInt(dr, "介護度_合計" & index12.ToString) + row売上.保険請求額 + row売上.利用者負担額 + row売上.限度額超過分金額 + row売上.公費負担額 + row売上.公費本人負担額
 
                             dr("介護_保険請求額合計") = NJGetInt(dr, "介護_保険請求額合計") + row売上.保険請求額
-                            dr("介護_利用者負担額合計") = NJGetInt(dr, "介護_利用者負担額合計") + row売上.利用者負担額 + row売上.限度額超過分金額
+                            dr("介護_利用者負担額合計") = NJGetInt(dr, "介護_利用者負担額合計") + row売上.利用者負担額 + row売上.限度額超過分金額 - row売上.社福軽減分
                             dr("介護_公費請求額合計") = NJGetInt(dr, "介護_公費請求額合計") + row売上.公費負担額
                             dr("介護_公費本人負担額合計") = NJGetInt(dr, "介護_公費本人負担額合計") + row売上.公費本人負担額
                             dr("介護_社福軽減額合計") = NJGetInt(dr, "介護_社福軽減額合計") + row売上.社福軽減分
