@@ -362,7 +362,6 @@ Public Class d実績の一括月展開
         For Each oAdo In New SelectUpdate(cデータ_居住利用._TBL名, sb.ToString, adoObj)
             oAdo.Delete()
             oAdo.Update()
-            Exit For
         Next
 
         If 0 < i居住サービスデータ_リスト.Count Then
