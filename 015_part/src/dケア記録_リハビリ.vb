@@ -8,6 +8,9 @@ Public Class dケア記録_リハビリ
     '新規フラグ
     Public Is新規 As Boolean
 
+    '保存成功フラグ
+    Private Is保存成功 As Boolean
+
     Private ReadOnly radioButtonsBy加算種別 As PairList(Of cデータ_ケア記録用_リハビリ.加算種別, RadioButton)
 
     Private Sub New()
@@ -376,6 +379,7 @@ Public Class dケア記録_リハビリ
             ' The lock is released normally only after Save_1レコード returns. Any exception cancels
             ' it instead.
             blnUnLock = True
+            Is保存成功 = True
 
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
@@ -396,6 +400,7 @@ Public Class dケア記録_リハビリ
         If Is必須項目未入力() Then Exit Sub
 
         Call SaveData()
+        If Not Is保存成功 Then Exit Sub
 
         DialogResult = DialogResult.OK
         Me.Close()
@@ -414,6 +419,7 @@ Public Class dケア記録_リハビリ
                     ' If validation fails, the dialog stays open with its input.
                     If Is必須項目未入力() Then Exit Sub
                     Call SaveData()
+                    If Not Is保存成功 Then Exit Sub
 
                     DialogResult = DialogResult.OK
                     Me.Close()
@@ -463,6 +469,7 @@ Public Class dケア記録_リハビリ
 
         Catch ex As Exception
             MsgBox("削除に失敗しました - " & ex.Message)
+            Exit Sub
         Finally
 
             If blnUnLock Then
