@@ -21,6 +21,7 @@ Public Class dケア記録_食事水分
     Private MyComboBtn水分 As MyComboButton
     Private Selected食事摂取区分 As String = ""
     Private mDic約束食事箋マスター As Dictionary(Of Integer, cデータ_約束食事箋)
+    Private mIs保存成功 As Boolean = False
     Public Sub New(ByVal _Is新規 As Boolean, ByVal _設定画面ID As en.設定画面ID)
 
 
@@ -337,7 +338,7 @@ Public Class dケア記録_食事水分
 
 
             mBrivariaModule.DB経過記録や注意事項への保存Proc(False, chk注意事項にも反映.Checked, Me.chk連絡メールで通知.Checked, mdata.FK_利用者,
-                                                          mdata.対象年月日, mdata.その他水分摂取_時刻, "食事/水分摂取記録", mdata.職員コード,
+                                                          mdata.対象年月日, If(mdata.食事摂取_区分 = 食事摂取記録_定数.SUIBUN, mdata.その他水分摂取_時刻, mdata.食事摂取_時刻), "食事/水分摂取記録", mdata.職員コード,
                                                           txt内容.Text, 連絡メール_グループ_リスト, CType(cmb連絡メール_グループ.SelectedItem, FCLib.cComboData).内部キー, FCLib.fc.d日付関係.当日(False), mLockObj)
 
             Is成功 = True
@@ -351,12 +352,14 @@ Public Class dケア記録_食事水分
                 FCLib.mLock.CancelLockDB(mLockObj)
             End If
         End Try
+        mIs保存成功 = Is成功
 
     End Sub
 
     Private Sub btn保存_Click(sender As Object, e As EventArgs) Handles btn保存.Click
         If Is必須項目未入力() Then Exit Sub
         SaveData()
+        If Not mIs保存成功 Then Exit Sub
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
@@ -376,6 +379,7 @@ Public Class dケア記録_食事水分
         mdata.期間_選択項目 = frm.通知_選択項目
 
         SaveData()
+        If Not mIs保存成功 Then Exit Sub
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
         Me.Close()
@@ -389,6 +393,7 @@ Public Class dケア記録_食事水分
                 Case MsgBoxResult.Yes
                     If Is必須項目未入力() Then Exit Sub
                     SaveData()
+                    If Not mIs保存成功 Then Exit Sub
                     Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Case MsgBoxResult.No
                     Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
@@ -714,7 +719,7 @@ Public Class dケア記録_食事水分
 
             If Me.chk連絡メールで通知.Checked Or Me.chk注意事項にも反映.Checked Then
                 mBrivariaModule.DB経過記録や注意事項への保存Proc(False, chk注意事項にも反映.Checked, Me.chk連絡メールで通知.Checked, mdata.FK_利用者,
-                                                              mdata.対象年月日, mdata.その他水分摂取_時刻, "食事/水分摂取記録", mdata.職員コード,
+                                                              mdata.対象年月日, If(mdata.食事摂取_区分 = 食事摂取記録_定数.SUIBUN, mdata.その他水分摂取_時刻, mdata.食事摂取_時刻), "食事/水分摂取記録", mdata.職員コード,
                                                               "【ケア記録で削除】記録日時：" & FCLib.fc.d日付関係.和暦YMDHM(FCLib.fc.d日付関係.当日(False)) & vbCrLf & txt内容.Text, 連絡メール_グループ_リスト, CType(cmb連絡メール_グループ.SelectedItem, FCLib.cComboData).内部キー, FCLib.fc.d日付関係.当日(False), mLockObj)
 
             End If
@@ -730,6 +735,7 @@ Public Class dケア記録_食事水分
                 FCLib.mLock.CancelLockDB(mLockObj)
             End If
         End Try
+        If Not Is成功 Then Exit Sub
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
         Me.Close()
@@ -899,6 +905,7 @@ Public Class dケア記録_食事水分
     Private Sub btn続けて課金を登録_Click(sender As Object, e As EventArgs) Handles btn続けて課金を登録.Click
         If Is必須項目未入力() Then Exit Sub
         SaveData()
+        If Not mIs保存成功 Then Exit Sub
 
         dケア記録_課金記録.Is続けて課金を登録 = True
         dケア記録_課金記録.課金画面用記録日時 = mdata.対象年月日
