@@ -43,7 +43,7 @@ Partial Public Class dケア記録_経過記録
             If MyImage1._MyOrgImage IsNot Nothing Then
                 ' Fixed file name next to the EXE, overwritten on each share.
                 tempFilePath = fc.aシステム関係.実行時のEXEパス() & "\mcs_temp.jpg"
-                Dim bmp As Bitmap = New Bitmap(MyImage1._MyOrgImage.Width, MyImage1._MyOrgImage.Height)
+                Dim bmp As Bitmap
                 bmp = CType(MyImage1._MyOrgImage, Bitmap)
                 bmp.Save(tempFilePath, System.Drawing.Imaging.ImageFormat.Jpeg)
                 .uploadFilePath = New List(Of String) From {tempFilePath}
