@@ -63,6 +63,8 @@ Public Class d改善報告_フォロー項目設定
                 Case MsgBoxResult.Yes
                     If Not Bool保存確認() Then Return True
                     SaveData()
+                    LoadData()
+                    Data2List()
                     Return False
                 Case MsgBoxResult.No
                     Return False
@@ -95,6 +97,7 @@ Public Class d改善報告_フォロー項目設定
         LoadData()
         Data2List()
         Me.pnl入力欄.Enabled = False
+        btn新規作成.Enabled = True
         btn保存.Enabled = False
         btn削除.Enabled = False
         btn上.Enabled = False
@@ -166,6 +169,7 @@ Public Class d改善報告_フォロー項目設定
         Next
         selCd = lstSelect情報.List(Index)
         pnl入力欄.Enabled = True
+        btn新規作成.Enabled = True
         ' Filling the fields above fired the change handlers, so the save button is disabled again
         ' here.
         btn保存.Enabled = False
@@ -227,6 +231,7 @@ Public Class d改善報告_フォロー項目設定
         Dim AdoObj As cAdo = fc.AdoObj_Seq
         ' The key is read before the locked update and becomes PK_フォロー設定Key of a new row.
         MaxコメントKey = Get最大_計画基準番号_改(AdoObj, "T_日常業務_改善報告_フォロー_設定", "PK_フォロー設定Key", True, "")
+        Maxソート番号 = Get最大_計画基準番号_改(AdoObj, "T_日常業務_改善報告_フォロー_設定", "ソート番号", True, "")
 
         Dim Ans As Boolean = fc.AdoObj_Upd.LockありのDB更新(AddressOf updateProc)
         If Ans = True Then
@@ -247,7 +252,7 @@ Public Class d改善報告_フォロー項目設定
                 End If
             Next
             ' Quotes are doubled so the key stays inside the SQL string literal.
-            For Each v In New SelectUpdate("T_日常業務_改善報告_フォロー_設定", $"[更新キー] = '{Replace(selCd.内部キー, "'", "''")}'", Nothing)
+            For Each v In New SelectUpdate("T_日常業務_改善報告_フォロー_設定", $"[更新キー] = '{Replace(selCd.内部キー, "'", "''")}'", adoObj)
                 FollowData.Is初期値 = m改善報告.chkScreen2Data(chk共通)
                 FollowData.Is事故 = m改善報告.chkScreen2Data(chk事故)
                 FollowData.Isヒヤリハット = m改善報告.chkScreen2Data(chkヒヤリハット)
@@ -265,8 +270,8 @@ Public Class d改善報告_フォロー項目設定
                 ElseIf rb添付不可.Checked = True Then
                     FollowData.写真設定 = m改善報告.m改善報告_写真設定_なし
                 End If
-                FollowData.SaveData(adoObj)
-                adoObj.Update()
+                FollowData.SaveData(v)
+                v.Update()
             Next
 
         Else
@@ -278,8 +283,8 @@ Public Class d改善報告_フォロー項目設定
             FollowData.更新キー = Guid.NewGuid.ToString
 
             FollowData.PK_フォロー設定Key = MaxコメントKey
-            ' Appends the item at the end, e.g. with 4 items the new one gets 5.
-            FollowData.ソート番号 = mViewList.Count + 1
+            ' Appends the item at the end, after the largest stored sort number.
+            FollowData.ソート番号 = Maxソート番号
             FollowData.Is初期値 = m改善報告.chkScreen2Data(chk共通)
             FollowData.Is事故 = m改善報告.chkScreen2Data(chk事故)
             FollowData.Isヒヤリハット = m改善報告.chkScreen2Data(chkヒヤリハット)
