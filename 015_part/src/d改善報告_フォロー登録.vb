@@ -24,6 +24,7 @@ Public Class d改善報告_フォロー登録
         記入者 = ""
         画像情報 = ""
         List削除コメント = New List(Of String)
+        Is削除 = False
 
     End Sub
 
