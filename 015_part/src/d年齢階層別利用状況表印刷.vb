@@ -76,7 +76,7 @@ Public Class d年齢階層別利用状況表印刷
         If Me.TxtMax.Text.Equals("") Then Exit Sub
         ' An empty field or min ≥ max leaves every label blank.
         If CInt(Me.TxtMin.Text) >= CInt(Me.TxtMax.Text) Then Exit Sub
-        If Me.TxtHani.Text.Equals("0") Then Exit Sub
+        If CInt(Me.TxtHani.Text) = 0 Then Exit Sub
 
         Dim x As Integer
         Dim lbl As System.Windows.Forms.Label
@@ -137,6 +137,11 @@ Public Class d年齢階層別利用状況表印刷
         End If
         If Me.TxtHani.Text.Equals("") Then
             MessageBox.Show("階層範囲を入力してください。")
+            Me.TxtHani.Focus()
+            Exit Sub
+        End If
+        If CInt(Me.TxtHani.Text) = 0 Then
+            MessageBox.Show("階層範囲には1以上の値を入力してください。")
             Me.TxtHani.Focus()
             Exit Sub
         End If
