@@ -55,6 +55,9 @@ Public Class d在所期間別利用状況表印刷
         Dim kaiso As Integer
         Dim wlbl As Windows.Forms.Label
         Dim rKaisolist As List(Of d統計情報印刷.D階層)
+        Dim wMin As Integer
+        Dim wMax As Integer
+        Dim wHani As Integer
 
         ' Clear first so invalid input leaves the preview blank rather than showing stale bands.
         LblKaiso1.Text = ""
@@ -78,12 +81,16 @@ Public Class d在所期間別利用状況表印刷
         End If
 
 
-        If CInt(TxtMin.Text) >= CInt(TxtMax.Text) Then
+        If Not Integer.TryParse(TxtMin.Text, wMin) OrElse Not Integer.TryParse(TxtMax.Text, wMax) OrElse Not Integer.TryParse(TxtHani.Text, wHani) Then
+            Exit Sub
+        End If
+
+        If wMin >= wMax Then
             Exit Sub
         End If
 
 
-        If TxtHani.Text.Equals("0") Then
+        If wHani = 0 Then
             Exit Sub
         End If
 
@@ -143,6 +150,13 @@ Public Class d在所期間別利用状況表印刷
         If CInt(TxtMin.Text) >= CInt(TxtMax.Text) Then
             MessageBox.Show("最大値には最小値より大きい値を入力してください。")
             TxtMax.Focus()
+            Exit Sub
+        End If
+
+        Dim wHani As Integer
+        If Integer.TryParse(TxtHani.Text, wHani) AndAlso wHani = 0 Then
+            MessageBox.Show("階層範囲には1以上の値を入力してください。")
+            TxtHani.Focus()
             Exit Sub
         End If
 
