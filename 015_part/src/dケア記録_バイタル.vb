@@ -2,6 +2,7 @@ Imports FCLib
 Public Class dケア記録_バイタル
     Dim mdata As cデータ_バイタル
     Dim Is新規 As Boolean
+    Dim m保存成功 As Boolean
     Dim m通知期限日 As Date
     Dim m設定画面ID As en.設定画面ID
     Public Shared 利用者_スケジュール As cデータ_利用者_スケジュール情報
@@ -191,6 +192,7 @@ Public Class dケア記録_バイタル
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
+            m保存成功 = bRun
             If bRun Then
                 mLock.UnLockDB(Adoobj)
             Else
@@ -204,6 +206,7 @@ Public Class dケア記録_バイタル
         End If
 
         SaveData()
+        If Not m保存成功 Then Return
 
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
@@ -224,6 +227,7 @@ Public Class dケア記録_バイタル
         mdata.期間_選択項目 = dlg.通知_選択項目
 
         SaveData()
+        If Not m保存成功 Then Return
 
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
@@ -238,6 +242,7 @@ Public Class dケア記録_バイタル
                         Return
                     End If
                     SaveData()
+                    If Not m保存成功 Then Return
                     DialogResult = System.Windows.Forms.DialogResult.OK
                     Me.Close()
                 Case MsgBoxResult.No
@@ -558,6 +563,7 @@ Public Class dケア記録_バイタル
             bRun = True
         Catch ex As Exception
             MsgBox("削除に失敗しました - " & ex.Message)
+            Exit Sub
         Finally
             If bRun Then
                 mLock.UnLockDB(Adoobj)
@@ -621,6 +627,7 @@ Public Class dケア記録_バイタル
         End If
 
         SaveData()
+        If Not m保存成功 Then Return
 
         ' These shared fields are read by the billing dialog opened next. They are set after
         ' saving so they carry the saved date and time.

@@ -3,6 +3,7 @@ Imports FCLib
 Public Class dケア記録_排泄
     Private mdata As cデータ_排泄管理
     Private Is新規 As Boolean
+    Private m保存成功 As Boolean
     Private m通知期限日 As Date
     Private m設定画面ID As en.設定画面ID
     Public Shared 利用者_スケジュール As cデータ_利用者_スケジュール情報
@@ -199,6 +200,7 @@ Public Class dケア記録_排泄
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
+            m保存成功 = lock
             If lock = True Then
                 mLock.UnLockDB(ado_lock)
             Else
@@ -212,6 +214,7 @@ Public Class dケア記録_排泄
         If Is必須項目未入力() = True Then Return
 
         SaveData()
+        If Not m保存成功 Then Return
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -227,6 +230,7 @@ Public Class dケア記録_排泄
         mdata.期間_選択項目 = dlg.通知_選択項目
 
         SaveData()
+        If Not m保存成功 Then Return
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -237,6 +241,7 @@ Public Class dケア記録_排泄
                 Case MsgBoxResult.Yes
                     If Is必須項目未入力() = True Then Return
                     SaveData()
+                    If Not m保存成功 Then Return
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
                 Case MsgBoxResult.No
@@ -481,6 +486,7 @@ Public Class dケア記録_排泄
             lock = True
         Catch ex As Exception
             MsgBox("削除に失敗しました - " & ex.Message)
+            Exit Sub
         Finally
             If lock = True Then
                 mLock.UnLockDB(ado)
@@ -583,6 +589,7 @@ Public Class dケア記録_排泄
         If Is必須項目未入力() = True Then Return
 
         SaveData()
+        If Not m保存成功 Then Return
 
         dケア記録_課金記録.Is続けて課金を登録 = True
         dケア記録_課金記録.課金画面用記録日時 = mdata.記録日時

@@ -69,6 +69,7 @@ Partial Public Class dケア記録_経過記録
         End If
 
         SaveData()
+        If Not m保存成功 Then Return
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

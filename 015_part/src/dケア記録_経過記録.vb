@@ -14,6 +14,7 @@ Partial Public Class dケア記録_経過記録
     Friend WithEvents btn閉じる As New Button With {.Text = "閉じる"}
 
     Private Is新規 As Boolean
+    Private m保存成功 As Boolean
     Private m設定画面ID As en.設定画面ID
 
     Public Sub New(ByVal _Is新規 As Boolean, ByVal _設定画面ID As en.設定画面ID)
@@ -93,6 +94,7 @@ Partial Public Class dケア記録_経過記録
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
+            m保存成功 = blnUnLock
             If blnUnLock Then
                 mLock.UnLockDB(ado, "", Date.MinValue)
             Else
@@ -104,6 +106,7 @@ Partial Public Class dケア記録_経過記録
     Private Sub btn保存_Click(sender As Object, e As EventArgs) Handles btn保存.Click
         If Is必須項目未入力() Then Return
         SaveData()
+        If Not m保存成功 Then Return
         DialogResult = DialogResult.OK
         Close()
     End Sub

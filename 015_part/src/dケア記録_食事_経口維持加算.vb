@@ -4,6 +4,7 @@ Public Class dケア記録_食事_経口維持加算
 
     Public mdata As cデータ_ケア記録_経口維持加算
     Private m注意事項など_分類名称 As String = "経口維持加算記録"
+    Private m保存成功 As Boolean
     Public Is新規 As Boolean
     Public Shared 利用者_スケジュール As cデータ_利用者_スケジュール情報
     Public 連絡メール_グループ_リスト As List(Of cデータ_連絡メール_グループ.cリスト_連絡メール_グループ)
@@ -142,6 +143,7 @@ L_期間チェックしない:
     End Function
 
     Private Sub SaveData()
+        m保存成功 = False
         mdata.設定画面ID = cケア記録.ケア記録_画面設定ID.ToString
         mdata.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         mdata.氏名 = mCashManager.Get利用者情報(mdata.FK_利用者).simei
@@ -173,6 +175,7 @@ L_期間チェックしない:
             adoObj.Save_1レコード(mdata, cデータ_ケア記録_経口維持加算.MyPublicFields)
             s_経過記録や注意事項への保存(adoObj, False)
             bOK = True
+            m保存成功 = True
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
@@ -188,6 +191,7 @@ L_期間チェックしない:
     Private Sub btn保存_Click(sender As Object, e As EventArgs) Handles btn保存.Click
         If Me.Is必須項目未入力 Then Exit Sub
         SaveData()
+        If Not m保存成功 Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -200,6 +204,7 @@ L_期間チェックしない:
                 Case MsgBoxResult.Yes
                     If Is必須項目未入力() Then Exit Sub
                     SaveData()
+                    If Not m保存成功 Then Exit Sub
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
 
@@ -384,6 +389,7 @@ L_期間チェックしない:
             bOK = True
         Catch ex As Exception
             MsgBox("削除に失敗しました - " & ex.Message)
+            Exit Sub
         Finally
             If bOK Then
                 Call mLock.UnLockDB(adoObj)
