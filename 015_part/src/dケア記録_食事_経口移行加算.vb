@@ -73,7 +73,7 @@ Public Class dケア記録_食事_経口移行加算
             Return True
         End If
 
-        If Not cケア記録.Is利用者スケジュール存在チェック(date開始日._My日付, mdata.FK_利用者) Then
+        If Not cケア記録.Is利用者スケジュール存在チェック(date開始日._My日付, mFirstCare_共通情報.Selected利用者Key) Then
             Return True
         End If
 
@@ -153,6 +153,7 @@ Public Class dケア記録_食事_経口移行加算
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
+            m保存成功 = is成功
             If is成功 Then
                 mLock.UnLockDB(adoObj, "", Date.MinValue)
             Else
@@ -167,6 +168,9 @@ Public Class dケア記録_食事_経口移行加算
         End If
 
         SaveData()
+        If Not m保存成功 Then
+            Exit Sub
+        End If
         Me.DialogResult = DialogResult.OK
         Me.Close()
 
@@ -181,6 +185,9 @@ Public Class dケア記録_食事_経口移行加算
                     End If
 
                     SaveData()
+                    If Not m保存成功 Then
+                        Exit Sub
+                    End If
                     DialogResult = System.Windows.Forms.DialogResult.OK
                     Close()
                 Case MsgBoxResult.No
@@ -346,6 +353,7 @@ Public Class dケア記録_食事_経口移行加算
             is成功 = True
         Catch ex As Exception
             MsgBox("削除に失敗しました - " & ex.Message)
+            Exit Sub
         Finally
             If is成功 Then
                 mLock.UnLockDB(adoObj, "", Date.MinValue)
@@ -406,4 +414,5 @@ Public Class dケア記録_食事_経口移行加算
     End Sub
 
     Private m表示_期間未定 As String
+    Private m保存成功 As Boolean
 End Class
