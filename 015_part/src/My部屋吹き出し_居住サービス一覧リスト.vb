@@ -454,7 +454,7 @@ Public Class cデータ_約束食事箋
     End Sub
 
     Public Sub New()
-        MyClass.New(Nothing, "T_予定管理_食事箋_連絡票")
+        MyClass.New(Nothing, _TBL名())
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
