@@ -532,6 +532,7 @@ Partial Public Class dlgDBメンテナンス
 
     Private Function f_ShowDataGridView(ByVal sql文 As String, Optional ByVal is接続時にDB名を含めない As Boolean = False) As Boolean
         Dim ds As DataSet
+        Dim isOK As Boolean = True
         ds = fDB_Select2DataSet(sql文, is接続時にDB名を含めない)
 
         If (ds Is Nothing) Then
@@ -584,10 +585,13 @@ Partial Public Class dlgDBメンテナンス
                         End If
                     Next
                 Catch ex As Exception
-                    ' Only errors whose message contains 65535 are reported. Any other error ends
-                    ' the column setup without a message.
+                    ' Errors whose message contains 65535 are reported as too many fields. Any other
+                    ' error ends the column setup with its own message.
+                    isOK = False
                     If (0 < InStr(ex.Message, "65535")) Then
                         MsgBox("フィールド数が多すぎます。")
+                    Else
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
                     End If
                 End Try
 
@@ -619,7 +623,7 @@ Partial Public Class dlgDBメンテナンス
 
         btn削除.Enabled = False
 
-        Return True
+        Return isOK
 
     End Function
 
@@ -673,6 +677,7 @@ Partial Public Class dlgDBメンテナンス
 
     Private Sub s_remove最終行()
         ' 下記コードで remove処理を行うとDataGridView内の最終行が削除操作可能になる。
+        If (view結果表示.DataSource Is Nothing) Then Return
         Dim bs As CurrencyManager = view結果表示.BindingContext(view結果表示.DataSource, view結果表示.DataMember)
         Dim dv As DataView = bs.List
         dv.AllowNew = False
