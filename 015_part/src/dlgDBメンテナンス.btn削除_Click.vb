@@ -276,8 +276,7 @@ Partial Public Class dlgDBメンテナンス
             Dim connectionString As String = fDB_GetConnectionString(, , is接続時にDB名を含めない)
 
             Try
-                ' The flag is True while the query runs. It is reset only after the connection
-                ' opened and closed, so it stays True when opening fails.
+                ' The flag is True while the query runs, and reset however it ends.
                 mIsDB更新不可 = True
                 Using sqlCon As New SqlConnection(connectionString)
                     sqlCon.Open()
@@ -294,9 +293,10 @@ Partial Public Class dlgDBメンテナンス
                         oDst = Nothing
                     End Try
                 End Using
-                mIsDB更新不可 = False
             Catch ex As Exception
                 MsgBox(ex.Message & vbCr & vbCr & fDB_errConString(connectionString), MsgBoxStyle.Critical)
+            Finally
+                mIsDB更新不可 = False
             End Try
         End Using
         Return oDst

@@ -313,9 +313,10 @@ Partial Public Class dlgDBメンテナンス
                         MsgBox(ex.Message & vbCr & vbCr & sql, MsgBoxStyle.Critical)
                     End Try
                 End Using
-                mIsDB更新不可 = False
             Catch ex As Exception
                 MsgBox(ex.Message & vbCr & vbCr & fDB_errConString(connStr), MsgBoxStyle.Critical)
+            Finally
+                mIsDB更新不可 = False
             End Try
             ' The result looks like "【削除】" + 姓 + " " + 名 + " (" + key + ")". The mark is present
             ' only for deleted records.
@@ -359,9 +360,10 @@ Partial Public Class dlgDBメンテナンス
                         MsgBox(ex.Message & vbCr & vbCr & sql, MsgBoxStyle.Critical)
                     End Try
                 End Using
-                mIsDB更新不可 = False
             Catch ex As Exception
                 MsgBox(ex.Message & vbCr & vbCr & fDB_errConString(connStr), MsgBoxStyle.Critical)
+            Finally
+                mIsDB更新不可 = False
             End Try
             e.ToolTipText = delMark & dispName & " (" & pk & ")"
         End If
@@ -468,10 +470,12 @@ Partial Public Class dlgDBメンテナンス
                         Dim dbField As String = f_convertDBカラム名(fieldName)
                         Dim wList As List(Of String) = Nothing
                         ' The dictionary is keyed by the converted DB column name. The cell below
-                        ' is emptied even if the user answers No or no entry exists.
+                        ' is emptied unless the user answers No.
                         If mDic検索条件_フィールド対応表.TryGetValue(dbField, wList) Then
                             If MsgBox("「" & fieldName & "」の検索条件をクリアしますか？", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                                 mDic検索条件_フィールド対応表.Remove(dbField)
+                            Else
+                                Continue For
                             End If
                         End If
                         view検索条件.CurrentCell.Value = ""
