@@ -31,7 +31,7 @@ Partial Public Class dlgDBメンテナンス
                     Me.btn削除_Click(sender, e)
 
                 ElseIf 0 < InStr(item.Text, "検索条件に") Then
-                    Dim sel値 As String = view結果表示.CurrentCell.Value.ToString
+                    Dim sel値 As String = Convert.ToString(view結果表示.CurrentCell.Value)
                     ' An empty cell is treated as NULL, so it becomes an Is NULL condition rather
                     ' than an empty-string match.
                     If sel値 = "" Then sel値 = "NULL"
@@ -161,9 +161,9 @@ Partial Public Class dlgDBメンテナンス
         For Each TMGカラム名 As String In listTMGカラムリスト
             Dim isFound As Boolean = False
             For Each FC2カラム名 As String In listFC2カラムリスト
-                ' Names must match exactly; a column whose name differs only in case counts as
-                ' missing and will be dropped.
-                If FC2カラム名 = TMGカラム名 Then
+                ' Names are compared ignoring case; a column whose name differs only in case
+                ' counts as present and is kept.
+                If String.Equals(FC2カラム名, TMGカラム名, StringComparison.OrdinalIgnoreCase) Then
                     isFound = True
                     Exit For
                 End If
