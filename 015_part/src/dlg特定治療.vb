@@ -460,6 +460,9 @@ Public Class dlg特定治療
                                                 ),
                                     MsgBoxStyle.Exclamation)
                         End If
+                        For Each wData In w全テーブルのリストを作る
+                            wData.摘要 = FCLib.fc.s文字関係.EncodeChar(wData.摘要, True)
+                        Next
                         ' Holding Shift while confirming accepts remarks over the line limit.
                         ' Without Shift, the remarks are restored from the backup and the entry is
                         ' rejected.
@@ -473,8 +476,7 @@ Public Class dlg特定治療
                             Exit Sub
                         End If
                     Else
-                        ' The remarks are encoded again only when the combined count is within the
-                        ' limit.
+                        ' Within the limit, the remarks are encoded again here.
                         For Each wData In w全テーブルのリストを作る
                             wData.摘要 = FCLib.fc.s文字関係.EncodeChar(wData.摘要, True)
                         Next
