@@ -50,6 +50,11 @@ Partial Public Class dlg利用者追加
             End If
         End If
 
+        If "" <> strMsg Then
+            MsgBox(strMsg, MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
         If MsgBox("登録しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
