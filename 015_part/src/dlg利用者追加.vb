@@ -7,8 +7,8 @@ Partial Public Class dlg利用者追加
 	Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Registers one new resident and the master rows it depends on, all through adoObj. Every path
-    ''' shown returns True, including the early exit when the own office record is missing.
+    ''' Registers one new resident and the master rows it depends on, all through adoObj. Returns
+    ''' True on completion and False on the early exit when the own office record is missing.
     ''' </summary>
     Private Function f_Add利用者(adoObj As cAdo) As Boolean
         ' The paid-service cache is loaded before any insert and rebuilt later, once new living
@@ -376,8 +376,8 @@ Partial Public Class dlg利用者追加
                     .種類54_小規模特養 = True
 
                     .種類21_短期生活 = True 'force 20.02.18
-                    ' The box text is appended as typed, so "90" becomes "90.0".
-                    .利用者負担割合_小数点付き = String.Concat(Me.TextBox1.Text, ".0")
+                    ' The box's numeric value is appended, so "90" becomes "90.0" and an empty box "0.0".
+                    .利用者負担割合_小数点付き = String.Concat(CStr(Val(Me.TextBox1.Text)), ".0")
                     .社福_食費のみ_軽減率 = CInt(Val(Me.TextBox6.Text))
                     .社福_居住費のみ_軽減率 = CInt(Val(Me.TextBox7.Text))
 
@@ -532,12 +532,12 @@ Partial Public Class dlg利用者追加
             Next
             Exit For
         Next
-        ' This is reached when no matching office row was loaded. It returns before the charges,
-        ' rooms, living services, reservation and counter update are written, while the resident
-        ' rows above are already appended.
+        ' This is reached when no matching office row was loaded. It returns False before the
+        ' charges, rooms, living services, reservation and counter are written, so the locked
+        ' update rolls back the resident rows appended above.
         If "" = 自社事業所情報.PK_サービス事業者 Then
             MsgBox("自社の事業所情報なし")
-            Return True
+            Return False
         End If
 
         ' Types 43 and 46 are skipped. Every other type from 11 to 99 is marked only when an
@@ -1074,7 +1074,7 @@ Partial Public Class dlg利用者追加
         Next
 
         ' The counter is written back only after every insert above. A run that returns early
-        ' leaves it unchanged.
+        ' rolls back and leaves it unchanged.
         For Each row In New SelectUpdate("K_管理情報", "", adoObj)
             row.SetInt("登録番号", 新登録番号)
             row.Update()
