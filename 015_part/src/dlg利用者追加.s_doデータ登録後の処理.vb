@@ -472,10 +472,12 @@ Partial Public Class dlg利用者追加
             Next
 
             ' On success the lock is released. On any exception CancelLockDB is called instead and
-            ' the exception is not rethrown. The progress form closes in both cases.
+            ' the exception is rethrown. The progress form closes in both cases.
             mLock.UnLockDB(adoObject)
         Catch ex As Exception
             mLock.CancelLockDB(adoObject)
+            f_pgb.Close()
+            Throw
         End Try
         f_pgb.Close()
     End Sub
