@@ -46,7 +46,7 @@ Partial Public Class dlg利用者追加
             With dlg.pbar進行状況
                 .Minimum = 0
                 .Value = 0
-                .Maximum = (sかぶり一覧.Length * s区分一覧.Length * s夜勤一覧.Length)
+                .Maximum = (sかぶり一覧.Length * s区分一覧.Length)
                 .Refresh()
             End With
             dlg.lblMsg.Text = ("スケジュールを作成します...")
@@ -210,7 +210,7 @@ Partial Public Class dlg利用者追加
             With dlg.pbar進行状況
                 .Minimum = 0
                 .Value = 0
-                .Maximum = (sかぶり一覧.Length * s人数一覧.Length * s区分人一覧.Length * s区分台一覧.Length * s介護度一覧.Length * s夜勤一覧.Length)
+                .Maximum = (sかぶり一覧.Length * (s区分人一覧.Length + (s人数一覧.Length - 1) * Array.FindAll(s区分人一覧, Function(s As String) 0 < InStr(s, "ユ")).Length) * s世帯一覧.Length * s区分台一覧.Length * s介護度一覧.Length)
                 .Refresh()
             End With
             dlg.lblMsg.Text = ("スケジュールを作成します...")
