@@ -310,7 +310,7 @@ Partial Public Class dlg利用者追加
                                     Exit For
                                 End If
                             Next
-                            If Not Is更新後年月は作成済み Then
+                            If Not Is更新後年月は作成済み AndAlso 0 < i対象年月Int Then
                                 Call sTableInfo.更新年月Int_リスト.Add(i対象年月Int)
                             End If
                         Next
