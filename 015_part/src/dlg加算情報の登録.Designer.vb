@@ -1476,6 +1476,7 @@ Partial Class dlg加算情報の登録
         Me.grp看取り介護加算_摘要.ResumeLayout(False)
         Me.grp看取り介護加算_摘要.PerformLayout()
         Me.grp入居継続支援加算Andサービス提供体制強化加算.ResumeLayout(False)
+        Me.grp退所前訪問指導加算.ResumeLayout(False)
         Me.grp退所前訪問指導加算.PerformLayout()
         Me.grp退所後訪問指導加算.ResumeLayout(False)
         Me.grp退所後訪問指導加算.PerformLayout()
