@@ -370,7 +370,7 @@ Partial Public Class dlg加算情報の登録
 				' i_作業_幅 keeps the lowest bottom plus the OK/Cancel panel and becomes the form
 				' height.
 				r_dispCounter = (Math.Max(変数新_Left + r_aaa.Width + 30, r_dispCounter))
-				i_作業_幅 = (Math.Max(変数新_Top + h + pnlOkCancel.Height + 10, i_作業_幅))
+				i_作業_幅 = (Math.Max(r_aaa.Top + h + pnlOkCancel.Height + 10, i_作業_幅))
 			End If
 		Next
 
