@@ -52,6 +52,7 @@ Public Class dlg初期値情報_選択肢_設定
 
     Protected maxLength As Integer
     Protected isHistoryContain As Boolean
+    Private isSaved As Boolean
     Private Sub dlg初期値情報_選択肢_設定_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = 表示項目名
         Me.btn保存.Enabled = False
@@ -350,7 +351,7 @@ Public Class dlg初期値情報_選択肢_設定
         If isSkipTextBoxText_保存時() = False Then Exit Sub
 
         SaveData()
-        Me.Close()
+        If isSaved Then Me.Close()
     End Sub
 
     Private Sub btnキャンセル_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnキャンセル.Click
@@ -361,7 +362,7 @@ Public Class dlg初期値情報_選択肢_設定
             If kakunin = MsgBoxResult.Yes Then
                 If isSkipTextBoxText_保存時() Then
                     SaveData()
-                    Me.Close()
+                    If isSaved Then Me.Close()
                 Else
                     Exit Sub
                 End If
@@ -418,6 +419,7 @@ Public Class dlg初期値情報_選択肢_設定
 
     Private Sub SaveData()
         Dim res As Boolean = False
+        isSaved = False
 
         Dim ado As cAdo = Nothing
         Dim seq As Integer
@@ -471,6 +473,7 @@ Public Class dlg初期値情報_選択肢_設定
             Next
 
             res = True
+            isSaved = True
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
             Exit Sub
