@@ -119,5 +119,7 @@ Public Class dlg最新情報をスケジュールに反映
         ' Attached only after the Checked values above are set, so those assignments do not run
         ' the handler during Load.
         AddHandler Me.chkスケジュール情報を反映.CheckedChanged, AddressOf Me.chkスケジュール情報を反映Click
+        AddHandler Me.chk外泊情報を反映.CheckedChanged, AddressOf Me.chkスケジュール情報を反映Click
+        AddHandler Me.chk食事情報を反映.CheckedChanged, AddressOf Me.chkスケジュール情報を反映Click
     End Sub
 End Class
