@@ -184,7 +184,7 @@ OK:
             Is両方の施設療養費を削除 = True
         Else
             'どちらも存在
-            Dim dlg選択 As New dlg削除する療養費の選択()
+            Using dlg選択 As New dlg削除する療養費の選択()
             With dlg選択
                 Dim reuslt = .ShowDialog(Me)
                 If Windows.Forms.DialogResult.Cancel = reuslt Then
@@ -203,6 +203,7 @@ OK:
                 End If
                 Call データ_所定疾患か緊急時_施設療養費.s_Screen2Data(Of cデータ_所定疾患と緊急時_施設療養費)(データ_所定疾患か緊急時_施設療養費)
             End With
+            End Using
         End If
         ' Deletion also returns OK. The caller must read the three flags to tell it apart from a
         ' save.
