@@ -227,6 +227,7 @@ Public Class dlg待機者優先順位のための項目設定_千葉県市川市
     Private Sub screen2Data()
         評価基準点数 = fc.ToInt(lbl評価基準点数.Text, False)
 
+        点数データ_介護度 = ""
         For Each radio As RadioButton In mRadio介護度List
             If radio.Checked Then
                 点数データ_介護度 = radio.Text
@@ -250,6 +251,7 @@ Public Class dlg待機者優先順位のための項目設定_千葉県市川市
             End If
         Next
 
+        点数データ_介護者の年齢 = ""
         For Each radio As RadioButton In mRadio介護者の年齢List
             If radio.Checked Then
                 点数データ_介護者の年齢 = radio.Text
