@@ -247,7 +247,7 @@ Partial Class fV4_改善報告
         Me.GroupBox1.Controls.Add(Me.chk苦情)
         Me.GroupBox1.Location = New System.Drawing.Point(20, 114)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(164, 37)
+        Me.GroupBox1.Size = New System.Drawing.Size(384, 37)
         Me.GroupBox1.TabIndex = 704
         Me.GroupBox1.TabStop = False
         '
