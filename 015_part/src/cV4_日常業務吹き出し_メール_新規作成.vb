@@ -257,7 +257,7 @@ Public Class cV4_日常業務吹き出し_メール_新規作成
             Dim グループ名 As String = CStr(CType(.cmbグループ選択.SelectedItem, cComboData).内部キー)
             '重複してる場合は登録できない
             With .lst送信先
-                For Each item In .Items
+                For Each item In If(.Items, New List(Of MyTreeList.TreeView_Data))
                     ' Only entries with children are groups. A group whose last member is
                     ' removed is deleted as well, so an empty group never blocks re-adding.
                     If 0 < item.子リスト.Count AndAlso グループ名 = item.内部キー Then
