@@ -86,7 +86,7 @@ Partial Public Class c登録_ViNurseサーバ病棟
     Public Overrides Function InvokeScreen2Data() As Boolean
 
         If Not MyBase.InvokeScreen2Data() Then Return False
-
+        Return True
     End Function
 
     Public Overrides Sub Event_値変更(ByVal sender As System.Object, ByVal e As System.EventArgs)
