@@ -51,9 +51,9 @@ Partial Class fひな型_TOP画面_GH
         Me.zBaseグループホーム版.Controls.Add(Me.Myサービス計画)
         Me.zBaseグループホーム版.Controls.Add(Me.My施設利用管理)
         Me.zBaseグループホーム版.Controls.Add(Me.My利用者ボタン)
+        Me.zBaseグループホーム版.Controls.Add(Me.My終了ボタン)
         Me.zBaseグループホーム版.Controls.Add(Me.picエディション別タイトル_GH版)
         Me.zBaseグループホーム版.Controls.Add(Me.PictureBox1)
-        Me.zBaseグループホーム版.Controls.Add(Me.My終了ボタン)
         Me.zBaseグループホーム版.Location = New System.Drawing.Point(2, 2)
         Me.zBaseグループホーム版.Name = "zBaseグループホーム版"
         Me.zBaseグループホーム版.Size = New System.Drawing.Size(630, 450)
