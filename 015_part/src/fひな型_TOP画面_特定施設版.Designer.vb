@@ -42,7 +42,6 @@ Partial Class fひな型_TOP画面_特定施設版
         '
         'zBase特定施設版
         '
-        Me.zBase特定施設版.Controls.Add(Me.picエディション別タイトル_特定施設版)
         Me.zBase特定施設版.Controls.Add(Me.My維持管理)
         Me.zBase特定施設版.Controls.Add(Me.My登録情報)
         Me.zBase特定施設版.Controls.Add(Me.My請求管理)
@@ -53,6 +52,7 @@ Partial Class fひな型_TOP画面_特定施設版
         Me.zBase特定施設版.Controls.Add(Me.My施設利用管理)
         Me.zBase特定施設版.Controls.Add(Me.My利用者ボタン)
         Me.zBase特定施設版.Controls.Add(Me.My終了ボタン)
+        Me.zBase特定施設版.Controls.Add(Me.picエディション別タイトル_特定施設版)
         Me.zBase特定施設版.Controls.Add(Me.PictureBox1)
         Me.zBase特定施設版.Location = New System.Drawing.Point(3, 2)
         Me.zBase特定施設版.Name = "zBase特定施設版"
