@@ -21,10 +21,10 @@ Public Class fお知らせ_画面
     Private Sub WebBrowser1_Navigating(sender As Object, e As WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
         Try
             If isInit Then
+                e.Cancel = True
                 If e.Url IsNot Nothing AndAlso (e.Url.Scheme = Uri.UriSchemeHttp OrElse e.Url.Scheme = Uri.UriSchemeHttps) Then
                     System.Diagnostics.Process.Start(e.Url.ToString())
                 End If
-                e.Cancel = True
             End If
         Catch ex As Exception
 
