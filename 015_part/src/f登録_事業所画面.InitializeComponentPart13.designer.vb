@@ -617,7 +617,7 @@ Partial Public Class f登録_事業所画面
         Me.GroupBox101.Controls.Add(Me.RadioButton641)
         Me.GroupBox101.Location = New System.Drawing.Point(6, 19)
         Me.GroupBox101.Name = "GroupBox101"
-        Me.GroupBox101.Size = New System.Drawing.Size(194, 165)
+        Me.GroupBox101.Size = New System.Drawing.Size(194, 180)
         Me.GroupBox101.TabIndex = 41
         Me.GroupBox101.TabStop = False
         Me.GroupBox101.Text = "施設等の区分"
@@ -625,12 +625,12 @@ Partial Public Class f登録_事業所画面
         'RadioButton629
         '
         Me.RadioButton629.AutoSize = True
-        Me.RadioButton629.Location = New System.Drawing.Point(8, 250)
+        Me.RadioButton629.Location = New System.Drawing.Point(8, 152)
         Me.RadioButton629.Name = "RadioButton629"
         Me.RadioButton629.Size = New System.Drawing.Size(139, 28)
         Me.RadioButton629.TabIndex = 14
         Me.RadioButton629.TabStop = True
-        Me.RadioButton629.Tag = "詳細_特定施設_施設区分,varchar,50,8.高齢者専用賃貸住宅"
+        Me.RadioButton629.Tag = "詳細_短期特定施設_施設区分,varchar,50,8.高齢者専用賃貸住宅"
         Me.RadioButton629.Text = "8.高齢者専用賃貸住宅" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　　　（混合型）"
         Me.RadioButton629.UseVisualStyleBackColor = True
         '
