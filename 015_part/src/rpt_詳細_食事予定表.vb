@@ -46,7 +46,12 @@ Public Class rpt_詳細_食事予定表
         Me.ResizeFont(Me.txt表示用_夕食主食形態)
         Me.ResizeFont(Me.txt表示用_夕食副食形態)
     End Sub
+    Private ReadOnly _designerFonts As New Dictionary(Of GrapeCity.ActiveReports.SectionReportModel.TextBox, Font)
     Private Sub ResizeFont(ByRef txt As GrapeCity.ActiveReports.SectionReportModel.TextBox)
+        If Not _designerFonts.ContainsKey(txt) Then
+            _designerFonts.Add(txt, txt.Font)
+        End If
+        txt.Font = _designerFonts(txt)
         If String.IsNullOrEmpty(txt.Text) Then
             Exit Sub
         End If
