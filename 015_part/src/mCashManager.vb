@@ -493,6 +493,21 @@ Partial Module mCashManager
 			Dim 事業所番号 As String = ""
 			mJisyaJoho.Get_New_JikoJigyosyoNo(str識別子, 事業所番号, PK_事業所)
 			Dim oJigyosyoJoho As cCashJigyosyo = Get_サービス事業所情報_PK_Key(PK_事業所)
+			If oJigyosyoJoho.PK_サービス事業者 <> "" Then
+				Dim i As Integer
+				Dim match As Boolean = False
+				For i = 0 To FK_Cnt
+					If Mid(自社事業所番号リスト(i), 1, 10) = oJigyosyoJoho.事業所番号 Then
+						match = True
+						Exit For
+					End If
+				Next
+				If Not match Then
+					FK_Cnt += 1
+					ReDim Preserve 自社事業所番号リスト(FK_Cnt)
+					自社事業所番号リスト(FK_Cnt) = oJigyosyoJoho.事業所番号 & " " & oJigyosyoJoho.名称 & vbTab & oJigyosyoJoho.PK_サービス事業者
+				End If
+			End If
 		Next
 
 	End Sub
@@ -701,10 +716,10 @@ Partial Module mCashManager
                                 _Assert(False, "[事業所情報]当日より未来の更新データが見つかりました。 - " & dbKosinbi)
                                 isError = True
                             End If
+                            mJigyosyoJohoDate = fc.d日付関係.当日(False)
+                        Else
+                            mJigyosyoJohoDate = dbKosinbi
                         End If
-                        mJigyosyoJohoDate = fc.d日付関係.当日(False)
-                    Else
-                        mJigyosyoJohoDate = dbKosinbi
                     End If
                     mJigyosyoJoho_V2(i) = New cCashJigyosyo
                     mJigyosyoJoho_V2(i).LoadData_Ado(adoObj)
@@ -981,7 +996,7 @@ Partial Module mCashManager
 	''' when there is none.
 	''' </summary>
 	Public Function GetFirst事業所名(i事業所番号 As String) As String
-		Return mJigyosyoJoho_V2.Where(Function(j) j.事業所番号 = i事業所番号).OrderByDescending(Function(j) j.レコード更新情報).Select(Function(j) j.名称).Where(Function(n) Not String.IsNullOrWhiteSpace(n)).FirstOrDefault
+		Return mJigyosyoJoho_V2.Where(Function(j) j IsNot Nothing AndAlso j.事業所番号 = i事業所番号).OrderByDescending(Function(j) j.レコード更新情報).Select(Function(j) j.名称).Where(Function(n) Not String.IsNullOrWhiteSpace(n)).FirstOrDefault
 	End Function
 
     Public Sub Load保険者情報(Optional isComplete As Boolean = False, Optional updDate As Date = #12/31/1900#)
@@ -1132,7 +1147,7 @@ Partial Module mCashManager
                     j += 1
                     ' Once more than 50 rows have been processed, a progress window is shown with
                     ' the current upper bound of the cache as its maximum.
-                    If j > 50 Then
+                    If j > 50 AndAlso Not isOverCount Then
                         isOverCount = True
                         maxCount = UBound(mHokensyaJoho)
                         pr = New cProgress
@@ -1206,7 +1221,7 @@ Partial Module mCashManager
     ''' </summary>
     Public Function Get保険者_From保険者番号(i保険者番号 As String) As cデータ_保険者
 
-        Dim colHoken = mHokensyaJoho.Where(Function(a) a.保険者番号 = i保険者番号)
+        Dim colHoken = mHokensyaJoho.Where(Function(a) a IsNot Nothing AndAlso a.保険者番号 = i保険者番号)
         If Not (colHoken Is Nothing) AndAlso colHoken.Count = 1 Then
             Return colHoken(0)
         End If
@@ -1411,7 +1426,7 @@ Partial Module mCashManager
                     End If
                     .MoveNext()
                     j += 1
-                    If 50 < j Then
+                    If 50 < j AndAlso Not isOverCount Then
                         isOverCount = True
                         maxCount = UBound(mSyokuinJoho)
                         pr = New cProgress
@@ -1453,7 +1468,7 @@ Partial Module mCashManager
         oSyokuinMei = ""
 
         For i = 0 To mSyokuinJoho.Length - 1
-            If mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
+            If mSyokuinJoho(i) IsNot Nothing AndAlso mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
                 oSyokuinMei = mSyokuinJoho(i).Sei & " " & mSyokuinJoho(i).Mei
                 Exit For
             End If
@@ -1465,7 +1480,7 @@ Partial Module mCashManager
         oSenmoninNo = ""
 
         For i = 0 To mSyokuinJoho.Length - 1
-            If mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
+            If mSyokuinJoho(i) IsNot Nothing AndAlso mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
                 oSyokuinMei = mSyokuinJoho(i).Sei & " " & mSyokuinJoho(i).Mei
                 oSenmoninNo = mSyokuinJoho(i).SenmonCode
                 Exit For
@@ -1477,7 +1492,7 @@ Partial Module mCashManager
         oIsCareManager = False
 
         For i = 0 To mSyokuinJoho.Length - 1
-            If mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
+            If mSyokuinJoho(i) IsNot Nothing AndAlso mSyokuinJoho(i).SyokuinCode = iSyokuinCode Then
                 oIsCareManager = (mSyokuinJoho(i).GetTantoService(en.サービス種類45.居宅介護支援) = "1")
                 Exit For
             End If
@@ -1619,7 +1634,7 @@ Partial Module mCashManager
 
 
                     readNo += 1
-                    If readNo > 50 Then
+                    If readNo > 50 AndAlso Not isOverCount Then
                         isOverCount = True
                         maxCount = UBound(mRiyosya)
                         pr = New cProgress
@@ -1725,6 +1740,7 @@ Partial Module mCashManager
 		End If
 		cnt = 0
         For i = 1 To UBound(mRiyosya)
+            If mRiyosya(i) Is Nothing Then Continue For
             isDateInf = False
             If mAdo.isNullDate(TaisyoNengetu) Then
                 isDateInf = True
@@ -1990,7 +2006,7 @@ Partial Module mCashManager
                     End If
                     .MoveNext()
                     j += 1
-                    If 50 < j Then
+                    If 50 < j AndAlso Not isOverCount Then
                         isOverCount = True
                         maxCount = UBound(mHokengaiService)
                         pr = New cProgress
