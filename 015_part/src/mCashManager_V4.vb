@@ -153,7 +153,7 @@ Partial Module mCashManager
                     End If
                     .MoveNext()
                     j += 1
-                    If 50 < j Then
+                    If 50 < j AndAlso Not isOverCount Then
                         isOverCount = True
                         maxCount = UBound(mMailGroup)
                         pr = New cProgress
@@ -292,7 +292,7 @@ Partial Module mCashManager
 					End If
 					.MoveNext()
 					j += 1
-					If 50 < j Then
+					If 50 < j AndAlso Not isOverCount Then
 						isOverCount = True
 						maxCount = UBound(mRoom)
 						pr = New cProgress
