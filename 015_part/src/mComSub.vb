@@ -114,7 +114,7 @@ Module mComSub
                 Case "\", ":"
                     GoTo Cont
 
-                Case "/", "*", "?", "<", ">", ControlChars.Cr, ControlChars.Lf, ControlChars.Tab
+                Case "/", "*", "?", "<", ">", """", "|", ControlChars.Cr, ControlChars.Lf, ControlChars.Tab
                     GoTo Cont
 
             End Select
