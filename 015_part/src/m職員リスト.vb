@@ -129,7 +129,7 @@ Module m職員リスト
             Dim ColorMain As Color = Color.FromArgb(247, 250, 254)
             Dim ColorFront As Color = Color.Black
 
-            Select Case Status
+            Select Case Stat
                 Case FCLib.en.ボタン_表示状態.通常
                 Case FCLib.en.ボタン_表示状態.クリック
                     ColorMain = Color.FromArgb(192, 192, 192)
@@ -610,6 +610,7 @@ Module m職員リスト
             ReDim SyokuinList(-1)
             Dim isAdd As Boolean = True
             For jj As Integer = 0 To cOrde.Count - 1
+                isAdd = True
                 If SyokuinList IsNot Nothing Then
                     For Each cx As cデータ_ログイン In SyokuinList
                         If cx IsNot Nothing AndAlso cx.SyokuinCode = "" Then Exit For
@@ -624,7 +625,7 @@ Module m職員リスト
                     SyokuinList(UBound(SyokuinList)) = cOrde(jj)
                 End If
             Next
-            idx = cOrde.Count
+            idx = SyokuinList.Length
             ReDim Preserve SyokuinList(UBound(SyokuinList) + sLst.Length)
         Else
             ' The array is one longer than sLst, so the last slot stays Nothing. Every reader of
