@@ -750,6 +750,7 @@ Module m利用者リスト
         Dim indexNew As Integer = -1
         For i As Integer = 0 To RiyosyaList.Length - 1
             If RiyosyaList(i) Is Nothing Then Continue For
+            If Mid(RiyosyaList(i).PK_Key, 1, 1) = vbTab Then Continue For
 
             RiyosyaList(i) = mCashManager.Get利用者情報(RiyosyaList(i).PK_Key)
             If "" <> Selected利用者Key Then
@@ -1341,7 +1342,7 @@ Module m利用者リスト
                 End If
             End If
 
-            If 0 <> PropIni.IsDebug_各種年月コンボ延長月数 Then
+            If 0 <> PropIni.IsDebug_各種年月コンボ延長月数 AndAlso is実績管理 AndAlso m認証.Is認証期限切れ_機能制限中 Then
                 N月後 = fc.d日付関係.翌月または前月(N月後, PropIni.IsDebug_各種年月コンボ延長月数)
 
             End If
