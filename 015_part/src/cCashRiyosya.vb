@@ -1475,7 +1475,7 @@ NEXT_REC:
                             "まみむめも", "やゆよ", "らりるれろ", "わ"}
       .YomiIndex = UBound(行)
       Do
-        If 0 < InStr(行(.YomiIndex), fc.s文字関係.To全角ひらがな(Mid(.KanaSei, 1, 1))) Then
+        If "" <> Mid(.KanaSei, 1, 1) AndAlso 0 < InStr(行(.YomiIndex), fc.s文字関係.To全角ひらがな(Mid(.KanaSei, 1, 1))) Then
           Exit Do
         End If
         .YomiIndex += -1

@@ -776,7 +776,7 @@ Module m入所判定リスト
             ' フリガナをふっているかチェック
             kanji1へんかん = 10
             Do
-                If InStr(行頭文字(kanji1へんかん), fc.s文字関係.To全角ひらがな(Mid(application.利用者_フリガナ, 1, 1))) > 0 Then
+                If "" <> Mid(application.利用者_フリガナ, 1, 1) AndAlso InStr(行頭文字(kanji1へんかん), fc.s文字関係.To全角ひらがな(Mid(application.利用者_フリガナ, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 kanji1へんかん -= 1
@@ -810,7 +810,7 @@ Module m入所判定リスト
             ' フリガナをふっているかチェック
             kanji1へんかん = 10
             Do
-                If InStr(行頭文字(kanji1へんかん), fc.s文字関係.To全角ひらがな(Mid(application.利用者_フリガナ, 1, 1))) > 0 Then
+                If "" <> Mid(application.利用者_フリガナ, 1, 1) AndAlso InStr(行頭文字(kanji1へんかん), fc.s文字関係.To全角ひらがな(Mid(application.利用者_フリガナ, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 kanji1へんかん -= 1

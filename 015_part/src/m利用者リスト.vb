@@ -1039,7 +1039,7 @@ Module m利用者リスト
             ' nothing matches, the loop falls through to 0, which is then mapped to row 11, the
             ' "other" row.
             For findYomiIndex = 10 To 1 Step -1
-                If InStr(ListYomi_All(findYomiIndex), fc.s文字関係.To全角ひらがな(Mid(rd.KanaSei, 1, 1))) > 0 Then
+                If "" <> Mid(rd.KanaSei, 1, 1) AndAlso InStr(ListYomi_All(findYomiIndex), fc.s文字関係.To全角ひらがな(Mid(rd.KanaSei, 1, 1))) > 0 Then
                     Exit For
                 End If
             Next

@@ -682,7 +682,7 @@ Module m申込み者リスト
             ' Searches kana groups 10 down to 1 for the first kana of the family-name reading. No
             ' match leaves 0, which becomes group 11.
             Do
-                If InStr(YomiID(YomiIndex), fc.s文字関係.To全角ひらがな(Mid(_Riyosya.KanaSei, 1, 1))) > 0 Then
+                If "" <> Mid(_Riyosya.KanaSei, 1, 1) AndAlso InStr(YomiID(YomiIndex), fc.s文字関係.To全角ひらがな(Mid(_Riyosya.KanaSei, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 YomiIndex -= 1
@@ -864,6 +864,7 @@ Module m申込み者リスト
 
         '生成した文字列を描画
         fc.gグラフィック関係.draw文字列(g, sender.Width - CInt(size.Width) - 8, 4, str, Color.Black, font)
+        font.Dispose()
     End Sub
     Public Sub 申込み者リスト_makeサービス種類コンボ(cmbサービス種類 As ComboBox, Optional ByVal i指定年月日 As Date = Nothing, Optional ByVal iサービス種類 As Integer = 0)
         If cmbサービス種類 Is Nothing Then Return

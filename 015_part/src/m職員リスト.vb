@@ -504,7 +504,7 @@ Module m職員リスト
             ' "その他".
             yIdx = 10
             Do
-                If InStr(KanaList(yIdx), fc.s文字関係.To全角ひらがな(Mid(b1.SeiFurigana, 1, 1))) > 0 Then
+                If "" <> Mid(b1.SeiFurigana, 1, 1) AndAlso InStr(KanaList(yIdx), fc.s文字関係.To全角ひらがな(Mid(b1.SeiFurigana, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 yIdx += -1
