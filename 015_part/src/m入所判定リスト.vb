@@ -241,9 +241,9 @@ Module m入所判定リスト
 
     Private Sub 入所判定リストForm_MyClicking(ByVal sender As MyButton, ByRef isCancel As Boolean, ByRef obj As cComboData, ByRef クリック直前のObj As cComboData, ByRef クリックされようとしているObj As cComboData)
         If クライアントClass Is Nothing Then Exit Sub
-        ' Only rows with "KY" at characters 15-16 of the key can be clicked. Tab-led header rows
+        ' Only rows with "KY" at characters 14-15 of the key can be clicked. Tab-led header rows
         ' are built from a caption, so clicks on them are cancelled.
-        If "KY" <> Mid(クリックされようとしているObj.内部キー, 15, 2) Then
+        If "KY" <> Mid(クリックされようとしているObj.内部キー, 14, 2) Then
             isCancel = True 'Disable時
         Else
             クライアントClass.カテゴリ別共通リスト_Clicking(isCancel)
@@ -257,9 +257,9 @@ Module m入所判定リスト
     End Sub
     Public Function Getクリック行のFK_利用者() As String
         If IsDate(Mid(mClickされた利用者Keyと判定予定日, 1, 12)) Then
-            Return Mid(mClickされた利用者Keyと判定予定日, 15)
+            Return Mid(mClickされた利用者Keyと判定予定日, 14)
         Else
-            Return Mid(mClickされた利用者Keyと判定予定日, 15)
+            Return Mid(mClickされた利用者Keyと判定予定日, 14)
         End If
     End Function
     ''' <summary>
@@ -307,8 +307,8 @@ Module m入所判定リスト
                 Using mWait AS New cWaitカーソル(入所判定リストForm, True)
                     'クリックの時のみ
                     mClickされた利用者Keyと判定予定日 = obj.内部キー
-                    ' The user key is the part of the row key from character 15 on.
-                    mFirstCare_共通情報.Selected利用者Key = Mid(obj.内部キー, 15)
+                    ' The user key is the part of the row key from character 14 on.
+                    mFirstCare_共通情報.Selected利用者Key = Mid(obj.内部キー, 14)
                     クライアントClass.カテゴリ別共通リスト_Click(mFirstCare_共通情報.Selected利用者Key)
                 End Using
             End Using
@@ -908,6 +908,7 @@ Module m入所判定リスト
         Dim i大きさ As SizeF = g.MeasureString(i文字列, i文字)
         ' Right-aligned 8 pixels from the panel edge.
         fc.gグラフィック関係.draw文字列(g, sender.Width - CInt(i大きさ.Width) - 8, 4, i文字列, Color.Black, i文字)
+        i文字.Dispose()
     End Sub
 
     Public Sub 入所判定リスト_make役職名コンボ(ByVal cmb役職名 As ComboBox)
