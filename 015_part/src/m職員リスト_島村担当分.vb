@@ -46,6 +46,8 @@ Module m職員リスト_島村担当分
 
     End Select
 
+    Return True
+
   End Function
 
   ''' <summary>
