@@ -659,6 +659,7 @@ Public Class cデータ_サービス計画_経過記録
             End If
             ' 見出し and 本文 are resized to the same upper bound, because the body reads both with
             ' one line counter.
+            str.行数 = Math.Max(str.見出し.Length, str.本文.Length) - 1
             ReDim Preserve str.見出し(str.行数), str.本文(str.行数)
             rowList.Add(str)
 
