@@ -237,7 +237,7 @@ Module m利用者リスト_島村担当分
 							Case 9 'モニタリング総括
 								Max_作成番号 = rd.K_モニタリング_総括_回数
 								draw基準日時 = rd.K_モニタリング_総括_最新作成日
-								col_back = m更新期限カラー設定_アセスand居宅S計画(rd.K_照会内容_最新作成日)
+								col_back = m更新期限カラー設定_アセスand居宅S計画(rd.K_モニタリング_総括_最新作成日)
 								If Max_作成番号 <> 0 And isNullDate(draw基準日時) = False Then
 									文字列 = fc.d日付関係.和暦簡略Dot表示YMD(draw基準日時)
 									draw文字列(g, 130, 3, Format(Max_作成番号, "0#"), col_back, "ＭＳ ゴシック", 9, False)
@@ -367,7 +367,7 @@ Module m利用者リスト_島村担当分
 						If Max_作成番号 <> 0 And isNullDate(draw基準日時) = False Then
 							文字列 = fc.d日付関係.和暦簡略Dot表示YMD(draw基準日時)
 							draw文字列(g, 130, 3, Format(Max_作成番号, "0##"), col_back, "ＭＳ ゴシック", 9, False)
-							draw文字列(g, V1, V2, 文字列, col_back, "ＭＳ ゴシック", 9, False)
+							draw文字列(g, V1 + 5, V2, 文字列, col_back, "ＭＳ ゴシック", 9, False)
 						End If
 
 				End Select
@@ -472,7 +472,7 @@ Module m利用者リスト_島村担当分
 						date最新 = RiyosyaList.K_基本調査票_最新作成日
 					Case en.タブシート_番号.施設サービス計画書_施設, en.タブシート_番号.居宅サービス計画書_居宅計画書
 						Select Case PageNo
-							Case 0, 1, 2, 7
+							Case 0, 1, 2, 7, 8
 								date最新 = RiyosyaList.K_サービス計画書_最新作成日
 							Case 3
 								date最新 = RiyosyaList.K_会議要点_最新作成日
