@@ -58,7 +58,9 @@ Public Class myRichTextBox
       byteCount = System.Text.Encoding.GetEncoding("shift-jis").GetByteCount(str)
 
       ' Each LF becomes Environment.NewLine and restarts the byte count.
-      If str = vbLf Then
+      If str = vbCr AndAlso i + 1 < strData.Length AndAlso strData.Substring(i + 1, 1) = vbLf Then
+        ' A CR directly before an LF is dropped; the LF emits the line break.
+      ElseIf str = vbLf Then
         ' 改行があった場合
         bldWork.Append(Environment.NewLine)
         intLen = 0
@@ -137,7 +139,7 @@ Public Class ScrollableFixedHeaderPanel
     'カラム見出しフレーム作成
     constructPanels(Me.PanelColumHeaderFrame, Me.PanelColumHeaderBody, _
                     New Size(PanelColumHeaderBody.Width, Me.FrameSize.Height), _
-                    New Point(Me.FramePoint.X, Me.PanelLinesHeaderBody.Height), _
+                    New Point(Me.FramePoint.X, Me.FramePoint.Y + Me.PanelLinesHeaderBody.Height), _
                     New Size(Me.PanelColumHeaderBody.Width, Me.PanelColumHeaderBody.Height))
 
 
@@ -156,7 +158,7 @@ Public Class ScrollableFixedHeaderPanel
     constructPanels(PanelDetailFrame, PanelDetailBody, _
                     New Size(PanelLinesHeaderFrame.Width, PanelColumHeaderFrame.Height), _
                     New Point(PanelLinesHeaderFrame.Left, PanelColumHeaderFrame.Top), _
-                    FrameSize)
+                    New Size(PanelDetailBody.Width, PanelDetailBody.Height))
     ' The detail body takes the top body's width, since the horizontal range is computed from that
     ' width.
     PanelDetailBody.Width = PanelLinesHeaderBody.Width
@@ -211,10 +213,10 @@ Public Class ScrollableFixedHeaderPanel
   '各パネルのスクロール最大値修正
   Public Sub ChangeScrollMaximum()
     'Scroll最大値を更新後にドット抜け(8)が発生するのでその修正
-    ScrollVertical.Maximum = PanelDetailBody.Height - ScrollVertical.Height + 8
+    ScrollVertical.Maximum = Math.Max(0, PanelDetailBody.Height - ScrollVertical.Height + 8)
     ' Call again after a body is resized. Example: top body width 1000 and bar width 300 give
     ' Maximum 708; with the default LargeChange of 10 the user can scroll to 699.
-    ScrollHorizonal.Maximum = PanelLinesHeaderBody.Width - ScrollHorizonal.Width + 8
+    ScrollHorizonal.Maximum = Math.Max(0, PanelLinesHeaderBody.Width - ScrollHorizonal.Width + 8)
 
   End Sub
 
