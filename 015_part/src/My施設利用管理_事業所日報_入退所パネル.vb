@@ -9,6 +9,7 @@ Public Class My施設利用管理_事業所日報_入退所パネル
         End Get
     End Property
     Dim myList As New List(Of cデータ_施設利用管理_事業所日報_入退所)
+    Dim myFont As New System.Drawing.Font("ＭＳ ゴシック", 9)
     Dim mMyヒストリ項目名 As String = "施設利用管理_事業所日報_入退所・方法"
 
     Public Sub New()
@@ -19,6 +20,7 @@ Public Class My施設利用管理_事業所日報_入退所パネル
         SetStyle(ControlStyles.AllPaintingInWmPaint, True)
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        AddHandler Me.Disposed, Sub() myFont.Dispose()
 
     End Sub
 
@@ -71,9 +73,7 @@ Public Class My施設利用管理_事業所日報_入退所パネル
 
         Dim mPadding As New System.Windows.Forms.Padding(3)
         Dim mPadding_Time As New System.Windows.Forms.Padding(22, 3, 3, 3)
-        ' This font and the paddings are shared by the controls of every row.
-        Dim myFont As New System.Drawing.Font("ＭＳ ゴシック", 9)
-
+        ' The paddings, like myFont, are shared by the controls of every row.
         For i = 0 To myList.Count - 1
 
             Dim mLblName As New Label
@@ -137,7 +137,12 @@ Public Class My施設利用管理_事業所日報_入退所パネル
 
     Private Sub コントロールを初期化する()
 
+        Dim oldControls(TblDetailパネル.Controls.Count - 1) As Control
+        TblDetailパネル.Controls.CopyTo(oldControls, 0)
         TblDetailパネル.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            oldControl.Dispose()
+        Next
 
         TblDetailパネル.RowStyles.Clear()
         Dim mRowStyle As New RowStyle
