@@ -8,11 +8,15 @@ Public Class rpt_s栄養ケア_通常テーブル
     '行カウンター
     Private rowCounter As Integer = 0
 
+    ' The designer's Top of the risk marker; each flagged row places it from there.
+    Private ReadOnly m低栄養状態のリスク_Top As Single
+
     Public Sub New()
         ' この呼び出しは、Windows フォーム デザイナで必要です。
         InitializeComponent()
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         Me.mDt = New DataTable
+        Me.m低栄養状態のリスク_Top = Me.txt低栄養状態のリスク.Top
 
 
         'テーブルに列を追加
@@ -68,7 +72,7 @@ Public Class rpt_s栄養ケア_通常テーブル
                     Me.txt低栄養状態のリスク_文章.Height = 0.3011811
 
                     Me.txt低栄養状態のリスク.Visible = True
-                    Me.txt低栄養状態のリスク.Top += 0.01
+                    Me.txt低栄養状態のリスク.Top = Me.m低栄養状態のリスク_Top + 0.01
 
                     Select Case CType(Me.DataSource, DataTable).Rows(rowCounter).Item("低栄養状態のリスク").ToString
                         Case "低"
