@@ -91,7 +91,9 @@ Partial Public Class rpt栄養S_A_M
 
                         ' Age is counted up to the sheet's creation date from the print options,
                         ' not today.
-                        txt年齢.Text = 年齢(.birth, 印刷オプション.作成年月日).ToString + "歳"
+                        If 印刷オプション IsNot Nothing Then
+                            txt年齢.Text = 年齢(.birth, 印刷オプション.作成年月日).ToString + "歳"
+                        End If
                         ' Each sex label's Tag must be set, and it is compared with the resident's
                         ' sex value. The matching label shows ■ and the other shows □.
                         Is選択肢チェック(lbl利用者_女, .seibetu)
