@@ -83,9 +83,10 @@ Partial Public Class rpt栄養ケア計画書_base
             If TypeOf rpt Is rpt_s栄養ケア_短期目標_各行 AndAlso list.Count < 4 Then
                 list.Add(rpt)
                 If list.Count = 3 OrElse i = ListOfReport.Count - 1 Then GoTo NEXT_LOOP
-                If TypeOf ListOfReport(i + 1) Is rpt_s栄養ケア_短期目標_各行 Then Continue For
+                If isNextGoalRow(ListOfReport, i) Then Continue For
 NEXT_LOOP:
                 addreport(New rpt_s栄養ケア_短期目標_テーブル(list))
+                list = New List(Of rpt_s栄養ケア_短期目標_各行)
             Else
                 ' The spacer goes in only when a normal table would take the first slot.
                 If TypeOf rpt Is rpt_s栄養ケア_通常テーブル AndAlso counter = 0 Then
@@ -105,6 +106,16 @@ NEXT_LOOP:
         subReportList(counter).Report = rpt
         counter += 1
     End Sub
+
+    Private Shared Function isNextGoalRow(reports As List(Of SectionReport), index As Integer) As Boolean
+        For j As Integer = index + 1 To reports.Count - 1
+            Dim nextRpt As SectionReport = reports(j)
+            If nextRpt.DataSource Is Nothing Then Continue For
+            If CType(nextRpt.DataSource, DataTable).Rows.Count = 0 Then Continue For
+            Return TypeOf nextRpt Is rpt_s栄養ケア_短期目標_各行
+        Next
+        Return False
+    End Function
 
     Private m現在ページ As Integer
     Private m合計ページ数 As Integer
