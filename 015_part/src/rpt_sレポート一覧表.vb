@@ -11,6 +11,8 @@ Public Class rpt_sレポート一覧表
     End Property
     Protected mDetailCount As Integer = 0
     Protected mDetail_FormatCount As Integer = 0
+    Private mPicV掲載Height As Single = 0
+    Private mShape掲載Left As Single = 0
 
     ''' <summary>
     ''' mデータ stays Nothing here, and the print handlers read it without a check.
@@ -21,6 +23,8 @@ Public Class rpt_sレポート一覧表
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         InitializeComponent()
+        mPicV掲載Height = Me.PicV掲載.Height
+        mShape掲載Left = Me.Shape掲載.Left
     End Sub
 
     Public Sub New(データ As DataTable, 記録日時タイトル As String)
@@ -29,6 +33,8 @@ Public Class rpt_sレポート一覧表
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        mPicV掲載Height = Me.PicV掲載.Height
+        mShape掲載Left = Me.Shape掲載.Left
         mデータ = データ
         Me.DataSource = mデータ
         Me.txtH記録日時.Text = 記録日時タイトル
@@ -74,7 +80,11 @@ Public Class rpt_sレポート一覧表
                     Me.Shape4.Height = Me.txtV記録日時.Height + 0.012F
                     Me.Shape掲載.Height = Me.txtV記録日時.Height + 0.012F
                 Else
+                    Me.Shape記録日時.Height = Me.txtV記録日時.Height
+                    Me.Shape分類.Height = Me.txtV記録日時.Height
+                    Me.Shape3.Height = Me.txtV記録日時.Height
                     Me.Shape4.Height = Me.txtV記録日時.Height
+                    Me.Shape掲載.Height = Me.txtV記録日時.Height
                 End If
             Else
                 Me.Shape記録日時.Height = Me.txtV記録日時.Height
@@ -145,6 +155,7 @@ Public Class rpt_sレポート一覧表
         ' empty mark gets zero height so it takes no space.
         If mデータ.Rows(mDetail_FormatCount).Item("掲載").ToString <> "" Then
             Me.PicV掲載.Image = cレポート一覧.Get掲載イメージ(mデータ.Rows(mDetail_FormatCount).Item("掲載"), False)
+            Me.PicV掲載.Height = mPicV掲載Height
             Me.PicV掲載.Visible = True
         Else
             Me.PicV掲載.Height = 0
@@ -157,6 +168,8 @@ Public Class rpt_sレポート一覧表
             Me.picV内容.Image = myImage._MyOrgImage
             ' The content picture gets a fixed height of 2.440945 inch.
             Me.picV内容.Height = 2.440945F
+        Else
+            Me.picV内容.Image = Nothing
         End If
 
         ' Detail is one shared section, so NewPage stays as set until the next row changes it.
@@ -192,12 +205,12 @@ Public Class rpt_sレポート一覧表
                 Shape分類.Left = txtV分類.Left - 0.006F
                 Shape3.Left = txtV内容.Left - 0.006F
                 Shape4.Left = txtV報告者.Left - 0.006F
-                Shape掲載.Left = Shape掲載.Left - 0.006F
+                Shape掲載.Left = mShape掲載Left - 0.006F
                 Shape記録日時.Width = txtV記録日時.Width + 0.006F
                 Shape分類.Width = txtV分類.Width + 0.012F
                 Shape3.Width = txtV内容.Width + 0.012F
                 Shape4.Width = txtV報告者.Width + 0.012F
-                Shape掲載.Width = Shape掲載.Width + 0.012F
+                Shape掲載.Width = txtH掲載.Width + 0.012F
 
                 font = Nothing
                 '---------------------------
@@ -221,7 +234,7 @@ Public Class rpt_sレポート一覧表
                 Shape分類.Left = txtV分類.Left
                 Shape3.Left = txtV内容.Left
                 Shape4.Left = txtV報告者.Left
-                Shape掲載.Left = Shape掲載.Left
+                Shape掲載.Left = mShape掲載Left
 
                 Shape記録日時.Width = txtV記録日時.Width
                 Shape分類.Width = txtV分類.Width
