@@ -131,9 +131,5 @@ Public Class rpt_s施設計画書_モニタリング総括_計画書1段目
         ' detail both read the same DataTable row.
         rowCount += 1
 
-        If rowCount > 1 Then
-            MsgBox("×")
-        End If
-
     End Sub
 End Class
