@@ -31,4 +31,24 @@ Public Class ListJobTests
         Assert.Equal({"S1"}, ClickKana(staff, 1))
         Assert.Equal({"S1", "S2"}, ClickKana(staff, 0))
     End Sub
+
+    ' A resident and a staff member entered without kana are listed under 全 only, not under わ.
+    <Fact>
+    Public Sub NamesWithoutKana_NotListedUnderWa()
+        StartTests.NewDb("FirstCareV7_特養",
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY1',N'和田',N'一郎',N'ﾜﾀﾞ','1'), ('KY2',N'鈴木',N'和子',NULL,'1')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[職員名称_姓F],[有効フラグ]) Values ('S1',N'和田',N'花子',N'ﾜﾀﾞ','1'), ('S2',N'佐藤',N'次郎',NULL,'1')")
+        fc_.__Isログインダイアログ表示済み = True
+        fc_.Is体験版モード = True
+        RunTOP画面.Isパスワード一致("admin", "admin")
+        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start()
+        mCashManager.ReloadCashData(True)
+
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
+        Assert.Equal({"KY1"}, ClickKana(Run.利用者リストForm.MyNameList1, 10))
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_申込み管理, 0)
+        Assert.Equal({"KY1"}, ClickKana(Run.申込み者リストForm.MyNameList1, 10))
+        Run.DispatchPage(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_職員, 0)
+        Assert.Equal({"S1"}, ClickKana(Run.職員リストForm.MyNameList1, 10))
+    End Sub
 End Class
