@@ -542,4 +542,17 @@ Public Class StayJobTests
         Assert.Contains("確定", g.cmb対象年月.Text)
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), g.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3003").実績_請求回数)
     End Sub
+    ' 入所判定: KY1's and KY2's applications due for this month's meeting; KY2's row clicked in the 入所判定 list, 事前
+    ' shows KY2's application.
+    <Fact>
+    Public Sub JudgmentList_ApplicantClicked_ShownOnTheSheet()
+        Start(KY1 & vbLf & KY1.Replace("KY1", "KY2") & vbLf & String.Format("Insert Into [T_施設利用管理_利用申込み] ([FK_利用者],[利用者名],[申込み番号],[申込み日],[申込み状態],[判定会予定日]) Values " &
+              "('KY1',N'鈴木和子',1,'2026-01-05',N'判定待ち','{0:yyyy-MM-dd}'), ('KY2',N'鈴木和子',7,'2026-01-05',N'判定待ち','{0:yyyy-MM-dd}')", 月初))
+        Dim f = Open(Of f施設利用管理_入所判定_事前)(en.タブシート_番号.施設管理_入所判定管理, 0)
+        Dim list = Run.入所判定リストForm.MyNameList1.MySelectList1
+        Dim i = list.List.FindIndex(Function(c) c.内部キー.EndsWith("_KY2"))
+        Click(list.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (i - list._My行頭Index + 1)))
+        Application.DoEvents()
+        Assert.Equal({"07 "}, f.cmb判定会予定日.Items.Cast(Of Object).Select(Function(c) c.ToString.Substring(0, 3)))
+    End Sub
 End Class
