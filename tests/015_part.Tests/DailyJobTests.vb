@@ -485,4 +485,22 @@ Public Class DailyJobTests
         Dim saved = cデータ_食事管理情報.Make食事管理情報リスト("KY1", 0, 0).Single
         Assert.Equal({"1", "開始", "全粥"}, {saved.食事管理ID, saved.区分, saved.主食区分})
     End Sub
+
+    ' A new mail to a group: the group picked in グループ選択 is added to the addressees with its member.
+    <Fact>
+    Public Sub Mail_GroupPicked_IsAddedWithItsMember()
+        Start("Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[職種_介護員],[有効フラグ]) Values ('S2',N'川上',N'次郎','pw2','1','1')" & vbLf &
+              "Insert Into [T_日常業務_簡易メールグループ] ([有効フラグ],[グループ名],[職員コード],[職員名]) Values ('1',N'夜勤',N'S2',N'川上 次郎')")
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "1")
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 1)
+            Click(CType(Run.クライアントForm, fV4_日常業務_TOP_送信メール画面).btn新規作成)
+            Dim balloon = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_新規作成)
+            balloon.クライアントForm.cmbグループ選択.SelectedIndex = 0
+            Assert.Equal({"夜勤:S2"}, balloon.クライアントForm.lst送信先.Items.Select(Function(d) d.内部キー & ":" & String.Join(",", d.子リスト.Select(Function(c) c.内部キー))))
+        End Using
+        fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "")
+        Assert.Empty(boxes)
+    End Sub
 End Class
