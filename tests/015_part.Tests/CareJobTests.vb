@@ -598,4 +598,24 @@ Public Class CareJobTests
         Assert.Equal({"0:介護者1", "0:介護者0"}.Concat(Enumerable.Range(1, 7).SelectMany(Function(p) {p & ":True", p & ":False"})), shown)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("T_サービス計画_アセスメント_包括的自立支援_チェック7", ""))
     End Sub
+
+    ''' <summary>改善報告's フォロー項目設定: an item added, then picked from the list, renamed and saved: listed with the new name, on reopening too.</summary>
+    <Fact>
+    Public Sub ImprovementFollowItem_Renamed_ListedWithTheNewName()
+        Start()
+        Dim d As New d改善報告_フォロー項目設定
+        d.Show()
+        Click(d.btn新規作成)
+        d.txt項目名.Text = "家族への連絡"
+        d.chk事故.Checked = True
+        Click(d.btn保存)
+        d.lstSelect情報.ListIndex = 0
+        d.txt項目名.Text = "家族への報告"
+        Click(d.btn保存)
+        d.Close()
+        d = New d改善報告_フォロー項目設定
+        d.Show()
+        Assert.Equal({"家族への報告"}, d.mViewList.Select(Function(x) x.項目名))
+        d.Close()
+    End Sub
 End Class
