@@ -361,4 +361,18 @@ Public Class PrintJobTests
         Next
         Assert.Matches("山田花子施\s", p.Text) ' the first five characters
     End Sub
+
+    ''' <summary>統計情報's 年齢階層別 and 在所期間別 dialogs: a band width (階層範囲) of 0 is refused at OK with its message, so no report is made.</summary>
+    <Fact>
+    Public Sub Statistics_BandWidthZero_RefusedAtOK()
+        Start()
+        Dim age As New d年齢階層別利用状況表印刷, stay As New d在所期間別利用状況表印刷
+        age.Show() : stay.Show()
+        age.TxtHani.Text = "0" : Click(age.OK_Button)
+        stay.TxtHani.Text = "0" : Click(stay.OK_Button)
+        Assert.Null(age.Get出力条件())
+        Assert.Null(stay.Get出力条件())
+        Assert.Equal({"階層範囲には1以上の値を入力してください。", "階層範囲には1以上の値を入力してください。"}, mBoxes)
+        age.Close() : stay.Close()
+    End Sub
 End Class
