@@ -299,4 +299,20 @@ Public Class UserJobTests
         Assert.All(rows, Sub(r) Assert.Equal(12, r.Cells.Count))
         Assert.Equal({"山田 花子|101号室", "川上 次郎|"}, rows.Select(Function(r) r.Cells("利用者名").Value & "|" & r.Cells("部屋番号").Value))
     End Sub
+
+    <Fact>
+    Public Sub PublicFund_OfAResidentShown_NextResidentWithoutOne_ShowsNoSchemeNumbers()
+        Start(Resident & vbLf & "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ],[レコード更新情報]) Values ('KY000002',N'川上',N'次郎',N'ｶﾜｶﾐ','1','2024/01/01')" & vbLf &
+              "Insert Into [M_利用者情報_公費] ([FK_利用者],[公費負担者番号],[公費受給者番号],[制度],[有効期間_開始],[有効期間_終了],[更新キー]) Values ('KY000001','12134567','1234567','12:1','2024-04-01','2025-03-31','K1')")
+        m利用者リスト.s_利用者リスト_行を選択("KY000001")
+        Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_公費, 0)
+        Dim f = DirectCast(Run.クライアントForm, f利用者_公費画面)
+        f.lst公費.ListIndex = 0
+        Assert.NotEqual("", f.lbl法別番号._My文字列)
+        ' The next resident, who has no public fund, picked in the side list: no scheme's numbers stay on the screen.
+        m利用者リスト.s_利用者リスト_行を選択("KY000002")
+        Run.クライアントClass.カテゴリ別共通リスト_Click("KY000002")
+        Assert.Equal(0, f.lst公費.List.Count)
+        Assert.Equal({"", "", ""}, {f.lbl法別番号._My文字列, f.lbl資格証明等._My文字列, f.lbl公費の給付率._My文字列})
+    End Sub
 End Class
