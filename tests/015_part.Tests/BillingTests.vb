@@ -37,4 +37,21 @@ Public Class BillingTests
         Assert.Equal(0, c請求最大回数_定義.Add(caps, "51", "6123", "J1", False, en.スケジュール_算定単位.一月につき, 0).Calc割当て可能_回数(1))
         Assert.Equal(5, c請求最大回数_定義.Add(caps, "51", "1111", "J1", False, en.スケジュール_算定単位.一回または一日につき, 0).Calc割当て可能_回数(5))
     End Sub
+
+    <Fact>
+    Public Sub ReductionCertificate_RenewedMidMonth_CoversTheMonthFromItsFirstDay()
+        Dim certs As New List(Of c請求_負担額減額)
+        Dim add = Sub(i開始 As Date, i終了 As Date) c請求_負担額減額.Add(certs, #4/1/2024#, "1", i開始, i終了, "", Nothing, 0, 0, 0, 390, 0, 370, 0, 0,
+                          New Dictionary(Of String, Boolean) From {{"51", True}}, "", "", "")
+        add(#8/1/2023#, #4/10/2024#)
+        add(#4/11/2024#, #7/31/2025#)
+        ' The renewal replaces the old certificate for the month, and as a lone certificate does, counts from the 1st.
+        Assert.Equal(#7/31/2025#, certs.Single.有効期間_終了)
+        Dim 判定(2) As Boolean
+        c請求_負担額減額.Get減額認定対象判定リスト(certs, "51", #4/5/2024#, 判定)
+        Assert.True(判定(0))
+        ' The old certificate listed again after its renewal does not take the month back.
+        add(#8/1/2023#, #4/10/2024#)
+        Assert.Equal(#7/31/2025#, certs.Single.有効期間_終了)
+    End Sub
 End Class
