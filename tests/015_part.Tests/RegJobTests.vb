@@ -391,4 +391,14 @@ Public Class RegJobTests
         Assert.Equal({"糖尿食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
         Assert.True(f.cmb食事区分.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub OwnFacility_ShortStayOfficesOfTheMedicalCareHome_EachKeepsItsOwnOffice()
+        Start("Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ]) Values ('J1','1370000001',N'青空病院','1'), ('J2','1370000002',N'青空病院 予防','1')" & vbLf &
+              "Insert Into [M_登録情報_自社] ([自己_PK_事業所_2A],[自己_PK_事業所_2B]) Values ('J1','J2')")
+        mCashManager.Load自社情報()
+        With mCashManager.mJisyaJoho
+            Assert.Equal({"J1", "1370000001", "J2", "1370000002"}, {.自己_PK_事業者リスト("2A"), .自己_事業所番号リスト("2A"), .自己_PK_事業者リスト("2B"), .自己_事業所番号リスト("2B")})
+        End With
+    End Sub
 End Class
