@@ -618,4 +618,15 @@ Public Class CareJobTests
         Assert.Equal({"家族への報告"}, d.mViewList.Select(Function(x) x.項目名))
         d.Close()
     End Sub
+
+    ' 栄養スクリーニング: 身長 150.0 and 体重 45.9 typed after 新規 show BMI 20.4 (45.9 / 2.25), not one hundredth less.
+    <Fact>
+    Public Sub NutritionScreening_HeightAndWeightTyped_ShowTheBmiCutToTwoDecimals()
+        Start(Resident)
+        Dim f = OpenForResident(Of fサービス計画_栄養計画管理_S_A_M_GridViewInput)(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 0)
+        Click(f.btn新規)
+        f.mtxt身長_整数.Text = "150" : f.mtxt身長_小数.Text = "0"
+        f.mtxt体重_整数.Text = "45" : f.mtxt体重_小数.Text = "9"
+        Assert.Equal("20.4", f.lblBMI.Text)
+    End Sub
 End Class
