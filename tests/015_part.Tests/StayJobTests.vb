@@ -542,6 +542,7 @@ Public Class StayJobTests
         Assert.Contains("確定", g.cmb対象年月.Text)
         Assert.Equal(Date.DaysInMonth(月初.Year, 月初.Month), g.Myビュー_施設系_提供票1.利用提供票_予定と実績マージ済み_リスト.Single(Function(r) r.サービスコード = "3003").実績_請求回数)
     End Sub
+
     ' 入所判定: KY1's and KY2's applications due for this month's meeting; KY2's row clicked in the 入所判定 list, 事前
     ' shows KY2's application.
     <Fact>
@@ -554,5 +555,18 @@ Public Class StayJobTests
         Click(list.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (i - list._My行頭Index + 1)))
         Application.DoEvents()
         Assert.Equal({"07 "}, f.cmb判定会予定日.Items.Cast(Of Object).Select(Function(c) c.ToString.Substring(0, 3)))
+    End Sub
+
+    ' 事業所日報 of today, KY1 booked in room 102 for today alone: the day's movements list 鈴木 once under 入所者 and once under 退所者.
+    <Fact>
+    Public Sub DailyReport_StayOfToday_ListedOnceAsAdmissionAndOnceAsDischarge()
+        Start(KY1 & vbLf & "Insert Into [M_登録情報_部屋] ([コード],[棟名],[部屋名称],[人数],[ベッド区分1],[居住区分]) Values ('102',N'本館',N'102号室',1,'A',N'従来型個室')" & vbLf &
+              String.Format("Insert Into [T_施設利用管理_部屋予約] ([FK_部屋コード],[FK_利用者],[開始日],[終了日],[利用形態],[ベッドの種類],[予約確定フラグ]) Values ('102.1','KY1','{0:yyyy-MM-dd}','{0:yyyy-MM-dd}',N'特養用',N'個室','1')", Today))
+        Run.DispatchPage(en.タブボタン_番号.施設利用管理, en.タブシート_番号.施設管理_事業所日報, 0)
+        Application.DoEvents()
+        Dim f = DirectCast(Run.クライアントForm, f施設利用管理_事業所日報)
+        Dim Names = Function(p As My施設利用管理_事業所日報_入退所パネル) p.TblDetailパネル.Controls.OfType(Of Label).Where(Function(l) p.TblDetailパネル.GetColumn(l) = 0).Select(Function(l) l.Text).ToArray
+        Assert.Equal({"鈴木 和子"}, Names(f.My入退所パネル_入所者))
+        Assert.Equal({"鈴木 和子"}, Names(f.My入退所パネル_退所者))
     End Sub
 End Class
