@@ -134,4 +134,26 @@ Public Class DataAccessJobTests
         row = f.My栄養ケア計画_計画書_パネルV51.画面_Pnl追加行.Controls.OfType(Of My栄養ケア計画_計画書_行V5).First
         Assert.Equal("主食を全量摂取する", row.ttb居宅_計画書2_短期目標.TextBox1.Text)
     End Sub
+
+    <Fact>
+    Public Sub NutritionPlan_ItsOnlyLineDeleted_IsGoneWhenShownAgain()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY0001',N'佐藤',N'一郎','1')")
+        mFirstCare_共通情報.Selected利用者Key = "KY0001"
+        Run.DispatchPage(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 2)
+        Dim f = CType(Run.クライアントForm, fサービス計画_栄養計画管理_計画書)
+        Click(f.btn新規)
+        f.My栄養ケア計画_計画書_パネルV51.画面_Pnl追加行.Controls.OfType(Of My栄養ケア計画_計画書_行V5).First.ttb居宅_計画書2_短期目標.TextBox1.Text = "主食を全量摂取する"
+        Click(f.btn保存)
+        ' Shown again, every line (the saved one, the other groups' blank ones) chosen and deleted with 行削除, then saved.
+        Run.DispatchPage(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 0)
+        Run.DispatchPage(en.タブボタン_番号.施設サービス計画, en.タブシート_番号.施設サービス計画書_栄養計画, 2)
+        f = CType(Run.クライアントForm, fサービス計画_栄養計画管理_計画書)
+        For Each p In {f.My栄養ケア計画_計画書_パネルV51, f.My栄養ケア計画_計画書_パネルV52, f.My栄養ケア計画_計画書_パネルV53}
+            Click(p)
+            Click(p.画面_Pnl追加行.Controls.OfType(Of My栄養ケア計画_計画書_行V5).Single)
+            Click(f.btn行削除)
+        Next
+        Click(f.btn保存)
+        Assert.Equal(0, fc.AdoObj_Seq.GetRs_SelectCount("T_サービス計画_栄養ケア計画_計画書_短期目標", "[栄養ケアの具体的内容] = N'主食を全量摂取する'"))
+    End Sub
 End Class
