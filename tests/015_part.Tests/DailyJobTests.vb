@@ -486,6 +486,7 @@ Public Class DailyJobTests
         Assert.Equal({"1", "開始", "全粥"}, {saved.食事管理ID, saved.区分, saved.主食区分})
     End Sub
 
+
     ' A new mail to a group: the group picked in グループ選択 is added to the addressees with its member.
     <Fact>
     Public Sub Mail_GroupPicked_IsAddedWithItsMember()
@@ -502,5 +503,24 @@ Public Class DailyJobTests
         End Using
         fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "")
         Assert.Empty(boxes)
+    End Sub
+
+    ''' <summary>改善管理: with accidents unchecked the other report is listed alone; chosen and printed, it is the one on the page.</summary>
+    <Fact>
+    Public Sub ImprovementReport_TheListedOneChosen_IsThePrintedOne()
+        Start("Insert Into [T_日常業務_改善報告] ([PK_改善報告Key],[件名],[区分1_事故],[事故者被害者名],[発見者報告者名],[発見日],[統計Key1],[統計Key2],[統計Key3],[統計Key4],[統計Key5],[統計Key6],[レコード更新情報]) Values (1,N'転倒の報告','1','KY1','S1','2024-04-02',0,0,0,0,0,0,'2024/04/02 10:00:00')" & vbLf &
+              "Insert Into [T_日常業務_改善報告] ([PK_改善報告Key],[件名],[事故者被害者名],[発見者報告者名],[発見日],[統計Key1],[統計Key2],[統計Key3],[統計Key4],[統計Key5],[統計Key6],[レコード更新情報]) Values (2,N'設備の報告','KY1','S1','2024-04-01',0,0,0,0,0,0,'2024/04/01 10:00:00')")
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Nothing, boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_改善管理, 0)
+            Dim f = CType(Run.クライアントForm, fV4_改善報告)
+            Click(f.chk事故) ' accidents hidden: the other report is listed alone
+            Assert.Equal(1, f.警告List.List.Count)
+            Click(f.警告List.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton1"))
+            Click(f.btn印刷)
+        End Using
+        Dim texts = m印刷処理.PrintDataListOfList.SelectMany(Function(page) page).Select(Function(c) c.Text1).ToList
+        Assert.Contains("設備の報告", texts)
+        Assert.DoesNotContain("転倒の報告", texts)
     End Sub
 End Class
