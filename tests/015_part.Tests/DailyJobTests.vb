@@ -523,4 +523,16 @@ Public Class DailyJobTests
         Assert.Contains("設備の報告", texts)
         Assert.DoesNotContain("転倒の報告", texts)
     End Sub
+
+    <Fact>
+    Public Sub CareRecord_MealCopiedToTheCautionNotes_CarriesItsTime()
+        EnterCareRecord(Of dケア記録_食事水分)(Function(f) f.btn食事水分, Sub(d)
+                                                                d.rb昼食.Checked = True : d.time記録日時.Text = "12:00"
+                                                                d.chk注意事項にも反映.Checked = True : d.txt内容.Text = "むせ込みあり"
+                                                                d.btn保存.PerformClick()
+                                                            End Sub)
+        Dim ado = fc.AdoObj_Seq
+        ado.GetRs_SelectAll("T_利用者情報_注意事項", "[FK_利用者] = 'KY1'", "")
+        Assert.Equal("12時00分 食事/水分摂取記録" & vbCrLf & "むせ込みあり", fc.s文字関係.DecodeChar(ado.GetString("内容"), True))
+    End Sub
 End Class
