@@ -291,16 +291,8 @@ Public Class cデータ_施設利用管理_事業所日報_入退所リスト
 
                 If Not b_is退所 Then
                     Dim lst入退所 As New cデータ_施設利用管理_事業所日報_入退所
-                    lst入退所.LoadData_予約状況(lst, 対象年月日)
                     ' A booking that also ends on the target date is still an admission here.
-                    If lst.終了日.ToShortDateString = 対象年月日.ToShortDateString Then
-                        lst入退所.居場所_分類 = mCashManager.Get利用者情報(lst.FK_利用者).入所前の状況
-                        If lst._pIs利用はショートステイ Then
-                            lst入退所.入退所区分 = cデータ_施設利用管理_事業所日報_入退所.en_入退所区分.入所_SS
-                        Else
-                            lst入退所.入退所区分 = cデータ_施設利用管理_事業所日報_入退所.en_入退所区分.入所
-                        End If
-                    End If
+                    lst入退所.LoadData_予約状況(lst, 対象年月日, True)
                     Me.myList.Add(lst入退所)
                 End If
             End If
@@ -565,7 +557,7 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Me.ModifyList("備考")  '備考
     End Sub
 
-    Public Function LoadData_予約状況(予約情報 As cデータ_予約情報, 対象年月日 As Date) As Boolean
+    Public Function LoadData_予約状況(予約情報 As cデータ_予約情報, 対象年月日 As Date, Optional is入所 As Boolean = False) As Boolean
         ' The keys are zeroed so this row is saved as a new child. FK_事業所日報 is filled in later
         ' from the parent's key.
         Me.PK_事業所日報_入退所 = 0
@@ -581,10 +573,10 @@ Public Class cデータ_施設利用管理_事業所日報_入退所
         Me.方法 = ""
         Me.部屋名称 = 部屋情報.部屋名称
 
-        ' The booking is classed by its end date alone. It is a discharge when the end date equals
-        ' the target date and an admission otherwise. 居場所_分類 takes the after-discharge status for
-        ' discharges and the pre-admission status for admissions.
-        If 予約情報.終了日.ToShortDateString = 対象年月日.ToShortDateString Then
+        ' Unless is入所 says it is an admission, the booking is classed by its end date: a discharge
+        ' when the end date equals the target date and an admission otherwise. 居場所_分類 takes the
+        ' after-discharge status for discharges and the pre-admission status for admissions.
+        If Not is入所 AndAlso 予約情報.終了日.ToShortDateString = 対象年月日.ToShortDateString Then
             '退所の場合
             Me.居場所_分類 = 利用者情報.TaisyoGoJokyo
             If 予約情報._pIs利用はショートステイ Then

@@ -25,16 +25,23 @@ Public Class c施設利用管理_床部屋状況表示
         Dim lst As List(Of cItemData) = Me.CreateControlList()
         Me.initControls()
 
+        Me.Read全予約データリスト()
+        Me.mIs初期化中 = False
+
+    End Sub
+
+    ''' <summary>
+    ''' All reservations are read, ordered by start date, start time and end date descending.
+    ''' Later refreshes reuse this list; it is read again when the dialog closes and the screen reloads.
+    ''' </summary>
+    Private Sub Read全予約データリスト()
         Dim f全予約データリスト As cデータ_予約情報
-        ' All reservations are read once, ordered by start date, start time and end date
-        ' descending. Later refreshes reuse this list; it is read again when the dialog closes and the screen reloads.
+        Me.m全予約データリスト.Clear()
         For Each ado In New SelectAll("T_施設利用管理_部屋予約", "", "[開始日], [開始時刻], [終了日] DESC", Nothing)
             f全予約データリスト = New cデータ_予約情報()
             f全予約データリスト.LoadData_Ado(ado)
             Me.m全予約データリスト.Add(f全予約データリスト)
         Next
-        Me.mIs初期化中 = False
-
     End Sub
     Private Sub initControls()
         With Me.クライアントForm
@@ -137,12 +144,7 @@ Public Class c施設利用管理_床部屋状況表示
     Public Overrides Sub 利用者一覧リスト付き_ダイアログ_Closed()
         ' The screen reloads after the dialog closes unless it closed with 閉じる14.
         If Run.利用者一覧リスト付き_ダイアログ_戻り値 <> en.吹き出し_戻り値.閉じる14 Then
-            Me.m全予約データリスト.Clear()
-            For Each ado In New SelectAll("T_施設利用管理_部屋予約", "", "[開始日], [開始時刻], [終了日] DESC", Nothing)
-                Dim f全予約データ As New cデータ_予約情報()
-                f全予約データ.LoadData_Ado(ado)
-                Me.m全予約データリスト.Add(f全予約データ)
-            Next
+            Me.Read全予約データリスト()
             Me.クライアントForm_Myプログラム開始()
         End If
     End Sub

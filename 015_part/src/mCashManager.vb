@@ -469,22 +469,7 @@ Partial Module mCashManager
 			Dim PK_事業所 As String = ""
 			Dim 事業所番号 As String = ""
 			mJisyaJoho.Get_New_JikoJigyosyoNo(no2, 事業所番号, PK_事業所)
-			Dim oJigyosyoJoho As cCashJigyosyo = Get_サービス事業所情報_PK_Key(PK_事業所)
-			If oJigyosyoJoho.PK_サービス事業者 <> "" Then
-				Dim i As Integer
-				Dim match As Boolean = False
-				For i = 0 To FK_Cnt
-					If Mid(自社事業所番号リスト(i), 1, 10) = oJigyosyoJoho.事業所番号 Then
-						match = True
-						Exit For
-					End If
-				Next
-				If Not match Then
-					FK_Cnt += 1
-					ReDim Preserve 自社事業所番号リスト(FK_Cnt)
-					自社事業所番号リスト(FK_Cnt) = oJigyosyoJoho.事業所番号 & " " & oJigyosyoJoho.名称 & vbTab & oJigyosyoJoho.PK_サービス事業者
-				End If
-			End If
+			Add自社事業所番号(PK_事業所, FK_Cnt)
 		Next
 
 		For Each str識別子 In mServiceSyuruiCode
@@ -492,24 +477,32 @@ Partial Module mCashManager
 			Dim PK_事業所 As String = ""
 			Dim 事業所番号 As String = ""
 			mJisyaJoho.Get_New_JikoJigyosyoNo(str識別子, 事業所番号, PK_事業所)
-			Dim oJigyosyoJoho As cCashJigyosyo = Get_サービス事業所情報_PK_Key(PK_事業所)
-			If oJigyosyoJoho.PK_サービス事業者 <> "" Then
-				Dim i As Integer
-				Dim match As Boolean = False
-				For i = 0 To FK_Cnt
-					If Mid(自社事業所番号リスト(i), 1, 10) = oJigyosyoJoho.事業所番号 Then
-						match = True
-						Exit For
-					End If
-				Next
-				If Not match Then
-					FK_Cnt += 1
-					ReDim Preserve 自社事業所番号リスト(FK_Cnt)
-					自社事業所番号リスト(FK_Cnt) = oJigyosyoJoho.事業所番号 & " " & oJigyosyoJoho.名称 & vbTab & oJigyosyoJoho.PK_サービス事業者
-				End If
-			End If
+			Add自社事業所番号(PK_事業所, FK_Cnt)
 		Next
 
+	End Sub
+
+	''' <summary>
+	''' Appends the office PK_事業所 to 自社事業所番号リスト, unless it is unknown or its 事業所番号 is
+	''' listed already; FK_Cnt is the list's last index.
+	''' </summary>
+	Private Sub Add自社事業所番号(PK_事業所 As String, ByRef FK_Cnt As Integer)
+		Dim oJigyosyoJoho As cCashJigyosyo = Get_サービス事業所情報_PK_Key(PK_事業所)
+		If oJigyosyoJoho.PK_サービス事業者 <> "" Then
+			Dim i As Integer
+			Dim match As Boolean = False
+			For i = 0 To FK_Cnt
+				If Mid(自社事業所番号リスト(i), 1, 10) = oJigyosyoJoho.事業所番号 Then
+					match = True
+					Exit For
+				End If
+			Next
+			If Not match Then
+				FK_Cnt += 1
+				ReDim Preserve 自社事業所番号リスト(FK_Cnt)
+				自社事業所番号リスト(FK_Cnt) = oJigyosyoJoho.事業所番号 & " " & oJigyosyoJoho.名称 & vbTab & oJigyosyoJoho.PK_サービス事業者
+			End If
+		End If
 	End Sub
 
 	''' <summary>

@@ -9,16 +9,20 @@ Public Class ListJobTests
         Return list.MySelectList1.List.Cast(Of cComboData).Select(Function(c) c.内部キー).Where(Function(k) Not k.StartsWith(vbTab)).OrderBy(Function(k) k).ToArray
     End Function
 
-    <Fact>
-    Public Sub KanaButtons_ListTheirRowOnly_AllListsEveryone()
-        StartTests.NewDb("FirstCareV7_特養",
-            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY1',N'青木',N'一郎',N'ｱｵｷ','1'), ('KY2',N'鈴木',N'和子',N'ｽｽﾞｷ','1')" & vbLf &
-            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[職員名称_姓F],[有効フラグ]) Values ('S1',N'阿部',N'花子',N'ｱﾍﾞ','1'), ('S2',N'佐藤',N'次郎',N'ｻﾄｳ','1')")
+    ' A fresh database holding seed, then the program's start as admin in trial mode.
+    Private Shared Sub Start(seed As String)
+        StartTests.NewDb("FirstCareV7_特養", seed)
         fc_.__Isログインダイアログ表示済み = True
         fc_.Is体験版モード = True
         RunTOP画面.Isパスワード一致("admin", "admin")
         If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start()
         mCashManager.ReloadCashData(True)
+    End Sub
+
+    <Fact>
+    Public Sub KanaButtons_ListTheirRowOnly_AllListsEveryone()
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY1',N'青木',N'一郎',N'ｱｵｷ','1'), ('KY2',N'鈴木',N'和子',N'ｽｽﾞｷ','1')" & vbLf &
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[職員名称_姓F],[有効フラグ]) Values ('S1',N'阿部',N'花子',N'ｱﾍﾞ','1'), ('S2',N'佐藤',N'次郎',N'ｻﾄｳ','1')")
 
         Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
         Dim residents = Run.利用者リストForm.MyNameList1
@@ -35,14 +39,8 @@ Public Class ListJobTests
     ' A resident and a staff member entered without kana are listed under 全 only, not under わ.
     <Fact>
     Public Sub NamesWithoutKana_NotListedUnderWa()
-        StartTests.NewDb("FirstCareV7_特養",
-            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY1',N'和田',N'一郎',N'ﾜﾀﾞ','1'), ('KY2',N'鈴木',N'和子',NULL,'1')" & vbLf &
+        Start("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[有効フラグ]) Values ('KY1',N'和田',N'一郎',N'ﾜﾀﾞ','1'), ('KY2',N'鈴木',N'和子',NULL,'1')" & vbLf &
             "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[職員名称_姓F],[有効フラグ]) Values ('S1',N'和田',N'花子',N'ﾜﾀﾞ','1'), ('S2',N'佐藤',N'次郎',NULL,'1')")
-        fc_.__Isログインダイアログ表示済み = True
-        fc_.Is体験版モード = True
-        RunTOP画面.Isパスワード一致("admin", "admin")
-        If Run.メインフレームForm Is Nothing OrElse Run.メインフレームForm.IsDisposed Then Call New _fプログラム開始().Show() Else Run.Start()
-        mCashManager.ReloadCashData(True)
 
         Run.DispatchPage(en.タブボタン_番号.利用者情報, en.タブシート_番号.利用者情報_基本, 0)
         Assert.Equal({"KY1"}, ClickKana(Run.利用者リストForm.MyNameList1, 10))
