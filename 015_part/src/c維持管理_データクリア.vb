@@ -82,20 +82,14 @@ Public Class c維持管理_データクリア
 		クライアントForm.btn初期化.Enabled = False
 		'バックアップ
 		If BackUpData() = False Then
-			'ボタンのロックを解除
-			クライアントForm.PanelUser.Enabled = True
-			クライアントForm.btnキャンセル.Enabled = True
-			クライアントForm.btn初期化.Enabled = True
+			ボタンのロックを解除()
 			Exit Sub
 		End If
 
 		クライアントForm.lblMsg.Text = "削除中"
 		'データの削除
 		If DeleteData() = False Then
-			'ボタンのロックを解除
-			クライアントForm.PanelUser.Enabled = True
-			クライアントForm.btnキャンセル.Enabled = True
-			クライアントForm.btn初期化.Enabled = True
+			ボタンのロックを解除()
 			Exit Sub
 		End If
 
@@ -110,6 +104,13 @@ Public Class c維持管理_データクリア
 		fc.aシステム関係.プログラムの起動(exe, False, AppWinStyle.NormalFocus)
 		fc.aシステム関係.強制終了()
 
+	End Sub
+
+	'ボタンのロックを解除
+	Private Sub ボタンのロックを解除()
+		クライアントForm.PanelUser.Enabled = True
+		クライアントForm.btnキャンセル.Enabled = True
+		クライアントForm.btn初期化.Enabled = True
 	End Sub
 
 	Private Function BackUpData() As Boolean
