@@ -211,18 +211,18 @@ Namespace 有料サービス
 
         Private Sub サービス指定による列の非表示(ByVal dgv As DataGridView)
             If _サービス区分 = サービス区分.有料サービス Then
-                dgv.Columns(8).Visible = False
-                dgv.Columns(9).Visible = False
-                dgv.Columns(10).Visible = False
-                dgv.Columns(11).Visible = False
-                dgv.Columns(17).Visible = False
-                dgv.Columns(19).Visible = False
-                dgv.Columns(21).Visible = False
-                dgv.Columns(23).Visible = False
-                dgv.Columns(18).Visible = False
-                dgv.Columns(20).Visible = False
-                dgv.Columns(22).Visible = False
-                dgv.Columns(24).Visible = False
+                dgv.Columns(ColumnIndex.旧価格_28日).Visible = False
+                dgv.Columns(ColumnIndex.旧価格_29日).Visible = False
+                dgv.Columns(ColumnIndex.旧価格_30日).Visible = False
+                dgv.Columns(ColumnIndex.旧価格_31日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_本体_28日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_本体_29日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_本体_30日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_本体_31日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_税込み_28日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_税込み_29日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_税込み_30日).Visible = False
+                dgv.Columns(ColumnIndex.新価格_税込み_31日).Visible = False
             End If
         End Sub
 
@@ -251,9 +251,8 @@ Namespace 有料サービス
                 Dim li As Integer = fc.ToInt(row.Cells(ColumnIndex.料金計算単位).Value.ToString(), False)
 
                 '指定回数
-                If li = 2 Then
-                    ' A value of 2 is 料金計算単位.指定. Exactly one of the base price or the default
-                    ' price stays editable per row.
+                If li = 料金計算単位.指定 Then
+                    ' Exactly one of the base price or the default price stays editable per row.
                     row.Cells(ColumnIndex.新価格_本体).ReadOnly = True
                     row.Cells(ColumnIndex.新価格初期値_本体).ReadOnly = False
                 Else
@@ -423,18 +422,18 @@ Namespace 有料サービス
         Public Sub 日割単価列の表示切替(ByVal dgv As DataGridView, ByVal 表示する As Boolean)
             ' Columns 8–11 are the old day-count prices. Columns 17–24 are the new day-count base
             ' and tax-inclusive pairs.
-            dgv.Columns(8).Visible = 表示する
-            dgv.Columns(9).Visible = 表示する
-            dgv.Columns(10).Visible = 表示する
-            dgv.Columns(11).Visible = 表示する
-            dgv.Columns(17).Visible = 表示する
-            dgv.Columns(18).Visible = 表示する
-            dgv.Columns(19).Visible = 表示する
-            dgv.Columns(20).Visible = 表示する
-            dgv.Columns(21).Visible = 表示する
-            dgv.Columns(22).Visible = 表示する
-            dgv.Columns(23).Visible = 表示する
-            dgv.Columns(24).Visible = 表示する
+            dgv.Columns(ColumnIndex.旧価格_28日).Visible = 表示する
+            dgv.Columns(ColumnIndex.旧価格_29日).Visible = 表示する
+            dgv.Columns(ColumnIndex.旧価格_30日).Visible = 表示する
+            dgv.Columns(ColumnIndex.旧価格_31日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_本体_28日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_税込み_28日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_本体_29日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_税込み_29日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_本体_30日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_税込み_30日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_本体_31日).Visible = 表示する
+            dgv.Columns(ColumnIndex.新価格_税込み_31日).Visible = 表示する
         End Sub
 
         <System.Runtime.CompilerServices.Extension>
