@@ -196,8 +196,7 @@ Public Module _grid福祉用具Extension
             If String.IsNullOrEmpty(row.ErrorText) Then Continue For
 
             Dim sb As New StringBuilder
-            ' Cells(1) is the 商品名 column.
-            sb.Append(String.Format("{0}行目（{1}）", row.Index + 1, row.Cells(1).Value))
+            sb.Append(String.Format("{0}行目（{1}）", row.Index + 1, row.Cells(ColumnIndex.商品名).Value))
 
             For Each cell As DataGridViewCell In row.Cells
                 If Not String.IsNullOrEmpty(cell.ErrorText) Then
