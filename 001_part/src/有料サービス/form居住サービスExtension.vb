@@ -243,7 +243,7 @@ Namespace 有料サービス
                 ' Removing before adding keeps at most one subscription. RemoveHandler does
                 ' nothing when no handler is attached, and cells in other columns end up with
                 ' none.
-                If frm.grid保険外サービス.CurrentCell.ColumnIndex = 15 Then
+                If frm.grid保険外サービス.CurrentCell.ColumnIndex = grid有料サービスExtension.ColumnIndex.新価格_本体 Then
                     'フォーカスのある列が「単位数・金額」列の場合、KeyPressイベントハンドラを追加する
                     AddHandler textBox.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
                 End If

@@ -241,9 +241,9 @@ Namespace 有料サービス
                 'EnterKeyダウン処理重複実行を制御するためいったんKeyPressイベントハンドラを解除する
                 RemoveHandler textBox.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
                 ' Removing first means the editing control never holds the handler twice.
-                ' RemoveHandler is a no-op when nothing is attached, and any column other than 15
+                ' RemoveHandler is a no-op when nothing is attached, and any column other than 新価格_本体
                 ' is left without the handler.
-                If frm.grid保険外サービス.CurrentCell.ColumnIndex = 15 Then
+                If frm.grid保険外サービス.CurrentCell.ColumnIndex = grid有料サービスExtension.ColumnIndex.新価格_本体 Then
                     'フォーカスのある列が「単位数・金額」列の場合、KeyPressイベントハンドラを追加する
                     AddHandler textBox.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
                 End If

@@ -178,8 +178,8 @@ Module form有料サービスExtension
       ' it would stack up or stay attached when editing other columns.
       RemoveHandler tb.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
 
-      ' Only column 15 gets the KeyPress filter.
-      If frm.grid保険外サービス.CurrentCell.ColumnIndex = 15 Then
+      ' Only the 新価格_本体 column gets the KeyPress filter.
+      If frm.grid保険外サービス.CurrentCell.ColumnIndex = grid有料サービスExtension.ColumnIndex.新価格_本体 Then
         AddHandler tb.KeyPress, AddressOf frm.grid保険外サービス_KeyPress
       End If
 

@@ -212,9 +212,9 @@ Public Module form福祉用具Extension
         dataGridViewTextBox = TryCast(e.Control, DataGridViewTextBoxEditingControl)
         If dataGridViewTextBox IsNot Nothing Then
             RemoveHandler dataGridViewTextBox.KeyPress, AddressOf frm.grid福祉用具_KeyPress
-            ' Only column 7 gets the KeyPress handler. It is removed first so that the reused
+            ' Only the 新価格 column gets the KeyPress handler. It is removed first so that the reused
             ' editing control never holds it twice, and other columns lose it.
-            If frm.grid福祉用具.CurrentCell.ColumnIndex = 7 Then
+            If frm.grid福祉用具.CurrentCell.ColumnIndex = grid福祉用具Extension.ColumnIndex.新価格 Then
                 AddHandler dataGridViewTextBox.KeyPress, AddressOf frm.grid福祉用具_KeyPress
             End If
         End If
