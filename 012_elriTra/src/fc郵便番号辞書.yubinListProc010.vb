@@ -1,5 +1,3 @@
-Imports elriTra.elriTra_Common
-Imports fcProc
 Imports VB = Microsoft.VisualBasic
 
 Partial Public Class fc郵便番号辞書

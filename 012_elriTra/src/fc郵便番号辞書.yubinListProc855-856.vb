@@ -1,5 +1,4 @@
 Option Explicit On
-Imports fcLog
 
 Partial Public Class fc郵便番号辞書
 
