@@ -1,5 +1,5 @@
 ''' <summary>
-''' The pieces of 015 that its BackupDomainInvoker (linked from 015) calls, until 015 builds: the
+''' The pieces of 015 that its BackupDomainInvoker (linked from 015) calls, standing in for 015 here: the
 ''' edition's maintenance, caches and licence hooks do nothing here, the schema is 015's DDL.
 ''' GetTableRestoreBehaviors keeps the tables named in Keep.
 ''' </summary>

@@ -9,7 +9,7 @@ using Xunit;
 
 /// <summary>
 /// 017's DbClient against the SQL Server stand-in (stubs/SqlServer, started by .ci/run) on a fresh
-/// database made from 015's DDL, or from the tables DbClient reads where that DDL is not there yet.
+/// database made from 015's DDL, or from the tables DbClient reads where that DDL file is not found.
 /// </summary>
 public class DbClientTests : IDisposable
 {

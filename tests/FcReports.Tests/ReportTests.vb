@@ -43,7 +43,7 @@ Public Class ReportTests
 
         グループ.Run()
 
-        ' 帳票は上から順に並ぶ：満足度の行の下に総括の行（同じ高さに重なって印刷された。満足度の見出しは明細より 0.1mm 高い）
+        ' 帳票は上から順に並ぶ：満足度の行の下に総括の行（同じ高さに重ならない。満足度の見出しは明細より 0.1mm 高い）
         Dim 項目 = グループ.Document.Pages.Single().AllItems.ToList()
         Dim 満足度行 = 項目.Single(Function(i) i.Name = "txt本人_タイトル")
         Assert.InRange(項目.First(Function(i) i.Name = "txtタイトル").Y - (満足度行.Y + 満足度行.Height), -0.005!, 0.05!)
