@@ -40,7 +40,7 @@ Public Class DialogJobTests
             f.btn入浴.PerformClick()
         End Using
         Assert.NotNull(buttons)
-        ' Mono gave the window no room for its caption when the designer set it after the border style: 19 px short.
+        ' Mono gives the window no room for its caption when the designer sets it after the border style: 19 px short.
         Assert.All(buttons, Sub(b) Assert.True(client.Contains(b), b.ToString & " outside " & client.ToString))
     End Sub
 

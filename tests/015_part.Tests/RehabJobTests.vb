@@ -54,7 +54,7 @@ Partial Public Class PlanJobTests
         Assert.Same(r.TabPage日常生活社会活動1, r.TabControl1.SelectedTab)
         Assert.True(r.TabPage日常生活社会活動1.Contains(r.MyDate1))
         Assert.Equal({"", "日常生活社会活動1", "新規"}, {r.TabPage2.Text, r.TabPage日常生活社会活動1.Text, r.btn新規.Text})
-        Assert.InRange(r.TabControl1.GetTabRect(0).Height, 12, 24) ' a tab of no caption as high as the others (Mono sized the row from it)
+        Assert.InRange(r.TabControl1.GetTabRect(0).Height, 12, 24) ' a tab of no caption as high as the others (Mono sizes the row from the first tab's caption)
         Dim d = Open(Of f主治医意見書)(8, minor:=en.タブシート_番号.施設サービス計画書_療養指導)
         For Each box As Control In {d.txt医師名, d.zip主治医}
             Dim caption = box.Parent.Controls.OfType(Of Label).Single(Function(l) l.Text = CStr(box.Tag).Split(","c)(0))
