@@ -426,7 +426,7 @@ Public Class DailyJobTests
         Assert.Equal({"保存しますか？"}, boxes.ToArray)
     End Sub
 
-    ''' <summary>A pointer on the outing view's grid, as the mouse gives it (move, press, double click).</summary>
+    ''' <summary>The mouse events named (OnMouseMove, OnMouseDown, …) on a control at x, y, as the mouse gives them.</summary>
     Friend Shared Sub Mouse(c As Control, x As Integer, y As Integer, ParamArray events As String())
         For Each ev In events
             GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, If(ev = "OnMouseDoubleClick", 2, 1), x, y, 0)})
