@@ -524,7 +524,7 @@ Public Class BillJobTests
         End Using
         Assert.Equal({"佐藤 一郎 さんの自動引落し情報に誤りがあります。" & vbCr & "金融機関コードが不正です<4桁の数字でない>"}, boxes)
         Assert.False(File.Exists(依頼))
-        ' The bank number mended on 基本: shown again there, with the rest of the account, when he is opened again.
+        ' The bank number corrected on 基本: shown again there, with the rest of the account, when he is opened again.
         口座("0001")
         With 基本()
             Assert.Equal({"0001", "ﾐｽﾞﾎｷﾞﾝｺｳ", "001", "ﾎﾝﾃﾝ", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "1.普通預金"}, {.MyHistoryCombo1._Myデータ取得または設定, .MyHistoryCombo6._Myデータ取得または設定, .MyHistoryCombo3._Myデータ取得または設定, .MyHistoryCombo9._Myデータ取得または設定, .TextBox15.Text, .TextBox20.Text, .cmb預金科目.Text})
