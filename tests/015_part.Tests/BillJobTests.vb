@@ -135,7 +135,7 @@ Public Class BillJobTests
                                    Click(d.OK_Button)
                                End If
                            End Sub
-        Using t2 = t, t3 = AnswerYes(boxes)
+        Using expansion = t, answers = AnswerYes(boxes)
             Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
             Application.DoEvents()
         End Using

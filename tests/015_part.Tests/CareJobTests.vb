@@ -291,8 +291,8 @@ Public Class CareJobTests
             f.cmbアセスメント作成日.SelectedIndex = f.cmbアセスメント作成日.Items.Count - 1
             Click(f.btn削除)
         Next
-        Dim g = OpenR4(Of fR4_1_インテーク)(0)
-        Assert.Equal({"ID000002"}, g.cmbアセスメント作成日.Items.Cast(Of Object).Select(Function(o) o.ToString.Split("　"c)(1)))
+        Dim intake = OpenR4(Of fR4_1_インテーク)(0)
+        Assert.Equal({"ID000002"}, intake.cmbアセスメント作成日.Items.Cast(Of Object).Select(Function(o) o.ToString.Split("　"c)(1)))
         Assert.Contains("このIDの入所後のアセスメント、総合計画書が作成されているため、削除できません。", mBoxes)
     End Sub
 
