@@ -132,7 +132,7 @@ namespace FcDalriroMedicineNoteProvider.Tests
             timer.Tick += (s, e) =>
             {
                 var form = Application.OpenForms.Cast<Form>().LastOrDefault(f => f.Name == formName && f.Visible);
-                if (form != null && form.Controls.Cast<Control>().OfType<Button>().All(b => b.Enabled) && act(form)) timer.Stop();
+                if (form != null && form.Controls.OfType<Button>().All(b => b.Enabled) && act(form)) timer.Stop();
             };
             timers.Add(timer);
             timer.Start();
