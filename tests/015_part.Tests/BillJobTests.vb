@@ -461,7 +461,7 @@ Public Class BillJobTests
         Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','1',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
         Dim boxes As New List(Of String)
         BulkExpand(月初, boxes)
-        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, 4)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, en.画面PageNo_利用管理_居住利用.日単位_随時_月毎一覧)
         Application.DoEvents()
         Dim f = DirectCast(Run.クライアントForm, f利用管理_居住利用_月別利用者毎_一覧)
         Dim t = DirectCast(f.MyGridDet.DataSource, DataTable)

@@ -74,7 +74,7 @@ Public Class CareJobTests
     <Fact>
     Public Sub FoodType_TwoSavedFromTheSheet_ListedAgain_NamelessRefused()
         Start()
-        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食種画面)
         Click(f.btn新規)
         f.txt食種名.Text = "常食"
         f.rbt主食形態.Checked = True
@@ -87,7 +87,7 @@ Public Class CareJobTests
         Click(f.btn新規)
         f.rbt主食形態.Checked = True
         Click(f.btn保存)
-        f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食種画面)
         Assert.Equal({"主食形態 常食", "副食形態 きざみ食"}, f.view食種.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("区分").Value & " " & r.Cells("名称").Value))
         Assert.Equal({"新規作成", "新規作成", "新規作成", "食種名は必須項目です。"}, mBoxes)
         Assert.Equal(2, fc.AdoObj_Seq.GetRs_SelectCount("M_登録情報_食種", ""))
@@ -97,7 +97,7 @@ Public Class CareJobTests
     <Fact>
     Public Sub Complaints_MonthPicked_ShownInTheTitle()
         Start(settings:="[Debug]" & vbCrLf & "IsDebug_新報告連絡画面=1" & vbCrLf)
-        Dim f = Open(Of fV4_日常生活_苦情処理)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, 1)
+        Dim f = Open(Of fV4_日常生活_苦情処理)(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_報告連絡, en.画面PageNo_日常業務_報告連絡画面.苦情処理画面)
         f.cmb表示開始月.SelectedIndex = 0 ' April 2018, the list's first month
         Assert.Equal({"平成", "4"}, {f.lbl年月_元号.Text, f.lbl年月_月.Text})
     End Sub
@@ -106,7 +106,7 @@ Public Class CareJobTests
     <Fact>
     Public Sub FoodType_NewOneSavedOnClickingARow_Listed()
         Start()
-        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食種画面)
         Click(f.btn新規)
         f.txt食種名.Text = "常食"
         f.rbt主食形態.Checked = True
@@ -460,7 +460,7 @@ Public Class CareJobTests
     End Sub
     ''' <summary>Registers one food type of each group (食事区分, 主食形態, 副食形態) on the 食種 sheet.</summary>
     Private Shared Sub ThreeFoodTypes()
-        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 5)
+        Dim f = Open(Of f登録_食種)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食種画面)
         For Each g In {f.rbt食事区分, f.rbt主食形態, f.rbt副食形態}
             Click(f.btn新規)
             f.txt食種名.Text = g.Text & "A"
@@ -534,7 +534,7 @@ Public Class CareJobTests
         Start(Resident & vbLf & "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ]) Values ('S2',N'鈴木',N'次郎','1')")
         Dim f As f登録_職員グループ画面 = Nothing
         For Each g In {({"介護", "S1", "S2"}), ({"看護", "S2"}), ({"", "S1"})}
-            f = Open(Of f登録_職員グループ画面)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 1)
+            f = Open(Of f登録_職員グループ画面)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.職員グループ情報画面)
             Click(f.btn新規)
             f.txtグループ名.Text = g(0)
             For i = 0 To f.chklst職員.Items.Count - 1

@@ -120,7 +120,7 @@ Public Class CheckJobTests
     <Fact>
     Public Sub PrescribedDiet_WithoutName_RefusedAndNotSaved()
         Start()
-        Dim f = Open(Of fV4_登録_約束食事箋)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, 4)
+        Dim f = Open(Of fV4_登録_約束食事箋)(en.タブボタン_番号.各種登録情報, en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.約束食事箋画面)
         Click(f.btn新規作成)
         f.ComboBox151.SelectedIndex = 0
         Click(f.Button2)

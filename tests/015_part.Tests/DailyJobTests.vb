@@ -218,7 +218,7 @@ Public Class DailyJobTests
         fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "1") ' the TOP's mail pages are shown with this setting
         Dim boxes As New List(Of String)
         Using closer = OnModal(Of Form)(Nothing, boxes)
-            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 1)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, en.画面PageNo_日常業務_TOP画面.連絡メール_送信画面)
             Dim sent = CType(Run.クライアントForm, fV4_日常業務_TOP_送信メール画面)
             Click(sent.btn新規作成)
             Dim balloon = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_新規作成)
@@ -228,7 +228,7 @@ Public Class DailyJobTests
             Click(balloon.クライアントForm.btnOK)
             Assert.Equal(1, sent.lstメール.Items.Count)
             Assert.True(RunTOP画面.Isパスワード一致("S2", "pw2"))
-            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 0)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, en.画面PageNo_日常業務_TOP画面.連絡メール_受信画面)
             Dim received = CType(Run.クライアントForm, fV4_日常業務_TOP_受信メール画面)
             Assert.EndsWith("山田 花子  夜勤の件  (未読)", received.lstメール.Items(0).ToString)
             received.lstメール.SelectedIndex = 0
@@ -495,7 +495,7 @@ Public Class DailyJobTests
         fc.IniFc.PutString("Debug", "IsDebug_その他情報タブ表示", "1")
         Dim boxes As New List(Of String)
         Using closer = OnModal(Of Form)(Nothing, boxes)
-            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, 1)
+            Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_TOP, en.画面PageNo_日常業務_TOP画面.連絡メール_送信画面)
             Click(CType(Run.クライアントForm, fV4_日常業務_TOP_送信メール画面).btn新規作成)
             Dim balloon = CType(Run.クライアントClass, cV4_日常業務吹き出し_メール_新規作成)
             balloon.クライアントForm.cmbグループ選択.SelectedIndex = 0

@@ -271,7 +271,7 @@ Public Class RegJobTests
     Public Sub MealCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
         Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'常食'), (2,0,N'糖尿食'), (3,1,N'米飯'), (4,2,N'普通')" & vbLf &
               "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K02',N'昼食',N'ちゅうしょく','1',500), ('K03',N'夕食',N'ゆうしょく','1',600)")
-        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食事課金画面)
         Dim pick = Sub(c As ComboBox, key As String) c.SelectedItem = c.Items.Cast(Of cComboData).First(Function(x) x.内部キー = key)
         For Each 食事区分 In {"1", "2"}
             Click(f.btn新規)
@@ -300,7 +300,7 @@ Public Class RegJobTests
         Click(f.btn削除)
         Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
-        f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食事課金画面)
         Assert.Equal({"常食・米飯・普通 K03/K02/K03"}, f.lst食事課金.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
         f.lst食事課金.SelectedIndex = 0
         Assert.Equal({"常食", "K03 夕食"}, {f.cmb食事区分.Text, f.cmb夕食_課金コード.Text})
@@ -311,7 +311,7 @@ Public Class RegJobTests
     Public Sub MealCharge_NewRowOfAMealTypeAlreadyARow_RefusedAndNotStored()
         Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'普通食'), (3,1,N'米飯'), (4,2,N'常菜')" & vbLf &
               "Insert Into [M_登録情報_食事課金] ([FK食種_食事区分],[FK食種_主食形態],[FK食種_副食形態],[朝食_課金コード],[昼食_課金コード],[夕食_課金コード]) Values (1,3,4,'','','')")
-        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食事課金画面)
         Click(f.btn新規)
         For Each c In {f.cmb食事区分, f.cmb主食形態, f.cmb副食形態}
             c.SelectedIndex = 0
@@ -325,7 +325,7 @@ Public Class RegJobTests
     <Fact>
     Public Sub StayCharge_TwoRegisteredOneEditedOneDeleted_ShownAgain()
         Start()
-        Dim f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        Dim f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, en.画面PageNo_登録情報_保険外サービス.居住モード画面)
         For Each k In {({"R01", "電気代", "100"}), ({"R02", "水道代", "50"})}
             Click(f.btn新規)
             f.txt課金コード.Text = k(0) : f.txt課金名称.Text = k(1) : f.txt金額.Text = k(2) : f.cmb課金単位.SelectedIndex = 1
@@ -338,7 +338,7 @@ Public Class RegJobTests
         Click(f.btn削除)
         Assert.Equal({"保存しますか？", "保存しますか？", "保存しますか？", "削除しますか？"}, mBoxes)
         Open(Of Form)(en.タブシート_番号.各種登録情報_保険者)
-        f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, 1)
+        f = Open(Of f登録_保険外サービス画面_居住)(en.タブシート_番号.各種登録情報_保険外サービス, en.画面PageNo_登録情報_保険外サービス.居住モード画面)
         Assert.Equal({"R01 電気代"}, f.lst居住サービス.Items.Cast(Of cComboData).Select(Function(x) x.ToString))
         f.lst居住サービス.SelectedIndex = 0
         Assert.Equal({"R01", "電気代", "120", "2.日単位"}, {f.txt課金コード.Text, f.txt課金名称.Text, f.txt金額.Text, f.cmb課金単位.Text})
@@ -349,7 +349,7 @@ Public Class RegJobTests
     Public Sub Holiday_OfThisYear_SavedAndListed()
         Start()
         ' The sheet opens on page 1 (職員グループ); its page strip leads to 祝祭日.
-        Dim g = Open(Of f登録_職員グループ画面)(en.タブシート_番号.各種登録情報_その他情報, 1)
+        Dim g = Open(Of f登録_職員グループ画面)(en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.職員グループ情報画面)
         Click(g.My登録情報_その他情報PageButton1.Controls.OfType(Of MyButton).First(Function(b) b._My文字列 = "祝祭日"))
         Dim f = CType(Run.クライアントForm, f登録_祝祭日画面)
         Assert.Equal(CStr(Year(Now)), CType(f.cmb和暦.SelectedItem, cComboData).内部キー)
@@ -366,7 +366,7 @@ Public Class RegJobTests
         Start("Insert Into [M_登録情報_食種] ([PK_食種],[区分],[名称]) Values (1,0,N'常食'), (2,0,N'糖尿食'), (3,1,N'米飯'), (4,2,N'普通')" & vbLf &
               "Insert Into [M_登録情報_保険外サービス] ([課金コード],[課金名称],[名称カナ],[有効フラグ],[金額]) Values ('K01',N'朝食',N'ちょうしょく','1',300), ('K03',N'夕食',N'ゆうしょく','1',600)" & vbLf &
               "Insert Into [M_登録情報_食事課金] ([FK食種_食事区分],[FK食種_主食形態],[FK食種_副食形態],[朝食_課金コード],[昼食_課金コード],[夕食_課金コード]) Values (1,3,4,'K01','',''), (2,3,4,'K01','','')")
-        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, 6)
+        Dim f = Open(Of f登録_食事課金画面)(en.タブシート_番号.各種登録情報_その他情報, en.画面PageNo_登録情報_その他情報.食事課金画面)
         f.Parent.Show() ' shown as to a user (the frame the tests start keeps its client area hidden), and started as Run starts it
         Run.クライアントClass.クライアントForm_Myプログラム開始()
         ' No row chosen yet: the list takes a click, 一括設定 opens, the page strip leads on; the row's inputs wait for one.

@@ -261,7 +261,7 @@ Public Class StayJobTests
         Dim boxes As New List(Of String)
         Using AnswerFirst(boxes)
             For Each bank In {"みずほ", "りそな"}
-                Dim f = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+                Dim f = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, en.画面PageNo_施設利用管理_預り金管理.金融機関情報画面)
                 Click(Button("新規"))
                 f.hist銀行名._Myデータ取得または設定 = bank : f.hist支店名._Myデータ取得または設定 = "本店" : f.cmb預金種類.SelectedIndex = 1
                 f.txt口座番号.Text = "1234567" : f.txt口座名義.Text = "スズキ カズコ"
@@ -269,7 +269,7 @@ Public Class StayJobTests
                 Application.DoEvents()
             Next
         End Using
-        Dim g = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1)
+        Dim g = Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, en.画面PageNo_施設利用管理_預り金管理.金融機関情報画面)
         Assert.Equal({"1 みずほ 普通", "2 りそな 普通"}, g.lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", i.SubItems(1).Text, i.SubItems(3).Text, i.SubItems(6).Text)))
         g.lst金融機関.Items(0).Selected = True
         Assert.Equal("みずほ", g.hist銀行名._Myデータ取得または設定)
@@ -278,7 +278,7 @@ Public Class StayJobTests
             Application.DoEvents()
         End Using
         Assert.Equal({"新規作成", "保存しますか？", "削除しますか？"}, boxes.Distinct) ' blank or copy, then the questions
-        Assert.Equal({"りそな"}, Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, 1).lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
+        Assert.Equal({"りそな"}, Open(Of f預り金_金融機関画面)(en.タブシート_番号.施設管理_預り金管理, en.画面PageNo_施設利用管理_預り金管理.金融機関情報画面).lst金融機関.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
     End Sub
     ' R4 専門職コメント: two comment sheets of KY1 made with 新規 and 保存, listed again, one deleted.
     <Fact>
