@@ -135,7 +135,7 @@ Public Class BillJobTests
                                    Click(d.OK_Button)
                                End If
                            End Sub
-        Using t2 = t, t3 = AnswerYes(boxes)
+        Using expansion = t, answers = AnswerYes(boxes)
             Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
             Application.DoEvents()
         End Using
@@ -461,7 +461,7 @@ Public Class BillJobTests
         Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','1',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
         Dim boxes As New List(Of String)
         BulkExpand(月初, boxes)
-        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, 4)
+        Run.DispatchPage(en.タブボタン_番号.施設実績管理, en.タブシート_番号.施設実績管理_居住利用, en.画面PageNo_利用管理_居住利用.日単位_随時_月毎一覧)
         Application.DoEvents()
         Dim f = DirectCast(Run.クライアントForm, f利用管理_居住利用_月別利用者毎_一覧)
         Dim t = DirectCast(f.MyGridDet.DataSource, DataTable)
@@ -524,7 +524,7 @@ Public Class BillJobTests
         End Using
         Assert.Equal({"佐藤 一郎 さんの自動引落し情報に誤りがあります。" & vbCr & "金融機関コードが不正です<4桁の数字でない>"}, boxes)
         Assert.False(File.Exists(依頼))
-        ' The bank number mended on 基本: shown again there, with the rest of the account, when he is opened again.
+        ' The bank number corrected on 基本: shown again there, with the rest of the account, when he is opened again.
         口座("0001")
         With 基本()
             Assert.Equal({"0001", "ﾐｽﾞﾎｷﾞﾝｺｳ", "001", "ﾎﾝﾃﾝ", "1234567", "ｻﾄｳ ｲﾁﾛｳ", "1.普通預金"}, {.MyHistoryCombo1._Myデータ取得または設定, .MyHistoryCombo6._Myデータ取得または設定, .MyHistoryCombo3._Myデータ取得または設定, .MyHistoryCombo9._Myデータ取得または設定, .TextBox15.Text, .TextBox20.Text, .cmb預金科目.Text})
