@@ -662,7 +662,7 @@ Public Class cR4_6_ICFアセスメント : Inherits c島村_画面_基本_パタ
                        & $" [FK_利用者] = '{Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")}'")
                 ' If no row comes back, the number stays 0.
                 If Not mLock.EOF Then
-                    i個人作成番号 = CInt(mLock.GetInt("最大番号"))
+                    i個人作成番号 = mLock.GetInt("最大番号")
                 End If
                 mLock.GetRs("Select *  From [" & DB_TBL_NAME & "] " & mAdo.AdoMakeSqlWhere("", False) _
                        & $" [FK_利用者] = '{Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")}' And [個人作成番号] = " & i個人作成番号)

@@ -680,7 +680,7 @@ Label_Next_Up:
             ' Kept so that サービス種類吹き出し_Closed can match the edited entry by 更新キー.
             Me.m吹き出し表示用データ = clickObj
 
-            Dim w表示用 = CType(clickObj, c表示用スケジュール_共通)
+            Dim w表示用 = clickObj
 
             Dim wスケジュールDB = New c週間DB_計画書()
             ' m請求計算情報 must already exist; it is created in クライアントForm_DataListSelected.

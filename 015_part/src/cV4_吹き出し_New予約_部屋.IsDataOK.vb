@@ -104,7 +104,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
                         ' instead of a date.
                         strMsg = "指定の予約情報では、「利用者」が重複しています。 - " _
                             & vbCr & "利用者：" & rs.GetString("利用者名") & " さん " & s & " ～ " _
-                            & (If(CDate(終了日Time.Date) = m無期限_退所日, "(無期限)", e))
+                            & (If(終了日Time.Date = m無期限_退所日, "(無期限)", e))
                         MsgBox(strMsg)
                         ' Shift held when the message closes overrides the resident overlap.
                         If My.Computer.Keyboard.ShiftKeyDown = False Then
@@ -230,7 +230,7 @@ Partial Public Class cV4_吹き出し_New予約_部屋
                         End If
                         strMsg = "指定の予約情報では、「部屋」が重複しています。 - " _
                             & vbCr & "利用者：" & 利用者名 & " さん " & s & " ～ " _
-                            & (If(CDate(終了日Time.Date) = m無期限_退所日, "(無期限)", e))
+                            & (If(終了日Time.Date = m無期限_退所日, "(無期限)", e))
                         ' Only an overlap covered by the occupant's away stay gets a Yes/No
                         ' choice. Any other room overlap is an error that only Shift can pass.
                         If blnKariNyusyoOK Then

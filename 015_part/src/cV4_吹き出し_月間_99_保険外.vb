@@ -457,7 +457,7 @@ Public Class cV4_吹き出し_月間_99_保険外
                         ' = 10,000.
                         If "3" = Mid(保険外サービス情報.料金計算単位, 1, 1) Then
                             回数 = 項目数
-                            保険外単価 = CInt(fc.ToInt(Replace(m.num単価.TextBox1.Text, ",", ""), True))
+                            保険外単価 = fc.ToInt(Replace(m.num単価.TextBox1.Text, ",", ""), True)
                             m.lbl単価._My文字列 = Format(保険外単価, "#,###,##0")
                             kin = 保険外単価 * 回数
                         End If

@@ -110,7 +110,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
 
         クライアントForm = New fV4_日常生活_排泄管理_一覧設定()
 
-        With CType(クライアントForm, fV4_日常生活_排泄管理_一覧設定)
+        With クライアントForm
 
             If fc.Is施設系 Then
                 .PictureBox1.Image = My.Resources.背景_4_日常業務

@@ -242,7 +242,7 @@ Public Class cデータ_予約情報
     ' Only whether 送迎区分 is non-empty matters here. The written value "N.name" comes from en送迎区分,
     ' which reads the existing 送迎加算 entry, where N is that enum value plus 1.
     If 送迎区分 <> "" Then
-      Me.f_Set追加または変更(enum項目ID.加算, c利用者_プロパティ.enum加減算名称.送迎加算.ToString, CStr(en送迎区分 + 1) & "." & CStr(en送迎区分.ToString))
+      Me.f_Set追加または変更(enum項目ID.加算, c利用者_プロパティ.enum加減算名称.送迎加算.ToString, CStr(en送迎区分 + 1) & "." & en送迎区分.ToString)
     End If
     Return True
   End Function

@@ -83,12 +83,12 @@ Public Class cデータ_改善報告
 			If Me.区分1_事故 <> "" Then
 				L &= "事故・"
 			Else
-				L &= Space(CLng(6))
+				L &= Space(6)
 			End If
 			If Me.区分2_ヒヤリハット <> "" Then
 				L &= "ヒヤリ"
 			Else
-				L &= Space(CLng(6))
+				L &= Space(6)
 			End If
       Return L
     End Get

@@ -42,7 +42,7 @@ Public Class c印刷ダイアログ_利用者台帳
 
     Public Overrides Function IsDataOK(isNew As Boolean) As Boolean
 
-        Dim dt As c印刷_利用者台帳 = CType(Me.mData, c印刷_利用者台帳)
+        Dim dt As c印刷_利用者台帳 = Me.mData
 
         Run.利用者一覧リスト付き_ダイアログ_戻り値 = FCLib.en.吹き出し_戻り値.戻る
         Return True

@@ -32,7 +32,7 @@ Public Class c印刷ダイアログ_被保険者証一覧
 
     Public Overrides Function IsDataOK(isNew As Boolean) As Boolean
 
-        Dim dt As c印刷_被保険者証一覧 = CType(Me.mData, c印刷_被保険者証一覧)
+        Dim dt As c印刷_被保険者証一覧 = Me.mData
 
         Run.利用者一覧リスト付き_ダイアログ_戻り値 = FCLib.en.吹き出し_戻り値.戻る
         Return True

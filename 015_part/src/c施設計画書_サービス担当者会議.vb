@@ -254,7 +254,7 @@ Public Class c施設計画書_サービス担当者会議
         ' "0#" pads to two digits, so plan 3, count 2 gives "03-02" and 123 stays "123". Example
         ' result: "短:03-02 <date> 09:00～10:30".
         Return New cComboData( _
-                            mark & CStr(Format(mAdo.Null2Int(k1No), "0#")) & "-" & Format(mAdo.Null2Int(d1.回数), "0#") & " " & _
+                            mark & Format(mAdo.Null2Int(k1No), "0#") & "-" & Format(mAdo.Null2Int(d1.回数), "0#") & " " & _
                                             strDate & " " & _
                                             Format(DateJp.CDate(d1.開始時間), "HH:mm") & _
                                             "～" & _

@@ -220,7 +220,7 @@ Public MustInherit Class c画面_記録系クラス_基本 : Inherits c画面_�
     End Sub
 
     Public Overrides Sub bc保存成功()
-        With CType(mData, cデータ_記録系クラス_基本)
+        With mData
             ' While the base class handles a resident switch, the reload is skipped. The new
             ' resident's Click reloads the screen anyway.
             If Me.mIs画面切替え直前 Then
