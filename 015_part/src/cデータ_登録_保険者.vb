@@ -64,8 +64,7 @@ Public Class cデータ_登録_保険者
   End Sub
 
   Public Overrides Function LoadData_Ado(ByVal adoObj As FCLib.cAdo) As Boolean
-    Dim isSucc = MyBase.LoadData_Ado(adoObj)
-    Return isSucc
+    Return MyBase.LoadData_Ado(adoObj)
   End Function
 
   Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean

@@ -21,8 +21,7 @@ Public Class cデータ_登録_祝祭日
     End Sub
     Public Overrides Function LoadData_Ado(ByVal adoObj As cAdo) As Boolean
 
-        Dim ret As Boolean = MyBase.LoadData_Ado(adoObj)
-        Return ret
+        Return MyBase.LoadData_Ado(adoObj)
     End Function
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
         Return False
