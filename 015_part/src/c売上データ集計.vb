@@ -62,7 +62,7 @@ Public Class c売上データ集計
                 .制度 = ado.GetString("制度"), .助成費の支給方法 = ado.GetString("助成費の支給方法"), .有効期間_開始 = ado.GetDate("有効期間_開始"), .有効期間_終了 = ado.GetDate("有効期間_終了"),
                 .特定負担限度額_食費 = ado.GetInt("特定負担限度額_食費"), .段階 = ado.GetString("段階")}
             If st.特定負担限度額_食費 > 0 Then Add負担額(o特定入所者, st)
-            If fc.ToInt(st.制度, False) = 2 Then Add負担額(o減額, st)
+            If fc.ToInt(st.制度, False) = cV4_請求_利用者情報.en負担限度額減額制度.社福減額あり Then Add負担額(o減額, st)
             ado.MoveNext()
         Loop
     End Sub
