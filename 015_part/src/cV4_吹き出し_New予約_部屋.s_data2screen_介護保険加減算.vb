@@ -153,12 +153,12 @@ Partial Public Class cV4_吹き出し_New予約_部屋
                     ' the box and selects the count; otherwise the count combo is cleared and
                     ' disabled so it cannot disagree with the checkbox.
                     If fc.ToInt(kazan) > 0 Then
-                        CType(chk療養食加算, CheckBox).Checked = True
+                        chk療養食加算.Checked = True
                         s_set療養食加算回数(kazan)
                     Else
-                        CType(chk療養食加算, CheckBox).Checked = False
-                        CType(cmb療養食加算回数, ComboBox).SelectedItem = Nothing
-                        CType(cmb療養食加算回数, ComboBox).Enabled = False
+                        chk療養食加算.Checked = False
+                        cmb療養食加算回数.SelectedItem = Nothing
+                        cmb療養食加算回数.Enabled = False
                     End If
 
                 End With

@@ -637,7 +637,7 @@ _Pass:
         With data
             ' Example: a leading space, the Japanese-era date, the first character of the weekday
             ' in brackets, then hours and minutes.
-            sDate = " " & fc.d日付関係.和暦YMD(.受付_日付) & "(" & Mid(fc.d日付関係.曜日_String(CDate(.受付_日付)), 1, 1) & ")" & fc.d日付関係.時間HM(.受付_時刻)
+            sDate = " " & fc.d日付関係.和暦YMD(.受付_日付) & "(" & Mid(fc.d日付関係.曜日_String(.受付_日付), 1, 1) & ")" & fc.d日付関係.時間HM(.受付_時刻)
             sKubun = .連絡区分
             Dim syokuin As cデータ_ログイン = mCashManager.Get職員情報(.受付_担当者ID)
             ' Names are cut to 13 half-width widths so the columns at the fixed positions do not
