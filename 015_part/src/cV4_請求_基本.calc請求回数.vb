@@ -206,12 +206,12 @@ Partial Public Class cV4_請求_基本
                 End If
                 Dim iTemp算定単位 As Integer
                 Dim b該当していない As Boolean
-                For b保険分_公費分 = 0 To 8
+                For b保険分_公費分 = en.保険分と公費分.保険給付分 To en.保険分と公費分.公費8
                     ' Column 8 is never priced, and a column with a zero count keeps whatever
                     ' amount it already had.
-                    If .公費含む回数(b保険分_公費分) > 0 AndAlso b保険分_公費分 <> 8 Then
+                    If .公費含む回数(b保険分_公費分) > 0 AndAlso b保険分_公費分 <> en.保険分と公費分.公費8 Then
                         If .Is福祉用具 Then
-                            If b保険分_公費分 = 0 Then
+                            If b保険分_公費分 = en.保険分と公費分.保険給付分 Then
                                 ' For welfare equipment the insurance column gets the whole
                                 ' discounted amount, not units times count.
                                 .公費含むサービス単位数_金額(0) = .割引考慮後のサービス単位数

@@ -127,7 +127,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
         ' change, message box) returns at once.
         Me.mIsNeedRefreshView = False   'No Refresh
 
-        c表示用スケジュール_共通.IsInDrag = 0
+        c表示用スケジュール_共通.IsInDrag = en.Mouseドラッグ状態.なし
 
         With クライアントForm
             Dim 予定日の共通な色 As System.Drawing.Color = System.Drawing.Color.FromArgb(160, 160, 160)

@@ -276,7 +276,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
 							DB月単位情報_局所.退所前訪問指導加算_訪問日2 = dlg入所系_摘要と訪問日の設定.退所前訪問指導加算_訪問日2
 							DB月単位情報_局所.退所後訪問指導加算_訪問日 = dlg入所系_摘要と訪問日の設定.退所後訪問指導加算_訪問日
 
-							If 3 = Me.mView表示形式 Then
+							If FCLib.en.View表示形式._03_複数日表示 = Me.mView表示形式 Then
 								Me.dispView提供票(Me.m請求計算情報.提供票_画面または印刷用_リスト)
 							End If
 							Me.IsUpdate = True
