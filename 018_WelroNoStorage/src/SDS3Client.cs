@@ -72,7 +72,7 @@ namespace WelroNo.Storage
                 // existing key replaces that object.
                 request.Key = fileName;
                 request.ContentBody = contentBody;
-                PutObjectResponse response = client.PutObject(request);
+                client.PutObject(request);
             }
         }
 
