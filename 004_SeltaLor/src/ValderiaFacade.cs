@@ -41,7 +41,7 @@ namespace SeltaLor
             var window = new NavigationWindow { Width = 1000, Height = 720 };
             Application.Current.MainWindow = window;
             var claimPage = new ClaimPage(claimFiles);
-            window.Navigate(Session.Instance.IsAuthorized ? (object)claimPage : new LoginPage(claimPage));
+            window.Navigate(Session.Instance.IsAuthorized ? claimPage : new LoginPage(claimPage));
             window.ShowDialog();
         }
 
