@@ -88,7 +88,7 @@ namespace Unity.RegistrationByConvention
                 {
                     var dependency = property.GetCustomAttribute<DependencyAttribute>(true);
                     if (dependency != null && property.CanWrite)
-                        property.SetValue(context.Existing, ((IUnityContainer)context.Container).Resolve(property.PropertyType, dependency.Name));
+                        property.SetValue(context.Existing, context.Container.Resolve(property.PropertyType, dependency.Name));
                 }
             }
         }
