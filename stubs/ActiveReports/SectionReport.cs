@@ -183,9 +183,9 @@ namespace GrapeCity.ActiveReports
                 switch (t.SummaryFunc)
                 {
                     case SummaryFunc.Count: case SummaryFunc.DCount: return values.Count;
-                    case SummaryFunc.Avg: case SummaryFunc.DAvg: return nums.Count == 0 ? (object)null : nums.Average();
-                    case SummaryFunc.Min: return nums.Count == 0 ? (object)null : nums.Min();
-                    case SummaryFunc.Max: return nums.Count == 0 ? (object)null : nums.Max();
+                    case SummaryFunc.Avg: case SummaryFunc.DAvg: return nums.Count == 0 ? null : nums.Average();
+                    case SummaryFunc.Min: return nums.Count == 0 ? null : nums.Min();
+                    case SummaryFunc.Max: return nums.Count == 0 ? null : nums.Max();
                     default: return nums.Sum();
                 }
             }
