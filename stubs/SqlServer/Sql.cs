@@ -603,14 +603,14 @@ partial class Session
             case SearchedCaseExpression c:
                 {
                     var thens = c.WhenClauses.Select(w => (W: B(w.WhenExpression, sc), T: E(w.ThenExpression, sc))).ToList();
-                    var el = c.ElseExpression == null ? ("NULL", (string)null) : E(c.ElseExpression, sc);
+                    var el = c.ElseExpression == null ? ("NULL", null) : E(c.ElseExpression, sc);
                     return ("CASE" + string.Concat(thens.Select(t => $" WHEN {t.W} THEN {t.T.S}")) + $" ELSE {el.Item1} END", thens.Select(t => t.T.T).Append(el.Item2).FirstOrDefault(t => t != null));
                 }
             case SimpleCaseExpression c: // CASE x WHEN v THEN … : each WHEN compares x = v
                 {
                     var x = E(c.InputExpression, sc).S;
                     var thens = c.WhenClauses.Select(w => (W: E(w.WhenExpression, sc).S, T: E(w.ThenExpression, sc))).ToList();
-                    var el = c.ElseExpression == null ? ("NULL", (string)null) : E(c.ElseExpression, sc);
+                    var el = c.ElseExpression == null ? ("NULL", null) : E(c.ElseExpression, sc);
                     return ("CASE" + string.Concat(thens.Select(t => $" WHEN {x} = {t.W} THEN {t.T.S}")) + $" ELSE {el.Item1} END", thens.Select(t => t.T.T).Append(el.Item2).FirstOrDefault(t => t != null));
                 }
             case ScalarSubquery s:

@@ -195,7 +195,7 @@ partial class Session
                     if (len == 0) return new Param(null, TypeNameOf(t, max));
                     object v = t switch
                     {
-                        0x26 => len switch { 1 => (object)(long)d[at], 2 => (long)BitConverter.ToInt16(d, at), 4 => (long)BitConverter.ToInt32(d, at), _ => BitConverter.ToInt64(d, at) },
+                        0x26 => len switch { 1 => (long)d[at], 2 => (long)BitConverter.ToInt16(d, at), 4 => (long)BitConverter.ToInt32(d, at), _ => BitConverter.ToInt64(d, at) },
                         0x68 => d[at] != 0,
                         0x6D => len == 4 ? BitConverter.ToSingle(d, at) : BitConverter.ToDouble(d, at),
                         0x6E => len == 4 ? BitConverter.ToInt32(d, at) / 10000m : ((long)BitConverter.ToInt32(d, at) << 32 | BitConverter.ToUInt32(d, at + 4)) / 10000m,

@@ -256,13 +256,13 @@ static class Fn
         long Ticks(long unit) => y.Ticks / unit - x.Ticks / unit;
         return Part(part) switch
         {
-            "year" => (long)(y.Year - x.Year),
-            "quarter" => (long)((y.Year * 4 + (y.Month - 1) / 3) - (x.Year * 4 + (x.Month - 1) / 3)),
-            "month" => (long)((y.Year * 12 + y.Month) - (x.Year * 12 + x.Month)),
-            "week" => (long)((y.Date.AddDays(-(int)y.DayOfWeek) - x.Date.AddDays(-(int)x.DayOfWeek)).Days / 7),
+            "year" => y.Year - x.Year,
+            "quarter" => (y.Year * 4 + (y.Month - 1) / 3) - (x.Year * 4 + (x.Month - 1) / 3),
+            "month" => (y.Year * 12 + y.Month) - (x.Year * 12 + x.Month),
+            "week" => (y.Date.AddDays(-(int)y.DayOfWeek) - x.Date.AddDays(-(int)x.DayOfWeek)).Days / 7,
             "hour" => Ticks(TimeSpan.TicksPerHour), "minute" => Ticks(TimeSpan.TicksPerMinute),
             "second" => Ticks(TimeSpan.TicksPerSecond), "millisecond" => Ticks(TimeSpan.TicksPerMillisecond),
-            _ => (long)(y.Date - x.Date).Days,
+            _ => (y.Date - x.Date).Days,
         };
     }
 
