@@ -171,7 +171,7 @@ namespace WebServer.Services
         static long? Refreshed(string office, string area)
         {
             string file = Path.Combine(office, area + ".refreshed");
-            return File.Exists(file) ? long.Parse(File.ReadAllText(file)) : (long?)null;
+            return File.Exists(file) ? long.Parse(File.ReadAllText(file)) : null;
         }
 
         static long Now() => DateTimeOffset.UtcNow.ToUnixTimeMilliseconds();
