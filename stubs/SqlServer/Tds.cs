@@ -126,7 +126,7 @@ partial class Session
         string database = Str(68);
         loginDb = database == "" ? "master" : database;
         try { UseDatabase(loginDb, false); }
-        catch (SqlError e)
+        catch (SqlError)
         {
             Error(4060, $"Cannot open database \"{loginDb}\" requested by the login. The login failed.", 11);
             Error(18456, $"Login failed for user '{Str(40)}'.", 14);
