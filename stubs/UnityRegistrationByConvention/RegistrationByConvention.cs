@@ -1,6 +1,8 @@
 // Stand-in: the parts of Unity 4 that the served Unity 5.11 lacks and 004_SeltaLor uses — registration by
 // convention (AllClasses, WithMappings, WithName, RegisterTypes) and injection into [Dependency] properties
-// that are not public. Not Unity's own code.
+// that are not public. Not Unity's own code. The served Unity 3.x has both, but under Mono its AllClasses
+// throws at the first loaded assembly whose types do not all load (004's own, whose pages are WPF): Mono reads
+// DefinedTypes lazily, outside the catch that skips such assemblies.
 using System;
 using System.Collections.Generic;
 using System.Linq;
