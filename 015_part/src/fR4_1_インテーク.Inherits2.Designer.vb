@@ -1,4 +1,0 @@
-Partial Class fR4_1_インテーク
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class fR4_2_適正アセスメント
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class fリハビリテーション実施計画書
-    Inherits System.Windows.Forms.Form
-
-End Class
