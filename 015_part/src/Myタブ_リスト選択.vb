@@ -13,7 +13,7 @@ Public Class Myタブ_リスト選択
     End Sub
     Private Sub MyTabButton1_MyClick(sender As Object, e As EventArgs) Handles MyImageボタン1._MyClick
         ' Sender stays the inner button, not this control.
-        RaiseEvent _MyClick(sender, DirectCast(e, EventArgs))
+        RaiseEvent _MyClick(sender, e)
     End Sub
 
     Private Sub MyTabButton1_MyClicking(sender As Object, ByRef isCancel As Boolean) Handles MyImageボタン1._MyClicking

@@ -571,7 +571,7 @@ Public Class Myビュー_提供票_1行表示
     Private Sub pic単位数1_MouseMove(sender As Object, e As MouseEventArgs)
         Dim pic単位数 As PictureBox = CType(sender, PictureBox)
 
-        Dim index As Integer = scrl提供票.Value + getIndex(ctls単位数, CType(pic単位数, PictureBox))
+        Dim index As Integer = scrl提供票.Value + getIndex(ctls単位数, pic単位数)
         If 0 <= index AndAlso index < 利用提供票_予定と実績マージ済み_リスト.Count Then
 
             Dim Item1 As cV4_提供票_画面や印刷など = 利用提供票_予定と実績マージ済み_リスト(index)

@@ -141,7 +141,7 @@ Public Class Myビュー_施設_日課計画表
                 ' A missing key in color.ini falls back to grey 128,128,128.
                 Dim s As String = PropIni.GetString("V4床部屋状況表示", "ベッド文字色_" & サービス情報区分.ToString, "color.ini")
                 If "" = s Then s = "128,128,128"
-                Return PropIni.ToRGB(s, CInt(255))
+                Return PropIni.ToRGB(s, 255)
             End If
         End Get
     End Property

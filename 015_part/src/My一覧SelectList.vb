@@ -326,7 +326,7 @@ Public Class My一覧SelectList
                 .Height = 18
                 ' The button is aligned to the top of its row. With height 17 and 行間 0, row 3 sits
                 ' at 51.
-                .Top = CInt(0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex))
+                .Top = 0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex)
                 .Visible = False
                 AddHandler .Click, AddressOf SelectList_ButtonClick
                 MyGradSelectList1.Parent.Controls.Add(mButton_List(RowIndex))
@@ -389,7 +389,7 @@ Public Class My一覧SelectList
                 .Left = Me._Text1_X
                 .Width = mText1_幅
                 .Height = 18
-                .Top = CInt(0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex))
+                .Top = 0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex)
                 .Visible = False
                 AddHandler .TextChanged, AddressOf SelectList_Text1Changed
 
@@ -451,7 +451,7 @@ Public Class My一覧SelectList
                 .Left = Me._Text2_X
                 .Width = mText2_幅
                 .Height = 18
-                .Top = CInt(0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex))
+                .Top = 0 + ((MyGradSelectList1._My行の高さ + MyGradSelectList1._My行間) * RowIndex)
                 .Visible = False
                 AddHandler .TextChanged, AddressOf SelectList_Text2Changed
 

@@ -86,7 +86,7 @@ Public Class My栄養ケア計画_計画書_行V5
 
             t.グループ最大行数 = n最大行数
         Next
-        Me.Height = CInt(Me.ttb居宅_計画書2_課題.fontHeight * n最大行数)
+        Me.Height = Me.ttb居宅_計画書2_課題.fontHeight * n最大行数
         For Each t As TransTextbox In r_Texts
             t.ChangeHeight()
         Next

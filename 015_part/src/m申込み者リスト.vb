@@ -203,7 +203,7 @@ Module m申込み者リスト
             Else
                 ' Independent people get "自". Others get "保" when today's certificate has no end
                 ' date or ended before today.
-                If mAdo.isNullDate(被保険者証Inf.syuryoBi(False)) OrElse CDate(CDate(fc.d日付関係.西暦YMD(被保険者証Inf.syuryoBi(False)))) < CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日())) Then
+                If mAdo.isNullDate(被保険者証Inf.syuryoBi(False)) OrElse CDate(fc.d日付関係.西暦YMD(被保険者証Inf.syuryoBi(False))) < CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日())) Then
                     fc.gグラフィック関係.draw文字列(g, D_X, D_Y, "保", col自立, "ＭＳ ゴシック", 9, False)
                     fc.gグラフィック関係.draw四角形(g, D_X - 1, D_Y - 2, D_X + D_FW - 1, D_Y + D_FH - 3, col自立, 1)
                 End If
