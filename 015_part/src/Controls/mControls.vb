@@ -7,8 +7,8 @@ Friend Module mControls
 
     ''' <summary>Text flags for a position given as en.文字列表示位置 / en.表示位置 (ContentAlignment values; 0 = centre).</summary>
     Friend Function AlignFlags(pos As Integer) As TextFormatFlags
-        Dim h As TextFormatFlags = If(pos = 1 OrElse pos = 16 OrElse pos = 256, TextFormatFlags.Left, If(pos = 4 OrElse pos = 64 OrElse pos = 1024, TextFormatFlags.Right, TextFormatFlags.HorizontalCenter))
-        Dim v As TextFormatFlags = If(pos = 1 OrElse pos = 4, TextFormatFlags.Top, If(pos >= 256, TextFormatFlags.Bottom, TextFormatFlags.VerticalCenter))
+        Dim h As TextFormatFlags = If(pos = ContentAlignment.TopLeft OrElse pos = ContentAlignment.MiddleLeft OrElse pos = ContentAlignment.BottomLeft, TextFormatFlags.Left, If(pos = ContentAlignment.TopRight OrElse pos = ContentAlignment.MiddleRight OrElse pos = ContentAlignment.BottomRight, TextFormatFlags.Right, TextFormatFlags.HorizontalCenter))
+        Dim v As TextFormatFlags = If(pos = ContentAlignment.TopLeft OrElse pos = ContentAlignment.TopRight, TextFormatFlags.Top, If(pos >= ContentAlignment.BottomLeft, TextFormatFlags.Bottom, TextFormatFlags.VerticalCenter))
         Return h Or v Or TextFormatFlags.WordBreak
     End Function
 
