@@ -1375,20 +1375,20 @@ Public Class Myビュー_提供票_1行表示
                     Dim p As Integer = 0
                     Dim s As String = "月間スケジュール"
 
-                    Dim uite As cV4_提供票_画面や印刷など
+                    Dim 選択提供票 As cV4_提供票_画面や印刷など
 
                     ' mSelected行 is never -1 here, because the menu opens only after MouseDown has
                     ' selected a non-option row in range.
-                    uite = m利用提供票_予定と実績マージ済み_リスト(mSelected行)
+                    選択提供票 = m利用提供票_予定と実績マージ済み_リスト(mSelected行)
 
                     If Me._My提供票_ボタン表示 = FCLib.en.提供票_ボタン表示.実績 Then
                         s = "スケジュール実績"
                     End If
                     ' Deletion goes ahead only if the side in view has a billed count above 0.
                     ' Otherwise the message says that side's schedule does not exist.
-                    If Me._My提供票_ボタン表示 = FCLib.en.提供票_ボタン表示.実績 AndAlso 0 < uite.実績_請求回数 Then
+                    If Me._My提供票_ボタン表示 = FCLib.en.提供票_ボタン表示.実績 AndAlso 0 < 選択提供票.実績_請求回数 Then
                         'pass
-                    ElseIf Me._My提供票_ボタン表示 = FCLib.en.提供票_ボタン表示.予定 AndAlso 0 < uite.予定_請求回数 Then
+                    ElseIf Me._My提供票_ボタン表示 = FCLib.en.提供票_ボタン表示.予定 AndAlso 0 < 選択提供票.予定_請求回数 Then
                         'pass
                     Else
                         GoTo noPlan2
@@ -1397,7 +1397,7 @@ Public Class Myビュー_提供票_1行表示
                     ContextMenuStrip1.Close()
                     If MsgBox("スケジュールを削除しますか？", vbYesNo) = vbNo Then Exit Sub
 
-                    RaiseEvent _MyDelTeikyohyo(sender, uite)
+                    RaiseEvent _MyDelTeikyohyo(sender, 選択提供票)
                     ' Skips the missing-schedule message below.
                     Continue For
 noPlan2:

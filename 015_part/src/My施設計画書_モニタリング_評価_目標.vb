@@ -171,18 +171,18 @@ Partial Public Class My施設計画書_モニタリング_評価_目標
         ' The first label serves as the measuring template, with at least two text lines.
         list(0).グループ最大行数 = Max入力行数
         list(0).ChangeHeight()
-        Dim YY As Integer = 0
+        Dim 行の高さ計 As Integer = 0
         For Each ctr In 画面_Pnl追加行.Controls
             If TypeOf ctr Is My施設計画書_モニタリング_評価_行 Then
-                YY += CType(ctr, My施設計画書_モニタリング_評価_行).Height
+                行の高さ計 += CType(ctr, My施設計画書_モニタリング_評価_行).Height
 
             End If
         Next
         ' The goal cells grow to the total height of the rows when the rows are taller.
-        If YY >= list(0).Height Then
-            list(0).Height = YY
+        If 行の高さ計 >= list(0).Height Then
+            list(0).Height = 行の高さ計
         Else
-            画面_Pnl追加行.Height = YY
+            画面_Pnl追加行.Height = 行の高さ計
         End If
 
         For Each ctr In Me.Controls
@@ -195,21 +195,21 @@ Partial Public Class My施設計画書_モニタリング_評価_目標
     End Sub
 
     Private Sub PadSpace()
-        Dim YY As Integer = 0
+        Dim 行の高さ計 As Integer = 0
         For i As Integer = 0 To 画面_Pnl追加行.Controls.Count - 1
-            YY += 画面_Pnl追加行.Controls(i).Height
+            行の高さ計 += 画面_Pnl追加行.Controls(i).Height
         Next
 
         ' Divides by the row count, which is never zero because disp行 always adds at least one
         ' row. Example: Me.Height 100 with two rows of 38 gives (100 - 76) / 2 = 12 per row,
         ' remainder 0.
-        Dim xxxx As Integer = CType(Math.Floor((Me.Height - YY) / 画面_Pnl追加行.Controls.Count), Integer)
+        Dim 一行の足し分 As Integer = CType(Math.Floor((Me.Height - 行の高さ計) / 画面_Pnl追加行.Controls.Count), Integer)
 
-        Dim YYY As Integer = Me.Height - (xxxx * 画面_Pnl追加行.Controls.Count) - YY
+        Dim 端数 As Integer = Me.Height - (一行の足し分 * 画面_Pnl追加行.Controls.Count) - 行の高さ計
         For i As Integer = 0 To 画面_Pnl追加行.Controls.Count - 1
-            画面_Pnl追加行.Controls(i).Height += xxxx
+            画面_Pnl追加行.Controls(i).Height += 一行の足し分
             If i = 画面_Pnl追加行.Controls.Count - 1 Then
-                画面_Pnl追加行.Controls(i).Height += YYY
+                画面_Pnl追加行.Controls(i).Height += 端数
             Else
                 画面_Pnl追加行.Controls(i).Height += 1
             End If

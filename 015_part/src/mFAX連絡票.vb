@@ -19,7 +19,7 @@ Module mFAX連絡票
         Dim jigyosyo As cCashJigyosyo
         Dim 利用者数 As Integer
 
-        Dim xxx As Integer
+        Dim ドライブ行 As Integer
         Dim Cell As c印刷_Cell
         Dim pgAllData As List(Of c印刷_Cell)
         Dim LineHeight As Integer
@@ -377,7 +377,7 @@ Module mFAX連絡票
 
         Cell = Cell.CellCopy(Cell, pgAllData, en.印刷セル_コピー方向.右, 1)
 
-        xxx = 1
+        ドライブ行 = 1
         i = 0
         ' Drive(1) to Drive(3) hold up to three printed lines; Drive(0) is not used here.
         ReDim Drive(3)
@@ -389,21 +389,21 @@ Module mFAX連絡票
                 Case en.DriveType.フロッピー
                     ' Only A: is reported as FD; other drives of the same type print as REM.
                     If 利用者数 = 1 Then
-                        Drive(xxx) = Drive(xxx) & " " & ドライブ名 & ":FD"
+                        Drive(ドライブ行) = Drive(ドライブ行) & " " & ドライブ名 & ":FD"
                     Else
-                        Drive(xxx) = Drive(xxx) & " " & ドライブ名 & ":REM"
+                        Drive(ドライブ行) = Drive(ドライブ行) & " " & ドライブ名 & ":REM"
                     End If
                 Case en.DriveType.CD
-                    Drive(xxx) = Drive(xxx) & " " & ドライブ名 & ":CD"
+                    Drive(ドライブ行) = Drive(ドライブ行) & " " & ドライブ名 & ":CD"
                 Case en.DriveType.Network
-                    Drive(xxx) = Drive(xxx) & " " & ドライブ名 & ":NET"
+                    Drive(ドライブ行) = Drive(ドライブ行) & " " & ドライブ名 & ":NET"
                 Case en.DriveType.Fixed
-                    Drive(xxx) = Drive(xxx) & " " & ドライブ名 & ":"
+                    Drive(ドライブ行) = Drive(ドライブ行) & " " & ドライブ名 & ":"
             End Select
             ' A line moves on once it reaches 60 characters, checked after every letter. For
             ' example, a fixed drive adds 3 characters (" C:") and a network drive adds 6 ("
             ' Z:NET").
-            If Len(Drive(xxx)) >= 60 Then xxx = xxx + 1
+            If Len(Drive(ドライブ行)) >= 60 Then ドライブ行 = ドライブ行 + 1
         Next
         With Cell
             .Text1 = Drive(1)

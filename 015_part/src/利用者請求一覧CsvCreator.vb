@@ -462,33 +462,33 @@ Public Class 利用者請求一覧CsvCreator
                     End If
                     ' Because the first match wins, column order decides which of two equivalent
                     ' columns receives the amounts.
-                    Dim zzz1 As Integer = isMatch合成後のコード_返却はIndex(iカラムlist, 合成後の行)
+                    Dim カラムIndex As Integer = isMatch合成後のコード_返却はIndex(iカラムlist, 合成後の行)
                     ' The retry swaps the stage digit for a space, so a resident's row can still
                     ' land on a column that was built without a stage.
-                    If zzz1 < 0 Then zzz1 = isMatch合成後のコード_返却はIndex(iカラムlist, " " & Mid(合成後の行, 2))
-                    If 0 <= zzz1 Then
+                    If カラムIndex < 0 Then カラムIndex = isMatch合成後のコード_返却はIndex(iカラムlist, " " & Mid(合成後の行, 2))
+                    If 0 <= カラムIndex Then
                         If admin_flg AndAlso _
                             rowD.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.明細_介護サービス Then
                             ' Care rows add billed units instead of yen. The header then labels
                             ' those columns "/単位".
-                            .付帯と保険外サービス_単位数_カラムList(zzz1) += rowD.請求単位数
+                            .付帯と保険外サービス_単位数_カラムList(カラムIndex) += rowD.請求単位数
                         ElseIf admin_flg AndAlso _
                                (rowD.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.合計_特別療養費 OrElse _
                                 rowD.見出し明細情報区分 = en.利用者請求書_見出し明細情報区分.合計_特定治療) Then
-                            .付帯と保険外サービス_単位数_カラムList(zzz1) += rowD.請求単位数
+                            .付帯と保険外サービス_単位数_カラムList(カラムIndex) += rowD.請求単位数
                         Else
                             ' When a per-unit price is set, the amount is count times price, so 3
                             ' × 450 gives 1350. Otherwise the row's resident burden is added.
                             If 0 <> rowD.あさひ荘請求書専用_特定入所者情報_単価 Then
-                                .付帯と保険外サービス_金額_カラムList(zzz1) += _
+                                .付帯と保険外サービス_金額_カラムList(カラムIndex) += _
                                     rowD.回数 * rowD.あさひ荘請求書専用_特定入所者情報_単価
                             Else
-                                .付帯と保険外サービス_金額_カラムList(zzz1) += rowD.利用者負担額
+                                .付帯と保険外サービス_金額_カラムList(カラムIndex) += rowD.利用者負担額
                             End If
                         End If
                         ' Each matched row adds at least 1 to the count, so a row with 回数 = 0
                         ' still counts once.
-                        .付帯と保険外サービス_個数_カラムList(zzz1) += Math.Max(1, rowD.回数)
+                        .付帯と保険外サービス_個数_カラムList(カラムIndex) += Math.Max(1, rowD.回数)
                     Else
                         ' An unmatched row is reported and its amount is dropped from this CSV. In
                         ' testing nothing is shown.
