@@ -627,8 +627,7 @@ Public Class 利用者請求一覧CsvCreator
                 ' mismatch is only shown in debug mode, and the computed sum is still written.
                 If 金額計算check <> c.合計請求金額 - c.保険対象分金額 Then
                     If fc._IsDebug() And Me.isTesting = False Then
-                        Dim zz = c.利用者名 & " 保険外合計金額が不一致 - 計算>" & 金額計算check & ":合計-保険分>" & (c.合計請求金額 - c.保険対象分金額)
-                        MsgBox(zz)
+                        MsgBox(c.利用者名 & " 保険外合計金額が不一致 - 計算>" & 金額計算check & ":合計-保険分>" & (c.合計請求金額 - c.保険対象分金額))
                     End If
                 End If
                 csvString(datacountForCSV + 1) = _
