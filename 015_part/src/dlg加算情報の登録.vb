@@ -436,7 +436,7 @@ Partial Public Class dlg加算情報の登録
 
         ' This is a reference comparison, so the radio buttons are cleared only for the pre/post
         ' admission visit group's button.
-        If CType(sender, Object) Is Me.btn入所前後訪問指導加算_クリア Then
+        If sender Is Me.btn入所前後訪問指導加算_クリア Then
             Me.rb入所前後訪問指導加算Ⅰ.Checked = False
             Me.rb入所前後訪問指導加算Ⅱ.Checked = False
         End If

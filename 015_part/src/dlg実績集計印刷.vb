@@ -11,7 +11,7 @@ Public Class dlg実績集計印刷
         End If
 
         ''Settingの保存
-        c印刷_実績集計印刷.印刷日付 = CDate(Me.MyDate1._My日付)
+        c印刷_実績集計印刷.印刷日付 = Me.MyDate1._My日付
         PropRes.DlgPrintDate = Me.MyDate1._My日付
 
         c印刷_実績集計印刷.集計開始年月 = DateJp.CDate(CType(Me.cmb年月から.SelectedItem, cComboData).内部キー)

@@ -327,7 +327,7 @@ Public Class dlg所定疾患療養費の設定
                 End If
 
             ElseIf 0 < W_Controls.Controls.Count Then
-                s_Data2Screen(CType(W_Controls, Control)) '再起実行
+                s_Data2Screen(W_Controls) '再起実行
             End If
         Next
         s_show日間()
@@ -359,7 +359,7 @@ Public Class dlg所定疾患療養費の設定
                     wフィールド.SetValue(_請求_月単位情報, fc.s文字関係.EncodeChar(DirectCast(W_Controls, TextBox).Text, True))
                 End If
             ElseIf 0 < W_Controls.Controls.Count Then
-                s_Screen2Data(CType(W_Controls, Control)) '再起実行
+                s_Screen2Data(W_Controls) '再起実行
             End If
         Next
     End Sub
@@ -378,7 +378,7 @@ Public Class dlg所定疾患療養費の設定
             ElseIf TypeOf (W_Controls) Is TextBox Then
                 DirectCast(W_Controls, TextBox).Text = ""
             ElseIf 0 < W_Controls.Controls.Count Then
-                s_ScreenClear(CType(W_Controls, Control)) '再起実行
+                s_ScreenClear(W_Controls) '再起実行
             End If
         Next
         s_show日間()

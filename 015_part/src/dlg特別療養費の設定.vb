@@ -404,7 +404,7 @@ Public Class dlg特別療養費の設定
         For i As Integer = 1 To 31
             If Not Me.date算定日._My選択日リスト(i) Then Continue For
 
-            Dim w特別療養費 As cデータ_特別療養費 = DirectCast(DirectCast(w.共通のデータ_インスタンス, cデータ_特別療養費), cデータ_特別療養費)
+            Dim w特別療養費 As cデータ_特別療養費 = DirectCast(w.共通のデータ_インスタンス, cデータ_特別療養費)
 
             If is算定単位は一日に一回(w特別療養費.特別療養費_識別番号) Then
                 For Each vデータ_特別療養費 As cデータ_特別療養費 In 特別療養費_リスト
@@ -423,7 +423,7 @@ Public Class dlg特別療養費の設定
         For i As Integer = 1 To 31
             If Not Me.date算定日._My選択日リスト(i) Then Continue For
 
-            Dim w特別療養費 As cデータ_特別療養費 = DirectCast(DirectCast(w.共通のデータ_インスタンス, cデータ_特別療養費), cデータ_特別療養費)
+            Dim w特別療養費 As cデータ_特別療養費 = DirectCast(w.共通のデータ_インスタンス, cデータ_特別療養費)
             ' The selected day that matches the record's own 算定日 reuses the instance. Every other
             ' day gets a clone with a new 更新キー.
             If w特別療養費.算定日 = i Then

@@ -57,7 +57,7 @@ Public Class dケア記録_入浴
             ' query is skipped, because it would otherwise find the record itself and block the
             ' save.
             If Me.Is新規 Then
-            ElseIf Me.mdata.対象年月日 <> CDate(Me.date記録日時._My日付) Then
+            ElseIf Me.mdata.対象年月日 <> Me.date記録日時._My日付 Then
             ElseIf Me.mdata.時間帯 <> Sel時間帯() Then
             ElseIf DateJpModule.IsDate(Me.time記録日時.Text) And fc.d日付関係.時間HM(Me.mdata.入浴時刻, False) <> Me.time記録日時.Text Then
             Else
@@ -90,7 +90,7 @@ SKIP_CHECK_Overlap_報告者:
         End If
 
         ' A failed schedule check blocks saving; no message is shown from here.
-        If cケア記録.Is利用者スケジュール存在チェック(CDate(Me.date記録日時._My日付), Me.mdata.FK_利用者) = False Then
+        If cケア記録.Is利用者スケジュール存在チェック(Me.date記録日時._My日付, Me.mdata.FK_利用者) = False Then
             Return True
         End If
 

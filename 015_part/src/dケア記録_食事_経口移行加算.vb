@@ -37,7 +37,7 @@ Public Class dケア記録_食事_経口移行加算
             Return True
         End If
         ' Equal start and end dates are accepted as a one-day period.
-        If CDate(date開始日._My日付) > CDate(date終了日._My日付) Then
+        If date開始日._My日付 > date終了日._My日付 Then
             MsgBox("算定期間が開始日 <= 終了日ではありません。")
             Return True
         End If
@@ -212,7 +212,7 @@ Public Class dケア記録_食事_経口移行加算
                 ' A start date fills an empty end date with an offset of 179. With the inclusive
                 ' count in s_showXX日間, that reads as a 180-day period. An end date already entered
                 ' is never overwritten.
-                date終了日._My日付 = fc.d日付関係.翌日または前日(CDate(date開始日._My日付), 179)
+                date終了日._My日付 = fc.d日付関係.翌日または前日(date開始日._My日付, 179)
             End If
         End If
 
@@ -224,7 +224,7 @@ Public Class dケア記録_食事_経口移行加算
             lbl期間.Text = m表示_期間未定
         Else
             ' The day count includes both ends: a start and end on the same date shows "(1 日間)".
-            lbl期間.Text = String.Format("({0} 日間)", DateDiff(DateInterval.Day, CDate(date開始日._My日付), CDate(date終了日._My日付)) + 1)
+            lbl期間.Text = String.Format("({0} 日間)", DateDiff(DateInterval.Day, date開始日._My日付, date終了日._My日付) + 1)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Public Class dケア記録_食事_経口移行加算
         Dim clientForm As Form = Run.クライアントForm
         ' Only dates after today are reset. Today itself passes, because the comparison is against
         ' today's date with no time.
-        If CDate(date記録日時._My日付) > DateJp.CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日(False))) Then
+        If date記録日時._My日付 > DateJp.CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日(False))) Then
             MsgBox("当日以降の日付は設定できません")
             date記録日時._My日付 = fc.d日付関係.当日(False)
         End If

@@ -694,7 +694,7 @@ Public Class d宛名ラベル印刷
             End If
             ' The combo text "本館 3階" becomes the filter "本館3階 = 1". Floor item text minus the
             ' space must equal a floor column name from InitializeTable.
-            condition = condition & CStr(Uctrl条件設定.cmbフロア.SelectedItem.ToString.Replace("館 ", "館")) & " = 1"
+            condition = condition & Uctrl条件設定.cmbフロア.SelectedItem.ToString.Replace("館 ", "館") & " = 1"
         End If
 
         '入所区分の指定

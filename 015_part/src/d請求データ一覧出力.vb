@@ -40,7 +40,7 @@ Public Class d請求データ一覧出力
             Exit Sub
         End If
 
-        出力条件.Add("請求年月", CType(CDate(DirectCast(Me.CmbKijunbi.SelectedItem, cComboData).内部キー), Date))
+        出力条件.Add("請求年月", CDate(DirectCast(Me.CmbKijunbi.SelectedItem, cComboData).内部キー))
         出力条件.Add("入所", Me.ChkNyusho.Checked)
         出力条件.Add("短期", Me.ChkTanki.Checked)
         出力条件.Add("その他", Me.ChkSonota.Checked)

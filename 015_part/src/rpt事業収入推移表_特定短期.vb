@@ -22,13 +22,13 @@ Partial Public Class rpt事業収入推移表_特定短期
             CType(Me.PageHeader.Controls("Lbl月" & i.ToString), SectionReportModel.Label).Text = ""
         Next i
 
-        For i = 0 To CType(Me.GroupHeader1.Controls.Count - 1, Integer)
+        For i = 0 To Me.GroupHeader1.Controls.Count - 1
             If TypeOf (Me.GroupHeader1.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.GroupHeader1.Controls.Item(i), SectionReportModel.TextBox).Text = ""
             End If
         Next i
 
-        For i = 0 To CType(Me.Detail.Controls.Count - 1, Integer)
+        For i = 0 To Me.Detail.Controls.Count - 1
             If TypeOf (Me.Detail.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.Detail.Controls.Item(i), SectionReportModel.TextBox).Text = ""
                 ' Detail boxes are bound to fields and formatted here. Header and footer boxes are
@@ -38,7 +38,7 @@ Partial Public Class rpt事業収入推移表_特定短期
             End If
         Next i
 
-        For i = 0 To CType(Me.GroupFooter1.Controls.Count - 1, Integer)
+        For i = 0 To Me.GroupFooter1.Controls.Count - 1
             If TypeOf (Me.GroupFooter1.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.GroupFooter1.Controls.Item(i), SectionReportModel.TextBox).Text = ""
             End If

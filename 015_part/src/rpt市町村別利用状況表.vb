@@ -122,7 +122,7 @@ Partial Public Class rpt市町村別利用状況表
             Me.TxtJigyosho.Text = WK(1) & vbCrLf & WK(2)
             ' The box grows to fit the second line, for example a height of 0.2 becomes 0.28.
             ' Removing this would clip the wrapped line.
-            Me.TxtJigyosho.Height = CSng(Me.TxtJigyosho.Height * 1.4F)
+            Me.TxtJigyosho.Height = Me.TxtJigyosho.Height * 1.4F
         End If
 
     End Sub
