@@ -50,11 +50,11 @@ Partial Public Class rpt事業収入推移表_特定短期
         ' Only months 1 to 月数 get a DataField. Boxes for later months keep the empty text set
         ' above and print blank.
         For i = 1 To 月数
-            DirectCast(DirectCast(Detail.Controls("Txt介護_保険請求額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_保険請求額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_利用者負担額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_利用者負担額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_公費請求額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_公費請求額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_公費本人負担額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_合計" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_合計" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_保険請求額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_保険請求額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_利用者負担額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_利用者負担額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_公費請求額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_公費請求額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_公費本人負担額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_合計" & i.ToString), SectionReportModel.TextBox).DataField = "介護_合計" & i.ToString
         Next i
         DirectCast(Txt要介護度, SectionReportModel.ARControl).DataField = "要介護度"
         DirectCast(Txt介護_保険請求額合計, SectionReportModel.ARControl).DataField = "介護_保険請求額合計"

@@ -113,24 +113,24 @@ Partial Public Class rpt事業収入推移表_老健短期
         End If
 
         For i = 1 To 月数
-            CType(CType(Detail.Controls("Txt介護_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_保険請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt介護_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_利用者負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt介護_公費請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_公費請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_公費本人負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt介護_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_合計" & i.ToString
-            CType(CType(Detail.Controls("Txt療養費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "療養費_保険請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt療養費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "療養費_利用者負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt療養費_公費請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "療養費_公費請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt療養費_公費本人負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "療養費_公費本人負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt療養費_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "療養費_合計" & i.ToString
-            CType(CType(Detail.Controls("Txt食費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "食費_保険請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt食費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "食費_利用者負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt居住費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "居住費_保険請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt居住費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "居住費_利用者負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt特定_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "特定_保険請求額" & i.ToString
-            CType(CType(Detail.Controls("Txt特定_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "特定_利用者負担額" & i.ToString
-            CType(CType(Detail.Controls("Txt特定_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "特定_合計" & i.ToString
-            CType(CType(Detail.Controls("Txt介護度_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox), GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護度_合計" & i.ToString
+            CType(Detail.Controls("Txt介護_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護_保険請求額" & i.ToString
+            CType(Detail.Controls("Txt介護_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護_利用者負担額" & i.ToString
+            CType(Detail.Controls("Txt介護_公費請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護_公費請求額" & i.ToString
+            CType(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護_公費本人負担額" & i.ToString
+            CType(Detail.Controls("Txt介護_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護_合計" & i.ToString
+            CType(Detail.Controls("Txt療養費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "療養費_保険請求額" & i.ToString
+            CType(Detail.Controls("Txt療養費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "療養費_利用者負担額" & i.ToString
+            CType(Detail.Controls("Txt療養費_公費請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "療養費_公費請求額" & i.ToString
+            CType(Detail.Controls("Txt療養費_公費本人負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "療養費_公費本人負担額" & i.ToString
+            CType(Detail.Controls("Txt療養費_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "療養費_合計" & i.ToString
+            CType(Detail.Controls("Txt食費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "食費_保険請求額" & i.ToString
+            CType(Detail.Controls("Txt食費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "食費_利用者負担額" & i.ToString
+            CType(Detail.Controls("Txt居住費_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "居住費_保険請求額" & i.ToString
+            CType(Detail.Controls("Txt居住費_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "居住費_利用者負担額" & i.ToString
+            CType(Detail.Controls("Txt特定_保険請求額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "特定_保険請求額" & i.ToString
+            CType(Detail.Controls("Txt特定_利用者負担額" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "特定_利用者負担額" & i.ToString
+            CType(Detail.Controls("Txt特定_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "特定_合計" & i.ToString
+            CType(Detail.Controls("Txt介護度_合計" & i.ToString), GrapeCity.ActiveReports.SectionReportModel.TextBox).DataField = "介護度_合計" & i.ToString
         Next i
         CType(Txt要介護度, GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "要介護度"
         CType(Txt介護_保険請求額合計, GrapeCity.ActiveReports.SectionReportModel.ARControl).DataField = "介護_保険請求額合計"

@@ -27,49 +27,49 @@ Partial Public Class rpt利用状況推移表_短期
         For Index As Integer = 1 To 月数
             ' The header label is unbound so that a data field never overwrites the month text it
             ' shows.
-            CType(CType(Detail.Controls("Lbl月" & Index.ToString), ActiveReports.SectionReportModel.Label), ActiveReports.SectionReportModel.ARControl).DataField = ""
+            CType(Detail.Controls("Lbl月" & Index.ToString), ActiveReports.SectionReportModel.Label).DataField = ""
             ' Index.ToString has no padding, so month 3 binds "利用実人数3" and month 10 binds
             ' "利用実人数10". Field names in the data source must follow the same unpadded form.
-            CType(CType(Detail.Controls("Txt利用実人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用実人数" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数" & Index.ToString
+            CType(Detail.Controls("Txt利用実人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用実人数" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数" & Index.ToString
             ' The control name puts 前年 after the count, but the field name puts it first. Month 2
             ' reads field "前年利用延べ人数2" into Txt利用延べ人数前年2.
-            CType(CType(Detail.Controls("Txt利用延べ人数前年" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "前年利用延べ人数" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数前年" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "前年利用延べ人数" & Index.ToString
             ' These per-month ratio, per-day, occupancy and average-level cells get no field.
             ' Unbound, they print their Text, which was cleared above.
-            CType(CType(Detail.Controls("Txt対前年比" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt稼働率" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt平均要介護度" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
+            CType(Detail.Controls("Txt対前年比" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt稼働率" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt平均要介護度" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
             ' Control and field names differ in underscores. Txt利用延べ人数要支援１_4 binds
             ' "利用延べ人数_要支援１_4", with an underscore before the level and before the month. The level
             ' digits are full-width, so a half-width digit in either name would not match.
-            CType(CType(Detail.Controls("Txt利用延べ人数要支援１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要支援１_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要支援２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要支援２_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要介護１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要介護１_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要介護２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要介護２_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要介護３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要介護３_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要介護４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要介護４_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数要介護５_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_要介護５_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要支援１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要支援１_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要支援２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要支援２_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要介護１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要介護１_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要介護２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要介護２_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要介護３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要介護３_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要介護４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要介護４_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数要介護５_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_要介護５_" & Index.ToString
             ' Cost-share controls are named 負担１ to 負担４, but their fields use 第一段階 to 第四段階. Month 5
             ' of 負担２ reads "利用延べ人数_第二段階_5". Keep this mapping in step if either naming changes.
-            CType(CType(Detail.Controls("Txt利用延べ人数負担１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_第一段階_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数負担２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_第二段階_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数負担３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_第三段階_" & Index.ToString
-            CType(CType(Detail.Controls("Txt利用延べ人数負担４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = "利用延べ人数_第四段階_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数負担１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_第一段階_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数負担２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_第二段階_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数負担３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_第三段階_" & Index.ToString
+            CType(Detail.Controls("Txt利用延べ人数負担４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = "利用延べ人数_第四段階_" & Index.ToString
             ' The per-day cells for each care level and cost-share stage are unbound, like the
             ' overall per-day cell.
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要支援１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要支援２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要介護１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要介護２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要介護３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要介護４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数要介護５_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数負担１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数負担２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数負担３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
-            CType(CType(Detail.Controls("Txt1日当りの利用人数負担４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox), ActiveReports.SectionReportModel.ARControl).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要支援１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要支援２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要介護１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要介護２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要介護３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要介護４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数要介護５_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数負担１_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数負担２_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数負担３_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
+            CType(Detail.Controls("Txt1日当りの利用人数負担４_" & Index.ToString), ActiveReports.SectionReportModel.TextBox).DataField = ""
         Next
         ' Totals bind to the "_合計" fields, which are separate from the per-month fields. The
         ' report does not add up the month cells.
