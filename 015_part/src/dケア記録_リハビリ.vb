@@ -222,8 +222,7 @@ Public Class dケア記録_リハビリ
             End If
 
             If 0 < ado.GetRs_SelectCount(cデータ_ケア記録用_リハビリ._TBL名, String.Format(UpdateCode & " [FK_利用者] = '{0}' And {1}", mFirstCare_共通情報.Selected利用者Key, WHERE), "", False) Then
-                Dim v1 As String = "同じ実施日の同じ時間帯にすでに記録が登録されています。"
-                MsgBox(v1)
+                MsgBox("同じ実施日の同じ時間帯にすでに記録が登録されています。")
                 Return True
             End If
         End If
@@ -245,8 +244,7 @@ Public Class dケア記録_リハビリ
                         UpdateCode = mV4_Ado.SQL_検索_更新キー(mdata.更新キー, True) & " And "
                     End If
                     If 0 < ado.GetRs_SelectCount(cデータ_ケア記録用_リハビリ._TBL名, String.Format(UpdateCode & " [FK_利用者] = '{0}' And {1}", mFirstCare_共通情報.Selected利用者Key, WHERE), "", False) Then
-                        Dim v1 As String = "同一の加算が同じ実施日に登録済みです。"
-                        MsgBox(v1)
+                        MsgBox("同一の加算が同じ実施日に登録済みです。")
                         Return True
                     End If
             End Select

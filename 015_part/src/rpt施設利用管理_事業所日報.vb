@@ -246,8 +246,7 @@ Public Class rpt施設利用管理_事業所日報
         row("表示文字列") = 表示文字列
         表示用テーブル.Rows.Add(row)
 
-        Dim var_rpt_sテーブル = New FcReports.rpt_sテーブル(表示用テーブル, l)
-        Return var_rpt_sテーブル
+        Return New FcReports.rpt_sテーブル(表示用テーブル, l)
 
     End Function
 
@@ -290,8 +289,7 @@ Public Class rpt施設利用管理_事業所日報
         row("表示文字列") = 表示文字列
         表示用テーブル.Rows.Add(row)
 
-        Dim var_rpt_sテーブル = New FcReports.rpt_sテーブル(表示用テーブル, l)
-        Return var_rpt_sテーブル
+        Return New FcReports.rpt_sテーブル(表示用テーブル, l)
     End Function
 
 #End Region
