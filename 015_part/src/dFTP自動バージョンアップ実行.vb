@@ -37,7 +37,7 @@ Public Class dFTP自動バージョンアップ実行
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Me.Timer1.Enabled = False
 
-        Dim AAA As String()
+        Dim メッセージ行 As String()
 
         Dim downloadBaseDirPath As String = fc.aシステム関係.実行時のEXEパス() & "\download"
 
@@ -74,22 +74,22 @@ Public Class dFTP自動バージョンアップ実行
         '現在のプログラムVersion
         Dim ProgVersion As String = fc.aシステム関係.バージョン番号_簡易()
 
-        AAA = Split(My.Computer.FileSystem.ReadAllText(DownLoadされた自動バージョンアップのメッセージファイル_パス, System.Text.Encoding.Default), vbCrLf)
-        If AAA Is Nothing OrElse AAA.Length = 0 Then
+        メッセージ行 = Split(My.Computer.FileSystem.ReadAllText(DownLoadされた自動バージョンアップのメッセージファイル_パス, System.Text.Encoding.Default), vbCrLf)
+        If メッセージ行 Is Nothing OrElse メッセージ行.Length = 0 Then
             Exit Sub
         End If
 
         'ダウンロードされたメッセージ先頭行のバージョン番号を検証する
-        If Mid(ProgVersion, 1, 2) <> Mid(AAA(0), 1, 2) OrElse
-           Not fc.s文字関係.Is数値(Mid(AAA(0), 5, 3), True, True) Then
+        If Mid(ProgVersion, 1, 2) <> Mid(メッセージ行(0), 1, 2) OrElse
+           Not fc.s文字関係.Is数値(Mid(メッセージ行(0), 5, 3), True, True) Then
 
             MsgBox("ダウンロード情報が不正のため更新できません。" &
-                   "バージョン番号が「" & Mid(ProgVersion, 1, 2) & "N.NNN」ではありません。" & "- " & AAA(0))
+                   "バージョン番号が「" & Mid(ProgVersion, 1, 2) & "N.NNN」ではありません。" & "- " & メッセージ行(0))
             Exit Sub
         End If
 
         'ダウンロードされた最新確認用メッセージVersion番号1.06
-        Me.msgTxt_Version = Mid(AAA(0), 1, 7)
+        Me.msgTxt_Version = Mid(メッセージ行(0), 1, 7)
 
 
         'ダウンロードされた最新の実行プログラムのパス
@@ -97,14 +97,14 @@ Public Class dFTP自動バージョンアップ実行
                            String.Format("{0}\{1}{2}{3}",
                                      fc.aシステム関係.実行時のEXEパス(),
                                      PropRes.DOWNLOAD_FC_PROJECT_PREFIX,
-                                     Mid(AAA(0), 5, 3),
+                                     Mid(メッセージ行(0), 5, 3),
                                      ".ex_")
 
 
         'プログラムが更新されていたら　現在のプログラムVer < ダウンロードされたプログラムVer
-        If fc.ToInt(Mid(ProgVersion, 5, 3), False) < fc.ToInt(Mid(AAA(0), 5, 3), False) Then
+        If fc.ToInt(Mid(ProgVersion, 5, 3), False) < fc.ToInt(Mid(メッセージ行(0), 5, 3), False) Then
             lblVersion確認メッセージ.Text = "最新のバージョンに更新できます。 （現バージョン：Ver " & ProgVersion &
-                                            " <  最新バージョン：Ver " & Mid(AAA(0), 1, 7) & "）"
+                                            " <  最新バージョン：Ver " & Mid(メッセージ行(0), 1, 7) & "）"
 
             lblVersion確認メッセージ.ForeColor = System.Drawing.Color.FromArgb(0, 128, 0)
             OK_Button.Enabled = True
@@ -115,13 +115,13 @@ Public Class dFTP自動バージョンアップ実行
             OK_Button.Enabled = My.Computer.Keyboard.ShiftKeyDown 'シフト+バージョン確認メッセージにて開始
         End If
 
-        If AAA.Length > 1 Then
+        If メッセージ行.Length > 1 Then
             Dim flgWrite As Boolean = False
-            For Idx As Integer = 1 To AAA.Length - 1
-                If "----<" = Mid(AAA(Idx), 1, 5) Then
+            For Idx As Integer = 1 To メッセージ行.Length - 1
+                If "----<" = Mid(メッセージ行(Idx), 1, 5) Then
                     flgWrite = True
                 ElseIf flgWrite Then
-                    txtメッセージ.Text &= AAA(Idx) & vbCrLf
+                    txtメッセージ.Text &= メッセージ行(Idx) & vbCrLf
                 End If
             Next
         End If

@@ -285,10 +285,10 @@ L_期間チェックしない:
         End If
 
 
-        Dim til As List(Of cデータ_連絡メール_グループ.cリスト_連絡メール_グループ)
-        til = cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト()
-        cデータ_連絡メール_グループ.MakeメールグループCombo(cmb連絡メール_グループ, til, "", True)
-        連絡メール_グループ_リスト = til
+        Dim グループリスト As List(Of cデータ_連絡メール_グループ.cリスト_連絡メール_グループ)
+        グループリスト = cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト()
+        cデータ_連絡メール_グループ.MakeメールグループCombo(cmb連絡メール_グループ, グループリスト, "", True)
+        連絡メール_グループ_リスト = グループリスト
 
 
         ' btn保存.Enabled doubles as the "changed" flag read by btn閉じる. The handlers below are

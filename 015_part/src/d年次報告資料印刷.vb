@@ -156,9 +156,9 @@ Public Class d年次報告資料印刷
         Dim Data短期 As DataView
         Dim DataK As DataView
 
-        Dim s2 As Boolean
-        Dim s3 As Boolean
-        Dim s4 As Boolean
+        Dim 出力_入所 As Boolean
+        Dim 出力_短期 As Boolean
+        Dim 出力_その他 As Boolean
 
         Dim K入所定員 As Integer
         Dim K短期定員 As Integer
@@ -191,9 +191,9 @@ Public Class d年次報告資料印刷
 
         ' Hashtable values are converted by late binding. A key the dialog did not set reads as
         ' Nothing, which becomes False or 0.
-        s2 = hash("入所")
-        s3 = hash("短期")
-        s4 = hash("その他")
+        出力_入所 = hash("入所")
+        出力_短期 = hash("短期")
+        出力_その他 = hash("その他")
 
         K入所定員 = hash("入所定員")
         K短期定員 = hash("短期定員")
@@ -1093,18 +1093,18 @@ Public Class d年次報告資料印刷
 
         ' Both rows are filled whether or not their section was chosen. Only the chosen ones are
         ' added to the table.
-        If s2 = True Then
+        If 出力_入所 = True Then
             dt.Rows.Add(drt)
         End If
-        If s3 = True Then
+        If 出力_短期 = True Then
             dt.Rows.Add(drs)
         End If
         dt.AcceptChanges()
 
-        If s2 = True Then
+        If 出力_入所 = True Then
             dt_actual.Rows.Add(dr_yarr)
         End If
-        If s3 = True Then
+        If 出力_短期 = True Then
             dt_actual.Rows.Add(dr_pais)
         End If
         ' The その他 row is always added. Whether it prints depends only on the その他 option.
@@ -1133,7 +1133,7 @@ Public Class d年次報告資料印刷
 
         ' Residential and short-stay sections use one layout for the 特養, 老健 and 介護医療院 editions and
         ' a separate layout for all other editions.
-        If s2 = True Then
+        If 出力_入所 = True Then
             If fc.Is特養版 OrElse
             fc.Is老健版 OrElse
             fc.Is介護医療院版 Then
@@ -1150,7 +1150,7 @@ Public Class d年次報告資料印刷
             End If
         End If
 
-        If s3 = True Then
+        If 出力_短期 = True Then
             If fc.Is特養版 OrElse
             fc.Is老健版 OrElse
             fc.Is介護医療院版 Then
@@ -1165,7 +1165,7 @@ Public Class d年次報告資料印刷
             End If
         End If
 
-        If s4 = True Then
+        If 出力_その他 = True Then
             SecK = New rpt利用状況推移表_その他(hash)
             SecK.DataSource = DataK
 
