@@ -315,7 +315,7 @@ Partial Public Class dlg加算情報の登録
 		Dim r_ctrls As Control
 		Dim r_target_gp As Boolean
 		Dim r_gp As GroupBox
-		Dim r_aaa As GroupBox
+		Dim r_layout_gp As GroupBox
 		For Each r_ctrls In Me.Controls
 			If TypeOf (r_ctrls) Is GroupBox Then
 				r_target_gp = False
@@ -336,31 +336,31 @@ Partial Public Class dlg加算情報の登録
 
 		Dim r_ctrSize As Size
 		Dim r_formSize As Size
-		For Each r_aaa In r_target加算GroupBoxes
+		For Each r_layout_gp In r_target加算GroupBoxes
 			' The terminal-care box stays where it was placed and is the anchor for all others. In
 			' the 介護医療院 edition the first listed box is moved onto its position instead.
-			If Not fc.Is介護医療院版 AndAlso r_aaa.Equals(grpターミナルケア加算) Then
-				変数新_Left = r_aaa.Left
-				変数新_Top = r_aaa.Top
-				h = r_aaa.Height
-			ElseIf fc.Is介護医療院版 AndAlso r_aaa.Equals(grp退所前訪問指導加算) Then
+			If Not fc.Is介護医療院版 AndAlso r_layout_gp.Equals(grpターミナルケア加算) Then
+				変数新_Left = r_layout_gp.Left
+				変数新_Top = r_layout_gp.Top
+				h = r_layout_gp.Height
+			ElseIf fc.Is介護医療院版 AndAlso r_layout_gp.Equals(grp退所前訪問指導加算) Then
 				変数新_Left = grpターミナルケア加算.Left
 				変数新_Top = grpターミナルケア加算.Top
-				h = r_aaa.Height
+				h = r_layout_gp.Height
 
-				r_aaa.Left = 変数新_Left
-				r_aaa.Top = 変数新_Top
+				r_layout_gp.Left = 変数新_Left
+				r_layout_gp.Top = 変数新_Top
 			Else
-				r_aaa.Left = 変数新_Left
-				r_aaa.Top = 変数新_Top + h + 10
+				r_layout_gp.Left = 変数新_Left
+				r_layout_gp.Top = 変数新_Top + h + 10
 
-				変数新_Top = r_aaa.Top
-				h = r_aaa.Height
+				変数新_Top = r_layout_gp.Top
+				h = r_layout_gp.Height
 
 
 				' AndAlso binds tighter than OrElse. In the 特養 edition the column wraps only after
 				' 退所後相談援助加算; in the others it wraps whenever a box's top passes 440.
-				If fc.Is特養版 AndAlso r_aaa.Equals(grp退所後相談援助加算) OrElse Not (fc.Is特養版 OrElse 変数新_Top <= 440) Then
+				If fc.Is特養版 AndAlso r_layout_gp.Equals(grp退所後相談援助加算) OrElse Not (fc.Is特養版 OrElse 変数新_Top <= 440) Then
 					'下限を超えたら左に１列進める
 					変数新_Left += (grpターミナルケア加算.Width + 8)
 					変数新_Top = grpターミナルケア加算.Top - h - 10
@@ -369,8 +369,8 @@ Partial Public Class dlg加算情報の登録
 				' r_dispCounter keeps the widest right edge plus 30 and becomes the form width.
 				' i_作業_幅 keeps the lowest bottom plus the OK/Cancel panel and becomes the form
 				' height.
-				r_dispCounter = (Math.Max(変数新_Left + r_aaa.Width + 30, r_dispCounter))
-				i_作業_幅 = (Math.Max(r_aaa.Top + h + pnlOkCancel.Height + 10, i_作業_幅))
+				r_dispCounter = (Math.Max(変数新_Left + r_layout_gp.Width + 30, r_dispCounter))
+				i_作業_幅 = (Math.Max(r_layout_gp.Top + h + pnlOkCancel.Height + 10, i_作業_幅))
 			End If
 		Next
 

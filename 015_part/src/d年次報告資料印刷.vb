@@ -301,27 +301,27 @@ Public Class d年次報告資料印刷
 
         End With
 
-        Dim dr_yarr As DataRow
-        Dim dr_pais As DataRow
+        Dim dr_入所 As DataRow
+        Dim dr_短期 As DataRow
         Dim dr_other As DataRow
 
-        dr_yarr = dt_actual.NewRow
-        dr_pais = dt_actual.NewRow
+        dr_入所 = dt_actual.NewRow
+        dr_短期 = dt_actual.NewRow
         dr_other = dt_actual.NewRow
 
-        dr_yarr("入所短期区分") = 1
-        dr_pais("入所短期区分") = 2
+        dr_入所("入所短期区分") = 1
+        dr_短期("入所短期区分") = 2
         dr_other("入所短期区分") = 99
 
         ' The residential head-count label depends on the edition.
         If fc.Is特養版 OrElse
             fc.Is老健版 OrElse
             fc.Is介護医療院版 Then
-            dr_yarr("名称") = "利用実人数（入所）"
+            dr_入所("名称") = "利用実人数（入所）"
         Else
-            dr_yarr("名称") = "利用実人数（入居）"
+            dr_入所("名称") = "利用実人数（入居）"
         End If
-        dr_pais("名称") = "利用実人数（ショート）"
+        dr_短期("名称") = "利用実人数（ショート）"
         dr_other("名称") = "利用実人数（その他保険外）"
 
 
@@ -410,10 +410,10 @@ Public Class d年次報告資料印刷
             Select Case index
 
                 Case 1
-                    drK = dr_yarr
+                    drK = dr_入所
 
                 Case 2
-                    drK = dr_pais
+                    drK = dr_短期
 
                 Case Else
                     drK = dr_other
@@ -461,8 +461,8 @@ Public Class d年次報告資料印刷
 
             drt.Item("請求年月" & index12.ToString) = fromD
             drs.Item("請求年月" & index12.ToString) = fromD
-            dr_yarr.Item("請求年月" & index12.ToString) = fromD
-            dr_pais.Item("請求年月" & index12.ToString) = fromD
+            dr_入所.Item("請求年月" & index12.ToString) = fromD
+            dr_短期.Item("請求年月" & index12.ToString) = fromD
             dr_other.Item("請求年月" & index12.ToString) = fromD
 
             ' These lists are rebuilt for every month, so a user is counted once per month. The
@@ -515,14 +515,14 @@ Public Class d年次報告資料印刷
                     If Is入所系(row介護保険.サービス種類) Then
 
                         dr = drt
-                        drK = dr_yarr
+                        drK = dr_入所
 
                         真偽 = lst入所中利用者.Contains(row介護保険.FK_利用者)
 
                     Else
 
                         dr = drs
-                        drK = dr_pais
+                        drK = dr_短期
 
                         真偽 = lst短期中利用者.Contains(row介護保険.FK_利用者)
 
@@ -784,14 +784,14 @@ Public Class d年次報告資料印刷
                     If Is入所系(row短期30日超.サービス種類) Then
 
                         dr = drt
-                        drK = dr_yarr
+                        drK = dr_入所
 
                         真偽 = lst入所中利用者.Contains(row短期30日超.FK_利用者)
 
                     Else
 
                         dr = drs
-                        drK = dr_pais
+                        drK = dr_短期
 
                         真偽 = lst短期中利用者.Contains(row短期30日超.FK_利用者)
 
@@ -1102,10 +1102,10 @@ Public Class d年次報告資料印刷
         dt.AcceptChanges()
 
         If 出力_入所 = True Then
-            dt_actual.Rows.Add(dr_yarr)
+            dt_actual.Rows.Add(dr_入所)
         End If
         If 出力_短期 = True Then
-            dt_actual.Rows.Add(dr_pais)
+            dt_actual.Rows.Add(dr_短期)
         End If
         ' The その他 row is always added. Whether it prints depends only on the その他 option.
         dt_actual.Rows.Add(dr_other)
