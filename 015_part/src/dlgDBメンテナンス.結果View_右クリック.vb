@@ -182,8 +182,8 @@ Partial Public Class dlgDBメンテナンス
     End Sub
 
     Private Sub showエクスプローラー()
-        Dim s実行バス As String = FCLib.fc.aシステム関係.実行時のEXEパス()
-        FCLib.fc.aシステム関係.プログラムの起動("explorer.exe " & s実行バス, False, AppWinStyle.NormalFocus)
+        Dim s実行パス As String = FCLib.fc.aシステム関係.実行時のEXEパス()
+        FCLib.fc.aシステム関係.プログラムの起動("explorer.exe " & s実行パス, False, AppWinStyle.NormalFocus)
     End Sub
 
 #End Region

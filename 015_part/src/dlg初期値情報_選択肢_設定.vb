@@ -18,12 +18,12 @@ Public Class dlg初期値情報_選択肢_設定
     ''' <summary>
     ''' maxLength defaults to 10, which gives the short layout.
     ''' </summary>
-    Public Sub New(ByVal p項目名 As String, ByVal p表示項目名 As String, Optional ByVal pSelectedUpadateKey As String = "", Optional ByVal pMaxLength As Integer = 10, Optional pIsHistoryContain As Boolean = True)
+    Public Sub New(ByVal p項目名 As String, ByVal p表示項目名 As String, Optional ByVal pSelectedUpdateKey As String = "", Optional ByVal pMaxLength As Integer = 10, Optional pIsHistoryContain As Boolean = True)
         Me.New
 
         取得項目名 = p項目名
         表示項目名 = p表示項目名
-        selectedUpdateKey = pSelectedUpadateKey
+        selectedUpdateKey = pSelectedUpdateKey
         maxLength = pMaxLength
         isHistoryContain = pIsHistoryContain
     End Sub

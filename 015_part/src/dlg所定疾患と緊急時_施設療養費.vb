@@ -186,8 +186,8 @@ OK:
             'どちらも存在
             Using dlg選択 As New dlg削除する療養費の選択()
             With dlg選択
-                Dim reuslt = .ShowDialog(Me)
-                If Windows.Forms.DialogResult.Cancel = reuslt Then
+                Dim result = .ShowDialog(Me)
+                If Windows.Forms.DialogResult.Cancel = result Then
                     Exit Sub
                 End If
                 If .RadioButton3.Checked Then

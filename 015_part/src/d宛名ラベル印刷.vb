@@ -713,7 +713,7 @@ Public Class d宛名ラベル印刷
         'よみを選択
         If Uctrl条件設定.MySelectYomi1._よみIndex > 0 Then
 
-            Dim wordOfSrartBefore As String = ""
+            Dim wordOfStartBefore As String = ""
             Dim wordOfEndBefore As String = ""
 
             ' よみ index 1 to 10 selects one kana row by the first character of カナ名, and 0 means no
@@ -721,42 +721,42 @@ Public Class d宛名ラベル印刷
             ' inclusive.
             Select Case Uctrl条件設定.MySelectYomi1._よみIndex
                 Case 1
-                    wordOfSrartBefore = "ｱ"
+                    wordOfStartBefore = "ｱ"
                     wordOfEndBefore = "ｵ"
                 Case 2
-                    wordOfSrartBefore = "ｶ"
+                    wordOfStartBefore = "ｶ"
                     wordOfEndBefore = "ｺ"
                 Case 3
-                    wordOfSrartBefore = "ｻ"
+                    wordOfStartBefore = "ｻ"
                     wordOfEndBefore = "ｿ"
                 Case 4
-                    wordOfSrartBefore = "ﾀ"
+                    wordOfStartBefore = "ﾀ"
                     wordOfEndBefore = "ﾄ"
                 Case 5
-                    wordOfSrartBefore = "ﾅ"
+                    wordOfStartBefore = "ﾅ"
                     wordOfEndBefore = "ﾉ"
                 Case 6
-                    wordOfSrartBefore = "ﾊ"
+                    wordOfStartBefore = "ﾊ"
                     wordOfEndBefore = "ﾎ"
                 Case 7
-                    wordOfSrartBefore = "ﾏ"
+                    wordOfStartBefore = "ﾏ"
                     wordOfEndBefore = "ﾓ"
                 Case 8
-                    wordOfSrartBefore = "ﾔ"
+                    wordOfStartBefore = "ﾔ"
                     wordOfEndBefore = "ﾖ"
                 Case 9
-                    wordOfSrartBefore = "ﾗ"
+                    wordOfStartBefore = "ﾗ"
                     wordOfEndBefore = "ﾛ"
                 Case 10
-                    wordOfSrartBefore = "ﾜ"
+                    wordOfStartBefore = "ﾜ"
                     wordOfEndBefore = "ﾝ"
             End Select
 
-            If Not wordOfSrartBefore.Equals("") AndAlso Not wordOfEndBefore.Equals("") Then
+            If Not wordOfStartBefore.Equals("") AndAlso Not wordOfEndBefore.Equals("") Then
                 If Not condition.Equals("") Then
                     condition += " AND "
                 End If
-                condition += String.Format("(SUBSTRING(カナ名, 1, 1) >= '{0}' AND SUBSTRING(カナ名, 1, 1) <= '{1}')", wordOfSrartBefore, wordOfEndBefore)
+                condition += String.Format("(SUBSTRING(カナ名, 1, 1) >= '{0}' AND SUBSTRING(カナ名, 1, 1) <= '{1}')", wordOfStartBefore, wordOfEndBefore)
             End If
 
         End If
@@ -828,37 +828,37 @@ Public Class d宛名ラベル印刷
 
         ' Selection, name and kana are always shown, plus the three columns of the chosen
         ' addressee. Every other grid column is hidden.
-        Dim aryListOfClumnName As New List(Of String)
+        Dim aryListOfColumnName As New List(Of String)
 
-        aryListOfClumnName.Add(ClmSelect.Name)
-        aryListOfClumnName.Add(ClmName.Name)
-        aryListOfClumnName.Add(ClmKana.Name)
+        aryListOfColumnName.Add(ClmSelect.Name)
+        aryListOfColumnName.Add(ClmName.Name)
+        aryListOfColumnName.Add(ClmKana.Name)
 
         If RbtnSeikyusaki.Checked Then
-            aryListOfClumnName.Add(ClmAtena_Seikyusaki.Name)
-            aryListOfClumnName.Add(ClmYubinBango_Seikyusaki.Name)
-            aryListOfClumnName.Add(ClmJusho_Seikyusaki.Name)
+            aryListOfColumnName.Add(ClmAtena_Seikyusaki.Name)
+            aryListOfColumnName.Add(ClmYubinBango_Seikyusaki.Name)
+            aryListOfColumnName.Add(ClmJusho_Seikyusaki.Name)
         ElseIf RbtnRiyosha.Checked Then
-            aryListOfClumnName.Add(ClmAtena_Riyosha.Name)
-            aryListOfClumnName.Add(ClmYubinBango_Riyosha.Name)
-            aryListOfClumnName.Add(ClmJusho_Riyosha.Name)
+            aryListOfColumnName.Add(ClmAtena_Riyosha.Name)
+            aryListOfColumnName.Add(ClmYubinBango_Riyosha.Name)
+            aryListOfColumnName.Add(ClmJusho_Riyosha.Name)
         ElseIf RbtnRenrakusaki1.Checked Then
-            aryListOfClumnName.Add(ClmAtena_Renrakusaki1.Name)
-            aryListOfClumnName.Add(ClmYubinBango_Renrakusaki1.Name)
-            aryListOfClumnName.Add(ClmJusho_Renrakusaki1.Name)
+            aryListOfColumnName.Add(ClmAtena_Renrakusaki1.Name)
+            aryListOfColumnName.Add(ClmYubinBango_Renrakusaki1.Name)
+            aryListOfColumnName.Add(ClmJusho_Renrakusaki1.Name)
         ElseIf RbtnRenrakusaki2.Checked Then
-            aryListOfClumnName.Add(ClmAtena_Renrakusaki2.Name)
-            aryListOfClumnName.Add(ClmYubinBango_Renrakusaki2.Name)
-            aryListOfClumnName.Add(ClmJusho_Renrakusaki2.Name)
+            aryListOfColumnName.Add(ClmAtena_Renrakusaki2.Name)
+            aryListOfColumnName.Add(ClmYubinBango_Renrakusaki2.Name)
+            aryListOfColumnName.Add(ClmJusho_Renrakusaki2.Name)
         ElseIf RbtnRenrakusaki3.Checked Then
-            aryListOfClumnName.Add(ClmAtena_Renrakusaki3.Name)
-            aryListOfClumnName.Add(ClmYubinBango_Renrakusaki3.Name)
-            aryListOfClumnName.Add(ClmJusho_Renrakusaki3.Name)
+            aryListOfColumnName.Add(ClmAtena_Renrakusaki3.Name)
+            aryListOfColumnName.Add(ClmYubinBango_Renrakusaki3.Name)
+            aryListOfColumnName.Add(ClmJusho_Renrakusaki3.Name)
         End If
 
         For Each column As DataGridViewColumn In DgvRiyosha.Columns
 
-            If aryListOfClumnName.Contains(column.Name) Then
+            If aryListOfColumnName.Contains(column.Name) Then
                 column.Visible = True
             Else
                 column.Visible = False
