@@ -75,7 +75,7 @@ Partial Public Class dlgDBメンテナンス
     ''' </summary>
     Private mStartViewWidth As Integer
     Private mStartHeight As Integer
-    Private mStartViewHieght As Integer
+    Private mStartViewHeight As Integer
 
     ''' <summary>
     ''' A Boolean field starts as False when the form is created.

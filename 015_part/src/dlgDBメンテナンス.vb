@@ -16,11 +16,11 @@ Partial Public Class dlgDBメンテナンス
             mStartWidth = Me.Width
             mStartViewWidth = SplitContainer1.Width
             mStartHeight = Me.Height
-            mStartViewHieght = SplitContainer1.Height
+            mStartViewHeight = SplitContainer1.Height
         End If
 
         ToolStripContainer1.Width = Me.Width - ((mStartWidth - mStartViewWidth) + 0)
-        ToolStripContainer1.Height = Me.Height - ((mStartHeight - mStartViewHieght) + 0)
+        ToolStripContainer1.Height = Me.Height - ((mStartHeight - mStartViewHeight) + 0)
 
     End Sub
 
