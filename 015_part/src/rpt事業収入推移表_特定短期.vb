@@ -22,13 +22,13 @@ Partial Public Class rpt事業収入推移表_特定短期
             CType(Me.PageHeader.Controls("Lbl月" & i.ToString), SectionReportModel.Label).Text = ""
         Next i
 
-        For i = 0 To CType(Me.GroupHeader1.Controls.Count - 1, Integer)
+        For i = 0 To Me.GroupHeader1.Controls.Count - 1
             If TypeOf (Me.GroupHeader1.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.GroupHeader1.Controls.Item(i), SectionReportModel.TextBox).Text = ""
             End If
         Next i
 
-        For i = 0 To CType(Me.Detail.Controls.Count - 1, Integer)
+        For i = 0 To Me.Detail.Controls.Count - 1
             If TypeOf (Me.Detail.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.Detail.Controls.Item(i), SectionReportModel.TextBox).Text = ""
                 ' Detail boxes are bound to fields and formatted here. Header and footer boxes are
@@ -38,7 +38,7 @@ Partial Public Class rpt事業収入推移表_特定短期
             End If
         Next i
 
-        For i = 0 To CType(Me.GroupFooter1.Controls.Count - 1, Integer)
+        For i = 0 To Me.GroupFooter1.Controls.Count - 1
             If TypeOf (Me.GroupFooter1.Controls.Item(i)) Is SectionReportModel.TextBox Then
                 CType(Me.GroupFooter1.Controls.Item(i), SectionReportModel.TextBox).Text = ""
             End If
@@ -50,11 +50,11 @@ Partial Public Class rpt事業収入推移表_特定短期
         ' Only months 1 to 月数 get a DataField. Boxes for later months keep the empty text set
         ' above and print blank.
         For i = 1 To 月数
-            DirectCast(DirectCast(Detail.Controls("Txt介護_保険請求額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_保険請求額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_利用者負担額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_利用者負担額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_公費請求額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_公費請求額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_公費本人負担額" & i.ToString
-            DirectCast(DirectCast(Detail.Controls("Txt介護_合計" & i.ToString), SectionReportModel.TextBox), SectionReportModel.ARControl).DataField = "介護_合計" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_保険請求額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_保険請求額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_利用者負担額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_利用者負担額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_公費請求額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_公費請求額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_公費本人負担額" & i.ToString), SectionReportModel.TextBox).DataField = "介護_公費本人負担額" & i.ToString
+            DirectCast(Detail.Controls("Txt介護_合計" & i.ToString), SectionReportModel.TextBox).DataField = "介護_合計" & i.ToString
         Next i
         DirectCast(Txt要介護度, SectionReportModel.ARControl).DataField = "要介護度"
         DirectCast(Txt介護_保険請求額合計, SectionReportModel.ARControl).DataField = "介護_保険請求額合計"
