@@ -46,8 +46,10 @@ Public Class BillJobTests
     ' a save dialog is given the file saveAs (typed into its file-name box) and saves.
     Friend Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing, Optional saveAs As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        ' Only the newest modal form is answered: a dialog below a message box keeps its buttons enabled on Mono, and
+        ' pressing one again would open a second message box inside this tick, which no tick could then answer.
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).Reverse.Take(1).ToList
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                                    Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
