@@ -47,9 +47,11 @@ Public Class BillJobTests
     Friend Shared Function AnswerYes(texts As List(Of String), Optional noTo As String = Nothing, Optional saveAs As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         ' Only the newest modal form is answered: a dialog below a message box keeps its buttons enabled on Mono, and
-        ' pressing one again would open a second message box inside this tick, which no tick could then answer.
+        ' pressing one again would open a second message box inside this tick, which no tick could then answer (Mono fires
+        ' no tick of a timer whose tick is running). The bulk expansion's progress dialog closes itself when its work ends and
+        ' is left alone: closed by this tick mid-work, it left 実績の一括月展開 newest, and its 実行 was pressed a second time.
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).Reverse.Take(1).ToList
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).Reverse.Take(1).Where(Function(x) TypeOf x IsNot d実績の一括月展開中).ToList
                                    Dim msg = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                                    Dim buttons = f.Controls.OfType(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.OfType(Of Control))).OfType(Of Button)
@@ -128,19 +130,23 @@ Public Class BillJobTests
         With DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).cmb受付年月
             .SelectedItem = .Items.Cast(Of cComboData).Single(Function(c) c.内部キー IsNot Nothing AndAlso DateJp.CDate(c.内部キー) = 月)
         End With
-        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}, answers As Timer = Nothing
+        ' The boxes are answered from the press of 実行 on: before it, 実行 is this tick's alone (pressed by both timers, it
+        ' opened a message box inside each tick, and neither could answer them).
         AddHandler t.Tick, Sub()
                                Dim d = Application.OpenForms.OfType(Of d実績の一括月展開).FirstOrDefault
                                If d IsNot Nothing AndAlso 件数 Is Nothing Then
                                    If d.btn全員のチェック.Text.Contains("入れる") Then Click(d.btn全員のチェック)
                                    件数 = d.lbl件数.Text
+                                   answers = AnswerYes(boxes)
                                    Click(d.OK_Button)
                                End If
                            End Sub
-        Using expansion = t, answers = AnswerYes(boxes)
+        Using expansion = t
             Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn実績一括月展開)
             Application.DoEvents()
         End Using
+        answers?.Dispose()
         Return 件数
     End Function
 
