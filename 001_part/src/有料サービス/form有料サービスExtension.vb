@@ -286,7 +286,6 @@ Module form有料サービスExtension
     Dim intSuccessCount As Integer = 0
     Dim blnIsSuccess As Boolean = True      '複数の処理の成否を管理
     Dim blnIsCommit As Boolean = False
-    Dim blnIsAbnormal As Boolean = False    '予想外の例外が発生したかどうか
     Dim strAbnormalErrMessage As String = String.Empty    '予想外の例外が発生した場合に格納するエラーメッセージ
     Dim lstSkipped As New List(Of String)     ' 排他エラー発生時にスキップされた更新内容を格納するリスト
     Dim lstFallback As New List(Of String)     ' エラーになった場合にスキップされた更新内容を格納するリスト
@@ -337,6 +336,9 @@ Module form有料サービスExtension
 
       Next
 
+      ' 成功した更新を確定する
+      DBConnection.Commit()
+
       ' This flag only controls the saved-count message and the row removal below.
       blnIsCommit = (intSuccessCount > 0)
 
@@ -345,14 +347,8 @@ Module form有料サービスExtension
       ' 予想外の例外(DB切断など)
       strAbnormalErrMessage = ex.Message
       blnIsSuccess = False
-      blnIsAbnormal = True
 
     Finally
-      ' 成功した更新を確定する
-      If Not blnIsAbnormal Then
-        DBConnection.Commit()
-      End If
-
       DBConnection.CloseConnection()
 
     End Try
