@@ -591,7 +591,14 @@ Loop_End:
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnリモート保守.Click
-        If Me.PasswordTextBox.Text = "!""""###" Then
+        'DBメンテナンスは、ログインと同じパスワードの確認を経た管理者だけ（確認できないときはリモート保守へ）
+        Dim isAdmin As Boolean = False
+        Try
+            isAdmin = My.Computer.Keyboard.ShiftKeyDown AndAlso 0 <= Me.cmbユーザ名.SelectedIndex AndAlso
+                RunTOP画面.Isパスワード一致(CType(Me.cmbユーザ名.SelectedItem, cComboData).内部キー, Me.PasswordTextBox.Text) AndAlso PropRes.IsUserAdmin
+        Catch ex As Exception
+        End Try
+        If isAdmin Then
             If My.Computer.Keyboard.ShiftKeyDown Then
                 Dim dlg As New dlgDBメンテナンス
                 With dlg

@@ -36,6 +36,34 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub RemoteMaintenance_OpensTheDbToolForAnAdminWhosePasswordFits()
+        NewDb("FirstCareV7_特養", "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[パスワード],[権限_Admin]) Values ('S1',N'山田',N'花子','pw','1')")
+        Using d As New dログイン
+            d.Show() : d.Text = Guid.NewGuid.ToString("N")
+            d.cmbユーザ名.Items.Add(New cComboData("山田 花子", "S1")) : d.cmbユーザ名.SelectedIndex = 0
+            Shift("search --sync --name " & d.Text & " windowfocus keydown shift", True) ' the button is Shift-clicked
+            Try
+                d.PasswordTextBox.Text = "!""""###" ' the text that opened it for anyone
+                Try : d.btnリモート保守.PerformClick() : Catch ex As ComponentModel.Win32Exception : End Try ' no browser here for the remote page
+                Assert.Empty(Application.OpenForms.OfType(Of dlgDBメンテナンス))
+                d.PasswordTextBox.Text = "pw"
+                d.btnリモート保守.PerformClick()
+                Application.OpenForms.OfType(Of dlgDBメンテナンス).Single.Close()
+            Finally
+                Shift("keyup shift", False)
+                d.DialogResult = DialogResult.OK ' closes without asking 終了しますか
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Sub Shift(args As String, down As Boolean)
+        Dim x = Process.Start("xdotool", args), waited = Stopwatch.StartNew
+        Do Until (x.HasExited AndAlso My.Computer.Keyboard.ShiftKeyDown = down) OrElse waited.ElapsedMilliseconds > 5000
+            Application.DoEvents() : Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
     Public Sub Edition_ComesFromTheDatabaseName()
         NewDb("FirstCareV7_GH", "")
         fc_.s_DB名からエディションを再設定()
