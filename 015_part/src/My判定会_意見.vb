@@ -67,10 +67,12 @@ Public Class My判定会_意見
         End Get
 
         Set(value As cMy記録用コントロール_Data)
-            mItem = value
+            ' Item stays Nothing while the controls are filled, so the change handlers copy no
+            ' half-filled screen (the combo set before the opinion) into the entry being loaded.
+            mItem = Nothing
             If value Is Nothing Then Exit Property
 
-            With mItem
+            With value
 
                 ' The combo is refilled before matching. A 判定 of Nothing equals "" in VB, so it
                 ' selects the blank item.
@@ -94,6 +96,7 @@ Public Class My判定会_意見
                 Me.TransTextbox1.Text = (s文字関係.DecodeChar(.意見, True))
 
             End With
+            mItem = value
         End Set
     End Property
     ''' <summary>
@@ -307,9 +310,12 @@ Public Class My判定会_意見
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Public Sub コントロールTextChanged(sender As Object, e As EventArgs)
-        ' Edits are written straight back into Item, which is the object _MySaveData later saves.
-        Me.Item.判定 = CType(cmb判定.SelectedItem, cComboData).内部キー
-        Me.Item.意見 = Me.TransTextbox1.Text
+        ' Edits are written straight back into Item, which is the object _MySaveData later saves;
+        ' nothing is copied while Item is being set.
+        If Me.Item IsNot Nothing Then
+            Me.Item.判定 = CType(cmb判定.SelectedItem, cComboData).内部キー
+            Me.Item.意見 = Me.TransTextbox1.Text
+        End If
 
         RaiseEvent _MyValueChanged(Me, DirectCast(sender, Control))
 
