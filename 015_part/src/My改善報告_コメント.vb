@@ -117,6 +117,8 @@ Public Class My改善報告_コメント
             If MyImage表示._MyOrgImage Is Nothing Then
                 SetImage表示(MyImage表示.PictureBox1, "写真なし")
             End If
+            ' Removed first, so a second Data2Screen leaves one handler and a click toggles once.
+            RemoveHandler MyImage表示.Click, AddressOf MyImage表示_Click
             AddHandler MyImage表示.Click, AddressOf MyImage表示_Click
         Else
             btn削除.Visible = False
@@ -131,6 +133,7 @@ Public Class My改善報告_コメント
             If r.Is予防 <> "" Then lbl予防.Enabled = True
 
             If r.写真設定 = m改善報告_写真設定_複数 Then
+                RemoveHandler MyImage表示.PictureBox1.MouseDown, AddressOf MyImage表示_Click
                 AddHandler MyImage表示.PictureBox1.MouseDown, AddressOf MyImage表示_Click
                 MyImage表示._Data2Screen(データ_コメント.画像情報1)
                 MyImage表示.AllowDrop = False
