@@ -371,8 +371,6 @@ Partial Public Class c施設系_予定管理_スケジュール画面
             If MsgBox(fc.d日付関係.和暦YM(Me.m請求計算情報.請求年月_月初) & "分のスケジュール実績情報をクリアします。よろしいですか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
             Me.IsUpdate = False
         Else
-            Me.IsUpdate = False
-
             ' The plan main row supplies the PK, the state shown in the prompt, and the month. If
             ' no row exists, the state stays "暫定", sMainKey stays empty, and the plan tables are
             ' not deleted.
@@ -384,6 +382,7 @@ Partial Public Class c施設系_予定管理_スケジュール画面
                 n対象年月 = srMain.GetInt("対象年月")
             End If
             If MsgBox(fc.d日付関係.和暦YM(Me.m請求計算情報.請求年月_月初) & "分【" & s状態 & "】の月間スケジュール情報をクリアします。よろしいですか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            Me.IsUpdate = False
 
         End If
 

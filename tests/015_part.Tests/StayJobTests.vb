@@ -102,6 +102,36 @@ Public Class StayJobTests
         Assert.Equal({"部屋の予約が確定していないため、反映できません。"}, boxes.ToArray)
     End Sub
 
+    ' The month plan's booking carried in, not saved; its プランのクリア answered No: the change is still there to save.
+    <Fact>
+    Public Sub MonthPlan_ClearAnsweredNo_KeepsTheChangeToSave()
+        Start()
+        Dim boxes As New List(Of String)
+        Dim sheet As fV4_施設系_スケジュール画面
+        Using AnswerYes(boxes)
+            Run.DispatchPage(en.タブボタン_番号.施設予定管理, en.タブシート_番号.施設予定管理_月間個人予定, 0)
+            sheet = DirectCast(Run.クライアントForm, fV4_施設系_スケジュール画面)
+            Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+            Click(sheet.btn外泊情報を反映)
+            Application.DoEvents()
+        End Using
+        Assert.True(Run.クライアントClass.IsUpdate)
+        Dim t As New Timer With {.Interval = 200, .Enabled = True} ' answers each box with its No
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
+                                   boxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                   Dim b = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text = "No")
+                                   If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                               Next
+                           End Sub
+        Using t
+            Click(sheet.btnプランの一括削除)
+            Application.DoEvents()
+        End Using
+        Assert.EndsWith("の月間スケジュール情報をクリアします。よろしいですか？", boxes.Last)
+        Assert.True(Run.クライアントClass.IsUpdate)
+    End Sub
+
     <Fact>
     Public Sub BedView_ShowsTheBookedResidentAwayOvernight()
         Start(String.Format("Insert Into [T_日常業務_外出外泊] ([FK_利用者],[開始日時],[終了日時]) Values ('U1','{0:yyyy-MM-dd} 10:00','{1:yyyy-MM-dd} 10:00')", Today.AddDays(-1), Today.AddDays(1)))
