@@ -71,12 +71,13 @@ Module RunTOP画面
     End Function
 
     ''' <summary>
-    ''' The staff member's stored password (none stored: an empty one). The built-in admin, offered only while
-    ''' no staff member is admin, has the password admin. Sets the login user of PropRes.
+    ''' The staff member's stored password (none stored: an empty one). The built-in admin, offered and accepted
+    ''' only while no staff member is admin (as the login's list), has the password admin. Sets the login user of PropRes.
     ''' </summary>
     Public Function Isパスワード一致(ByVal code As String, ByVal password As String) As Boolean
-        Dim found As Boolean = False
+        Dim found As Boolean = False, isStaffAdmin As Boolean = False
         For Each r As cAdo In New SelectAll("M_登録情報_職員")
+            If r.GetBoolean("権限_Admin") Then isStaffAdmin = True
             If r.GetString("職員コード") <> code Then Continue For
             If r.GetString("パスワード") <> password Then Return False
             PropRes.LoginUserName = r.GetString("職員名称_姓") & " " & r.GetString("職員名称_名")
@@ -84,7 +85,7 @@ Module RunTOP画面
             found = True
         Next
         If Not found Then
-            If LCase(code) <> "admin" OrElse password <> "admin" Then Return False
+            If LCase(code) <> "admin" OrElse password <> "admin" OrElse isStaffAdmin Then Return False
             PropRes.LoginUserName = "admin"
             PropRes.IsUserAdmin = True
         End If

@@ -30,7 +30,7 @@ Public Class StartTests
         Assert.True(RunTOP画面.Isパスワード一致("S1", "pw"))
         Assert.Equal("山田 花子", PropRes.LoginUserName)
         Assert.True(PropRes.IsUserAdmin)
-        Assert.True(RunTOP画面.Isパスワード一致("admin", "admin"))
+        Assert.False(RunTOP画面.Isパスワード一致("admin", "admin")) ' a remembered admin is offered the built-in user, refused while S1 is admin
         Assert.False(RunTOP画面.Isパスワード一致("admin", "pw"))
         Assert.False(RunTOP画面.Isパスワード一致("S2", ""))
     End Sub
