@@ -50,7 +50,7 @@ Public Class StartTests
                 d.btnリモート保守.PerformClick()
                 Application.OpenForms.OfType(Of dlgDBメンテナンス).Single.Close()
             Finally
-                Shift("keyup shift", False)
+                Shift("search --sync --name " & d.Text & " windowfocus keyup shift", False) ' released where it was pressed: the tool took the focus
                 d.DialogResult = DialogResult.OK ' closes without asking 終了しますか
             End Try
         End Using
