@@ -116,15 +116,7 @@ Public Class StayJobTests
             Application.DoEvents()
         End Using
         Assert.True(Run.クライアントClass.IsUpdate)
-        Dim t As New Timer With {.Interval = 200, .Enabled = True} ' answers each box with its No
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList
-                                   boxes.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
-                                   Dim b = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text = "No")
-                                   If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                               Next
-                           End Sub
-        Using t
+        Using BillJobTests.AnswerYes(boxes, noTo:="月間スケジュール情報をクリアします") ' the clear's question answered No
             Click(sheet.btnプランの一括削除)
             Application.DoEvents()
         End Using
