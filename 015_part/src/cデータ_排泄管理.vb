@@ -215,7 +215,7 @@ Public Class cデータ_排泄管理
             ioリスト.Clear()
         End If
         Dim adoObj As FCLib.cAdo
-        For Each adoObj In New FCLib.SelectAll("T_日常業務_排泄記録", FCLib.mV4_Ado.SQL_検索_任意のキー("", i設定画面ID, False) & " And " & FCLib.mV4_Ado.SQL_検索_任意のキー("記録日時", FCLib.fc.d日付関係.西暦YMDHM(i記録日時), False), "[FK_利用者]", Nothing)
+        For Each adoObj In New FCLib.SelectAll("T_日常業務_排泄記録", FCLib.mV4_Ado.SQL_検索_任意のキー("設定画面ID", i設定画面ID, False) & " And " & FCLib.mV4_Ado.SQL_検索_任意のキー("記録日時", FCLib.fc.d日付関係.西暦YMDHM(i記録日時), False), "[FK_利用者]", Nothing)
             Dim o As New cデータ_排泄管理(adoObj)
 
             ioリスト.Add(o)
