@@ -23,7 +23,7 @@ Public Class cデータ_R4_添付ファイル
 
     Sub New()
         ' Passes Nothing for the item list and uses this fixed table name.
-        Me.New(Nothing, "T_施設利用管理_R4_1_インテーク_介護サービス")
+        Me.New(Nothing, "T_施設利用管理_R4_1_インテーク_添付ファイル")
     End Sub
 
     Sub New(itemList As List(Of cItemData), tblName As String)
