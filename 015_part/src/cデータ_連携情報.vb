@@ -353,7 +353,7 @@ Public Class cデータ_連携情報
     ''' <remarks></remarks>
     Public ReadOnly Property GetString利用者名() As String Implements Iデータ_レポート.GetString利用者名
         Get
-            Return Me.PK_利用者
+            Return mCashManager.Get利用者情報(Me.PK_利用者).simei
         End Get
     End Property
 

@@ -535,4 +535,34 @@ Public Class DailyJobTests
         ado.GetRs_SelectAll("T_利用者情報_注意事項", "[FK_利用者] = 'KY1'", "")
         Assert.Equal("12時00分 食事/水分摂取記録" & vbCrLf & "むせ込みあり", fc.s文字関係.DecodeChar(ado.GetString("内容"), True))
     End Sub
+
+    ''' <summary>A linked system's record of KY1 (its row in T_記録_共通), listed with all linked systems and printed: the heading names the resident, as for the other records.</summary>
+    <Fact>
+    Public Sub CareRecord_LinkedSystemRecordPrinted_HeadingNamesTheResident()
+        Start("Insert Into [M_連携] ([連携先ID],[連携ファイルID],[連携機器名称],[ソート順],[表示フラグ]) Values ('asd','mamoruno-keika',N'まもる～の（経過記録）',2,'0')" & vbLf &
+              "Insert Into [T_記録_共通] ([連携先ID],[連携ファイルID],[記録日時],[PK_利用者],[職員コード],[独自項目_03]) Values ('asd','mamoruno-keika','" & Date.Today.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00','KY1','S1',N'夜間は良眠')")
+        Run.DispatchPage(en.タブボタン_番号.施設日常業務, en.タブシート_番号.施設日常業務_ケア記録, 0)
+        Dim f = CType(Run.クライアントForm, fケア記録)
+        Dim boxes As New List(Of String)
+        Using closer = OnModal(Of Form)(Sub(d)
+                                            If TypeOf d Is fケア記録_検索条件指定 Then
+                                                Dim c = CType(d, fケア記録_検索条件指定)
+                                                Dim linked = c.pnl連携記録.Controls.OfType(Of ケア記録_検索_連携記録Ctl).Single
+                                                linked.rb表示.Checked = True : linked.chk全て.Checked = True
+                                                c.btn検索.PerformClick()
+                                            ElseIf TypeOf d Is fケア記録_印刷設定 Then
+                                                CType(d, fケア記録_印刷設定).btnOK.PerformClick()
+                                            Else
+                                                boxes.Add(d.GetType.Name) : d.Close()
+                                            End If
+                                        End Sub, boxes)
+            mFirstCare_共通情報.Selected利用者Key = "KY1"
+            Run.クライアントClass.カテゴリ別共通リスト_Click("KY1")
+            f.btn検索条件設定.PerformClick()
+            f.btn印刷.PerformClick()
+        End Using
+        Assert.Equal("PrintPreviewDialog", boxes.Last)
+        Dim texts = m印刷処理.PrintDataListOfList.Single.Select(Function(c) c.Text1).ToList
+        Assert.Contains(texts, Function(t) If(t, "").StartsWith("佐藤 一郎 様"))
+    End Sub
 End Class
