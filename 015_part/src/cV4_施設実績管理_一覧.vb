@@ -49,7 +49,7 @@ Partial Public Class cV4_施設実績管理_一覧
                         c集計.Add(男性検索集計, .性別, "")
                         c集計.Add(男性検索集計_入所前の状況, .入所前の状況, "")
                         c集計.Add(男性検索集計_要介護度, .要介護度, "")
-                        c集計.Add(男性検索集計_申請区分, .申請区分, "")
+                        c集計.Add(男性検索集計_申請区分, Mid(.申請区分, 1, 1), "")
                         男性人数 += 1
                         男性年齢 += fc.d日付関係.年齢(.生年月日, getumatu)
                         男性入所日数 += DateDiff(DateInterval.Day, .入所日, getumatu) + 1
@@ -57,7 +57,7 @@ Partial Public Class cV4_施設実績管理_一覧
                         c集計.Add(女性検索集計, .性別, "")
                         c集計.Add(女性検索集計_入所前の状況, .入所前の状況, "")
                         c集計.Add(女性検索集計_要介護度, .要介護度, "")
-                        c集計.Add(女性検索集計_申請区分, .申請区分, "")
+                        c集計.Add(女性検索集計_申請区分, Mid(.申請区分, 1, 1), "")
                         女性人数 += 1
                         女性年齢 += fc.d日付関係.年齢(.生年月日, getumatu)
                         女性入所日数 += DateDiff(DateInterval.Day, .入所日, getumatu) + 1
@@ -612,7 +612,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "1.居宅").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -624,7 +624,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "2.医療機関入院").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -636,7 +636,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "3.介護老人福祉施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -648,7 +648,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "4.介護老人保健施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -660,7 +660,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "5.介護療養型医療施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -672,7 +672,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "6.認知症対応型共同生活介護").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -684,7 +684,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "7.特定施設入居者生活介護").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -696,7 +696,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "8.その他").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -709,7 +709,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_入所前の状況, "9.介護医療院").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -764,7 +764,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "1.居宅").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -776,7 +776,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "2.医療機関入院").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -788,7 +788,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "3.介護老人福祉施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -800,7 +800,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "4.介護老人保健施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -812,7 +812,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "5.介護療養型医療施設").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -824,7 +824,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "6.認知症対応型共同生活介護").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -836,7 +836,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "7.特定施設入居者生活介護").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -848,7 +848,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "8.その他").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -861,7 +861,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_入所前の状況, "9.介護医療院").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -916,7 +916,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "1.居宅") + c集計.Get件数(女性検索集計_入所前の状況, "1.居宅")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -928,7 +928,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "2.医療機関入院") + c集計.Get件数(女性検索集計_入所前の状況, "2.医療機関入院")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -940,7 +940,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "3.介護老人福祉施設") + c集計.Get件数(女性検索集計_入所前の状況, "3.介護老人福祉施設")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -952,7 +952,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "4.介護老人保健施設") + c集計.Get件数(女性検索集計_入所前の状況, "4.介護老人保健施設")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -964,7 +964,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "5.介護療養型医療施設") + c集計.Get件数(女性検索集計_入所前の状況, "5.介護療養型医療施設")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -976,7 +976,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "6.認知症対応型共同生活介護") + c集計.Get件数(女性検索集計_入所前の状況, "6.認知症対応型共同生活介護")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -988,7 +988,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "7.特定施設入居者生活介護") + c集計.Get件数(女性検索集計_入所前の状況, "7.特定施設入居者生活介護")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1000,7 +1000,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "8.その他") + c集計.Get件数(女性検索集計_入所前の状況, "8.その他")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1013,7 +1013,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "") + c集計.Get件数(女性検索集計_入所前の状況, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_入所前の状況, "9.介護医療院") + c集計.Get件数(女性検索集計_入所前の状況, "9.介護医療院")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1243,7 +1243,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要介護１").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1255,7 +1255,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要介護２").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1267,7 +1267,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要介護３").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1279,7 +1279,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要介護４").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1291,7 +1291,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要介護５").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1303,7 +1303,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要支援１").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1315,7 +1315,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_要介護度, "要支援２").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1358,7 +1358,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要介護１").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1370,7 +1370,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要介護２").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1382,7 +1382,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要介護３").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1394,7 +1394,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要介護４").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1406,7 +1406,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要介護５").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1418,7 +1418,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要支援１").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1430,7 +1430,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_要介護度, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_要介護度, "要支援２").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1472,7 +1472,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要介護１") + c集計.Get件数(女性検索集計_要介護度, "要介護１")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1484,7 +1484,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要介護２") + c集計.Get件数(女性検索集計_要介護度, "要介護２")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1496,7 +1496,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要介護３") + c集計.Get件数(女性検索集計_要介護度, "要介護３")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1508,7 +1508,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要介護４") + c集計.Get件数(女性検索集計_要介護度, "要介護４")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1520,7 +1520,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要介護５") + c集計.Get件数(女性検索集計_要介護度, "要介護５")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1532,7 +1532,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要支援１") + c集計.Get件数(女性検索集計_要介護度, "要支援１")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1544,7 +1544,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "") + c集計.Get件数(女性検索集計_要介護度, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_要介護度, "要支援２") + c集計.Get件数(女性検索集計_要介護度, "要支援２")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1743,7 +1743,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "1").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1756,7 +1756,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "2").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1768,7 +1768,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "3").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1780,7 +1780,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "4").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1792,7 +1792,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "5").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1804,7 +1804,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(男性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(男性検索集計_申請区分, "N").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1848,7 +1848,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "1").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1861,7 +1861,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "2").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1873,7 +1873,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "3").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1885,7 +1885,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "4").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1897,7 +1897,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "5").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1909,7 +1909,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = c集計.Get件数(女性検索集計_申請区分, "").ToString
+                .Text1 = c集計.Get件数(女性検索集計_申請区分, "N").ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1952,7 +1952,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "1") + c集計.Get件数(女性検索集計_申請区分, "1")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1965,7 +1965,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "2") + c集計.Get件数(女性検索集計_申請区分, "2")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1977,7 +1977,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "3") + c集計.Get件数(女性検索集計_申請区分, "3")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -1989,7 +1989,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "4") + c集計.Get件数(女性検索集計_申請区分, "4")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -2001,7 +2001,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "5") + c集計.Get件数(女性検索集計_申請区分, "5")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
@@ -2013,7 +2013,7 @@ Partial Public Class cV4_施設実績管理_一覧
             cell = cell.CellCopy(cell, pageDataList, en.印刷セル_コピー方向.mRight, 1)
             With cell
                 .NoFrame = False
-                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "") + c集計.Get件数(女性検索集計_申請区分, "")).ToString
+                .Text1 = (c集計.Get件数(男性検索集計_申請区分, "N") + c集計.Get件数(女性検索集計_申請区分, "N")).ToString
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False

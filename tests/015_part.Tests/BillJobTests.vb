@@ -464,6 +464,30 @@ Public Class BillJobTests
     End Function
 
     <Fact>
+    Public Sub ResidentsSummary_OfTheMonth_CountsEachResidentInItsColumn()
+        ' Both men in since 2020: U1 from hospital, U2 from home; U1's certificate 認定済（新規）.
+        Start()
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [施設入所_年月日] = '2020-04-01', [入所前の状況] = N'2.医療機関入院' Where [PK_利用者] = 'U1'" & vbLf &
+                              "Update [M_利用者_個人] Set [施設入所_年月日] = '2020-04-01', [入所前の状況] = N'1.居宅' Where [PK_利用者] = 'U2'" & vbLf &
+                              "Update [M_利用者情報_被保険者証] Set [認定申請_状態] = N'4.認定済（新規）' Where [FK_利用者] = 'U1'")
+        mCashManager.ReloadCashData(True)
+        Dim boxes As New List(Of String)
+        BulkExpand(月初, boxes)
+        boxes.Clear()
+        ' 施設実績管理 → 一覧表示: 月次報告集計資料作成, its dialog's print choice, the preview.
+        Using AnswerYes(boxes)
+            Click(DirectCast(Run.クライアントForm, fケア実績_利用者別_一覧).btn在所者集計)
+            Application.DoEvents()
+        End Using
+        Dim texts = m印刷処理.PrintDataListOfList.First.Select(Function(c) c.Text1 & "").ToList
+        ' The men's row under each table's last heading: 入所前の状況 (居宅 … 介護医療院, 未設定, 合計), 要介護度, 申請区分.
+        Dim men = Function(heading As String, n As Integer) String.Join(" ", texts.Skip(texts.IndexOf(heading)).SkipWhile(Function(t) t <> "男性").Skip(1).Take(n))
+        Assert.Equal("1 1 0 0 0 0 0 0 0 0 2", men("未設定", 11))
+        Assert.Equal("0 0 1 1 0 0 0 2", men("要支援２", 8))
+        Assert.Equal("0 0 0 1 0 0 2", men("認定済（継続）", 7))
+    End Sub
+
+    <Fact>
     Public Sub ResidenceUse_ByResident_ShowsTheMonth()
         ' A residence service (daily, at the fixed price of its master entry: 1,000 yen) that both bookings carry, as the booking dialog records it.
         Start("Insert Into [M_登録情報_居住サービス] ([課金コード],[課金名称],[有効フラグ],[課金単位],[料金計算単位],[金額],[表示順SEQ番号],[レコード更新情報]) Values ('K1',N'居住費','1','2','1',1000,1,'" & Now.ToString("yyyy\/MM\/dd HH\:mm\:ss") & "')", 予約の居住サービス:="居住^K1^1^1000")
