@@ -242,19 +242,19 @@ Partial Public Class cデータ_認定調査
         End Select
     End Function
     Public Function 主治医_認知症自立度_自立() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "自立またはⅠ")
     End Function
     Public Function 主治医_認知症自立度_Ⅱ以上() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "Ⅱ以上")
     End Function
     Public Function 主治医_認知症自立度_記載なし() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "記載なし")
     End Function
     Public Function 認定_認知症自立度_自立() As Boolean
-        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "自立またはⅠ")
     End Function
     Public Function 認定_認知症自立度_Ⅱ以上() As Boolean
-        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "Ⅱ以上")
     End Function
     '''<remarks>
     '''認定調査の身体機能・起居動作の項目の合計点数が２０未満の場合に、給付区分支給限度額が状態安定性に基づくものであることを明
