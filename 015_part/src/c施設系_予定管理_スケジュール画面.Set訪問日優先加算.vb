@@ -153,6 +153,7 @@ Public Class c施設系_スケジュールの月展開
 
         i対象年月 = fc.d日付関係.西暦YM_Int(i開始年月日)
         Do While (iFK_利用者 <> "") AndAlso (i対象年月 <= fc.d日付関係.西暦YM_Int(i終了年月日))
+            b予定のみ無い時の単位数データを作成 = False
 
             i開始日 = fc.d日付関係.日付D_Int(i開始年月日)
             If i対象年月 <> fc.d日付関係.西暦YM_Int(i開始年月日) Then i開始日 = 1

@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>The residents' stays and outings of a period (cデータ_利用者_スケジュール情報), read from the bookings and outings.</summary>
+''' <summary>The residents' stays and outings of a period (cデータ_利用者_スケジュール情報), read from the bookings and outings; and a booking clearing the month sheets (c施設系_スケジュールの月展開).</summary>
 Public Class ScheduleTests
     <Fact>
     Public Sub StaysOfADay_MarkOutings_AndDaysOfResidenceCountBothWays()
@@ -25,5 +25,17 @@ Public Class ScheduleTests
         Assert.Equal(15, 月.Get居住日数(cデータ_利用者_スケジュール情報.en居住日数計算方法.正確に居住している日数, "U4", en.居住日数カウント時の部屋のタイプ.入所, ""))
         Assert.Equal(20, 月.Get居住日数(cデータ_利用者_スケジュール情報.en居住日数計算方法.最初の日から最終日までで途中不在でも関係なし, "U4", en.居住日数カウント時の部屋のタイプ.入所, ""))
         Assert.Equal(0, 月.Get居住日数(cデータ_利用者_スケジュール情報.en居住日数計算方法.正確に居住している日数, "U4", en.居住日数カウント時の部屋のタイプ.ショートステイ, ""))
+    End Sub
+
+    <Fact>
+    Public Sub RoomBookingScheduleDelete_OverTwoMonths_DropsTheUnitCountsOfTheMonthLeftEmpty()
+        ' U1's April sheet keeps days 1 to 10 when 20 April to 31 May is cleared; May has no sheet, so May's unit counts go, April's stay.
+        PropRes.SQL_ServerName = "127.0.0.1" : PropRes.SQL_Instance = "SQLEXPRESS"
+        PropRes.SQL_DbName = SqlStandIn.NewDatabase("FirstCareV7_", SqlStandIn.DDL() & vbLf & "GO" & vbLf &
+            "Insert Into [T_予定管理_提供票_月間] ([FK_利用者],[対象年月],[サービス種類],[サービスコード],[スケジュール日付_リスト]) Values ('U1',202404,'51','3013','1111111111')" & vbLf &
+            "Insert Into [T_予定管理_単位数管理] ([FK_利用者],[対象年月],[サービス種類]) Values ('U1',202404,'51'), ('U1',202405,'51')")
+
+        Assert.True(New c施設系_スケジュールの月展開().個別利用者_部屋予約時のスケジュール削除(New cAdo(True), "U1", #4/20/2024#, #5/31/2024#, "51"))
+        Assert.Equal({202404}, New SelectAll("T_予定管理_単位数管理", "[FK_利用者] = 'U1'").Select(Function(o) o.GetInt("対象年月")).ToArray)
     End Sub
 End Class
