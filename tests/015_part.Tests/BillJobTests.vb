@@ -355,11 +355,11 @@ Public Class BillJobTests
         Assert.Equal({"佐藤 一郎 19500", "鈴木 二郎 210000"}, c印刷_利用者請求書.請求書データ_リスト.Select(Function(x) x.氏名 & " " & x.合計_請求額).OrderBy(Function(x) x))
     End Sub
 
-    ' 請求 → 売掛入金管理 on last month's results of both residents, who pay in cash (現金集金): 請求額の取込み; the sheet.
-    Private Shared Function ReceivablesOfLastMonth() As fV4_請求_売掛入金管理
+    ' 請求 → 売掛入金管理 on last month's results of both residents, who pay in cash (現金集金, or the method given): 請求額の取込み; the sheet.
+    Private Shared Function ReceivablesOfLastMonth(Optional 支払方法 As String = "現金集金") As fV4_請求_売掛入金管理
         Dim 先月 = 月初.AddMonths(-1)
         Start(予約開始:=先月)
-        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'現金集金'")
+        fc.AdoObj_Seq.ExecCmd("Update [M_利用者_個人] Set [支払方法] = N'" & 支払方法 & "'")
         mCashManager.ReloadCashData(True)
         Dim boxes As New List(Of String)
         BulkExpand(先月, boxes)
@@ -394,8 +394,8 @@ Public Class BillJobTests
     End Sub
 
     ' The sheet's print button given, then its dialog (prepared by the test) through プレビュー: the preview's title and the printed cells' texts.
-    Private Shared Function PrintFromReceivables(button As Func(Of fV4_請求_売掛入金管理, Button), prepare As Action(Of Form)) As (Boxes As List(Of String), Texts As List(Of String))
-        Dim f = ReceivablesOfLastMonth()
+    Private Shared Function PrintFromReceivables(button As Func(Of fV4_請求_売掛入金管理, Button), prepare As Action(Of Form), Optional 支払方法 As String = "現金集金") As (Boxes As List(Of String), Texts As List(Of String))
+        Dim f = ReceivablesOfLastMonth(支払方法)
         Dim boxes As New List(Of String)
         Using AnswerYes(boxes)
             Click(button(f))
@@ -451,6 +451,31 @@ Public Class BillJobTests
             Assert.InRange(ink.Min(Function(i) i.Y), 7, 13)
             Assert.InRange(ink.OrderBy(Function(i) i.X).First.Y, 7 - slash.height, 13 - slash.height)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceivablesYearlyReport_PaidWithNoMethod_TotalsTheUnspecifiedColumn()
+        Dim 先月 = 月初.AddMonths(-1)
+        fc.Is体験版ボタン押下による体験版モード = True ' the trial's button: the start months offered run past the licence's
+        ' Residents with no payment method; 佐藤 一郎 pays the month's 19,500 yen, then the yearly report of his.
+        Dim p = PrintFromReceivables(Function(f)
+                                         Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList
+                                         Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
+                                         f.txt入金額.Text = "19,500"
+                                         f.dt入金日._My日付 = 月初.AddDays(4)
+                                         Click(f.btn入金)
+                                         Application.DoEvents()
+                                         Return f.btn年額レポート
+                                     End Function,
+                                     Sub(d)
+                                         Dim cmb = DirectCast(d, dlg売掛入金管理_年額レポート).cmb対象年度
+                                         cmb.SelectedItem = cmb.Items.Cast(Of cComboData).Single(Function(c) CDate(c.内部キー) = 先月)
+                                         Run.クライアントClass.カテゴリ別共通リスト_Click("U1")
+                                     End Sub, "")
+        ' The month's 無指定 row: planned and collected 19,500; the 合計 row's (the last: its planned cell blank and struck
+        ' through) collected the year's 19,500 too.
+        Assert.Equal({"無指定", "19,500", "19,500"}, p.Texts.Skip(p.Texts.IndexOf("無指定")).Take(3).Select(Function(t) t.Trim))
+        Assert.Equal({"無指定", "", "", "19,500"}, p.Texts.Skip(p.Texts.LastIndexOf("無指定")).Take(4).Select(Function(t) t.Trim))
     End Sub
 
     ' The ink (in page coordinates, a pixel 0.1 mm) of a cell's text as the preview draws it, within an area of the page.
