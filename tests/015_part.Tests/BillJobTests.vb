@@ -379,18 +379,22 @@ Public Class BillJobTests
         Dim boxes As New List(Of String)
         Using AnswerYes(boxes)
             Assert.Equal("表示件数：2件", f.lbl表示件数.Text)
-            ' 佐藤 一郎 pays the month's 19,500 yen.
-            Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList ' the rows a user sees
-            Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
-            f.txt入金額.Text = "19,500"
-            f.dt入金日._My日付 = 月初.AddDays(4)
-            Click(f.btn入金)
-            Application.DoEvents()
+            SatoPaysTheMonth(f)
         End Using
         Dim 売掛 = cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり().OrderBy(Function(x) x.FK_利用者).ToList
         ' The receivables of the month: charged, collected, outstanding (a cash receivable with no collection entered
         ' and not marked uncollected counts nothing outstanding yet).
         Assert.Equal({"U1 19500 19500 0", "U2 21000 0 0"}, 売掛.Select(Function(x) x.FK_利用者 & " " & x.合計_当月請求金額 & " " & x.合計_回収済み金額 & " " & x.当月時点_未収分累計))
+    End Sub
+
+    ' 佐藤 一郎, picked in the sheet's list as a user sees its rows, pays the month's 19,500 yen (入金).
+    Private Shared Sub SatoPaysTheMonth(f As fV4_請求_売掛入金管理)
+        Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList
+        Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
+        f.txt入金額.Text = "19,500"
+        f.dt入金日._My日付 = 月初.AddDays(4)
+        Click(f.btn入金)
+        Application.DoEvents()
     End Sub
 
     ' The sheet's print button given, then its dialog (prepared by the test) through プレビュー: the preview's title and the printed cells' texts.
@@ -459,12 +463,7 @@ Public Class BillJobTests
         fc.Is体験版ボタン押下による体験版モード = True ' the trial's button: the start months offered run past the licence's
         ' Residents with no payment method; 佐藤 一郎 pays the month's 19,500 yen, then the yearly report of his.
         Dim p = PrintFromReceivables(Function(f)
-                                         Dim drawn = f.My一覧SelectList1.MyGradSelectList1.List.Select(Function(x) x.表示テキスト情報(0).表示テキスト).ToList
-                                         Click(f.My一覧SelectList1.MyGradSelectList1.Controls.OfType(Of MyButton).Single(Function(b) b.Name = "MyButton" & (drawn.IndexOf("佐藤 一郎") + 1)))
-                                         f.txt入金額.Text = "19,500"
-                                         f.dt入金日._My日付 = 月初.AddDays(4)
-                                         Click(f.btn入金)
-                                         Application.DoEvents()
+                                         SatoPaysTheMonth(f)
                                          Return f.btn年額レポート
                                      End Function,
                                      Sub(d)
